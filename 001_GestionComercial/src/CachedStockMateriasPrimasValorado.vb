@@ -1,0 +1,88 @@
+Imports CrystalDecisions.ReportSource
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.Shared
+Imports System.ComponentModel
+
+''' <summary>
+''' The toolbox icon is looked up beside the Crystal Reports ExportOptions type, not in this
+''' assembly.
+''' </summary>
+<ToolboxBitmap(GetType(CrystalDecisions.Shared.ExportOptions), "report.bmp")> _
+Public Class CachedStockMateriasPrimasValorado
+    Inherits Component
+    Implements ICachedReport
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+
+    ''' <summary>
+    ''' Indicates if the report should be cached.  
+    ''' </summary>
+    Overridable Property IsCacheable() As Boolean Implements ICachedReport.IsCacheable
+        Get
+            ' The setter discards the value, so caching stays on whatever is assigned.
+            Return True
+        End Get
+        Set(ByVal value As Boolean)
+        End Set
+    End Property
+
+
+    ''' <summary>
+    ''' Indicates if pages should be cached with sharable DB logon information.  
+    ''' This property applies only to reports that have enabled cache page 
+    ''' option in clustered reporting environment with no external page cache
+    ''' being used. Returning false means pages will be not be shared, 
+    ''' i.e. each user will have to generate their own pages.  
+    ''' Returning true enables page sharing, however, security is based on the fact that all 
+    ''' the users use the same logon information to access the database.
+    ''' </summary>
+    Overridable Property ShareDBLogonInfo() As Boolean Implements ICachedReport.ShareDBLogonInfo
+        Get
+            Return false
+        End Get
+        Set(ByVal value As Boolean)
+        End Set
+    End Property
+
+
+    ''' <summary>
+    ''' The amount of time that the report should be cached.  
+    ''' </summary>
+    Overridable Property CacheTimeOut() As TimeSpan Implements ICachedReport.CacheTimeOut
+        Get
+            Return CachedReportConstants.DEFAULT_TIMEOUT
+        End Get
+        Set(ByVal value As TimeSpan)
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Builds a new report on every call, so no two callers share one report object. The wrapper's
+    ''' Site is handed on so the report sits in the same container as this component.
+    ''' </summary>
+    Overridable Function CreateReport() As ReportDocument Implements ICachedReport.CreateReport
+        Dim rptDoc As StockMateriasPrimasValorado
+        rptDoc = New StockMateriasPrimasValorado
+        CType(rptDoc, ReportDocument).Site = Me.Site
+        Return rptDoc
+    End Function
+
+    ''' <summary>
+    ''' The request is never read, so every request gets the same null key.
+    ''' </summary>
+    Overridable Function GetCustomizedCacheKey(ByVal request As RequestContext) As String Implements ICachedReport.GetCustomizedCacheKey
+        Dim key As String = Nothing
+
+        '
+        ' The key is used as a prefix to identify the report in the server cache.
+        '
+        ' If it is null, the ASP.NET Viewer constructs the key by concatenating
+        ' the report name with the ReportSource.LocalizationID value.
+        '
+
+        Return key
+    End Function
+End Class

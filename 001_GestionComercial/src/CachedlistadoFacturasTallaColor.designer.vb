@@ -1,0 +1,66 @@
+Option Strict Off
+Option Explicit On
+
+
+Imports System
+Imports CrystalDecisions
+Imports CrystalDecisions.Shared
+Imports CrystalDecisions.ReportSource
+Imports CrystalDecisions.CrystalReports
+Imports CrystalDecisions.CrystalReports.Engine
+Imports System.ComponentModel
+
+<ToolboxBitmapAttribute(GetType(CrystalDecisions.Shared.ExportOptions),"report.bmp")>  _
+Public Class CachedlistadoFacturasTallaColor
+    Inherits Component
+    Implements ICachedReport
+    
+    Public Sub New()
+        MyBase.New
+    End Sub
+    
+    <Browsable(false),  _
+     DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
+    Public Overridable Property IsCacheable() As Boolean Implements ICachedReport.IsCacheable
+        Get
+            Return true
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+    
+    <Browsable(false),  _
+     DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
+    Public Overridable Property ShareDBLogonInfo() As Boolean Implements ICachedReport.ShareDBLogonInfo
+        Get
+            Return false
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+    
+    <Browsable(false),  _
+     DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
+    Public Overridable Property CacheTimeOut() As TimeSpan Implements ICachedReport.CacheTimeOut
+        Get
+            Return CachedReportConstants.DEFAULT_TIMEOUT
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+    
+    Public Overridable Function CreateReport() As ReportDocument Implements ICachedReport.CreateReport
+        Dim report As listadoFacturasTallaColor = New listadoFacturasTallaColor
+        report.Site = Me.Site
+        Return report
+    End Function
+    
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As RequestContext) As String Implements ICachedReport.GetCustomizedCacheKey
+        Dim key As String
+        key = Nothing
+        Return key
+    End Function
+End Class

@@ -1,0 +1,71 @@
+''' <summary>
+''' Component through which a viewer creates and caches this report. Its settings are fixed;
+''' assignments are discarded.
+''' </summary>
+<Global.System.Drawing.ToolboxBitmapAttribute(GetType(Global.CrystalDecisions.Shared.ExportOptions), "report.bmp")> _
+Public Class CachedrptListadoStockFechasSinTallaColorValorado
+    Inherits Global.System.ComponentModel.Component
+    Implements Global.CrystalDecisions.ReportSource.ICachedReport
+    
+    Public Sub New()
+        MyBase.New
+    End Sub
+    
+    Public Overridable Property IsCacheable() As Boolean Implements Global.CrystalDecisions.ReportSource.ICachedReport.IsCacheable
+        Get
+            ' The setter is empty, so the report is always cacheable.
+            Return true
+        End Get
+        Set
+            'Do nothing, report should always be cacheable
+        End Set
+    End Property
+    
+    Public Overridable Property ShareDBLogonInfo() As Boolean Implements Global.CrystalDecisions.ReportSource.ICachedReport.ShareDBLogonInfo
+        Get
+            ' Always false; assigning it does nothing.
+            Return false
+        End Get
+        Set
+            'Do nothing, this property is related to the old caching 
+            'mechanism. In the ReportManager caching, the data is always shared
+        End Set
+    End Property
+    
+    Public Overridable Property CacheTimeOut() As System.TimeSpan Implements Global.CrystalDecisions.ReportSource.ICachedReport.CacheTimeOut
+        Get
+            ' The library's default timeout always applies. A different duration must be returned
+            ' here, because the setter stores nothing.
+            Return Global.CrystalDecisions.ReportSource.CachedReportConstants.DEFAULT_TIMEOUT
+        End Get
+        Set
+            'The amount of time we should cache the report for.
+            'Derived classes should put the code to set the cache 
+            'duration time here.
+        End Set
+    End Property
+    
+    Public Overridable Function CreateReport() As Global.CrystalDecisions.CrystalReports.Engine.ReportDocument Implements Global.CrystalDecisions.ReportSource.ICachedReport.CreateReport
+        ' A new report per call, given this component's Site. Site is Nothing if the component is
+        ' unsited.
+        Dim rpt as New rptListadoStockFechasSinTallaColorValorado
+        rpt.Site = me.Site
+        Return rpt
+    End Function
+    
+    ''' <summary>
+    ''' The request is not read, so any value that changes the output does not affect the key.
+    ''' </summary>
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As Global.CrystalDecisions.Shared.RequestContext) As String Implements Global.CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
+        'The default cache Key is the ReportName_Locale.
+        'If you add anything else that can change your report content,
+        'you need to override this method and append all those parameters
+        'to the default cache key. 
+        
+        Dim key As String = nothing
+        
+        'Default key will be used
+        Return key
+        
+    End Function
+End Class

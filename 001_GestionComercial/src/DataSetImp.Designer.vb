@@ -1,0 +1,527 @@
+Option Strict Off
+Option Explicit On
+
+'''<summary>
+'''Represents a strongly typed in-memory cache of data.
+'''</summary>
+<Global.System.Serializable(),  _
+ Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
+ Global.System.ComponentModel.ToolboxItem(true),  _
+ Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema"),  _
+ Global.System.Xml.Serialization.XmlRootAttribute("DataSetImp"),  _
+ Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet")>  _
+Partial Public Class DataSetImp
+    Inherits Global.System.Data.DataSet
+    
+    Private tableFactura As FacturaDataTable
+    
+    Private tableDetalleFactura As DetalleFacturaDataTable
+    
+    Private tableVencimientos As VencimientosDataTable
+    
+    Private tableCabecera As CabeceraDataTable
+    
+    Private tableTarifa As TarifaDataTable
+    
+    Private tableFichaCliente As FichaClienteDataTable
+    
+    Private tableStock As StockDataTable
+    
+    Private tableRecibo As ReciboDataTable
+    
+    Private tableArticulo As ArticuloDataTable
+    
+    Private tableComposicionArticulo As ComposicionArticuloDataTable
+    
+    Private tableArticulos As ArticulosDataTable
+    
+    Private tableTallas As TallasDataTable
+    
+    Private tableDetallePedido As DetallePedidoDataTable
+    
+    Private tablePedido As PedidoDataTable
+    
+    Private tableAlbaranFabricacion As AlbaranFabricacionDataTable
+    
+    Private tableArticulosControl As ArticulosControlDataTable
+    
+    Private tableControlFabricacion As ControlFabricacionDataTable
+    
+    Private tableListado As ListadoDataTable
+    
+    Private tableCondicionesListado As CondicionesListadoDataTable
+    
+    Private tableRemesa As RemesaDataTable
+    
+    Private tableDetalleAlbEntrada As DetalleAlbEntradaDataTable
+    
+    Private tableUbicaciones As UbicacionesDataTable
+    
+    Private tableHojaAgencia As HojaAgenciaDataTable
+    
+    Private tableCondiciones2 As Condiciones2DataTable
+    
+    Private tableResumenMensual As ResumenMensualDataTable
+    
+    Private tableResumenIVA As ResumenIVADataTable
+    
+    Private tableEtiquetaEnvio As EtiquetaEnvioDataTable
+    
+    Private tableListadoArticulos As ListadoArticulosDataTable
+    
+    Private tableListadoRoyalties As ListadoRoyaltiesDataTable
+    
+    Private tableListadoVentas As ListadoVentasDataTable
+    
+    Private tableEstFacturacionEmitida As EstFacturacionEmitidaDataTable
+    
+    Private tableDetalleTarifa As DetalleTarifaDataTable
+    
+    Private tableEstFacturacionRecibida As EstFacturacionRecibidaDataTable
+    
+    Private tableEstStockComercial As EstStockComercialDataTable
+    
+    Private tableEstFacturacionEmitidaAnual As EstFacturacionEmitidaAnualDataTable
+    
+    Private tableDetalleComisionesLiquidacion As DetalleComisionesLiquidacionDataTable
+    
+    Private tableFacturasLiquidacion As FacturasLiquidacionDataTable
+    
+    Private tableLiquidaciones As LiquidacionesDataTable
+    
+    Private tableEstRiesgoClientes As EstRiesgoClientesDataTable
+    
+    Private tableImagenes As ImagenesDataTable
+    
+    Private tableEstPrevisionFacturacion As EstPrevisionFacturacionDataTable
+    
+    Private tableEstPedidosEmitidos As EstPedidosEmitidosDataTable
+    
+    Private tableEstVentasPedidos As EstVentasPedidosDataTable
+    
+    Private tableOrden As OrdenDataTable
+    
+    Private tableFTArticulosEtiquetas As FTArticulosEtiquetasDataTable
+    
+    Private tableTarjetaAccesoOperarios As TarjetaAccesoOperariosDataTable
+    
+    Private tableDetalleParametrosArticuloOrden As DetalleParametrosArticuloOrdenDataTable
+    
+    Private tableDetalleMPArticuloOrden As DetalleMPArticuloOrdenDataTable
+    
+    Private tableDetalleArticulosOrden As DetalleArticulosOrdenDataTable
+    
+    Private tableEstVentasPedidosProvincias As EstVentasPedidosProvinciasDataTable
+    
+    Private tableEstVentasPedidosProvinciasClientes As EstVentasPedidosProvinciasClientesDataTable
+    
+    Private tableNecesidadesStockArticulos As NecesidadesStockArticulosDataTable
+    
+    Private tableAlbaranEntregaProveedorExterno As AlbaranEntregaProveedorExternoDataTable
+    
+    Private tableDetalleAlbaranEntregaProveedorUnidades As DetalleAlbaranEntregaProveedorUnidadesDataTable
+    
+    Private tableDetalleAlbaranEntregaProveedorMP As DetalleAlbaranEntregaProveedorMPDataTable
+    
+    Private tableDetalleMaquinasArticuloOrden As DetalleMaquinasArticuloOrdenDataTable
+    
+    Private tableDetalleParametrosProcesoOrden As DetalleParametrosProcesoOrdenDataTable
+    
+    Private tableDetalleProcesosArticuloOrden As DetalleProcesosArticuloOrdenDataTable
+    
+    Private tableAsignacionProcesoMaquina As AsignacionProcesoMaquinaDataTable
+    
+    Private tableEstVentasPedidosAnual As EstVentasPedidosAnualDataTable
+    
+    Private tableImpresionMeses As ImpresionMesesDataTable
+    
+    Private tableEtiquetaBulto As EtiquetaBultoDataTable
+    
+    Private tableIndUnidadesProducidasProcesoMeses As IndUnidadesProducidasProcesoMesesDataTable
+    
+    Private _schemaSerializationMode As Global.System.Data.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Sub New()
+        MyBase.New
+        Me.BeginInit
+        Me.InitClass
+        Dim schemaChangedHandler As Global.System.ComponentModel.CollectionChangeEventHandler = AddressOf Me.SchemaChanged
+        AddHandler MyBase.Tables.CollectionChanged, schemaChangedHandler
+        AddHandler MyBase.Relations.CollectionChanged, schemaChangedHandler
+        Me.EndInit
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+        MyBase.New(info, context, false)
+        If (Me.IsBinarySerialized(info, context) = true) Then
+            Me.InitVars(false)
+            Dim schemaChangedHandler1 As Global.System.ComponentModel.CollectionChangeEventHandler = AddressOf Me.SchemaChanged
+            AddHandler Me.Tables.CollectionChanged, schemaChangedHandler1
+            AddHandler Me.Relations.CollectionChanged, schemaChangedHandler1
+            Return
+        End If
+        Dim strSchema As String = CType(info.GetValue("XmlSchema", GetType(String)),String)
+        If (Me.DetermineSchemaSerializationMode(info, context) = Global.System.Data.SchemaSerializationMode.IncludeSchema) Then
+            Dim ds As Global.System.Data.DataSet = New Global.System.Data.DataSet
+            ds.ReadXmlSchema(New Global.System.Xml.XmlTextReader(New Global.System.IO.StringReader(strSchema)))
+            If (Not (ds.Tables("Factura")) Is Nothing) Then
+                MyBase.Tables.Add(New FacturaDataTable(ds.Tables("Factura")))
+            End If
+            If (Not (ds.Tables("DetalleFactura")) Is Nothing) Then
+                MyBase.Tables.Add(New DetalleFacturaDataTable(ds.Tables("DetalleFactura")))
+            End If
+            If (Not (ds.Tables("Vencimientos")) Is Nothing) Then
+                MyBase.Tables.Add(New VencimientosDataTable(ds.Tables("Vencimientos")))
+            End If
+            If (Not (ds.Tables("Cabecera")) Is Nothing) Then
+                MyBase.Tables.Add(New CabeceraDataTable(ds.Tables("Cabecera")))
+            End If
+            If (Not (ds.Tables("Tarifa")) Is Nothing) Then
+                MyBase.Tables.Add(New TarifaDataTable(ds.Tables("Tarifa")))
+            End If
+            If (Not (ds.Tables("FichaCliente")) Is Nothing) Then
+                MyBase.Tables.Add(New FichaClienteDataTable(ds.Tables("FichaCliente")))
+            End If
+            If (Not (ds.Tables("Stock")) Is Nothing) Then
+                MyBase.Tables.Add(New StockDataTable(ds.Tables("Stock")))
+            End If
+            If (Not (ds.Tables("Recibo")) Is Nothing) Then
+                MyBase.Tables.Add(New ReciboDataTable(ds.Tables("Recibo")))
+            End If
+            If (Not (ds.Tables("Articulo")) Is Nothing) Then
+                MyBase.Tables.Add(New ArticuloDataTable(ds.Tables("Articulo")))
+            End If
+            If (Not (ds.Tables("ComposicionArticulo")) Is Nothing) Then
+                MyBase.Tables.Add(New ComposicionArticuloDataTable(ds.Tables("ComposicionArticulo")))
+            End If
+            If (Not (ds.Tables("Articulos")) Is Nothing) Then
+                MyBase.Tables.Add(New ArticulosDataTable(ds.Tables("Articulos")))
+            End If
+            If (Not (ds.Tables("Tallas")) Is Nothing) Then
+                MyBase.Tables.Add(New TallasDataTable(ds.Tables("Tallas")))
+            End If
+            If (Not (ds.Tables("DetallePedido")) Is Nothing) Then
+                MyBase.Tables.Add(New DetallePedidoDataTable(ds.Tables("DetallePedido")))
+            End If
+            If (Not (ds.Tables("Pedido")) Is Nothing) Then
+                MyBase.Tables.Add(New PedidoDataTable(ds.Tables("Pedido")))
+            End If
+            If (Not (ds.Tables("AlbaranFabricacion")) Is Nothing) Then
+                MyBase.Tables.Add(New AlbaranFabricacionDataTable(ds.Tables("AlbaranFabricacion")))
+            End If
+            If (Not (ds.Tables("ArticulosControl")) Is Nothing) Then
+                MyBase.Tables.Add(New ArticulosControlDataTable(ds.Tables("ArticulosControl")))
+            End If
+            If (Not (ds.Tables("ControlFabricacion")) Is Nothing) Then
+                MyBase.Tables.Add(New ControlFabricacionDataTable(ds.Tables("ControlFabricacion")))
+            End If
+            If (Not (ds.Tables("Listado")) Is Nothing) Then
+                MyBase.Tables.Add(New ListadoDataTable(ds.Tables("Listado")))
+            End If
+            If (Not (ds.Tables("CondicionesListado")) Is Nothing) Then
+                MyBase.Tables.Add(New CondicionesListadoDataTable(ds.Tables("CondicionesListado")))
+            End If
+            If (Not (ds.Tables("Remesa")) Is Nothing) Then
+                MyBase.Tables.Add(New RemesaDataTable(ds.Tables("Remesa")))
+            End If
+            If (Not (ds.Tables("DetalleAlbEntrada")) Is Nothing) Then
+                MyBase.Tables.Add(New DetalleAlbEntradaDataTable(ds.Tables("DetalleAlbEntrada")))
+            End If
+            If (Not (ds.Tables("Ubicaciones")) Is Nothing) Then
+                MyBase.Tables.Add(New UbicacionesDataTable(ds.Tables("Ubicaciones")))
+            End If
+            If (Not (ds.Tables("HojaAgencia")) Is Nothing) Then
+                MyBase.Tables.Add(New HojaAgenciaDataTable(ds.Tables("HojaAgencia")))
+            End If
+            If (Not (ds.Tables("Condiciones2")) Is Nothing) Then
+                MyBase.Tables.Add(New Condiciones2DataTable(ds.Tables("Condiciones2")))
+            End If
+            If (Not (ds.Tables("ResumenMensual")) Is Nothing) Then
+                MyBase.Tables.Add(New ResumenMensualDataTable(ds.Tables("ResumenMensual")))
+            End If
+            If (Not (ds.Tables("ResumenIVA")) Is Nothing) Then
+                MyBase.Tables.Add(New ResumenIVADataTable(ds.Tables("ResumenIVA")))
+            End If
+            If (Not (ds.Tables("EtiquetaEnvio")) Is Nothing) Then
+                MyBase.Tables.Add(New EtiquetaEnvioDataTable(ds.Tables("EtiquetaEnvio")))
+            End If
+            If (Not (ds.Tables("ListadoArticulos")) Is Nothing) Then
+                MyBase.Tables.Add(New ListadoArticulosDataTable(ds.Tables("ListadoArticulos")))
+            End If
+            If (Not (ds.Tables("ListadoRoyalties")) Is Nothing) Then
+                MyBase.Tables.Add(New ListadoRoyaltiesDataTable(ds.Tables("ListadoRoyalties")))
+            End If
+            If (Not (ds.Tables("ListadoVentas")) Is Nothing) Then
+                MyBase.Tables.Add(New ListadoVentasDataTable(ds.Tables("ListadoVentas")))
+            End If
+            If (Not (ds.Tables("EstFacturacionEmitida")) Is Nothing) Then
+                MyBase.Tables.Add(New EstFacturacionEmitidaDataTable(ds.Tables("EstFacturacionEmitida")))
+            End If
+            If (Not (ds.Tables("DetalleTarifa")) Is Nothing) Then
+                MyBase.Tables.Add(New DetalleTarifaDataTable(ds.Tables("DetalleTarifa")))
+            End If
+            If (Not (ds.Tables("EstFacturacionRecibida")) Is Nothing) Then
+                MyBase.Tables.Add(New EstFacturacionRecibidaDataTable(ds.Tables("EstFacturacionRecibida")))
+            End If
+            If (Not (ds.Tables("EstStockComercial")) Is Nothing) Then
+                MyBase.Tables.Add(New EstStockComercialDataTable(ds.Tables("EstStockComercial")))
+            End If
+            If (Not (ds.Tables("EstFacturacionEmitidaAnual")) Is Nothing) Then
+                MyBase.Tables.Add(New EstFacturacionEmitidaAnualDataTable(ds.Tables("EstFacturacionEmitidaAnual")))
+            End If
+            If (Not (ds.Tables("DetalleComisionesLiquidacion")) Is Nothing) Then
+                MyBase.Tables.Add(New DetalleComisionesLiquidacionDataTable(ds.Tables("DetalleComisionesLiquidacion")))
+            End If
+            If (Not (ds.Tables("FacturasLiquidacion")) Is Nothing) Then
+                MyBase.Tables.Add(New FacturasLiquidacionDataTable(ds.Tables("FacturasLiquidacion")))
+            End If
+            If (Not (ds.Tables("Liquidaciones")) Is Nothing) Then
+                MyBase.Tables.Add(New LiquidacionesDataTable(ds.Tables("Liquidaciones")))
+            End If
+            If (Not (ds.Tables("EstRiesgoClientes")) Is Nothing) Then
+                MyBase.Tables.Add(New EstRiesgoClientesDataTable(ds.Tables("EstRiesgoClientes")))
+            End If
+            If (Not (ds.Tables("Imagenes")) Is Nothing) Then
+                MyBase.Tables.Add(New ImagenesDataTable(ds.Tables("Imagenes")))
+            End If
+            If (Not (ds.Tables("EstPrevisionFacturacion")) Is Nothing) Then
+                MyBase.Tables.Add(New EstPrevisionFacturacionDataTable(ds.Tables("EstPrevisionFacturacion")))
+            End If
+            If (Not (ds.Tables("EstPedidosEmitidos")) Is Nothing) Then
+                MyBase.Tables.Add(New EstPedidosEmitidosDataTable(ds.Tables("EstPedidosEmitidos")))
+            End If
+            If (Not (ds.Tables("EstVentasPedidos")) Is Nothing) Then
+                MyBase.Tables.Add(New EstVentasPedidosDataTable(ds.Tables("EstVentasPedidos")))
+            End If
+            If (Not (ds.Tables("Orden")) Is Nothing) Then
+                MyBase.Tables.Add(New OrdenDataTable(ds.Tables("Orden")))
+            End If
+            If (Not (ds.Tables("FTArticulosEtiquetas")) Is Nothing) Then
+                MyBase.Tables.Add(New FTArticulosEtiquetasDataTable(ds.Tables("FTArticulosEtiquetas")))
+            End If
+            If (Not (ds.Tables("TarjetaAccesoOperarios")) Is Nothing) Then
+                MyBase.Tables.Add(New TarjetaAccesoOperariosDataTable(ds.Tables("TarjetaAccesoOperarios")))
+            End If
+            If (Not (ds.Tables("DetalleParametrosArticuloOrden")) Is Nothing) Then
+                MyBase.Tables.Add(New DetalleParametrosArticuloOrdenDataTable(ds.Tables("DetalleParametrosArticuloOrden")))
+            End If
+            If (Not (ds.Tables("DetalleMPArticuloOrden")) Is Nothing) Then
+                MyBase.Tables.Add(New DetalleMPArticuloOrdenDataTable(ds.Tables("DetalleMPArticuloOrden")))
+            End If
+            If (Not (ds.Tables("DetalleArticulosOrden")) Is Nothing) Then
+                MyBase.Tables.Add(New DetalleArticulosOrdenDataTable(ds.Tables("DetalleArticulosOrden")))
+            End If
+            If (Not (ds.Tables("EstVentasPedidosProvincias")) Is Nothing) Then
+                MyBase.Tables.Add(New EstVentasPedidosProvinciasDataTable(ds.Tables("EstVentasPedidosProvincias")))
+            End If
+            If (Not (ds.Tables("EstVentasPedidosProvinciasClientes")) Is Nothing) Then
+                MyBase.Tables.Add(New EstVentasPedidosProvinciasClientesDataTable(ds.Tables("EstVentasPedidosProvinciasClientes")))
+            End If
+            If (Not (ds.Tables("NecesidadesStockArticulos")) Is Nothing) Then
+                MyBase.Tables.Add(New NecesidadesStockArticulosDataTable(ds.Tables("NecesidadesStockArticulos")))
+            End If
+            If (Not (ds.Tables("AlbaranEntregaProveedorExterno")) Is Nothing) Then
+                MyBase.Tables.Add(New AlbaranEntregaProveedorExternoDataTable(ds.Tables("AlbaranEntregaProveedorExterno")))
+            End If
+            If (Not (ds.Tables("DetalleAlbaranEntregaProveedorUnidades")) Is Nothing) Then
+                MyBase.Tables.Add(New DetalleAlbaranEntregaProveedorUnidadesDataTable(ds.Tables("DetalleAlbaranEntregaProveedorUnidades")))
+            End If
+            If (Not (ds.Tables("DetalleAlbaranEntregaProveedorMP")) Is Nothing) Then
+                MyBase.Tables.Add(New DetalleAlbaranEntregaProveedorMPDataTable(ds.Tables("DetalleAlbaranEntregaProveedorMP")))
+            End If
+            If (Not (ds.Tables("DetalleMaquinasArticuloOrden")) Is Nothing) Then
+                MyBase.Tables.Add(New DetalleMaquinasArticuloOrdenDataTable(ds.Tables("DetalleMaquinasArticuloOrden")))
+            End If
+            If (Not (ds.Tables("DetalleParametrosProcesoOrden")) Is Nothing) Then
+                MyBase.Tables.Add(New DetalleParametrosProcesoOrdenDataTable(ds.Tables("DetalleParametrosProcesoOrden")))
+            End If
+            If (Not (ds.Tables("DetalleProcesosArticuloOrden")) Is Nothing) Then
+                MyBase.Tables.Add(New DetalleProcesosArticuloOrdenDataTable(ds.Tables("DetalleProcesosArticuloOrden")))
+            End If
+            If (Not (ds.Tables("AsignacionProcesoMaquina")) Is Nothing) Then
+                MyBase.Tables.Add(New AsignacionProcesoMaquinaDataTable(ds.Tables("AsignacionProcesoMaquina")))
+            End If
+            If (Not (ds.Tables("EstVentasPedidosAnual")) Is Nothing) Then
+                MyBase.Tables.Add(New EstVentasPedidosAnualDataTable(ds.Tables("EstVentasPedidosAnual")))
+            End If
+            If (Not (ds.Tables("ImpresionMeses")) Is Nothing) Then
+                MyBase.Tables.Add(New ImpresionMesesDataTable(ds.Tables("ImpresionMeses")))
+            End If
+            If (Not (ds.Tables("EtiquetaBulto")) Is Nothing) Then
+                MyBase.Tables.Add(New EtiquetaBultoDataTable(ds.Tables("EtiquetaBulto")))
+            End If
+            If (Not (ds.Tables("IndUnidadesProducidasProcesoMeses")) Is Nothing) Then
+                MyBase.Tables.Add(New IndUnidadesProducidasProcesoMesesDataTable(ds.Tables("IndUnidadesProducidasProcesoMeses")))
+            End If
+            Me.DataSetName = ds.DataSetName
+            Me.Prefix = ds.Prefix
+            Me.Namespace = ds.Namespace
+            Me.Locale = ds.Locale
+            Me.CaseSensitive = ds.CaseSensitive
+            Me.EnforceConstraints = ds.EnforceConstraints
+            Me.Merge(ds, false, Global.System.Data.MissingSchemaAction.Add)
+            Me.InitVars
+        Else
+            Me.ReadXmlSchema(New Global.System.Xml.XmlTextReader(New Global.System.IO.StringReader(strSchema)))
+        End If
+        Me.GetSerializationData(info, context)
+        Dim schemaChangedHandler As Global.System.ComponentModel.CollectionChangeEventHandler = AddressOf Me.SchemaChanged
+        AddHandler MyBase.Tables.CollectionChanged, schemaChangedHandler
+        AddHandler Me.Relations.CollectionChanged, schemaChangedHandler
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property Factura() As FacturaDataTable
+        Get
+            Return Me.tableFactura
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property DetalleFactura() As DetalleFacturaDataTable
+        Get
+            Return Me.tableDetalleFactura
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property Vencimientos() As VencimientosDataTable
+        Get
+            Return Me.tableVencimientos
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property Cabecera() As CabeceraDataTable
+        Get
+            Return Me.tableCabecera
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property Tarifa() As TarifaDataTable
+        Get
+            Return Me.tableTarifa
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property FichaCliente() As FichaClienteDataTable
+        Get
+            Return Me.tableFichaCliente
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property Stock() As StockDataTable
+        Get
+            Return Me.tableStock
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property Recibo() As ReciboDataTable
+        Get
+            Return Me.tableRecibo
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property Articulo() As ArticuloDataTable
+        Get
+            Return Me.tableArticulo
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property ComposicionArticulo() As ComposicionArticuloDataTable
+        Get
+            Return Me.tableComposicionArticulo
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property Articulos() As ArticulosDataTable
+        Get
+            Return Me.tableArticulos
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property Tallas() As TallasDataTable
+        Get
+            Return Me.tableTallas
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property DetallePedido() As DetallePedidoDataTable
+        Get
+            Return Me.tableDetallePedido
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property Pedido() As PedidoDataTable
+        Get
+            Return Me.tablePedido
+        End Get
+    End Property
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+     Global.System.ComponentModel.Browsable(false),  _
+     Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
+    Public ReadOnly Property AlbaranFabricacion() As AlbaranFabricacionDataTable
+        Get
+            Return Me.tableAlbaranFabricacion
+        End Get
+    End Property
+    
+End Class

@@ -1,0 +1,66 @@
+Partial Class dlgAsociacionParametrosProcesosProduccion
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents dgParametros As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents btnMasParametro As System.Windows.Forms.Button
+    Friend WithEvents btnMenosParametro As System.Windows.Forms.Button
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Tabla1 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnMasProceso As System.Windows.Forms.Button
+    Friend WithEvents btnMenosProceso As System.Windows.Forms.Button
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents tpProcesos As System.Windows.Forms.TabPage
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents tpParametros As System.Windows.Forms.TabPage
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents tpNivelesSaldo As System.Windows.Forms.TabPage
+    Friend WithEvents dgNivelSaldo As System.Windows.Forms.DataGridView
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents btnMasNivelSaldo As System.Windows.Forms.Button
+    Friend WithEvents btnMenosNivelSaldo As System.Windows.Forms.Button
+    Friend WithEvents cNNivelSaldo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cNivelSaldo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgFasesProceso As System.Windows.Forms.DataGridView
+    Friend WithEvents Barra As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnCerrar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnNuevo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnModificar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnGuardar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnCancelar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnEliminar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tpGeneral As System.Windows.Forms.TabPage
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Tabla As System.Windows.Forms.DataGridView
+    Friend WithEvents txtCodigo As System.Windows.Forms.TextBox
+    Friend WithEvents txtNombre As System.Windows.Forms.TextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents txtObservaciones As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cNPlantilla As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cPlantilla As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cNParametro As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cTipoParametro As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cParametro As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cProcesoParametro As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents tpMaquinas As System.Windows.Forms.TabPage
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents btnMasMaquina As System.Windows.Forms.Button
+    Friend WithEvents btnMenosMaquina As System.Windows.Forms.Button
+    Friend WithEvents dgMaquinas As System.Windows.Forms.DataGridView
+    Friend WithEvents cNMaquina As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cMaquina As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cProcesoMaquina As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents tpConsumoMP As System.Windows.Forms.TabPage
+
+End Class

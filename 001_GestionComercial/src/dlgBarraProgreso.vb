@@ -1,0 +1,6 @@
+''' <summary>
+''' No border or control box, so the user has no close button.
+''' </summary>
+Public Class dlgBarraProgreso
+
+End Class

@@ -1,0 +1,370 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class dlgCamposFT
+    Inherits System.Windows.Forms.Form
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+    Friend WithEvents btnModificar As System.Windows.Forms.ToolBarButton
+    Friend WithEvents btnGuardar As System.Windows.Forms.ToolBarButton
+    Friend WithEvents btnDeshacer As System.Windows.Forms.ToolBarButton
+    Friend WithEvents btnCerrar As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton1 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents btnNuevo As System.Windows.Forms.ToolBarButton
+    Friend WithEvents btnEliminar As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton4 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents BarraContactosCli As System.Windows.Forms.ToolBar
+    Friend WithEvents Tabla1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Tabla As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ToolBarButton2 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents btnValidar As System.Windows.Forms.ToolBarButton
+    Friend WithEvents Imagenes As System.Windows.Forms.ImageList
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txtNombre As System.Windows.Forms.TextBox
+    Friend WithEvents Datos As System.Windows.Forms.GroupBox
+    Friend WithEvents txtCodigo As System.Windows.Forms.TextBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents cbTipo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
+    'Se puede modificar usando el Diseñador de Windows Forms.  
+    'No lo modifique con el editor de código.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(dlgCamposFT))
+        Me.btnModificar = New System.Windows.Forms.ToolBarButton
+        Me.btnGuardar = New System.Windows.Forms.ToolBarButton
+        Me.btnDeshacer = New System.Windows.Forms.ToolBarButton
+        Me.btnCerrar = New System.Windows.Forms.ToolBarButton
+        Me.ToolBarButton1 = New System.Windows.Forms.ToolBarButton
+        Me.btnNuevo = New System.Windows.Forms.ToolBarButton
+        Me.btnEliminar = New System.Windows.Forms.ToolBarButton
+        Me.ToolBarButton4 = New System.Windows.Forms.ToolBarButton
+        Me.BarraContactosCli = New System.Windows.Forms.ToolBar
+        Me.ToolBarButton2 = New System.Windows.Forms.ToolBarButton
+        Me.btnValidar = New System.Windows.Forms.ToolBarButton
+        Me.Imagenes = New System.Windows.Forms.ImageList(Me.components)
+        Me.Tabla1 = New System.Windows.Forms.GroupBox
+        Me.Tabla = New System.Windows.Forms.ListView
+        Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader
+        Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader
+        Me.ColumnHeader3 = New System.Windows.Forms.ColumnHeader
+        Me.Label19 = New System.Windows.Forms.Label
+        Me.Label18 = New System.Windows.Forms.Label
+        Me.txtNombre = New System.Windows.Forms.TextBox
+        Me.Datos = New System.Windows.Forms.GroupBox
+        Me.cbTipo = New System.Windows.Forms.ComboBox
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.txtCodigo = New System.Windows.Forms.TextBox
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.gbTablaValores = New System.Windows.Forms.GroupBox
+        Me.TablaValores = New System.Windows.Forms.DataGridView
+        Me.cValor = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.DataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Tabla1.SuspendLayout()
+        Me.Datos.SuspendLayout()
+        Me.gbTablaValores.SuspendLayout()
+        CType(Me.TablaValores, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'btnModificar
+        '
+        Me.btnModificar.ImageIndex = 5
+        Me.btnModificar.Name = "btnModificar"
+        Me.btnModificar.ToolTipText = "Modificar (F3)"
+        '
+        'btnGuardar
+        '
+        Me.btnGuardar.ImageIndex = 7
+        Me.btnGuardar.Name = "btnGuardar"
+        Me.btnGuardar.ToolTipText = "Guardar (F4)"
+        '
+        'btnDeshacer
+        '
+        Me.btnDeshacer.ImageIndex = 6
+        Me.btnDeshacer.Name = "btnDeshacer"
+        Me.btnDeshacer.ToolTipText = "Cancelar edición (ESC)"
+        '
+        'btnCerrar
+        '
+        Me.btnCerrar.ImageIndex = 0
+        Me.btnCerrar.Name = "btnCerrar"
+        Me.btnCerrar.ToolTipText = "Cierra la ventana (ESC)"
+        '
+        'ToolBarButton1
+        '
+        Me.ToolBarButton1.Name = "ToolBarButton1"
+        Me.ToolBarButton1.Style = System.Windows.Forms.ToolBarButtonStyle.Separator
+        '
+        'btnNuevo
+        '
+        Me.btnNuevo.ImageIndex = 4
+        Me.btnNuevo.Name = "btnNuevo"
+        Me.btnNuevo.ToolTipText = "Nuevo  (F2)"
+        '
+        'btnEliminar
+        '
+        Me.btnEliminar.ImageIndex = 8
+        Me.btnEliminar.Name = "btnEliminar"
+        Me.btnEliminar.ToolTipText = "Eliminar (F5)"
+        '
+        'ToolBarButton4
+        '
+        Me.ToolBarButton4.ImageIndex = 0
+        Me.ToolBarButton4.Name = "ToolBarButton4"
+        Me.ToolBarButton4.Style = System.Windows.Forms.ToolBarButtonStyle.Separator
+        '
+        'BarraContactosCli
+        '
+        Me.BarraContactosCli.Appearance = System.Windows.Forms.ToolBarAppearance.Flat
+        Me.BarraContactosCli.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.BarraContactosCli.Buttons.AddRange(New System.Windows.Forms.ToolBarButton() {Me.ToolBarButton4, Me.btnCerrar, Me.ToolBarButton1, Me.btnNuevo, Me.btnModificar, Me.btnGuardar, Me.btnDeshacer, Me.btnEliminar, Me.ToolBarButton2, Me.btnValidar})
+        Me.BarraContactosCli.ButtonSize = New System.Drawing.Size(30, 25)
+        Me.BarraContactosCli.DropDownArrows = True
+        Me.BarraContactosCli.ImageList = Me.Imagenes
+        Me.BarraContactosCli.Location = New System.Drawing.Point(0, 0)
+        Me.BarraContactosCli.Name = "BarraContactosCli"
+        Me.BarraContactosCli.ShowToolTips = True
+        Me.BarraContactosCli.Size = New System.Drawing.Size(570, 30)
+        Me.BarraContactosCli.TabIndex = 0
+        '
+        'ToolBarButton2
+        '
+        Me.ToolBarButton2.Name = "ToolBarButton2"
+        Me.ToolBarButton2.Style = System.Windows.Forms.ToolBarButtonStyle.Separator
+        '
+        'btnValidar
+        '
+        Me.btnValidar.ImageIndex = 15
+        Me.btnValidar.Name = "btnValidar"
+        Me.btnValidar.ToolTipText = "Validar (F7)"
+        '
+        'Imagenes
+        '
+        Me.Imagenes.ImageStream = CType(resources.GetObject("Imagenes.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.Imagenes.TransparentColor = System.Drawing.Color.Transparent
+        Me.Imagenes.Images.SetKeyName(0, "")
+        Me.Imagenes.Images.SetKeyName(1, "")
+        Me.Imagenes.Images.SetKeyName(2, "")
+        Me.Imagenes.Images.SetKeyName(3, "")
+        Me.Imagenes.Images.SetKeyName(4, "")
+        Me.Imagenes.Images.SetKeyName(5, "")
+        Me.Imagenes.Images.SetKeyName(6, "")
+        Me.Imagenes.Images.SetKeyName(7, "")
+        Me.Imagenes.Images.SetKeyName(8, "")
+        Me.Imagenes.Images.SetKeyName(9, "")
+        Me.Imagenes.Images.SetKeyName(10, "")
+        Me.Imagenes.Images.SetKeyName(11, "")
+        Me.Imagenes.Images.SetKeyName(12, "")
+        Me.Imagenes.Images.SetKeyName(13, "")
+        Me.Imagenes.Images.SetKeyName(14, "")
+        Me.Imagenes.Images.SetKeyName(15, "")
+        Me.Imagenes.Images.SetKeyName(16, "")
+        '
+        'Tabla1
+        '
+        Me.Tabla1.Controls.Add(Me.Tabla)
+        Me.Tabla1.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Tabla1.Location = New System.Drawing.Point(6, 150)
+        Me.Tabla1.Name = "Tabla1"
+        Me.Tabla1.Size = New System.Drawing.Size(558, 252)
+        Me.Tabla1.TabIndex = 2
+        Me.Tabla1.TabStop = False
+        Me.Tabla1.Text = "Listado de Campos"
+        '
+        'Tabla
+        '
+        Me.Tabla.BackColor = System.Drawing.Color.White
+        Me.Tabla.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Tabla.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3})
+        Me.Tabla.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Tabla.FullRowSelect = True
+        Me.Tabla.GridLines = True
+        Me.Tabla.HideSelection = False
+        Me.Tabla.Location = New System.Drawing.Point(9, 21)
+        Me.Tabla.MultiSelect = False
+        Me.Tabla.Name = "Tabla"
+        Me.Tabla.Size = New System.Drawing.Size(537, 222)
+        Me.Tabla.TabIndex = 0
+        Me.Tabla.UseCompatibleStateImageBehavior = False
+        Me.Tabla.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader1
+        '
+        Me.ColumnHeader1.Text = ">"
+        Me.ColumnHeader1.Width = 40
+        '
+        'ColumnHeader2
+        '
+        Me.ColumnHeader2.Text = "Nombre"
+        Me.ColumnHeader2.Width = 300
+        '
+        'ColumnHeader3
+        '
+        Me.ColumnHeader3.Text = "Tipo"
+        Me.ColumnHeader3.Width = 150
+        '
+        'Label19
+        '
+        Me.Label19.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label19.Location = New System.Drawing.Point(15, 24)
+        Me.Label19.Name = "Label19"
+        Me.Label19.Size = New System.Drawing.Size(84, 15)
+        Me.Label19.TabIndex = 98
+        Me.Label19.Text = "Código:"
+        Me.Label19.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Label18
+        '
+        Me.Label18.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label18.Location = New System.Drawing.Point(24, 48)
+        Me.Label18.Name = "Label18"
+        Me.Label18.Size = New System.Drawing.Size(75, 15)
+        Me.Label18.TabIndex = 91
+        Me.Label18.Text = "Nombre:"
+        Me.Label18.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'txtNombre
+        '
+        Me.txtNombre.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtNombre.Location = New System.Drawing.Point(102, 45)
+        Me.txtNombre.MaxLength = 100
+        Me.txtNombre.Name = "txtNombre"
+        Me.txtNombre.Size = New System.Drawing.Size(435, 21)
+        Me.txtNombre.TabIndex = 1
+        '
+        'Datos
+        '
+        Me.Datos.Controls.Add(Me.cbTipo)
+        Me.Datos.Controls.Add(Me.Label1)
+        Me.Datos.Controls.Add(Me.txtCodigo)
+        Me.Datos.Controls.Add(Me.Label19)
+        Me.Datos.Controls.Add(Me.Label18)
+        Me.Datos.Controls.Add(Me.txtNombre)
+        Me.Datos.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Datos.Location = New System.Drawing.Point(6, 36)
+        Me.Datos.Name = "Datos"
+        Me.Datos.Size = New System.Drawing.Size(558, 108)
+        Me.Datos.TabIndex = 1
+        Me.Datos.TabStop = False
+        Me.Datos.Text = "Datos del Campo"
+        '
+        'cbTipo
+        '
+        Me.cbTipo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbTipo.Font = New System.Drawing.Font("Verdana", 8.25!)
+        Me.cbTipo.FormattingEnabled = True
+        Me.cbTipo.Items.AddRange(New Object() {"Alfanumérico", "Numérico", "Booleano (Sí/No)", "Lista Valores"})
+        Me.cbTipo.Location = New System.Drawing.Point(102, 72)
+        Me.cbTipo.Name = "cbTipo"
+        Me.cbTipo.Size = New System.Drawing.Size(188, 21)
+        Me.cbTipo.TabIndex = 100
+        '
+        'Label1
+        '
+        Me.Label1.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.Location = New System.Drawing.Point(24, 74)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(75, 15)
+        Me.Label1.TabIndex = 99
+        Me.Label1.Text = "Tipo:"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'txtCodigo
+        '
+        Me.txtCodigo.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtCodigo.Location = New System.Drawing.Point(102, 21)
+        Me.txtCodigo.MaxLength = 2
+        Me.txtCodigo.Name = "txtCodigo"
+        Me.txtCodigo.Size = New System.Drawing.Size(36, 21)
+        Me.txtCodigo.TabIndex = 0
+        '
+        'gbTablaValores
+        '
+        Me.gbTablaValores.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.gbTablaValores.Controls.Add(Me.TablaValores)
+        Me.gbTablaValores.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gbTablaValores.Location = New System.Drawing.Point(6, 408)
+        Me.gbTablaValores.Name = "gbTablaValores"
+        Me.gbTablaValores.Size = New System.Drawing.Size(558, 180)
+        Me.gbTablaValores.TabIndex = 223
+        Me.gbTablaValores.TabStop = False
+        Me.gbTablaValores.Text = "Campos de la Lista de Valores"
+        '
+        'TablaValores
+        '
+        Me.TablaValores.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.TablaValores.BackgroundColor = System.Drawing.Color.White
+        Me.TablaValores.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.TablaValores.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cValor})
+        Me.TablaValores.Location = New System.Drawing.Point(5, 20)
+        Me.TablaValores.Name = "TablaValores"
+        Me.TablaValores.Size = New System.Drawing.Size(550, 154)
+        Me.TablaValores.TabIndex = 5
+        '
+        'cValor
+        '
+        Me.cValor.HeaderText = "Valor"
+        Me.cValor.MaxInputLength = 100
+        Me.cValor.Name = "cValor"
+        Me.cValor.Width = 200
+        '
+        'DataGridViewTextBoxColumn1
+        '
+        Me.DataGridViewTextBoxColumn1.HeaderText = "Valor"
+        Me.DataGridViewTextBoxColumn1.MaxInputLength = 100
+        Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
+        Me.DataGridViewTextBoxColumn1.Width = 200
+        '
+        'dlgCamposFT
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
+        Me.ClientSize = New System.Drawing.Size(570, 591)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.gbTablaValores)
+        Me.Controls.Add(Me.Tabla1)
+        Me.Controls.Add(Me.BarraContactosCli)
+        Me.Controls.Add(Me.Datos)
+        Me.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.KeyPreview = True
+        Me.Name = "dlgCamposFT"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Campos Generales para la Ficha Técnica del Artículo"
+        Me.Tabla1.ResumeLayout(False)
+        Me.Datos.ResumeLayout(False)
+        Me.Datos.PerformLayout()
+        Me.gbTablaValores.ResumeLayout(False)
+        CType(Me.TablaValores, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents gbTablaValores As System.Windows.Forms.GroupBox
+    Friend WithEvents TablaValores As System.Windows.Forms.DataGridView
+    Friend WithEvents cValor As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class dlgDetalleAlbaranEntrada
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,203 @@
+Imports System.Data.SqlClient
+Imports TextBoxConFormatoVB.ModuloFormatoPersonalizado
+
+Partial Public Class dlgDetalleAlbaranSalidaP
+    Inherits System.Windows.Forms.Form
+
+
+    ''' <summary>
+    ''' Runs each time a cell enters edit mode. The column of the first selected cell decides which
+    ''' suggestion list is loaded and which TextChanged handler is attached to the shared editing
+    ''' control.
+    ''' </summary>
+    Private Sub dgConceptos_EditingControlShowing(ByVal sender As Object, ByVal e As Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgConceptos.EditingControlShowing
+        ' With no selected cell there is no row or column to resolve, so nothing is configured.
+        If dgConceptos.SelectedCells.Count > 0 Then
+            Dim Fila As Integer
+            ' Row and column come from the first selected cell, not from the event arguments. This
+            ' assumes the selected cell is the one being edited.
+            Fila = dgConceptos.SelectedCells(0).RowIndex
+            Dim NombreColumna As String = dgConceptos.Columns(dgConceptos.SelectedCells(0).ColumnIndex).Name
+            If NombreColumna = cReferencia.Name Then
+                EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
+                ' Only the exact text "Mat. Prima" selects raw-material lists. Any other result,
+                ' including an empty one, falls through to finished-goods lists.
+                Dim Origen = ExtraeCampo(dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value, cbOrigenDefecto.Text)
+                If Origen = "Mat. Prima" Then
+                    Dim strSQLReferencias As DataTable = clsMateriasPrimas.CargarTablaReferenciasMateriaPrima()
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLReferencias)
+                Else
+                    Dim strSQLReferencias As DataTable = clsDatosArticulo.CargarTablaReferenciasArticulos()
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLReferencias)
+                End If
+                AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
+            ElseIf NombreColumna = cCodBarras.Name Then
+                EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
+                Dim Origen = ExtraeCampo(dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value, cbOrigenDefecto.Text)
+                If Origen = "Mat. Prima" Then
+                    ' The grid reuses one editing control across cells, so suggestions can remain
+                    ' from a previous cell. Setting None makes sure no stale list is offered where
+                    ' raw materials have none.
+                    EditingControlTexto.AutoCompleteMode = AutoCompleteMode.None
+                Else
+                    Dim strSQLCodBarras As DataTable = clsDatosArticulo.CargarTablaCodBarrasArticulos()
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLCodBarras)
+                End If
+                AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
+            ElseIf NombreColumna = cCodBarras2.Name Then
+                EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
+                Dim Origen = ExtraeCampo(dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value, cbOrigenDefecto.Text)
+                If Origen = "Mat. Prima" Then
+                    EditingControlTexto.AutoCompleteMode = AutoCompleteMode.None
+                Else
+                    Dim strSQLCodBarras As DataTable = clsDatosArticulo.CargarTablaCodBarras2Articulos()
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLCodBarras)
+                End If
+                AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
+            ElseIf NombreColumna = cReferenciaCliente.Name Then
+                EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
+                Dim Origen = ExtraeCampo(dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value, cbOrigenDefecto.Text)
+                If Origen = "Mat. Prima" Then
+                    EditingControlTexto.AutoCompleteMode = AutoCompleteMode.None
+                Else
+                    Dim strSQLReferencias As DataTable = clsDatosArticulo.CargarTablaReferenciasClienteArticulos()
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLReferencias)
+                End If
+                AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
+            ElseIf NombreColumna = cCodBarrasCliente.Name Then
+                EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
+                Dim Origen = ExtraeCampo(dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value, cbOrigenDefecto.Text)
+                If Origen = "Mat. Prima" Then
+                    EditingControlTexto.AutoCompleteMode = AutoCompleteMode.None
+                Else
+                    Dim strSQLCodBarras As DataTable = clsDatosArticulo.CargarTablaCodBarrasClienteArticulos()
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLCodBarras)
+                End If
+                AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
+            ElseIf NombreColumna = cReferenciaProveedor.Name Then
+                EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
+                Dim Origen = ExtraeCampo(dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value, cbOrigenDefecto.Text)
+                If Origen = "Mat. Prima" Then
+                    ' Supplier lists are filtered by the supplier number in the header as it is
+                    ' when the edit starts. Changing the supplier later does not refresh a list
+                    ' already loaded.
+                    Dim strSQLReferencias As DataTable = clsMateriasPrimas.CargarTablaReferenciasProveedorMateriaPrima(txtNProveedor.Text)
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLReferencias)
+                Else
+                    Dim strSQLReferencias As DataTable = clsDatosArticulo.CargarTablaReferenciasProveedorArticulos(txtNProveedor.Text)
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLReferencias)
+                End If
+                AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
+            ElseIf NombreColumna = cCodBarrasProveedor.Name Then
+                EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
+                Dim Origen = ExtraeCampo(dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value, cbOrigenDefecto.Text)
+                If Origen = "Mat. Prima" Then
+                    Dim strSQLCodBarras As DataTable = clsMateriasPrimas.CargarTablaCodBarrasProveedorMateriaPrima(txtNProveedor.Text)
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLCodBarras)
+                Else
+                    Dim strSQLCodBarras As DataTable = clsDatosArticulo.CargarTablaCodBarrasProveedorArticulos(txtNProveedor.Text)
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLCodBarras)
+                End If
+                AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
+            ElseIf NombreColumna = cArticulo.Name Then
+                EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
+                Dim Origen = ExtraeCampo(dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value, cbOrigenDefecto.Text)
+                If Origen = "Mat. Prima" Then
+                    Dim strSQLNombres As DataTable = clsMateriasPrimas.CargarTablaNombresMateriaPrima()
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLNombres)
+                Else
+                    Dim strSQLNombres As DataTable = clsDatosArticulo.CargarTablaNombresArticulos()
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLNombres)
+                End If
+                AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
+            ElseIf NombreColumna = cTalla.Name Then
+                EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
+                Dim Origen = ExtraeCampo(dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value, cbOrigenDefecto.Text)
+                If Origen = "Mat. Prima" Then
+                    EditingControlTexto.AutoCompleteMode = AutoCompleteMode.None
+                Else
+                    ' Sizes are looked up by the row's Tag, so the row must already carry its Tag
+                    ' before the size cell is edited.
+                    Dim strSQLTallas As DataTable = clsDatosArticulo.CargarTablaTallas(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag)
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLTallas)
+                End If
+                AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
+            ElseIf NombreColumna = cColor.Name Then
+                EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
+                Dim Origen = ExtraeCampo(dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value, cbOrigenDefecto.Text)
+                If Origen = "Mat. Prima" Then
+                    ' Colours are keyed on the row's Tag for both origins.
+                    Dim strSQLColores As DataTable = clsMateriasPrimas.CargarTablaColores(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag)
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLColores)
+                Else
+                    Dim strSQLColores As DataTable = clsDatosArticulo.CargarTablaColores(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag)
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLColores)
+                End If
+                AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
+            ElseIf NombreColumna = CMedida.Name Then
+                EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
+                Dim Origen = ExtraeCampo(dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value, cbOrigenDefecto.Text)
+                If Origen = "Mat. Prima" Then
+                    EditingControlTexto.AutoCompleteMode = AutoCompleteMode.None
+                Else
+                    ' Measures depend on Tag, size and colour. Fill size and colour first, or the
+                    ' list is filtered by empty values.
+                    Dim strSQLMedidas As DataTable = clsDatosArticulo.CargarTablaMedidas(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag, dgConceptos(cTalla.Name, dgConceptos.SelectedCells(0).RowIndex).Value, dgConceptos(cColor.Name, dgConceptos.SelectedCells(0).RowIndex).Value)
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLMedidas)
+                End If
+                AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
+            ElseIf NombreColumna = cNLote.Name Then
+                EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
+                Dim Origen = ExtraeCampo(dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value, cbOrigenDefecto.Text)
+                If Origen = "Mat. Prima" Then
+                    Dim strSQLLotes As DataTable
+                    ' Raw-material lots are filtered by Tag and colour only. Size is not passed
+                    ' for this origin.
+                    strSQLLotes = clsMateriasPrimas.CargarTablaLotes(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag, dgConceptos(cColor.Name, dgConceptos.SelectedCells(0).RowIndex).Value)
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLLotes)
+                    AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
+                Else
+                    Dim strSQLLotes As DataTable
+                    ' Finished-goods lots are filtered by Tag, size and colour.
+                    strSQLLotes = clsDatosArticulo.CargarTablaLotes(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag, dgConceptos(cTalla.Name, dgConceptos.SelectedCells(0).RowIndex).Value, dgConceptos(cColor.Name, dgConceptos.SelectedCells(0).RowIndex).Value)
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLLotes)
+                    AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
+                End If
+
+            ElseIf NombreColumna = cTipoIva.Name Then
+            ElseIf NombreColumna = cOrigen.Name Then
+            ElseIf NombreColumna = cUbicacionesStock.Name Then
+            Else
+                ' Every remaining column gets no suggestions and the numeric TextChanged handler.
+                ' A new combo or button column must be listed above, or this cast fails when it is
+                ' edited.
+                EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
+                EditingControlTexto.AutoCompleteMode = AutoCompleteMode.None
+                AddHandler EditingControlTexto.TextChanged, AddressOf editingControlNum_TextChanged
+            End If
+        End If
+    End Sub
+    ''' <summary>
+    ''' Returns the colours whose colour group matches the group of the given raw material. The
+    ''' WHERE on NMateriaPrima keeps only joined rows, so an unknown number yields an empty table.
+    ''' </summary>
+    Public Shared Function CargarTablaColoresMP(ByVal NMateriaPrima As String) As DataTable
+        Dim strSQLColores As New DataTable
+
+        ' The number is passed through TextoNumerico before being placed in the query text.
+        ConsultaSQL("SELECT Color FROM Colores left outer join MateriasPrimas on MateriasPrimas.NgrupoColores=Colores.NGrupocolores where NMateriaPrima='" & TextoNumerico(NMateriaPrima) & "'", strSQLColores)
+
+        Return strSQLColores
+    End Function
+
+
+    ''' <summary>
+    ''' Checks the row being left each time the grid validates a row, before it moves to another
+    ''' one.
+    ''' </summary>
+    Private Sub dgConceptos_RowValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgConceptos.RowValidating
+        ValidarDatosFila(e.RowIndex)
+    End Sub
+
+
+End Class

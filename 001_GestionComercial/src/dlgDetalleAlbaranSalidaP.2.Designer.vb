@@ -1,0 +1,65 @@
+Partial Class dlgDetalleAlbaranSalidaP
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnCerrar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnNuevo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnModificar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnGuardar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnCancelar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnImprimir As System.Windows.Forms.ToolStripButton
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnProveedores As System.Windows.Forms.Button
+    Friend WithEvents txtNProveedor As System.Windows.Forms.TextBox
+    Friend WithEvents lblNombre As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents btnBuscar As System.Windows.Forms.Button
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtObservaciones As System.Windows.Forms.TextBox
+    Friend WithEvents gbGeneral As System.Windows.Forms.GroupBox
+    Friend WithEvents dtFecha As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lbCodigo As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtNPedidoCliente As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents chValorado As System.Windows.Forms.CheckBox
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cbSerie As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents frVencimientos As System.Windows.Forms.GroupBox
+    Friend WithEvents btnEliminarVto As System.Windows.Forms.Button
+    Friend WithEvents btnAñadirVto As System.Windows.Forms.Button
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents lblTotalVencim As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents frFormaPago As System.Windows.Forms.GroupBox
+    Friend WithEvents btnBuscarFPago As System.Windows.Forms.Button
+    Friend WithEvents cbFormaPago As System.Windows.Forms.ComboBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents btnFPago As System.Windows.Forms.Button
+    Friend WithEvents lbNFPago As System.Windows.Forms.Label
+    Friend WithEvents lbFPago As System.Windows.Forms.Label
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridDatePickerColumna1 As DataGridDatePickerColumna
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgVencimientos As System.Windows.Forms.DataGridView
+    Friend WithEvents chDescuento As System.Windows.Forms.CheckBox
+    Friend WithEvents chIvaXLinea As System.Windows.Forms.CheckBox
+    Friend WithEvents frResumen As System.Windows.Forms.GroupBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents lbBase As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+
+End Class

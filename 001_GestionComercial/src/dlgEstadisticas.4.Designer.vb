@@ -1,0 +1,75 @@
+Partial Class dlgEstadisticas
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Friend WithEvents TablaResumen2 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader10 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader15 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Panel13 As System.Windows.Forms.Panel
+    Friend WithEvents lbAño2 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Panel14 As System.Windows.Forms.Panel
+    Friend WithEvents lbTotImp2 As System.Windows.Forms.Label
+    Friend WithEvents lbTotBase2 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Tabla3 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader17 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader21 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Panel15 As System.Windows.Forms.Panel
+    Friend WithEvents cbProvincia2 As System.Windows.Forms.ComboBox
+    Friend WithEvents lbProvincia2 As System.Windows.Forms.Label
+    Friend WithEvents lbPais2 As System.Windows.Forms.Label
+    Friend WithEvents lbPoblacion2 As System.Windows.Forms.Label
+    Friend WithEvents cbPais2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cbPoblacion2 As System.Windows.Forms.ComboBox
+    Friend WithEvents chPoblacion2 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtNombre2 As System.Windows.Forms.TextBox
+    Friend WithEvents chRepresentante2 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnBuscarRepresentante2 As System.Windows.Forms.Button
+    Friend WithEvents txtRepresentante2 As System.Windows.Forms.TextBox
+    Friend WithEvents chCliente2 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnFiltrar5 As System.Windows.Forms.Button
+    Friend WithEvents udMes2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents udAño2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ColumnHeader16 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader22 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chSubagente As System.Windows.Forms.CheckBox
+    Friend WithEvents btnSubagente As System.Windows.Forms.Button
+    Friend WithEvents txtSubagente As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents lbTotalIva As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents lbTotalBase As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents lbTotalFactura As System.Windows.Forms.Label
+    Friend WithEvents ColumnHeader23 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lbTotIva2 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+
+    Friend WithEvents tArtPedidos As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents TablaArt6 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader24 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader25 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader26 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader27 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader28 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader33 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader34 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Panel16 As System.Windows.Forms.Panel
+    Friend WithEvents lbTotalImp6 As System.Windows.Forms.Label
+    Friend WithEvents lbTotalCant6 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Panel17 As System.Windows.Forms.Panel
+    Friend WithEvents lbColor6 As System.Windows.Forms.Label
+    Friend WithEvents cbColores6 As System.Windows.Forms.ComboBox
+    Friend WithEvents lbTalla6 As System.Windows.Forms.Label
+
+End Class

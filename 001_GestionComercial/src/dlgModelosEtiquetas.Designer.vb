@@ -1,0 +1,394 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class dlgModelosEtiquetas
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(dlgModelosEtiquetas))
+        Me.Imagenes = New System.Windows.Forms.ImageList(Me.components)
+        Me.Datos = New System.Windows.Forms.GroupBox
+        Me.Label6 = New System.Windows.Forms.Label
+        Me.btnCarpetas = New System.Windows.Forms.Button
+        Me.txtRuta = New System.Windows.Forms.TextBox
+        Me.txtCodigo = New System.Windows.Forms.TextBox
+        Me.Label19 = New System.Windows.Forms.Label
+        Me.Label18 = New System.Windows.Forms.Label
+        Me.txtDescripcion = New System.Windows.Forms.TextBox
+        Me.Tabla1 = New System.Windows.Forms.GroupBox
+        Me.Tabla = New System.Windows.Forms.ListView
+        Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader
+        Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
+        Me.btnCerrar = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
+        Me.btnNuevo = New System.Windows.Forms.ToolStripButton
+        Me.btnModificar = New System.Windows.Forms.ToolStripButton
+        Me.btnGuardar = New System.Windows.Forms.ToolStripButton
+        Me.btnCancelar = New System.Windows.Forms.ToolStripButton
+        Me.btnEliminar = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator
+        Me.btnBuscar = New System.Windows.Forms.ToolStripButton
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.Label5 = New System.Windows.Forms.Label
+        Me.cmbPuertoEtiq = New System.Windows.Forms.ComboBox
+        Me.Abrir = New System.Windows.Forms.OpenFileDialog
+        Me.chDefecto = New System.Windows.Forms.CheckBox
+        Me.Datos.SuspendLayout()
+        Me.Tabla1.SuspendLayout()
+        Me.ToolStrip1.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Imagenes
+        '
+        Me.Imagenes.ImageStream = CType(resources.GetObject("Imagenes.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.Imagenes.TransparentColor = System.Drawing.Color.Transparent
+        Me.Imagenes.Images.SetKeyName(0, "")
+        Me.Imagenes.Images.SetKeyName(1, "")
+        Me.Imagenes.Images.SetKeyName(2, "")
+        Me.Imagenes.Images.SetKeyName(3, "")
+        Me.Imagenes.Images.SetKeyName(4, "")
+        Me.Imagenes.Images.SetKeyName(5, "")
+        Me.Imagenes.Images.SetKeyName(6, "")
+        Me.Imagenes.Images.SetKeyName(7, "")
+        Me.Imagenes.Images.SetKeyName(8, "")
+        Me.Imagenes.Images.SetKeyName(9, "")
+        Me.Imagenes.Images.SetKeyName(10, "")
+        Me.Imagenes.Images.SetKeyName(11, "")
+        Me.Imagenes.Images.SetKeyName(12, "")
+        Me.Imagenes.Images.SetKeyName(13, "")
+        Me.Imagenes.Images.SetKeyName(14, "")
+        Me.Imagenes.Images.SetKeyName(15, "")
+        Me.Imagenes.Images.SetKeyName(16, "")
+        '
+        'Datos
+        '
+        Me.Datos.Controls.Add(Me.chDefecto)
+        Me.Datos.Controls.Add(Me.Label6)
+        Me.Datos.Controls.Add(Me.btnCarpetas)
+        Me.Datos.Controls.Add(Me.txtRuta)
+        Me.Datos.Controls.Add(Me.txtCodigo)
+        Me.Datos.Controls.Add(Me.Label19)
+        Me.Datos.Controls.Add(Me.Label18)
+        Me.Datos.Controls.Add(Me.txtDescripcion)
+        Me.Datos.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Datos.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Datos.Location = New System.Drawing.Point(0, 81)
+        Me.Datos.Name = "Datos"
+        Me.Datos.Size = New System.Drawing.Size(453, 97)
+        Me.Datos.TabIndex = 2
+        Me.Datos.TabStop = False
+        Me.Datos.Text = "Datos del modelo"
+        '
+        'Label6
+        '
+        Me.Label6.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label6.Location = New System.Drawing.Point(9, 69)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(100, 20)
+        Me.Label6.TabIndex = 101
+        Me.Label6.Text = "Ruta Etiquetas:"
+        Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'btnCarpetas
+        '
+        Me.btnCarpetas.Image = CType(resources.GetObject("btnCarpetas.Image"), System.Drawing.Image)
+        Me.btnCarpetas.Location = New System.Drawing.Point(412, 67)
+        Me.btnCarpetas.Name = "btnCarpetas"
+        Me.btnCarpetas.Size = New System.Drawing.Size(29, 25)
+        Me.btnCarpetas.TabIndex = 100
+        Me.btnCarpetas.UseVisualStyleBackColor = True
+        '
+        'txtRuta
+        '
+        Me.txtRuta.Location = New System.Drawing.Point(112, 70)
+        Me.txtRuta.Name = "txtRuta"
+        Me.txtRuta.Size = New System.Drawing.Size(294, 21)
+        Me.txtRuta.TabIndex = 99
+        '
+        'txtCodigo
+        '
+        Me.txtCodigo.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtCodigo.Location = New System.Drawing.Point(112, 19)
+        Me.txtCodigo.MaxLength = 2
+        Me.txtCodigo.Name = "txtCodigo"
+        Me.txtCodigo.Size = New System.Drawing.Size(26, 21)
+        Me.txtCodigo.TabIndex = 0
+        '
+        'Label19
+        '
+        Me.Label19.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label19.Location = New System.Drawing.Point(25, 22)
+        Me.Label19.Name = "Label19"
+        Me.Label19.Size = New System.Drawing.Size(84, 15)
+        Me.Label19.TabIndex = 98
+        Me.Label19.Text = "Código :"
+        Me.Label19.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Label18
+        '
+        Me.Label18.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label18.Location = New System.Drawing.Point(19, 46)
+        Me.Label18.Name = "Label18"
+        Me.Label18.Size = New System.Drawing.Size(90, 15)
+        Me.Label18.TabIndex = 91
+        Me.Label18.Text = "Nombre :"
+        Me.Label18.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'txtDescripcion
+        '
+        Me.txtDescripcion.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDescripcion.Location = New System.Drawing.Point(112, 43)
+        Me.txtDescripcion.MaxLength = 100
+        Me.txtDescripcion.Name = "txtDescripcion"
+        Me.txtDescripcion.Size = New System.Drawing.Size(304, 21)
+        Me.txtDescripcion.TabIndex = 1
+        '
+        'Tabla1
+        '
+        Me.Tabla1.Controls.Add(Me.Tabla)
+        Me.Tabla1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Tabla1.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Tabla1.Location = New System.Drawing.Point(0, 178)
+        Me.Tabla1.Name = "Tabla1"
+        Me.Tabla1.Size = New System.Drawing.Size(453, 261)
+        Me.Tabla1.TabIndex = 5
+        Me.Tabla1.TabStop = False
+        Me.Tabla1.Text = "Listado de modelos"
+        '
+        'Tabla
+        '
+        Me.Tabla.BackColor = System.Drawing.Color.White
+        Me.Tabla.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Tabla.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2})
+        Me.Tabla.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Tabla.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Tabla.FullRowSelect = True
+        Me.Tabla.GridLines = True
+        Me.Tabla.HideSelection = False
+        Me.Tabla.Location = New System.Drawing.Point(3, 17)
+        Me.Tabla.MultiSelect = False
+        Me.Tabla.Name = "Tabla"
+        Me.Tabla.Size = New System.Drawing.Size(447, 241)
+        Me.Tabla.TabIndex = 4
+        Me.Tabla.UseCompatibleStateImageBehavior = False
+        Me.Tabla.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader1
+        '
+        Me.ColumnHeader1.Text = ">"
+        Me.ColumnHeader1.Width = 67
+        '
+        'ColumnHeader2
+        '
+        Me.ColumnHeader2.Text = "Nombre"
+        Me.ColumnHeader2.Width = 323
+        '
+        'ToolStrip1
+        '
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnCerrar, Me.ToolStripSeparator1, Me.btnNuevo, Me.btnModificar, Me.btnGuardar, Me.btnCancelar, Me.btnEliminar, Me.ToolStripSeparator2, Me.btnBuscar})
+        Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.ToolStrip1.Name = "ToolStrip1"
+        Me.ToolStrip1.Size = New System.Drawing.Size(453, 25)
+        Me.ToolStrip1.TabIndex = 6
+        Me.ToolStrip1.Text = "ToolStrip1"
+        '
+        'btnCerrar
+        '
+        Me.btnCerrar.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnCerrar.Image = CType(resources.GetObject("btnCerrar.Image"), System.Drawing.Image)
+        Me.btnCerrar.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnCerrar.Name = "btnCerrar"
+        Me.btnCerrar.Size = New System.Drawing.Size(23, 22)
+        Me.btnCerrar.ToolTipText = "Cerrar la ventana (ESC)"
+        '
+        'ToolStripSeparator1
+        '
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 25)
+        '
+        'btnNuevo
+        '
+        Me.btnNuevo.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnNuevo.Image = CType(resources.GetObject("btnNuevo.Image"), System.Drawing.Image)
+        Me.btnNuevo.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnNuevo.Name = "btnNuevo"
+        Me.btnNuevo.Size = New System.Drawing.Size(23, 22)
+        Me.btnNuevo.ToolTipText = "Nuevo (F2)"
+        '
+        'btnModificar
+        '
+        Me.btnModificar.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnModificar.Enabled = False
+        Me.btnModificar.Image = CType(resources.GetObject("btnModificar.Image"), System.Drawing.Image)
+        Me.btnModificar.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnModificar.Name = "btnModificar"
+        Me.btnModificar.Size = New System.Drawing.Size(23, 22)
+        Me.btnModificar.Tag = ""
+        Me.btnModificar.ToolTipText = "Modificar (F3)"
+        '
+        'btnGuardar
+        '
+        Me.btnGuardar.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnGuardar.Enabled = False
+        Me.btnGuardar.Image = CType(resources.GetObject("btnGuardar.Image"), System.Drawing.Image)
+        Me.btnGuardar.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnGuardar.Name = "btnGuardar"
+        Me.btnGuardar.Size = New System.Drawing.Size(23, 22)
+        Me.btnGuardar.ToolTipText = "Guardar (F4)"
+        '
+        'btnCancelar
+        '
+        Me.btnCancelar.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnCancelar.Enabled = False
+        Me.btnCancelar.Image = CType(resources.GetObject("btnCancelar.Image"), System.Drawing.Image)
+        Me.btnCancelar.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnCancelar.Name = "btnCancelar"
+        Me.btnCancelar.Size = New System.Drawing.Size(23, 22)
+        Me.btnCancelar.ToolTipText = "Cancela los cambios realizados y vuelve al estado inicial (ESC)"
+        '
+        'btnEliminar
+        '
+        Me.btnEliminar.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnEliminar.Enabled = False
+        Me.btnEliminar.Image = CType(resources.GetObject("btnEliminar.Image"), System.Drawing.Image)
+        Me.btnEliminar.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnEliminar.Name = "btnEliminar"
+        Me.btnEliminar.Size = New System.Drawing.Size(23, 22)
+        Me.btnEliminar.ToolTipText = "Eliminar (F5)"
+        '
+        'ToolStripSeparator2
+        '
+        Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
+        Me.ToolStripSeparator2.Size = New System.Drawing.Size(6, 25)
+        '
+        'btnBuscar
+        '
+        Me.btnBuscar.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnBuscar.Image = CType(resources.GetObject("btnBuscar.Image"), System.Drawing.Image)
+        Me.btnBuscar.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnBuscar.Name = "btnBuscar"
+        Me.btnBuscar.Size = New System.Drawing.Size(23, 22)
+        Me.btnBuscar.ToolTipText = "Buscar (F6)"
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.Label5)
+        Me.GroupBox1.Controls.Add(Me.cmbPuertoEtiq)
+        Me.GroupBox1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.GroupBox1.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupBox1.Location = New System.Drawing.Point(0, 25)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(453, 56)
+        Me.GroupBox1.TabIndex = 7
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "Puerto Impresora"
+        '
+        'Label5
+        '
+        Me.Label5.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label5.Location = New System.Drawing.Point(58, 23)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(51, 16)
+        Me.Label5.TabIndex = 4
+        Me.Label5.Text = "Puerto:"
+        Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'cmbPuertoEtiq
+        '
+        Me.cmbPuertoEtiq.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbPuertoEtiq.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPuertoEtiq.Items.AddRange(New Object() {"LPT1", "LPT2", "LPT3", "COM1", "COM2", "COM3", "COM4"})
+        Me.cmbPuertoEtiq.Location = New System.Drawing.Point(112, 20)
+        Me.cmbPuertoEtiq.Name = "cmbPuertoEtiq"
+        Me.cmbPuertoEtiq.Size = New System.Drawing.Size(105, 21)
+        Me.cmbPuertoEtiq.TabIndex = 3
+        '
+        'Abrir
+        '
+        Me.Abrir.Filter = "Archivos QLabel|*.cmd"
+        '
+        'chDefecto
+        '
+        Me.chDefecto.AutoSize = True
+        Me.chDefecto.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chDefecto.Location = New System.Drawing.Point(279, 20)
+        Me.chDefecto.Name = "chDefecto"
+        Me.chDefecto.Size = New System.Drawing.Size(137, 17)
+        Me.chDefecto.TabIndex = 102
+        Me.chDefecto.Text = "Modelo Por Defecto"
+        Me.chDefecto.UseVisualStyleBackColor = True
+        '
+        'dlgModelosEtiquetas
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(254, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(218, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(453, 439)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.Tabla1)
+        Me.Controls.Add(Me.Datos)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.ToolStrip1)
+        Me.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.KeyPreview = True
+        Me.Name = "dlgModelosEtiquetas"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Modelos de etiquetas"
+        Me.Datos.ResumeLayout(False)
+        Me.Datos.PerformLayout()
+        Me.Tabla1.ResumeLayout(False)
+        Me.ToolStrip1.ResumeLayout(False)
+        Me.ToolStrip1.PerformLayout()
+        Me.GroupBox1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Imagenes As System.Windows.Forms.ImageList
+    Friend WithEvents Datos As System.Windows.Forms.GroupBox
+    Friend WithEvents txtCodigo As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txtDescripcion As System.Windows.Forms.TextBox
+    Friend WithEvents Tabla1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Tabla As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnCerrar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnNuevo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnModificar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnGuardar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnCancelar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnEliminar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnBuscar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents cmbPuertoEtiq As System.Windows.Forms.ComboBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents btnCarpetas As System.Windows.Forms.Button
+    Friend WithEvents txtRuta As System.Windows.Forms.TextBox
+    Friend WithEvents Abrir As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents chDefecto As System.Windows.Forms.CheckBox
+End Class

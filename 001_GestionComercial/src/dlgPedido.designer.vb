@@ -1,0 +1,62 @@
+Partial Class dlgPedido
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnCerrar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnNuevo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnModificar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnGuardar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnCancelar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnImprimir As System.Windows.Forms.ToolStripButton
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnClientes As System.Windows.Forms.Button
+    Friend WithEvents txtNCliente As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents btnBuscar As System.Windows.Forms.Button
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtObservaciones As System.Windows.Forms.TextBox
+    Friend WithEvents gbDatosPedido As System.Windows.Forms.GroupBox
+    Friend WithEvents dtFecha As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lbCodigo As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lbEstado As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtNPedidoCliente As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents dgConceptos As System.Windows.Forms.DataGridView
+    Friend WithEvents chValorado As System.Windows.Forms.CheckBox
+    Friend WithEvents gbTransportista As System.Windows.Forms.GroupBox
+    Friend WithEvents btnBuscarTransportista As System.Windows.Forms.Button
+    Friend WithEvents btnTransportistas As System.Windows.Forms.Button
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents cbDirecciones As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents dtFechaEntrega As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cbSerie As System.Windows.Forms.ComboBox
+    Friend WithEvents PanelTotales As System.Windows.Forms.Panel
+    Friend WithEvents frVencimientos As System.Windows.Forms.GroupBox
+    Friend WithEvents btnEliminarVto As System.Windows.Forms.Button
+    Friend WithEvents btnAñadirVto As System.Windows.Forms.Button
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents lblTotalVencim As System.Windows.Forms.Label
+    Friend WithEvents lbSimboloTotalVencimientos As System.Windows.Forms.Label
+    Friend WithEvents frFormaPago As System.Windows.Forms.GroupBox
+    Friend WithEvents btnBuscarFPago As System.Windows.Forms.Button
+    Friend WithEvents cbFormaPago As System.Windows.Forms.ComboBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents btnFPago As System.Windows.Forms.Button
+
+End Class

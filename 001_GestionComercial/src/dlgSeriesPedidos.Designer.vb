@@ -1,0 +1,285 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class dlgSeriesPedidos
+    Inherits System.Windows.Forms.Form
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(dlgSeriesPedidos))
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.chPredefinidaTerminalesMoviles = New System.Windows.Forms.CheckBox()
+        Me.chOcultarSerie = New System.Windows.Forms.CheckBox()
+        Me.btnEliminar = New System.Windows.Forms.Button()
+        Me.btnAñadir = New System.Windows.Forms.Button()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.cmbSerie = New System.Windows.Forms.ComboBox()
+        Me.Tabla = New System.Windows.Forms.ListView()
+        Me.Series = New System.Windows.Forms.ColumnHeader()
+        Me.btnCancelar = New System.Windows.Forms.Button()
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.gbOculto = New System.Windows.Forms.GroupBox()
+        Me.cbDiseño = New System.Windows.Forms.ComboBox()
+        Me.cbIVA = New System.Windows.Forms.ComboBox()
+        Me.ckDiseño = New System.Windows.Forms.CheckBox()
+        Me.ckIVA = New System.Windows.Forms.CheckBox()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.GroupBox1.SuspendLayout()
+        Me.gbOculto.SuspendLayout()
+        Me.Panel1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.chPredefinidaTerminalesMoviles)
+        Me.GroupBox1.Controls.Add(Me.chOcultarSerie)
+        Me.GroupBox1.Controls.Add(Me.btnEliminar)
+        Me.GroupBox1.Controls.Add(Me.btnAñadir)
+        Me.GroupBox1.Controls.Add(Me.Label3)
+        Me.GroupBox1.Controls.Add(Me.Label2)
+        Me.GroupBox1.Controls.Add(Me.cmbSerie)
+        Me.GroupBox1.Controls.Add(Me.Tabla)
+        Me.GroupBox1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.GroupBox1.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupBox1.Location = New System.Drawing.Point(0, 0)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(275, 162)
+        Me.GroupBox1.TabIndex = 2
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "Crear o Eliminar Series"
+        '
+        'chPredefinidaTerminalesMoviles
+        '
+        Me.chPredefinidaTerminalesMoviles.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chPredefinidaTerminalesMoviles.Location = New System.Drawing.Point(12, 85)
+        Me.chPredefinidaTerminalesMoviles.Name = "chPredefinidaTerminalesMoviles"
+        Me.chPredefinidaTerminalesMoviles.Size = New System.Drawing.Size(123, 45)
+        Me.chPredefinidaTerminalesMoviles.TabIndex = 159
+        Me.chPredefinidaTerminalesMoviles.Text = "Serie Predfinida Importación Terminales Móviles"
+        Me.chPredefinidaTerminalesMoviles.UseVisualStyleBackColor = True
+        '
+        'chOcultarSerie
+        '
+        Me.chOcultarSerie.AutoSize = True
+        Me.chOcultarSerie.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chOcultarSerie.Location = New System.Drawing.Point(12, 136)
+        Me.chOcultarSerie.Name = "chOcultarSerie"
+        Me.chOcultarSerie.Size = New System.Drawing.Size(101, 17)
+        Me.chOcultarSerie.TabIndex = 158
+        Me.chOcultarSerie.Text = "Ocultar Serie"
+        Me.chOcultarSerie.UseVisualStyleBackColor = True
+        Me.chOcultarSerie.Visible = False
+        '
+        'btnEliminar
+        '
+        Me.btnEliminar.BackColor = System.Drawing.Color.White
+        Me.btnEliminar.Font = New System.Drawing.Font("Verdana", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnEliminar.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.btnEliminar.Image = CType(resources.GetObject("btnEliminar.Image"), System.Drawing.Image)
+        Me.btnEliminar.Location = New System.Drawing.Point(213, 46)
+        Me.btnEliminar.Name = "btnEliminar"
+        Me.btnEliminar.Size = New System.Drawing.Size(26, 24)
+        Me.btnEliminar.TabIndex = 155
+        Me.ToolTip1.SetToolTip(Me.btnEliminar, "Eliminar serie")
+        Me.btnEliminar.UseVisualStyleBackColor = False
+        '
+        'btnAñadir
+        '
+        Me.btnAñadir.BackColor = System.Drawing.Color.White
+        Me.btnAñadir.Font = New System.Drawing.Font("Verdana", 12.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnAñadir.ForeColor = System.Drawing.Color.Green
+        Me.btnAñadir.Image = CType(resources.GetObject("btnAñadir.Image"), System.Drawing.Image)
+        Me.btnAñadir.Location = New System.Drawing.Point(213, 21)
+        Me.btnAñadir.Name = "btnAñadir"
+        Me.btnAñadir.Size = New System.Drawing.Size(26, 24)
+        Me.btnAñadir.TabIndex = 154
+        Me.ToolTip1.SetToolTip(Me.btnAñadir, "Añadir serie")
+        Me.btnAñadir.UseVisualStyleBackColor = False
+        '
+        'Label3
+        '
+        Me.Label3.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.Location = New System.Drawing.Point(6, 48)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(132, 15)
+        Me.Label3.TabIndex = 113
+        Me.Label3.Text = "Series de Pedidos :"
+        Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Label2
+        '
+        Me.Label2.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.Location = New System.Drawing.Point(9, 24)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(129, 15)
+        Me.Label2.TabIndex = 112
+        Me.Label2.Text = "Elegir Letra de serie:"
+        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'cmbSerie
+        '
+        Me.cmbSerie.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbSerie.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbSerie.Items.AddRange(New Object() {"A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z"})
+        Me.cmbSerie.Location = New System.Drawing.Point(141, 21)
+        Me.cmbSerie.Name = "cmbSerie"
+        Me.cmbSerie.Size = New System.Drawing.Size(66, 21)
+        Me.cmbSerie.TabIndex = 1
+        '
+        'Tabla
+        '
+        Me.Tabla.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.Series})
+        Me.Tabla.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Tabla.FullRowSelect = True
+        Me.Tabla.Location = New System.Drawing.Point(141, 45)
+        Me.Tabla.MultiSelect = False
+        Me.Tabla.Name = "Tabla"
+        Me.Tabla.Size = New System.Drawing.Size(63, 108)
+        Me.Tabla.TabIndex = 3
+        Me.Tabla.UseCompatibleStateImageBehavior = False
+        Me.Tabla.View = System.Windows.Forms.View.Details
+        '
+        'Series
+        '
+        Me.Series.Text = "Series"
+        Me.Series.Width = 59
+        '
+        'btnCancelar
+        '
+        Me.btnCancelar.BackColor = System.Drawing.Color.White
+        Me.btnCancelar.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnCancelar.Image = CType(resources.GetObject("btnCancelar.Image"), System.Drawing.Image)
+        Me.btnCancelar.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnCancelar.Location = New System.Drawing.Point(190, 6)
+        Me.btnCancelar.Name = "btnCancelar"
+        Me.btnCancelar.Size = New System.Drawing.Size(72, 27)
+        Me.btnCancelar.TabIndex = 107
+        Me.btnCancelar.Text = "Cerrar"
+        Me.btnCancelar.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnCancelar.UseVisualStyleBackColor = False
+        '
+        'gbOculto
+        '
+        Me.gbOculto.Controls.Add(Me.cbDiseño)
+        Me.gbOculto.Controls.Add(Me.cbIVA)
+        Me.gbOculto.Controls.Add(Me.ckDiseño)
+        Me.gbOculto.Controls.Add(Me.ckIVA)
+        Me.gbOculto.Dock = System.Windows.Forms.DockStyle.Top
+        Me.gbOculto.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gbOculto.Location = New System.Drawing.Point(0, 162)
+        Me.gbOculto.Name = "gbOculto"
+        Me.gbOculto.Size = New System.Drawing.Size(275, 115)
+        Me.gbOculto.TabIndex = 110
+        Me.gbOculto.TabStop = False
+        Me.gbOculto.Text = "Personalizar Serie"
+        Me.gbOculto.Visible = False
+        '
+        'cbDiseño
+        '
+        Me.cbDiseño.FormattingEnabled = True
+        Me.cbDiseño.Location = New System.Drawing.Point(72, 88)
+        Me.cbDiseño.Name = "cbDiseño"
+        Me.cbDiseño.Size = New System.Drawing.Size(190, 21)
+        Me.cbDiseño.TabIndex = 3
+        Me.cbDiseño.Visible = False
+        '
+        'cbIVA
+        '
+        Me.cbIVA.FormattingEnabled = True
+        Me.cbIVA.Location = New System.Drawing.Point(72, 39)
+        Me.cbIVA.Name = "cbIVA"
+        Me.cbIVA.Size = New System.Drawing.Size(190, 21)
+        Me.cbIVA.TabIndex = 2
+        Me.cbIVA.Visible = False
+        '
+        'ckDiseño
+        '
+        Me.ckDiseño.AutoSize = True
+        Me.ckDiseño.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ckDiseño.Location = New System.Drawing.Point(16, 66)
+        Me.ckDiseño.Name = "ckDiseño"
+        Me.ckDiseño.Size = New System.Drawing.Size(105, 17)
+        Me.ckDiseño.TabIndex = 1
+        Me.ckDiseño.Text = "Forzar Diseño"
+        Me.ckDiseño.UseVisualStyleBackColor = True
+        '
+        'ckIVA
+        '
+        Me.ckIVA.AutoSize = True
+        Me.ckIVA.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ckIVA.Location = New System.Drawing.Point(16, 20)
+        Me.ckIVA.Name = "ckIVA"
+        Me.ckIVA.Size = New System.Drawing.Size(87, 17)
+        Me.ckIVA.TabIndex = 0
+        Me.ckIVA.Text = "Forzar IVA"
+        Me.ckIVA.UseVisualStyleBackColor = True
+        '
+        'Panel1
+        '
+        Me.Panel1.Controls.Add(Me.btnCancelar)
+        Me.Panel1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Panel1.Location = New System.Drawing.Point(0, 277)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(275, 39)
+        Me.Panel1.TabIndex = 111
+        '
+        'dlgSeriesPedidos
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(254, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(218, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(275, 316)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.gbOculto)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "dlgSeriesPedidos"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Series de Pedidos"
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        Me.gbOculto.ResumeLayout(False)
+        Me.gbOculto.PerformLayout()
+        Me.Panel1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents cmbSerie As System.Windows.Forms.ComboBox
+    Friend WithEvents Tabla As System.Windows.Forms.ListView
+    Friend WithEvents Series As System.Windows.Forms.ColumnHeader
+    Friend WithEvents btnCancelar As System.Windows.Forms.Button
+    Friend WithEvents btnEliminar As System.Windows.Forms.Button
+    Friend WithEvents btnAñadir As System.Windows.Forms.Button
+    Friend WithEvents chOcultarSerie As System.Windows.Forms.CheckBox
+    Friend WithEvents chPredefinidaTerminalesMoviles As System.Windows.Forms.CheckBox
+    Friend WithEvents gbOculto As System.Windows.Forms.GroupBox
+    Friend WithEvents cbDiseño As System.Windows.Forms.ComboBox
+    Friend WithEvents cbIVA As System.Windows.Forms.ComboBox
+    Friend WithEvents ckDiseño As System.Windows.Forms.CheckBox
+    Friend WithEvents ckIVA As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmArticulos
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents dgStockAlmacenes As System.Windows.Forms.DataGridView
+    Friend WithEvents cNAlmacenStock As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cNomAlmacenStock As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cStockActual As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cStockMinimo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents gbCodBarrasArticuloStock As System.Windows.Forms.GroupBox
+    Friend WithEvents txtCodBarras As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txtCodBarras2 As System.Windows.Forms.TextBox
+    Friend WithEvents Panel16 As System.Windows.Forms.Panel
+    Friend WithEvents MenuCombinacionPrecios As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuModificarPreciosCombinacion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuCopiarPreciosCombinacion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPegarPreciosCombinacion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents rbPrecioTallaColor As System.Windows.Forms.RadioButton
+    Friend WithEvents rbPrecioUnico As System.Windows.Forms.RadioButton
+    Friend WithEvents gbPrecioUnico As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel11 As System.Windows.Forms.Panel
+    Friend WithEvents gbDatosGeneralesMateriasPrimas As System.Windows.Forms.GroupBox
+    Friend WithEvents rbMateriasPrimasTallaColor As System.Windows.Forms.RadioButton
+    Friend WithEvents rbMateriasPrimasUnicas As System.Windows.Forms.RadioButton
+    Friend WithEvents btnBuscarMatPrima As System.Windows.Forms.Button
+    Friend WithEvents dgMateriasPrimas As System.Windows.Forms.DataGridView
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Friend WithEvents gbDatosGeneralesMedidas As System.Windows.Forms.GroupBox
+    Friend WithEvents rbMedidasTallaColor As System.Windows.Forms.RadioButton
+    Friend WithEvents rbMedidasUnicas As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel13 As System.Windows.Forms.Panel
+    Friend WithEvents MenuCombinacionMedidas As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuModificarMedidasCombinacion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuCopiarMedidasCombinacion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPegarMedidasCombinacion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
+    Friend WithEvents dgMedidas As System.Windows.Forms.DataGridView
+    Friend WithEvents gbMedidasUnicas As System.Windows.Forms.GroupBox
+    Friend WithEvents gbMedidasDefectoMedidas As System.Windows.Forms.GroupBox
+    Friend WithEvents cbMedidaArticulo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents cbMedidaVentas As System.Windows.Forms.ComboBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents cbMedidaCompras As System.Windows.Forms.ComboBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Panel14 As System.Windows.Forms.Panel
+    Friend WithEvents cbTarifasPrecios As System.Windows.Forms.ComboBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents MenuCombinacionMateriasPrimas As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuModificarMateriasPrimasCombinacion As System.Windows.Forms.ToolStripMenuItem
+End Class

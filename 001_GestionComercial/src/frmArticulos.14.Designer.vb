@@ -1,0 +1,62 @@
+Partial Class frmArticulos
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DataGridViewTextBoxColumn49 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents btnPrecioUltimasCompras As System.Windows.Forms.Button
+    Friend WithEvents dgReferenciasClientes As DataGridViewIntro
+    Friend WithEvents DataGridViewTextBoxColumn50 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn51 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn52 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn53 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtBaseMedida As System.Windows.Forms.TextBox
+    Friend WithEvents cbMedida As System.Windows.Forms.ComboBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents pMedidaMP As System.Windows.Forms.Panel
+    Friend WithEvents MenuCombinacionEscandallo As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPegarEscandallo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cPorcentajeMatPrima As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cCantidadMatPrima As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cUdMateriaPrima As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cNMateriaPrima As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cReferenciaMP As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cNomMateriaPrima As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cColorMateriaPrima As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents cCosteMatPrima As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cCosteTMateriaPrima As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cSubTotalMateriaPrima As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents scPrecios As System.Windows.Forms.SplitContainer
+    Friend WithEvents Panel42 As System.Windows.Forms.Panel
+    Friend WithEvents gbEscandallo As System.Windows.Forms.GroupBox
+    Friend WithEvents gbCombinacionEscandallo As System.Windows.Forms.GroupBox
+    Friend WithEvents txtPrecioUltimasCompras As System.Windows.Forms.TextBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents txtPrecioCosteMP As System.Windows.Forms.TextBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents lbTipoEscandallo As System.Windows.Forms.Label
+    Friend WithEvents ckFijarCantidad As System.Windows.Forms.CheckBox
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuCombinacionFT As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPegarFT As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pEscandalloVarios As System.Windows.Forms.Panel
+    Friend WithEvents dgEscandalloVarios As System.Windows.Forms.DataGridView
+    Friend WithEvents ckEscandalloVarios As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel38 As System.Windows.Forms.Panel
+    Friend WithEvents btnCalcularUnico As System.Windows.Forms.Button
+    Friend WithEvents btnCalcularVarios As System.Windows.Forms.Button
+    Friend WithEvents txtCantidadVariosEscandallo As System.Windows.Forms.TextBox
+    Friend WithEvents cCodEscandalloVarios As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cTipoEscandalloVarios As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cDescripcionEscandalloVarios As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cPorcentajeEscandalloVarios As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cValorEscandalloVarios As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cCantidadEscandalloVarios As System.Windows.Forms.DataGridViewTextBoxColumn
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmInventarioAlmacen
+    Inherits System.Windows.Forms.Form
+
+End Class

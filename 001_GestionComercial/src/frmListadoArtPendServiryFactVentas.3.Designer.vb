@@ -1,0 +1,4 @@
+Partial Class frmListadoArtPendServiryFactVentas
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,65 @@
+Partial Class frmListadoStock
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DataGridViewTextBoxColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cmMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents VerDetalleDeEntradasYSalidasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnVerReservas As System.Windows.Forms.Button
+    Friend WithEvents DataGridViewTextBoxColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PanelAlmacenesUbicacion As System.Windows.Forms.Panel
+    Friend WithEvents cbAltura As System.Windows.Forms.ComboBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents cbHilera As System.Windows.Forms.ComboBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents cbPasillo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents PanelFamilia As System.Windows.Forms.Panel
+    Friend WithEvents ckSubfamilia As System.Windows.Forms.CheckBox
+    Friend WithEvents lbRefFamilia As System.Windows.Forms.Label
+    Friend WithEvents lbFamilia As System.Windows.Forms.Label
+    Friend WithEvents btnBuscarFamilia As System.Windows.Forms.Button
+    Friend WithEvents PanelSubfamilia As System.Windows.Forms.Panel
+    Friend WithEvents lbRefSubfamilia As System.Windows.Forms.Label
+    Friend WithEvents lbSubfamilia As System.Windows.Forms.Label
+    Friend WithEvents btnBuscarSubfamilia As System.Windows.Forms.Button
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TablaArticulosFecha As System.Windows.Forms.DataGridView
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents pFamiliaFecha As System.Windows.Forms.Panel
+    Friend WithEvents ckSubFamiliaFecha As System.Windows.Forms.CheckBox
+    Friend WithEvents lbRefFamiliaFecha As System.Windows.Forms.Label
+    Friend WithEvents lbFamiliaFecha As System.Windows.Forms.Label
+    Friend WithEvents btnBuscarFamiliaFecha As System.Windows.Forms.Button
+    Friend WithEvents pSubFamiliaFecha As System.Windows.Forms.Panel
+    Friend WithEvents lbRefSubfamiliaFecha As System.Windows.Forms.Label
+    Friend WithEvents lbSubfamiliaFecha As System.Windows.Forms.Label
+    Friend WithEvents btnBuscarSubfamiliaFecha As System.Windows.Forms.Button
+    Friend WithEvents pUbicacionFecha As System.Windows.Forms.Panel
+    Friend WithEvents cbAlturaFecha As System.Windows.Forms.ComboBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents cbPasilloFecha As System.Windows.Forms.ComboBox
+    Friend WithEvents cbHileraFecha As System.Windows.Forms.ComboBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents ckArticulosStockFecha As System.Windows.Forms.CheckBox
+    Friend WithEvents ckAlmacenFecha As System.Windows.Forms.CheckBox
+    Friend WithEvents ckTemporadaFecha As System.Windows.Forms.CheckBox
+    Friend WithEvents ckCalidadFecha As System.Windows.Forms.CheckBox
+    Friend WithEvents ckMarcaFecha As System.Windows.Forms.CheckBox
+    Friend WithEvents ckFamiliaFecha As System.Windows.Forms.CheckBox
+    Friend WithEvents ckCategoriaFecha As System.Windows.Forms.CheckBox
+    Friend WithEvents pCategoriaFecha As System.Windows.Forms.Panel
+    Friend WithEvents lbRefCategoriaFecha As System.Windows.Forms.Label
+    Friend WithEvents lbCategoriaFecha As System.Windows.Forms.Label
+    Friend WithEvents btnBuscarCategoriaFecha As System.Windows.Forms.Button
+    Friend WithEvents pArticuloFecha As System.Windows.Forms.Panel
+    Friend WithEvents btnBuscarArticuloFecha As System.Windows.Forms.Button
+    Friend WithEvents txtRefArticuloFecha As System.Windows.Forms.TextBox
+    Friend WithEvents lbNomArticuloFecha As System.Windows.Forms.Label
+    Friend WithEvents ckArticuloFecha As System.Windows.Forms.CheckBox
+    Friend WithEvents pFechaCreacionFecha As System.Windows.Forms.Panel
+    Friend WithEvents dtCreacionDesdeFecha As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmPDARepresentantes
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnRepresentantes As System.Windows.Forms.Button
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents rbPC As System.Windows.Forms.RadioButton
+    Friend WithEvents rbPDA As System.Windows.Forms.RadioButton
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents chEnvioAutomaticoActualizaciones As System.Windows.Forms.CheckBox
+    Friend WithEvents TablaObservaciones As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents btnEliminarObservaciones As System.Windows.Forms.Button
+    Friend WithEvents btnAñadirObservaciones As System.Windows.Forms.Button
+    Friend WithEvents btnActualizarActual As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents SincronizarPorCableToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SincronicarPorCorreoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnActualizarTodas As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents SincronizarPorCableToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SincronizarPorCorreoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Tabla As System.Windows.Forms.DataGridView
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Barra As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnCerrar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnNuevo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnModificar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnGuardar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnCancelar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnEliminar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents gbListado As System.Windows.Forms.GroupBox
+    Friend WithEvents Imagenes As System.Windows.Forms.ImageList
+    Friend WithEvents txtObservaciones As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txtNombre As System.Windows.Forms.TextBox
+    Friend WithEvents txtCodigo As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtRutaSincronizacion As System.Windows.Forms.TextBox
+    Friend WithEvents btnBuscarRuta As System.Windows.Forms.Button
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents abrirDirectorio As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents frSincronizacionEmail As System.Windows.Forms.GroupBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtAsuntoOficinaPDA As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtEmailRepresentante As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtAsuntoPDAOficina As System.Windows.Forms.TextBox
+    Friend WithEvents chSincronizacionEmail As System.Windows.Forms.CheckBox
+    Friend WithEvents btnBuscarRutaHistorico As System.Windows.Forms.Button
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtRutaHistorico As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,136 @@
+Option Strict Off
+Option Explicit On
+
+Imports System
+
+Public Class rptPreparacionArticulosCompuestosUbicaciones
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+
+    Public Sub New()
+        MyBase.New
+    End Sub
+
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "rptPreparacionArticulosCompuestosUbicaciones.rpt"
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+
+    Public Overrides Property NewGenerator() As Boolean
+        Get
+            Return true
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+
+    Public Overrides Property FullResourceName() As String
+        Get
+            Return "GestionComercial.rptPreparacionArticulosCompuestosUbicaciones.rpt"
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+
+    <System.ComponentModel.Browsable(false),  _
+     System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
+    Public ReadOnly Property Section1() As CrystalDecisions.CrystalReports.Engine.Section
+        Get
+            Return Me.ReportDefinition.Sections(0)
+        End Get
+    End Property
+
+    <System.ComponentModel.Browsable(false),  _
+     System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
+    Public ReadOnly Property Section2() As CrystalDecisions.CrystalReports.Engine.Section
+        Get
+            Return Me.ReportDefinition.Sections(1)
+        End Get
+    End Property
+
+    <System.ComponentModel.Browsable(false),  _
+     System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
+    Public ReadOnly Property PageHeaderSection1() As CrystalDecisions.CrystalReports.Engine.Section
+        Get
+            Return Me.ReportDefinition.Sections(2)
+        End Get
+    End Property
+
+    <System.ComponentModel.Browsable(false),  _
+     System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
+    Public ReadOnly Property Section3() As CrystalDecisions.CrystalReports.Engine.Section
+        Get
+            Return Me.ReportDefinition.Sections(3)
+        End Get
+    End Property
+
+    <System.ComponentModel.Browsable(false),  _
+     System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
+    Public ReadOnly Property Section4() As CrystalDecisions.CrystalReports.Engine.Section
+        Get
+            Return Me.ReportDefinition.Sections(4)
+        End Get
+    End Property
+
+    <System.ComponentModel.Browsable(false),  _
+     System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)>  _
+    Public ReadOnly Property Section5() As CrystalDecisions.CrystalReports.Engine.Section
+        Get
+            Return Me.ReportDefinition.Sections(5)
+        End Get
+    End Property
+End Class
+
+<System.Drawing.ToolboxBitmap(GetType(CrystalDecisions.Shared.ExportOptions), "report.bmp")>  _
+Public Class CachedrptPreparacionArticulosCompuestosUbicaciones
+    Inherits System.ComponentModel.Component
+    Implements CrystalDecisions.ReportSource.ICachedReport
+
+    Public Sub New()
+        MyBase.New
+    End Sub
+
+    Public Overridable Property IsCacheable() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.IsCacheable
+        Get
+            Return true
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+
+    Public Overridable Property ShareDBLogonInfo() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.ShareDBLogonInfo
+        Get
+            Return false
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+
+    Public Overridable Property CacheTimeOut() As System.TimeSpan Implements CrystalDecisions.ReportSource.ICachedReport.CacheTimeOut
+        Get
+            Return CrystalDecisions.ReportSource.CachedReportConstants.DEFAULT_TIMEOUT
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+
+    Public Overridable Function CreateReport() As CrystalDecisions.CrystalReports.Engine.ReportDocument Implements CrystalDecisions.ReportSource.ICachedReport.CreateReport
+        Dim rpt As rptPreparacionArticulosCompuestosUbicaciones = New rptPreparacionArticulosCompuestosUbicaciones
+        rpt.Site = Me.Site
+        Return rpt
+    End Function
+
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As CrystalDecisions.Shared.RequestContext) As String Implements CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
+        'If Nothing is returned, no caching will be done.
+        Dim key As String = Nothing
+        Return key
+    End Function
+End Class
