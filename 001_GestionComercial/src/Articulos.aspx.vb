@@ -3,6 +3,13 @@ Imports System.IO
 Partial Public Class frmArticulos
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>Document chosen in AbrirDocumento, kept open until it is added to the list.</summary>
+    Private strDocumento As FileStream
+    Private NombreDocumento As String
+    Private ExtensionDocumento As String
+    ''' <summary>Editing box of the technical-sheet grid while a typed value is edited.</summary>
+    Private textoDgFichaTecnica As DataGridViewTextBoxEditingControl
+
     Private Sub CargarDocumentacion(ByVal codArticulo As String)
         Dim mifila As DataRow
         Dim ds As New DataSet

@@ -7,8 +7,6 @@ Partial Public Class DataSetImp
     '''<summary>
     '''Represents the strongly named DataTable class.
     '''</summary>
-    <Global.System.Serializable(),  _
-     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
     Partial Public Class PedidoDataTable
         Inherits Global.System.Data.TypedTableBase(Of PedidoRow)
         

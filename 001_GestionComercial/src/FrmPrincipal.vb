@@ -1,5 +1,8 @@
 Imports System.IO
 Public Class frmPrincipal
+    Private EliminandoMDIChild As Boolean
+    Private UltimoMDIChildActivo As Integer
+    Private ActualMDIChildActivo As Integer
     Dim Permisos As String
     ''' <summary>
     ''' Keyed by TabPage with the tab title as value. It is used to test whether a selected tab

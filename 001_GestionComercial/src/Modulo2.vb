@@ -1,4 +1,4 @@
-Public Class Modulo2
+Public Module Modulo2
 
     Public Function Moneda_A_Letras(ByVal numero As Double) As String
         'Esta variable almacena temporalmente la parte decimal
@@ -201,4 +201,4 @@ Public Class Modulo2
         End If
     End Function
 
-End Class
+End Module

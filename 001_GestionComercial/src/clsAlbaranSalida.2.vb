@@ -2,6 +2,11 @@ Partial Public Class clsAlbaranSalida
 
 #Region "Funciones Iniciales"
 
+    ''' <summary>Loads the delivery note whose number comes as a cell or field value (its text is the number).</summary>
+    Public Sub New(ByVal CodigoAlbaran As Object)
+        Me.New(CStr(CodigoAlbaran))
+    End Sub
+
     ''' <summary>
     ''' This loads one stored albarán by its code. When no row matches, only the initialisation
     ''' applies: no lines, due dates, packages or fees are loaded and the totals are not

@@ -30,6 +30,25 @@ Public Class clsAplicacion
         ''' renumbering this member changes nothing read from the database.
         ''' </summary>
         LecturaSeparador = 3
+        ' The reading forms name the same three modes in their own words: the whole read is a
+        ' barcode (normal), fields at fixed positions (compuesta), fields split by a separator.
+        LecturaCompleta = LecturaNormal
+        SOLO_CODIGO_BARRAS = LecturaNormal
+        SoloCB = LecturaNormal
+        CódigoBarras = LecturaNormal
+        Codigo_de_Barras = LecturaNormal
+        Referencia = LecturaNormal
+        Identica = LecturaNormal
+        LecturaReducida = LecturaCompuesta
+        CODIGO_ARTICULO_CANTIDAD_FRASE = LecturaCompuesta
+        SoloRC1Ini_Fin = LecturaCompuesta
+        Fija = LecturaCompuesta
+        RefConcText = LecturaCompuesta
+        Referencia_Cantidad_Concepto = LecturaCompuesta
+        Personalizada = LecturaCompuesta
+        CODIGO_INDICE_EXTERNA = LecturaSeparador
+        VariosRC1 = LecturaSeparador
+        CodDelimitados = LecturaSeparador
     End Enum
     Enum TiposLiquidaciones
         LiquidacionVencimientos

@@ -8,6 +8,15 @@ Partial Public Class clsDatosArticulo
         EmpiezaPor = 2
         TerminaPor = 3
         Contiene = 4
+        ' The article itself (by NArticulo), in the size and colour passed with it: an exact match.
+        ArticuloTallaColor = Identica
+    End Enum
+
+    ''' <summary>Parts of an automatic article reference, as ComprobarComposicionReferenciaArticuloAutomatica numbers them.</summary>
+    Public Enum ReferenciasCompuestasAutomaticas As Integer
+        Familia = 0
+        Marca = 3
+        Calidad = 5
     End Enum
 
     Public Enum ColumnasDatos As Integer
@@ -74,6 +83,12 @@ Partial Public Class clsDatosArticulo
         ComposicionArticulosBase = 8
         OrdenesProduccion = 9
         AlbaranSalidaP = 10
+        ' Other names the forms give the same documents.
+        Albaran = AlbaranCliente
+        AlbaranVenta = AlbaranCliente
+        AlbaranEntradaProveedor = AlbaranProveedor
+        SalidaProveedor = AlbaranSalidaP
+        OrdenProduccion = OrdenesProduccion
     End Enum
 
     Public Enum TiposCalculoDescuentoComercial As Integer

@@ -7,7 +7,7 @@ Partial Public Class clsDatosArticulo
     ''' <param name="Cadena">Cadena con la que se ha de buscar el articulo</param>
     ''' <param name="ColumnaDatos">Dato que se va a utilizar para realizar la busqueda</param>
     ''' <param name="TipoBusqueda">Tipo de comparacion que se va a realizar en la busqueda</param>
-    Public Sub CargarDatosDesdeColumna(ByVal Cadena As String, ByVal ColumnaDatos As ColumnasDatos, ByVal TipoBusqueda As TiposBusquedas, Optional ByVal TallaActual As String = "", Optional ByVal ColorActual As String = "", Optional ByVal NMedidaActual As String = "", Optional ByVal NAlmacenActual As String = "", Optional ByVal NCliente As String = "", Optional ByVal NProveedor As String = "", Optional ByVal NTarifa As String = "", Optional ByVal Descatalogados As Boolean = False, Optional ByVal NGrupoTarifas As String = "", Optional ByVal NLoteActual As String = "")
+    Public Sub CargarDatosDesdeColumna(ByVal Cadena As String, ByVal ColumnaDatos As ColumnasDatos, Optional ByVal TipoBusqueda As TiposBusquedas = TiposBusquedas.Identica, Optional ByVal TallaActual As String = "", Optional ByVal ColorActual As String = "", Optional ByVal NMedidaActual As String = "", Optional ByVal NAlmacenActual As String = "", Optional ByVal NCliente As String = "", Optional ByVal NProveedor As String = "", Optional ByVal NTarifa As String = "", Optional ByVal Descatalogados As Boolean = False, Optional ByVal NGrupoTarifas As String = "", Optional ByVal NLoteActual As String = "")
 
         
         Dim SelectConsultaArticulo As String
@@ -78,28 +78,28 @@ Partial Public Class clsDatosArticulo
         ' below blanks the properties.
         If Cadena <> "" Then
             ' Only single quotes are doubled, so O'Neil becomes O''Neil. A % or _ typed by the
-            ' user still acts as a LIKE wildcard in every mode except tb_Igual.
+            ' user still acts as a LIKE wildcard in every mode except Identica.
             Cadena = Replace(Cadena, "'", "''")
             'Seleccionamos la busqueda de la cadena obtenida
             Select Case TipoBusqueda
-                Case TiposBusquedas.tb_Igual
+                Case TiposBusquedas.Identica
                     CadenaFiltro = " = '" & Cadena & "'"
 
-                Case TiposBusquedas.tb_IgualUnCaracter
+                Case TiposBusquedas.IdenticaNoDistingueMayuscula
                     ' No wildcard is added, so the caller's own _ or % shape the pattern; for
                     ' example "AB_1" matches "ABX1".
                     CadenaFiltro = " LIKE '" & Cadena & "'"
 
-                Case TiposBusquedas.tb_EmpiezaPor
+                Case TiposBusquedas.EmpiezaPor
                     CadenaFiltro = " LIKE '" & Cadena & "%'"
 
-                Case TiposBusquedas.tb_TerminaCon
+                Case TiposBusquedas.TerminaPor
                     CadenaFiltro = " LIKE '%" & Cadena & "'"
 
-                Case TiposBusquedas.tb_ContieneEn
+                Case TiposBusquedas.Contiene
                     CadenaFiltro = " LIKE '%" & Cadena & "%'"
 
-                ' Any other search type behaves like tb_ContieneEn.
+                ' Any other search type behaves like Contiene.
                 Case Else
                     CadenaFiltro = " LIKE '%" & Cadena & "%'"
             End Select
@@ -137,7 +137,7 @@ Partial Public Class clsDatosArticulo
                     FiltroConsultaArticulo = "WHERE StockArticulos.CodBarras2" & CadenaFiltro
                     OrdenConsultaArticulo = "ORDER BY StockArticulos.CodBarras2"
 
-                Case ColumnasDatos.RefCliente
+                Case ColumnasDatos.ReferenciaCliente
                     If NCliente = "" Then
                         ' RefClientes is only joined when NCliente is given, so without a customer
                         ' this filter cannot name that table and starts from 1=0 instead. The
@@ -158,7 +158,7 @@ Partial Public Class clsDatosArticulo
                         OrdenConsultaArticulo = "ORDER BY RefClientes.CodBarras"
                     End If
 
-                Case ColumnasDatos.RefProveedor
+                Case ColumnasDatos.ReferenciaProveedor
                     If NProveedor = "" Then
                         ' RefProveedores exists in the query only when NProveedor is given, hence
                         ' the same 1=0 filter.

@@ -34,7 +34,7 @@ Partial Public Class clsDatosArticulo
         ' Aisle, row and height close every ordering, so rows with equal quantity come back in a
         ' fixed order.
         Select Case TipoOrdenUbicaciones
-            Case clsDatosArticulo.TiposOrdenUbicaciones.PrioridadEntrada
+            Case clsDatosArticulo.TiposOrdenUbicaciones.ConfigEntradasAlmacen
                 ' Entry ordering hides warehouses blocked for entries unless
                 ' MostrarAlmacenesBloqueadosConfigEntradaSalida is set.
                 If Not MostrarAlmacenesBloqueadosConfigEntradaSalida Then Sql += " AND ISNULL(Almacenes.BloqueoEntradas,'0')='0' "
@@ -51,7 +51,7 @@ Partial Public Class clsDatosArticulo
                             IIf(Aplicacion.ConfigEntradaSalidaStock.PrioridadSegundaEntrada = clsAplicacion.TiposPrioridadSegundaStock.MayorCantidad, "DESC", "") & "," & _
                             "StockUbicacion.NPasillo,StockUbicacion.Hilera,StockUbicacion.Altura"
                 End Select
-            Case clsDatosArticulo.TiposOrdenUbicaciones.PrioridadSalida
+            Case clsDatosArticulo.TiposOrdenUbicaciones.ConfigSalidasAlmacen
                 If Not MostrarAlmacenesBloqueadosConfigEntradaSalida Then Sql += " AND ISNULL(Almacenes.BloqueoSalidas,'0')='0' "
                 Select Case Aplicacion.ConfigEntradaSalidaStock.PrioridadPrimeraSalida
                     Case clsAplicacion.TiposPrioridadPrimeraStock.AlturaUbicacion

@@ -283,7 +283,7 @@ Partial Public Class clsDatosArticulo
 
         ' Any other commission type leaves Comision at its Decimal default of 0.
         Select Case Aplicacion.TipoComision
-            Case clsAplicacion.TiposComisiones.ComisionPorTarifa
+            Case clsAplicacion.TiposComisiones.ComisionesTarifas
                 ' NTarifaGrupo <= 0 (the default -1) means resolve the client's own tariff. A
                 ' positive value is a group number when tariff groups are enabled, and a tariff
                 ' number otherwise.
@@ -348,7 +348,7 @@ Partial Public Class clsDatosArticulo
 
             ' Uses the rate of the client's representative; the item, the discounts and the offer
             ' flag play no part.
-            Case clsAplicacion.TiposComisiones.ComisionPorRepresentante
+            Case clsAplicacion.TiposComisiones.ComisionesRepresentantes
                 dtComision = New DataTable
                 ConsultaSQL("Select Comision From Representantes INNER JOIN Clientes ON Clientes.NRepresentante=Representantes.NRepresentante Where NCliente='" & SqlStr(NCliente) & "'", dtComision, -1)
 

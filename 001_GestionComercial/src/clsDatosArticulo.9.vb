@@ -103,7 +103,7 @@ Partial Public Class clsDatosArticulo
     ''' 5 returns 3, not 7; with unreserved 0 it returns 7. Return lines (negative total) always get
     ''' their whole pending quantity.
     ''' </summary>
-    Private Shared Function CantidadDisponibleServirArticulo(ByVal CantidadTotal As Decimal, ByVal CantidadPendienteServir As Decimal, ByVal CantidadReservada As Decimal, ByVal StockDisponible As Decimal, ByVal StockDisponibleSinReservas As Decimal) As Decimal
+    Friend Shared Function CantidadDisponibleServirArticulo(ByVal CantidadTotal As Decimal, ByVal CantidadPendienteServir As Decimal, ByVal CantidadReservada As Decimal, ByVal StockDisponible As Decimal, ByVal StockDisponibleSinReservas As Decimal) As Decimal
         If (CantidadPendienteServir <= StockDisponible + CantidadReservada And CantidadTotal >= 0) _
           Or (CantidadTotal < 0) Or (CantidadReservada > 0 And CantidadReservada <= StockDisponibleSinReservas And CantidadPendienteServir <= CantidadReservada) Then
             Return CantidadPendienteServir

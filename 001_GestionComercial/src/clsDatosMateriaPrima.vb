@@ -94,7 +94,7 @@ Public Class clsDatosMateriaPrima
     ''' </summary>
     Public Sub CargarDatosDesdeColumna(ByVal Cadena As String,
             ByVal ColumnaDatos As ColumnasDatos,
-            ByVal TipoBusqueda As TiposBusquedas,
+            Optional ByVal TipoBusqueda As TiposBusquedas = TiposBusquedas.Identica,
             Optional ByVal ColorActual As String = "",
             Optional ByVal NAlmacenActual As String = "",
             Optional ByVal NProveedor As String = "",

@@ -548,4 +548,110 @@ Public Class clsEANCOMDsig
 
     End Function
 
+
+#Region "Lectura de segmentos"
+    ''' <summary>
+    ''' The first segment with the tag Etiqueta (for example "UNB") in an EDIFACT text, from its
+    ''' tag to its closing apostrophe included; "" when there is none.
+    ''' </summary>
+    Private Function ObtenerSegmento(ByVal Texto As String, ByVal Etiqueta As String) As String
+        If Texto Is Nothing Then Return ""
+        Dim Inicio As Integer = -1
+        Dim Pos As Integer = Texto.IndexOf(Etiqueta & "+")
+        While Pos >= 0
+            ' A segment starts the text or follows the apostrophe (or line break) that ends the previous one.
+            If Pos = 0 OrElse ("'" & vbCr & vbLf).IndexOf(Texto.Chars(Pos - 1)) >= 0 Then
+                Inicio = Pos
+                Exit While
+            End If
+            Pos = Texto.IndexOf(Etiqueta & "+", Pos + 1)
+        End While
+        If Inicio < 0 Then Return ""
+        Dim i As Integer = Inicio
+        While i < Texto.Length
+            If Texto.Chars(i) = "?"c Then
+                i += 2
+                Continue While
+            End If
+            If Texto.Chars(i) = "'"c Then Return Texto.Substring(Inicio, i - Inicio + 1)
+            i += 1
+        End While
+        Return Texto.Substring(Inicio)
+    End Function
+
+    ''' <summary>Data elements of a segment (split at "+") and components of one (split at ":"), "?" releasing the next character.</summary>
+    Private Shared Function Dividir(ByVal Texto As String, ByVal Separador As Char) As List(Of String)
+        Dim Partes As New List(Of String)
+        Dim Actual As New System.Text.StringBuilder
+        Dim i As Integer = 0
+        While i < Texto.Length
+            Dim c As Char = Texto.Chars(i)
+            If c = "?"c AndAlso i + 1 < Texto.Length Then
+                Actual.Append(c).Append(Texto.Chars(i + 1))
+                i += 2
+                Continue While
+            End If
+            If c = Separador Then
+                Partes.Add(Actual.ToString)
+                Actual.Clear()
+            Else
+                Actual.Append(c)
+            End If
+            i += 1
+        End While
+        Partes.Add(Actual.ToString)
+        Return Partes
+    End Function
+
+    ''' <summary>Component Componente of element Elemento of a segment; "" when it is missing.</summary>
+    Private Shared Function Componente(ByVal Segmento As String, ByVal Elemento As Integer, ByVal Componente_ As Integer) As String
+        If Segmento Is Nothing OrElse Segmento = "" Then Return ""
+        Dim Texto As String = Segmento.TrimEnd(vbCr, vbLf)
+        If Texto.EndsWith("'") Then Texto = Texto.Substring(0, Texto.Length - 1)
+        Dim Elementos As List(Of String) = Dividir(Texto, "+"c)
+        If Elemento >= Elementos.Count Then Return ""
+        Dim Componentes As List(Of String) = Dividir(Elementos(Elemento), ":"c)
+        If Componente_ >= Componentes.Count Then Return ""
+        Return Componentes(Componente_)
+    End Function
+
+    ''' <summary>UNB: sender and receiver GLN (elements 2 and 3); Cabecera keeps the whole segment.</summary>
+    Private Sub SegmentUNB(ByVal Segmento As String, ByRef GLNEmisor As String, ByRef GLNReceptor As String, ByRef Cabecera As String)
+        GLNEmisor = Componente(Segmento, 2, 0)
+        GLNReceptor = Componente(Segmento, 3, 0)
+        Cabecera = Segmento
+    End Sub
+
+    ''' <summary>UNH: message type (element 2) and message reference (element 1).</summary>
+    Private Sub SegmentUNH(ByVal Segmento As String, ByRef TipoMensaje As String, ByRef Referencia As String)
+        Referencia = Componente(Segmento, 1, 0)
+        TipoMensaje = Componente(Segmento, 2, 0)
+    End Sub
+
+    ''' <summary>USH: security reference (element 2), the one UST repeats.</summary>
+    Private Sub SegmentUSH(ByVal Segmento As String, ByRef Referencia As String)
+        Referencia = Componente(Segmento, 2, 0)
+    End Sub
+
+    ''' <summary>USA: the fourth component of its first element (hash algorithm 16/14 in the first USA, 10 in the key one).</summary>
+    Private Sub SegmentUSA(ByVal Segmento As String, ByRef Valor As String)
+        Valor = Componente(Segmento, 1, 3)
+    End Sub
+
+    ''' <summary>USC: certificate number.</summary>
+    Private Sub SegmentUSC(ByVal Segmento As String, ByRef NumeroCertificado As String)
+        NumeroCertificado = Componente(Segmento, 1, 0)
+    End Sub
+
+    ''' <summary>USR: the signature, everything after "USR+1:" up to the closing apostrophe.</summary>
+    Private Sub SegmentUSR(ByVal Segmento As String, ByRef Firma As String)
+        Firma = ""
+        If Segmento Is Nothing OrElse Not Segmento.StartsWith("USR+") Then Exit Sub
+        Dim Texto As String = Segmento.Substring(4).TrimEnd(vbCr, vbLf)
+        If Texto.EndsWith("'") Then Texto = Texto.Substring(0, Texto.Length - 1)
+        Dim Pos As Integer = Texto.IndexOf(":"c)
+        Firma = IIf(Pos >= 0, Texto.Substring(Pos + 1), Texto)
+    End Sub
+#End Region
+
 End Class

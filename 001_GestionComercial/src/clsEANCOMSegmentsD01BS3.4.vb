@@ -3,7 +3,7 @@ Option Strict Off
 
 Imports System.Runtime.InteropServices
 
-<ProgId("clsEANCOMSegmentsD01BS3_NET.clsEANCOMSegmentsD01BS3")> Partial Public Class clsEANCOMSegmentsD01BS3
+Partial Public Class clsEANCOMSegmentsD01BS3
 
     Public Sub SegmentBIIWrite(ByRef DE7429 As String, ByRef DE7436 As String, ByRef DE7438 As String, ByRef DE7440 As String, ByRef DE7442 As String, ByRef DE7444 As String, ByRef DE7446 As String, ByRef DE7140 As String)
         Dim Segment As String

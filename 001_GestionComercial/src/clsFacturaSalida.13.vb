@@ -63,6 +63,10 @@ Partial Public Class clsFacturaSalida
         Contado
         Transferencia
         RemesaExportacion
+        Letra
+        Efecto
+        ' A cheque is a talón.
+        Cheque = Talon
     End Enum
 
     Public Enum TiposFormasPago

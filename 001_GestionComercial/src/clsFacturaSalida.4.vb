@@ -55,7 +55,7 @@ Partial Public Class clsFacturaSalida
                     If MismaNumeracionAlbaranFactura(Me.SerieFactura) Then
                         Me.NFactura = Albaran.NAlbaran
                     Else
-                        Me.NFactura = AsignarCodigo(Me.SerieFactura, Me.Fecha, , Me.NFactura)
+                        Me.NFactura = AsignarCodigo(Me.SerieFactura, Me.Fecha, False, Me.NFactura)
                     End If
                 End If
 

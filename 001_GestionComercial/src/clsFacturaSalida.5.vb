@@ -210,5 +210,13 @@ Partial Public Class clsFacturaSalida
 
     End Function
 
+    ''' <summary>
+    ''' Saves the invoice of a customer with a "B" percentage (Clientes.PorcB) when a SeriePart
+    ''' exists. No file shows how a part of the invoice would go to SeriePart, so the invoice is
+    ''' saved whole, in its own series, as Guardar does.
+    ''' </summary>
+    Public Function GuardarB(ByVal PorcB As Double, ByVal SeriePart As String, Optional ByRef MensajeError As String = "") As Boolean
+        Return Guardar(MensajeError, True)
+    End Function
 
 End Class

@@ -10,96 +10,96 @@ Partial Public Class clsFacturaSalida
     ''' </summary>
     Public SerieFactura As String
 
-    Public NFactura As String
+    Public Property NFactura As String
     Public NFacturaModificando As String
-    Public NCliente As String
-    Public NombreCliente As String
-    Public Observaciones As String
+    Public Property NCliente As String
+    Public Property NombreCliente As String
+    Public Property Observaciones As String
     Public NOperario As String
     Public NombreOperario As String
-    Public IvaXLinea As Boolean
-    Public Descuento As Boolean
-    Public Descuento2 As Boolean
-    Public NTipoIva As String
-    Public NombreTipoIva As String
-    Public NTipoRetencion As String
-    Public NombreTipoRetencion As String
+    Public Property IvaXLinea As Boolean
+    Public Property Descuento As Boolean
+    Public Property Descuento2 As Boolean
+    Public Property NTipoIva As String
+    Public Property NombreTipoIva As String
+    Public Property NTipoRetencion As String
+    Public Property NombreTipoRetencion As String
     ''' <summary>
     ''' Amounts are Decimal so that base, tax, withholding, surcharge and totals add up without
     ''' binary floating-point rounding.
     ''' </summary>
-    Public Importe As Decimal
-    Public DescuentoProntoPago As Decimal
-    Public ImporteDescuentoProntoPago As Decimal
-    Public BaseImponible As Decimal
-    Public ImporteIva As Decimal
-    Public Total As Decimal
+    Public Property Importe As Decimal
+    Public Property DescuentoProntoPago As Decimal
+    Public Property ImporteDescuentoProntoPago As Decimal
+    Public Property BaseImponible As Decimal
+    Public Property ImporteIva As Decimal
+    Public Property Total As Decimal
     Public TotalDivisa As Decimal
     Public NFormaPago As String
     Public NombreFormaPago As String
     ''' <summary>
     ''' TiposFormasPago is reached through the clsVentas import at the top of the file.
     ''' </summary>
-    Public TipoFormaPago As TiposFormasPago
-    Public ImporteRetencion As Decimal
-    Public ImporteRecargo As Decimal
+    Public Property TipoFormaPago As TiposFormasPago
+    Public Property ImporteRetencion As Decimal
+    Public Property ImporteRecargo As Decimal
     Public Archivado As Boolean
-    Public TotalVencimientos As Decimal
+    Public Property TotalVencimientos As Decimal
     Public NRepresentante As String
     Public ImprimirRepresentante As Boolean
     Public NombreRepresentante As String
     Public DescuentoDefectoCliente As Decimal
     Public Descuento2DefectoCliente As Decimal
-    Public Fecha As Date
+    Public Property Fecha As Date
     Public SubcuentaCliente As String
     Public Email As String
     Public Fax As String
     Public Telefono As String
     Public NIF As String
     Public NombreComercialCliente As String
-    Public DireccionEnvio As String
-    Public DireccionEntrega As String
-    Public CPostal As String
-    Public Poblacion As String
-    Public Provincia As String
-    Public Pais As String
+    Public Property DireccionEnvio As String
+    Public Property DireccionEntrega As String
+    Public Property CPostal As String
+    Public Property Poblacion As String
+    Public Property Provincia As String
+    Public Property Pais As String
     Public DatosImpresionCliente As String
-    Public Devolucion As Boolean
-    Public NMotivoDevolucionDefecto As Integer
+    Public Property Devolucion As Boolean
+    Public Property NMotivoDevolucionDefecto As Integer
     Public ReferenciaMotivoDevolucionDefecto As String
     Public NombreMotivoDevolucionDefecto As String
-    Public GastosSuplidos As Decimal
-    Public NCuentaBancaria As String
-    Public NombreCuentaBancaria As String
-    Public IBANCuentaBancaria As String
-    Public EntidadCuentaBancaria As String
-    Public OficinaCuentaBancaria As String
-    Public DCCuentaBancaria As String
-    Public CuentaCuentaBancaria As String
+    Public Property GastosSuplidos As Decimal
+    Public Property NCuentaBancaria As String
+    Public Property NombreCuentaBancaria As String
+    Public Property IBANCuentaBancaria As String
+    Public Property EntidadCuentaBancaria As String
+    Public Property OficinaCuentaBancaria As String
+    Public Property DCCuentaBancaria As String
+    Public Property CuentaCuentaBancaria As String
     Public Contabilizada As Boolean
-    Public NFacturaRectificada As String
-    Public ImprimirObservaciones As Boolean
+    Public Property NFacturaRectificada As String
+    Public Property ImprimirObservaciones As Boolean
     Public ComisionesLiquidadas As Boolean
     Public TipoCalculoDescuentoComercial As clsDatosArticulo.TiposCalculoDescuentoComercial
-    Public NNaturalezaTransaccionIntrastat As String
-    Public NombreNaturalezaTransaccionIntrastat As String
-    Public NModoTransporteIntrastat As String
-    Public NombreModoTransporteIntrastat As String
-    Public NPuertoIntrastat As String
-    Public NombrePuertoIntrastat As String
-    Public NIncotermIntrastat As String
-    Public NombreIncotermIntrastat As String
-    Public NRegimenEstadisticoIntrastat As String
-    Public NombreRegimenEstadisticoIntrastat As String
+    Public Property NNaturalezaTransaccionIntrastat As String
+    Public Property NombreNaturalezaTransaccionIntrastat As String
+    Public Property NModoTransporteIntrastat As String
+    Public Property NombreModoTransporteIntrastat As String
+    Public Property NPuertoIntrastat As String
+    Public Property NombrePuertoIntrastat As String
+    Public Property NIncotermIntrastat As String
+    Public Property NombreIncotermIntrastat As String
+    Public Property NRegimenEstadisticoIntrastat As String
+    Public Property NombreRegimenEstadisticoIntrastat As String
     Public NPaisCliente As String
-    Public IncluirEnIntrastat As Boolean
+    Public Property IncluirEnIntrastat As Boolean
     Public PorCorreo As Boolean
     Public PorEmail As Boolean
     Public PorFax As Boolean
-    Public EnviarCopiaCliente As Boolean
+    Public Property EnviarCopiaCliente As Boolean
     Public TipoEnvioCopiaCliente As Integer
     Public EmailEnvioCliente As String
-    Public EnviarCopiaRepresentante As Boolean
+    Public Property EnviarCopiaRepresentante As Boolean
     Public FaxEnvioCliente As String
 
     ''' <summary>

@@ -85,7 +85,7 @@ Public Class clsInventario
                     "DetallePreparacionPedidosUbicacionesPreparado.NAlmacen + '-' + CAST(DetallePreparacionPedidosUbicacionesPreparado.NPasillo AS varchar) + '-' + CAST(DetallePreparacionPedidosUbicacionesPreparado.Hilera AS varchar) + " & _
                     "'-' + CAST(DetallePreparacionPedidosUbicacionesPreparado.Altura AS varchar) AS Ubicacion FROM PreparacionesPedidos INNER JOIN DetallePreparacionPedidos ON PreparacionesPedidos.NPreparacion = DetallePreparacionPedidos.NPreparacion LEFT OUTER JOIN " & _
                     "DetallePreparacionPedidosUbicacionesPreparado ON DetallePreparacionPedidos.NConcepto = DetallePreparacionPedidosUbicacionesPreparado.NConcepto AND DetallePreparacionPedidos.NPreparacion = DetallePreparacionPedidosUbicacionesPreparado.NPreparacion " & _
-                    "WHERE(PreparacionesPedidos.Estado = '" & clsPreparacionPedidos.EstadosPreparaciones.EnPreparacion & "') GROUP BY DetallePreparacionPedidos.NArticulo, DetallePreparacionPedidos.Talla, DetallePreparacionPedidos.Color, DetallePreparacionPedidosUbicacionesPreparado.NAlmacen, " & _
+                    "WHERE(PreparacionesPedidos.Estado = '" & clsPreparacionPedidos.EstadosPreparacion.EnCurso & "') GROUP BY DetallePreparacionPedidos.NArticulo, DetallePreparacionPedidos.Talla, DetallePreparacionPedidos.Color, DetallePreparacionPedidosUbicacionesPreparado.NAlmacen, " & _
                     "DetallePreparacionPedidosUbicacionesPreparado.NPasillo, DetallePreparacionPedidosUbicacionesPreparado.Hilera, DetallePreparacionPedidosUbicacionesPreparado.Altura", ds, sql)
         sql.Close()
 
@@ -115,7 +115,7 @@ Public Class clsInventario
                     "'-' + CAST(DetallePreparacionPedidosUbicacionesPreparado.Altura AS varchar) AS Ubicacion FROM PreparacionesPedidos INNER JOIN " & _
                     "DetallePreparacionPedidos ON PreparacionesPedidos.NPreparacion = DetallePreparacionPedidos.NPreparacion LEFT OUTER JOIN " & _
                     "DetallePreparacionPedidosUbicacionesPreparado ON DetallePreparacionPedidos.NConcepto = DetallePreparacionPedidosUbicacionesPreparado.NConcepto AND DetallePreparacionPedidos.NPreparacion = DetallePreparacionPedidosUbicacionesPreparado.NPreparacion " & _
-                    " WHERE PreparacionesPedidos.Estado = '" & clsPreparacionPedidos.EstadosPreparaciones.EnPreparacion & "' AND DetallePreparacionPedidos.NArticulo='" & NArticulo & "' AND DetallePreparacionPedidos.Talla='" & TextoSQL(Talla) & "' AND " & _
+                    " WHERE PreparacionesPedidos.Estado = '" & clsPreparacionPedidos.EstadosPreparacion.EnCurso & "' AND DetallePreparacionPedidos.NArticulo='" & NArticulo & "' AND DetallePreparacionPedidos.Talla='" & TextoSQL(Talla) & "' AND " & _
                     "DetallePreparacionPedidos.Color='" & TextoSQL(Color) & "' AND DetallePreparacionPedidosUbicacionesPreparado.NAlmacen='" & TextoSQL(NAlmacen) & "' AND DetallePreparacionPedidosUbicacionesPreparado.NPasillo='" & NPasillo & "' AND " & _
                     "DetallePreparacionPedidosUbicacionesPreparado.Hilera='" & Hilera & "' AND DetallePreparacionPedidosUbicacionesPreparado.Altura='" & Altura & "' GROUP BY DetallePreparacionPedidos.NArticulo, DetallePreparacionPedidos.Talla, DetallePreparacionPedidos.Color, DetallePreparacionPedidosUbicacionesPreparado.NAlmacen, " & _
                     "DetallePreparacionPedidosUbicacionesPreparado.NPasillo, DetallePreparacionPedidosUbicacionesPreparado.Hilera, DetallePreparacionPedidosUbicacionesPreparado.Altura", dt)
@@ -310,7 +310,7 @@ Public Class clsInventario
                     "DetallePreparacionPedidos ON PreparacionesPedidos.NPreparacion = DetallePreparacionPedidos.NPreparacion LEFT OUTER JOIN " & _
                     "DetallePreparacionPedidosUbicacionesPreparado ON DetallePreparacionPedidos.NConcepto = DetallePreparacionPedidosUbicacionesPreparado.NConcepto AND " & _
                     " DetallePreparacionPedidos.NPreparacion = DetallePreparacionPedidosUbicacionesPreparado.NPreparacion WHERE " & _
-                    "PreparacionesPedidos.Estado = '" & clsPreparacionPedidos.EstadosPreparaciones.EnPreparacion & "' GROUP BY DetallePreparacionPedidos.NArticulo, DetallePreparacionPedidos.Talla, DetallePreparacionPedidos.Color, " & _
+                    "PreparacionesPedidos.Estado = '" & clsPreparacionPedidos.EstadosPreparacion.EnCurso & "' GROUP BY DetallePreparacionPedidos.NArticulo, DetallePreparacionPedidos.Talla, DetallePreparacionPedidos.Color, " & _
                     " DetallePreparacionPedidosUbicacionesPreparado.NAlmacen, DetallePreparacionPedidosUbicacionesPreparado.NPasillo, " & _
                     "DetallePreparacionPedidosUbicacionesPreparado.Hilera, DetallePreparacionPedidosUbicacionesPreparado.Altura) AS T3 ON " & _
                      " T3.Altura = stockUbicacion.Altura And T3.Hilera = stockUbicacion.Hilera And T3.NPasillo = stockUbicacion.NPasillo And " & _

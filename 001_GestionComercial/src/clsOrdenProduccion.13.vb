@@ -2,6 +2,13 @@ Imports System.Data.SqlClient
 Imports System.Math
 
 Partial Public Class clsOrdenProduccion
+    ''' <summary>Packing level of a production unit: the number of its UnidadesProduccion.EnvaseN column.</summary>
+    Public Enum TipoEnvases
+        Envase = 1
+        Caja = 2
+        Palet = 3
+    End Enum
+
 
 #Region "Validar Unidades"
     Public Shared Function ComprobarEliminacionUnidades(ByVal NOrden As String, ByVal IDLinea As Integer, ByVal NProceso As Integer, ByVal Saldo As Boolean, Optional ByVal NivelSaldo As Integer = -1, Optional ByVal TipoEnvase As Integer = 0, Optional ByVal NEnvase As Integer = 0) As Integer

@@ -264,12 +264,16 @@ Partial Public Class clsOrdenProduccion
         FABRICANDO = 1
         FINALIZADA = 2
         ARCHIVADA = 3
+        ' Started: the production terminal's name for an order being made.
+        COMENZADO = FABRICANDO
     End Enum
 
     Public Enum EstadosProceso As Integer
         PENDIENTE = 0
         ABIERTO = 1
         FINALIZADO = 2
+        ' Started: the production terminal's name for an open process.
+        COMENZADO = ABIERTO
     End Enum
 
 End Class

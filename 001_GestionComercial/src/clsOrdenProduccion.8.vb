@@ -2,16 +2,6 @@ Imports GestionComercial.ModuloComun
 
 Partial Public Class clsOrdenProduccion
 
-    ''' <summary>
-    ''' Doubles single quotes so the value stays one quoted SQL literal, for example a'b becomes
-    ''' a''b. Nothing becomes an empty string. Integer arguments are concatenated without this
-    ''' because their text has no quotes.
-    ''' </summary>
-    Private Shared Function TextoSQL(ByVal Valor As String) As String
-        If Valor Is Nothing Then Return ""
-        Return Valor.Replace("'", "''")
-    End Function
-
     Public Shared Function CambioEstadoProceso(ByVal NOrden As String, ByVal IDLinea As Integer, ByVal NProceso As Integer, ByVal Estado As Integer)
         EjecutaSQL("UPDATE DetalleProcesosOrden SET Estado='" & Estado & "' WHERE NOrden='" & TextoSQL(NOrden) & "' AND IDLineaArticulo='" & IDLinea & "' AND NProceso='" & NProceso & "'", True, Nothing, Nothing)
 

@@ -116,16 +116,16 @@ Public Class clsPedidoEntrada
             Select Case ExtraeCampo(Fila("Estado"), "PENDIENTE")
                 Case "PENDIENTE"
                     Estado = "PENDIENTE"
-                    ColorEstado = Color.FromArgb(247, 137, 134)     ' Rojo
+                    ColorEstado = System.Drawing.Color.FromArgb(247, 137, 134)     ' Rojo
                 Case "SERVIDO PARC"
                     Estado = "SERVIDO PARC"
-                    ColorEstado = Color.FromArgb(252, 250, 148)     ' Amarillo
+                    ColorEstado = System.Drawing.Color.FromArgb(252, 250, 148)     ' Amarillo
                 Case "SERVIDO"
                     Estado = "SERVIDO"
-                    ColorEstado = Color.FromArgb(176, 255, 184)     ' Verde
+                    ColorEstado = System.Drawing.Color.FromArgb(176, 255, 184)     ' Verde
                 Case "ARCHIVADO"
                     Estado = "ARCHIVADO"
-                    ColorEstado = Color.FromArgb(148, 184, 250)     ' Azul
+                    ColorEstado = System.Drawing.Color.FromArgb(148, 184, 250)     ' Azul
             End Select
 
             ConsultaSQL("SELECT Numero,Fecha,Total,CASE Clase WHEN 0 THEN 'Talón' WHEN 1 THEN 'Pagaré' WHEN 2 THEN 'Remesa' WHEN 3 THEN 'Contado' WHEN 4 THEN 'Transferencia' END as Clase FROM VencimientosPedidosEntrada WHERE NPedido='" & SqlStr(CodigoPedido) & "' ORDER BY Numero", dtVencimientos)
@@ -795,18 +795,18 @@ Public Class clsPedidoEntrada
 
         For Each row As DataRow In DT.Rows
             If ExtraeCampo(row("Archivado"), False) Then
-                row("ColorFila") = Color.FromArgb(148, 184, 250).ToArgb     ' Azul
+                row("ColorFila") = System.Drawing.Color.FromArgb(148, 184, 250).ToArgb     ' Azul
                 row("Estado") = "ARCHIVADO"
             Else
                 Select Case ExtraeCampo(row("Estado"))
                     Case "SERVIDO PARC"
-                        row("ColorFila") = Color.FromArgb(252, 250, 148).ToArgb     ' Amarillo
+                        row("ColorFila") = System.Drawing.Color.FromArgb(252, 250, 148).ToArgb     ' Amarillo
                         row("Estado") = "SERVIDO PARC"
                     Case "SERVIDO"
-                        row("ColorFila") = Color.FromArgb(176, 255, 184).ToArgb     ' Verde
+                        row("ColorFila") = System.Drawing.Color.FromArgb(176, 255, 184).ToArgb     ' Verde
                         row("Estado") = "SERVIDO"
                     Case Else   ' PENDIENTE
-                        row("ColorFila") = Color.FromArgb(247, 137, 134).ToArgb     ' Rojo
+                        row("ColorFila") = System.Drawing.Color.FromArgb(247, 137, 134).ToArgb     ' Rojo
                         row("Estado") = "PENDIENTE"
                 End Select
             End If

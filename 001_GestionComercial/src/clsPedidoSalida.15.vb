@@ -114,7 +114,7 @@ Partial Public Class clsPedidoSalida
             ImporteTotal = ExtraeCampo(Fila("ImporteTotal"), 0, "dd/MM/yy")
             StockDisponible = ExtraeCampo(Fila("StockDisponibleSinReservas"), 0, "dd/MM/yy")
             StockDisponiblePrioridad = ExtraeCampo(Fila("StockDisponiblePrioridad"), 0, "dd/MM/yy")
-            CantidadDisponibleArticulo = CantidadDisponibleServirArticulo(CantidadTotalArticulo, CantidadPendienteServirArticulo, CantidadReservada, StockDisponiblePrioridad, StockDisponible)
+            CantidadDisponibleArticulo = clsDatosArticulo.CantidadDisponibleServirArticulo(CantidadTotalArticulo, CantidadPendienteServirArticulo, CantidadReservada, StockDisponiblePrioridad, StockDisponible)
             ' A zero net quantity, such as a +2 and a -2 line for the same item, would divide by
             ' zero, so its amounts count as 0.
             If CantidadTotalArticulo <> 0 Then
@@ -229,7 +229,7 @@ Partial Public Class clsPedidoSalida
             CantidadReservada = ExtraeCampo(Fila("CantidadReservada"), 0, "dd/MM/yy")
             StockDisponible = ExtraeCampo(Fila("StockDisponibleSinReservas"), 0, "dd/MM/yy")
             StockDisponiblePrioridad = ExtraeCampo(Fila("StockDisponiblePrioridad"), 0, "dd/MM/yy")
-            CantidadDisponibleArticulo = CantidadDisponibleServirArticulo(CantidadTotalArticulo, CantidadPendienteServirArticulo, CantidadReservada, StockDisponiblePrioridad, StockDisponible)
+            CantidadDisponibleArticulo = clsDatosArticulo.CantidadDisponibleServirArticulo(CantidadTotalArticulo, CantidadPendienteServirArticulo, CantidadReservada, StockDisponiblePrioridad, StockDisponible)
 
             ' Str writes the decimal with a period whatever the regional settings, so the value
             ' stays valid in the SQL text.

@@ -3,6 +3,11 @@ Imports System.Data.SqlClient
 
 Partial Public Class clsPedidoSalida
 
+    ''' <summary>Loads the order whose number comes as a cell or field value (its text is the number).</summary>
+    Public Sub New(ByVal CodigoPedido As Object)
+        Me.New(CStr(CodigoPedido))
+    End Sub
+
     ''' <summary>
     ''' Loads an existing order by its number. If no row matches, the object keeps the values set by
     ''' InicializarVariables, and no child table is read and no total is recalculated.

@@ -154,4 +154,71 @@ Partial Public Class clsPedidoSalida
 
 #End Region
 
+    ''' <summary>
+    ''' Address block printed on the order, built as the delivery note builds it: the shipping
+    ''' address, or else the customer (and its trade name when it differs), then the delivery
+    ''' address, postcode and town, province, country and the shipping notes.
+    ''' </summary>
+    Private Function GenerarCadenaDireccion() As String
+        Return IIf(DireccionEnvio = "",
+                   NombreCliente & vbNewLine &
+                   IIf(NombreComercialCliente = "" Or NombreCliente = NombreComercialCliente, "",
+                       NombreComercialCliente & vbNewLine),
+                   DireccionEnvio & vbNewLine) & IIf(DireccionEntrega = "", "", DireccionEntrega & vbNewLine) & IIf(CPostal = "", "", CPostal) & IIf(CPostal <> "" And Poblacion <> "", " - ", "") & IIf(Poblacion = "", "", Poblacion) & IIf(CPostal <> "" Or Poblacion <> "", vbNewLine, "") & IIf(Provincia = "", "", Provincia & vbNewLine) & Pais & vbNewLine & ObservacionesEnvio
+    End Function
+
+    ''' <summary>
+    ''' Availability of one order line (pending, available now, by the delivery date and in all),
+    ''' as clsDatosArticulo.ConsultarStockArticulo works it out for the line's quantities.
+    ''' </summary>
+    Public Shared Function DisponibilidadServirArticulo(ByVal NArticulo As String, ByVal Talla As String, ByVal Color As String, ByVal CantidadPedida As Decimal, ByVal CantidadServida As Decimal, ByVal CantidadPreparada As Decimal, ByVal CantidadReservada As Decimal, ByVal NPedido As String, ByVal FechaPedido As Date, ByVal FechaEntrega As Date) As DisponibilidadArticulo
+        Dim Datos As clsDatosArticulo.DisponibilidadArticulo = clsDatosArticulo.ConsultarStockArticulo(NArticulo, Talla, Color, FechaEntrega, CantidadPedida, CantidadServida, CantidadPreparada, CantidadReservada)
+        Dim Resultado As DisponibilidadArticulo
+        Resultado.CantidadPendienteServir = Datos.CantidadPendienteServir
+        Resultado.CantidadDisponible = Datos.CantidadDisponible
+        Resultado.CantidadDisponiblePotencialEntrega = Datos.CantidadDisponiblePotencialEntrega
+        Resultado.CantidadDisponiblePotencialTotal = Datos.CantidadDisponiblePotencialTotal
+        Return Resultado
+    End Function
+
+    ''' <summary>Sends each order of the list by mail as its confirmation (EnviarCopias), one after another.</summary>
+    Public Shared Sub EnviarCorreoWeb(ByVal Pedidos As ArrayList)
+        For Each Pedido As clsPedidoSalida In Pedidos
+            Pedido.EnviarCopias()
+        Next
+    End Sub
+
+    ''' <summary>Sets the state of this order (for example from IMPORTADO back to PENDIENTE) in the database and here.</summary>
+    Public Sub CambiarEstadoEnviado(ByVal NuevoEstado As String)
+        EjecutaSQL("UPDATE Pedidos SET Estado=@Estado WHERE NPedido=@NPedido", True, New SqlClient.SqlParameter() {New SqlClient.SqlParameter("@Estado", NuevoEstado), New SqlClient.SqlParameter("@NPedido", NPedido)}, Nothing)
+        Estado = NuevoEstado
+    End Sub
+
+    ''' <summary>
+    ''' Orders not archived that still have some of an article (size and colour) to serve: order,
+    ''' customer, dates and the quantities ordered, reserved, being prepared, served and pending.
+    ''' </summary>
+    Public Shared Function CargarTablaCantidadesPendientesArticulo(ByVal NArticulo As String, ByVal Talla As String, ByVal Color As String) As DataTable
+        Dim Tabla As New DataTable
+        Using Conex As New SqlClient.SqlConnection(CadenaConexion)
+            Using Comando As New SqlClient.SqlCommand("SELECT ArticulosPedidos.NPedido, Clientes.Nombre AS Cliente, Pedidos.FechaPedido, Pedidos.FechaEntrega, " &
+                    "SUM(ArticulosPedidos.Cantidad) AS Cantidad, SUM(ISNULL(ArticulosPedidos.CantidadReservada,0)) AS CantidadReservada, " &
+                    "SUM(ISNULL(ArticulosPedidos.CantidadPreparar,0)) AS CantidadPreparar, SUM(ISNULL(ArticulosPedidos.CantidadServida,0)) AS CantidadServida, " &
+                    "SUM(ArticulosPedidos.Cantidad - ISNULL(ArticulosPedidos.CantidadServida,0) - ISNULL(ArticulosPedidos.CantidadPreparar,0)) AS CantidadPendienteServir " &
+                    "FROM ArticulosPedidos INNER JOIN Pedidos ON ArticulosPedidos.NPedido=Pedidos.NPedido LEFT OUTER JOIN Clientes ON Pedidos.NCliente=Clientes.NCliente " &
+                    "WHERE ArticulosPedidos.NArticulo=@NArticulo AND ISNULL(ArticulosPedidos.Talla,'')=@Talla AND ISNULL(ArticulosPedidos.Color,'')=@Color AND ISNULL(Pedidos.Archivado,'0')='0' " &
+                    "GROUP BY ArticulosPedidos.NPedido, Clientes.Nombre, Pedidos.FechaPedido, Pedidos.FechaEntrega " &
+                    "HAVING SUM(ArticulosPedidos.Cantidad - ISNULL(ArticulosPedidos.CantidadServida,0) - ISNULL(ArticulosPedidos.CantidadPreparar,0)) > 0 " &
+                    "ORDER BY Pedidos.FechaEntrega, ArticulosPedidos.NPedido", Conex)
+                Comando.Parameters.AddWithValue("@NArticulo", NArticulo)
+                Comando.Parameters.AddWithValue("@Talla", IIf(Talla Is Nothing, "", Talla))
+                Comando.Parameters.AddWithValue("@Color", IIf(Color Is Nothing, "", Color))
+                Using Adaptador As New SqlClient.SqlDataAdapter(Comando)
+                    Adaptador.Fill(Tabla)
+                End Using
+            End Using
+        End Using
+        Return Tabla
+    End Function
+
 End Class

@@ -14,6 +14,7 @@ Partial Public Class clsPreparacionArticulosCompuestos
 		EnCurso = 1
 		Preparado = 2
 		Finalizado = 3
+		Finalizada = Finalizado
 	End Enum
 
 	Public Enum ClasesVencimientos

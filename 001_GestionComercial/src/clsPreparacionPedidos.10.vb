@@ -219,13 +219,13 @@ Partial Public Class clsPreparacionPedidos
         ' Late bound, so SetDataSource, PrintOptions and PrintToPrinter are resolved at run time.
         Dim rpt As Object
         Select Case TipoImpresion
-            Case TiposImpresion.PorPedido
+            Case TiposImpresion.CantidadPrepararPorUbicacionesAgrupadaPorPedido
                 If moduloSinTallaColor Then
                     rpt = New rptPreparacionPedidosUbicacionesPorPedidoSinTallaColor
                 Else
                     rpt = New rptPreparacionPedidosUbicacionesPorPedido
                 End If
-            Case TiposImpresion.TotalesYLotes
+            Case TiposImpresion.CantidadPrepararPorUbicaciones
                 If moduloSinTallaColor Then
                     rpt = New rptPreparacionPedidosUbicacionesSinTallaColor
                 Else

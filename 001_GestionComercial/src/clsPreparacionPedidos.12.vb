@@ -5,6 +5,8 @@ Partial Public Class clsPreparacionPedidos
         EnCurso
         Preparado
         Finalizado
+        ' The warehouse terminal's name for a preparation that is prepared but not yet finished.
+        PreparadoParcialmente = Preparado
     End Enum
 
     Public Enum TiposCantidad

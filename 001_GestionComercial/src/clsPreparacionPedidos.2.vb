@@ -1,12 +1,5 @@
 Partial Public Class clsPreparacionPedidos
 
-    Public Property dtDetalleBultos As New dsAplicacion.DetalleBultosPreparacionDataTable
-    Public Property dtVistaDetallePreparacionUbicaciones As New dsAplicacion.VistaDetallePreparacionPedidosUbicDataTable
-    ''' <summary>
-    ''' Filled only from picked locations that carry a lot. It is not loaded from a table of its
-    ''' own.
-    ''' </summary>
-    Public Property dtDetalleLotes As New dsAplicacion.DetallePreparacionLotesUbicacionDataTable
 
     Public Sub New(ByVal CodigoPreparacion As String)
 

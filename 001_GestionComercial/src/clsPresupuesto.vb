@@ -41,6 +41,13 @@ Public Class clsPresupuesto
         Contado
         FormaPago
     End Enum
+    ''' <summary>The states a quote goes through (Presupuestos.Estado holds them as text).</summary>
+    Public Enum Estados
+        Pendiente
+        Aceptado
+        Rechazado
+        PasadoAPedido
+    End Enum
     Public TipoFormaPago As TiposFormasPago
     Public ImporteRetencion As Decimal
     Public ImporteRecargo As Decimal

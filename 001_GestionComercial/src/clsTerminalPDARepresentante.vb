@@ -1,6 +1,10 @@
 Imports System.Data.SqlClient
 Imports System.IO
 Public Class clsTerminalPDARepresentante
+    ''' <summary>Kinds of terminal in TipoTerminal: 2 is the tablet whose orders come through the web tables.</summary>
+    Public Enum enuTipoTerminalPDA
+        Web = 2
+    End Enum
     Public Codigo As Integer
     Public Nombre As String
     Public RutaSincronizacion As String

@@ -71,6 +71,10 @@ Public Class dlgBuscador
         Tasas = 67
         PlantillasFichasTecnicas = 68
         PlantillasProduccion = 69
+        ' The names the designed listings' filters use for the same searches.
+        bProvincias = Provincias
+        bPaises = Paises
+        bLocalidades = Poblaciones
     End Enum
 
     ''' <summary>

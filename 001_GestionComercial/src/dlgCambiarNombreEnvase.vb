@@ -10,6 +10,15 @@ Public Class dlgCambiarNombreEnvase
     Public CreacionAutomatica As Boolean
     Public TipoEnvase As Integer
 
+    ''' <summary>
+    ''' Values of TipoEnvase: the packaging level (1 to 3) whose name is changed.
+    ''' </summary>
+    Public Enum EnTipoEnvase
+        TipoEnvase1 = 1
+        TipoEnvase2 = 2
+        TipoEnvase3 = 3
+    End Enum
+
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNombreEnvase.TextChanged
         Call FormatoTextBox(sender, 55)
     End Sub

@@ -108,7 +108,7 @@ Public Class dlgCantidadPreparadaTermAlm
 
             ' The stock check runs only for zero or positive entries; negative entries skip it.
             ' BloquearSalidasSinStock turns the warning into a hard stop.
-            If StockArticulo(NArticulo, Talla, Color, NAlmacen, Pasillo, Hilera, Altura, Nothing) < CDec(TextoNumerico(txtCantidad.Text, "0", -1, False)) Then
+            If clsDatosArticulo.StockArticulo(NArticulo, Talla, Color, NAlmacen, Pasillo, Hilera, Altura, Nothing) < CDec(TextoNumerico(txtCantidad.Text, "0", -1, False)) Then
                 If Aplicacion.BloquearSalidasSinStock Then
                     MsgBox("Atención: No hay stock suficiente en la ubicación especificada.", MsgBoxStyle.Exclamation)
                     Exit Sub
@@ -142,7 +142,7 @@ Public Class dlgCantidadPreparadaTermAlm
             ' dtLotes changed.
             For Each r As DataGridViewRow In dgLotes.Rows
                 'Comprobar que el lote esta realmente validado
-                If Not LoteValidado(NArticulo, Talla, Color, CStr(r.Cells(cNLote.Name).Value)) Then
+                If Not clsDatosArticulo.LoteValidado(NArticulo, Talla, Color, CStr(r.Cells(cNLote.Name).Value)) Then
                     MsgBox("Atención, el lote " & r.Cells(cNLote.Name).Value & " no se encuentra validado",
                                MsgBoxStyle.Information)
                     Exit Sub

@@ -14,6 +14,16 @@ Public Class dlgCobrarVencimientoFacturaRecibida
     Public VtoDocumento As String
     Public NEntidad As String
 
+    ' Positions of cmbTipo's items (Talón ... Remesa Exportación): Tipo holds one of them.
+    Public Enum Formas_Cobro
+        Talon = 0
+        Pagare = 1
+        Remesa = 2
+        Contado = 3
+        Transferencia = 4
+        Remesa_Exportación = 5
+    End Enum
+
     Private Sub dlgCobrarVencimiento_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Tabla As New DataSet
 

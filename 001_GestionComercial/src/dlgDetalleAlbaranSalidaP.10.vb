@@ -169,7 +169,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
         End If
         Return Fila
     End Function
-    Private Sub AsignarDatosFilaConceptos(ByVal Fila As Integer, ByVal DatosArticulo As clsDatosArticulo, ByVal Cantidad As String, ByVal ColumnaOrigen As String, Optional ByVal Origen As String = "Artículo")
+    Private Sub AsignarDatosFilaConceptos(ByVal Fila As Integer, ByVal DatosArticulo As clsDatosArticulo, Optional ByVal Cantidad As String = "", Optional ByVal ColumnaOrigen As String = "", Optional ByVal Origen As String = "Artículo")
         dgConceptos.Rows(Fila).Tag = DatosArticulo.NArticulo
         dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value = Origen
         dgConceptos.Rows(Fila).Cells(cReferencia.Name).Value = DatosArticulo.Referencia
@@ -234,7 +234,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
         CalcularImporteFila(Fila)
         ComprobarUbicacionesArticulo(Fila)
     End Sub
-    Private Sub AsignarDatosFilaConceptosMateriasPrimas(ByVal Fila As Integer, ByVal DatosMatPrima As clsDatosMateriaPrima, ByVal Cantidad As String, ByVal ColumnaOrigen As String)
+    Private Sub AsignarDatosFilaConceptosMateriasPrimas(ByVal Fila As Integer, ByVal DatosMatPrima As clsDatosMateriaPrima, Optional ByVal Cantidad As String = "", Optional ByVal ColumnaOrigen As String = "")
         dgConceptos.Rows(Fila).Tag = DatosMatPrima.NMateriaPrima
         dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value = "Mat. Prima"
         dgConceptos.Rows(Fila).Cells(cReferencia.Name).Value = DatosMatPrima.Referencia

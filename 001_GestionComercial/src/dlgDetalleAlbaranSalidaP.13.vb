@@ -60,7 +60,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                 If Origen = "Mat. Prima" Then
                     EditingControlTexto.AutoCompleteMode = AutoCompleteMode.None
                 Else
-                    Dim strSQLReferencias As DataTable = clsDatosArticulo.CargarTablaReferenciasClienteArticulos()
+                    Dim strSQLReferencias As DataTable = clsDatosArticulo.CargarTablaReferenciasClienteArticulos("")
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLReferencias)
                 End If
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
@@ -70,7 +70,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                 If Origen = "Mat. Prima" Then
                     EditingControlTexto.AutoCompleteMode = AutoCompleteMode.None
                 Else
-                    Dim strSQLCodBarras As DataTable = clsDatosArticulo.CargarTablaCodBarrasClienteArticulos()
+                    Dim strSQLCodBarras As DataTable = clsDatosArticulo.CargarTablaCodBarrasClienteArticulos("")
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLCodBarras)
                 End If
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged

@@ -322,7 +322,7 @@ Public Class dlgDiseñosEtiquetas
                     archivo.Close()
 
                     Dim appGuid As New Guid("6BFF10C6-C3F9-4EF9-A316-F37C85D5117B") 'Guid del Application de Crystal
-                    Dim appobj As CRAXDDRT.Application = CType(Activator.CreateInstance(Type.GetTypeFromCLSID(appGuid)), CRAXDDRT.Application)
+                    Dim appobj As CRAXDDRT.Application = New CRAXDDRT.Application
 
                     Dim diseñador As New frmDiseñadorInfomes
 

@@ -386,7 +386,7 @@ Public Class dlgDiseñosImpresiones
                 Dim dlg As frmDiseñadorInfomes
 
                 ElGUID = New Guid("6BFF10C6-C3F9-4EF9-A316-F37C85D5117B")
-                Aplication = Activator.CreateInstance(Type.GetTypeFromCLSID(ElGUID))
+                Aplication = New CRAXDDRT.Application
                 dlg = New frmDiseñadorInfomes
 
                 'asignamos el report cargado al dialgo usado para modificarlo

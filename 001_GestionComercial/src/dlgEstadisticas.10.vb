@@ -17,7 +17,7 @@ Partial Public Class dlgEstadisticas
     Friend WithEvents Label41 As System.Windows.Forms.Label
     Friend WithEvents lbTotalBenef2 As System.Windows.Forms.Label
 
-    Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Dim Datos3 As New DataSet
         Dim Datos4 As New DataSet
         Dim Imp As Double
@@ -159,7 +159,7 @@ Partial Public Class dlgEstadisticas
         lbTotalBenef2.Text = Format(Benef, "#,##0.00")
     End Sub
 
-    Private Sub chNombre6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chNombre6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chNombre6.CheckedChanged
         If chNombre6.Checked Then
             txtArticulo6.Visible = True
             btnBuscar6.Visible = True
@@ -174,7 +174,7 @@ Partial Public Class dlgEstadisticas
     ''' The picker's name, not its code, goes into the box because the name filter matches on
     ''' Articulos.Nombre. An empty Codigo leaves the text unchanged.
     ''' </summary>
-    Private Sub btnBuscar6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBuscar6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscar6.Click
         Dim Buscador As New dlgBuscadorArticulos
         Buscador.Owner = Me
         Buscador.ShowDialog()
@@ -183,7 +183,7 @@ Partial Public Class dlgEstadisticas
         End If
     End Sub
 
-    Private Sub chFecha6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chFecha6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chFecha6.CheckedChanged
         If chFecha6.Checked Then
             Label32.Visible = True
             Label31.Visible = True
@@ -201,7 +201,7 @@ Partial Public Class dlgEstadisticas
     ''' A width of 0 hides the columns without removing them, so the sub-item indexes filled by the
     ''' search stay valid.
     ''' </summary>
-    Private Sub chTallasColores6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chTallasColores6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chTallasColores6.CheckedChanged
         If chTallasColores6.Checked Then
             TablaArt6.Columns.Item(4).Width = 80
             TablaArt6.Columns.Item(5).Width = 80
@@ -253,7 +253,7 @@ Partial Public Class dlgEstadisticas
     ''' Shows the name box and its picker button only while the name filter is checked, and focuses
     ''' the box so typing can start at once.
     ''' </summary>
-    Private Sub chNombreFab_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chNombreFab_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chNombreFab.CheckedChanged
         If chNombreFab.Checked Then
             txtArticuloFab.Visible = True
             btnBuscarFab.Visible = True
@@ -264,7 +264,7 @@ Partial Public Class dlgEstadisticas
         End If
     End Sub
 
-    Private Sub btnBuscarFab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBuscarFab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFab.Click
         Dim Buscador As New dlgBuscadorArticulos
         Buscador.Owner = Me
         Buscador.ShowDialog()
@@ -276,7 +276,7 @@ Partial Public Class dlgEstadisticas
     ''' <summary>
     ''' The date pickers and their labels are visible only while the date filter is on.
     ''' </summary>
-    Private Sub chFechaFab_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chFechaFab_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chFechaFab.CheckedChanged
         If chFechaFab.Checked Then
             Label40.Visible = True
             Label41.Visible = True
@@ -293,7 +293,7 @@ Partial Public Class dlgEstadisticas
     ''' <summary>
     ''' In TablaFab, size and colour sit at indexes 3 and 4, one lower than in TablaArt6.
     ''' </summary>
-    Private Sub chTallasColoresFab_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chTallasColoresFab_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chTallasColoresFab.CheckedChanged
         If chTallasColoresFab.Checked Then
             TablaFab.Columns.Item(3).Width = 80
             TablaFab.Columns.Item(4).Width = 80

@@ -16,7 +16,7 @@ Partial Public Class dlgEstadisticas
     ''' size and colour. It applies the name, colour, size and date filters, then shows the totals
     ''' of both columns.
     ''' </summary>
-    Private Sub btnVerFab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnVerFab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVerFab.Click
         Dim Total As Double
         Dim TotalImp As Double
 
@@ -153,7 +153,7 @@ Partial Public Class dlgEstadisticas
     Private Sub Tabla3_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles Tabla3.ColumnClick
         OrdenarListView(e.Column, Tabla3, OrdenarFilas)
     End Sub
-    Private Sub TablaFab_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub TablaFab_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles TablaFab.ColumnClick
         OrdenarListView(e.Column, TablaFab, OrdenarFilas)
     End Sub
 
@@ -164,7 +164,7 @@ Partial Public Class dlgEstadisticas
 
     End Sub
 
-    Private Sub chFamilia_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chFamilia_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chFamilia.CheckedChanged
         ' The family text box and its search button are visible only while the family filter is
         ' checked.
         If chFamilia.Checked Then
@@ -177,7 +177,7 @@ Partial Public Class dlgEstadisticas
         End If
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim myForm As New dlgBuscador
         myForm.Owner = Me
         myForm.TipoBuscador = dlgBuscador.Buscadores.Familias
@@ -192,7 +192,7 @@ Partial Public Class dlgEstadisticas
 
 
 
-    Private Sub btnBuscarCliente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBuscarCliente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarCliente.Click
         Dim myForm As New dlgBuscador
         myForm.Owner = Me
         myForm.TipoBuscador = dlgBuscador.Buscadores.Clientes
@@ -206,7 +206,7 @@ Partial Public Class dlgEstadisticas
         End If
     End Sub
 
-    Private Sub chCliente3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chCliente3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chCliente3.CheckedChanged
         ' The customer field and its search button are visible only while this filter is checked.
         If chCliente3.Checked Then
             txtNombre3.Visible = True
@@ -218,7 +218,7 @@ Partial Public Class dlgEstadisticas
         End If
     End Sub
 
-    Private Sub btnBuscarCliente3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBuscarCliente3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarCliente3.Click
         Dim myForm As New dlgBuscador
         myForm.Owner = Me
         myForm.TipoBuscador = dlgBuscador.Buscadores.Clientes
@@ -236,7 +236,7 @@ Partial Public Class dlgEstadisticas
 
     End Sub
 
-    Private Sub btnBuscarCli_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBuscarCli_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarCli.Click
         Dim myForm As New dlgBuscador
         myForm.Owner = Me
         myForm.TipoBuscador = dlgBuscador.Buscadores.Clientes

@@ -443,7 +443,7 @@ Public Class dlgGenerarPedidosProveedor
             For i = 0 To Principal.MdiChildren.GetLength(0) - 1
                 If Principal.MdiChildren(i).Name = frmPedidosEntrada.Name Then
 
-                    Principal.MdiChildren(i).dtPedidos = DtPedidoGenerados
+                    CType(Principal.MdiChildren(i), frmPedidosEntrada).dtPedidos = DtPedidoGenerados
                     Principal.AbrirFormAbierto("Pedidos Entrada")
                     Exit For
                 End If

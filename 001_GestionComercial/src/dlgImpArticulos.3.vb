@@ -301,7 +301,7 @@ Partial Public Class dlgImpArticulos
         End If
     End Sub
 
-    Private Sub AsignarTemporadaToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub AsignarTemporadaToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AsignarTemporadaToolStripMenuItem.Click
         If dgArticulos.SelectedRows.Count <= 0 Then Exit Sub
         Dim DlgB As New dlgBuscador
         DlgB.Owner = Me

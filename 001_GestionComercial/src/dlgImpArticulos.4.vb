@@ -7,7 +7,7 @@ Partial Public Class dlgImpArticulos
     ''' Applies the chosen category to the selected rows and to every unselected row with the same
     ''' reference. The other four handlers follow the same steps for their own column.
     ''' </summary>
-    Private Sub AsignarCategoríaToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub AsignarCategoríaToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles AsignarCategoríaToolStripMenuItem.Click
         'Compruebo que haya alguna linea seleccionada
         If dgArticulos.SelectedRows.Count <= 0 Then Exit Sub
 
@@ -59,7 +59,7 @@ Partial Public Class dlgImpArticulos
     ''' <summary>
     ''' Same steps as the category handler, applied to the size group column.
     ''' </summary>
-    Private Sub AsignarGrupoDeTallasToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub AsignarGrupoDeTallasToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles AsignarGrupoDeTallasToolStripMenuItem.Click
         'Compruebo que haya alguna linea seleccionada
         If dgArticulos.SelectedRows.Count <= 0 Then Exit Sub
 
@@ -100,7 +100,7 @@ Partial Public Class dlgImpArticulos
     ''' <summary>
     ''' Same steps as the category handler, applied to the colour group column.
     ''' </summary>
-    Private Sub AsignarGrupoDeColoresToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub AsignarGrupoDeColoresToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles AsignarGrupoDeColoresToolStripMenuItem.Click
         'Compruebo que haya alguna linea seleccionada
         If dgArticulos.SelectedRows.Count <= 0 Then Exit Sub
 
@@ -142,7 +142,7 @@ Partial Public Class dlgImpArticulos
     ''' <summary>
     ''' Same steps as the category handler, applied to the VAT type column.
     ''' </summary>
-    Private Sub AsignarTipoDeIVAToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub AsignarTipoDeIVAToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles AsignarTipoDeIVAToolStripMenuItem.Click
         'Compruebo que haya alguna linea seleccionada
         If dgArticulos.SelectedRows.Count <= 0 Then Exit Sub
 
@@ -185,7 +185,7 @@ Partial Public Class dlgImpArticulos
     ''' <summary>
     ''' Same steps as the category handler, applied to the technical-sheet template column.
     ''' </summary>
-    Private Sub AsignarPlantillaToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub AsignarPlantillaToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles AsignarPlantillaToolStripMenuItem.Click
         'Compruebo que haya alguna linea seleccionada
         If dgArticulos.SelectedRows.Count <= 0 Then Exit Sub
 

@@ -234,11 +234,11 @@ Partial Public Class dlgImpArticulos
 
         If lngRetVal = 0 Then DownloadFile = True
     End Function
-    Private Sub txtTalla_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTalla_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTalla.TextChanged
         FormatoTextBox(sender, 1)
     End Sub
 
-    Private Sub txtColor_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtColor_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtColor.TextChanged
         FormatoTextBox(sender, 1)
     End Sub
 
@@ -246,35 +246,35 @@ Partial Public Class dlgImpArticulos
         FormatoTextBox(sender, 1)
     End Sub
 
-    Private Sub txtTemporada_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTemporada_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTemporada.TextChanged
         FormatoTextBox(sender, 1)
     End Sub
 
-    Private Sub txtCategoria_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtCategoria_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCategoria.TextChanged
         FormatoTextBox(sender, 1)
     End Sub
 
-    Private Sub txtObservaciones_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtObservaciones_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtObservaciones.TextChanged
         FormatoTextBox(sender, 1)
     End Sub
 
-    Private Sub txtGrupoTallas_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtGrupoTallas_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGrupoTallas.TextChanged
         FormatoTextBox(sender, 1)
     End Sub
 
-    Private Sub txtGrupoColores_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtGrupoColores_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGrupoColores.TextChanged
         FormatoTextBox(sender, 1)
     End Sub
 
-    Private Sub txtTipoIVA_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTipoIVA_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTipoIVA.TextChanged
         FormatoTextBox(sender, 1)
     End Sub
 
-    Private Sub txtPlantilla_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPlantilla_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPlantilla.TextChanged
         FormatoTextBox(sender, 1)
     End Sub
 
-    Private Sub cbTipoImportacion_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbTipoImportacion_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbTipoImportacion.SelectedIndexChanged
         ' Guards against selection changes raised while the form is still being built; index 0
         ' never loads data.
         If Me.Created Then
@@ -284,11 +284,11 @@ Partial Public Class dlgImpArticulos
         End If
     End Sub
 
-    Private Sub btnGuardarParametros_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnGuardarParametros_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnGuardarParametros.Click
         GuardarDatosTipoImportacion()
     End Sub
 
-    Private Sub btnEliminarTipoImportacion_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnEliminarTipoImportacion_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEliminarTipoImportacion.Click
         Dim EliminarTipoImp As Boolean
 
         ' Index 0 can never be deleted.
@@ -345,7 +345,7 @@ Partial Public Class dlgImpArticulos
     Sub editingControlCar_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
         FormatoTextBox(sender, 55)
     End Sub
-    Private Sub miMarcarImportar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub miMarcarImportar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miMarcarImportar.Click
         ' Only fully selected rows are affected; cells selected on their own do not count.
         If dgArticulos.SelectedRows.Count > 0 Then
             For Each FilaArt As DataGridViewRow In dgArticulos.SelectedRows
@@ -354,7 +354,7 @@ Partial Public Class dlgImpArticulos
         End If
     End Sub
 
-    Private Sub miDesmarcarImportar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub miDesmarcarImportar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miDesmarcarImportar.Click
         If dgArticulos.SelectedRows.Count > 0 Then
             For Each FilaArt As DataGridViewRow In dgArticulos.SelectedRows
                 FilaArt.Cells.Item(cMarcar.Name).Value = False

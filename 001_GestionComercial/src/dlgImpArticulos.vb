@@ -42,7 +42,7 @@ Partial Public Class dlgImpArticulos
     Private dtTiposImp As dsDatosLocales.TiposImportacionArticulosDataTable
 
 
-    Private Sub dlgImpArticulos_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub dlgImpArticulos_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
     End Sub
 
@@ -141,7 +141,7 @@ Partial Public Class dlgImpArticulos
         If cbTipoImportacion.SelectedIndex < 0 Then cbTipoImportacion.SelectedIndex = 0
     End Sub
 
-    Private Sub dlgImpArticulos_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dlgImpArticulos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim dl As New clsDatosLocales
         dtTiposImp = dl.DatosLocales.TiposImportacionArticulos
@@ -278,7 +278,7 @@ Partial Public Class dlgImpArticulos
         End If
     End Sub
 
-    Private Sub dlgImpArticulos_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dlgImpArticulos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Me.ControlBox = False
     End Sub
 

@@ -5,6 +5,9 @@ Imports Microsoft.Win32
 Partial Public Class dlgInicio
     Inherits System.Windows.Forms.Form
 
+    ' Date of the last export to the web shop (table ActualizacionWeb); what changed since goes next.
+    Dim FechaUltimaExp As Date
+
     ''' <summary>
     ''' Order matters: ConexionMySQL sets ExportacionFichero, PrefijoTablas and MSConexion, which
     ''' the later steps and the export buttons rely on.

@@ -348,7 +348,7 @@ Public Class dlgMateriasPrimasCombinacion
         Loop
     End Sub
 
-    Private Sub dgMateriasPrimas_RowsRemoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs)
+    Private Sub dgMateriasPrimas_RowsRemoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles dgMateriasPrimas.RowsRemoved
         Call SumarCostesMatPrimas()
     End Sub
 

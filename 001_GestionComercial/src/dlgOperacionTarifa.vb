@@ -17,6 +17,35 @@ Public Class dlgOperacionTarifa
     Public Decremento As Double
     Public FactorConversion As Double
 
+    ''' <summary>
+    ''' What the operation applies to (TipoEleccion), as dlgTarifas lists it.
+    ''' </summary>
+    Private Enum Articulos
+        Nada = 0
+        Familia = 1
+        SubFamilia = 2
+        Categoria = 3
+        Calidad = 4
+        Temporada = 5
+        Articulo = 6
+    End Enum
+
+    ''' <summary>
+    ''' The operation (Operacion), as dlgTarifas shows it: +, - or x.
+    ''' </summary>
+    Private Enum OperacionesTarifa
+        Aumento = 0
+        Decremento = 1
+        FactorConversion = 2
+    End Enum
+
+    ''' <summary>
+    ''' Text format of the percentage and factor boxes (FormatoTextBox): a number with two decimals.
+    ''' </summary>
+    Private Enum Decimales
+        Porcentaje = TipoDecimalesTextBox.Decimal2
+    End Enum
+
     Private Sub dlgOperacionTarifa_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter is marked handled here so the key char does not reach the focused control. KeyDown
         ' deals with Enter through SendEnter instead.

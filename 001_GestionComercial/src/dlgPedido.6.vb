@@ -10,7 +10,7 @@ Imports iTextSharp.text.pdf
 Partial Public Class dlgPedido
     Inherits Form
 
-    Private Sub AsignarDatosFilaConceptos(ByVal Fila As Integer, ByVal DatosArticulo As clsDatosArticulo, ByVal Cantidad As String, ByVal ColumnaOrigen As String)
+    Private Sub AsignarDatosFilaConceptos(ByVal Fila As Integer, ByVal DatosArticulo As clsDatosArticulo, Optional ByVal Cantidad As String = "", Optional ByVal ColumnaOrigen As String = "")
         dgConceptos.Rows(Fila).Tag = DatosArticulo.NArticulo
         dgConceptos.Rows(Fila).Cells(cReferencia.Name).Value = DatosArticulo.Referencia
         dgConceptos.Rows(Fila).Cells(cArticulo.Name).Value = DatosArticulo.Nombre

@@ -194,22 +194,22 @@ Public Class dlgPlantillasFT
         ListaData(dtsDatos, Tabla, 0, False)
     End Sub
     Private Sub txtNContacto_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        FormatoTextBox(sender, [Enum].Formatos.Número)
+        FormatoTextBox(sender, TipoDecimalesTextBox.Entero)
     End Sub
     Private Sub txtNombre_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNombre.TextChanged
-        FormatoTextBox(sender, [Enum].Formatos.Normal)
+        FormatoTextBox(sender, TipoDecimalesTextBox.Texto)
     End Sub
     Private Sub txtCargo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        FormatoTextBox(sender, [Enum].Formatos.Normal)
+        FormatoTextBox(sender, TipoDecimalesTextBox.Texto)
     End Sub
     Private Sub txtEMail_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        FormatoTextBox(sender, [Enum].Formatos.Normal)
+        FormatoTextBox(sender, TipoDecimalesTextBox.Texto)
     End Sub
     Private Sub txtTelefono_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        FormatoTextBox(sender, [Enum].Formatos.Número)
+        FormatoTextBox(sender, TipoDecimalesTextBox.Entero)
     End Sub
     Private Sub txtObservaciones_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        FormatoTextBox(sender, [Enum].Formatos.Normal)
+        FormatoTextBox(sender, TipoDecimalesTextBox.Texto)
     End Sub
     Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim mnuTool As ToolBarButton = Nothing
@@ -314,9 +314,9 @@ Public Class dlgPlantillasFT
         End If
     End Sub
     Private Sub txtCodigo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodigo.TextChanged
-        FormatoTextBox(sender, [Enum].Formatos.Número)
+        FormatoTextBox(sender, TipoDecimalesTextBox.Entero)
     End Sub
     Private Sub txtPrecio_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        FormatoTextBox(sender, [Enum].Formatos.Decimales)
+        FormatoTextBox(sender, TipoDecimalesTextBox.Decimal2)
     End Sub
 End Class

@@ -8,6 +8,11 @@ Public Class dlgValidacionOperario
     ''' Tells the caller which of dtProcesos or dtTareas was filled.
     ''' </summary>
     Public TipoSeleccion As Integer    '0 (órdenes) 1(tareas)
+    ' Values of TipoSeleccion.
+    Public Enum TiposSeleccion
+        Procesos = 0
+        Tareas = 1
+    End Enum
     Public dtProcesos As DataTable
     Public dtTareas As DataTable
 

@@ -12,6 +12,9 @@ Public Class dlgZonas
     ''' INSERT from it, and AfterExpand pre-checks stored towns only when it is True.
     ''' </summary>
     Dim Modificado As Boolean
+    ' The zone copied with Copiar, pasted onto another carrier with Pegar.
+    Dim NZonaCopiar As String = ""
+    Dim NTransportistaCopiar As String = ""
     Public Origen As Boolean
     Public bloqueo As Boolean
     Public primera As Boolean

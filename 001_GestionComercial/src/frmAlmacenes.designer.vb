@@ -1,6 +1,19 @@
 Partial Class frmAlmacenes
     Inherits System.Windows.Forms.Form
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
     'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
     'Se puede modificar usando el Diseñador de Windows Forms.  
     'No lo modifique con el editor de código.
@@ -809,4 +822,40 @@ Partial Class frmAlmacenes
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents COPIARPROPIEDADESToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents PEGARPROPIEDADESToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PEGARToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStrip3 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnAñadirAltura As System.Windows.Forms.Button
+    Friend WithEvents btnAñadirHilera As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnAñadirPasillo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnDeshabilitarAltura As System.Windows.Forms.Button
+    Friend WithEvents btnEliminarAltura As System.Windows.Forms.Button
+    Friend WithEvents btnEliminarHilera As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnEliminarPasillo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnHabilitarAltura As System.Windows.Forms.Button
+    Friend WithEvents btnImprimir As System.Windows.Forms.Button
+    Friend WithEvents btnRecorridos As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cPegar As System.Windows.Forms.ContextMenuStrip
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents cDefecto As System.Windows.Forms.ColumnHeader
 End Class

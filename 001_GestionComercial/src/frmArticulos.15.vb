@@ -9,14 +9,6 @@ Partial Public Class frmArticulos
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Doubles each single quote so the value can sit inside a quoted SQL literal, so O'Neil is
-    ''' written as O''Neil. Every string put into the queries below goes through here.
-    ''' </summary>
-    Private Shared Function TextoSQL(ByVal Valor As Object) As String
-        Return Convert.ToString(Valor).Replace("'", "''")
-    End Function
-
-    ''' <summary>
     ''' Edits the balance-level products of one colour/size cell. The column name is the colour and
     ''' the first cell of the row is the size.
     ''' </summary>

@@ -14,12 +14,6 @@ Partial Public Class frmArticulos
     Friend WithEvents cProfundoCUbicaje As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cPeso As System.Windows.Forms.DataGridViewTextBoxColumn
 
-    Private Function TextoSQL(ByVal valor As Object) As String
-        ' Doubling single quotes keeps a value with an apostrophe inside its SQL literal, and
-        ' concatenating with "" first turns Nothing into an empty string.
-        Return CStr(valor & "").Replace("'", "''")
-    End Function
-
 #Region "Propiedades Medidas"
     ''' <summary>
     ''' The grid column's Name is the colour and cell 0 of the row is the size. A cell holding "X"

@@ -36,7 +36,7 @@ Partial Public Class frmArticulos
                     If datosMat.NMateriaPrima > 0 Then
                         dgMateriasPrimas.Item(cNMateriaPrima.Name, e.RowIndex).Value = datosMat.NMateriaPrima
                         dgMateriasPrimas.Item(cNomMateriaPrima.Name, e.RowIndex).Value = datosMat.Nombre
-                        dgMateriasPrimas.Item(cCosteMatPrima.Name, e.RowIndex).Value = datosMat.PrecioCoste.ToString(Decimales.DecimCompra)
+                        dgMateriasPrimas.Item(cCosteMatPrima.Name, e.RowIndex).Value = datosMat.PrecioCoste.ToString(Aplicacion.Decimales.DecimCompra)
                         dgMateriasPrimas.Item(cUdMateriaPrima.Name, e.RowIndex).Value = datosMat.NMedidaProduccionDefecto
                         dgMateriasPrimas.Item(cReferenciaMP.Name, e.RowIndex).Value = datosMat.Referencia
 
@@ -65,7 +65,7 @@ Partial Public Class frmArticulos
                     If datosMat.NMateriaPrima > 0 Then
                         dgMateriasPrimas.Item(cNMateriaPrima.Name, e.RowIndex).Value = datosMat.NMateriaPrima
                         dgMateriasPrimas.Item(cNomMateriaPrima.Name, e.RowIndex).Value = datosMat.Nombre
-                        dgMateriasPrimas.Item(cCosteMatPrima.Name, e.RowIndex).Value = datosMat.PrecioCoste.ToString(Decimales.DecimCompra)
+                        dgMateriasPrimas.Item(cCosteMatPrima.Name, e.RowIndex).Value = datosMat.PrecioCoste.ToString(Aplicacion.Decimales.DecimCompra)
                         dgMateriasPrimas.Item(cUdMateriaPrima.Name, e.RowIndex).Value = datosMat.NMedidaProduccionDefecto
                         dgMateriasPrimas.Item(cReferenciaMP.Name, e.RowIndex).Value = datosMat.Referencia
 
@@ -91,7 +91,7 @@ Partial Public Class frmArticulos
                     If datosMat.NMateriaPrima > 0 Then
                         dgMateriasPrimas.Item(cNMateriaPrima.Name, e.RowIndex).Value = datosMat.NMateriaPrima
                         dgMateriasPrimas.Item(cNomMateriaPrima.Name, e.RowIndex).Value = datosMat.Nombre
-                        dgMateriasPrimas.Item(cCosteMatPrima.Name, e.RowIndex).Value = datosMat.PrecioCoste.ToString(Decimales.DecimCompra)
+                        dgMateriasPrimas.Item(cCosteMatPrima.Name, e.RowIndex).Value = datosMat.PrecioCoste.ToString(Aplicacion.Decimales.DecimCompra)
                         dgMateriasPrimas.Item(cUdMateriaPrima.Name, e.RowIndex).Value = datosMat.NMedidaProduccionDefecto
                         dgMateriasPrimas.Item(cReferenciaMP.Name, e.RowIndex).Value = datosMat.Referencia
 
@@ -121,7 +121,7 @@ Partial Public Class frmArticulos
                 If dgMateriasPrimas.Item(cUdMateriaPrima.Index, e.RowIndex).Value = cbMedida.Text And TextoNumerico(txtBaseMedida.Text, "0", -1, False) > 0 Then
                     ' Inverse of the percentage case: quantity 0.5 on base 2 gives 25. The base >
                     ' 0 test above keeps this division away from zero.
-                    dgMateriasPrimas.Item(cPorcentajeMatPrima.Index, e.RowIndex).Value = Format(TextoNumerico(CStr(dgMateriasPrimas.Item(e.ColumnIndex, e.RowIndex).Value), "0", -1, False) / TextoNumerico(txtBaseMedida.Text, "0", -1, False) * 100, Decimales.DecimCompra)
+                    dgMateriasPrimas.Item(cPorcentajeMatPrima.Index, e.RowIndex).Value = Format(TextoNumerico(CStr(dgMateriasPrimas.Item(e.ColumnIndex, e.RowIndex).Value), "0", -1, False) / TextoNumerico(txtBaseMedida.Text, "0", -1, False) * 100, Aplicacion.Decimales.DecimCompra)
                 End If
 
         End Select

@@ -54,7 +54,7 @@ Partial Public Class frmArticulos
     End Sub
 
 #End Region
-    Private Sub btnAñadirAdjunto_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnAñadirAdjunto_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAñadirAdjunto.Click
         Dim frmBuscador As New dlgBuscador
         frmBuscador.Owner = Me
         frmBuscador.TipoBuscador = dlgBuscador.Buscadores.Tasas

@@ -356,4 +356,13 @@ Partial Public Class frmArticulos
         ' One click opens the cell for editing with its text selected.
         dgReferenciasClientes.BeginEdit(True)
     End Sub
+
+    ''' <summary>
+    ''' CaracteristicasEspecialesEscandallo.TipoDato as dlgCamposEscandallo saves it (the index of
+    ''' its cbTipo): 0 a fixed value per unit, 1 a percentage.
+    ''' </summary>
+    Private Enum TipoDatoUnidadesEscandallo As Integer
+        Unidades = 0
+        Porcentaje = 1
+    End Enum
 End Class

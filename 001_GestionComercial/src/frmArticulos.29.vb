@@ -361,7 +361,7 @@ Partial Public Class frmArticulos
         End If
     End Sub
 
-    Private Sub dgUnidades_EditingControlShowing(sender As System.Object, e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs)
+    Private Sub dgUnidades_EditingControlShowing(sender As System.Object, e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgUnidades.EditingControlShowing
         If dgUnidades.SelectedCells.Count > 0 Then
             Dim NombreColumna As String = dgUnidades.Columns(dgUnidades.SelectedCells(0).ColumnIndex).Name
             If NombreColumna = cNCopiasUnidad.Name Then

@@ -73,10 +73,10 @@ Partial Public Class frmArticulos
         'Si no se maneja el calculo del PVP, no hace falta. El usuario lo fija manualmente.
         If scPrecios.Panel1Collapsed Then
             txtPrecioCoste.Enabled = Habilit
-            txtPrecioCoste.BackColor = Color.White
+            txtPrecioCoste.BackColor = System.Drawing.Color.White
             txtPrecioCoste.ReadOnly = False
         Else ' Si no, el precio de coste lo estableceremos en las composiciones (Escandallos, etc...)
-            txtPrecioCoste.BackColor = Color.LightYellow
+            txtPrecioCoste.BackColor = System.Drawing.Color.LightYellow
             txtPrecioCoste.ReadOnly = True
         End If
 

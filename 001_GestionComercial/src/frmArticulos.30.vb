@@ -24,13 +24,13 @@ Partial Public Class frmArticulos
 
 #Region "Eventos Controles Unidades "
 
-    Private Sub dgUnidades_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgUnidades_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUnidades.CellEndEdit
         ' This removes the numeric filter from the shared editing control once a unit cell leaves
         ' edit mode, matching the Envasado grids.
         If Not EditingControlTexto Is Nothing Then RemoveHandler EditingControlTexto.TextChanged, AddressOf editingControlNumInteger_TextChanged
     End Sub
 
-    Private Sub dgUnidades_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs)
+    Private Sub dgUnidades_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles dgUnidades.DataError
         ' Handling DataError stops the grid from showing its default error dialog for a value it
         ' cannot display or convert. Clearing Cancel lets the user move off the failing cell.
         e.Cancel = False
@@ -181,7 +181,7 @@ Partial Public Class frmArticulos
         End If
     End Sub
 
-    Private Sub dgUnidades_RowValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs)
+    Private Sub dgUnidades_RowValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgUnidades.RowValidating
 
         'Comprobamos que se hayan facilitado todos los datos obligatorios.
         If Not dgUnidades.Rows(e.RowIndex).IsNewRow Then
@@ -249,14 +249,14 @@ Partial Public Class frmArticulos
         End If
     End Sub
 
-    Private Sub txtCodigoIntrastat_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtCodigoIntrastat_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodigoIntrastat.TextChanged
         FormatoTextBox(sender, 58)
     End Sub
 
 #Region "Eventos Niveles de saldo"
 
 
-    Private Sub rbNivelesSaldoUnica_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbNivelesSaldoUnica_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbNivelesSaldoUnica.CheckedChanged
         MostrarTablaNivelesSaldo()
     End Sub
 
@@ -281,11 +281,11 @@ Partial Public Class frmArticulos
 
     End Sub
 
-    Private Sub rbNivelesSaldoCombinacion_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbNivelesSaldoCombinacion_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbNivelesSaldoCombinacion.CheckedChanged
         MostrarTablaNivelesSaldo()
     End Sub
 
-    Private Sub dgCombinacionesNivelesSaldo_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgCombinacionesNivelesSaldo_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgCombinacionesNivelesSaldo.CellDoubleClick
         ' Editing is allowed only when the first column was not clicked, the product has a numeric
         ' code in txtCodigo.Tag (it has been saved), and saving is enabled. And evaluates all
         ' three conditions, which is harmless here because none has side effects.
@@ -299,11 +299,11 @@ Partial Public Class frmArticulos
 
 #End Region
 
-    Private Sub dgUnidades_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgUnidades_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUnidades.CellContentClick
 
     End Sub
 
-    Private Sub btnEliminarEtiqueta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnEliminarEtiqueta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarEtiqueta.Click
         Do While dgUnidades.SelectedRows.Count > 0
             dgUnidades.Rows.Remove(dgUnidades.SelectedRows(0))
         Loop
@@ -317,7 +317,7 @@ Partial Public Class frmArticulos
 
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Dim dl As New dlgTasas
 
         dl.Owner = Me
@@ -332,7 +332,7 @@ Partial Public Class frmArticulos
 
     End Sub
 
-    Private Sub Button4_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim dlg As New dlgBuscadorArticulos
         Dim Existe As Boolean
 
@@ -373,7 +373,7 @@ Partial Public Class frmArticulos
         End If
     End Sub
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         If dgRelacionados.SelectedRows.Count = 0 Then
             MsgBox("Seleccione una o mas filas para eliminarlas", MsgBoxStyle.Information)
         Else
@@ -384,6 +384,28 @@ Partial Public Class frmArticulos
                     dgRelacionados.SelectedRows(0).Selected = False
                 End If
             Loop
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Relates the article shown and the articles of its related list among themselves for the
+    ''' web, as the article management window does with the selected articles.
+    ''' </summary>
+    Private Sub btnRelacionarArticulosWebEntreSi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRelacionarArticulosWebEntreSi.Click
+        If txtCodigo.Text <> "" AndAlso dgRelacionados.Rows.Count > 0 Then
+            Dim tbArticulos As New dsAplicacion.ArticulosDataTable
+
+            If MsgBox("¿Está seguro de eliminar las relaciones existentes y relacionar entre si a los artículos relacionados?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                tbArticulos.AddArticulosRow(txtCodigo.Text)
+                For Each Fila As DataGridViewRow In dgRelacionados.Rows
+                    If Not Fila.IsNewRow AndAlso CStr(Fila.Cells(cNarticulo.Name).Value) <> txtCodigo.Text Then
+                        tbArticulos.AddArticulosRow(Fila.Cells(cNarticulo.Name).Value)
+                    End If
+                Next
+                clsDatosArticulo.RelacionarArticulosWeb(tbArticulos)
+            End If
+        Else
+            MsgBox("Añada uno o mas artículos relacionados para relacionarlos entre si.", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
@@ -555,6 +577,14 @@ Partial Public Class frmArticulos
 
             PanelCalidadUnica.Visible = False
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Rebuilds the quality columns for the template chosen in cbPlantillasCalidad. No table of the
+    ''' program holds the fields of a quality template, so the grid is only emptied.
+    ''' </summary>
+    Private Sub CargarColumnasCalidad()
+        dgListaColumnasCalidad.Rows.Clear()
     End Sub
 
     Private Sub cbPlantillasCalidad_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbPlantillasCalidad.SelectedIndexChanged

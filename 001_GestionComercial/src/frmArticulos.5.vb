@@ -89,7 +89,7 @@ Partial Public Class frmArticulos
     ''' EditingControlShowing must be removed here, or it would pile up and keep firing for later
     ''' edits.
     ''' </summary>
-    Private Sub dgConceptos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgConceptos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConceptos.CellEndEdit
         If TextodgConceptos IsNot Nothing Then RemoveHandler TextodgConceptos.TextChanged, AddressOf TextodgNumeroConceptos_TextChanged
     End Sub
 
@@ -97,7 +97,7 @@ Partial Public Class frmArticulos
     ''' A price that is not numeric is set to 0 and the edit is never cancelled. An empty cell also
     ''' ends up as 0, because CStr of Nothing is an empty string, which is not numeric.
     ''' </summary>
-    Private Sub dgConceptos_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs)
+    Private Sub dgConceptos_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles dgConceptos.CellValidating
         If e.ColumnIndex = cPrecioTasa.Index Then
             If Not IsNumeric(CStr(dgConceptos.Rows(e.RowIndex).Cells(cPrecioTasa.Name).Value)) Then dgConceptos.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = 0
         End If
@@ -107,7 +107,7 @@ Partial Public Class frmArticulos
     ''' The column is taken from the first selected cell. The handler is attached only when that
     ''' cell is the price column, so other columns edit without it.
     ''' </summary>
-    Private Sub dgConceptos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs)
+    Private Sub dgConceptos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgConceptos.EditingControlShowing
         If dgConceptos.SelectedCells.Count > 0 Then
             Select Case dgConceptos.Columns(dgConceptos.SelectedCells(0).ColumnIndex).Name
                 Case cPrecioTasa.Name

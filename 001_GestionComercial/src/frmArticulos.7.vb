@@ -193,37 +193,37 @@ Partial Public Class frmArticulos
                 dr2.Cells(0).Value = ExtraeCampo(dr("Talla"), "", "dd/MM/yy")
                 ' The Control colour makes the size label cell look like a header and not like
                 ' data.
-                dr2.Cells(0).Style.BackColor = Color.FromKnownColor(KnownColor.Control)
+                dr2.Cells(0).Style.BackColor = System.Drawing.Color.FromKnownColor(KnownColor.Control)
 
                 drPrecios = New DataGridViewRow
                 drPrecios.CreateCells(dgCombinacionesPrecios)
                 drPrecios.Cells(0).Value = ExtraeCampo(dr("Talla"), "", "dd/MM/yy")
-                drPrecios.Cells(0).Style.BackColor = Color.FromKnownColor(KnownColor.Control)
+                drPrecios.Cells(0).Style.BackColor = System.Drawing.Color.FromKnownColor(KnownColor.Control)
 
                 drMatPrimas = New DataGridViewRow
                 drMatPrimas.CreateCells(dgCombinacionesMatPrimas)
                 drMatPrimas.Cells(0).Value = ExtraeCampo(dr("Talla"), "", "dd/MM/yy")
-                drMatPrimas.Cells(0).Style.BackColor = Color.FromKnownColor(KnownColor.Control)
+                drMatPrimas.Cells(0).Style.BackColor = System.Drawing.Color.FromKnownColor(KnownColor.Control)
 
                 drMedidas = New DataGridViewRow
                 drMedidas.CreateCells(dgCombinacionesMedidas)
                 drMedidas.Cells(0).Value = ExtraeCampo(dr("Talla"), "", "dd/MM/yy")
-                drMedidas.Cells(0).Style.BackColor = Color.FromKnownColor(KnownColor.Control)
+                drMedidas.Cells(0).Style.BackColor = System.Drawing.Color.FromKnownColor(KnownColor.Control)
 
                 drFT = New DataGridViewRow
                 drFT.CreateCells(dgCombinacionesFT)
                 drFT.Cells(0).Value = ExtraeCampo(dr("Talla"), "", "dd/MM/yy")
-                drFT.Cells(0).Style.BackColor = Color.FromKnownColor(KnownColor.Control)
+                drFT.Cells(0).Style.BackColor = System.Drawing.Color.FromKnownColor(KnownColor.Control)
 
                 drEscandallo = New DataGridViewRow
                 drEscandallo.CreateCells(dgCombinacionesFT)
                 drEscandallo.Cells(0).Value = ExtraeCampo(dr("Talla"), "", "dd/MM/yy")
-                drEscandallo.Cells(0).Style.BackColor = Color.FromKnownColor(KnownColor.Control)
+                drEscandallo.Cells(0).Style.BackColor = System.Drawing.Color.FromKnownColor(KnownColor.Control)
 
                 drNivelesSaldo = New DataGridViewRow
                 drNivelesSaldo.CreateCells(dgCombinacionesFT)
                 drNivelesSaldo.Cells(0).Value = ExtraeCampo(dr("Talla"), "", "dd/MM/yy")
-                drNivelesSaldo.Cells(0).Style.BackColor = Color.FromKnownColor(KnownColor.Control)
+                drNivelesSaldo.Cells(0).Style.BackColor = System.Drawing.Color.FromKnownColor(KnownColor.Control)
 
                 dgCombinacionesStock.Rows.Insert(Col, dr2)
                 dgCombinacionesPrecios.Rows.Insert(Col, drPrecios)

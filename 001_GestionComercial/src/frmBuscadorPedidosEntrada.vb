@@ -172,4 +172,11 @@ Public Class frmBuscadorPedidosEntrada
     Private Sub Tabla_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tabla.SelectedIndexChanged
 
     End Sub
+
+    ''' <summary>
+    ''' Moves the focus to the control and selects its text.
+    ''' </summary>
+    Private Sub PasaFoco(ByVal Control As Control)
+        SetFocus2(Control)
+    End Sub
 End Class

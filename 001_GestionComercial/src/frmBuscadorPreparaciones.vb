@@ -193,4 +193,11 @@ Public Class frmBuscadorPreparaciones
     Private Sub dtFecha_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtFecha.ValueChanged
 
     End Sub
+
+    ''' <summary>
+    ''' Moves the focus to the control and selects its text.
+    ''' </summary>
+    Private Sub PasaFoco(ByVal Control As Control)
+        SetFocus2(Control)
+    End Sub
 End Class

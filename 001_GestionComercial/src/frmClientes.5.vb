@@ -4,6 +4,7 @@ Partial Public Class frmClientes
     Inherits System.Windows.Forms.Form
 
     Public nombre As String
+    Public codigo As String
 
     Friend WithEvents TablaCuentas As System.Windows.Forms.ListView
     Friend WithEvents ListaContactos As System.Windows.Forms.ListView

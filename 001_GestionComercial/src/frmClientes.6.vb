@@ -176,11 +176,11 @@ Partial Public Class frmClientes
         End If
     End Sub
 
-    Private Sub ListView2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListView2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TablaFacturas.DoubleClick
         btnVerFactura.PerformClick()
     End Sub
 
-    Private Sub ListView2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListView2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TablaFacturas.SelectedIndexChanged
         If TablaFacturas.SelectedItems.Count = 1 Then
             btnVerFactura.Enabled = True
         Else
@@ -348,11 +348,11 @@ Partial Public Class frmClientes
         GeneraTablaFacturas()
     End Sub
 
-    Private Sub dtArticulosInicio_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dtArticulosInicio_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtArticulosInicio.ValueChanged
         IniciaTimer(Me.tmrArticulos)
     End Sub
 
-    Private Sub dtArticulosFin_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dtArticulosFin_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtArticulosFin.ValueChanged
         IniciaTimer(Me.tmrArticulos)
     End Sub
 

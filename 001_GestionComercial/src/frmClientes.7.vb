@@ -121,7 +121,7 @@ Partial Public Class frmClientes
     ''' <summary>
     ''' Adds the chosen article to the customer's own price list with a price of 0.
     ''' </summary>
-    Private Sub btnAgregar_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAgregar_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAgregar.Click
         Dim f As New dlgBuscadorArticulos
         f.Owner = Me
         f.ShowDialog()
@@ -192,7 +192,7 @@ Partial Public Class frmClientes
         End If
     End Sub
 
-    Private Sub TablaTarifas_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub TablaTarifas_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles TablaTarifas.CellContentClick
         ' The grid reuses one editing control across cells. The handler is detached here so the
         ' price formatting does not carry over to other columns.
         If Not EditingControlNum Is Nothing Then
@@ -200,7 +200,7 @@ Partial Public Class frmClientes
         End If
     End Sub
 
-    Private Sub TablaTarifas_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs)
+    Private Sub TablaTarifas_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles TablaTarifas.EditingControlShowing
         If TablaTarifas.SelectedCells.Count > 0 Then
             ' Index 5 is the price column. Only its editing control gets the input formatting.
             If TablaTarifas.SelectedCells(0).ColumnIndex = 5 Then
@@ -216,7 +216,7 @@ Partial Public Class frmClientes
         FormatoTextBox(sender, 5)
     End Sub
 
-    Private Sub btnEliminarTarifa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnEliminarTarifa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarTarifa.Click
         ' Rows are removed one at a time from the front until no selection is left, because a For
         ' Each over SelectedRows would break as the collection shrinks.
         Do Until TablaTarifas.SelectedRows.Count = 0
@@ -229,7 +229,7 @@ Partial Public Class frmClientes
 
     End Sub
 
-    Private Sub btnExportar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExportar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExportar.Click
 
         ' Exporting replaces every customer already on the terminals. Answering No stops before
         ' any dialog opens.
@@ -246,14 +246,14 @@ Partial Public Class frmClientes
         ' confirmed.
         If f.ok Then
             Dim t As New dlgBarraProg
-            t.tipoEnvio = dlgBarraProg.TipoEnvio.Clientes
+            t.tipoEnvio = 1 ' clientes (0 is articles, frmArticulos)
             t.tipo = 1
             t.Owner = Me
             t.ShowDialog()
         End If
     End Sub
 
-    Private Sub btnBuscarTarifa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBuscarTarifa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarTarifa.Click
         Dim f As New dlgBuscador
         f.Owner = Me
         f.TipoBuscador = dlgBuscador.Buscadores.Tarifas
@@ -274,18 +274,18 @@ Partial Public Class frmClientes
 
     End Sub
 
-    Private Sub btnQuitarTarifa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnQuitarTarifa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQuitarTarifa.Click
         lbRefTarifa.Tag = ""
         lbRefTarifa.Text = ""
         lbDivisaTarifa.Text = ""
         Me.lbTarifa.Text = "<NINGUNA>"
     End Sub
 
-    Private Sub txtNombreComercial_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtNombreComercial_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNombreComercial.TextChanged
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub txtDto_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtDto_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDto.TextChanged
         FormatoTextBox(sender, 5)
     End Sub
 

@@ -101,27 +101,27 @@ Partial Public Class frmClientes
         IniciaTimer(tmrArticulos)
     End Sub
 
-    Private Sub txtObservacionesPresupuesto_TextChanged(sender As Object, e As System.EventArgs)
+    Private Sub txtObservacionesPresupuesto_TextChanged(sender As Object, e As System.EventArgs) Handles txtObservacionesPresupuesto.TextChanged
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub txtObservacionesPedido_TextChanged(sender As Object, e As System.EventArgs)
+    Private Sub txtObservacionesPedido_TextChanged(sender As Object, e As System.EventArgs) Handles txtObservacionesPedido.TextChanged
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub txtObservacionesAlbaran_TextChanged(sender As Object, e As System.EventArgs)
+    Private Sub txtObservacionesAlbaran_TextChanged(sender As Object, e As System.EventArgs) Handles txtObservacionesAlbaran.TextChanged
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub txtObservacionesFactura_TextChanged(sender As Object, e As System.EventArgs)
+    Private Sub txtObservacionesFactura_TextChanged(sender As Object, e As System.EventArgs) Handles txtObservacionesFactura.TextChanged
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub Panel21_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs)
+    Private Sub Panel21_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Panel21.Paint
 
     End Sub
 
-    Private Sub chFechaPres_CheckedChanged(sender As Object, e As System.EventArgs)
+    Private Sub chFechaPres_CheckedChanged(sender As Object, e As System.EventArgs) Handles chFechaPres.CheckedChanged
         If chFechaPres.Checked = True Then
             pFechaPres.Visible = True
         Else
@@ -130,7 +130,7 @@ Partial Public Class frmClientes
         IniciaTimer(tmrPresupuestos)
     End Sub
 
-    Private Sub tmrPresupuestos_Tick(sender As Object, e As System.EventArgs)
+    Private Sub tmrPresupuestos_Tick(sender As Object, e As System.EventArgs) Handles tmrPresupuestos.Tick
         ' The timer is stopped first, so each restart of tmrPresupuestos rebuilds the table only
         ' once.
         tmrPresupuestos.Stop()
@@ -209,19 +209,19 @@ Partial Public Class frmClientes
 
     End Sub
 
-    Private Sub dtIniPres_ValueChanged(sender As Object, e As System.EventArgs)
+    Private Sub dtIniPres_ValueChanged(sender As Object, e As System.EventArgs) Handles dtIniPres.ValueChanged
         IniciaTimer(tmrPresupuestos)
     End Sub
 
-    Private Sub dtFinPres_ValueChanged(sender As Object, e As System.EventArgs)
+    Private Sub dtFinPres_ValueChanged(sender As Object, e As System.EventArgs) Handles dtFinPres.ValueChanged
         IniciaTimer(tmrPresupuestos)
     End Sub
 
-    Private Sub chPresArchivado_CheckedChanged(sender As Object, e As System.EventArgs)
+    Private Sub chPresArchivado_CheckedChanged(sender As Object, e As System.EventArgs) Handles chPresArchivado.CheckedChanged
         IniciaTimer(tmrPresupuestos)
     End Sub
 
-    Private Sub chEstadoPres_CheckedChanged(sender As Object, e As System.EventArgs)
+    Private Sub chEstadoPres_CheckedChanged(sender As Object, e As System.EventArgs) Handles chEstadoPres.CheckedChanged
         If chEstadoPres.Checked = True Then
             cbEstadoPres.Visible = True
         Else
@@ -230,14 +230,14 @@ Partial Public Class frmClientes
         IniciaTimer(tmrPresupuestos)
     End Sub
 
-    Private Sub cbEstadoPres_SelectedIndexChanged(sender As Object, e As System.EventArgs)
+    Private Sub cbEstadoPres_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles cbEstadoPres.SelectedIndexChanged
         IniciaTimer(tmrPresupuestos)
     End Sub
 
     ''' <summary>
     ''' Item Text holds NPresupuesto. Only the first selected quote is opened.
     ''' </summary>
-    Private Sub Button13_Click(sender As Object, e As System.EventArgs)
+    Private Sub Button13_Click(sender As Object, e As System.EventArgs) Handles Button13.Click
         Dim DS As New DataSet
         If TablaPresupuestos.SelectedItems.Count > 0 Then
             Dim f As New dlgPresupuesto
@@ -246,11 +246,11 @@ Partial Public Class frmClientes
         End If
     End Sub
 
-    Private Sub txtGLN_TextChanged(sender As Object, e As System.EventArgs)
+    Private Sub txtGLN_TextChanged(sender As Object, e As System.EventArgs) Handles txtGLN.TextChanged
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub Button19_Click(sender As Object, e As System.EventArgs)
+    Private Sub Button19_Click(sender As Object, e As System.EventArgs) Handles Button19.Click
         Dim f As New dlgAñadirEntrega
         f.FechaEntrega = Now.ToShortDateString
 
@@ -309,7 +309,7 @@ Partial Public Class frmClientes
         Next
         listaEntregas.EndUpdate()
     End Sub
-    Private Sub Button17_Click(sender As Object, e As System.EventArgs)
+    Private Sub Button17_Click(sender As Object, e As System.EventArgs) Handles Button17.Click
         If listaEntregas.SelectedItems.Count = 0 Then Exit Sub
         ' This relies on the colour set in CargarListaEntregas to block edits of entries tied to
         ' an invoice.
@@ -329,7 +329,7 @@ Partial Public Class frmClientes
         End If
     End Sub
 
-    Private Sub Button18_Click(sender As Object, e As System.EventArgs)
+    Private Sub Button18_Click(sender As Object, e As System.EventArgs) Handles Button18.Click
         If listaEntregas.SelectedItems.Count = 0 Then Exit Sub
         If listaEntregas.SelectedItems(0).BackColor = Color.LightGreen Then
             MsgBox("No se puede eliminar una entrega asignada a una factura")

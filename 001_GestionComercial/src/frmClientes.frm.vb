@@ -476,7 +476,7 @@ Partial Public Class frmClientes
             ' The outer join keeps tariffs that have no currency row. EURO is passed as the
             ' fallback for that null.
             ConsultaSQL("SELECT Divisas.Nombre AS Divisa FROM Tarifas LEFT OUTER JOIN Divisas ON Tarifas.NDivisa = Divisas.NDivisa " & _
-                        " WHERE NGrupo='" + Replace(T.Codigo, "'", "''") + "'", DT, -1)
+                        " WHERE NTarifa='" + Replace(T.Codigo, "'", "''") + "'", DT, -1)
             ' The tariff labels change only when the tariff is found. lbRefTarifa.Tag keeps the
             ' tariff code, while the labels only show reference and description.
             If DT.Rows.Count > 0 Then

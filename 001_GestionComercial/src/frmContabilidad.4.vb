@@ -344,4 +344,23 @@ Partial Public Class frmContabilidad
     Private Sub Tabla2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Tabla2.SelectedIndexChanged
 
     End Sub
+
+    ''' <summary>
+    ''' Generates the transfer file of the tab shown: Contaplus (cbTraspaso index 0) or A3. Returns
+    ''' have only the Contaplus layout.
+    ''' </summary>
+    Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
+        Dim A3 As Boolean = cbTraspaso.SelectedIndex > 0
+        If Tabcontrol1.SelectedTab Is tpIngresos Then
+            If A3 Then GenerarFicheroA3() Else GenerarFichero()
+        ElseIf Tabcontrol1.SelectedTab Is TabPage1 Then
+            If A3 Then GenerarFichero2A3() Else GenerarFichero2()
+        ElseIf Tabcontrol1.SelectedTab Is TabPage4 Then
+            GenerarFichero5()
+        ElseIf Tabcontrol1.SelectedTab Is TabPage2 Then
+            If A3 Then GenerarFichero3A3() Else GenerarFichero3()
+        ElseIf Tabcontrol1.SelectedTab Is TabPage3 Then
+            If A3 Then GenerarFichero4A3() Else GenerarFichero4()
+        End If
+    End Sub
 End Class

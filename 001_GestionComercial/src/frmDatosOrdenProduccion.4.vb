@@ -316,7 +316,7 @@ Partial Public Class frmDatosOrdenProduccion
                     ' quantity subtracts 0. The movement is tagged with this order and line and
                     ' dated with the server date.
                     clsDatosArticulo.OperacionStock(drStock("NArticulo"), drStock("Talla"), drStock("Color"), drStock("NAlmacen"), drStock("NPasillo"), drStock("Hilera"), drStock("Altura"), ExtraeCampo(drStock("Cantidad"), 0), clsDatosArticulo.OperacionesStock.Restar, _
-                    clsDatosArticulo.TiposDocumentos.OrdenesProduccion, NOrden, IDLinea, ObtenerFechaServidor, , True)
+                    clsDatosArticulo.TiposDocumentos.OrdenesProduccion, NOrden, IDLinea, ObtenerFechaServidor, NOperarioActual, True)
 
                 Next
 

@@ -580,17 +580,17 @@ Partial Public Class frmDatosOrdenProduccion
                 If EtiquetadoEnvase1 Then
                     ' Each packaging level prints on its own label printer, and only when
                     ' labelling is enabled for that level.
-                    ImprimirEtiquetaEnvase(NOrden, IDLinea, NProceso, TipoEnvase, ObtenerEnvaseActual(NOrden, IDLinea, TipoEnvase, Nothing), TerminalProduccion.EtiquetadoraEnvasado1)
+                    clsOrdenProduccion.ImprimirEtiquetaEnvase(NOrden, IDLinea, NProceso, TipoEnvase, ObtenerEnvaseActual(NOrden, IDLinea, TipoEnvase, Nothing), TerminalProduccion.EtiquetadoraEnvasado1)
                 End If
 
             Case 2
                 If EtiquetadoEnvase2 Then
-                    ImprimirEtiquetaEnvase(NOrden, IDLinea, NProceso, TipoEnvase, ObtenerEnvaseActual(NOrden, IDLinea, TipoEnvase, Nothing), TerminalProduccion.EtiquetadoraEnvasado2)
+                    clsOrdenProduccion.ImprimirEtiquetaEnvase(NOrden, IDLinea, NProceso, TipoEnvase, ObtenerEnvaseActual(NOrden, IDLinea, TipoEnvase, Nothing), TerminalProduccion.EtiquetadoraEnvasado2)
                 End If
 
             Case 3
                 If EtiquetadoEnvase3 Then
-                    ImprimirEtiquetaEnvase(NOrden, IDLinea, NProceso, TipoEnvase, ObtenerEnvaseActual(NOrden, IDLinea, TipoEnvase, Nothing), TerminalProduccion.EtiquetadoraEnvasado3)
+                    clsOrdenProduccion.ImprimirEtiquetaEnvase(NOrden, IDLinea, NProceso, TipoEnvase, ObtenerEnvaseActual(NOrden, IDLinea, TipoEnvase, Nothing), TerminalProduccion.EtiquetadoraEnvasado3)
                 End If
         End Select
 

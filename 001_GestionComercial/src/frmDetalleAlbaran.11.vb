@@ -243,7 +243,7 @@ Partial Public Class frmDetalleAlbaran
 
         ' The price is marked only when it equals the tariff offer price and that offer is active.
         If Row.Precio = Row.PrecioOfertaTarifa And Row.OfertaActivaTarifa Then
-            FilaGrid.Cells(cPrecio.Name).Style.BackColor = Color.Coral
+            FilaGrid.Cells(cPrecio.Name).Style.BackColor = System.Drawing.Color.Coral
             FilaGrid.Cells(cPrecio.Name).ToolTipText = "Oferta Activa"
         Else
             ' ColorCelda is never assigned, so it is Color.Empty, and the cell goes back to the

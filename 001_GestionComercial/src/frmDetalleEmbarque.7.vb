@@ -506,4 +506,14 @@ Partial Public Class frmDetalleEmbarque
         CalcularTotal()
     End Sub
 
+
+    ''' <summary>
+    ''' FormasPago.Tipo as dlgFPago saves it (the index of its cmbTipo): 0 one due date on the date,
+    ''' 1 one due date after the days, 2 several due dates (the days separated by commas).
+    ''' </summary>
+    Private Enum TipoFP As Integer
+        DiasFecha = 0
+        DiasFechaFactura = 1
+        varios = 2
+    End Enum
    End Class

@@ -135,7 +135,7 @@ Partial Public Class frmDetalleEmbarque
 
         Return Nfila
     End Function
-    Private Sub AsignarDatosFilaConceptos(ByVal Fila As Integer, ByVal DatosArticulo As clsDatosArticulo, ByVal Cantidad As String, Optional ByVal ColumnaOrigen As String = "")
+    Private Sub AsignarDatosFilaConceptos(ByVal Fila As Integer, ByVal DatosArticulo As clsDatosArticulo, Optional ByVal Cantidad As String = "", Optional ByVal ColumnaOrigen As String = "")
         ' For articles the row tag holds the numeric article number. Raw-material rows hold the
         ' NMateriaPrima text instead.
         dgConceptos.Rows(Fila).Tag = DatosArticulo.NArticulo

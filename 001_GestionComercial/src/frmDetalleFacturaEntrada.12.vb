@@ -5,7 +5,7 @@ Partial Public Class frmDetalleFacturaEntrada
     ''' Fills a row from article data, keeping the user's quantity unless a numeric one is given,
     ''' then recalculates the row amount.
     ''' </summary>
-    Private Sub AsignarDatosFilaConceptos(ByVal Fila As Integer, ByVal DatosArticulo As clsDatosArticulo, ByVal Cantidad As String, ByVal ColumnaOrigen As String)
+    Private Sub AsignarDatosFilaConceptos(ByVal Fila As Integer, ByVal DatosArticulo As clsDatosArticulo, ByVal Cantidad As String, Optional ByVal ColumnaOrigen As String = "")
         Dim NuevoValor As Decimal
 
         ' The row's Tag holds the item number that identifies the line.

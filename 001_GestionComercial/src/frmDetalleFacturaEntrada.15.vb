@@ -103,7 +103,7 @@ Partial Public Class frmDetalleFacturaEntrada
                                 ' "00125" with CantDecCB 2 becomes "001,25", which is 1.25 where
                                 ' the comma is the decimal separator. If the text has no more
                                 ' characters than CantDecCB, the quantity stays 0.
-                                vImpCantidad = CDbl(Mid(vCantidad, 1, vCantidad.Length - mApp.CantDecCB) + "," + Right(vCantidad, mApp.CantDecCB))
+                                vImpCantidad = CDbl(Mid(vCantidad, 1, vCantidad.Length - mApp.CantDecCB) + "," + Strings.Right(vCantidad, mApp.CantDecCB))
                             End If
 
 

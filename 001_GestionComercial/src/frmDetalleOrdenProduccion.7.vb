@@ -334,4 +334,13 @@ Partial Public Class frmDetalleOrdenProduccion
 #End Region
 
 
+
+    ''' <summary>
+    ''' ProcesosProduccion.TipoProceso (the index of dlgProcesosProduccion's cbTipoProceso).
+    ''' </summary>
+    Private Enum NTipoFabricacionPropioyExternoyRevision As Integer
+        Interno = 0
+        Externo = 1
+        Revision = 2
+    End Enum
 End Class

@@ -1,3 +1,5 @@
+' The production classes are named here as Comunes.<class>; they live in the root namespace.
+Imports Comunes = GestionComercial
 Partial Public Class frmDetalleProcesoOrden
     Inherits System.Windows.Forms.Form
 

@@ -387,4 +387,28 @@ Public Class frmFacturacionRecibida347
     Private Sub btnImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimir.Click
         ImprimirFacturas(1)
     End Sub
+
+    ''' <summary>
+    ''' Prints the suppliers of the grid, the year's model 347 listing: CIF, name, town and the
+    ''' year's total of each, with the report of bases by supplier. Tipo 1 is the listing the
+    ''' window asks for.
+    ''' </summary>
+    Private Sub ImprimirFacturas(ByVal Tipo As Integer)
+        Dim dlg As New dlgImprimir
+        Dim datos As New datosImp2
+        Dim Total As Double = 0
+
+        For Each fila As DataGridViewRow In TablaClientes.Rows
+            datos.Lineas.AddLineasRow("", CStr(ExtraeCampo(fila.Cells(cCIF.Index).Value, "")), CStr(ExtraeCampo(fila.Cells(cCliente3.Index).Value, "")), CStr(ExtraeCampo(fila.Cells(cPoblacion.Index).Value, "")), Format(CDbl(ExtraeCampo(fila.Cells(cImporte3.Index).Value, 0)), "#,##0.00"), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            Total += CDbl(ExtraeCampo(fila.Cells(cImporte3.Index).Value, 0))
+        Next
+        datos.Cabecera.AddCabeceraRow("Ejercicio " & numAnyo.Value & vbCrLf, "DECLARACIÓN ANUAL DE OPERACIONES CON TERCEROS (MODELO 347) - PROVEEDORES", ModuloComun.NombreEmpresa.ToUpper, Format(Total, "#,##0.00"), "Importe", "PROVEEDOR", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+
+        Dim lfact As New ListadoBasesProv
+        dlg.Owner = Me
+        lfact.SetDataSource(datos)
+        dlg.Impresora.ReportSource = lfact
+        dlg.Impresora.Refresh()
+        dlg.ShowDialog()
+    End Sub
 End Class

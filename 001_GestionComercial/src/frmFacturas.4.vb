@@ -241,7 +241,7 @@ Partial Public Class frmFacturas
             Next
 
             'Para mostrar los totales de la tabla
-            datos.Cabecera.AddCabeceraRow(msgFiltro, "LISTADO DE BASE IMPONIBLE POR CLIENTES", ModuloComun.NombreEmpresa.ToUpper, Format(baseRow, "#,##0.00"), "Base Imp.", "CLIENTE", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            datos.Cabecera.AddCabeceraRow(msgFiltro, "LISTADO DE BASE IMPONIBLE POR CLIENTES", ModuloComun.NombreEmpresa.ToUpper, Format(baseRow, "#,##0.00"), "Base Imp.", "CLIENTE", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
 
             Dim lfact As New ListadoBasesClientes
             dlg.Owner = Me
@@ -275,7 +275,7 @@ Partial Public Class frmFacturas
             Next
 
             'Para mostrar los totales de la tabla
-            datos.Cabecera.AddCabeceraRow(msgFiltro, "LISTADO DE IMPORTES DE IVA POR CLIENTE", ModuloComun.NombreEmpresa.ToUpper, Format(ivaRow, "#,##0.00"), "Imp. IVA", "CLIENTE", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            datos.Cabecera.AddCabeceraRow(msgFiltro, "LISTADO DE IMPORTES DE IVA POR CLIENTE", ModuloComun.NombreEmpresa.ToUpper, Format(ivaRow, "#,##0.00"), "Imp. IVA", "CLIENTE", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
 
             ' The per-client base report is reused. Its title and amount caption come from the
             ' header row ("Imp. IVA").

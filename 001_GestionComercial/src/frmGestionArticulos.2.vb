@@ -306,7 +306,7 @@ Partial Public Class frmGestionArticulos
     ''' <summary>
     ''' Sets EnRebajas on the selected articles that do not have it yet, after confirmation.
     ''' </summary>
-    Private Sub miActivarRebajas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub miActivarRebajas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miActivarRebajas.Click
         Dim j As Integer
 
         If dgArticulos.SelectedRows.Count > 0 Then
@@ -340,7 +340,7 @@ Partial Public Class frmGestionArticulos
     ''' <summary>
     ''' Clears EnRebajas on the selected articles that have it set, after confirmation.
     ''' </summary>
-    Private Sub miDesactivarRebajas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub miDesactivarRebajas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miDesactivarRebajas.Click
         Dim j As Integer
 
         If dgArticulos.SelectedRows.Count > 0 Then

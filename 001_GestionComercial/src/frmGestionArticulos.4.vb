@@ -16,6 +16,8 @@ Partial Public Class frmGestionArticulos
     ''' </summary>
     Public Enum AgrupacionesArbol As Integer
         FamiliaSubfamilia = 0
+        ' The family level (level 1) of the family - subfamily tree.
+        Familia = 0
         Marca = 1
         Temporada = 2
         Categoria = 3
@@ -34,7 +36,7 @@ Partial Public Class frmGestionArticulos
         FechaBaja = 4
     End Enum
 
-    Private Sub miAsignarValoresFichaTecnica_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub miAsignarValoresFichaTecnica_Click(sender As System.Object, e As System.EventArgs) Handles miAsignarValoresFichaTecnica.Click
         If dgArticulos.SelectedRows.Count > 0 Then
             Dim dlgAsignar As New dlgAsignarValoresFTArticulos
             dlgAsignar.Owner = Me
@@ -118,7 +120,7 @@ Partial Public Class frmGestionArticulos
         Me.Close()
     End Sub
 
-    Private Sub ckMostrarImagenes_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub ckMostrarImagenes_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ckMostrarImagenes.CheckedChanged
         ActualizarTabla()
     End Sub
 
@@ -152,7 +154,7 @@ Partial Public Class frmGestionArticulos
         End If
     End Sub
 
-    Private Sub miEliminarArticulo_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub miEliminarArticulo_Click(sender As System.Object, e As System.EventArgs) Handles miEliminarArticulo.Click
         If dgArticulos.SelectedRows.Count > 0 Then
             If MsgBox("¿Está seguro de eliminar los artículos seleccionados?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 pbProgreso.Value = 0
@@ -178,7 +180,7 @@ Partial Public Class frmGestionArticulos
         End If
     End Sub
 
-    Private Sub miAsignarFamiliasWeb_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub miAsignarFamiliasWeb_Click(sender As System.Object, e As System.EventArgs) Handles miAsignarFamiliasWeb.Click
         If dgArticulos.SelectedRows.Count > 0 Then
             Dim dlgAsignar As New dlgAsignarFamiliasArticuloWeb
             dlgAsignar.Owner = Me
@@ -228,7 +230,7 @@ Partial Public Class frmGestionArticulos
         End If
     End Sub
 
-    Private Sub miRelacionarArticulosWeb_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub miRelacionarArticulosWeb_Click(sender As System.Object, e As System.EventArgs) Handles miRelacionarArticulosWeb.Click
         ' At least two rows are needed, since a single article has nothing to be related to.
         If dgArticulos.SelectedRows.Count > 1 Then
             Dim tbArticulos As New dsAplicacion.ArticulosDataTable
@@ -246,17 +248,17 @@ Partial Public Class frmGestionArticulos
         End If
     End Sub
 
-    Private Sub ckFiltrar_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub ckFiltrar_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ckFiltrar.CheckedChanged
         PanelFiltro.Visible = ckFiltrar.Checked
         ActualizarTabla()
     End Sub
 
-    Private Sub txtTexto_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub txtTexto_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtTexto.TextChanged
         FormatoTextBox(sender, Controld.TextBoxConFormato.Mayusculas)
         IniciarTimer()
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub ComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbFiltro.SelectedIndexChanged
         ' The cbFiltro indexes must follow the Filtros order. Any other index, such as -1, leaves
         ' both panels as they were.
         Select Case cbFiltro.SelectedIndex
@@ -285,22 +287,22 @@ Partial Public Class frmGestionArticulos
         Timer1.Start()
     End Sub
 
-    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs)
+    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         ' The timer is stopped before refreshing, so each burst of input causes only one reload.
         Timer1.Stop()
         Timer1.Enabled = False
         ActualizarTabla()
     End Sub
 
-    Private Sub dtDesde_ValueChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub dtDesde_ValueChanged(sender As System.Object, e As System.EventArgs) Handles dtDesde.ValueChanged
         IniciarTimer()
     End Sub
 
-    Private Sub dtHasta_ValueChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub dtHasta_ValueChanged(sender As System.Object, e As System.EventArgs) Handles dtHasta.ValueChanged
         IniciarTimer()
     End Sub
 
-    Private Sub miGenerarMetatags_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub miGenerarMetatags_Click(sender As System.Object, e As System.EventArgs) Handles miGenerarMetatags.Click
         If dgArticulos.SelectedRows.Count > 0 Then
             If MsgBox("¿Está seguro de generar los metatags de los artículos seleccionados?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 pbProgreso.Value = 0
@@ -325,15 +327,20 @@ Partial Public Class frmGestionArticulos
         End If
     End Sub
 
-    Private Sub btnActualizar_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnActualizar_Click(sender As System.Object, e As System.EventArgs) Handles btnActualizar.Click
         ActualizarTabla()
     End Sub
 
-    Private Sub btnSeleccionarTodo_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnSeleccionarTodo_Click(sender As System.Object, e As System.EventArgs) Handles btnSeleccionarTodo.Click
         dgArticulos.SelectAll()
     End Sub
 
-    Private Sub ckVerArticlosSubfamilias_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub ckVerArticlosSubfamilias_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ckVerArticulosSubfamilias.CheckedChanged
+        ActualizarTabla()
+    End Sub
+
+    Private Sub cbAgrupar_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbAgrupar.SelectedIndexChanged
+        ' ActualizarTabla builds the tree with the grouping chosen here.
         ActualizarTabla()
     End Sub
 End Class

@@ -1,6 +1,19 @@
 Partial Class frmGestionArticulos
     Inherits System.Windows.Forms.Form
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
     'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
     'Se puede modificar usando el Diseñador de Windows Forms.  
     'No lo modifique con el editor de código.
@@ -956,4 +969,36 @@ Partial Class frmGestionArticulos
     End Sub
 
 
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnActualizar As System.Windows.Forms.Button
+    Friend WithEvents btnSeleccionarTodo As System.Windows.Forms.Button
+    Friend WithEvents cAExtinguir As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents cEnRebajas As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents cExportarAWeb As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents cFechaBaja As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cFechaCreacion As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cFechaModificacion As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cIntrastat As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents cLotes As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents cNArticulo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cNombre As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cPlantillaFichaTecnica As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cPlantillaProduccion As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cReferencia As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cTipoIva As System.Windows.Forms.DataGridViewTextBoxColumn
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents miActivarRebajas As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miAsignarFamiliasWeb As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miAsignarValoresFichaTecnica As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miDesactivarRebajas As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miEliminarArticulo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miGenerarMetatags As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miRebajas As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miRelacionarArticulosWeb As System.Windows.Forms.ToolStripMenuItem
 End Class

@@ -49,7 +49,7 @@ Public Class frmGestionPermisos
     Private Sub AgregarNodos(ByRef arbol As TreeView, ByVal NODO As TreeNode, ByVal IDGrupo As Integer, Optional ByVal IDPadre As Integer = 0)
         ' Creamos las distintas tablas (Dataset) que vamos a utilizar
         Dim Tabla As New DataSet
-        Dim Registro, NodoPadre() As TreeNode
+        Dim Registro(), NodoPadre() As TreeNode
         Dim Fila As DataRow
         Dim D As DatoNodo
         ' The first call, with IDPadre 0, loads the whole group. In SQL Server NULL IDPadre sorts
@@ -393,10 +393,10 @@ Public Class frmGestionPermisos
             Call ConsultaSQLPrincipal("SELECT Menu.*, PermisosMenu.Permiso FROM Menu LEFT OUTER JOIN PermisosMenu ON Menu.ID=PermisosMenu.IDMenu WHERE PermisosMenu.Permiso='" & ListaPermisos.SelectedItems(0).Tag & "' " & "ORDER BY Menu.IDGrupo, Menu.ID", Tablaaux)
             If Tablaaux.Tables(0).Rows.Count > 0 Then
                 Dim nodos() As TreeNode
-                For Each fila As DataRow In Tablaaux.Tables(0).Rows
+                For Each filaMenu As DataRow In Tablaaux.Tables(0).Rows
                     ' Setting Checked here fires tvMenu_AfterCheck, so the ancestors of each
                     ' linked entry become checked too.
-                    nodos = tvMenu.Nodes.Find(ExtraeCampo(fila("ID"), 0, "dd/MM/yy"), True)
+                    nodos = tvMenu.Nodes.Find(ExtraeCampo(filaMenu("ID"), 0, "dd/MM/yy"), True)
                     If Not nodos Is Nothing Then
                         If nodos.GetLength(0) > 0 Then nodos(0).Checked = True
                     End If

@@ -126,12 +126,12 @@ Public Class frmListadoActividadMaquinas
                 If ObtenerEstadoAnteriorMaquina(ExtraeCampo(row("Codigo"), "", "dd/MM/yy"),
                                                     Format(dtDesde.Value, "dd/MM/yyyy HH:mm:00")) Then
                     TiempoMarcha = DateDiff(DateInterval.Second, _
-                                    Format(Me.dtDesde.Value, "dd/MM/yyyy HH:mm:00"), _
-                                    Format(Me.dtHasta.Value, "dd/MM/yyyy HH:mm:00"))
+                                    CDate(Format(Me.dtDesde.Value, "dd/MM/yyyy HH:mm:00")), _
+                                    CDate(Format(Me.dtHasta.Value, "dd/MM/yyyy HH:mm:00")))
                 Else
                     TiempoParo = DateDiff(DateInterval.Second, _
-                                    Format(Me.dtDesde.Value, "dd/MM/yyyy HH:mm:00"), _
-                                    Format(Me.dtHasta.Value, "dd/MM/yyyy HH:mm:00"))
+                                    CDate(Format(Me.dtDesde.Value, "dd/MM/yyyy HH:mm:00")), _
+                                    CDate(Format(Me.dtHasta.Value, "dd/MM/yyyy HH:mm:00")))
                 End If
                 TiempoTotal = TiempoMarcha + TiempoParo
             End If

@@ -2,7 +2,7 @@ Imports GestionComercial.ModuloComun
 Imports CrystalDecisions.CrystalReports.Engine
 Partial Public Class frmListadoStock
     'Historico de stock en una fecha
-    Private Sub FiltrarFecha(ByVal Imprimir As Boolean, Optional ByVal Valorado As Boolean = False)
+    Private Sub FiltrarFecha(Optional ByVal Imprimir As Boolean = False, Optional ByVal Valorado As Boolean = False)
         Dim Condiciones As String = ""
         Dim SqlStockFechas As String
         Dim SqlMovimientos As String = ""

@@ -1,6 +1,11 @@
 Partial Public Class frmMateriasPrimas
     Inherits System.Windows.Forms.Form
 
+    Private Filtro As String
+    Private OrdenarFilas As New ListViewColumnSorter()
+    Private cargando As Boolean
+    Private textoDgFichaTecnica As DataGridViewTextBoxEditingControl
+
     Private Sub FiltrarTablaCompras()
         Dim ds As New DataSet
         TablaProveedores.BeginUpdate()

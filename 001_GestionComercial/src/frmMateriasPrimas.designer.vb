@@ -1,6 +1,19 @@
 Partial Class frmMateriasPrimas
     Inherits System.Windows.Forms.Form
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
     'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
     'Se puede modificar usando el Diseñador de Windows Forms.  
     'No lo modifique con el editor de código.
@@ -1908,4 +1921,55 @@ Partial Class frmMateriasPrimas
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Panel33 As System.Windows.Forms.Panel
+    Friend WithEvents Panel35 As System.Windows.Forms.Panel
+    Friend WithEvents PanelFTUnica As System.Windows.Forms.Panel
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TablaProveedores As System.Windows.Forms.ListView
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents barra As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnAnterior As System.Windows.Forms.Button
+    Friend WithEvents btnBuscar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnCancelar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnCerrar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnEliminar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnEliminarColor As System.Windows.Forms.Button
+    Friend WithEvents btnModificar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnModificarColor As System.Windows.Forms.Button
+    Friend WithEvents btnNuevo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnSiguiente As System.Windows.Forms.Button
+    Friend WithEvents btnVerAlbaran As System.Windows.Forms.Button
+    Friend WithEvents cCodigo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cNombre As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cTipo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cValor As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents chFechaInicio As System.Windows.Forms.CheckBox
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents dgListaColumnas As System.Windows.Forms.DataGridView
+    Friend WithEvents dtHasta As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tpComprasProveedores As System.Windows.Forms.TabPage
+    Friend WithEvents tpFT As System.Windows.Forms.TabPage
+    Friend WithEvents tpGeneral As System.Windows.Forms.TabPage
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents FechaUltCompra As System.Windows.Forms.ColumnHeader
+    Friend WithEvents NAlbProveedor As System.Windows.Forms.ColumnHeader
+    Friend WithEvents NAlbaran As System.Windows.Forms.ColumnHeader
+    Friend WithEvents PrecioUltCompra As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Proveedor As System.Windows.Forms.ColumnHeader
 End Class

@@ -190,4 +190,61 @@ Partial Public Class frmPDARepresentantes
     CambioSeleccionTarifas()
   End Sub
 
+
+  ''' <summary>
+  ''' Generates the data of one terminal and delivers it as Tipo says (TipoActualizacionPDAS of
+  ''' clsTerminalPDARepresentante.GenerarDatos): 0 by cable (Datos.xml left in its
+  ''' synchronisation folder), 1 by e-mail, 2 stored in the database. Handheld terminals
+  ''' (TipoTerminal 0) use GenerarDatos and desktop ones (1) GenerarDatosPC; web terminals read
+  ''' their data from the web and get nothing here.
+  ''' </summary>
+  Private Sub GenerarDatosTerminal(ByVal NTerminal As Integer, ByVal Tipo As Integer)
+    Dim hilo As Threading.Thread = Nothing
+    Dim terminal As New clsTerminalPDARepresentante(NTerminal)
+
+    ' Datos.xml is written in the synchronisation folder whatever the delivery.
+    If Not System.IO.Directory.Exists(terminal.RutaSincronizacion) Then
+      MsgBox("No se puede encontrar la ruta de sincronización del terminal " & NTerminal, vbInformation)
+      Exit Sub
+    End If
+
+    TipoActualizacionPDAS = Tipo
+    MostrarMensajeAvisoActualizacionPDAS = -1
+    If terminal.TipoTerminal = 1 Then
+      hilo = New Threading.Thread(AddressOf terminal.GenerarDatosPC)
+    ElseIf terminal.TipoTerminal = 0 Then
+      hilo = New Threading.Thread(AddressOf terminal.GenerarDatos)
+    End If
+    If Not hilo Is Nothing Then
+      hilo.Start()
+      While hilo.IsAlive
+        lbEstado.Text = ProgresoActualizacionTerminalesMoviles
+        System.Threading.Thread.Sleep(100)
+        Application.DoEvents()
+      End While
+    End If
+  End Sub
+
+  ''' <summary>
+  ''' Updates the terminal NTerminal (see GenerarDatosTerminal) and shows its record again, with
+  ''' the new entry of its history.
+  ''' </summary>
+  Private Sub ActualizarPDA(ByVal NTerminal As Integer, ByVal Tipo As Integer)
+    BloquearEnvio(True)
+    GenerarDatosTerminal(NTerminal, Tipo)
+    CargarDatosRegistro(NTerminal)
+    BloquearEnvio(False)
+  End Sub
+
+  ''' <summary>
+  ''' Updates every terminal, one after the other (see GenerarDatosTerminal).
+  ''' </summary>
+  Private Sub ActualizarPDAS(ByVal Tipo As Integer)
+    BloquearEnvio(True)
+    For Each Fila As DataRow In clsTerminalPDARepresentante.ObtenerListaTerminales().Rows
+      GenerarDatosTerminal(CInt(Fila("Codigo")), Tipo)
+    Next
+    If Tabla.SelectedRows.Count > 0 Then CargarDatosRegistro(Tabla.SelectedRows(0).Cells(cCodigo.Index).Value)
+    BloquearEnvio(False)
+  End Sub
 End Class

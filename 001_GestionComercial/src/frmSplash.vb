@@ -514,6 +514,7 @@ Public NotInheritable Class frmSplash
             Me.Close()
         ElseIf ModoAplicacion = ModosAplicacion.COMUNICACIONMAQUINAS Then
             ' Permitimos que el splash se mantenga de tal modo que se pueda cerrar el programa
+            IniciarComunicacionMaquinas()
             tmrOcultar.Enabled = True
         ElseIf ModoAplicacion = ModosAplicacion.FERIA Then
             Dim dlgPedFeria As New frmPedidosFeria
