@@ -1063,10 +1063,10 @@ Public Module ModuloComun
     ''' </summary>
     Public Sub OrdenarListView(ByVal Columna As Integer, ByVal Lista As ListView, ByVal Ordenador As ListViewColumnSorter)
         If Columna = Ordenador.SortColumn Then
-            Ordenador.Order = IIf(Ordenador.Order = SortOrder.Ascending, SortOrder.Descending, SortOrder.Ascending)
+            Ordenador.Order = IIf(Ordenador.Order = Windows.Forms.SortOrder.Ascending, Windows.Forms.SortOrder.Descending, Windows.Forms.SortOrder.Ascending)
         Else
             Ordenador.SortColumn = Columna
-            Ordenador.Order = SortOrder.Ascending
+            Ordenador.Order = Windows.Forms.SortOrder.Ascending
         End If
         If Not Lista.ListViewItemSorter Is Ordenador Then Lista.ListViewItemSorter = Ordenador
         Lista.Sort()
@@ -1454,6 +1454,17 @@ Public Module ModuloComun
         Next
         DatosPermisos = Permisos
         DatosSubpermisos = Subpermisos
+        ' The same permissions by number (Module1.MatrizPermisos: index = permission ID, 0 unused), the list
+        ' dlgOperariosPermisos offers for the user groups.
+        Dim Mayor As Integer = 0
+        For Each f As DataRow In Permisos.Rows
+            Mayor = Math.Max(Mayor, CInt(f("ID")))
+        Next
+        ReDim MatrizPermisos(Mayor)
+        For Each f As DataRow In Permisos.Rows
+            MatrizPermisos(CInt(f("ID"))).Nombre = CStr(f("Nombre"))
+            MatrizPermisos(CInt(f("ID"))).Valor = CBool(f("Valor"))
+        Next
     End Sub
 
     ''' <summary>

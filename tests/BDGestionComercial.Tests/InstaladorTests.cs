@@ -29,8 +29,9 @@ public class InstaladorTests
         };
         using (var p = Process.Start(psi))
         {
+            // On an error the installer shows a message box and waits: give it two minutes.
+            if (!p.WaitForExit(120000)) { p.Kill(); Assert.True(false, "installutil did not end"); }
             var salida = p.StandardOutput.ReadToEnd() + p.StandardError.ReadToEnd();
-            p.WaitForExit();
             Assert.True(p.ExitCode == 0, salida);
             return salida;
         }

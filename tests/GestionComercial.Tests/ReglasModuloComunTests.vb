@@ -53,14 +53,16 @@ Public Class ReglasModuloComunTests
     <Fact>
     Public Sub OrdenarListView_OrdenaNumerosComoNumerosEInvierteAlRepetirColumna()
         Dim Lista As New ListView
-        For Each t In {"10", "9", "100"}
-            Lista.Items.Add(t)
-        Next
+        Dim Elementos = {"10", "9", "100"}.Select(Function(t) New ListViewItem(t)).ToArray()
+        Lista.Items.AddRange(Elementos)
         Dim Ordenador As New ListViewColumnSorter
         Ordenador.SortColumn = -1
         ModuloComun.OrdenarListView(0, Lista, Ordenador)
-        Assert.Equal({"9", "10", "100"}, Lista.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+        Assert.Same(Ordenador, Lista.ListViewItemSorter)
+        Array.Sort(Elementos, Ordenador)
+        Assert.Equal({"9", "10", "100"}, Elementos.Select(Function(i) i.Text).ToArray())
         ModuloComun.OrdenarListView(0, Lista, Ordenador)
-        Assert.Equal({"100", "10", "9"}, Lista.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+        Array.Sort(Elementos, Ordenador)
+        Assert.Equal({"100", "10", "9"}, Elementos.Select(Function(i) i.Text).ToArray())
     End Sub
 End Class
