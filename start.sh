@@ -14,12 +14,17 @@ if ! (echo > /dev/tcp/127.0.0.1/1433) 2>/dev/null; then
   pids="$!"
   for _ in $(seq 1 50); do (echo > /dev/tcp/127.0.0.1/1433) 2>/dev/null && break; sleep 0.2; done
 fi
-trap 'kill ${pids:-} 2>/dev/null' EXIT
+# Mail servers (SMTP 25, POP3 110; mailbox pedidos/pedidos) and the web shop's MySQL (3306), Debian's servers.
+stubs/Correo/servidores-correo.sh start ~/.gestioncomercial/correo 25 110 >/dev/null 2>&1 || true
+stubs/MySQLTienda/servidor-mysql.sh start ~/.gestioncomercial/mysql 3306 >/dev/null 2>&1 || true
+trap 'kill ${pids:-} 2>/dev/null; stubs/Correo/servidores-correo.sh stop ~/.gestioncomercial/correo >/dev/null 2>&1; stubs/MySQLTienda/servidor-mysql.sh stop ~/.gestioncomercial/mysql >/dev/null 2>&1' EXIT
 # A new machine has no database yet: the installer (002) creates it through its host, as on a first install; the
 # program then builds its schema (ActuBD.sql) at its first start.
 if ! ls "$data" | grep -qi '^GestionComercial\.sqlite$'; then
   (cd 002_BDGestionComercial/src/bin/Debug/net48 && mono /usr/lib/mono/4.5/installutil.exe BDGestionComercial.dll >/dev/null)
 fi
+# The TPV's sales database (a SQL Server database too), with two sample tickets.
+stubs/TPV/cargar-tpv.sh 127.0.0.1 TPVStandar >/dev/null 2>&1 || true
 # The scale stand-in's serial port is a pseudo-terminal: this lets Mono's SerialPort open it (stubs/BasculaStandIn/puertoserie.c).
 puertoserie=$PWD/stubs/BasculaStandIn/bin/Debug/net10.0/libpuertoserie.so; [ -f "$puertoserie" ] && export LD_PRELOAD=$puertoserie
 cd "$(dirname "$exe")"

@@ -1071,7 +1071,7 @@ CREATE TABLE [dbo].[DetalleDocumentacionOrden] (
 	[NDocumento] [nvarchar](50) NULL,
 	[NombreDocumento] [nvarchar](255) NULL,
 	[Descripcion] [nvarchar](255) NULL,
-	[Documento] [nvarchar](255) NULL,
+	[Documento] [image] NULL,
 	[Extension] [nvarchar](255) NULL
 )
 GO
@@ -2105,7 +2105,8 @@ CREATE TABLE [dbo].[Inventarios] (
 	[Finalizado] [bit] NULL,
 	[FechaRegularizacion] [datetime] NULL,
 	[Fecha] [datetime] NULL,
-	[Nombre] [nvarchar](255) NULL
+	[Nombre] [nvarchar](255) NULL,
+	[Observaciones] [nvarchar](4000) NULL
 )
 GO
 CREATE TABLE [dbo].[InventariosMateriasPrimas] (
@@ -2494,6 +2495,7 @@ CREATE TABLE [dbo].[Ordenes] (
 	[Descripcion] [nvarchar](4000) NULL,
 	[Fecha] [datetime] NULL,
 	[Archivado] [bit] NULL,
+	[Archivada] [bit] NULL,
 	[NCliente] [nvarchar](50) NULL,
 	[Observaciones] [nvarchar](4000) NULL,
 	[ConsumoMateriaPrima] [nvarchar](255) NULL
@@ -4533,7 +4535,7 @@ INSERT INTO [MenuPDA] ([ID], [Texto], [Orden], [Formulario], [IDImagen]) VALUES 
 GO
 INSERT INTO [PermisosMenuPDA] ([IDMenu], [Permiso]) VALUES (2, 31)
 GO
-INSERT INTO [DatosEmpresa] ([Nombre], [Cif], [Direccion], [CPostal], [Poblacion], [Provincia], [Pais], [NPais], [NProvincia], [Telefono], [Texto], [PieFactura], [NombreComercialCliente]) VALUES (N'EMPRESA DEMO', N'B00000000', N'CALLE MAYOR 1', N'28001', N'MADRID', N'MADRID', N'ESPAÑA', N'001', N'28', N'910000000', N'', N'', 0)
+INSERT INTO [DatosEmpresa] ([Nombre], [Cif], [Direccion], [CPostal], [Poblacion], [Provincia], [Pais], [NPais], [NProvincia], [NPoblacion], [Telefono], [Texto], [PieFactura], [NombreComercialCliente]) VALUES (N'EMPRESA DEMO', N'B00000000', N'CALLE MAYOR 1', N'28001', N'MADRID', N'MADRID', N'ESPAÑA', N'001', N'28', N'28', N'910000000', N'', N'', 0)
 GO
 INSERT INTO [ConfiguracionGeneral] ([DecimalesCompras], [DecimalesVentas], [ImpedirActualizacionBD], [TipoLecturaCodigoBarras], [AlbaranesCosteMedio]) VALUES (2, 2, 0, 0, 1)
 GO

@@ -62,6 +62,9 @@ Public Class frmPrincipal
             CargarEstadoControlesForm(f, "")
             ' Control state is loaded before Show and saved right after it, so the saved state
             ' includes anything the form changes while loading.
+            ' The news panel (Dock Fill) is hidden before the first child shows, as MdiChildActivate does after it:
+            ' otherwise the child is laid out in an empty MDI area and, under Mono, its Dock Fill parts stay unmapped.
+            PanelDerecha.Visible = False
             f.Show()
             GuardarEstadoControlesForm(f, "")
         End If

@@ -164,7 +164,7 @@ Partial Public Class clsFacturaSalida
                                                    "", _
                                                    "", _
                                                    lrDetalleFactura.NombreTipoIva, _
-                                                   NIVA, _
+                                                   Replace(NIVA, ",", "."), _
                                                    Replace(lrDetalleFactura.Importe, ",", "."), _
                                                    Replace(PorcentajeIva, ",", "."), _
                                                    "", _

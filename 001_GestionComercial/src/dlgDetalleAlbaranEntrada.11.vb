@@ -260,7 +260,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
             dgConceptos.Rows(Fila).Cells(cCantidadMedida.Name).Value = DatosArticulo.CantidadMedidaCompraDefecto
         End If
         'Asignar precio coste unidad de compra: NMedidaCompraDefecto y CantidadMedidaCompraDefecto
-        dgConceptos.Rows(Fila).Cells(cPrecio.Name).Value = (DatosArticulo.PrecioCoste * TextoNumerico(dgConceptos.Rows(Fila).Cells(cCantidadMedida.Name).Value, "1", -1, False)).ToString(Aplicacion.Decimales.DecimCompra)
+        dgConceptos.Rows(Fila).Cells(cPrecio.Name).Value = (DatosArticulo.PrecioCoste * CDec(TextoNumerico(dgConceptos.Rows(Fila).Cells(cCantidadMedida.Name).Value, "1", -1, False))).ToString(Aplicacion.Decimales.DecimCompra)
 
         ' A numeric discount already in the row is kept. Otherwise the column Tag is used, or 0.
         If (Not IsNumeric(ExtraeCampo(dgConceptos.Rows(Fila).Cells(cDto.Name).Value, "", "dd/MM/yy"))) Then

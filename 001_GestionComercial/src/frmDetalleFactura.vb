@@ -27,7 +27,9 @@ Partial Public Class frmDetalleFactura
     ''' cell currently in edit, not a fixed column.
     ''' </summary>
     Private TextodgVencimientos As DataGridViewTextBoxEditingControl
-    Private BloqueoCalculos As Boolean
+    ' True until the form has loaded (as in dlgPedido): InitializeComponent checks chIvaXLinea, whose handler
+    ' recalculates, before there is an invoice to recalculate.
+    Private BloqueoCalculos As Boolean = True
     Private Editando As Boolean
     ''' <summary>
     ''' This field is Nothing until the form assigns it. Members of Factura cannot be read before
@@ -38,9 +40,9 @@ Partial Public Class frmDetalleFactura
     Private SerieProforma As String
     Private verB As Boolean
     ''' <summary>
-    ''' This is a public typed table from dsAplicacion. It stays Nothing until a caller or the form
-    ''' assigns it.
+    ''' The delivery notes to invoice (a public typed table from dsAplicacion): empty for a new invoice, as
+    ''' dlgPedido.dtPresupuestos and frmDetalleAlbaran.dtPedidos; a caller fills it.
     ''' </summary>
-    Public dtAlbaranes As dsAplicacion.AlbaranesDataTable
+    Public dtAlbaranes As New dsAplicacion.AlbaranesDataTable
 
 End Class

@@ -108,9 +108,10 @@ Partial Public Class frmFacturas
       btnLiquidadas.Visible = False
       chRepresentante.Visible = False
       chSubagente.Visible = False
-      ' The columns stay in the grid, so lookups by column index elsewhere keep working.
-      dgFacturas.Columns(cRepresentante.Index).Width = 0
-      dgFacturas.Columns(cComisionesLiquidadas.Index).Width = 0
+      ' The columns stay in the grid, so lookups by column index elsewhere keep working. Their narrowest width
+      ' (a width under MinimumWidth is refused under Mono, where .NET takes the minimum).
+      dgFacturas.Columns(cRepresentante.Index).Width = dgFacturas.Columns(cRepresentante.Index).MinimumWidth
+      dgFacturas.Columns(cComisionesLiquidadas.Index).Width = dgFacturas.Columns(cComisionesLiquidadas.Index).MinimumWidth
     End If
 
     If Not moduloEDI Then

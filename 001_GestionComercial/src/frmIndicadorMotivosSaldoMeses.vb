@@ -240,7 +240,7 @@ Public Class frmIndicadorMotivosSaldoMeses
         End If
 
         ChartActual.TabIndex = 0
-        ChartActual.Titles.Add(Condiciones)
+        ChartActual.Titles.Add(New DataVisualization.Charting.Title(Condiciones))
         ChartActual.Text = "Chart1"
         ChartActual.Dock = DockStyle.Fill
         ChartActual.BringToFront()

@@ -29,5 +29,5 @@ CREATE USER 'tienda'@'localhost' IDENTIFIED BY 'tienda';
 GRANT ALL ON tienda.* TO 'tienda'@'127.0.0.1';
 GRANT ALL ON tienda.* TO 'tienda'@'localhost';
 SQL
-  mariadb --no-defaults --socket="$dir/mysql.sock" -uroot tienda < "$aqui/tienda.sql" || exit 1
+  mariadb --no-defaults --default-character-set=utf8mb4 --socket="$dir/mysql.sock" -uroot tienda < "$aqui/tienda.sql" || exit 1
 fi

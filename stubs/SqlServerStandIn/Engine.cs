@@ -57,6 +57,10 @@ class Server
         c.CreateFunction("LOWER", (object v) => v == null ? null : Values.Text(v).ToLowerInvariant(), true);
         c.CreateFunction("SPACE", (long n) => new string(' ', (int)Math.Max(0, n)), true);
         c.CreateFunction("REPLICATE", (object v, long n) => v == null ? null : string.Concat(Enumerable.Repeat(Values.Text(v), (int)Math.Max(0, n))), true);
+        // LIKE as SQL Server's: case-insensitive for every letter (ñ, á), [abc] / [a-z] / [^a] classes, ESCAPE
+        c.CreateFunction("like", (object p, object v) => p == null || v == null ? (bool?)null : Values.Like(Values.Text(p), Values.Text(v), null), true);
+        c.CreateFunction("like", (object p, object v, object e) => p == null || v == null ? (bool?)null : Values.Like(Values.Text(p), Values.Text(v), Values.Text(e)), true);
+        c.CreateFunction("T_AI", (object v) => v == null ? null : Values.NoAccents(Values.Text(v)), true);
         c.CreateFunction("CHARINDEX", (object f, object v) => f == null || v == null ? (int?)null : Values.Text(v).IndexOf(Values.Text(f), StringComparison.OrdinalIgnoreCase) + 1, true);
         c.CreateFunction("CHARINDEX", (object f, object v, long st) => f == null || v == null ? (int?)null : Values.Text(v).IndexOf(Values.Text(f), (int)Math.Clamp(st - 1, 0, Values.Text(v).Length), StringComparison.OrdinalIgnoreCase) + 1, true);
         c.CreateFunction("FLOOR", (object v) => v == null ? null : v is long ? v : (object)Math.Floor(Convert.ToDouble(v, inv)), true);
@@ -77,7 +81,9 @@ class Server
         {
             var x = Values.ToDate(d); if (x == null) return null;
             var es = CultureInfo.GetCultureInfo("es-ES");
-            return p is "month" or "mm" or "m" ? es.DateTimeFormat.GetMonthName(x.Value.Month) : p is "weekday" or "dw" ? es.DateTimeFormat.GetDayName(x.Value.DayOfWeek) : DatePart(p, x)?.ToString(inv);
+            // a Spanish login's names, as SQL Server's syslanguages writes them: Diciembre, Lunes
+            string n = p is "month" or "mm" or "m" ? es.DateTimeFormat.GetMonthName(x.Value.Month) : p is "weekday" or "dw" ? es.DateTimeFormat.GetDayName(x.Value.DayOfWeek) : null;
+            return n != null ? char.ToUpper(n[0], es) + n[1..] : DatePart(p, x)?.ToString(inv);
         }, true);
         c.CreateFunction("DATEADD", (string p, object n, object d) =>
         {
@@ -122,7 +128,7 @@ class Server
         {
             "year" or "yy" or "yyyy" => x.Year, "quarter" or "qq" or "q" => (x.Month - 1) / 3 + 1, "month" or "mm" or "m" => x.Month,
             "dayofyear" or "dy" or "y" => x.DayOfYear, "week" or "wk" or "ww" => CultureInfo.InvariantCulture.Calendar.GetWeekOfYear(x, CalendarWeekRule.FirstDay, DayOfWeek.Sunday),
-            "weekday" or "dw" => (int)x.DayOfWeek + 1, "hour" or "hh" => x.Hour, "minute" or "mi" or "n" => x.Minute, "second" or "ss" or "s" => x.Second,
+            "weekday" or "dw" => ((int)x.DayOfWeek + 6) % 7 + 1, /* a Spanish login's DATEFIRST 1: Monday is 1 */ "hour" or "hh" => x.Hour, "minute" or "mi" or "n" => x.Minute, "second" or "ss" or "s" => x.Second,
             _ => x.Day
         };
     }
@@ -146,6 +152,38 @@ static class Values
         var t = Translator.DateText(s);
         return t != null ? DateTime.ParseExact(t, "yyyy-MM-dd HH:mm:ss", Inv) : null;
     }
+    static readonly System.Collections.Concurrent.ConcurrentDictionary<string, System.Text.RegularExpressions.Regex> LikeCache = new();
+    /// <summary>value LIKE pattern [ESCAPE esc] with T-SQL's wildcards: % _ [set] [^set].</summary>
+    public static bool Like(string pattern, string value, string esc)
+    {
+        var re = LikeCache.GetOrAdd(pattern + "\0" + esc, _ =>
+        {
+            var sb = new System.Text.StringBuilder("^");
+            for (int i = 0; i < pattern.Length; i++)
+            {
+                char ch = pattern[i];
+                if (!string.IsNullOrEmpty(esc) && ch == esc[0] && i + 1 < pattern.Length) { sb.Append(System.Text.RegularExpressions.Regex.Escape(pattern[++i].ToString())); continue; }
+                int close = ch == '[' ? pattern.IndexOf(']', i + 1) : -1;
+                if (ch == '%') sb.Append(".*");
+                else if (ch == '_') sb.Append('.');
+                else if (close > i + 1)
+                {
+                    string set = pattern.Substring(i + 1, close - i - 1);
+                    bool neg = set.StartsWith('^') && set.Length > 1;
+                    if (neg) set = set[1..];
+                    sb.Append('[').Append(neg ? "^" : "").Append(set.Replace("\\", "\\\\").Replace("[", "\\[").Replace("^", "\\^")).Append(']');
+                    i = close;
+                }
+                else sb.Append(System.Text.RegularExpressions.Regex.Escape(ch.ToString()));
+            }
+            return new System.Text.RegularExpressions.Regex(sb.Append('$').ToString(),
+                System.Text.RegularExpressions.RegexOptions.IgnoreCase | System.Text.RegularExpressions.RegexOptions.CultureInvariant | System.Text.RegularExpressions.RegexOptions.Singleline);
+        });
+        return re.IsMatch(value);
+    }
+    /// <summary>The text without accents, as an accent-insensitive (_AI) collation compares it.</summary>
+    public static string NoAccents(string s) =>
+        new string(s.Normalize(System.Text.NormalizationForm.FormD).Where(ch => CharUnicodeInfo.GetUnicodeCategory(ch) != UnicodeCategory.NonSpacingMark).ToArray()).Normalize(System.Text.NormalizationForm.FormC);
     public static string DateStr(DateTime d) => d.ToString("yyyy-MM-dd HH:mm:ss", Inv);
 
     /// <summary>CAST / CONVERT(type, value[, style]).</summary>
@@ -158,6 +196,7 @@ static class Values
         {
             case "datetime":
                 {
+                    if (v is string b && b.Trim() == "") return "1900-01-01 00:00:00"; // a blank text is day 0
                     DateTime? d = v is string s && (style == 101 || style == 1) && DateTime.TryParseExact(s.Trim(), new[] { "MM/dd/yyyy", "MM/dd/yy", "M/d/yyyy" }, Inv, DateTimeStyles.None, out var us) ? us : ToDate(v);
                     if (d == null) throw new SqliteException("Conversion failed when converting date and/or time from character string.", 1);
                     return DateStr(type.StartsWith("date") && !type.StartsWith("datetime") ? d.Value.Date : d.Value);
@@ -181,6 +220,7 @@ static class Values
                 {
                     if (v is long) return v;
                     if (v is double dd) return (long)Math.Truncate(dd);
+                    if (v is string e && e.Trim() == "") return 0L; // SQL Server reads a blank text as 0
                     if (long.TryParse(Text(v).Trim(), NumberStyles.Integer, Inv, out var l)) return l;
                     if (double.TryParse(Text(v).Trim(), NumberStyles.Float, Inv, out var d2) && !(v is string)) return (long)d2;
                     throw new SqliteException($"Conversion failed when converting the varchar value '{Text(v)}' to data type int.", 1);
@@ -188,10 +228,16 @@ static class Values
             case "bit": return v is string bs ? (bs.Equals("true", StringComparison.OrdinalIgnoreCase) || bs == "1" ? 1L : 0L) : System.Convert.ToDouble(v, Inv) != 0 ? 1L : 0L;
             case "decimal":
                 {
-                    double d = v is string ds ? double.Parse(ds.Trim(), NumberStyles.Float, Inv) : System.Convert.ToDouble(v, Inv);
+                    double d = 0;
+                    if (v is string ds && !double.TryParse(ds.Trim(), NumberStyles.Float, Inv, out d))
+                        throw new SqliteException("Error converting data type varchar to numeric.", 1);
+                    if (v is not string) d = System.Convert.ToDouble(v, Inv);
                     return Math.Round(d, t.Scale, MidpointRounding.AwayFromZero);
                 }
-            case "float": case "real": return v is string fs ? double.Parse(fs.Trim(), NumberStyles.Float, Inv) : System.Convert.ToDouble(v, Inv);
+            case "float": case "real":
+                if (v is not string fs) return System.Convert.ToDouble(v, Inv);
+                if (fs.Trim() == "") return 0.0;
+                return double.TryParse(fs.Trim(), NumberStyles.Float, Inv, out var f) ? f : throw new SqliteException("Error converting data type varchar to float.", 1);
         }
         return v;
     }
@@ -518,6 +564,9 @@ class Session : ISchema
                     var t = Lexer.Lex("DELETE FROM"); t.AddRange(s.GetRange(2, s.Count - 2));
                     Execute(Translator.Rewrite(t, this), 0xC4, false); return;
                 }
+            // the SQLite files keep no transaction log of their own: emptying it and shrinking leave them as they are
+            case "BACKUP" when k2 == "LOG": Done(0, 0, 0); return;
+            case "DBCC" when k2 is "SHRINKDATABASE" or "SHRINKFILE": Done(0, 0, 0); return;
             case "BACKUP": Backup(s, true); Done(0, 0, 0); return;
             case "RESTORE": Backup(s, false); Done(0, 0, 0); return;
         }

@@ -364,12 +364,13 @@ static class Translator
                     }
             }
         }
+        Collate(t);
         // INSERT t VALUES -> INSERT INTO t; DELETE t WHERE -> DELETE FROM t
         if (t.Count > 1 && t[0].Is("INSERT") && !t[1].Is("INTO")) t.Insert(1, new Tok(TK.Word, "INTO"));
         if (t.Count > 1 && t[0].Is("DELETE") && !t[1].Is("FROM")) t.Insert(1, new Tok(TK.Word, "FROM"));
         Pivot(t);
         NestedJoins(t);
-        JoinedDml(t);
+        JoinedDml(t, db);
         OrderByNames(t);
         Top(t);
         Concat(t, db);
@@ -429,7 +430,8 @@ static class Translator
                 {
                     bool cross = t[i].Is("CROSS") || t[i].IsSym(",");
                     if (t[i].IsSym(",")) i++; else while (i < end && IsJoinWord(t[i])) i++;
-                    i = Source(i, true);
+                    // a CROSS JOIN or comma takes one table and no ON; the joins after it stay in the outer chain
+                    i = cross ? Skip(i, x => IsJoinWord(x) || x.Is("ON") || x.IsSym(",")) : Source(i, true);
                     joined = true;
                     if (!cross && i < end && t[i].Is("ON")) i = Skip(i + 1, x => IsJoinWord(x) || x.Is("ON") || x.IsSym(","));
                 }
@@ -446,7 +448,7 @@ static class Translator
     }
 
     /// <summary>DELETE t FROM t JOIN .. and UPDATE t SET .. FROM t JOIN .. in SQLite's terms.</summary>
-    static void JoinedDml(List<Tok> t)
+    static void JoinedDml(List<Tok> t, ISchema db)
     {
         if (t.Count > 4 && t[0].Is("DELETE") && t[1].Is("FROM") && t[2].IsName && t[3].Is("FROM"))
         {
@@ -485,7 +487,32 @@ static class Translator
             if (k < end && t[k].Is("AS")) k++;
             if (k < end && t[k].IsName && !IsClauseWord(t[k])) { alias = t[k].T; k++; }
             bool isTarget = first.Equals(target, StringComparison.OrdinalIgnoreCase) || (alias != null && alias.Equals(target, StringComparison.OrdinalIgnoreCase));
-            if (!isTarget) return;
+            // SQLite's UPDATE .. FROM joins the target to the FROM list, which can't name it: only "FROM target
+            // [INNER] JOIN x ON c" goes over as "FROM x WHERE c"; any other join (LEFT, several, target not
+            // first) keeps the whole FROM, with the target as a second copy matched on rowid.
+            int j0 = k; while (j0 < end && (t[j0].Is("INNER") || t[j0].Is("JOIN"))) j0++;
+            int onAt = TopLevel(t, j0, x => x.Is("ON"));
+            bool simple = isTarget && (k == end || (j0 > k && t[j0 - 1].Is("JOIN") && onAt >= 0 && onAt < end
+                && TopLevel(t, j0, x => IsJoinWord(x) || x.IsSym(",")) is int nj && (nj < 0 || nj >= end)
+                && TopLevel(t, onAt + 1, x => x.Is("ON")) is int on2 && (on2 < 0 || on2 >= end)));
+            if (!simple)
+            {
+                var (table, name) = FindSource(t, fromAt + 1, end, target);
+                if (table == null) return;
+                var cols = new HashSet<string>(db.ColumnNames(table), StringComparer.OrdinalIgnoreCase);
+                var u = new List<Tok> { new Tok(TK.Word, "UPDATE"), new Tok(TK.QName, table), new Tok(TK.Word, "AS"), new Tok(TK.QName, "__upd") };
+                u.AddRange(QualifyBare(t.GetRange(2, fromAt - 2), cols, name, true));
+                u.AddRange(t.GetRange(fromAt, end - fromAt));
+                u.AddRange(Lexer.Lex(" WHERE \"__upd\".rowid = " + Q(name) + ".rowid"));
+                if (where >= 0)
+                {
+                    u.Add(new Tok(TK.Word, "AND")); u.Add(new Tok(TK.Sym, "("));
+                    u.AddRange(QualifyBare(t.GetRange(where + 1, t.Count - where - 1), cols, name, false));
+                    u.Add(new Tok(TK.Sym, ")"));
+                }
+                t.Clear(); t.AddRange(u);
+                return;
+            }
             var head = new List<Tok> { new Tok(TK.Word, "UPDATE"), new Tok(TK.QName, first) };
             if (alias != null) { head.Add(new Tok(TK.Word, "AS")); head.Add(new Tok(TK.QName, alias)); }
             var set = t.GetRange(2, fromAt - 2);
@@ -518,6 +545,70 @@ static class Translator
             }
             t.Clear(); t.AddRange(n);
         }
+    }
+
+    /// <summary>x COLLATE name: SQLite knows no SQL Server collation and the text columns already compare
+    /// case-insensitively, so the clause goes; an accent-insensitive one (_AI) before LIKE compares both
+    /// sides without accents (T_AI).</summary>
+    static void Collate(List<Tok> t)
+    {
+        for (int i = 1; i + 1 < t.Count; i++)
+        {
+            if (!t[i].Is("COLLATE") || !t[i + 1].IsName) continue;
+            bool ai = t[i + 1].T.Contains("_AI", StringComparison.OrdinalIgnoreCase);
+            var (lb, le) = LeftOperand(t, i);
+            t.RemoveRange(i, 2);
+            int like = i < t.Count && t[i].Is("LIKE") ? i : i + 1 < t.Count && t[i].Is("NOT") && t[i + 1].Is("LIKE") ? i + 1 : -1;
+            if (!ai || like < 0 || lb < 0) { i--; continue; }
+            var (rb, re) = RightOperand(t, like);
+            if (rb < 0) continue;
+            if (rb == re && t[rb].K == TK.Str) t[rb].T = Values.NoAccents(t[rb].T);
+            else { t.Insert(re + 1, new Tok(TK.Sym, ")", false)); t.Insert(rb, new Tok(TK.Sym, "(", false)); t.Insert(rb, new Tok(TK.Word, "T_AI", t[rb].Sp)); }
+            t.Insert(le + 1, new Tok(TK.Sym, ")", false)); t.Insert(lb, new Tok(TK.Sym, "(", false)); t.Insert(lb, new Tok(TK.Word, "T_AI", t[lb].Sp));
+            i = like + 3;
+        }
+    }
+
+    /// <summary>The table source of a FROM list (from..end) that the statement calls name (its table or
+    /// alias): its table and the name it goes by there; sub-selects are not searched.</summary>
+    static (string table, string name) FindSource(List<Tok> t, int from, int end, string name)
+    {
+        for (int i = from; i < end; i++)
+        {
+            if (t[i].IsSym("(") && i + 1 < end && t[i + 1].Is("SELECT")) { i = Match(t, i); continue; }
+            bool starts = i == from || t[i - 1].Is("JOIN") || t[i - 1].IsSym(",") || t[i - 1].IsSym("(");
+            if (!starts || !t[i].IsName || (i + 1 < end && t[i + 1].IsSym("."))) continue;
+            int k = i + 1;
+            if (k < end && t[k].Is("AS")) k++;
+            string alias = k < end && t[k].IsName && !IsClauseWord(t[k]) ? t[k].T : null;
+            if (t[i].T.Equals(name, StringComparison.OrdinalIgnoreCase) || (alias?.Equals(name, StringComparison.OrdinalIgnoreCase) ?? false))
+                return (t[i].T, alias ?? t[i].T);
+        }
+        return (null, null);
+    }
+
+    /// <summary>Column names of the UPDATE's target written bare (outside sub-selects) get the name of its
+    /// copy in the FROM list, so they don't clash with the target itself; SET's own columns stay bare.</summary>
+    static List<Tok> QualifyBare(List<Tok> part, HashSet<string> cols, string name, bool isSet)
+    {
+        var r = new List<Tok>();
+        int depth = 0;
+        for (int i = 0; i < part.Count; i++)
+        {
+            var x = part[i];
+            if (x.IsSym("(") && i + 1 < part.Count && part[i + 1].Is("SELECT"))
+            { int e = Match(part, i); r.AddRange(part.GetRange(i, e - i + 1)); i = e; continue; }
+            if (x.IsSym("(")) depth++; else if (x.IsSym(")")) depth--;
+            bool bare = x.IsName && cols.Contains(x.T) && !(i > 0 && part[i - 1].IsSym(".")) && !(i + 1 < part.Count && (part[i + 1].IsSym(".") || part[i + 1].IsSym("(")));
+            bool setColumn = isSet && depth == 0 && i > 0 && (part[i - 1].Is("SET") || part[i - 1].IsSym(",")) && i + 1 < part.Count && part[i + 1].IsSym("=");
+            if (bare && !setColumn)
+            {
+                r.Add(new Tok(TK.QName, name, x.Sp)); r.Add(new Tok(TK.Sym, ".", false)); r.Add(new Tok(x.K, x.T, false));
+                continue;
+            }
+            r.Add(x);
+        }
+        return r;
     }
 
     /// <summary>FROM (sub) p PIVOT (AGG(col) FOR c IN ([v1], ..)) AS x becomes a grouped sub-select with
@@ -565,7 +656,16 @@ static class Translator
         if (ob < 0 || ob + 1 >= t.Count || !t[ob + 1].Is("BY")) return;
         int from = TopLevel(t, 0, x => x.Is("FROM"));
         if (from < 0) return;
-        var items = SplitTop(t, 1, from);
+        // the select list starts after DISTINCT and TOP n / TOP (n) [PERCENT] [WITH TIES]
+        int first = 1;
+        if (t[first].Is("DISTINCT") || t[first].Is("ALL")) first++;
+        if (t[first].Is("TOP"))
+        {
+            first = t[first + 1].IsSym("(") ? Match(t, first + 1) + 1 : first + 2;
+            if (first < from && t[first].Is("PERCENT")) first++;
+            if (first + 1 < from && t[first].Is("WITH") && t[first + 1].Is("TIES")) first += 2;
+        }
+        var items = SplitTop(t, first, from);
         for (int i = ob + 2; i < t.Count; i++)
         {
             if (!(t[i].IsName && (t[i - 1].IsSym(",") || t[i - 1].Is("BY")) && (i + 1 == t.Count || t[i + 1].IsSym(",") || t[i + 1].Is("ASC") || t[i + 1].Is("DESC")))) continue;

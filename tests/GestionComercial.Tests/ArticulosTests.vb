@@ -1,0 +1,84 @@
+Imports GestionComercial
+
+' Job 6, articles and tariffs: the code generation of a new article (reference from the configured levels,
+' automatic EAN-13) and the price an article takes for a customer (own price, tariff, default tariff, tariff group).
+Public Class ArticulosTests
+
+    Private Shared Sub Configurar(ByVal TipoNumeracion As Integer)
+        ModuloComun.EjecutaSQL("DELETE FROM ConfiguracionCodigosArticulos")
+        ModuloComun.EjecutaSQL("INSERT INTO ConfiguracionCodigosArticulos (ReferenciaAuto,Cod1Referencia,Cod2Referencia,Cod3Referencia,LongitudNArticuloReferencia,TipoNumeracionArticulo,UsarSeparadorReferencia,TextoSeparadorReferencia,EANAuto,PrefijoEAN,CodigoInicialEAN,AprovecharHuecosEAN) " &
+                               "VALUES (1,'Familia','Nº Artículo','Marca',4," & TipoNumeracion & ",1,'.',1,'84370','0000100',0)")
+    End Sub
+
+    <Fact>
+    Public Sub LaReferenciaAutomaticaSigueLosNivelesConfigurados()
+        BaseDatosPruebas.Preparar()
+        ModuloComun.EjecutaSQL("DELETE FROM Articulos WHERE Referencia LIKE 'CAM.%'")
+        Configurar(0)
+        ' Numbering by article number: the number padded to the configured length.
+        Assert.Equal("CAM.0042.ZAR", clsDatosArticulo.GenerarReferenciaArticuloAutomatica("42", "", "CAM", "", "ZAR", "", ""))
+        ' Numbering relative to the references already given with the same levels.
+        Configurar(1)
+        Assert.Equal("CAM.0001.ZAR", clsDatosArticulo.GenerarReferenciaArticuloAutomatica("42", "", "CAM", "", "ZAR", "", ""))
+        ModuloComun.EjecutaSQL("INSERT INTO Articulos (NArticulo,Nombre,Referencia) VALUES (901,'CAMISA','CAM.0007.ZAR')")
+        Assert.Equal("CAM.0008.ZAR", clsDatosArticulo.GenerarReferenciaArticuloAutomatica("42", "", "CAM", "", "ZAR", "", ""))
+        ' Without the automatic reference switched on there is none.
+        ModuloComun.EjecutaSQL("UPDATE ConfiguracionCodigosArticulos SET ReferenciaAuto=0")
+        Assert.Equal("", clsDatosArticulo.GenerarReferenciaArticuloAutomatica("42", "", "CAM", "", "ZAR", "", ""))
+        ModuloComun.EjecutaSQL("DELETE FROM Articulos WHERE NArticulo=901")
+        ModuloComun.EjecutaSQL("DELETE FROM ConfiguracionCodigosArticulos")
+    End Sub
+
+    <Fact>
+    Public Sub ElCodigoEANAutomaticoSigueAlUltimoDelPrefijo()
+        BaseDatosPruebas.Preparar()
+        Configurar(0)
+        ModuloComun.EjecutaSQL("DELETE FROM StockArticulos WHERE CodBarras LIKE '84370%'")
+        Dim Inicial As String = ""
+        Dim Primero = clsDatosArticulo.GenerarCodigoEANAutomatico(Inicial)
+        Assert.Equal("0000100", Inicial)
+        Assert.Equal("843700000100" & ModuloComun.CalculaDigitoEAN13("843700000100"), Primero)
+        ModuloComun.EjecutaSQL("INSERT INTO StockArticulos (NArticulo,Talla,Color,CodBarras) VALUES ('901','NINGUNA','NINGUNO','" & Primero & "')")
+        Dim Segundo = clsDatosArticulo.GenerarCodigoEANAutomatico(Inicial)
+        Assert.Equal("843700000101" & ModuloComun.CalculaDigitoEAN13("843700000101"), Segundo)
+        ModuloComun.EjecutaSQL("DELETE FROM StockArticulos WHERE NArticulo='901'")
+        ModuloComun.EjecutaSQL("DELETE FROM ConfiguracionCodigosArticulos")
+    End Sub
+
+    <Fact>
+    Public Sub ElPrecioDeUnClienteVieneDeSuPrecioDeSuTarifaODeLaTarifaPorDefecto()
+        BaseDatosPruebas.Preparar()
+        ' The application settings, as frmSplash loads them at the start.
+        ModuloComun.Aplicacion = New clsAplicacion
+        ' The tariff the first start leaves (1, TARIFA GENERAL, by default) and a wholesale one.
+        ModuloComun.EjecutaSQL("DELETE FROM Articulos WHERE NArticulo=907")
+        ModuloComun.EjecutaSQL("DELETE FROM TarifasArticulos WHERE NArticulo='907'")
+        ModuloComun.EjecutaSQL("DELETE FROM Tarifas WHERE NTarifa IN (922,923)")
+        ModuloComun.EjecutaSQL("DELETE FROM DetalleGruposTarifas WHERE NGrupo='907'")
+        ModuloComun.EjecutaSQL("INSERT INTO Articulos (NArticulo,Nombre,PreciosUnicos) VALUES (907,'PANTALON',1)")
+        ModuloComun.EjecutaSQL("INSERT INTO Tarifas (NTarifa,Referencia,Nombre,Defecto) VALUES (922,'MAY','MAYORISTAS',0)")
+        ModuloComun.EjecutaSQL("INSERT INTO TarifasArticulos (NTarifa,NArticulo,Precio,PrecioOferta,OfertaActiva) VALUES ('1','907',30,0,0)")
+        ModuloComun.EjecutaSQL("INSERT INTO TarifasArticulos (NTarifa,NArticulo,Precio,PrecioOferta,OfertaActiva) VALUES ('922','907',21.5,19,1)")
+        ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE NCliente IN ('000201','000202','000203')")
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente,Nombre,NTarifa) VALUES ('000201','SIN TARIFA',NULL)")
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente,Nombre,NTarifa) VALUES ('000202','MAYORISTA',922)")
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente,Nombre,NTarifa) VALUES ('000203','PRECIO PROPIO',922)")
+        ModuloComun.EjecutaSQL("DELETE FROM PreciosClientes WHERE NCliente='000203'")
+        ModuloComun.EjecutaSQL("INSERT INTO PreciosClientes (NCliente,NArticulo,Precio) VALUES ('000203','907',18)")
+
+        Assert.Equal(30D, clsDatosArticulo.PrecioCombinacionCliente("000201", "907", "", "").Precio)
+        Dim Mayorista = clsDatosArticulo.PrecioCombinacionCliente("000202", "907", "", "")
+        Assert.Equal(21.5D, Mayorista.Precio)
+        Assert.Equal(19D, Mayorista.PrecioOferta)
+        Assert.True(Mayorista.OfertaActiva)
+        Assert.Equal(18D, clsDatosArticulo.PrecioCombinacionCliente("000203", "907", "", "").Precio)
+        ' A tariff given explicitly, and one that doesn't list the article (price 0).
+        Assert.Equal(30D, clsDatosArticulo.PrecioCombinacionTarifa(1, "907", "", "").Precio)
+        Assert.Equal(0D, clsDatosArticulo.PrecioCombinacionTarifa(923, "907", "", "").Precio)
+        ' A group of tariffs: the first tariff of the group (by Indice) that lists the article.
+        ModuloComun.EjecutaSQL("INSERT INTO DetalleGruposTarifas (NTarifa,NGrupo,Indice) VALUES ('923','907',0)")
+        ModuloComun.EjecutaSQL("INSERT INTO DetalleGruposTarifas (NTarifa,NGrupo,Indice) VALUES ('922','907',1)")
+        ModuloComun.EjecutaSQL("INSERT INTO DetalleGruposTarifas (NTarifa,NGrupo,Indice) VALUES ('1','907',2)")
+        Assert.Equal(21.5D, clsDatosArticulo.PrecioCombinacionGrupoTarifas(907, "907", "", "").Precio)
+    End Sub
+End Class

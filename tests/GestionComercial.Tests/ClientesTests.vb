@@ -1,0 +1,100 @@
+Imports System.Windows.Forms
+Imports GestionComercial
+
+' Job 4, customers: frmClientes as the menu opens it (new, save with contacts and a bank account, find, modify),
+' and the rules its save and delete rest on.
+Public Class ClientesTests
+
+    Private Shared Function NuevoCliente(ByVal f As frmClientes, ByVal Nombre As String, ByVal NIF As String) As String
+        Llamar(f, "Nuevo")
+        Dim Codigo = Miembro(Of TextBox)(f, "txtCodigo").Text
+        Escribir(f, "txtNombre", Nombre)
+        Escribir(f, "txtNIF", NIF)
+        Escribir(f, "txtDireccion", "CALLE MAYOR 1")
+        ' Country, province and town are chosen so that the save asks nothing.
+        Elegir(f, "cbPais", "ESPAÑA")
+        Elegir(f, "cbProvincia", "MADRID")
+        Elegir(f, "cbPoblacion", "MADRID")
+        Return Codigo
+    End Function
+
+    <Fact>
+    Public Sub UnClienteNuevoSeGuardaConContactosYCuentaSeBuscaYSeModifica()
+        BaseDatosPruebas.Preparar()
+        ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE Nombre IN ('TEJIDOS DEL NORTE SL','MODAS LUCIA') OR NIF IN ('B95000006','12345678Z')")
+        ' The program numbers customers from the highest code, so codes that are not numbers (other tests' rows) go.
+        QuitarCodigosNoNumericos("Clientes", "NCliente")
+        ' The next code follows the highest one (000001 on an empty table).
+        Dim Siguiente = CInt(ModuloComun.ExtraeCampo(Valor("SELECT MAX(NCliente) FROM Clientes"), "0")) + 1
+        Using f = Abrir(New frmClientes)
+            Dim Codigo = NuevoCliente(f, "TEJIDOS DEL NORTE SL", "B95000006")
+            Assert.Equal(Format(Siguiente, "000000"), Codigo)
+            ' A contact and a bank account as their dialogs leave them in the lists.
+            Dim Contacto = Miembro(Of ListView)(f, "ListaContactos").Items.Add("1")
+            For Each s In {"ANA PEREZ", "COMPRAS", "910000001", "", "ana@tejidos.es"}
+                Contacto.SubItems.Add(s)
+            Next
+            Dim Cuenta = Miembro(Of ListView)(f, "TablaCuentas").Items.Add("1")
+            Cuenta.SubItems.Add("PRINCIPAL")
+            Cuenta.SubItems.Add(ModuloComun.CalculoIBAN("2100", "0418", "45", "0200051332"))
+            Cuenta.SubItems.Add("2100 0418 45 0200051332")
+            Llamar(f, "Guardar")
+            Assert.True(Miembro(Of Boolean)(f, "ok"))
+
+            Assert.Equal("TEJIDOS DEL NORTE SL", Valor("SELECT Nombre FROM Clientes WHERE NCliente='" & Codigo & "'"))
+            Assert.Equal("B95000006", Valor("SELECT NIF FROM Clientes WHERE NCliente='" & Codigo & "'"))
+            Assert.Equal("28", CStr(Valor("SELECT NProvincia FROM Clientes WHERE NCliente='" & Codigo & "'")))
+            Assert.Equal("ANA PEREZ", Valor("SELECT Nombre FROM ContactosCliente WHERE NCliente='" & Codigo & "'"))
+            Assert.Equal("0418", Valor("SELECT Oficina FROM CuentasBancarias WHERE NCliente='" & Codigo & "'"))
+            Assert.Equal("ES9121000418450200051332", Valor("SELECT IBAN FROM CuentasBancarias WHERE NCliente='" & Codigo & "'"))
+
+            ' A second customer takes the next code.
+            ' (The highest code is compared as text, as the program does.)
+            Dim Esperado = Format(CInt(Valor("SELECT MAX(NCliente) FROM Clientes")) + 1, "000000")
+            Dim Codigo2 = NuevoCliente(f, "MODAS LUCIA", "12345678Z")
+            Assert.Equal(Esperado, Codigo2)
+            If Codigo2 <> Codigo Then
+                Llamar(f, "Guardar")
+                Assert.Equal("MODAS LUCIA", Valor("SELECT Nombre FROM Clientes WHERE NCliente='" & Codigo2 & "'"))
+            End If
+
+            ' Found again and changed.
+            ' As the search does: the customer, its accounts, contacts and addresses.
+            Llamar(f, "CargarCliente", Codigo)
+            Llamar(f, "CargarCuentasBancarias", Codigo)
+            Llamar(f, "CargarContactos", Codigo)
+            Llamar(f, "CargarDirecciones", Codigo)
+            Assert.Equal("TEJIDOS DEL NORTE SL", Miembro(Of TextBox)(f, "txtNombre").Text)
+            Assert.Equal(1, Miembro(Of ListView)(f, "ListaContactos").Items.Count)
+            Llamar(f, "Modificar")
+            Escribir(f, "txtTelefono", "944000000")
+            Llamar(f, "Guardar")
+            Assert.Equal("944000000", Valor("SELECT Telefono FROM Clientes WHERE NCliente='" & Codigo & "'"))
+            Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM ContactosCliente WHERE NCliente='" & Codigo & "'")))
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnClienteConDocumentosNoSePuedeEliminar()
+        BaseDatosPruebas.Preparar()
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre) VALUES ('000090', 'CON PEDIDOS')")
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre) VALUES ('000091', 'SIN DOCUMENTOS')")
+        ModuloComun.EjecutaSQL("INSERT INTO Pedidos (NPedido, NCliente) VALUES ('P-90', '000090')")
+        Assert.False(clsCliente.ComprobarPosibleEliminacionCliente("000090"))
+        Assert.True(clsCliente.ComprobarPosibleEliminacionCliente("000091"))
+        ModuloComun.EjecutaSQL("DELETE FROM Pedidos WHERE NPedido='P-90'")
+    End Sub
+
+    <Fact>
+    Public Sub LaDireccionDeEntregaYLaCuentaSeLeenDelCliente()
+        BaseDatosPruebas.Preparar()
+        ModuloComun.EjecutaSQL("INSERT INTO DireccionesEntregaCliente (NCliente,NDireccion,Nombre,Direccion,CPostal) VALUES ('000095','01','ALMACEN','POLIGONO 3','48001')")
+        ModuloComun.EjecutaSQL("INSERT INTO CuentasBancarias (NCliente,NCuenta,Nombre,IBAN,Entidad,Oficina,DC,Cuenta) VALUES ('000095','1','CAJA','ES9121000418450200051332','2100','0418','45','0200051332')")
+        Dim Direccion = clsCliente.CargarDireccionEntregaCliente("000095", "1")
+        Assert.Equal("POLIGONO 3", Direccion.Direccion)
+        Dim Cuenta = clsCliente.CargarCuentaBancariaCliente("000095", "1")
+        Assert.Equal("0200051332", Cuenta.Cuenta)
+        Assert.True(ModuloComun.CalcularCuentaCorrecta(Cuenta.Entidad, Cuenta.Oficina, Cuenta.DC, Cuenta.Cuenta))
+    End Sub
+End Class

@@ -1,0 +1,139 @@
+Imports GestionComercial
+
+' Job 12 (purchases): an order to a supplier (clsPedidoEntrada), the goods received against it (clsAlbaranEntrada, as
+' frmIndicarArticulosRecibidos joins them: the order's lines, the location each line goes to, the stock raised there)
+' and the supplier's invoice with its due dates (clsFacturaEntrada).
+Public Class ComprasTests
+
+    Public Sub New()
+        DatosAlmacenPruebas.Preparar()
+        NuevoProveedor("000900")
+    End Sub
+
+    Private Function NuevoPedido(ByVal NArticulo As Integer, ByVal Cantidad As Decimal, ByVal Precio As Decimal) As clsPedidoEntrada
+        Dim Pedido As New clsPedidoEntrada
+        Pedido.NProveedor = "000900"
+        Pedido.dtDetallePedido.AddDetallePedidoEntradaRow(1, NArticulo, "REF" & NArticulo, "Artículo " & NArticulo, "NINGUNA", "NINGUNO", Cantidad, 0, Precio, 0, 0,
+                                                          False, "1", "IVA 21%", 1, "ARTICULO", "", "", "", "", "", "", "Uni", 1, 0)
+        Dim Mensaje As String = ""
+        Assert.True(Pedido.Guardar(Mensaje), Mensaje)
+        Return Pedido
+    End Function
+
+    ''' <summary>A receipt of the order's pending lines, each line at the location the program picks for entries.</summary>
+    Private Function RecibirPedido(ByVal NPedido As String) As clsAlbaranEntrada
+        Dim Pedidos As New dsAplicacion.PedidosDataTable
+        Pedidos.AddPedidosRow(NPedido)
+        Dim Albaran As New clsAlbaranEntrada(Pedidos)
+        For Each Fila As dsAplicacion.DetalleAlbaranEntradaRow In Albaran.dtDetalleAlbaran.Rows
+            If Fila.NArticulo > 0 Then
+                Dim Ubicaciones() As clsAlbaranEntrada.strUbicacionStock = Nothing
+                clsAlbaranEntrada.ComprobarUbicacionesFilaDetalleAlbaran(Fila, Ubicaciones)
+                Assert.NotNull(Ubicaciones)
+                For i As Integer = 0 To Ubicaciones.Length - 1
+                    Albaran.dtDetalleUbicaciones.AddDetalleUbicacionesRow(Fila.NConcepto, i, Ubicaciones(i).NAlmacen, Ubicaciones(i).NomAlmacen,
+                                                                          Ubicaciones(i).Pasillo, Ubicaciones(i).Hilera, Ubicaciones(i).Altura, Ubicaciones(i).Cantidad, Ubicaciones(i).Bloqueo)
+                Next
+            End If
+        Next
+        Dim Mensaje As String = ""
+        Assert.True(Albaran.Guardar(Mensaje), Mensaje)
+        Return Albaran
+    End Function
+
+    <Fact>
+    Public Sub UnPedidoRecibidoSubeElStockEnSuUbicacionYQuedaServido()
+        NuevoArticulo(8201)
+        Dim Pedido = NuevoPedido(8201, 10, 2.5D)
+        Assert.Equal("PENDIENTE", CStr(Valor("SELECT Estado FROM PedidosEntrada WHERE NPedido='" & Pedido.NPedido & "'")))
+        ' 10 x 2.50 = 25.00, plus 21% VAT (5.25) and the VAT type's 5.2% surcharge (1.30).
+        Assert.Equal(25D, Pedido.BaseImponible)
+        Assert.Equal(31.55D, CDec(Valor("SELECT Total FROM PedidosEntrada WHERE NPedido='" & Pedido.NPedido & "'")))
+
+        Dim Albaran = RecibirPedido(Pedido.NPedido)
+        Assert.Equal(10D, StockEnUbicacion(8201))
+        Assert.Equal(10D, CDec(Valor("SELECT SUM(Cantidad) FROM DetalleAlbaranEntradaUbicaciones WHERE NAlbaran='" & Albaran.NAlbaran & "'")))
+        Assert.Equal(10D, CDec(Valor("SELECT CantidadServida FROM DetallePedidoEntrada WHERE NPedido='" & Pedido.NPedido & "' AND NArticulo=8201")))
+        Assert.Equal("SERVIDO", CStr(Valor("SELECT Estado FROM PedidosEntrada WHERE NPedido='" & Pedido.NPedido & "'")))
+    End Sub
+
+    <Fact>
+    Public Sub GuardarOtroPedidoNoCambiaLoServidoDelPrimero()
+        NuevoArticulo(8203)
+        Dim Primero = NuevoPedido(8203, 4, 1)
+        RecibirPedido(Primero.NPedido)
+        Assert.Equal("SERVIDO", CStr(Valor("SELECT Estado FROM PedidosEntrada WHERE NPedido='" & Primero.NPedido & "'")))
+        NuevoPedido(8203, 2, 1)
+        Assert.Equal("SERVIDO", CStr(Valor("SELECT Estado FROM PedidosEntrada WHERE NPedido='" & Primero.NPedido & "'")))
+        Assert.Equal(4D, CDec(Valor("SELECT CantidadServida FROM DetallePedidoEntrada WHERE NPedido='" & Primero.NPedido & "' AND NArticulo=8203")))
+    End Sub
+
+    <Fact>
+    Public Sub ElStockDeUnAlbaranSeDevuelveAlExtraerlo()
+        NuevoArticulo(8202)
+        Dim Pedido = NuevoPedido(8202, 6, 1)
+        Dim Albaran = RecibirPedido(Pedido.NPedido)
+        Assert.Equal(6D, StockEnUbicacion(8202))
+        ' Saving a receipt again (or deleting it) first takes its goods out of stock.
+        clsAlbaranEntrada.ExtraerStockAlbaran(Albaran.NAlbaran)
+        Assert.Equal(0D, StockEnUbicacion(8202))
+    End Sub
+
+    <Fact>
+    Public Sub SinProveedorNiOperarioNoSeGuardaNada()
+        Dim Pedido As New clsPedidoEntrada
+        Pedido.NProveedor = "NO-EXISTE"
+        Dim Mensaje As String = ""
+        Assert.False(Pedido.Guardar(Mensaje))
+        Assert.Equal("Debe elegir un proveedor para este pedido", Mensaje)
+
+        Dim Albaran As New clsAlbaranEntrada
+        Albaran.NProveedor = "000900"
+        Module1.NOperarioActual = "99"
+        Try
+            Assert.False(Albaran.Guardar(Mensaje))
+            Assert.Equal("Debe indicar un operario válido para poder guardar", Mensaje)
+        Finally
+            Module1.NOperarioActual = "1"
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UnaFacturaDeProveedorGeneraVencimientosPorSuTotal()
+        Dim Factura As New clsFacturaEntrada
+        Factura.NProveedor = "000900"
+        Factura.Valorado = True
+        Factura.NFormaPago = "3"
+        Factura.TipoFormaPago = clsFacturaEntrada.TiposFormasPago.FormaPago
+        Factura.dtDetalleFactura.AddDetalleFacturaEntradaRow(1, 0, "", "Servicio", "", "", 4, 25, 0, 0, False, "1", "IVA 21%", 1, "ARTICULO",
+                                                             "", "", "", "", "", "", "", 1, "", "")
+        Factura.CalcularImportes()
+        ' 100 + 21% VAT + 5.2% surcharge.
+        Assert.Equal(126.2D, Factura.Total)
+        Factura.GenerarVencimientos()
+        ' "RECIBO 30-60 DIAS": two due dates that add up to the total.
+        Assert.Equal(2, Factura.dtVencimientos.Rows.Count)
+        Assert.Equal(126.2D, CDec(Factura.dtVencimientos.Compute("SUM(Total)", "")))
+        Dim Mensaje As String = ""
+        Assert.True(Factura.Guardar(Mensaje), Mensaje)
+        Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM VencimientosFacturasEntrada WHERE NFactura='" & Factura.NFactura & "'")))
+    End Sub
+
+    ''' <summary>dlgDetalleAlbaranEntrada: a line filled from an article keeps its article, unit and a numeric price.</summary>
+    <Fact>
+    Public Sub UnaLineaDelAlbaranDeEntradaGuardaSuArticuloYUnidad()
+        NuevoArticulo(8301)
+        Using d As New dlgDetalleAlbaranEntrada
+            If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
+            Miembro(Of System.Windows.Forms.DataGridViewComboBoxColumn)(d, "cTipoIva").Items.Add("IVA 21%")
+            Dim Articulo As New clsDatosArticulo
+            Articulo.CargarDatosDesdeColumna("REF8301", clsDatosArticulo.ColumnasDatos.Referencia, clsDatosArticulo.TiposBusquedas.Identica, "", "", "", "", "", "000900", "", False, "", "")
+            Dim Fila As Integer = CInt(Llamar(d, "NuevaFilaConceptos"))
+            Llamar(d, "AsignarDatosFilaConceptos", Fila, Articulo, "3", "", "Artículo")
+            Dim Linea = CType(Llamar(d, "AsignarDatosTablaFila", Miembro(Of System.Windows.Forms.DataGridView)(d, "dgConceptos").Rows(Fila)), dsAplicacion.DetalleAlbaranEntradaRow)
+            Assert.Equal(8301, CInt(Linea.NArticulo))
+            Assert.Equal("Uni", Linea.NMedida)
+            Assert.Equal(3D, CDec(Linea.Cantidad))
+        End Using
+    End Sub
+End Class

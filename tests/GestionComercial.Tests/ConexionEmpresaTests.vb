@@ -1,0 +1,95 @@
+Imports System.Data.SqlClient
+Imports System.Windows.Forms
+Imports GestionComercial
+
+' Job 2, connection and company: dlgConfigSQL (the server, database and user go to the local settings and the
+' connection is tried), dlgConfiguracionGeneral (settings saved and read back) and the statements dlgEmpresas and
+' dlgCopiasSeguridad send for a new company database and a backup.
+Public Class ConexionEmpresaTests
+
+    <Fact>
+    Public Sub LaConfiguracionSQLSeGuardaEnLosDatosLocalesYConecta()
+        BaseDatosPruebas.Preparar()
+        Try
+            Using d = Abrir(New dlgConfigSQL)
+                Escribir(d, "txtServidor", Servidor)
+                Escribir(d, "txtBaseDatos", BaseDatosPruebas.Base)
+                Escribir(d, "txtUsuario", "operador")
+                Escribir(d, "txtContraseña", "secreta")
+                Miembro(Of Button)(d, "btnAceptar").PerformClick()
+                Application.DoEvents()
+                ' A connection that opens closes the dialog.
+                Assert.False(d.Visible)
+            End Using
+            Dim Fila = New clsDatosLocales().DatosLocales.ConexionSQL(0)
+            Assert.Equal(Servidor, Fila.Servidor)
+            Assert.Equal("operador", Fila.Usuario)
+            Assert.Equal("secreta", Fila.Contraseña)
+            Assert.Contains("initial catalog=" & BaseDatosPruebas.Base, ModuloComun.CadenaConexion)
+        Finally
+            Dim Locales As New clsDatosLocales
+            Locales.DatosLocales.ConexionSQL(0).Usuario = "sa"
+            Locales.DatosLocales.ConexionSQL(0).Contraseña = "x"
+            Locales.Guardar()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LaConfiguracionGeneralSeGuardaYSeVuelveALeer()
+        BaseDatosPruebas.Preparar()
+        Using d = Abrir(New dlgConfiguracionGeneral)
+            Miembro(Of NumericUpDown)(d, "numVentas").Value = 3
+            Miembro(Of CheckBox)(d, "ckReferenciaVentas").Checked = True
+            Llamar(d, "GuardarDatos")
+            d.Close()
+        End Using
+        Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM ConfiguracionGeneral")))
+        Using d = Abrir(New dlgConfiguracionGeneral)
+            Assert.Equal(3D, Miembro(Of NumericUpDown)(d, "numVentas").Value)
+            Assert.True(Miembro(Of CheckBox)(d, "ckReferenciaVentas").Checked)
+            Miembro(Of NumericUpDown)(d, "numVentas").Value = 2
+            Miembro(Of CheckBox)(d, "ckReferenciaVentas").Checked = False
+            Llamar(d, "GuardarDatos")
+            d.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnaEmpresaNuevaTieneSuBaseConLasTablasDeActuBDYSeCopia()
+        BaseDatosPruebas.Preparar()
+        Dim Nueva = "PruebasEmpresa01"
+        Dim Carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "gc-empresas")
+        IO.Directory.CreateDirectory(Carpeta)
+        Using Maestra As New SqlConnection(Cadena("master"))
+            ModuloComun.EjecutaSQL("IF EXISTS (SELECT name FROM sysdatabases WHERE name='" & Nueva & "') DROP DATABASE " & Nueva, Maestra)
+            ' The statement dlgEmpresas.CrearBBDD sends, then the script it runs statement by statement.
+            Assert.Equal("", ModuloComun.EjecutaSQL("CREATE DATABASE " & Nueva & " ON PRIMARY (NAME = " & Nueva & "_Data,  FILENAME = '" & Carpeta & "\" & Nueva & ".mdf',  SIZE = 3MB,  FILEGROWTH = 10%)  LOG ON (NAME = " & Nueva & "_Log,  FILENAME = '" & Carpeta & "\" & Nueva & ".ldf',  SIZE = 1MB,  FILEGROWTH = 10%) ", Maestra))
+        End Using
+        Dim Script = Module1.GetTableGenerationSQL()
+        Dim Fallos As New List(Of String)
+        Using Con As New SqlConnection(Cadena(Nueva))
+            Con.Open()
+            For Each Sentencia In Script
+                If Sentencia = "" Then Continue For
+                Try
+                    Dim Comando As New SqlCommand(Sentencia, Con)
+                    Comando.ExecuteNonQuery()
+                Catch ex As SqlException
+                    Fallos.Add(ex.Message & ": " & Sentencia.Substring(0, Math.Min(80, Sentencia.Length)))
+                End Try
+            Next
+            Assert.Empty(Fallos)
+            Dim Tablas As New DataTable
+            Dim ad As New SqlDataAdapter("SELECT COUNT(*) FROM Clientes", Con)
+            ad.Fill(Tablas)
+            Assert.Equal(0, CInt(Tablas.Rows(0)(0)))
+            ' The backup of dlgCopiasSeguridad.
+            Dim Copia = IO.Path.Combine(Carpeta, Nueva & ".bak")
+            If IO.File.Exists(Copia) Then IO.File.Delete(Copia)
+            Dim Backup As New SqlCommand("BACKUP DATABASE [" & Nueva & "] TO DISK = @Ruta WITH FORMAT", Con)
+            Backup.Parameters.AddWithValue("@Ruta", Copia)
+            Backup.ExecuteNonQuery()
+            Assert.True(IO.File.Exists(Copia))
+        End Using
+    End Sub
+End Class

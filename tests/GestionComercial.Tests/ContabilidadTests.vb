@@ -1,0 +1,163 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports GestionComercial
+
+' Job 20, accounting export: Contabilidad.Contabilizar writes the fixed-width accounting file of the ticked invoices
+' (as frmContabilidad.GenerarFichero calls it) and marks them as posted.
+Public Class ContabilidadTests
+
+    Private Const Digitos As Integer = 10
+
+    Public Sub New()
+        BaseDatosPruebas.Preparar()
+        Assert.Equal(1, ModuloComun.EjecutaSQL("UPDATE TiposIva SET Subcuenta='4770000021', SubcuentaRecargo='4770000052' WHERE NIVA=1"))
+        DatosFacturasPruebas.Cliente("002001", "Tejidos Norte SL", "4300002001", "001")
+        DatosFacturasPruebas.Cliente("002002", "Sin Cuenta SA", "", "001")
+        DatosFacturasPruebas.Articulo(92001, "CAM-01", "Camisa", "61051000", 0.25D)
+        DatosFacturasPruebas.Factura("Z260901", "002001", "001", New Date(2026, 11, 10), 92001, "CAM-01", "61051000", 10, 10D)
+        DatosFacturasPruebas.Factura("Z260902", "002001", "001", New Date(2026, 11, 12), 92001, "CAM-01", "61051000", 4, 12.5D)
+        DatosFacturasPruebas.Factura("Z260903", "002002", "001", New Date(2026, 11, 13), 92001, "CAM-01", "61051000", 1, 5D)
+    End Sub
+
+    Private Shared Function Lista(ByVal ParamArray Facturas() As String) As ListView
+        Dim Tabla As New ListView With {.CheckBoxes = True}
+        For Each NFactura In Facturas
+            Tabla.Items.Add(NFactura).Checked = True
+        Next
+        Return Tabla
+    End Function
+
+    Private Shared Function Retenciones() As DataSet
+        Dim ds As New DataSet
+        Dim t = ds.Tables.Add("Retenciones")
+        t.Columns.Add("Nombre")
+        t.Columns.Add("SubCuenta")
+        Return ds
+    End Function
+
+    Private Shared Function Contabilizada(ByVal NFactura As String) As Boolean
+        Dim t As New DataTable
+        ModuloComun.ConsultaSQL("SELECT ISNULL(Contabilizada,0) AS C FROM Facturas WHERE NFactura='" & NFactura & "'", t, -1)
+        Return CBool(t.Rows(0)("C"))
+    End Function
+
+    <Fact>
+    Public Sub DosFacturasDanSusAsientosYQuedanContabilizadas()
+        Dim Ruta = Path.Combine(Path.GetTempPath(), "contab_" & Guid.NewGuid().ToString("N") & ".txt")
+        Dim Res = New Contabilidad().Contabilizar(Lista("Z260901", "Z260902"), Ruta, "7000000000", "", New DataSet, Retenciones(), Digitos)
+        Assert.Equal("", Res)
+        Dim Lineas = File.ReadAllLines(Ruta)
+        ' Per invoice: customer (debit total), sales (credit base), VAT (credit quota and its base), and the
+        ' surcharge line of the VAT type (5.20%; 0.00 for these customers).
+        Assert.Equal(8, Lineas.Length)
+        Dim Debe = Function(l As String) l.Substring(238, 16).Trim()
+        Dim Haber = Function(l As String) l.Substring(254, 16).Trim()
+        Dim Subcuenta = Function(l As String) l.Substring(14, 12).Trim()
+        ' Entry 1, invoice Z260901: 10 x 10.00 at 21%.
+        Assert.Equal("     120261110", Lineas(0).Substring(0, 14))
+        Assert.Equal("4300002001", Subcuenta(Lineas(0)))
+        Assert.Equal("N/FRA. Z260901 Tejidos No", Lineas(0).Substring(54, 25))
+        Assert.Equal("121.00", Debe(Lineas(0)))
+        Assert.Equal("0.00", Haber(Lineas(0)))
+        Assert.Equal("7000000000", Subcuenta(Lineas(1)))
+        Assert.Equal("0.00", Debe(Lineas(1)))
+        Assert.Equal("100.00", Haber(Lineas(1)))
+        Assert.Equal("4770000021", Subcuenta(Lineas(2)))
+        Assert.Equal("4300002001", Lineas(2).Substring(26, 12).Trim())
+        Assert.Equal("21.00", Haber(Lineas(2)))
+        Assert.Equal("100.00", Lineas(2).Substring(270, 16).Trim())
+        Assert.Equal("21.0005.20", Lineas(2).Substring(119, 10))
+        Assert.Equal("4770000052", Subcuenta(Lineas(3)))
+        Assert.Equal("0.00", Haber(Lineas(3)))
+        ' Entry 2, invoice Z260902: 4 x 12.50.
+        Assert.Equal("     220261112", Lineas(4).Substring(0, 14))
+        Assert.Equal("60.50", Debe(Lineas(4)))
+        Assert.Equal("50.00", Haber(Lineas(5)))
+        Assert.Equal("10.50", Haber(Lineas(6)))
+        ' Debits equal credits in each entry.
+        For Each Asiento In {0, 4}
+            Dim d As Decimal = 0, h As Decimal = 0
+            For k = Asiento To Asiento + 3
+                d += Decimal.Parse(Debe(Lineas(k)), Globalization.CultureInfo.InvariantCulture)
+                h += Decimal.Parse(Haber(Lineas(k)), Globalization.CultureInfo.InvariantCulture)
+            Next
+            Assert.Equal(d, h)
+        Next
+        Assert.True(Contabilizada("Z260901"))
+        Assert.True(Contabilizada("Z260902"))
+        Assert.False(Contabilizada("Z260903"))
+    End Sub
+
+    <Fact>
+    Public Sub UnClienteSinCodigoContableDetieneLaExportacionSinMarcarNada()
+        Dim Ruta = Path.Combine(Path.GetTempPath(), "contab_" & Guid.NewGuid().ToString("N") & ".txt")
+        Dim Res = New Contabilidad().Contabilizar(Lista("Z260903"), Ruta, "7000000000", "", New DataSet, Retenciones(), Digitos)
+        Assert.Equal("Debe introducir el código contable para el cliente 002002", Res)
+        Assert.False(Contabilizada("Z260903"))
+    End Sub
+
+    <Fact>
+    Public Sub LasReglasDeCodigosSeComprueban()
+        Dim Ruta = Path.Combine(Path.GetTempPath(), "contab_" & Guid.NewGuid().ToString("N") & ".txt")
+        ' No sales account: nothing is written.
+        Assert.Equal("Debe introducir el código contable para ventas",
+                     New Contabilidad().Contabilizar(Lista("Z260901"), Ruta, "", "", New DataSet, Retenciones(), Digitos))
+        Assert.False(File.Exists(Ruta))
+        ' The customer account must have exactly the configured number of digits.
+        Assert.Equal("El número de dígitos para el código contable del cliente 002001 debe ser 8",
+                     New Contabilidad().Contabilizar(Lista("Z260901"), Ruta, "70000000", "", New DataSet, Retenciones(), 8))
+        Assert.False(Contabilizada("Z260901"))
+    End Sub
+    ''' <summary>A purchase invoice of supplier NProveedor: 100.00 of goods of expense type 9 (purchases), 21% VAT.</summary>
+    Private Shared Sub FacturaProveedor(ByVal NFactura As String, ByVal NProveedor As String, ByVal CodContable As String)
+        For Each Orden In {"DELETE FROM Proveedores WHERE NProveedor='" & NProveedor & "'", "DELETE FROM FacturasEntrada WHERE NFactura='" & NFactura & "'",
+                         "DELETE FROM DetalleFacturaEntrada WHERE NFactura='" & NFactura & "'", "DELETE FROM IvaFacturaEntrada WHERE NFactura='" & NFactura & "'",
+                         "DELETE FROM TiposGastos WHERE Codigo=9"}
+            ModuloComun.EjecutaSQL(Orden)
+        Next
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO TiposGastos (Codigo, Nombre, Subcuenta) VALUES (9, 'Compras', '6000000000')"))
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO Proveedores (NProveedor, Nombre, CodContable, CIF) VALUES ('" & NProveedor & "', 'Hilaturas Sur', " &
+                                               If(CodContable = "", "NULL", "'" & CodContable & "'") & ", 'B7654321')"))
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO FacturasEntrada (NFactura, NProveedor, FacturaProveedor, Fecha, Importe, BaseImponible, ImporteIVA, ImporteRecargo, ImporteRetencion, " &
+                                               "Total, Descuento2, TipoIva, TipoRetencion, NGasto, GastosPorLinea, Contabilizada) VALUES ('" & NFactura & "', '" & NProveedor & "', 'FP-77', " &
+                                               "'15/11/2026', 100, 100, 21, 0, 0, 121, 0, '1', 1, '9', 0, 0)"))
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO DetalleFacturaEntrada (NFactura, NConcepto, Concepto, Cantidad, Precio, Importe, TipoGasto, TipoIva) " &
+                                               "VALUES ('" & NFactura & "', 1, 'Hilo', 10, 10, 100, 9, '1')"))
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO IvaFacturaEntrada (NFactura, TipoIva, BaseImponible, CuotaIva, CuotaRecargo, Total) VALUES ('" & NFactura & "', '1', 100, 21, 0, 121)"))
+        ModuloComun.EjecutaSQL("UPDATE TiposIva SET SubCuentaIVASoportado='4720000021' WHERE NIVA='1'")
+    End Sub
+
+    Private Shared Function ProveedorContabilizada(ByVal NFactura As String) As Boolean
+        Dim t As New DataTable
+        ModuloComun.ConsultaSQL("SELECT ISNULL(Contabilizada,0) AS C FROM FacturasEntrada WHERE NFactura='" & NFactura & "'", t, -1)
+        Return CBool(t.Rows(0)("C"))
+    End Function
+
+    <Fact>
+    Public Sub UnaFacturaDeProveedorDaSuAsientoYQuedaContabilizada()
+        FacturaProveedor("E260901", "002001", "4000002001")
+        Dim Ruta = Path.Combine(Path.GetTempPath(), "contab_" & Guid.NewGuid().ToString("N") & ".txt")
+        Dim Res = New Contabilidad().ContabilizarFacturasProveedor(Lista("E260901"), Ruta, "6000000000", "", "", New DataSet, Digitos)
+        Assert.Equal("", Res)
+        Dim Lineas = File.ReadAllLines(Ruta)
+        Dim Subcuentas = Lineas.Select(Function(l) l.Substring(14, 12).Trim()).ToList()
+        ' The supplier, the purchase account of the expense type and the input VAT account all take part.
+        Assert.Contains("4000002001", Subcuentas)
+        Assert.Contains("6000000000", Subcuentas)
+        Assert.Contains("4720000021", Subcuentas)
+        ' The entry balances: debits (purchase 100.00 + VAT 21.00) equal the supplier's credit 121.00.
+        Dim Suma = Function(Desde As Integer) Lineas.Sum(Function(l) Decimal.Parse(l.Substring(Desde, 16).Trim(), Globalization.CultureInfo.InvariantCulture))
+        Assert.Equal(Suma(238), Suma(254))
+        Assert.Equal(121D, Suma(238))
+        Assert.True(ProveedorContabilizada("E260901"))
+    End Sub
+
+    <Fact>
+    Public Sub UnProveedorSinCodigoContableDetieneLaExportacion()
+        FacturaProveedor("E260902", "002002", "")
+        Dim Ruta = Path.Combine(Path.GetTempPath(), "contab_" & Guid.NewGuid().ToString("N") & ".txt")
+        Assert.Equal("Debe introducir el código contable para el proveedor 002002",
+                     New Contabilidad().ContabilizarFacturasProveedor(Lista("E260902"), Ruta, "6000000000", "", "", New DataSet, Digitos))
+        Assert.False(ProveedorContabilizada("E260902"))
+    End Sub
+End Class

@@ -1,0 +1,135 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports GestionComercial
+
+' Job 21, EDI: an issued invoice goes out as an EANCOM INVOIC D96A file (clsFacturaSalida.GenerarFacturaEDI, as
+' frmFacturas' "Facturas EDI" button calls it), written segment by segment by clsGeneraFactura and the
+' clsEANCOMSegments classes.
+Public Class EDITests
+
+    Private ReadOnly Carpeta As String = Path.Combine(Path.GetTempPath(), "edi_" & Guid.NewGuid().ToString("N"))
+
+    Public Sub New()
+        BaseDatosPruebas.Preparar()
+        If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
+        ' The operator logged in at the start (admin, the first start's operator).
+        Module1.NOperarioActual = "1"
+        Directory.CreateDirectory(Carpeta)
+        ModuloComun.EjecutaSQL("DELETE FROM ConfiguracionEDI")
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO ConfiguracionEDI (GLN, RutaFacturasSalida) VALUES (@GLN, @Ruta)", False,
+            {New SqlClient.SqlParameter("@GLN", "8400000000017"), New SqlClient.SqlParameter("@Ruta", Carpeta)}))
+        DatosFacturasPruebas.Cliente("002101", "Hipermercados Sur", "4300002101", "001", "8400000000024")
+        DatosFacturasPruebas.Articulo(92101, "TOA-01", "Toalla", "63026000", 0.4D)
+        DatosFacturasPruebas.Factura("Z262101", "002101", "001", New Date(2026, 11, 20), 92101, "TOA-01", "63026000", 3, 8D)
+    End Sub
+
+    <Fact>
+    Public Sub UnaFacturaSaleComoMensajeINVOICD96A()
+        clsFacturaSalida.GenerarFacturaEDI("Z262101")
+        Dim Ficheros = Directory.GetFiles(Carpeta, "FACTURA_Z262101_*.edi")
+        Assert.Single(Ficheros)
+        Dim Segmentos = File.ReadAllText(Ficheros(0)).Split({"'"c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(s) s.Trim()).ToList()
+        Dim Etiqueta = Function(s As String) s.Split("+"c)(0)
+        Dim Primero = Function(tag As String) Segmentos.First(Function(s) Etiqueta(s) = tag)
+
+        ' Envelope: interchange from the seller's GLN to the buyer's, one INVOIC D96A message (EAN008).
+        Dim UNB = Primero("UNB").Split("+"c)
+        Assert.Equal("UNOA:2", UNB(1))
+        Assert.Equal("8400000000017:14", UNB(2))
+        Assert.Equal("8400000000024:14", UNB(3))
+        Assert.Equal("UNH+1+INVOIC:D:96A:UN:EAN008", Primero("UNH"))
+        Assert.StartsWith("BGM+380+Z262101", Primero("BGM"))
+        Assert.Contains(Segmentos, Function(s) s.StartsWith("NAD+SU+8400000000017"))
+        Assert.Contains(Segmentos, Function(s) s.StartsWith("NAD+BY+8400000000024"))
+        ' One line: 3 x 8.00 = 24.00, and the invoice total 29.04 (24.00 + 21% VAT 5.04).
+        Assert.Single(Segmentos.Where(Function(s) Etiqueta(s) = "LIN"))
+        Assert.Contains(Segmentos, Function(s) s.StartsWith("QTY+47:3"))
+        Assert.Contains(Segmentos, Function(s) s.StartsWith("MOA+") AndAlso s.Contains("24.00"))
+        Assert.Contains(Segmentos, Function(s) s.StartsWith("MOA+") AndAlso s.Contains("29.04"))
+        ' The line's VAT rate, with the decimal point the UNA segment announces.
+        Assert.Contains("TAX+7+IVA+++:::21.00", Segmentos)
+
+        ' UNT counts the segments from UNH to UNT inclusive; UNZ closes one message with the UNB reference.
+        Dim iUNH = Segmentos.FindIndex(Function(s) Etiqueta(s) = "UNH")
+        Dim iUNT = Segmentos.FindIndex(Function(s) Etiqueta(s) = "UNT")
+        Dim UNT = Segmentos(iUNT).Split("+"c)
+        Assert.Equal(CStr(iUNT - iUNH + 1), UNT(1))
+        Assert.Equal("1", UNT(2))
+        Assert.Equal("UNZ+1+" & UNB(5), Segmentos.Last())
+    End Sub
+    <Fact>
+    Public Sub UnPedidoORDERSSeLeeYSeImportaComoPedidoDelCliente()
+        Dim Pedidos = Path.Combine(Carpeta, "pedidos")
+        Directory.CreateDirectory(Pedidos)
+        ModuloComun.EjecutaSQL("DELETE FROM ArticulosPedidos WHERE NPedido IN (SELECT NPedido FROM Pedidos WHERE NCliente='002101')")
+        ModuloComun.EjecutaSQL("DELETE FROM Pedidos WHERE NCliente='002101'")
+        Assert.Equal(1, ModuloComun.EjecutaSQL("UPDATE ConfiguracionEDI SET RutaPedidosSalida=@Ruta", False, {New SqlClient.SqlParameter("@Ruta", Pedidos)}))
+        ModuloComun.EjecutaSQL("DELETE FROM StockArticulos WHERE NArticulo='92101'")
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO StockArticulos (NArticulo, Talla, Color, NAlmacen, CodBarras) VALUES ('92101', '', '', '01', '8412345921013')"))
+        ' An ORDERS D96A message from the customer (buyer GLN 8400000000024): 12 units of the towel by its EAN.
+        File.WriteAllText(Path.Combine(Pedidos, "ORDERS_4512.edi"),
+            "UNA:+.? 'UNB+UNOA:2+8400000000024:14+8400000000017:14+261120:1200+ORD4512'UNH+1+ORDERS:D:96A:UN:EAN008'" &
+            "BGM+220+PED4512+9'DTM+137:20261120:102'DTM+63:20261127:102'NAD+BY+8400000000024::9'NAD+SU+8400000000017::9'" &
+            "LIN+1++8412345921013:EN'QTY+21:12'UNS+S'UNT+10+1'UNZ+1+ORD4512'")
+        Dim Dialogo As New dlgImportacionEDI
+        Dim Aviso As New Avisos(DialogResult.OK)
+        Try
+            Dialogo.Show()
+            Assert.True(Aviso.Textos.Count = 0, String.Join(" | ", Aviso.Textos))
+            Dim Tabla = CType(Dialogo.Controls.Find("TablaPedidos", True)(0), DataGridView)
+            Assert.Equal(1, Tabla.Rows.Count)
+            Dim Celda = Function(Nombre As String) Tabla.Rows(0).Cells(Nombre).Value
+            Assert.Equal("002101", CStr(Celda("cNCliente")))
+            Assert.Equal("Hipermercados Sur", CStr(Celda("cCliente")))
+            Assert.Equal("20/11/2026", CStr(Celda("cFecha")))
+            Assert.Equal("27/11/2026", CStr(Celda("cFechaEntrega")))
+
+            ' The user ticks the order and accepts: it is saved as a sales order and the file moves to Importados.
+            Tabla.Rows(0).Cells("cSeleccion2").Value = True
+            CType(Dialogo.Controls.Find("btnAceptar", True)(0), Button).PerformClick()
+            Assert.True(Aviso.Textos.Count = 0, String.Join(" | ", Aviso.Textos))
+            Assert.Equal("IMPORTADO", CStr(Tabla.Rows(0).Tag))
+        Finally
+            Dialogo.Close()
+            Aviso.Dispose()
+        End Try
+        Dim Pedido As New DataTable
+        ModuloComun.ConsultaSQL("SELECT Pedidos.NPedido, Pedidos.NPedidoCliente, ArticulosPedidos.NArticulo, ArticulosPedidos.Cantidad FROM Pedidos " &
+                                "INNER JOIN ArticulosPedidos ON ArticulosPedidos.NPedido=Pedidos.NPedido WHERE Pedidos.NCliente='002101'", Pedido, -1)
+        Assert.Equal(1, Pedido.Rows.Count)
+        Assert.Equal("92101", CStr(Pedido.Rows(0)("NArticulo")))
+        Assert.Equal(12D, CDec(Pedido.Rows(0)("Cantidad")))
+        Assert.Empty(Directory.GetFiles(Pedidos, "*.edi"))
+        Assert.Single(Directory.GetFiles(Path.Combine(Pedidos, "Importados")))
+    End Sub
+    <Fact>
+    Public Sub UnaFacturaSaleComoXMLAECOC()
+        ' The AECOC XML invoice (clsGeneraFactura.GenerarAECOCINVOICXMLv10, clsAECOCXML* classes) of one line of 3 x 8.00.
+        Dim Factura As New clsGeneraFactura
+        Factura.DefinirCabeceraDocumento("8400000000017", "8400000000024", "380", "Z262101", "9", "20261120", "20261120", "PED4512", "", "", "", "", "EUR")
+        For Each Rol In {"SCO", "SU"}
+            Factura.AnadirParteInvolucrada(Rol, "8400000000017", "EMPRESA DEMO", "", "C/ Mayor 1", "Madrid", "28001", "B00000000", "", "", "")
+        Next
+        For Each Rol In {"BCO", "BY"}
+            Factura.AnadirParteInvolucrada(Rol, "8400000000024", "Hipermercados Sur", "", "C/ Mayor 1", "Sevilla", "41001", "B12345671", "", "", "")
+        Next
+        Factura.AnadirLineaFactura("8412345678905", "TOA-01", "", "Toalla", "3", "3", "0", "0", "3", "PCE", "8.00", "8.00", "24.00", "PED4512",
+                                   TipoImpuesto1:="VAT", TasaImpuesto1:="21.00", BIImpuesto1:="24.00", ImporteImpuesto1:="5.04")
+        Factura.AnadirImpuestosGlobales("VAT", "21.00", "24.00", "5.04")
+        Factura.DefinirImportesTotales("24.00", "24.00", "0", "0", "0", "5.04", "29.04", "24.00", "")
+        Dim Ruta As String = Carpeta
+        Assert.Equal(1S, Factura.GenerarAECOCINVOICXMLv10(Ruta))
+        Assert.StartsWith(Path.Combine(Carpeta, "FACTURA_XML").Replace("/", ""), Ruta.Replace("\", "").Replace("/", ""))
+
+        ' A well-formed XML document of the AECOC 1.0 invoice, with the parties, the line and the totals.
+        Dim Xml As New Xml.XmlDocument
+        Xml.Load(Directory.GetFiles(Carpeta, "FACTURA_XML*.xml").Single())
+        Assert.Equal("invoicxml", Xml.DocumentElement.Name)
+        Assert.Equal("AECOCv1.0", Xml.DocumentElement.GetAttribute("contentVersion"))
+        Dim Texto = Xml.OuterXml
+        Assert.Contains("8400000000017", Texto)
+        Assert.Contains("8400000000024", Texto)
+        Assert.Contains("8412345678905", Texto)
+        Assert.Contains("29.04", Texto)
+    End Sub
+End Class

@@ -1,0 +1,79 @@
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports GestionComercial
+
+' Job 17, labels: ImpresionEtiquetas sends a label template, its variables filled, to the label printer through the
+' printer's driver (Ezttnt.dll; here its stand-in libEzttnt.so, which reaches 127.0.0.1 port 9100 + the port number of
+' the PuertoImpresora setting: COM3 is 3). A listener on that port stands for the printer and keeps what arrives.
+Public Class EtiquetasTests
+
+    Private Shared Function Invocar(ByVal Nombre As String, ByVal ParamArray Argumentos() As Object) As Object
+        ' ImpresionEtiquetas is a module of the program (Friend): called as the program's windows call it.
+        Dim Modulo = GetType(clsAplicacion).Assembly.GetType("GestionComercial.ImpresionEtiquetas", True)
+        Return Modulo.GetMethod(Nombre).Invoke(Nothing, Argumentos)
+    End Function
+
+    <Fact>
+    Public Sub UnaEtiquetaLlegaALaImpresoraConSusVariables()
+        BaseDatosPruebas.Preparar()
+        ModuloComun.EjecutaSQL("DELETE FROM PuertoImpresora")
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO PuertoImpresora (Puerto) VALUES ('COM3')"))
+        Dim Plantilla = Path.Combine(Path.GetTempPath(), "etiqueta_" & Guid.NewGuid().ToString("N") & ".prn")
+        File.WriteAllLines(Plantilla, {"N", "V00,15,CODARTICULO", "V01,10,PVP", "V02,13,CODBARRAS", "V03,20,NOMBRE",
+                                       "A20,10,0,3,1,1,N,""^V03""", "A20,40,0,3,1,1,N,""^V01""", "B20,70,0,E30,2,4,60,B,""^V02""", "P1"})
+
+        Dim Impresora As New TcpListener(IPAddress.Loopback, 9103)
+        Impresora.Start()
+        Dim Recibido = Threading.Tasks.Task.Run(Function()
+                                                    Using Conexion = Impresora.AcceptTcpClient(), Lector As New StreamReader(Conexion.GetStream(), Text.Encoding.GetEncoding(28591))
+                                                        Return Lector.ReadToEnd()
+                                                    End Using
+                                                End Function)
+        Try
+            Dim Ok = Invocar("ImprimirEtiquetaSinTallaColor", "92001", "Camisas", "Marca", "Camisa algodón", "Calidad", "RP-1", "CAM-01",
+                             "10,00", "12,10", "IVA 21%", Plantilla, "8412345678905")
+            Assert.True(CBool(Ok))
+            Assert.True(Recibido.Wait(10000))
+        Finally
+            Impresora.Stop()
+        End Try
+        Dim Lineas = Recibido.Result.Split({Chr(13)}, StringSplitOptions.RemoveEmptyEntries)
+        Assert.Equal("N", Lineas(0))
+        ' The variables are filled, the accents taken out, and the price with VAT carries the euro sign.
+        Assert.Contains("A20,10,0,3,1,1,N,""Camisa algodon""", Lineas)
+        Assert.Contains(Lineas, Function(l) l.StartsWith("A20,40,0,3,1,1,N,""12,10 "))
+        Assert.Contains("B20,70,0,E30,2,4,60,B,""8412345678905""", Lineas)
+        Assert.Equal("P1", Lineas.Last())
+    End Sub
+    <Fact>
+    Public Sub LaColaDeEtiquetasDeArticulosSeImprimeConSuDiseño()
+        BaseDatosPruebas.Preparar()
+        If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
+        DatosFacturasPruebas.Articulo(91701, "LBL-01", "Camiseta etiqueta", "61091000", 0.2D)
+        ModuloComun.EjecutaSQL("DELETE FROM StockArticulos WHERE NArticulo='91701'")
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO StockArticulos (NArticulo, Talla, Color, NAlmacen, CodBarras) VALUES ('91701', '', '', '01', '8412345917016')"))
+        ' A label design whose report (stored in the database, as dlgDiseñosEtiquetas saves it) goes to the label printer.
+        ModuloComun.EjecutaSQL("DELETE FROM DiseñosEtiquetas WHERE NDiseño=901")
+        ModuloComun.EjecutaSQL("DELETE FROM DetalleDiseñoEtiquetas WHERE NDiseño='901'")
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO DiseñosEtiquetas (NDiseño, Referencia, Nombre) VALUES (901, 'ETQ', 'Etiquetas de prueba')"))
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO DetalleDiseñoEtiquetas (NDiseño, Indice, Nombre, Informe, Impresora) VALUES ('901', 1, 'ETQ-PRUEBA', @Informe, 'Etiquetadora')",
+            False, {New SqlClient.SqlParameter("@Informe", SqlDbType.Image) With {.Value = Text.Encoding.ASCII.GetBytes("informe de etiqueta")}}))
+        Dim Carpeta = Path.Combine(Path.GetTempPath(), "GestionComercial-impresiones")
+        Dim Antes = If(Directory.Exists(Carpeta), Directory.GetFiles(Carpeta).Length, 0)
+
+        ' Three labels of the article are queued and printed (dlgColaImpresionEtiquetasArticulos' Aceptar).
+        clsDiseñosEtiquetas.AñadirArticuloAlBufer("91701", "", "", 3)
+        Assert.Equal(1, Aplicacion.ColaImpresionEtiquetasArticulos.Rows.Count)
+        clsDiseñosEtiquetas.ImprimirArticuloEtiquetadora("ETQ-PRUEBA", Aplicacion.ColaImpresionEtiquetasArticulos, Aplicacion.ImagenesImpresionEtiquetasArticulos,
+                                                        Aplicacion.FichaTecnicaImpresionEtiquetasArticulos, Aplicacion.ColaImpresionEtiquetasMateriasPrimasArticulo,
+                                                        Aplicacion.FichaTecnicaImpresionEtiquetasMateriasPrimas, "Etiquetadora")
+        Assert.Equal(0, Aplicacion.ColaImpresionEtiquetasArticulos.Rows.Count)
+        ' The report stand-in prints to a file when the machine has no printer: one row a label.
+        Dim Impreso = Directory.GetFiles(Carpeta).OrderBy(Function(f) File.GetLastWriteTime(f)).Last()
+        Assert.True(Directory.GetFiles(Carpeta).Length > Antes)
+        Dim Texto = File.ReadAllText(Impreso)
+        Assert.Contains("ColaImpresionEtiquetasArticulos (3 filas)", Texto)
+        Assert.Contains("LBL-01", Texto)
+    End Sub
+End Class

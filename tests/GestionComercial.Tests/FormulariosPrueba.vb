@@ -1,0 +1,85 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports GestionComercial
+
+''' <summary>
+''' Drives a window of the program as its own code does: the form is shown (its Load handler fills the combos), its
+''' controls are reached by name (the designer's Friend WithEvents members) and its private handlers are called by name.
+''' The inputs the tests give are chosen so that no MsgBox or modal dialog opens.
+''' </summary>
+Public Module FormulariosPrueba
+    Private Const Todo As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.FlattenHierarchy
+
+    ''' <summary>A member of the form (a control, a field) by its name.</summary>
+    Public Function Miembro(Of T)(ByVal Formulario As Object, ByVal Nombre As String) As T
+        Dim Tipo = Formulario.GetType()
+        Dim Propiedad = Tipo.GetProperty(Nombre, Todo)
+        If Propiedad IsNot Nothing Then Return CType(Propiedad.GetValue(Formulario, Nothing), T)
+        Dim Campo = Tipo.GetField(Nombre, Todo)
+        If Campo Is Nothing Then Campo = Tipo.GetField("_" & Nombre, Todo)
+        Assert.True(Campo IsNot Nothing, Tipo.Name & " no tiene " & Nombre)
+        Return CType(Campo.GetValue(Formulario), T)
+    End Function
+
+    Public Sub Escribir(ByVal Formulario As Object, ByVal Nombre As String, ByVal Texto As String)
+        Miembro(Of Control)(Formulario, Nombre).Text = Texto
+    End Sub
+
+    Public Sub Asignar(ByVal Formulario As Object, ByVal Nombre As String, ByVal Valor As Object)
+        Dim Campo = Formulario.GetType().GetField(Nombre, Todo)
+        Assert.True(Campo IsNot Nothing, Formulario.GetType().Name & " no tiene " & Nombre)
+        Campo.SetValue(Formulario, Valor)
+    End Sub
+
+    ''' <summary>Calls a method of the form (private ones too) by its name.</summary>
+    Public Function Llamar(ByVal Formulario As Object, ByVal Metodo As String, ParamArray Argumentos() As Object) As Object
+        Dim m = Formulario.GetType().GetMethods(Todo).FirstOrDefault(Function(x) x.Name = Metodo AndAlso x.GetParameters().Length = Argumentos.Length)
+        Assert.True(m IsNot Nothing, Formulario.GetType().Name & " no tiene " & Metodo)
+        Try
+            Return m.Invoke(Formulario, Argumentos)
+        Catch ex As TargetInvocationException
+            Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
+            Throw
+        End Try
+    End Function
+
+    ''' <summary>Shows the form without a modal loop, as the menu opens a window, and lets it paint.</summary>
+    Public Function Abrir(Of T As Form)(ByVal Formulario As T) As T
+        ' The application settings frmSplash loads at the start, which the windows read.
+        If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
+        Formulario.Show()
+        Application.DoEvents()
+        Return Formulario
+    End Function
+
+    ''' <summary>Selects the combo entry whose text starts with Texto.</summary>
+    Public Sub Elegir(ByVal Formulario As Object, ByVal Nombre As String, ByVal Texto As String)
+        Dim Combo = Miembro(Of ComboBox)(Formulario, Nombre)
+        For i As Integer = 0 To Combo.Items.Count - 1
+            If Combo.GetItemText(Combo.Items(i)).StartsWith(Texto, StringComparison.OrdinalIgnoreCase) Then
+                Combo.SelectedIndex = i
+                Application.DoEvents()
+                Return
+            End If
+        Next
+        Assert.True(False, Nombre & " no tiene " & Texto)
+    End Sub
+
+    ''' <summary>Deletes the rows of Tabla whose code is not a number (the window numbers a new record from the highest code).</summary>
+    Public Sub QuitarCodigosNoNumericos(ByVal Tabla As String, ByVal Campo As String)
+        Dim Filas As New DataTable
+        ModuloComun.ConsultaSQL("SELECT " & Campo & " FROM " & Tabla, Filas, -1)
+        For Each Fila As DataRow In Filas.Rows
+            Dim Codigo = CStr(ModuloComun.ExtraeCampo(Fila(0), ""))
+            If Not IsNumeric(Codigo) Then ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE " & Campo & "='" & Codigo.Replace("'", "''") & "'")
+        Next
+    End Sub
+
+    ''' <summary>One value of the company database (Nothing when no row).</summary>
+    Public Function Valor(ByVal SQL As String) As Object
+        Dim Tabla As New DataTable
+        ModuloComun.ConsultaSQL(SQL, Tabla, -1)
+        If Tabla.Rows.Count = 0 Then Return Nothing
+        Return Tabla.Rows(0)(0)
+    End Function
+End Module

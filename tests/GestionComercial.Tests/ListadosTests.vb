@@ -1,0 +1,111 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports GestionComercial
+
+' Job 18, listings: frmListadoVentasArtFacturas (sales by article over invoices) filtered as a user filters it, then
+' printed: its Crystal report (the report stand-in) is filled from the listing and shown in dlgImprimir's viewer,
+' from which the test exports it.
+Public Class ListadosTests
+
+    Public Sub New()
+        BaseDatosPruebas.Preparar()
+        ' The program's settings object, made at its start (frmPrincipal) before any listing opens.
+        If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
+        DatosFacturasPruebas.Cliente("001801", "Moda Centro", "4300001801", "001")
+        DatosFacturasPruebas.Cliente("001802", "Boutique Este", "4300001802", "001")
+        DatosFacturasPruebas.Articulo(91801, "LST-01", "Pantalon listado", "62034235", 0.6D)
+        DatosFacturasPruebas.Factura("Z261801", "001801", "001", New Date(2026, 10, 5), 91801, "LST-01", "62034235", 10, 20D)
+        DatosFacturasPruebas.Factura("Z261802", "001802", "001", New Date(2026, 10, 25), 91801, "LST-01", "62034235", 5, 22D)
+    End Sub
+
+    Private Shared Function Control(Of T As Control)(ByVal f As Form, ByVal Nombre As String) As T
+        Return CType(f.Controls.Find(Nombre, True)(0), T)
+    End Function
+
+    Private Shared Function Filtrar(ByVal Desde As Date, ByVal Hasta As Date) As frmListadoVentasArtFacturas
+        Dim f As New frmListadoVentasArtFacturas
+        f.Show()
+        Control(Of CheckBox)(f, "ckArticulo").Checked = True
+        Control(Of TextBox)(f, "txtRefArticulo").Text = "LST-01"
+        Control(Of CheckBox)(f, "ckFechaLiquidación").Checked = True
+        Control(Of DateTimePicker)(f, "dtDesde").Value = Desde
+        Control(Of DateTimePicker)(f, "dtHasta").Value = Hasta
+        Control(Of Button)(f, "btnFiltrar").PerformClick()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub LasVentasDeDosFacturasSeSumanPorArticuloYSeImprimen()
+        Dim f = Filtrar(New Date(2026, 10, 1), New Date(2026, 10, 31))
+        Try
+            ' 10 x 20.00 + 5 x 22.00 = 310.00 over 15 units.
+            Assert.Equal("15", Control(Of Label)(f, "lbTotalVendido").Text)
+            Assert.Equal((310D).ToString("#,##0.00"), Control(Of Label)(f, "lbImporteVendido").Text)
+
+            ' Print: the report goes to dlgImprimir's viewer; the test exports it from there and closes the dialog.
+            Dim Ruta = Path.Combine(Path.GetTempPath(), "listado_" & Guid.NewGuid().ToString("N") & ".csv")
+            Dim Exportado As Boolean = False
+            Dim Reloj As New Timer With {.Interval = 200}
+            AddHandler Reloj.Tick, Sub()
+                                       For Each d As Form In Application.OpenForms
+                                           If d.GetType().Name = "dlgImprimir" AndAlso d.Visible Then
+                                               Reloj.Stop()
+                                               Try
+                                                   Dim Visor As Object = d.Controls.Find("Impresora", True)(0)
+                                                   Dim Informe As Object = Visor.ReportSource
+                                                   Informe.ExportToDisk(10, Ruta) ' CharacterSeparatedValues
+                                                   Exportado = True
+                                               Finally
+                                                   d.Close()
+                                               End Try
+                                               Exit For
+                                           End If
+                                       Next
+                                   End Sub
+            Reloj.Start()
+            ' The print button is on the window's tool strip.
+            CType(f.GetType().GetProperty("btnImprimir", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f), ToolStripButton).PerformClick()
+            Reloj.Stop()
+            Assert.True(Exportado)
+            Dim Texto = File.ReadAllText(Ruta)
+            Assert.Contains("LST-01", Texto)
+            Assert.Contains("Pantalon listado", Texto)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UnPeriodoSinVentasDaCero()
+        Dim f = Filtrar(New Date(2030, 1, 1), New Date(2030, 1, 31))
+        Try
+            Assert.Equal("", Control(Of Label)(f, "lbTotalVendido").Text)
+            Assert.Equal((0D).ToString("#,##0.00"), Control(Of Label)(f, "lbImporteVendido").Text)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+    <Fact>
+    Public Sub LasEstadisticasDeVentasDeUnArticuloSumanSusFacturas()
+        Dim Dialogo As New dlgEstadisticas
+        Using Aviso As New Avisos(DialogResult.OK)
+            Try
+                Dialogo.Show()
+                Control(Of CheckBox)(Dialogo, "chNombre").Checked = True
+                Control(Of TextBox)(Dialogo, "txtArticulo").Text = "91801"
+                Control(Of CheckBox)(Dialogo, "chFecha").Checked = True
+                Control(Of DateTimePicker)(Dialogo, "dtDesde").Value = New Date(2026, 10, 1)
+                Control(Of DateTimePicker)(Dialogo, "dtHasta").Value = New Date(2026, 10, 31)
+                Control(Of Button)(Dialogo, "btnVerPedido").PerformClick()
+                Dim Tabla = Control(Of ListView)(Dialogo, "TablaArt")
+                Assert.Equal(1, Tabla.Items.Count)
+                Assert.Equal("LST-01", Tabla.Items(0).SubItems(1).Text)
+                Assert.Equal((15D).ToString("#,##0.00"), Control(Of Label)(Dialogo, "lbTotalCant").Text)
+                Assert.Equal((310D).ToString("#,##0.00"), Control(Of Label)(Dialogo, "lbTotalImp").Text)
+                Assert.Empty(Aviso.Textos)
+            Finally
+                Dialogo.Close()
+            End Try
+        End Using
+    End Sub
+End Class

@@ -1,0 +1,117 @@
+Imports System.Windows.Forms
+Imports GestionComercial
+
+' Job 7, raw materials: the material record of frmMateriasPrimas (clsMateriasPrimas) and its stock movements
+' (frmMovimientosMP, frmListadoStockMP read MovimientosMateriasPrimas / StockUbicacionMP).
+Public Class MateriasPrimasTests
+
+    ' The colours of a material are those of its colour group (dlgColoresMP / dlgColores keep them).
+    Private Shared Sub GrupoDeColores()
+        ModuloComun.EjecutaSQL("DELETE FROM GruposColores WHERE NGrupoColores='05'")
+        ModuloComun.EjecutaSQL("DELETE FROM Colores WHERE NGrupoColores='05'")
+        ModuloComun.EjecutaSQL("INSERT INTO GruposColores (NGrupoColores,Nombre) VALUES ('05','TEXTIL')")
+        For Each c In {"BLANCO", "NEGRO", "ROJO"}
+            ModuloComun.EjecutaSQL("INSERT INTO Colores (NGrupoColores,Color,ColorIngles) VALUES ('05','" & c & "','" & c & "')")
+        Next
+    End Sub
+
+    Private Shared Function Nueva(ByVal Nombre As String, ParamArray Colores() As String) As clsMateriasPrimas
+        GrupoDeColores()
+        Dim mp As New clsMateriasPrimas()
+        mp.NGrupoColores = 5
+        mp.Nombre = Nombre
+        mp.Referencia = "REF-" & Nombre
+        For Each c In Colores
+            mp.dtColores.AddColoresMateriaPrimaRow(c, c)
+        Next
+        Return mp
+    End Function
+
+    <Fact>
+    Public Sub UnaMateriaPrimaSeGuardaSeLeeSeModificaYSeElimina()
+        BaseDatosPruebas.Preparar()
+        Dim mp = Nueva("HILO ALGODON", "BLANCO", "NEGRO")
+        Dim Mensaje As String = ""
+        Assert.True(mp.Guardar(Mensaje), Mensaje)
+        Dim Codigo = mp.NMateriaPrima
+        Assert.True(Codigo > 0)
+        Assert.True(clsMateriasPrimas.ExisteMateriaPrima(Codigo))
+
+        ' A second one takes the next code.
+        Dim otra = Nueva("BOTON NACAR", "BLANCO")
+        Assert.True(otra.Guardar(Mensaje), Mensaje)
+        Assert.Equal(Codigo + 1, otra.NMateriaPrima)
+
+        Dim leida As New clsMateriasPrimas(CStr(Codigo))
+        Assert.Equal("HILO ALGODON", leida.Nombre)
+        Assert.Equal(2, leida.dtColores.Rows.Count)
+
+        leida.Nombre = "HILO ALGODON 40/2"
+        leida.dtColores.Rows.RemoveAt(1)
+        Assert.True(leida.Guardar(Mensaje), Mensaje)
+        Dim otraVez As New clsMateriasPrimas(CStr(Codigo))
+        Assert.Equal("HILO ALGODON 40/2", otraVez.Nombre)
+        Assert.Equal(1, otraVez.dtColores.Rows.Count)
+
+        clsMateriasPrimas.Eliminar(CStr(Codigo))
+        Assert.False(clsMateriasPrimas.ExisteMateriaPrima(Codigo))
+        clsMateriasPrimas.Eliminar(CStr(otra.NMateriaPrima))
+    End Sub
+
+    <Fact>
+    Public Sub LaVentanaDeMateriasPrimasCreaModificaYBorra()
+        BaseDatosPruebas.Preparar()
+        GrupoDeColores()
+        Dim Codigo = clsMateriasPrimas.AsignarCodigo()
+        Using f = Abrir(New frmMateriasPrimas)
+            Llamar(f, "Nuevo")
+            Escribir(f, "txtNombre", "FORRO SATEN")
+            ' The colour group and a colour, as the group and colour dialogs leave them.
+            Escribir(f, "lbCodGrupoColores", "05")
+            Miembro(Of DataGridView)(f, "dgColores").Rows.Clear()
+            Miembro(Of DataGridView)(f, "dgColores").Rows.Add("NEGRO", "NEGRO")
+            Llamar(f, "Guardar")
+            Assert.Equal(CStr(Codigo), Miembro(Of TextBox)(f, "txtCodigo").Text)
+            Assert.Equal("FORRO SATEN", Valor("SELECT Nombre FROM MateriasPrimas WHERE NMateriaPrima=" & Codigo))
+            Assert.Equal("NEGRO", Valor("SELECT Color FROM StockMateriasPrimas WHERE NMateriaPrima='" & Codigo & "'"))
+            Llamar(f, "Modificar")
+            Escribir(f, "txtNombre", "FORRO SATEN NEGRO")
+            Llamar(f, "Guardar")
+            Assert.Equal("FORRO SATEN NEGRO", Valor("SELECT Nombre FROM MateriasPrimas WHERE NMateriaPrima=" & Codigo))
+            Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM MateriasPrimas WHERE Nombre LIKE 'FORRO SATEN%'")))
+            f.Close()
+        End Using
+        clsMateriasPrimas.Eliminar(CStr(Codigo))
+    End Sub
+
+    <Fact>
+    Public Sub SinNombreOSinColoresNoSeGuarda()
+        BaseDatosPruebas.Preparar()
+        Dim Mensaje As String = ""
+        Dim SinNombre = Nueva("  ", "BLANCO")
+        Assert.False(SinNombre.Guardar(Mensaje))
+        Assert.Equal("Debe introducir un nombre", Mensaje)
+        Dim SinColores = Nueva("TELA")
+        SinColores.dtColores.Clear()
+        Assert.False(SinColores.Guardar(Mensaje))
+        Assert.Equal("Debe indicar uno o mas colores", Mensaje)
+    End Sub
+
+    <Fact>
+    Public Sub LasEntradasYSalidasDeStockSeSumanYQuedanEnLosMovimientos()
+        BaseDatosPruebas.Preparar()
+        Dim mp = Nueva("CREMALLERA", "ROJO")
+        Dim Mensaje As String = ""
+        Assert.True(mp.Guardar(Mensaje), Mensaje)
+        Dim Codigo = CStr(mp.NMateriaPrima)
+        clsMateriasPrimas.OperacionStock(Codigo, "ROJO", "1", "1", "1", "1", 10D, clsMateriasPrimas.OperacionesStock.Sumar, clsMateriasPrimas.TiposDocumentos.AjusteStock, "", 0, Now, 1)
+        clsMateriasPrimas.OperacionStock(Codigo, "ROJO", "1", "1", "1", "1", 2.5D, clsMateriasPrimas.OperacionesStock.Restar, clsMateriasPrimas.TiposDocumentos.AjusteStock, "", 0, Now, 1)
+        Assert.Equal(7.5D, clsMateriasPrimas.StockMateria(Codigo, "ROJO"))
+        Assert.Equal(2L, CLng(Valor("SELECT COUNT(*) FROM MovimientosMateriasPrimas WHERE NMateriaPrima='" & Codigo & "'")))
+        Assert.Equal(-2.5D, CDec(Valor("SELECT SUM(Cantidad) FROM MovimientosMateriasPrimas WHERE NMateriaPrima='" & Codigo & "' AND Cantidad<0")))
+        ' The inventory sets the stock to the counted quantity.
+        clsMateriasPrimas.AjusteStockMateriaPrima(CInt(Codigo), "ROJO", "1", 1, 1, 1, 4D)
+        Assert.Equal(4D, clsMateriasPrimas.StockMateria(Codigo, "ROJO"))
+        clsMateriasPrimas.Eliminar(Codigo)
+    End Sub
+End Class

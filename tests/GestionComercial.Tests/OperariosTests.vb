@@ -1,0 +1,62 @@
+Imports System.Windows.Forms
+Imports GestionComercial
+
+' Job 3, operators and permissions: frmOperarios (new, save, find, modify) and frmPermisos (a group of permissions
+' with its operators), as the menu opens them.
+Public Class OperariosTests
+
+    <Fact>
+    Public Sub DosOperariosNuevosSeGuardanSeBuscanYSeModifican()
+        BaseDatosPruebas.Preparar()
+        ModuloComun.EjecutaSQL("DELETE FROM Operarios WHERE Nombre IN ('MARIA LOPEZ','JUAN GARCIA') OR NIF='12345678Z'")
+        ' The next code follows the highest one (2 after the administrator).
+        Dim n = CInt(ModuloComun.ExtraeCampo(Valor("SELECT MAX(NOperario) FROM Operarios"), 0)) + 1
+        Using f = Abrir(New frmOperarios)
+            Llamar(f, "Nuevo")
+            Assert.Equal(CStr(n), Miembro(Of TextBox)(f, "txtCodigo").Text)
+            Escribir(f, "txtNombre", "MARIA LOPEZ")
+            Escribir(f, "txtNIF", "12345678Z")
+            Escribir(f, "txtPas", "clave")
+            Llamar(f, "Guardar")
+            Llamar(f, "Nuevo")
+            Assert.Equal(CStr(n + 1), Miembro(Of TextBox)(f, "txtCodigo").Text)
+            Escribir(f, "txtNombre", "JUAN GARCIA")
+            Llamar(f, "Guardar")
+            Assert.Equal("MARIA LOPEZ", Valor("SELECT Nombre FROM Operarios WHERE NOperario=" & n))
+            Assert.Equal("clave", Valor("SELECT Password FROM Operarios WHERE NOperario=" & n))
+            Assert.Equal("JUAN GARCIA", Valor("SELECT Nombre FROM Operarios WHERE NOperario=" & (n + 1)))
+
+            Llamar(f, "CargarOperario", CStr(n))
+            Assert.Equal("12345678Z", Miembro(Of TextBox)(f, "txtNIF").Text)
+            Llamar(f, "Modificar")
+            Escribir(f, "txtTelefono", "600000000")
+            Llamar(f, "Guardar")
+            Assert.Equal("600000000", Valor("SELECT Telefono FROM Operarios WHERE NOperario=" & n))
+            Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM Operarios WHERE Nombre='MARIA LOPEZ'")))
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnGrupoDePermisosGuardaLosPermisosMarcadosYSusOperarios()
+        BaseDatosPruebas.Preparar()
+        Using f = Abrir(New frmPermisos)
+            Llamar(f, "Nuevo")
+            Escribir(f, "txtNombre", "COMERCIALES")
+            Dim Arbol = Miembro(Of TreeView)(f, "ArbolPermisos")
+            Arbol.Nodes("P1").Checked = True
+            Arbol.Nodes("P3").Checked = True
+            Dim Usuario = Miembro(Of ListView)(f, "ListaUsuarios").Items.Add("admin")
+            Usuario.Tag = 1
+            Llamar(f, "Guardar")
+            f.Close()
+        End Using
+        ' The tree lists the permissions by name: ARTICULOS (3) before CLIENTES (1).
+        Assert.Equal("3#1#", Valor("SELECT Permisos FROM GruposPermisos WHERE Nombre='COMERCIALES'"))
+        Dim Grupo = CStr(Valor("SELECT NGrupoPermisos FROM GruposPermisos WHERE Nombre='COMERCIALES'"))
+        Assert.Equal(3, Grupo.Length)
+        Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM UsuariosPermisos WHERE NGrupo='" & Grupo & "' AND NOperario=1")))
+        ModuloComun.EjecutaSQL("DELETE FROM GruposPermisos WHERE NGrupoPermisos='" & Grupo & "'")
+        ModuloComun.EjecutaSQL("DELETE FROM UsuariosPermisos WHERE NGrupo='" & Grupo & "'")
+    End Sub
+End Class

@@ -1,0 +1,123 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports GestionComercial
+
+''' <summary>
+''' Job 24, representatives' terminals: the PDA mode's main window builds its menu from MenuPDA/PermisosMenuPDA, an
+''' order a terminal sent reaches the orders table (clsTerminalPDARepresentante.ImportarPedido, as
+''' dlgImportarPedidosPDA runs it), and the ENVIODATOS mode (frmSplash) writes each terminal's data file and mails it.
+''' </summary>
+<Collection("Correo")>
+Public Class PDATests
+    Private ReadOnly Servidores As ServidoresCorreo
+    Private ReadOnly Carpeta As String = CarpetaTemporal("pda")
+
+    Public Sub New(ByVal Servidores As ServidoresCorreo)
+        Me.Servidores = Servidores
+        BaseDatosPruebas.Preparar()
+        Servidores.VaciarBuzon()
+        If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
+        ModuloComun.EjecutaSQL("DELETE FROM TerminalesPDARepresentantes")
+        ModuloComun.EjecutaSQL("DELETE FROM HistoricoActualizacionPDARepresentantes")
+        ModuloComun.EjecutaSQL("INSERT INTO TerminalesPDARepresentantes (Codigo, Nombre, RutaSincronizacion, RutaHistorico, SincronizacionEmail, EmailRepresentante, AsuntoOficinaPDA, AsuntoPDAOficina, NRepresentante, TipoTerminal, EnvioAutomaticoActualizaciones, TipoSeleccionArticulos) " &
+            "VALUES (1, 'PDA 1', '" & Carpeta & "', '" & Carpeta & "', 1, 'representante@empresa.es', 'DATOS PDA 1', 'PEDIDOS PDA 1', '0', 0, 1, 0)")
+        ModuloComun.EjecutaSQL("DELETE FROM ConfiguracionSincronizacionCorreo")
+        ModuloComun.EjecutaSQL("INSERT INTO ConfiguracionSincronizacionCorreo (POP3, SMTP, Direccion, Usuario, [Contraseña], HabilitarSSL, RequerirAutentificacion, PuertoSMTP, PuertoPOP3) " &
+            "VALUES ('127.0.0.1', '127.0.0.1', 'oficina@empresa.es', '" & BuzonUsuario & "', '" & BuzonClave & "', 0, 0, " & PuertoSMTP & ", " & PuertoPOP3 & ")")
+    End Sub
+
+    <Fact>
+    Public Sub ElMenuDeLaPDAMuestraLasVentanasDeLosPermisosDelOperario()
+        Dim Permisos As New DataTable
+        Permisos.Columns.Add("ID", GetType(Integer))
+        Permisos.Columns.Add("Valor", GetType(Boolean))
+        Permisos.Rows.Add(31, True)
+        ModuloComun.DatosPermisos = Permisos
+        Dim Ventana As New frmPrincipalPDA
+        Try
+            Ventana.CargarMenu()
+            Dim Botones = Miembro(Of ToolStrip)(Ventana, "Botones")
+            Dim Textos = Botones.Items.Cast(Of ToolStripItem)().Select(Function(b) b.Text).ToList()
+            Assert.Contains("1 - Mover Stock Ubicación", Textos)
+            Assert.Contains("2 - Inventario Actual", Textos)
+
+            ' An operator with no granted permission gets no button.
+            Permisos.Rows(0)("Valor") = False
+            Ventana.CargarMenu()
+            Assert.Equal(0, Botones.Items.Count)
+        Finally
+            Ventana.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UnPedidoDeLaPDALlegaALaTablaDePedidos()
+        ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE NCliente='009101'")
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NIVA, NTarifa) VALUES ('009101', 'Cliente de la PDA', '1', 1)")
+        ' The order is saved by the operator logged in at the office (admin, as frmSplash leaves it).
+        Module1.NOperarioActual = "1"
+        Module1.OperarioActual = "admin"
+        Dim Terminal As New clsTerminalPDARepresentante(1)
+        Dim Errores As String = ""
+        Dim NPedido As String
+        Using New Avisos()
+            NPedido = Terminal.ImportarPedido(CorreoTests.PedidoDeTerminal("PDA000009", "009101"), "A", Errores)
+        End Using
+        Assert.Equal("", Errores)
+        Dim Pedido As New DataTable
+        ModuloComun.ConsultaSQL("SELECT * FROM Pedidos WHERE NPedido='" & NPedido & "'", Pedido)
+        Dim Fila = Assert.Single(Pedido.Rows.Cast(Of DataRow))
+        Assert.Equal("009101", CStr(Fila("NCliente")))
+        Assert.StartsWith("A", NPedido)
+        Dim Lineas As New DataTable
+        ModuloComun.ConsultaSQL("SELECT * FROM ArticulosPedidos WHERE NPedido='" & NPedido & "'", Lineas)
+        Assert.Equal(1, Lineas.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ElModoEnvioDatosGeneraLosDatosDelTerminalYSeLosEnviaPorCorreo()
+        Module1.TipoActualizacionPDAS = 1
+        Module1.MostrarMensajeAvisoActualizacionPDAS = 0
+        Dim Envio = GetType(frmSplash).GetMethod("RealizarEnvioActualizacionDatos", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Using Splash As New frmSplash
+            Envio.Invoke(Splash, Nothing)
+        End Using
+
+        Dim Datos As New DataSet
+        Datos.ReadXml(Path.Combine(Carpeta, "Datos.xml"))
+        Assert.True(Datos.Tables.Contains("Articulos"))
+        Assert.True(Datos.Tables.Contains("Clientes"))
+        Assert.Equal("3", CStr(Datos.Tables("Configuracion").Rows(0)("Version")))
+
+        Dim Cliente As New Pop3.Pop3MimeClient("127.0.0.1", PuertoPOP3, False, BuzonUsuario, BuzonClave)
+        Cliente.Connect()
+        Dim Numero, Tamaño As Integer
+        Cliente.GetMailboxStats(Numero, Tamaño)
+        Assert.Equal(1, Numero)
+        Dim Mensaje As Pop3.RxMailMessage = Nothing
+        Cliente.GetEmail(1, Mensaje)
+        Cliente.DeleteEmail(1)
+        Cliente.Disconnect()
+        Assert.Equal("ACTUALIZACION DATOS", Mensaje.Subject)
+        Assert.Equal("representante@empresa.es", Mensaje.To(0).Address)
+        Assert.Equal("Datos.xml", Assert.Single(Mensaje.Attachments).Name)
+
+        Dim Historico As New DataTable
+        ModuloComun.ConsultaSQL("SELECT TipoActualizacion FROM HistoricoActualizacionPDARepresentantes WHERE NTerminal='1'", Historico)
+        Assert.Equal(1, CInt(Assert.Single(Historico.Rows.Cast(Of DataRow))(0)))
+    End Sub
+
+    <Fact>
+    Public Sub SinServidorDeCorreoConfiguradoNoSeEnviaNiSeAnota()
+        ModuloComun.EjecutaSQL("DELETE FROM ConfiguracionSincronizacionCorreo")
+        Module1.TipoActualizacionPDAS = 1
+        Module1.MostrarMensajeAvisoActualizacionPDAS = 0
+        Dim Terminal As New clsTerminalPDARepresentante(1)
+        Terminal.GenerarDatos()
+        Assert.True(File.Exists(Path.Combine(Carpeta, "Datos.xml")))
+        Dim Historico As New DataTable
+        ModuloComun.ConsultaSQL("SELECT * FROM HistoricoActualizacionPDARepresentantes WHERE NTerminal='1'", Historico)
+        Assert.Equal(0, Historico.Rows.Count)
+    End Sub
+End Class

@@ -1,0 +1,106 @@
+Imports GestionComercial
+
+' Job 9 (sales orders): an order made from a quote as frmControlPresupuestos / dlgPedido make it (clsPedidoSalida built
+' from the quotes' table), saved, read back and printed; the quote is left "PASADO A PEDIDO".
+Public Class PedidosTests
+
+    Public Sub New()
+        DatosVentasPruebas.Preparar()
+        NuevoCliente("C900")
+        NuevoArticulo(8901)
+        NuevoArticulo(8902)
+    End Sub
+
+    ''' <summary>A saved quote of two lines (10 x 12.50 at 10% discount, 4 x 25) passed to an order and saved.</summary>
+    Public Shared Function PedidoDesdePresupuesto(ByVal NCliente As String, ByVal NArticulo1 As Integer, ByVal NArticulo2 As Integer) As clsPedidoSalida
+        Dim Presupuesto = NuevoPresupuesto(NCliente)
+        LineaPresupuesto(Presupuesto, NArticulo1, 10, 12.5D, 10)
+        LineaPresupuesto(Presupuesto, NArticulo2, 4, 25D)
+        Dim Mensaje As String = ""
+        Assert.True(Presupuesto.Guardar(Mensaje), Mensaje)
+
+        Dim Presupuestos As New dsAplicacion.PresupuestosDataTable
+        Presupuestos.AddPresupuestosRow(Presupuesto.NPresupuesto)
+        Dim Pedido As New clsPedidoSalida(Presupuestos)
+        Assert.True(Pedido.Guardar(Mensaje), Mensaje)
+        Return Pedido
+    End Function
+
+    <Fact>
+    Public Sub UnPresupuestoPasaAPedidoConSusLineasYTotalesYSeImprime()
+        Dim Pedido = PedidoDesdePresupuesto("C900", 8901, 8902)
+        Dim NPresupuesto = Pedido.NPresupuestoOrigen
+        Assert.Equal("PASADO A PEDIDO", CStr(Valor("SELECT Estado FROM Presupuestos WHERE NPresupuesto='" & NPresupuesto & "'")))
+        Assert.Equal(Pedido.NPedido, CStr(Valor("SELECT NPedido FROM Presupuestos WHERE NPresupuesto='" & NPresupuesto & "'")))
+
+        Dim Leido As New clsPedidoSalida(Pedido.NPedido)
+        Assert.Equal("C900", Leido.NCliente)
+        ' The quote's two lines between a heading line "PRESUPUESTO Nº ..." and a closing blank line.
+        Dim Articulos = Leido.dtDetallePedido.Where(Function(f) f.NArticulo > 0).ToList()
+        Assert.Equal(2, Articulos.Count)
+        Assert.Contains(Leido.dtDetallePedido, Function(f) f.Concepto.StartsWith("PRESUPUESTO Nº " & NPresupuesto))
+        Assert.Equal(212.5D, Leido.BaseImponible)
+        Assert.Equal(44.63D, Leido.ImporteIva)
+        Assert.Equal(257.13D, Leido.Total)
+        Assert.Equal(1, Leido.dtVencimientos.Rows.Count)
+
+        Dim Antes = PresupuestosTests.Impresiones()
+        clsPedidoSalida.Imprimir(Pedido.NPedido, True, True, "")
+        Dim Nuevas = PresupuestosTests.Impresiones().Except(Antes).ToList()
+        Assert.Single(Nuevas)
+        Dim Texto = IO.File.ReadAllText(Nuevas(0))
+        Assert.Contains(Pedido.NPedido, Texto)
+        Assert.Contains("257,13", Texto)
+    End Sub
+    <Fact>
+    Public Sub UnPedidoDeUnClienteQueNoExisteNoSeGuarda()
+        Dim Pedido As New clsPedidoSalida
+        Pedido.NCliente = "NOEXISTE"
+        Pedido.NombreCliente = "Nadie"
+        Dim Mensaje As String = ""
+        Assert.False(Pedido.Guardar(Mensaje))
+        Assert.Equal("Debe elegir un cliente para este pedido", Mensaje)
+        Assert.Null(Valor("SELECT NPedido FROM Pedidos WHERE NPedido='" & Pedido.NPedido & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub ElRiesgoMaximoDelClienteCuentaLoPendienteDeServir()
+        NuevoCliente("C901", RiesgoMaximo:=300)
+        Dim Pedido = PedidoDesdePresupuesto("C901", 8901, 8902)
+        ' The unserved lines with their VAT: 212.50 * 1.21.
+        Dim Riesgo = clsCliente.CalcularRiesgoCliente("C901")
+        Assert.Equal(257.125D, Math.Round(CDec(Riesgo.Pedidos), 3))
+        Assert.False(Riesgo.ExisteRiesgo)
+        ' A new order of 100 goes over the 300 allowed; without the permission it is refused (no message asked for).
+        Assert.True(clsCliente.ExisteRiesgoCliente("C901", False, clsCliente.TiposDocumentosCliente.Pedido, 100, False))
+        Assert.False(clsCliente.ExisteRiesgoCliente("C901", False, clsCliente.TiposDocumentosCliente.Pedido, 10, False))
+    End Sub
+
+    <Fact>
+    Public Sub LaComisionSeCalculaSobreElImporteConProntoPago()
+        Dim Tabla As New dsAplicacion.DetallePedidoSalidaDataTable
+        Dim Fila = FilaVacia(Of dsAplicacion.DetallePedidoSalidaRow)(Tabla)
+        Fila.Importe = 200
+        Fila.PorcentajeComision = 5
+        clsPedidoSalida.CalcularValorComisionFila(Fila, 2)
+        Assert.Equal(9.8D, Fila.ValorComision)              ' 196 * 5%
+        Fila.ValorComision = 19.6D
+        clsPedidoSalida.CalcularPorcentajeComisionFila(Fila, 2)
+        Assert.Equal(10D, Fila.PorcentajeComision)
+    End Sub
+
+    <Fact>
+    Public Sub LoPendienteDeServirDeUnArticuloSaleHastaQueSeAlbarana()
+        NuevoCliente("C902")
+        NuevoArticulo(8903)
+        NuevoArticulo(8904)
+        AlbaranesTests.Existencias(8903, 50)
+        AlbaranesTests.Existencias(8904, 50)
+        Dim Pedido = PedidoDesdePresupuesto("C902", 8903, 8904)
+        Dim Pendiente = clsPedidoSalida.CargarTablaCantidadesPendientesArticulo("8903", "NINGUNA", "NINGUNO")
+        Assert.Equal(1, Pendiente.Rows.Count)
+        Assert.Equal(10D, CDec(Pendiente.Rows(0)("CantidadPendienteServir")))
+        AlbaranesTests.AlbaranDesdePedido(Pedido.NPedido)
+        Assert.Equal(0, clsPedidoSalida.CargarTablaCantidadesPendientesArticulo("8903", "NINGUNA", "NINGUNO").Rows.Count)
+    End Sub
+End Class

@@ -1,0 +1,83 @@
+Imports GestionComercial
+
+' Job 14 (order preparation): a customer's order prepared from the warehouse (clsPreparacionPedidos, as
+' frmPreparacionesPedidos and the terminal's *TermAlm forms drive it): the quantity to prepare is cut to the stock, the
+' lines get the locations to pick from, and the delivery note generated from what was prepared lowers the stock there.
+Public Class PreparacionTests
+
+    Public Sub New()
+        DatosAlmacenPruebas.Preparar()
+        ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE NCliente='009300'")
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente,Nombre,NIF,NIVA,CPago,FPago,AlbValorado) VALUES ('009300','Cliente C900','B11111111','1','1','0',1)")
+    End Sub
+
+    ''' <summary>A customer's order for Cantidad units of the article, as frmControlPedidos leaves it.</summary>
+    Private Function NuevoPedidoCliente(ByVal NPedido As String, ByVal NArticulo As Integer, ByVal Cantidad As Decimal) As dsAplicacion.PedidosDataTable
+        ModuloComun.EjecutaSQL("DELETE FROM Pedidos WHERE NPedido='" & NPedido & "'")
+        ModuloComun.EjecutaSQL("DELETE FROM ArticulosPedidos WHERE NPedido='" & NPedido & "'")
+        ModuloComun.EjecutaSQL("INSERT INTO Pedidos (NPedido,NCliente,Cliente,FechaPedido,FechaEntrega,Estado,Valorado,TipoIva,CPago,FPago,NOperario,Archivado) " &
+                               "VALUES (@P,'009300','Cliente C900',@F,@F,'PENDIENTE',1,'1','1','0',1,0)", False,
+                               {New SqlClient.SqlParameter("@P", NPedido), New SqlClient.SqlParameter("@F", Today)})
+        ModuloComun.EjecutaSQL("INSERT INTO ArticulosPedidos (NPedido,NConcepto,NArticulo,Referencia,Concepto,Talla,Color,Cantidad,CantidadServida,CantidadPreparar,NMedida,CantidadMedida,Precio,Importe,ImporteConDto1,TipoIva) " &
+                               "VALUES (@P,1,@A,@R,'Artículo','NINGUNA','NINGUNO',@C,0,0,'Uni',1,5,@I,@I,'1')", False,
+                               {New SqlClient.SqlParameter("@P", NPedido), New SqlClient.SqlParameter("@A", NArticulo), New SqlClient.SqlParameter("@R", "REF" & NArticulo),
+                                New SqlClient.SqlParameter("@C", Cantidad), New SqlClient.SqlParameter("@I", Cantidad * 5)})
+        Dim Pedidos As New dsAplicacion.PedidosDataTable
+        Pedidos.AddPedidosRow(NPedido)
+        Return Pedidos
+    End Function
+
+    Private Function LineaArticulo(ByVal Preparacion As clsPreparacionPedidos, ByVal NArticulo As Integer) As dsAplicacion.DetallePreparacionPedidosRow
+        For Each Fila As dsAplicacion.DetallePreparacionPedidosRow In Preparacion.dtDetallePreparacion.Rows
+            If Not Fila.IsNull("NArticulo") AndAlso Fila.NArticulo = NArticulo Then Return Fila
+        Next
+        Return Nothing
+    End Function
+
+    <Fact>
+    Public Sub UnPedidoPreparadoBajaElStockDeSuUbicacionAlAlbaranarse()
+        NuevoArticulo(8401)
+        clsDatosArticulo.OperacionStock("8401", "NINGUNA", "NINGUNO", "1", "1", "1", "1", 6, clsDatosArticulo.OperacionesStock.Sumar,
+                                        clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Now, 1)
+        ModuloComun.EjecutaSQL("UPDATE ConfiguracionGeneral SET CargarStockDisponibleAlbaranarPedidos=1")
+        Try
+            Dim Preparacion As New clsPreparacionPedidos(NuevoPedidoCliente("A2690001", 8401, 10))
+            Dim Linea = LineaArticulo(Preparacion, 8401)
+            Assert.NotNull(Linea)
+            ' 10 ordered, 6 in stock: only 6 are to be prepared, picked from 1-1-1-1.
+            Assert.Equal(6D, Linea.CantidadPreparar)
+            Assert.Equal(1, Preparacion.dtDetalleUbicacionesPreparar.Rows.Count)
+            Dim Ubicacion = CType(Preparacion.dtDetalleUbicacionesPreparar.Rows(0), dsAplicacion.DetalleUbicacionesRow)
+            Assert.Equal("1", Ubicacion.NAlmacen)
+            Assert.Equal(6.0, Ubicacion.Cantidad)
+
+            ' The warehouse confirms what it picked, where it picked it.
+            Linea.CantidadPreparada = 6
+            Preparacion.dtDetalleUbicacionesPreparado.AddDetalleUbicacionesPreparadoRow(Linea.NConcepto, 0, "1", "ALMACEN GENERAL", 1, 1, 1, 6, False, "")
+            Dim Mensaje As String = ""
+            Assert.True(Preparacion.Guardar(Mensaje), Mensaje)
+            Assert.True(clsPreparacionPedidos.ExistePreparacion(Preparacion.NPreparacion))
+            Assert.Equal(6D, StockEnUbicacion(8401))
+
+            Assert.True(clsPreparacionPedidos.GenerarAlbaranesPreparacion(Preparacion.NPreparacion))
+            Assert.Equal(0D, StockEnUbicacion(8401))
+            Assert.Equal(6D, CDec(Valor("SELECT SUM(Cantidad) FROM DetalleAlbaran WHERE NArticulo='8401'")))
+        Finally
+            ModuloComun.EjecutaSQL("UPDATE ConfiguracionGeneral SET CargarStockDisponibleAlbaranarPedidos=0")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SinStockNoHayNadaQuePreparar()
+        NuevoArticulo(8402)
+        ModuloComun.EjecutaSQL("UPDATE ConfiguracionGeneral SET CargarStockDisponibleAlbaranarPedidos=1")
+        Try
+            Dim Preparacion As New clsPreparacionPedidos(NuevoPedidoCliente("A2690002", 8402, 3))
+            ' A line with nothing to prepare is left out, and so are its locations.
+            Assert.Null(LineaArticulo(Preparacion, 8402))
+            Assert.Equal(0, Preparacion.dtDetalleUbicacionesPreparar.Rows.Count)
+        Finally
+            ModuloComun.EjecutaSQL("UPDATE ConfiguracionGeneral SET CargarStockDisponibleAlbaranarPedidos=0")
+        End Try
+    End Sub
+End Class

@@ -1,0 +1,199 @@
+Imports GestionComercial
+
+' Jobs 15-16 (production): an order with its article line and raw material (clsOrdenProduccion), units created and
+' finished as the production terminal records them (CrearDetalleUnidades), the raw material they consume
+' (ConsumoAutomaticoMP), the units produced counted on the order, and the machine's readings (clsMaquina).
+Public Class ProduccionTests
+
+    Public Sub New()
+        DatosAlmacenPruebas.Preparar()
+    End Sub
+
+    Private Sub NuevaMateriaPrima(ByVal NMateriaPrima As Integer, ByVal Stock As Decimal)
+        Dim Cod As String = NMateriaPrima.ToString
+        ModuloComun.EjecutaSQL("DELETE FROM MateriasPrimas WHERE NMateriaPrima='" & Cod & "'")
+        ModuloComun.EjecutaSQL("DELETE FROM StockUbicacionMP WHERE NMateriaPrima='" & Cod & "'")
+        ModuloComun.EjecutaSQL("INSERT INTO MateriasPrimas (NMateriaPrima,Nombre,Referencia,Medida) VALUES ('" & Cod & "','Granza " & Cod & "','MP" & Cod & "','Kg')")
+        clsMateriasPrimas.OperacionStock(Cod, "", "1", "1", "1", "1", Stock, clsMateriasPrimas.OperacionesStock.Sumar,
+                                         clsMateriasPrimas.TiposDocumentos.AlbaranProveedor, "INICIAL", 0, Now, 1)
+    End Sub
+
+    ''' <summary>An order for Cantidad units of the article, using KgMateria of the raw material for the whole line.</summary>
+    Private Function NuevaOrden(ByVal NArticulo As Integer, ByVal Cantidad As Integer, ByVal NMateriaPrima As Integer, ByVal KgMateria As Decimal) As clsOrdenProduccion
+        Dim Orden As New clsOrdenProduccion
+        Orden.Descripcion = "Orden de prueba"
+        Orden.dtDetalleArticulos.AddDetalleArticulosOrdenRow(1, NArticulo, "Artículo " & NArticulo, "NINGUNA", "NINGUNO", Cantidad, "Uni", 1, 0,
+                                                             "REF" & NArticulo, Cantidad, 0, "", False)
+        Orden.dtDetalleMPArticulo.AddDetalleMPArticuloOrdenRow(NMateriaPrima, "MP" & NMateriaPrima, "Granza", "Kg", KgMateria, "", 1, 0, True, False)
+        Dim Mensaje As String = ""
+        Assert.True(Orden.Guardar(Mensaje), Mensaje)
+        Return Orden
+    End Function
+
+    Private Sub FinalizarUnidades(ByVal NOrden As String, ByVal Desde As Integer, ByVal Unidades As Integer)
+        clsOrdenProduccion.CrearDetalleUnidades(NOrden, 1, 1, True, False, -1, 1, False, False, False, 0, 0, 0, False, False, False, 0, 0, 0,
+                                                True, "", "", "", "1", "1", 1, 1, 1, Nothing, Desde, Unidades)
+    End Sub
+
+    <Fact>
+    Public Sub UnaOrdenProduceUnidadesQueEntranEnStockYConsumenMateriaPrima()
+        NuevoArticulo(8301)
+        NuevaMateriaPrima(8351, 20)
+        Dim Orden = NuevaOrden(8301, 10, 8351, 5)
+        Assert.True(clsOrdenProduccion.ExisteOrden(Orden.NOrden))
+
+        ' Two readings from the terminal: 4 units, then 6 more.
+        FinalizarUnidades(Orden.NOrden, 1, 4)
+        clsOrdenProduccion.ConsumoAutomaticoMP(Orden.NOrden, 1, 4, 1)
+        FinalizarUnidades(Orden.NOrden, 5, 6)
+        clsOrdenProduccion.ConsumoAutomaticoMP(Orden.NOrden, 1, 6, 1)
+        clsOrdenProduccion.ActualizarCantidadProducida(Orden.NOrden, 1)
+
+        Assert.Equal(10, CInt(Valor("SELECT CantidadProducida FROM DetalleArticulosOrden WHERE NOrden='" & Orden.NOrden & "' AND Indice=1")))
+        Assert.Equal(10D, StockEnUbicacion(8301))
+        ' 5 kg for 10 units: 0.5 kg a unit, 2 kg then 3 kg out of the 20 kg in stock.
+        Assert.Equal(5D, CDec(Valor("SELECT SUM(Cantidad) FROM ConsumosMateriasPrimas WHERE NOrden='" & Orden.NOrden & "'")))
+        Assert.Equal(15D, clsMateriasPrimas.StockMateria("8351"))
+    End Sub
+
+    <Fact>
+    Public Sub LasUnidadesSinFinalizarNoCuentanComoProducidas()
+        NuevoArticulo(8302)
+        NuevaMateriaPrima(8352, 1)
+        Dim Orden = NuevaOrden(8302, 5, 8352, 1)
+        clsOrdenProduccion.CrearDetalleUnidades(Orden.NOrden, 1, 1, True, False, -1, 1, False, False, False, 0, 0, 0, False, False, False, 0, 0, 0,
+                                                False, "", "", "", "1", "1", 1, 1, 1, Nothing, 1, 3)
+        clsOrdenProduccion.ActualizarCantidadProducida(Orden.NOrden, 1)
+        Assert.Equal(0, CInt(Valor("SELECT CantidadProducida FROM DetalleArticulosOrden WHERE NOrden='" & Orden.NOrden & "' AND Indice=1")))
+        Assert.Equal(0D, StockEnUbicacion(8302))
+    End Sub
+
+    <Fact>
+    Public Sub UnaOrdenSinOperarioValidoNoSeGuarda()
+        Module1.NOperarioActual = "99"
+        Try
+            Dim Orden As New clsOrdenProduccion
+            Dim Mensaje As String = ""
+            Assert.False(Orden.Guardar(Mensaje))
+            Assert.Equal("Debe indicar un operario válido para poder guardar", Mensaje)
+            Assert.False(clsOrdenProduccion.ExisteOrden(Orden.NOrden))
+        Finally
+            Module1.NOperarioActual = "1"
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LaMaquinaGuardaSuEstadoYSusLecturas()
+        Dim Maquina As New clsMaquina
+        Maquina.Nombre = "Inyectora " & Maquina.Codigo
+        Maquina.Guardar(False)
+        clsMaquina.EstablecerEstadoMaquina(Maquina.Codigo, True)
+        Assert.True(clsMaquina.ObtenerEstadoMaquina(Maquina.Codigo))
+        Maquina.InsertarUnidades(12, True, ModuloComun.Conexion)
+        Maquina.InsertarUnidades(2, False, ModuloComun.Conexion)
+        Assert.Equal(12D, CDec(Valor("SELECT SUM(Cantidad) FROM ValidacionesMaquinas WHERE NMaquina='" & Maquina.Codigo & "' AND OK=1")))
+        Assert.Equal(14D, CDec(Valor("SELECT SUM(Cantidad) FROM ValidacionesMaquinas WHERE NMaquina='" & Maquina.Codigo & "'")))
+    End Sub
+End Class
+
+' Job 16 (production terminal): the scale the terminal weighs raw materials with (clsBasculaProduccion, as
+' frmTerminalProduccion starts it), reading the frames of the scale stand-in (stubs/BasculaStandIn) on the port the
+' local settings name.
+Public Class BasculaProduccionTests
+
+    Private Function Esperar(ByVal Condicion As Func(Of Boolean)) As Boolean
+        For i As Integer = 1 To 50
+            If Condicion() Then Return True
+            Threading.Thread.Sleep(100)
+        Next
+        Return Condicion()
+    End Function
+
+    <Fact>
+    Public Sub LaBasculaLeeElPesoQueEnviaYSuCambio()
+        Dim Puerto As String = IO.Path.Combine(CarpetaTemporal("bascula"), "ttyBascula")
+        Dim Info As New ProcessStartInfo("dotnet", """" & IO.Path.Combine(Raiz(), "stubs/BasculaStandIn/bin/Debug/net10.0/BasculaStandIn.dll") & """ """ & Puerto & """ 12,5")
+        Info.UseShellExecute = False
+        Info.RedirectStandardInput = True
+        Info.RedirectStandardOutput = True
+        Using Bascula As Process = Process.Start(Info)
+            Dim Locales As New clsDatosLocales
+            Dim Fila = Locales.DatosLocales.BasculaProduccion(0)
+            Dim PuertoAntes As String = Fila.Puerto, ActivadoAntes As Boolean = Fila.Activado
+            Try
+                Assert.StartsWith("scale stand-in", Bascula.StandardOutput.ReadLine())
+                Fila.Puerto = Puerto
+                Fila.Activado = True
+                Locales.Guardar()
+                Dim Lector As New clsBasculaProduccion()
+                Try
+                    Assert.True(Lector.Activado)
+                    Assert.True(Esperar(Function() Lector.Estado = clsBasculaProduccion.EstadosBascula.Marcha))
+                    Assert.Equal(12.5D, Lector.Peso)
+                    Bascula.StandardInput.WriteLine("3,75")
+                    Assert.True(Esperar(Function() Lector.Peso = 3.75D), "peso leído: " & Lector.Peso)
+                Finally
+                    Lector.Finalizar()
+                End Try
+            Finally
+                Fila.Puerto = PuertoAntes
+                Fila.Activado = ActivadoAntes
+                Locales.Guardar()
+                Bascula.Kill()
+            End Try
+        End Using
+    End Sub
+End Class
+
+' Job 16 (MAQ mode): a machine's I/O module (the Advantech ADAM stand-in on 127.0.0.1, at the port the local settings
+' give) read by clsComunicacionDispositivo: the running input sets the machine's state, the OK counter becomes a
+' reading of the machine (ValidacionesMaquinas) and is cleared on the module.
+Public Class ComunicacionMaquinasTests
+
+    Private Function Esperar(ByVal Condicion As Func(Of Boolean)) As Boolean
+        For i As Integer = 1 To 80
+            If Condicion() Then Return True
+            Threading.Thread.Sleep(100)
+        Next
+        Return Condicion()
+    End Function
+
+    <Fact>
+    Public Sub LasSenalesDelModuloLleganALaMaquina()
+        DatosAlmacenPruebas.Preparar()
+        Dim Maquina As New clsMaquina
+        Maquina.Nombre = "Prensa " & Maquina.Codigo
+        Maquina.Guardar(False)
+        Using Modulo As New Advantech.Adam.AdamDevice(0)
+            Dim Locales As New clsDatosLocales
+            Dim Entradas = Locales.DatosLocales.EntradasDispositivos
+            Dim Antes As DataTable = Entradas.Copy()
+            Entradas.Clear()
+            Entradas.AddEntradasDispositivosRow("127.0.0.1", Modulo.Port, 0, clsComunicacionDispositivo.SeñalesEntrada.EstadoMaquina, Maquina.Codigo)
+            Entradas.AddEntradasDispositivosRow("127.0.0.1", Modulo.Port, 1, clsComunicacionDispositivo.SeñalesEntrada.ValidaciónOK, Maquina.Codigo)
+            Locales.Guardar()
+            Dim Hilo As Threading.Thread = Nothing
+            Try
+                ' As IniciarComunicacionMaquinas leaves the terminal: the module, and the machines from slot 1 on.
+                Module1.TerminalProduccion.Dispositivos = {New Module1.strDispositivos With {.IP = "127.0.0.1", .Puerto = Modulo.Port}}
+                Module1.TerminalProduccion.Maquinas = {New clsMaquina(0), New clsMaquina(Maquina.Codigo)}
+                Dim Proceso As New clsComunicacionDispositivo With {.indice = 0}
+                Hilo = New Threading.Thread(AddressOf Proceso.Com) With {.IsBackground = True}
+                Hilo.Start()
+                Modulo.Inputs(0) = True
+                Modulo.SetCounter(1, 7)
+                Dim Lecturas As Func(Of Decimal) = Function() CDec(Valor("SELECT ISNULL(SUM(Cantidad),0) FROM ValidacionesMaquinas WHERE NMaquina='" & Maquina.Codigo & "'"))
+                Assert.True(Esperar(Function() Lecturas() = 7D), "lecturas: " & Lecturas())
+                Assert.True(Esperar(Function() clsMaquina.ObtenerEstadoMaquina(Maquina.Codigo)))
+                Assert.True(Esperar(Function() Modulo.Registers(2) = 0))
+                Modulo.SetCounter(1, 3)
+                Assert.True(Esperar(Function() Lecturas() = 10D), "lecturas: " & Lecturas())
+            Finally
+                If Hilo IsNot Nothing Then Hilo.Abort()
+                Entradas.Clear()
+                Entradas.Merge(Antes)
+                Locales.Guardar()
+            End Try
+        End Using
+    End Sub
+End Class

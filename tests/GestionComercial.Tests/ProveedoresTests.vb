@@ -1,0 +1,81 @@
+Imports System.Windows.Forms
+Imports GestionComercial
+
+' Job 5, suppliers and carriers: frmProveedores (new, save with a contact, find, modify) and dlgTransportistas.
+Public Class ProveedoresTests
+
+    <Fact>
+    Public Sub DosProveedoresNuevosSeGuardanSeBuscanYSeModifican()
+        BaseDatosPruebas.Preparar()
+        ModuloComun.EjecutaSQL("DELETE FROM Proveedores WHERE CIF IN ('A58818501','B12345674')")
+        ' The program numbers suppliers from the highest code, so codes that are not numbers (other tests' rows) go.
+        QuitarCodigosNoNumericos("Proveedores", "NProveedor")
+        ' The next code follows the highest one (000001 on an empty table).
+        Dim Siguiente = CInt(ModuloComun.ExtraeCampo(Valor("SELECT MAX(NProveedor) FROM Proveedores"), "0")) + 1
+        Dim Codigo = Format(Siguiente, "000000")
+        Using f = Abrir(New frmProveedores)
+            Llamar(f, "Nuevo")
+            Assert.Equal(Codigo, Miembro(Of TextBox)(f, "txtCodigo").Text)
+            Escribir(f, "txtNombre", "HILATURAS DEL SUR SA")
+            Escribir(f, "txtNIF", "A58818501")
+            Escribir(f, "txtPoblacion", "SEVILLA")
+            Dim Contacto = Miembro(Of ListView)(f, "ListaContactos").Items.Add("1")
+            For Each s In {"PEDRO RUIZ", "VENTAS", "954000000", "", "pedro@hilaturas.es"}
+                Contacto.SubItems.Add(s)
+            Next
+            Llamar(f, "Guardar")
+            Dim Esperado = Format(CInt(Valor("SELECT MAX(NProveedor) FROM Proveedores")) + 1, "000000")
+            Llamar(f, "Nuevo")
+            Assert.Equal(Esperado, Miembro(Of TextBox)(f, "txtCodigo").Text)
+            Escribir(f, "txtNombre", "BOTONES LEVANTE SL")
+            Escribir(f, "txtNIF", "B12345674")
+            ' (The highest code is compared as text, as the program does; a shorter code of another test repeats it.)
+            If Esperado <> Codigo Then Llamar(f, "Guardar") Else Llamar(f, "Cancelar")
+
+            Assert.Equal("HILATURAS DEL SUR SA", Valor("SELECT Nombre FROM Proveedores WHERE NProveedor='" & Codigo & "'"))
+            Assert.Equal("A58818501", Valor("SELECT CIF FROM Proveedores WHERE NProveedor='" & Codigo & "'"))
+            Assert.Equal("PEDRO RUIZ", Valor("SELECT Nombre FROM ContactosProveedor WHERE NProveedor='" & Codigo & "'"))
+            If Esperado <> Codigo Then Assert.Equal("B12345674", Valor("SELECT CIF FROM Proveedores WHERE NProveedor='" & Esperado & "'"))
+
+            ' As the search does: the supplier, then its contacts.
+            Llamar(f, "CargarProveedor", Codigo)
+            Llamar(f, "CargarContactos", Codigo)
+            Assert.Equal("HILATURAS DEL SUR SA", Miembro(Of TextBox)(f, "txtNombre").Text)
+            Llamar(f, "Modificar")
+            Escribir(f, "txtTelefono", "954111111")
+            Llamar(f, "Guardar")
+            Assert.Equal("954111111", Valor("SELECT Telefono FROM Proveedores WHERE NProveedor='" & Codigo & "'"))
+            Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM ContactosProveedor WHERE NProveedor='" & Codigo & "'")))
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DosTransportistasSeGuardanYSeModifican()
+        BaseDatosPruebas.Preparar()
+        ModuloComun.EjecutaSQL("DELETE FROM Transportistas WHERE Nombre IN ('TRANSPORTES RAPIDOS','MENSAJERIA NORTE','MENSAJERIA NORTE SL')")
+        Dim n = CInt(ModuloComun.ExtraeCampo(Valor("SELECT MAX(NTransportista) FROM Transportistas"), "0")) + 1
+        Dim Primero = Format(n, "00"), Segundo = Format(n + 1, "00")
+        Using Dueño As New Form, d As New dlgTransportistas
+            d.Owner = Dueño
+            Abrir(d)
+            Llamar(d, "Nuevo")
+            Assert.Equal(Primero, Miembro(Of TextBox)(d, "txtCodigo").Text)
+            Escribir(d, "txtDescripcion", "TRANSPORTES RAPIDOS")
+            Llamar(d, "Guardar")
+            Llamar(d, "Nuevo")
+            Assert.Equal(Segundo, Miembro(Of TextBox)(d, "txtCodigo").Text)
+            Escribir(d, "txtDescripcion", "MENSAJERIA NORTE")
+            Llamar(d, "Guardar")
+            Assert.Equal("MENSAJERIA NORTE", Valor("SELECT Nombre FROM Transportistas WHERE NTransportista='" & Segundo & "'"))
+            Assert.Equal("1", CStr(Valor("SELECT TipoEtiquetado FROM Transportistas WHERE NTransportista='" & Primero & "'")))
+
+            Escribir(d, "txtCodigo", Segundo)
+            Llamar(d, "Modificar")
+            Escribir(d, "txtDescripcion", "MENSAJERIA NORTE SL")
+            Llamar(d, "Guardar")
+            Assert.Equal("MENSAJERIA NORTE SL", Valor("SELECT Nombre FROM Transportistas WHERE NTransportista='" & Segundo & "'"))
+            d.Close()
+        End Using
+    End Sub
+End Class

@@ -1,0 +1,127 @@
+Imports System.Data.SqlClient
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports GestionComercial
+
+''' <summary>
+''' Job 25, link with the point of sale (TPV): the TPV's database is a SQL Server database (SqlConnection in
+''' dlgImportarVentasTPV / dlgConfigSQLTPV, named in the local settings ConexionSQLTPV); here it is database TPV on the
+''' tests' SQL Server stand-in, made from stubs/TPV/BaseDatosTPV.sql. dlgImportarVentasTPV imports a day's tickets
+''' as delivery notes of the cash and card customers.
+''' </summary>
+Public Class TPVTests
+    Private Shared Cargada As Boolean
+
+    Public Sub New()
+        BaseDatosPruebas.Preparar()
+        If Not Cargada Then
+            Using Maestra As New SqlConnection(Cadena("master"))
+                ModuloComun.EjecutaSQL("IF EXISTS (SELECT name FROM sysdatabases WHERE name='TPV') DROP DATABASE TPV", Maestra)
+                Assert.Equal("", ModuloComun.EjecutaSQL("CREATE DATABASE TPV", Maestra))
+            End Using
+            Dim Guion As String = File.ReadAllText(Path.Combine(Raiz(), "stubs", "TPV", "BaseDatosTPV.sql"))
+            Using TPV As New SqlConnection(Cadena("TPV"))
+                For Each Lote As String In Text.RegularExpressions.Regex.Split(Guion, "^GO\r?$", Text.RegularExpressions.RegexOptions.Multiline)
+                    If Lote.Trim <> "" Then Assert.Equal("", ModuloComun.EjecutaSQL(Lote, TPV))
+                Next
+            End Using
+            Cargada = True
+        End If
+        ' As dlgConfigSQLTPV stores them: the TPV's server and database in the local settings.
+        Dim Locales As New clsDatosLocales
+        Locales.DatosLocales.ConexionSQLTPV.Rows.Clear()
+        Locales.DatosLocales.ConexionSQLTPV.AddConexionSQLTPVRow(Servidor, "TPV", "sa", "x")
+        Locales.DatosLocales.ImportarTPV.Rows.Clear()
+        Locales.DatosLocales.ImportarTPV.AddImportarTPVRow("T")
+        Locales.Guardar()
+        ' As dlgConfigImpVentasTPV stores it: stock is taken from the chosen warehouses.
+        ModuloComun.EjecutaSQL("DELETE FROM ConfiguracionImpVentasTPV")
+        ModuloComun.EjecutaSQL("INSERT INTO ConfiguracionImpVentasTPV (NAlmacen, ExtraerUnicaUbicacion) VALUES ('1', 'False')")
+        ModuloComun.EjecutaSQL("DELETE FROM AlmacenesImpVentasTPV")
+        ModuloComun.EjecutaSQL("INSERT INTO AlmacenesImpVentasTPV (NAlmacen) VALUES ('1')")
+        ModuloComun.EjecutaSQL("DELETE FROM TICKETS")
+        ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE NCliente IN ('9001','9002')")
+        If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
+    End Sub
+
+
+    Private Shared Function Importar() As List(Of String)
+        Dim Ventana As New dlgImportarVentasTPV
+        Using Respuestas As New Avisos()
+            Try
+                Ventana.Show()
+                Application.DoEvents()
+                Miembro(Of DateTimePicker)(Ventana, "dtFecha").Value = New Date(2026, 12, 1)
+                Miembro(Of ComboBox)(Ventana, "cmbSerie").SelectedItem = "T"
+                Miembro(Of Button)(Ventana, "btnExportar").PerformClick()
+                Application.DoEvents()
+            Finally
+                Ventana.Dispose()
+            End Try
+            Return Respuestas.Textos
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub LasVentasDelDiaDelTPVSeImportanComoAlbaranes()
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('9001', 'VENTAS CONTADO', 'VENTAS CONTADO', '1', 1, 1, 0)")
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('9002', 'VENTAS TARJETA', 'VENTAS TARJETA', '1', 1, 0, 1)")
+        Dim Antes As New DataTable
+        ModuloComun.ConsultaSQL("SELECT NAlbaran FROM Albaranes", Antes)
+
+        Dim Dichos = Importar()
+
+        Assert.Contains("Los Tickets han sido exportados correctamente", Dichos)
+        Dim Tickets As New DataTable
+        ModuloComun.ConsultaSQL("SELECT NUMERO, Albaran FROM TICKETS WHERE SERIE='T' ORDER BY NUMERO", Tickets)
+        Assert.Equal({1, 2}, Tickets.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("NUMERO"))).ToArray())
+        Dim Albaranes As New DataTable
+        ModuloComun.ConsultaSQL("SELECT NAlbaran, NCliente FROM Albaranes", Albaranes)
+        Assert.Equal(Antes.Rows.Count + 2, Albaranes.Rows.Count)
+        Dim Primero As String = CStr(Tickets.Rows(0)("Albaran"))
+        Dim Lineas As New DataTable
+        ModuloComun.ConsultaSQL("SELECT Concepto, Cantidad, Precio FROM DetalleAlbaran WHERE NAlbaran='" & Primero & "' ORDER BY NConcepto", Lineas)
+        ' A heading line names the ticket, then its lines at the base price (12,10 with 21 % VAT gives 10).
+        Assert.Equal({"Ticket Nº T2601000001 Fecha: 01/12/2026", "Camiseta", "Gorra"}, Lineas.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Concepto")).Trim()).ToArray())
+        Assert.Equal(10.0, CDbl(Lineas.Rows(1)("Precio")), 2)
+        ' The cash ticket goes to the cash-sales customer, the card one to the card-sales customer.
+        Dim Clientes As New DataTable
+        ModuloComun.ConsultaSQL("SELECT NCliente FROM Albaranes WHERE NAlbaran IN ('" & Primero & "','" & CStr(Tickets.Rows(1)("Albaran")) & "') ORDER BY NAlbaran", Clientes)
+        Assert.Equal({9001, 9002}, Clientes.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("NCliente"))).ToArray())
+
+        ' A second run (in a new session: the export leaves the company connection open) leaves out the tickets
+        ' already imported.
+        ModuloComun.Conexion.Close()
+        Importar()
+        ModuloComun.ConsultaSQL("SELECT NUMERO FROM TICKETS WHERE SERIE='T'", Tickets)
+        Assert.Equal(2, Tickets.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub LaConexionConElTPVSeCompruebaYSeGuardaEnLosDatosLocales()
+        Dim Dialogo = Abrir(New dlgConfigSQLTPV)
+        Using Respuestas As New Avisos()
+            Assert.Equal("TPV", Miembro(Of TextBox)(Dialogo, "txtBaseDatos").Text)
+            Escribir(Dialogo, "txtServidor", "127.0.0.1,1")
+            Miembro(Of Button)(Dialogo, "btnAceptar").PerformClick()
+            Assert.True(Respuestas.Textos.Any(Function(t) t.StartsWith("No se ha podido acceder a la base de datos")))
+            Escribir(Dialogo, "txtServidor", Servidor)
+            Miembro(Of Button)(Dialogo, "btnAceptar").PerformClick()
+            Assert.Equal(1, Respuestas.Textos.Count)
+        End Using
+        Dialogo.Dispose()
+        Assert.Equal("TPV", ModuloComun.DataBaseTPV)
+        Assert.Equal(Servidor, New clsDatosLocales().DatosLocales.ConexionSQLTPV(0).Servidor)
+    End Sub
+
+    <Fact>
+    Public Sub SinClienteDeVentasAlContadoNoSeImportaNada()
+        ModuloComun.EjecutaSQL("UPDATE Clientes SET VentasContado=0, VentasTarjeta=0")
+        Dim Dichos = Importar()
+        Assert.Contains("Debe indicar un cliente como cliente de ventas contado para poder continuar.", Dichos)
+        Dim Tickets As New DataTable
+        ModuloComun.ConsultaSQL("SELECT * FROM TICKETS", Tickets)
+        Assert.Equal(0, Tickets.Rows.Count)
+    End Sub
+End Class

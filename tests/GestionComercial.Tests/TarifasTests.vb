@@ -1,0 +1,45 @@
+Imports System.Windows.Forms
+Imports GestionComercial
+
+' Job 6, tariffs: dlgGruposTarifas (a group of tariffs in order, saved and read back from the list).
+Public Class TarifasTests
+
+    <Fact>
+    Public Sub UnGrupoDeTarifasGuardaSusTarifasEnOrdenYSeVuelveALeer()
+        BaseDatosPruebas.Preparar()
+        ModuloComun.EjecutaSQL("DELETE FROM DetalleGruposTarifas WHERE NGrupo IN (SELECT NGrupo FROM GruposTarifas WHERE Referencia='NAC')")
+        ModuloComun.EjecutaSQL("DELETE FROM GruposTarifas WHERE Referencia='NAC'")
+        ModuloComun.EjecutaSQL("DELETE FROM Tarifas WHERE NTarifa IN (931,932)")
+        ModuloComun.EjecutaSQL("INSERT INTO Tarifas (NTarifa,Referencia,Nombre,NDivisa,Defecto) VALUES (931,'PVP','PUBLICO','1',0)")
+        ModuloComun.EjecutaSQL("INSERT INTO Tarifas (NTarifa,Referencia,Nombre,NDivisa,Defecto) VALUES (932,'MAY','MAYORISTAS','1',0)")
+        ' The next group code follows the highest one (1 on an empty table).
+        Dim Codigo = CStr(CInt(ModuloComun.ExtraeCampo(Valor("SELECT MAX(NGrupo) FROM GruposTarifas"), 0)) + 1)
+        Using d = Abrir(New dlgGruposTarifas)
+            Llamar(d, "Nuevo")
+            Assert.Equal(Codigo, Miembro(Of TextBox)(d, "txtCodigo").Text)
+            Escribir(d, "txtReferencia", "NAC")
+            Escribir(d, "txtDescripcion", "NACIONAL")
+            Elegir(d, "cbDivisa", "EURO")
+            ' The tariffs as the tariff search leaves them in the list: reference, name, currency.
+            Dim Lista = Miembro(Of ListView)(d, "TablaTarifas")
+            For Each t In {New String() {"932", "MAY", "MAYORISTAS"}, New String() {"931", "PVP", "PUBLICO"}}
+                Dim Fila = Lista.Items.Add(t(1))
+                Fila.Tag = t(0)
+                Fila.SubItems.Add(t(2))
+                Fila.SubItems.Add("EURO").Tag = 1
+            Next
+            Llamar(d, "Guardar")
+            Assert.Equal("NACIONAL", Valor("SELECT Nombre FROM GruposTarifas WHERE NGrupo=" & Codigo))
+            Assert.Equal("932", CStr(Valor("SELECT NTarifa FROM DetalleGruposTarifas WHERE NGrupo='" & Codigo & "' AND Indice=0")))
+
+            ' Chosen again in the list of groups, its tariffs come back in their order.
+            Lista.Items.Clear()
+            Dim Grupos = Miembro(Of ListView)(d, "Tabla")
+            Grupos.Items.Cast(Of ListViewItem).First(Function(x) x.Text = Codigo).Selected = True
+            Application.DoEvents()
+            Assert.Equal(2, Lista.Items.Count)
+            Assert.Equal("MAY", Lista.Items(0).Text)
+            d.Close()
+        End Using
+    End Sub
+End Class

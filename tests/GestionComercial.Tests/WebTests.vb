@@ -1,0 +1,124 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Microsoft.Win32
+Imports GestionComercial
+
+''' <summary>
+''' Job 26, web: the WEB mode's window (dlgInicio) connects to the web shop's MySQL with the settings dlgConfigMySQL
+''' keeps in the registry, and imports the shop's paid orders as orders of the program (dlgPedidos); the meta tags of
+''' the exported articles follow clsConfiguracionMetatags (dlgConfigMetaTags). The shop: mariadb on 127.0.0.1
+''' (stubs/MySQLTienda, its sample orders 1 paid and 2 not).
+''' </summary>
+Public Class WebTests
+    Implements IClassFixture(Of ServidorMySQL)
+
+    Public Sub New(ByVal Servidor As ServidorMySQL)
+        BaseDatosPruebas.Preparar()
+        If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
+        ' The orders are saved by the operator logged in (admin, as frmSplash leaves it).
+        Module1.NOperarioActual = "1"
+        Module1.OperarioActual = "admin"
+        ' As dlgConfigMySQL.GuardarRegistro stores them (the server field also carries the port).
+        Dim Clave As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\\Quavoria Technology\\GestionComercial\\MySQL")
+        Clave.SetValue("Servidor", "127.0.0.1;port=" & PuertoMySQL)
+        Clave.SetValue("base", "tienda")
+        Clave.SetValue("Usuario", "tienda")
+        Clave.SetValue("Contraseña", "tienda")
+        Clave.SetValue("Prefijo", "ps")
+        Clave.SetValue("ExportacionFichero", "0")
+        Clave.Close()
+        ModuloComun.EjecutaSQL("DELETE FROM ArticulosPedidos WHERE NPedido IN (SELECT NPedido FROM Pedidos WHERE IdPedidoWeb IS NOT NULL)")
+        ModuloComun.EjecutaSQL("DELETE FROM Pedidos WHERE IdPedidoWeb IS NOT NULL")
+        ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE IdClienteWeb IS NOT NULL")
+        ' The import numbers a new customer from the highest code, so codes that are not numbers (other tests' rows) go.
+        QuitarCodigosNoNumericos("Clientes", "NCliente")
+    End Sub
+
+
+    ''' <summary>Opens the WEB mode's window and, from it, the shop orders' window; checks every order listed and imports.</summary>
+    Private Shared Function ImportarPedidosWeb(ByRef Listados As List(Of String)) As List(Of String)
+        Using Respuestas As New Avisos(DialogResult.Yes)
+            Dim Inicio As New dlgInicio
+            Dim Pedidos As New dlgPedidos
+            Try
+                Inicio.Show()
+                Application.DoEvents()
+                Pedidos.Show()
+                Application.DoEvents()
+                Dim Rejilla = Miembro(Of DataGridView)(Pedidos, "dgPedidos")
+                Listados = Rejilla.Rows.Cast(Of DataGridViewRow).Select(Function(f) CStr(f.Cells("cIdPedido").Value)).ToList()
+                For Each Fila As DataGridViewRow In Rejilla.Rows
+                    Fila.Cells(0).Value = True
+                Next
+                Miembro(Of ToolStripButton)(Pedidos, "btnImportar").PerformClick()
+                Application.DoEvents()
+            Finally
+                Pedidos.Dispose()
+                Inicio.Dispose()
+            End Try
+            Return Respuestas.Textos
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub LosPedidosPagadosDeLaTiendaSeImportanComoPedidos()
+        ModuloComun.EjecutaSQL("UPDATE Tarifas SET TarifaWeb=1 WHERE NTarifa=1")
+        Dim Listados As List(Of String) = Nothing
+        ImportarPedidosWeb(Listados)
+
+        Assert.Equal({"1"}, Listados.ToArray())
+        Dim Pedido As New DataTable
+        ModuloComun.ConsultaSQL("SELECT Pedidos.NPedido, Clientes.Nombre, Clientes.IdClienteWeb FROM Pedidos INNER JOIN Clientes ON Pedidos.NCliente=Clientes.NCliente WHERE Pedidos.IdPedidoWeb=1", Pedido)
+        Dim Fila = Assert.Single(Pedido.Rows.Cast(Of DataRow))
+        Assert.Equal("Lucía Ferrer", CStr(Fila("Nombre")))
+        Assert.Equal(1, CInt(Fila("IdClienteWeb")))
+
+        ' Once imported, the order is no longer offered.
+        ImportarPedidosWeb(Listados)
+        Assert.Empty(Listados)
+    End Sub
+
+    <Fact>
+    Public Sub SinTarifaWebNoSeImportaNingunPedido()
+        ModuloComun.EjecutaSQL("UPDATE Tarifas SET TarifaWeb=0")
+        Dim Listados As List(Of String) = Nothing
+        Dim Dichos = ImportarPedidosWeb(Listados)
+        Assert.Contains("No se puede importar porque no hay ninguna tarifa seleccionada como tarifa web.", Dichos)
+        Dim Pedido As New DataTable
+        ModuloComun.ConsultaSQL("SELECT * FROM Pedidos WHERE IdPedidoWeb=1", Pedido)
+        Assert.Equal(0, Pedido.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub LaConexionConLaTiendaSeCompruebaAlAceptarSuConfiguracion()
+        Dim Dialogo = Abrir(New dlgConfigMySQL)
+        Using Respuestas As New Avisos()
+            Escribir(Dialogo, "txtContraseña", "otra")
+            Miembro(Of Button)(Dialogo, "btnAceptar").PerformClick()
+            Assert.True(Respuestas.Textos.Any(Function(t) t.StartsWith("No se ha podido acceder a la base de datos de MySQL")))
+            Escribir(Dialogo, "txtContraseña", "tienda")
+            Miembro(Of Button)(Dialogo, "btnAceptar").PerformClick()
+            Assert.Equal(1, Respuestas.Textos.Count)
+        End Using
+        Dialogo.Dispose()
+        Dim Clave As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\\Quavoria Technology\\GestionComercial\\MySQL")
+        Assert.Equal("tienda", CStr(Clave.GetValue("Contraseña")))
+        Clave.Close()
+    End Sub
+
+    <Fact>
+    Public Sub LasMetaEtiquetasSiguenLaConfiguracionGuardada()
+        ModuloComun.EjecutaSQL("DELETE FROM ConfiguracionMetatags")
+        Dim PorDefecto As New clsConfiguracionMetatags
+        Assert.Equal("Camiseta REF-1", PorDefecto.GenerarMetaTitulo("REF-1", "Camiseta", "", "1", "Ropa", "Verano", "Marca", "", "12,10"))
+
+        PorDefecto.MetaTitulo1 = clsConfiguracionMetatags.CamposMetatags.Marca
+        PorDefecto.MetaTitulo2 = clsConfiguracionMetatags.CamposMetatags.Nombre
+        PorDefecto.MetaTitulo3 = clsConfiguracionMetatags.CamposMetatags.Precio
+        PorDefecto.guardar()
+        Dim Guardada As New clsConfiguracionMetatags
+        Assert.Equal("Marca Camiseta 12,10€", Guardada.GenerarMetaTitulo("REF-1", "Camiseta", "", "1", "Ropa", "Verano", "Marca", "", "12,10"))
+        ' An empty field is skipped, but the price slot always gives at least the euro sign.
+        Assert.Equal("Camiseta €", Guardada.GenerarMetaTitulo("REF-1", "Camiseta", "", "1", "Ropa", "Verano", "", "", ""))
+    End Sub
+End Class
