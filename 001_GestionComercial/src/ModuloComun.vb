@@ -181,7 +181,7 @@ Public Module ModuloComun
     ''' <summary>Default command timeout in seconds when a caller passes none (or -1).</summary>
     Private Const TIEMPO_CONSULTA As Integer = 30
 
-    Private Function NuevaConexionEmpresa() As SqlConnection
+    Friend Function NuevaConexionEmpresa() As SqlConnection
         If CadenaConexion <> "" Then Return New SqlConnection(CadenaConexion)
         If Not Conexion Is Nothing Then Return New SqlConnection(Conexion.ConnectionString)
         Return New SqlConnection(CadenaConex)
