@@ -17,7 +17,7 @@ fi
 # Mail servers (SMTP 25, POP3 110; mailbox pedidos/pedidos) and the web shop's MySQL (3306), Debian's servers.
 stubs/Correo/servidores-correo.sh start ~/.gestioncomercial/correo 25 110 >/dev/null 2>&1 || true
 stubs/MySQLTienda/servidor-mysql.sh start ~/.gestioncomercial/mysql 3306 >/dev/null 2>&1 || true
-trap 'kill ${pids:-} 2>/dev/null; stubs/Correo/servidores-correo.sh stop ~/.gestioncomercial/correo >/dev/null 2>&1; stubs/MySQLTienda/servidor-mysql.sh stop ~/.gestioncomercial/mysql >/dev/null 2>&1' EXIT
+trap "kill ${pids:-} 2>/dev/null; '$PWD'/stubs/Correo/servidores-correo.sh stop ~/.gestioncomercial/correo >/dev/null 2>&1; '$PWD'/stubs/MySQLTienda/servidor-mysql.sh stop ~/.gestioncomercial/mysql >/dev/null 2>&1" EXIT
 # A new machine has no database yet: the installer (002) creates it through its host, as on a first install; the
 # program then builds its schema (ActuBD.sql) at its first start.
 if ! ls "$data" | grep -qi '^GestionComercial\.sqlite$'; then

@@ -4592,7 +4592,7 @@ INSERT INTO [Hileras] ([NAlmacen], [NPasillo], [Hilera]) VALUES (N'1', N'1', 1)
 GO
 INSERT INTO [Alturas] ([NAlmacen], [NPasillo], [Hilera], [Altura], [Activo], [EAN]) VALUES (N'1', N'1', 1, 1, 1, N'1-1-1-1')
 GO
-INSERT INTO [Tarifas] ([NTarifa], [Nombre], [NDivisa], [Defecto]) VALUES (N'1', N'TARIFA GENERAL', N'1', 1)
+INSERT INTO [Tarifas] ([NTarifa], [Referencia], [Nombre], [NDivisa], [Defecto], [Desactivada]) VALUES (N'1', N'GENERAL', N'TARIFA GENERAL', N'1', 1, 0)
 GO
 INSERT INTO [UnidadesMedida] ([NMedida], [Descripcion], [Defecto]) VALUES (N'1', N'UNIDAD', 1)
 GO

@@ -9,6 +9,7 @@ Partial Public Class frmDetalleEmbarque
     ''' handler that is not attached does nothing.
     ''' </summary>
     Private Sub dgConceptos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConceptos.CellEndEdit
+        If RepetirFinEdicionFilaNueva(sender, dgConceptos, e, AddressOf dgConceptos_CellEndEdit) Then Exit Sub
         If Not EditingControlTexto Is Nothing Then
             RemoveHandler EditingControlTexto.TextChanged, AddressOf editingControlNum_TextChanged
             RemoveHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged

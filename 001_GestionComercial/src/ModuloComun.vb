@@ -752,7 +752,7 @@ Public Module ModuloComun
     ''' <summary>
     ''' Checks that the accounting export is configured (ConfigContabilidad and, with
     ''' ComprobarSubcuentas, the subaccounts). MensajeError tells what is missing ("" when all is
-    ''' set); MensajeContable gets the configured subaccount digits.
+    ''' set); MensajeContable gets the general sales subaccount, which a new article takes as its own.
     ''' </summary>
     Public Sub CompruebaConfigContabilidad(ByVal ComprobarConfiguracion As Boolean, ByVal ComprobarSubcuentas As Boolean, ByRef MensajeError As String, ByRef MensajeContable As String)
         MensajeError = ""
@@ -772,7 +772,9 @@ Public Module ModuloComun
                 Exit Sub
             End If
         End If
-        MensajeContable = CStr(DigitosSubcuentaContable())
+        Tabla = New DataTable
+        ConsultaSQL("SELECT SubEmitidas FROM Subcuentas", Tabla, -1)
+        If Tabla.Rows.Count > 0 Then MensajeContable = ExtraeCampo(Tabla.Rows(0)("SubEmitidas"), "", "dd/MM/yy")
     End Sub
 
     ''' <summary>Control digits of a Spanish bank account (entity, office, DC, account number).</summary>
@@ -1148,6 +1150,12 @@ Public Module ModuloComun
             Campos(Col.Index) = Campo
         Next
 
+        ' Cells no field fills (a selection check box...) keep what the user set in the row that
+        ' shows the same data: windows refresh their grids on a timer while the user ticks rows.
+        Dim Previos As New Dictionary(Of String, Object())
+        For Each r As DataGridViewRow In Rejilla.Rows
+            If Not r.IsNewRow Then Previos(DatosFilaRejilla(r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value).ToList(), Campos)) = r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value).ToArray()
+        Next
         Rejilla.SuspendLayout()
         Rejilla.Rows.Clear()
         Dim HayColor As Boolean = ColumnaColor <> "" AndAlso Tabla.Columns.Contains(ColumnaColor)
@@ -1158,6 +1166,12 @@ Public Module ModuloComun
             For i As Integer = 0 To Campos.Length - 1
                 If Campos(i) <> "" Then Valores(i) = IIf(IsDBNull(Fila(Campos(i))), Nothing, Fila(Campos(i)))
             Next
+            Dim Previo As Object() = Nothing
+            If Previos.TryGetValue(DatosFilaRejilla(Valores, Campos), Previo) Then
+                For i As Integer = 0 To Campos.Length - 1
+                    If Campos(i) = "" Then Valores(i) = Previo(i)
+                Next
+            End If
             Dim n As Integer = Rejilla.Rows.Add(Valores)
             If HayColor AndAlso Not IsDBNull(Fila(ColumnaColor)) Then
                 Rejilla.Rows(n).DefaultCellStyle.BackColor = Color.FromArgb(CInt(Fila(ColumnaColor)))
@@ -1175,6 +1189,15 @@ Public Module ModuloComun
             ' A hidden key column or an invisible grid cannot take the current cell.
         End Try
     End Sub
+
+    ''' <summary>The data a grid row shows (the cells of its fields) as one text, to know the row again.</summary>
+    Private Function DatosFilaRejilla(ByVal Valores As IList, ByVal Campos() As String) As String
+        Dim Texto As New System.Text.StringBuilder
+        For i As Integer = 0 To Campos.Length - 1
+            If Campos(i) <> "" Then Texto.Append(Convert.ToString(Valores(i))).Append(ChrW(1))
+        Next
+        Return Texto.ToString
+    End Function
 
     ''' <summary>
     ''' Fills a ListView from a table: one item per row in the same order, each column showing the
@@ -1222,6 +1245,17 @@ Public Module ModuloComun
         Next
         Lista.EndUpdate()
     End Sub
+
+    ''' <summary>
+    ''' Under Mono the first edit of a grid's new row ends before the typed value reaches the cell.
+    ''' Then this queues the CellEndEdit handler to run again once the value is there (sender Nothing
+    ''' marks that second run) and returns True, so the handler leaves the first run at once.
+    ''' </summary>
+    Public Function RepetirFinEdicionFilaNueva(ByVal sender As Object, ByVal Rejilla As DataGridView, ByVal e As DataGridViewCellEventArgs, ByVal Manejador As Action(Of Object, DataGridViewCellEventArgs)) As Boolean
+        If sender Is Nothing OrElse Not Rejilla.Rows(e.RowIndex).IsNewRow OrElse Rejilla.Item(e.ColumnIndex, e.RowIndex).Value IsNot Nothing Then Return False
+        Rejilla.BeginInvoke(Manejador, Nothing, e)
+        Return True
+    End Function
 
     ''' <summary>
     ''' Saves a grid as shown (visible columns in display order, their headers first) to a file the

@@ -518,7 +518,7 @@ Public Class clsFacturaEntrada
         TotalIva = 0
         TotalRecargo = 0
         For Each drIva In dtIva.Rows
-            drIva.BaseImponible = Round(drIva.BaseImponible - (drIva.BaseImponible * Descuento / 100), 2, MidpointRounding.AwayFromZero)
+            drIva.BaseImponible = Round(drIva.BaseImponible - (drIva.BaseImponible * DescuentoProntoPago / 100), 2, MidpointRounding.AwayFromZero)
 
             ConsultaSQL("SELECT NIva,Valor,valorRecargo FROM TiposIva WHERE Nombre='" & drIva.NombreTipoIva & "'", tb)
             If tb.Rows.Count > 0 Then

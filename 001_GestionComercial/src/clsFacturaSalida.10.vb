@@ -218,11 +218,11 @@ Partial Public Class clsFacturaSalida
             ' Tax breakdown rows whose type is not in TiposIva are left out of the global taxes.
             ConsultaSQL("Select Valor from TiposIva Where NIva='" & SqlStr(lrIVA.NTipoIva) & "'", dt)
             If dt.Rows.Count > 0 Then
-                gfactura.AnadirImpuestosGlobales("", ExtraeCampo(dt.Rows(0)("Valor"), 0), Replace(lrIVA.BaseImponible, ",", "."), Replace(lrIVA.CuotaIva, ",", "."))
+                gfactura.AnadirImpuestosGlobales("", Replace(ExtraeCampo(dt.Rows(0)("Valor"), 0), ",", "."), Replace(lrIVA.BaseImponible, ",", "."), Replace(lrIVA.CuotaIva, ",", "."))
             End If
         Next
-        ' The invoice total is passed twice, once at the start and once in the seventh argument.
-        gfactura.DefinirImportesTotales(Replace(Factura.Total, ",", "."), Replace(Factura.BaseImponible, ",", "."), "0", "0", "0", Replace(Factura.ImporteIva, ",", "."), Replace(Factura.Total, ",", "."), "", "")
+        ' The lines' amount goes first (MOA 79), the invoice total seventh (MOA 139).
+        gfactura.DefinirImportesTotales(Replace(Factura.Importe, ",", "."), Replace(Factura.BaseImponible, ",", "."), "0", "0", "0", Replace(Factura.ImporteIva, ",", "."), Replace(Factura.Total, ",", "."), "", "")
         gfactura.GenerarINVOICEANCOMD96A(NFactura, RutaEDI)
 
     End Sub

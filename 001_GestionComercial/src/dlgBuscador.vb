@@ -480,7 +480,7 @@ Public Class dlgBuscador
                 ' Column 0 holds the internal code that is returned as Codigo. Width 0 leaves the
                 ' grid showing the Referencia and Nombre the user searches by. Here txtCodigo
                 ' filters Referencia, which matches the "Referencia:" label set in Load.
-                Tabla.Columns(0).Width = 0
+                Tabla.Columns(0).Width = 5
                 Tabla.Columns(1).Width = 100
                 Tabla.Columns(2).Width = 560
             Case Buscadores.Subfamilias
@@ -491,7 +491,7 @@ Public Class dlgBuscador
                             "%' AND Referencia LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & _
                             "%' AND NFamilia='" & Replace(NFamilia, "'", "''") & "' ORDER BY Referencia", Dt, -1)
                 Tabla.DataSource = Dt
-                Tabla.Columns(0).Width = 0
+                Tabla.Columns(0).Width = 5
                 Tabla.Columns(1).Width = 100
                 Tabla.Columns(2).Width = 560
             Case Buscadores.Grupos
@@ -510,7 +510,7 @@ Public Class dlgBuscador
                             "%' AND Referencia LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & _
                             "%' ORDER BY Referencia", Dt, -1)
                 Tabla.DataSource = Dt
-                Tabla.Columns(0).Width = 0
+                Tabla.Columns(0).Width = 5
                 Tabla.Columns(1).Width = 100
                 Tabla.Columns(2).Width = 560
             Case Buscadores.TiposIva
@@ -670,7 +670,7 @@ Public Class dlgBuscador
                             "%' AND Referencia LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & _
                             "%' ORDER BY NMAteriaPrima", Dt, -1)
                 Tabla.DataSource = Dt
-                Tabla.Columns(0).Width = 0
+                Tabla.Columns(0).Width = 5
                 Tabla.Columns(1).Width = 70
                 Tabla.Columns(2).Width = 590
             Case Buscadores.Temporadas
@@ -679,7 +679,7 @@ Public Class dlgBuscador
                             "%' AND Referencia LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & _
                             "%' ORDER BY Referencia", Dt, -1)
                 Tabla.DataSource = Dt
-                Tabla.Columns(0).Width = 0
+                Tabla.Columns(0).Width = 5
                 Tabla.Columns(1).Width = 100
                 Tabla.Columns(2).Width = 560
             Case Buscadores.GruposTallas
@@ -706,7 +706,7 @@ Public Class dlgBuscador
                             "%' AND Referencia LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & _
                             "%' " & IIf(ckDesactivados.Checked, "", "AND ISNULL(Desactivada,'0')='0'") & " ORDER BY NTarifa", Dt, -1)
                 Tabla.DataSource = Dt
-                Tabla.Columns(0).Width = 0
+                Tabla.Columns(0).Width = 5
                 Tabla.Columns(1).Width = 100
                 Tabla.Columns(2).Width = 560
             Case Buscadores.Representantes
@@ -785,7 +785,7 @@ Public Class dlgBuscador
                             "%' AND Referencia LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & _
                             "%' ORDER BY Referencia", Dt, -1)
                 Tabla.DataSource = Dt
-                Tabla.Columns(0).Width = 0
+                Tabla.Columns(0).Width = 5
                 Tabla.Columns(1).Width = 100
                 Tabla.Columns(2).Width = 560
             Case Buscadores.Ordenes
@@ -848,7 +848,7 @@ Public Class dlgBuscador
                                 "%' AND Referencia LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & _
                                 "%' ORDER BY Referencia", Dt, -1)
                     Tabla.DataSource = Dt
-                    Tabla.Columns(0).Width = 0
+                    Tabla.Columns(0).Width = 5
                     Tabla.Columns(1).Width = 100
                     Tabla.Columns(2).Width = 560
                 Else
@@ -857,7 +857,7 @@ Public Class dlgBuscador
                                 "%' AND Referencia LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & _
                                 "%' ORDER BY Referencia", Dt, -1)
                     Tabla.DataSource = Dt
-                    Tabla.Columns(0).Width = 0
+                    Tabla.Columns(0).Width = 5
                     Tabla.Columns(1).Width = 100
                     Tabla.Columns(2).Width = 560
                 End If
@@ -867,7 +867,7 @@ Public Class dlgBuscador
                             "%' AND Referencia LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & _
                             "%' ORDER BY Referencia", Dt, -1)
                 Tabla.DataSource = Dt
-                Tabla.Columns(0).Width = 0
+                Tabla.Columns(0).Width = 5
                 Tabla.Columns(1).Width = 100
                 Tabla.Columns(2).Width = 560
             Case Buscadores.Transitarios
@@ -876,7 +876,7 @@ Public Class dlgBuscador
                             "%' AND Referencia LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & _
                             "%' ORDER BY Referencia", Dt, -1)
                 Tabla.DataSource = Dt
-                Tabla.Columns(0).Width = 0
+                Tabla.Columns(0).Width = 5
                 Tabla.Columns(1).Width = 100
                 Tabla.Columns(2).Width = 560
             Case Buscadores.Embarques
@@ -894,7 +894,7 @@ Public Class dlgBuscador
                             "%' AND Referencia LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & _
                             "%' ORDER BY Referencia", Dt, -1)
                 Tabla.DataSource = Dt
-                Tabla.Columns(0).Width = 0
+                Tabla.Columns(0).Width = 5
                 Tabla.Columns(1).Width = 100
                 Tabla.Columns(2).Width = 560
             Case Buscadores.MotivosDevolucion
@@ -903,7 +903,7 @@ Public Class dlgBuscador
                             "%' AND Referencia LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & _
                             "%' ORDER BY Referencia", Dt, -1)
                 Tabla.DataSource = Dt
-                Tabla.Columns(0).Width = 0
+                Tabla.Columns(0).Width = 5
                 Tabla.Columns(1).Width = 100
                 Tabla.Columns(2).Width = 560
             Case Buscadores.GruposDeTarifas
@@ -912,7 +912,7 @@ Public Class dlgBuscador
                             "%' AND Referencia LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & _
                             "%' ORDER BY Referencia", Dt, -1)
                 Tabla.DataSource = Dt
-                Tabla.Columns(0).Width = 0
+                Tabla.Columns(0).Width = 5
                 Tabla.Columns(1).Width = 100
                 Tabla.Columns(2).Width = 560
             Case Buscadores.ListadosDiseñados
@@ -921,7 +921,7 @@ Public Class dlgBuscador
                             "%' AND Referencia LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & _
                             "%' ORDER BY Referencia", Dt, -1)
                 Tabla.DataSource = Dt
-                Tabla.Columns(0).Width = 0
+                Tabla.Columns(0).Width = 5
                 Tabla.Columns(1).Width = 100
                 Tabla.Columns(2).Width = 560
             Case Buscadores.ObjetivosVentasRepresentantes

@@ -568,9 +568,9 @@ Public Class dlgDatosEmpresa
                 Dim dtp As DataTable = New DataTable
                 ConsultaSQL("SELECT * FROM Poblaciones WHERE CPostal='" & Replace(ExtraeCampo(Dt.Rows(0).Item("CPostal")), "'", "´") & "'", dtp)
                 If dtp.Rows.Count > 0 Then
-                    cbPais.SelectedValue = ExtraeCampo(dtp.Rows(0).Item("NPais"))
-                    cbProvincia.SelectedValue = ExtraeCampo(dtp.Rows(0).Item("NProvincia"))
-                    cbPoblacion.SelectedValue = ExtraeCampo(dtp.Rows(0).Item("Codigo"))
+                    cbPais.SelectedValue = ExtraeCampo(dtp.Rows(0).Item("NPais"), "")
+                    cbProvincia.SelectedValue = ExtraeCampo(dtp.Rows(0).Item("NProvincia"), "")
+                    cbPoblacion.SelectedValue = ExtraeCampo(dtp.Rows(0).Item("Codigo"), "")
                 End If
 
 
@@ -578,9 +578,9 @@ Public Class dlgDatosEmpresa
                 ' The order matters. Setting the country reloads the province list and resets it
                 ' to the placeholder, and setting the province reloads the town list. So the
                 ' province must be set after the country, and the town after the province.
-                cbPais.SelectedValue = ExtraeCampo(Dt.Rows(0).Item("NPais"))
-                cbProvincia.SelectedValue = ExtraeCampo(Dt.Rows(0).Item("NProvincia"))
-                cbPoblacion.SelectedValue = ExtraeCampo(Dt.Rows(0).Item("NPoblacion"))
+                cbPais.SelectedValue = ExtraeCampo(Dt.Rows(0).Item("NPais"), "")
+                cbProvincia.SelectedValue = ExtraeCampo(Dt.Rows(0).Item("NProvincia"), "")
+                cbPoblacion.SelectedValue = ExtraeCampo(Dt.Rows(0).Item("NPoblacion"), "")
                 ' This is set after the town because selecting a real town overwrites txtCPostal
                 ' with that town's postal code. Assigning it last keeps the stored value.
                 txtCPostal.Text = ExtraeCampo(Dt.Rows(0).Item("CPostal"))

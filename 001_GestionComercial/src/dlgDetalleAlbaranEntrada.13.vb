@@ -11,12 +11,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
     ''' recalculates the amounts and the total.
     ''' </summary>
     Private Sub dgConceptos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConceptos.CellEndEdit
-        ' Under Mono the first edit of the new row ends before the typed value reaches the cell; the handler runs
-        ' again once it has (sender Nothing marks that second run), so the lookup below sees the value.
-        If sender IsNot Nothing AndAlso dgConceptos.Rows(e.RowIndex).IsNewRow AndAlso dgConceptos.Item(e.ColumnIndex, e.RowIndex).Value Is Nothing Then
-            dgConceptos.BeginInvoke(New Action(Of Object, DataGridViewCellEventArgs)(AddressOf dgConceptos_CellEndEdit), Nothing, e)
-            Exit Sub
-        End If
+        If RepetirFinEdicionFilaNueva(sender, dgConceptos, e, AddressOf dgConceptos_CellEndEdit) Then Exit Sub
         ' Both text handlers are detached because either one may be attached to the shared editing
         ' control. Removing a handler that is not attached does nothing in VB, so a handler never
         ' carries over into the next cell's edit.

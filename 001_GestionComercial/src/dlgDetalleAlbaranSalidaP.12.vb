@@ -6,6 +6,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
     ''' match, then always revalidates the row and refreshes the amounts and totals.
     ''' </summary>
     Private Sub dgConceptos_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConceptos.CellEndEdit
+        If RepetirFinEdicionFilaNueva(sender, dgConceptos, e, AddressOf dgConceptos_CellEndEdit) Then Exit Sub
         ' The grid reuses one editing control across cells, so both text handlers are detached
         ' here. RemoveHandler does nothing for a handler that is not attached, so removing both is
         ' harmless whichever one was added.

@@ -9,6 +9,7 @@ Partial Public Class dlgDetallePedidoEntrada
     ''' amounts and total.
     ''' </summary>
     Private Sub dgConceptos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConceptos.CellEndEdit
+        If RepetirFinEdicionFilaNueva(sender, dgConceptos, e, AddressOf dgConceptos_CellEndEdit) Then Exit Sub
         ' The grid reuses one editing control for every text cell, so both TextChanged handlers
         ' are detached here to keep them from piling up on the next edit. Removing a handler that
         ' is not attached does nothing, so both removals are harmless.

@@ -234,7 +234,7 @@ Public Class dlgImportacionFacturasEntradaEDI
                                         Colores = DA.Color
                                         DescripcionFila = DA.Nombre
                                     Else
-                                        NArticulo = ""
+                                        NArticulo = 0
                                         Talla = ""
                                         Colores = ""
                                         DescripcionFila = Campo3
@@ -339,13 +339,11 @@ Public Class dlgImportacionFacturasEntradaEDI
                                         End If
 
                                         Dim TablaIva7 As New DataTable
-                                        ' The rate is concatenated as text in the current
-                                        ' culture's number format, so it matches only rows whose
-                                        ' Valor is stored in that same form. With no match, the
-                                        ' tax code of the article loaded by the last LIN is used.
-                                        ' Failing that, IvaDef keeps its previous value, which
-                                        ' starts as the predefined tax.
-                                        ConsultaSQL("Select NIva,Nombre From TiposIva Where Valor='" & TipoIva7 & "'", TablaIva7)
+                                        ' The rate is written with a decimal point, as SQL reads
+                                        ' numbers. With no match, the tax of the article loaded by
+                                        ' the last LIN is used. Failing that, IvaDef keeps its
+                                        ' previous value, which starts as the predefined tax.
+                                        ConsultaSQL("Select NIva,Nombre From TiposIva Where Valor='" & Replace(TipoIva7, ",", ".") & "'", TablaIva7)
                                         If TablaIva7.Rows.Count > 0 Then
                                             IvaDef = ExtraeCampo(TablaIva7.Rows(0)("NIva"), "", "dd/MM/yy")
                                             NombreIva4 = ExtraeCampo(TablaIva7.Rows(0)("Nombre"), "", "dd/MM/yy")
@@ -364,7 +362,7 @@ Public Class dlgImportacionFacturasEntradaEDI
                                         End If
 
                                         Dim TablaIva4 As New DataTable
-                                        ConsultaSQL("Select NIva,Nombre From TiposIva Where Valor='" & TipoIva4 & "'", TablaIva4)
+                                        ConsultaSQL("Select NIva,Nombre From TiposIva Where Valor='" & Replace(TipoIva4, ",", ".") & "'", TablaIva4)
                                         If TablaIva4.Rows.Count > 0 Then
                                             codIva = ExtraeCampo(TablaIva4.Rows(0)("NIva"), "", "dd/MM/yy")
                                             NombreIva = ExtraeCampo(TablaIva4.Rows(0)("Nombre"), "", "dd/MM/yy")

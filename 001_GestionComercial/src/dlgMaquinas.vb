@@ -217,7 +217,7 @@ Public Class dlgMaquinas
         txtObservaciones.Text = ""
         chParos.Checked = False
         txtMinutosParo.Text = ""
-        txtMinutosParo.Text = ""
+        txtMinutosParo.Text = "0"
     End Sub
 #End Region
 

@@ -177,7 +177,7 @@ Partial Public Class dlgPedido
             'Cargamos el Combo de Tipo de Retencion
             ConsultaSQL("SELECT * FROM TiposRetencion WHERE Predefinido=1", tb)
             If tb.Rows.Count > 0 Then
-                cbTipoRetencion.SelectedValue = ExtraeCampo(tb.Rows(0).Item("NRetencion"))
+                cbTipoRetencion.SelectedValue = ExtraeCampo(tb.Rows(0).Item("NRetencion"), "")
             Else
                 cbTipoRetencion.SelectedIndex = 0
             End If

@@ -92,13 +92,13 @@ Partial Public Class dlgPedido
                     End If
 
                     chValorado.Checked = ExtraeCampo(ds.Tables(0).Rows(0)("PedValorado"), False)
-                    cbTipoIVA.SelectedValue = ExtraeCampo(ds.Tables(0).Rows(0)("NIVA"))
+                    cbTipoIVA.SelectedValue = ExtraeCampo(ds.Tables(0).Rows(0)("NIVA"), "")
                     ' Runs after the customer's tax type is set, so a tax type forced by the
                     ' series overrides it.
                     CargarIVASerie()
                     txtDtoPPago.Text = ExtraeCampo(ds.Tables(0).Rows(0)("DtoProntoPago"), 0)
                     cbFormaPago.SelectedIndex = ExtraeCampo(ds.Tables(0).Rows(0)("FPago"), 0)
-                    cbTipoRetencion.SelectedValue = ExtraeCampo(ds.Tables(0).Rows(0)("NRetencion"))
+                    cbTipoRetencion.SelectedValue = ExtraeCampo(ds.Tables(0).Rows(0)("NRetencion"), "")
                     CargaComboDirecciones(ExtraeCampo(ds.Tables(0).Rows(0)("Codigo")))
                     txtObservaciones.Text = ExtraeCampo(ds.Tables(0).Rows(0)("ObservacionesPedido"))
                     chImprimirObservaciones.Checked = ExtraeCampo(ds.Tables(0).Rows(0)("ImprimirObservacionesPedido"), True)
@@ -106,9 +106,9 @@ Partial Public Class dlgPedido
                     If ExtraeCampo(ds.Tables(0).Rows(0)("AvisoObservacionesPedido"), False) And txtObservaciones.Text <> "" Then MsgBox(txtObservaciones.Text, vbInformation, )
 
                     If Aplicacion.FuncionamientoGruposTarifas = True Then
-                        cbTarifas.SelectedValue = ExtraeCampo(ds.Tables(0).Rows(0)("NGrupoTarifa"), 0)
+                        cbTarifas.SelectedValue = CInt(ExtraeCampo(ds.Tables(0).Rows(0)("NGrupoTarifa"), 0))
                     Else
-                        cbTarifas.SelectedValue = ExtraeCampo(ds.Tables(0).Rows(0)("NTarifa"), 0)
+                        cbTarifas.SelectedValue = CInt(ExtraeCampo(ds.Tables(0).Rows(0)("NTarifa"), 0))
                     End If
 
                     Me.Pedido.DescuentoDefectoCliente = ExtraeCampo(ds.Tables(0).Rows(0)("Dto"), 0)
@@ -175,7 +175,7 @@ Partial Public Class dlgPedido
                         Dim ds2 As New DataSet
                         ConsultaSQL("SELECT * FROM TiposRetencion WHERE Predefinido=1", ds2)
                         If ds2.Tables(0).Rows.Count > 0 Then
-                            cbTipoRetencion.SelectedValue = ExtraeCampo(ds2.Tables(0).Rows(0)("NRetencion"))
+                            cbTipoRetencion.SelectedValue = ExtraeCampo(ds2.Tables(0).Rows(0)("NRetencion"), "")
                         End If
                     End If
 
@@ -183,7 +183,7 @@ Partial Public Class dlgPedido
                         ' An empty name means the join found no representative, so the first entry
                         ' is selected.
                         If ExtraeCampo(ds.Tables(0).Rows(0)("Representante")) <> "" Then
-                            cbRepresentante.SelectedValue = ExtraeCampo(ds.Tables(0).Rows(0)("NRepresentante"))
+                            cbRepresentante.SelectedValue = ExtraeCampo(ds.Tables(0).Rows(0)("NRepresentante"), "")
                         Else
                             cbRepresentante.SelectedIndex = 0
                         End If

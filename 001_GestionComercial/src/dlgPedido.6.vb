@@ -62,10 +62,10 @@ Partial Public Class dlgPedido
         ' positive, the price cell keeps its previous value.
         If cbDivisa.SelectedValue > 0 Then
             If TextoNumerico(txtFactorConversion.Text, "1", , False) > 0 Then
-                dgConceptos.Rows(Fila).Cells(cPrecio.Name).Value = (DatosArticulo.PrecioVenta * TextoNumerico(dgConceptos.Rows(Fila).Cells(cCantidadMedida.Name).Value, "1", , False) / TextoNumerico(txtFactorConversion.Text, "1", , False)).ToString(Aplicacion.Decimales.DecimCompra)
+                dgConceptos.Rows(Fila).Cells(cPrecio.Name).Value = (DatosArticulo.PrecioVenta * CDec(TextoNumerico(dgConceptos.Rows(Fila).Cells(cCantidadMedida.Name).Value, "1", , False)) / CDec(TextoNumerico(txtFactorConversion.Text, "1", , False))).ToString(Aplicacion.Decimales.DecimCompra)
             End If
         Else
-            dgConceptos.Rows(Fila).Cells(cPrecio.Name).Value = (DatosArticulo.PrecioVenta * TextoNumerico(dgConceptos.Rows(Fila).Cells(cCantidadMedida.Name).Value, "1", , False)).ToString(Aplicacion.Decimales.DecimCompra)
+            dgConceptos.Rows(Fila).Cells(cPrecio.Name).Value = (DatosArticulo.PrecioVenta * CDec(TextoNumerico(dgConceptos.Rows(Fila).Cells(cCantidadMedida.Name).Value, "1", , False))).ToString(Aplicacion.Decimales.DecimCompra)
         End If
         Cantidad_ = TextoNumerico(dgConceptos.Rows(Fila).Cells(cCantidadMedida.Name).Value, "1", , False)
 
@@ -88,7 +88,7 @@ Partial Public Class dlgPedido
             dgConceptos.Rows(Fila).Cells(cPrecio.Name).ToolTipText = Nothing
             dgConceptos.Rows(Fila).Cells(cPrecioDivisa.Name).ToolTipText = Nothing
         End If
-        dgConceptos.Rows(Fila).Cells(cCoste.Name).Value = (DatosArticulo.PrecioEscandallado * TextoNumerico(dgConceptos.Rows(Fila).Cells(cCantidadMedida.Name).Value, "1", , False)).ToString(Aplicacion.Decimales.DecimCompra)
+        dgConceptos.Rows(Fila).Cells(cCoste.Name).Value = (DatosArticulo.PrecioEscandallado * CDec(TextoNumerico(dgConceptos.Rows(Fila).Cells(cCantidadMedida.Name).Value, "1", , False))).ToString(Aplicacion.Decimales.DecimCompra)
         ' A default discount is set only when the cell holds no number, so discounts typed by the
         ' user survive reloading the article.
         If Not IsNumeric(ExtraeCampo(dgConceptos.Rows(Fila).Cells(cDto.Name).Value, , "dd/MM/yy")) Then dgConceptos.Rows(Fila).Cells(cDto.Name).Value = Pedido.DescuentoDefectoCliente

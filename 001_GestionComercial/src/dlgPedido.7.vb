@@ -119,6 +119,7 @@ Partial Public Class dlgPedido
     ''' total below apply to every column.
     ''' </summary>
     Private Sub dgConceptos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConceptos.CellEndEdit
+        If RepetirFinEdicionFilaNueva(sender, dgConceptos, e, AddressOf dgConceptos_CellEndEdit) Then Exit Sub
 
         ' The grid reuses its editing control across cells, so both formatting handlers are
         ' detached at the end of every edit. Otherwise they would pile up and format the next

@@ -5,6 +5,7 @@ Partial Public Class dlgPresupuesto
 
     ' Manejador del evento que concluye la edicion de una celda de la cuadricula de conceptos
     Private Sub dgConceptos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConceptos.CellEndEdit
+        If RepetirFinEdicionFilaNueva(sender, dgConceptos, e, AddressOf dgConceptos_CellEndEdit) Then Exit Sub
 
         Dim objArticulo As clsDatosArticulo
         Dim columnName As String

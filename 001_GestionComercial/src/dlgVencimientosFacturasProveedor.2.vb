@@ -75,8 +75,9 @@ Partial Public Class dlgVencimientosFacturasProveedor
                 Seleccion.Rows.Add(CStr(r.DataBoundItem("NFactura")), CInt(r.DataBoundItem("NVencimiento")))
             Next
         End If
-        ' Scroll position is saved here. -1 means there is nothing to restore.
-        If dgVencimientos.Rows.Count > 0 Then
+        ' Scroll position is saved here. -1 means there is nothing to restore. Under Mono a grid not yet shown
+        ' (the filter set in Load) has no displayed cell, so there is nothing to keep either.
+        If dgVencimientos.Rows.Count > 0 AndAlso dgVencimientos.FirstDisplayedCell IsNot Nothing Then
             Fila = dgVencimientos.FirstDisplayedCell.RowIndex
             Columna = dgVencimientos.FirstDisplayedCell.ColumnIndex
         End If

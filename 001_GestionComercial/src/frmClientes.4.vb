@@ -38,9 +38,9 @@ Partial Public Class frmClientes
             txtCodNorma.Text = ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("CuentaNormaBancaria"), , "dd/MM/yy")
             txtCodAdelanto.Text = ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("CodContableAdelantos"), , "dd/MM/yy")
             txtDireccion.Text = ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("Direccion"), , "dd/MM/yy")
-            cbPais.SelectedValue = ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("NPais"), , "dd/MM/yy")
-            cbProvincia.SelectedValue = ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("NProvincia"), , "dd/MM/yy")
-            cbPoblacion.SelectedValue = ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("NPoblacion"), , "dd/MM/yy")
+            cbPais.SelectedValue = ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("NPais"), "", "dd/MM/yy")
+            cbProvincia.SelectedValue = ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("NProvincia"), "", "dd/MM/yy")
+            cbPoblacion.SelectedValue = ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("NPoblacion"), "", "dd/MM/yy")
             txtCodPostal.Text = ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("CPostal"), , "dd/MM/yy")
             txtTelefono.Text = ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("Telefono"), , "dd/MM/yy")
             txtTelefono2.Text = ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("Telefono2"), , "dd/MM/yy")
@@ -67,9 +67,9 @@ Partial Public Class frmClientes
 
             ' This only matches once CargarComboIVA has bound the list. Before that, setting the
             ' value selects nothing.
-            cbTipoIVA.SelectedValue = ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("NIVA"), , "dd/MM/yy")
+            cbTipoIVA.SelectedValue = ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("NIVA"), "", "dd/MM/yy")
             ' Same rule: needs CargarComboRetencion to have run first.
-            cbRetencion.SelectedValue = ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("NRetencion"), , "dd/MM/yy")
+            cbRetencion.SelectedValue = ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("NRetencion"), "", "dd/MM/yy")
             txtObservaciones.Text = ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("Observaciones"), , "dd/MM/yy")
 
             ' The stored number is used directly as a list position. A value outside the combo's
@@ -115,7 +115,7 @@ Partial Public Class frmClientes
             ' Representantes row therefore falls back to the first item instead of trying an
             ' unmatched value.
             If ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("Representante"), , "dd/MM/yy") <> "" Then
-                cbRepresentante.SelectedValue = ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("NRepresentante"), , "dd/MM/yy")
+                cbRepresentante.SelectedValue = ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("NRepresentante"), "", "dd/MM/yy")
             Else
                 cbRepresentante.SelectedIndex = 0
             End If
@@ -130,7 +130,7 @@ Partial Public Class frmClientes
 
             ' Same rule for the second agent, which is joined separately as R2.
             If ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("Representante2"), , "dd/MM/yy") <> "" Then
-                cbRepresentante2.SelectedValue = ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("NRepresentante2"), , "dd/MM/yy")
+                cbRepresentante2.SelectedValue = ExtraeCampo(dtsCliente.Tables(0).Rows(0).Item("NRepresentante2"), "", "dd/MM/yy")
             Else
                 cbRepresentante2.SelectedIndex = 0
             End If

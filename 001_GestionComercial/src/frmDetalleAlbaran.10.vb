@@ -13,6 +13,7 @@ Partial Public Class frmDetalleAlbaran
     ''' was never attached does nothing, so both can be removed without knowing which was added.
     ''' </summary>
     Private Sub dgConceptos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConceptos.CellEndEdit
+        If RepetirFinEdicionFilaNueva(sender, dgConceptos, e, AddressOf dgConceptos_CellEndEdit) Then Exit Sub
         If Not EditingControlTexto Is Nothing Then
             'Quitar los eventos del textbox
             RemoveHandler EditingControlTexto.TextChanged, AddressOf editingControlNum_TextChanged

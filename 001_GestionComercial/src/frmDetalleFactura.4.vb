@@ -396,7 +396,7 @@ Partial Public Class frmDetalleFactura
             dgConceptos.Rows(Fila).Cells(cPrecio.Name).ToolTipText = Nothing
         End If
 
-        dgConceptos.Rows(Fila).Cells(cCoste.Name).Value = (DatosArticulo.PrecioEscandallado * TextoNumerico(dgConceptos.Rows(Fila).Cells(cCantidadMedida.Name).Value, 1)).ToString(Aplicacion.Decimales.DecimCompra)
+        dgConceptos.Rows(Fila).Cells(cCoste.Name).Value = (DatosArticulo.PrecioEscandallado * CDec(TextoNumerico(dgConceptos.Rows(Fila).Cells(cCantidadMedida.Name).Value, 1))).ToString(Aplicacion.Decimales.DecimCompra)
 
         ' A discount already on the line is kept; otherwise the column Tag, when set, wins over
         ' the client's default.

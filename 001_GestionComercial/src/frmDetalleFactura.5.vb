@@ -77,6 +77,7 @@ Partial Public Class frmDetalleFactura
     End Sub
 
     Private Sub dgConceptos_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles dgConceptos.CellEndEdit
+        If RepetirFinEdicionFilaNueva(sender, dgConceptos, e, AddressOf dgConceptos_CellEndEdit) Then Exit Sub
         If EditingControlTexto IsNot Nothing Then
             ' Both handlers are removed because which one was attached depends on the column. The
             ' grid reuses the same editing control from cell to cell, so without this the handlers

@@ -9,6 +9,7 @@ Partial Public Class frmDetalleFacturaEntrada
     ''' Validation and totals always run afterwards.
     ''' </summary>
     Private Sub dgConceptos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConceptos.CellEndEdit
+        If RepetirFinEdicionFilaNueva(sender, dgConceptos, e, AddressOf dgConceptos_CellEndEdit) Then Exit Sub
 
         ' The grid reuses one editing control for every text cell. Both handlers are removed so
         ' they do not fire while another column is being edited. Removing a handler that was never

@@ -65,7 +65,7 @@ Partial Public Class frmDetalleOrdenProduccion
         Row.NPlantilla = TextoNumerico(FilaGrid.Cells(cPlantilla.Name).Value, "0")
         Row.CantidadProducir = TextoNumerico(FilaGrid.Cells(cCantidadProducir.Name).Value, "0")
         Row.ControlLotes = ExtraeCampo(FilaGrid.Cells(cControlarLotes.Name).Value)
-        Row.NLote = ExtraeCampo(FilaGrid.Cells(cNLote.Name).Value)
+        Row.NLote = ExtraeCampo(FilaGrid.Cells(cNLote.Name).Value, "")
         Return Row
     End Function
     Private Sub AsignarDatosFilaTabla(ByRef Row As dsAplicacion.DetalleArticulosOrdenRow, ByRef FilaGrid As DataGridViewRow)

@@ -340,7 +340,24 @@ Partial Public Class frmGestionArticulos
     End Sub
 
     Private Sub cbAgrupar_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbAgrupar.SelectedIndexChanged
-        ' ActualizarTabla builds the tree with the grouping chosen here.
+        ' The tree shows the grouping chosen here (columns Codigo, Referencia, Nombre and, below a
+        ' family, CodigoPadre); ActualizarTabla then lists the articles of the selected node.
+        Dim dt As New DataTable, dt2 As New DataTable, dt3 As New DataTable
+        Select Case cbAgrupar.SelectedIndex
+            Case AgrupacionesArbol.FamiliaSubfamilia
+                ConsultaSQL("SELECT NFamilia AS Codigo, Referencia, Nombre FROM Familias ORDER BY Referencia", dt, -1)
+                ConsultaSQL("SELECT NSubfamilia AS Codigo, Referencia, Nombre, NFamilia AS CodigoPadre FROM SubFamilias", dt2, -1)
+                ConsultaSQL("SELECT NCategoria AS Codigo, Referencia, Nombre, NSubfamilia AS CodigoPadre FROM Categorias", dt3, -1)
+            Case AgrupacionesArbol.Marca
+                ConsultaSQL("SELECT NMarca AS Codigo, Referencia, Marca AS Nombre FROM Marcas ORDER BY Referencia", dt, -1)
+            Case AgrupacionesArbol.Temporada
+                ConsultaSQL("SELECT NTemporada AS Codigo, Referencia, Nombre FROM Temporadas ORDER BY Referencia", dt, -1)
+            Case AgrupacionesArbol.Categoria
+                ConsultaSQL("SELECT NCategoria AS Codigo, Referencia, Nombre FROM Categorias ORDER BY Referencia", dt, -1)
+            Case AgrupacionesArbol.Calidad
+                ConsultaSQL("SELECT NCalidad AS Codigo, Referencia, Calidad AS Nombre FROM Calidades ORDER BY Referencia", dt, -1)
+        End Select
+        CargarArbol(dt, dt2, dt3)
         ActualizarTabla()
     End Sub
 End Class

@@ -98,7 +98,7 @@ Partial Public Class frmPDARepresentantes
         terminal.MostrarIndicadoresStock = chMostrarIndicadoresStock.Checked
         terminal.MostrarArticulosFamilia = chMostrarArticulosFamilia.Checked
         terminal.ImpedirUnidades = chImpedirUnidades.Checked
-        terminal.CantidadImpedirUnidades = CInt(txtCantidadImpedirUnidades.Text)
+        terminal.CantidadImpedirUnidades = CInt(TextoNumerico(txtCantidadImpedirUnidades.Text))
         terminal.ImpedirArticuloSinStock = chImpedirArticuloSinStock.Checked
         terminal.EnvioAutomaticoActualizaciones = chEnvioAutomaticoActualizaciones.Checked
         terminal.Observaciones = txtObservaciones.Text

@@ -116,6 +116,8 @@ Public NotInheritable Class frmSplash
                     ConexionSQL()
                     Aplicacion = New clsAplicacion
                     RealizarEnvioActualizacionDatos()
+                    ' Shown still comes after a Close in Load (Mono): the start work it guards must not run.
+                    FormMostrado = True
                     Me.Close()
                 ElseIf Args(0) = "FER" Then
                     TableLayoutPanel2.Visible = False

@@ -203,6 +203,9 @@ Partial Public Class frmTerminalProduccion
         frm.ValidacionNEnvase = NEnvase
         frm.NOperario = NOperario
         frm.MdiParent = Me
+        ' Mono raises no MdiChildActivate when the last child closes, so closing the detail
+        ' runs the handler too, to show the panels and start the timers again.
+        AddHandler frm.FormClosed, AddressOf frmTerminalProduccion_MdiChildActivate
         frm.Show()
     End Sub
 

@@ -687,6 +687,8 @@ class Session : ISchema
         var pt = s[eq + 1];
         string path = pt.K == TK.Var ? VarValue(pt.T) as string : pt.T;
         if (string.IsNullOrEmpty(path)) throw new SqlError(3201, "Cannot open backup device ''.");
+        // The program joins folder and file with "\" (dlgCopiasSeguridad): on this machine that is "/".
+        if (Path.DirectorySeparatorChar == '/') path = path.Replace('\\', '/');
         var f = srv.FindDb(db);
         if (backup)
         {

@@ -57,10 +57,9 @@ Public Class AperturaFormulariosTests
         {"frmIndicarArticulosPreparacionPedidosSalidaTermAlm", "frmSelecPreparacionPedidosSalidaTermAlm: NPreparacion"},
         {"frmPreparacion", "frmBuscadorPreparaciones: NPreparacion"}}
 
-    ''' <summary>Forms that Mono itself can't show, and why (see README): Mono's System.Windows.Forms.DataVisualization
-    ''' makes no axes for a ChartArea, so the chart built on opening fails on AxisY.</summary>
-    Private Shared ReadOnly NoEnMono As New Dictionary(Of String, String) From {
-        {"frmFacturacionRecibidaAnual", "GeneraGrafica: ChartArea.AxisY is Nothing under Mono"}}
+    ''' <summary>Forms that Mono itself can't show, and why: none now. The chart windows draw with the
+    ''' chart stand-in (stubs/DataVisualization), which Mono loads before its own chart assembly.</summary>
+    Private Shared ReadOnly NoEnMono As New Dictionary(Of String, String)
 
     Private Const NoAbre As String = "No se ha podido acceder a la ventana solicitada"
 

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports GestionComercial
 
 ' Job 4, customers: frmClientes as the menu opens it (new, save with contacts and a bank account, find, modify),
-' and the rules its save and delete rest on.
+' the rules its save and delete rest on, and dlgImportacionClientes reading the customers of a dBASE table.
 Public Class ClientesTests
 
     Private Shared Function NuevoCliente(ByVal f As frmClientes, ByVal Nombre As String, ByVal NIF As String) As String
@@ -87,6 +87,19 @@ Public Class ClientesTests
     End Sub
 
     <Fact>
+    Public Sub UnClienteGuardadoSinPaisSeCargaEntero()
+        BaseDatosPruebas.Preparar()
+        ' The save writes null for a country left empty (it only asks to confirm); loading must not stop there.
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NIF, CPostal, Telefono, NPais) VALUES ('000096', 'SIN PAIS', '12345678Z', '28001', '911234567', NULL)")
+        Using f = Abrir(New frmClientes)
+            Llamar(f, "CargarCliente", "000096")
+            Assert.Equal("12345678Z", Miembro(Of TextBox)(f, "txtNIF").Text)
+            Assert.Equal("911234567", Miembro(Of TextBox)(f, "txtTelefono").Text)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LaDireccionDeEntregaYLaCuentaSeLeenDelCliente()
         BaseDatosPruebas.Preparar()
         ModuloComun.EjecutaSQL("INSERT INTO DireccionesEntregaCliente (NCliente,NDireccion,Nombre,Direccion,CPostal) VALUES ('000095','01','ALMACEN','POLIGONO 3','48001')")
@@ -96,5 +109,59 @@ Public Class ClientesTests
         Dim Cuenta = clsCliente.CargarCuentaBancariaCliente("000095", "1")
         Assert.Equal("0200051332", Cuenta.Cuenta)
         Assert.True(ModuloComun.CalcularCuentaCorrecta(Cuenta.Entidad, Cuenta.Oficina, Cuenta.DC, Cuenta.Cuenta))
+    End Sub
+
+    <Fact>
+    Public Sub LaImportacionLeeLosClientesDeLaTablaDBaseDeLaContabilidad()
+        BaseDatosPruebas.Preparar()
+        ' The customers table (CLIENTES.DBF) in the folder the dialog is given, with the columns it selects.
+        Dim Carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "gc-importacion-clientes")
+        IO.Directory.CreateDirectory(Carpeta)
+        Dim Campos = {"CCODCLI", "CNOMCLI", "CDIRCLI", "CPOBCLI", "CCODPROV", "CPTLCLI", "CTFO1CLI", "CTFO2CLI", "CFAXCLI", "CDNICIF",
+                      "CCONTACTO", "EMAIL", "CNOMCOM", "COBSCLI", "CSUBCTA", "NRIESGO", "CNBRBCO", "CENTIDAD", "CAGENCIA", "CCUENTA"}
+        TablaDBase(IO.Path.Combine(Carpeta, "CLIENTES.DBF"), Campos,
+                   {"430002", "PINTURAS GARCIA SA", "AVENIDA DEL MAR 5", "VALENCIA", "46", "46001", "960000002", "", "", "A58818501"},
+                   {"430001", "FERRETERIA LOPEZ SL", "CALLE ALCALA 10", "MADRID", "28", "28001", "910000001", "", "", "B12345674", "ANA LOPEZ"})
+        Using d = Abrir(New dlgImportacionClientes)
+            Escribir(d, "txtRuta", Carpeta)
+            Llamar(d, "CargaClientesContaplus", Carpeta)
+            Dim Origen = Miembro(Of ListView)(d, "TablaOrigen")
+            ' In code order (ORDER BY CCODCLI), each column where the transfer reads it.
+            Assert.Equal(2, Origen.Items.Count)
+            Assert.Equal("430001", Origen.Items(0).Text)
+            Assert.Equal("FERRETERIA LOPEZ SL", Origen.Items(0).SubItems(1).Text)
+            Assert.Equal("B12345674", Origen.Items(0).SubItems(2).Text)
+            Assert.Equal("28", Origen.Items(0).SubItems(5).Text)
+            Assert.Equal("28001", Origen.Items(0).SubItems(6).Text)
+            Assert.Equal("ANA LOPEZ", Origen.Items(0).SubItems(13).Text)
+            Assert.Equal("PINTURAS GARCIA SA", Origen.Items(1).SubItems(1).Text)
+            d.Close()
+        End Using
+    End Sub
+
+    ''' <summary>A dBASE table: text fields 20 wide (N... fields numbers with 2 decimals); the values a row leaves out are empty.</summary>
+    Private Shared Sub TablaDBase(ByVal Fichero As String, ByVal Campos() As String, ParamArray Filas()() As String)
+        Const Ancho As Integer = 20
+        Using w As New IO.BinaryWriter(IO.File.Create(Fichero))
+            w.Write(New Byte() {3, 126, 12, 14})
+            w.Write(Filas.Length) : w.Write(CShort(33 + 32 * Campos.Length)) : w.Write(CShort(1 + Ancho * Campos.Length))
+            w.Write(New Byte(19) {})
+            For Each Campo In Campos
+                Dim Descriptor(31) As Byte
+                Text.Encoding.ASCII.GetBytes(Campo).CopyTo(Descriptor, 0)
+                Descriptor(11) = CByte(AscW(If(Campo.StartsWith("N"), "N"c, "C"c)))
+                Descriptor(16) = Ancho : Descriptor(17) = CByte(If(Campo.StartsWith("N"), 2, 0))
+                w.Write(Descriptor)
+            Next
+            w.Write(CByte(13))
+            For Each Fila In Filas
+                w.Write(CByte(AscW(" "c)))
+                For i = 0 To Campos.Length - 1
+                    Dim Texto = If(i < Fila.Length, Fila(i), "")
+                    w.Write(Text.Encoding.ASCII.GetBytes(If(Campos(i).StartsWith("N"), Texto.PadLeft(Ancho), Texto.PadRight(Ancho))))
+                Next
+            Next
+            w.Write(CByte(26))
+        End Using
     End Sub
 End Class

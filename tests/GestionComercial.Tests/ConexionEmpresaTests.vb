@@ -3,8 +3,9 @@ Imports System.Windows.Forms
 Imports GestionComercial
 
 ' Job 2, connection and company: dlgConfigSQL (the server, database and user go to the local settings and the
-' connection is tried), dlgConfiguracionGeneral (settings saved and read back) and the statements dlgEmpresas and
-' dlgCopiasSeguridad send for a new company database and a backup.
+' connection is tried), dlgConfiguracionGeneral (settings saved and read back), dlgDatosEmpresa (company data and
+' logo saved and read back) and the statements dlgEmpresas and dlgCopiasSeguridad send for a new company
+' database and a backup.
 Public Class ConexionEmpresaTests
 
     <Fact>
@@ -90,6 +91,26 @@ Public Class ConexionEmpresaTests
             Backup.Parameters.AddWithValue("@Ruta", Copia)
             Backup.ExecuteNonQuery()
             Assert.True(IO.File.Exists(Copia))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LosDatosYElLogoDeLaEmpresaSeGuardanYSeVuelvenALeer()
+        BaseDatosPruebas.Preparar()
+        Using d = Abrir(New dlgDatosEmpresa)
+            Escribir(d, "txtTelefono", "910123456")
+            Escribir(d, "txtTexto", "CABECERA DE PRUEBA")
+            ' The logo the file dialog would load (Abrir_FileOk).
+            d.Imagen1 = New Drawing.Bitmap(120, 60)
+            Llamar(d, "GuardaDatos")
+            d.Close()
+        End Using
+        Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM DatosEmpresa")))
+        Using d = Abrir(New dlgDatosEmpresa)
+            Assert.Equal("910123456", Miembro(Of TextBox)(d, "txtTelefono").Text)
+            Assert.Equal("CABECERA DE PRUEBA", Miembro(Of TextBox)(d, "txtTexto").Text)
+            Assert.NotNull(d.Imagen1)
+            d.Close()
         End Using
     End Sub
 End Class

@@ -46,8 +46,11 @@ Public Class EDITests
         Assert.Contains(Segmentos, Function(s) s.StartsWith("QTY+47:3"))
         Assert.Contains(Segmentos, Function(s) s.StartsWith("MOA+") AndAlso s.Contains("24.00"))
         Assert.Contains(Segmentos, Function(s) s.StartsWith("MOA+") AndAlso s.Contains("29.04"))
-        ' The line's VAT rate, with the decimal point the UNA segment announces.
+        ' The lines' total (MOA 79) is their sum, not the invoice total.
+        Assert.Contains("MOA+79:24.00", Segmentos)
+        ' The VAT rate of the line and of the invoice, with the decimal point the UNA segment announces.
         Assert.Contains("TAX+7+IVA+++:::21.00", Segmentos)
+        Assert.Contains("TAX+7++++:::21.00", Segmentos)
 
         ' UNT counts the segments from UNH to UNT inclusive; UNZ closes one message with the UNB reference.
         Dim iUNH = Segmentos.FindIndex(Function(s) Etiqueta(s) = "UNH")
@@ -101,6 +104,56 @@ Public Class EDITests
         Assert.Equal(12D, CDec(Pedido.Rows(0)("Cantidad")))
         Assert.Empty(Directory.GetFiles(Pedidos, "*.edi"))
         Assert.Single(Directory.GetFiles(Path.Combine(Pedidos, "Importados")))
+    End Sub
+    <Fact>
+    Public Sub UnaFacturaINVOICDelProveedorSeImportaComoFacturaDeEntrada()
+        Dim Entrada = Path.Combine(Carpeta, "entrada")
+        Directory.CreateDirectory(Entrada)
+        Assert.Equal(1, ModuloComun.EjecutaSQL("UPDATE ConfiguracionEDI SET RutaFacturasEntrada=@Ruta", False, {New SqlClient.SqlParameter("@Ruta", Entrada)}))
+        ModuloComun.EjecutaSQL("DELETE FROM Proveedores WHERE NProveedor='002107'")
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO Proveedores (NProveedor, Nombre, CIF, GLN_EDI) VALUES ('002107', 'Textiles Norte', 'B00000000', '8400000000031')"))
+        ModuloComun.EjecutaSQL("DELETE FROM DetalleFacturaEntrada WHERE NFactura IN (SELECT NFactura FROM FacturasEntrada WHERE NProveedor='002107')")
+        ModuloComun.EjecutaSQL("DELETE FROM FacturasEntrada WHERE NProveedor='002107'")
+        ModuloComun.EjecutaSQL("DELETE FROM StockArticulos WHERE NArticulo='92101'")
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO StockArticulos (NArticulo, Talla, Color, NAlmacen, CodBarras) VALUES ('92101', '', '', '01', '8412345921013')"))
+        ' The supplier's INVOIC D96A (the dialog finds the supplier by the GLN of the NAD+BY): 10 towels at 8.00 and one unit
+        ' of an EAN the program doesn't know, at 5.00, both at 21% VAT.
+        File.WriteAllText(Path.Combine(Entrada, "INVOIC_7001.edi"),
+            "UNA:+.? 'UNB+UNOA:2+8400000000031:14+8400000000017:14+261121:1200+INV7001'UNH+1+INVOIC:D:96A:UN:EAN008'" &
+            "BGM+380+F7001+9'DTM+137:20261121:102'NAD+SU+8400000000031::9'NAD+BY+8400000000031::9'CUX+2:EUR:4'" &
+            "LIN+1++8412345921013:EN'QTY+47:10'MOA+66:80.00'PRI+AAB:8.00'TAX+7+VAT+++:::21.00'LIN+2++8499999999994:EN'QTY+47:1'PRI+AAB:5.00'TAX+7+VAT+++:::21.00'" &
+            "UNS+S'CNT+2:2'MOA+125:85.00'MOA+139:102.85'TAX+7+VAT+++:::21.00'UNT+21+1'UNZ+1+INV7001'")
+        Dim Dialogo As New dlgImportacionFacturasEntradaEDI
+        Dim Aviso As New Avisos(DialogResult.OK)
+        Try
+            Dialogo.Show()
+            Assert.True(Aviso.Textos.Count = 0, String.Join(" | ", Aviso.Textos))
+            Dim Tabla = CType(Dialogo.Controls.Find("TablaFacturas", True)(0), DataGridView)
+            Assert.Equal(1, Tabla.Rows.Count)
+            Assert.Equal("002107", CStr(Tabla.Rows(0).Cells("cNProveedor").Value))
+            Tabla.Rows(0).Cells("cSeleccion2").Value = True
+            CType(Dialogo.Controls.Find("btnAceptar", True)(0), Button).PerformClick()
+            Assert.Equal("Facturas importadas correctamente.", String.Join(" | ", Aviso.Textos))
+            Assert.Equal("IMPORTADO", CStr(Tabla.Rows(0).Tag))
+        Finally
+            Dialogo.Close()
+            Aviso.Dispose()
+        End Try
+        ' Saved as the supplier's invoice: the towel line (VAT type 1 found by the rate 21.00) and the line of the unknown EAN,
+        ' kept with no article and the EAN as its text; base 85, 21% VAT 17.85, the 5.2% surcharge 4.42.
+        Dim Factura As New DataTable
+        ModuloComun.ConsultaSQL("SELECT FacturasEntrada.BaseImponible, FacturasEntrada.ImporteIVA, FacturasEntrada.Total, DetalleFacturaEntrada.NArticulo, DetalleFacturaEntrada.Concepto, DetalleFacturaEntrada.Cantidad, DetalleFacturaEntrada.TipoIva " &
+                                "FROM FacturasEntrada INNER JOIN DetalleFacturaEntrada ON DetalleFacturaEntrada.NFactura=FacturasEntrada.NFactura WHERE FacturasEntrada.NProveedor='002107' ORDER BY DetalleFacturaEntrada.NConcepto", Factura, -1)
+        Assert.Equal(2, Factura.Rows.Count)
+        Assert.Equal("92101", CStr(Factura.Rows(0)("NArticulo")))
+        Assert.Equal(10D, CDec(Factura.Rows(0)("Cantidad")))
+        Assert.Equal("1", CStr(Factura.Rows(0)("TipoIva")))
+        Assert.Equal("0", CStr(Factura.Rows(1)("NArticulo")))
+        Assert.Equal("8499999999994", CStr(Factura.Rows(1)("Concepto")))
+        Assert.Equal(85D, CDec(Factura.Rows(0)("BaseImponible")))
+        Assert.Equal(17.85D, CDec(Factura.Rows(0)("ImporteIVA")))
+        Assert.Equal(107.27D, CDec(Factura.Rows(0)("Total")))
+        Assert.Single(Directory.GetFiles(Path.Combine(Entrada, "Importados")))
     End Sub
     <Fact>
     Public Sub UnaFacturaSaleComoXMLAECOC()

@@ -85,6 +85,39 @@ Public Class ListadosTests
             f.Close()
         End Try
     End Sub
+    ''' <summary>A designed listing (clsListadoDiseñado saved as frmDiseñadorListados saves it) with a date-range filter,
+    ''' run in frmListadoPersonalizado as frmListadosPersonalizados opens it: the period's invoices, then an empty period.</summary>
+    <Fact>
+    Public Sub UnListadoDiseñadoMuestraLasFacturasDeSuPeriodo()
+        ModuloComun.EjecutaSQL("DELETE FROM ListadosDiseñados WHERE Referencia='LST-DIS'")
+        Dim Listado As New clsListadoDiseñado With {.Referencia = "LST-DIS", .Nombre = "Facturas del listado", .NombreInforme = "",
+            .CodigoSQL = "SELECT NFactura, Total FROM Facturas WHERE NFactura LIKE 'Z2618%' AND @Periodo ORDER BY NFactura"}
+        Dim Filtro = Listado.dtFiltros.NewFiltrosListadoDiseñadoRow()
+        Filtro.NFiltro = 1 : Filtro.Nombre = "Fecha" : Filtro.TipoFiltro = clsListadoDiseñado.TiposFiltrosListados.Fecha_Inicio_Fin
+        Filtro.CodigoSQL = "Fecha BETWEEN '@inicio' AND '@fin'" : Filtro.VariableSQL = "@Periodo"
+        Listado.dtFiltros.Rows.Add(Filtro)
+        Dim Mensaje As String = ""
+        Assert.True(Listado.Guardar(Mensaje), Mensaje)
+
+        Dim f As New frmListadoPersonalizado With {.NListadoCargar = Listado.NListado}
+        f.Show()
+        Try
+            Control(Of CheckBox)(f, "ch1").Checked = True
+            Control(Of DateTimePicker)(f, "dpInicio1").Value = New Date(2026, 10, 1)
+            Control(Of DateTimePicker)(f, "dpFin1").Value = New Date(2026, 10, 31)
+            f.btnGenerarLista.PerformClick()
+            Assert.Equal({"Z261801", "Z261802"}, f.dg.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("NFactura").Value)).ToArray())
+            Assert.Equal(242D + 133.1D, f.dg.Rows.Cast(Of DataGridViewRow).Sum(Function(r) CDec(r.Cells("Total").Value)))
+
+            Control(Of DateTimePicker)(f, "dpInicio1").Value = New Date(2030, 1, 1)
+            Control(Of DateTimePicker)(f, "dpFin1").Value = New Date(2030, 1, 31)
+            f.btnGenerarLista.PerformClick()
+            Assert.Equal(0, f.dg.Rows.Count)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub LasEstadisticasDeVentasDeUnArticuloSumanSusFacturas()
         Dim Dialogo As New dlgEstadisticas

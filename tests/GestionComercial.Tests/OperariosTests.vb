@@ -1,8 +1,8 @@
 Imports System.Windows.Forms
 Imports GestionComercial
 
-' Job 3, operators and permissions: frmOperarios (new, save, find, modify) and frmPermisos (a group of permissions
-' with its operators), as the menu opens them.
+' Job 3, operators and permissions: frmOperarios (new, save, find, modify), frmPermisos (a group of permissions
+' with its operators), as the menu opens them, and frmControlPresencia showing a day clocked in and out.
 Public Class OperariosTests
 
     <Fact>
@@ -58,5 +58,24 @@ Public Class OperariosTests
         Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM UsuariosPermisos WHERE NGrupo='" & Grupo & "' AND NOperario=1")))
         ModuloComun.EjecutaSQL("DELETE FROM GruposPermisos WHERE NGrupoPermisos='" & Grupo & "'")
         ModuloComun.EjecutaSQL("DELETE FROM UsuariosPermisos WHERE NGrupo='" & Grupo & "'")
+    End Sub
+
+    <Fact>
+    Public Sub LaEntradaYSalidaDelOperarioSeVenEnElControlDePresencia()
+        BaseDatosPruebas.Preparar()
+        ModuloComun.EjecutaSQL("DELETE FROM JornadasOperarios WHERE NOperario=1")
+        ' The terminal clocks the operator in on a process (dlgValidacionOperario), out of every process and ends the day.
+        clsOrdenProduccion.ValidarOperario(1, 1, "OP-PRESENCIA", 1, 1)
+        Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM JornadasOperarios WHERE NOperario=1 AND FinJornada IS NULL")))
+        clsOrdenProduccion.SalidaOperarioTodosProcesos(1)
+        clsOrdenProduccion.FinalizarJornada(1)
+        Using f = Abrir(New frmControlPresencia)
+            ' The window opens on today's days: the operator's, closed (end of day shown).
+            Dim Fila = Miembro(Of DataGridView)(f, "dgOperarios").Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("cNOperario").Value) = "1")
+            Assert.NotEqual("", CStr(Fila.Cells("cInicioJornada").Value))
+            Assert.NotEqual("", CStr(Fila.Cells("cFinJornada").Value))
+            f.Close()
+        End Using
+        ModuloComun.EjecutaSQL("DELETE FROM ValidacionOperariosProduccion WHERE NOrden='OP-PRESENCIA'")
     End Sub
 End Class

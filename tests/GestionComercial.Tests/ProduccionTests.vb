@@ -69,6 +69,20 @@ Public Class ProduccionTests
     End Sub
 
     <Fact>
+    Public Sub ElConsumoPesadoRestaMateriaPrimaYFinalizarElUltimoProcesoTerminaLaOrden()
+        NuevoArticulo(8303)
+        NuevaMateriaPrima(8353, 10)
+        Dim Orden = NuevaOrden(8303, 4, 8353, 2)
+        ModuloComun.EjecutaSQL("INSERT INTO DetalleProcesosOrden (NOrden,IDLineaArticulo,NProceso,OrdenProceso,Estado) VALUES ('" & Orden.NOrden & "',1,7,1,1)")
+        ' A weighing of 2.5 kg consumed on the order (grouped consumption, as the terminal records it).
+        clsOrdenProduccion.InsertarNuevoConsumoMateriaPrima(Orden.NOrden, 1, 1, 8353, "", "", 2.5, 1, "1", 1, 1, 1)
+        Assert.Equal(7.5D, clsMateriasPrimas.StockMateria("8353"))
+        Assert.False(clsOrdenProduccion.ComprobarFinalizacionUltimoProceso(Orden.NOrden, 7))
+        clsOrdenProduccion.CambioEstadoProceso(Orden.NOrden, 1, 7, clsOrdenProduccion.EstadosProceso.FINALIZADO)
+        Assert.True(clsOrdenProduccion.ComprobarFinalizacionUltimoProceso(Orden.NOrden, 7))
+    End Sub
+
+    <Fact>
     Public Sub UnaOrdenSinOperarioValidoNoSeGuarda()
         Module1.NOperarioActual = "99"
         Try
