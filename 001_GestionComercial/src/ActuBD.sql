@@ -228,7 +228,7 @@ CREATE TABLE [dbo].[Articulos] (
 	[Descomponer] [bit] NULL,
 	[NivelesSaldoUnicos] [bit] NULL,
 	[NModelo] [nvarchar](50) NULL,
-	[NPlantillaProduccion] [nvarchar](50) NULL,
+	[NPlantillaProduccion] [int] NULL,
 	[FechaBaja] [datetime] NULL,
 	[CodArticulo] [nvarchar](50) NULL,
 	[Descripcion] [nvarchar](4000) NULL,
@@ -1530,8 +1530,7 @@ CREATE TABLE [dbo].[DetalleProcesosOrden] (
 	[OrdenProceso] [int] NULL,
 	[Prioridad] [int] NULL,
 	[Envase] [nvarchar](255) NULL,
-	[CantidadAutomaticaEnvase] [decimal](18, 4) NULL,
-	[Cantidad] [decimal](18, 4) NULL
+	[CantidadAutomaticaEnvase] [decimal](18, 4) NULL
 )
 GO
 CREATE TABLE [dbo].[DetalleRecorridoAlmacen] (
@@ -3927,7 +3926,7 @@ INSERT INTO [Menu] ([ID], [IDGrupo], [IDPadre], [Orden], [Texto], [Formulario], 
 GO
 INSERT INTO [PermisosMenu] ([IDMenu], [Permiso]) VALUES (43, 12)
 GO
-INSERT INTO [Menu] ([ID], [IDGrupo], [IDPadre], [Orden], [Texto], [Formulario], [Dialogo], [ParametroFormulario]) VALUES (44, 4, NULL, 44, N'Pedidos Entrada', N'frmEmbarques', 0, NULL)
+INSERT INTO [Menu] ([ID], [IDGrupo], [IDPadre], [Orden], [Texto], [Formulario], [Dialogo], [ParametroFormulario]) VALUES (44, 4, NULL, 44, N'Embarques', N'frmEmbarques', 0, NULL)
 GO
 INSERT INTO [PermisosMenu] ([IDMenu], [Permiso]) VALUES (44, 25)
 GO
@@ -4539,13 +4538,19 @@ INSERT INTO [DatosEmpresa] ([Nombre], [Cif], [Direccion], [CPostal], [Poblacion]
 GO
 INSERT INTO [ConfiguracionGeneral] ([DecimalesCompras], [DecimalesVentas], [ImpedirActualizacionBD], [TipoLecturaCodigoBarras], [AlbaranesCosteMedio]) VALUES (2, 2, 0, 0, 1)
 GO
-INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'1', N'IVA 21%', 21.0, 5.2, 1)
+INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'1', N'IVA 21%', 21.0, 0.0, 1)
 GO
-INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'2', N'IVA 10%', 10.0, 1.4, 0)
+INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'2', N'IVA 10%', 10.0, 0.0, 0)
 GO
-INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'3', N'IVA 4%', 4.0, 0.5, 0)
+INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'3', N'IVA 4%', 4.0, 0.0, 0)
 GO
 INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'4', N'EXENTO', 0.0, 0.0, 0)
+GO
+INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'5', N'IVA 21% + R.E.', 21.0, 5.2, 0)
+GO
+INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'6', N'IVA 10% + R.E.', 10.0, 1.4, 0)
+GO
+INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'7', N'IVA 4% + R.E.', 4.0, 0.5, 0)
 GO
 INSERT INTO [TiposRetencion] ([NRetencion], [Nombre], [Valor], [Predefinido]) VALUES (N'1', N'SIN RETENCION', 0.0, 1)
 GO
@@ -4735,4 +4740,42 @@ GO
 INSERT INTO [GruposColores] ([NGrupoColores], [Nombre]) VALUES (N'00', N'SIN COLOR')
 GO
 INSERT INTO [Colores] ([NGrupoColores], [Color], [ColorIngles]) VALUES (N'00', N'NINGUNO', N'NINGUNO')
+GO
+INSERT INTO [TiposImpresiones] ([NTipoDocumento], [Descripcion], [NomImpresion], [NomImpresionSinTC]) VALUES (N'1', N'Pedido Sin Valorar', N'PedidoSinValorar', N'PedidoSinValorarSinTallaColor')
+GO
+INSERT INTO [TiposImpresiones] ([NTipoDocumento], [Descripcion], [NomImpresion], [NomImpresionSinTC]) VALUES (N'2', N'Pedido Sin Descuento', N'PedidoSinDto', N'PedidoSinDtoSinTallaColor')
+GO
+INSERT INTO [TiposImpresiones] ([NTipoDocumento], [Descripcion], [NomImpresion], [NomImpresionSinTC]) VALUES (N'3', N'Pedido', N'Pedido', N'PedidoSinTallaColor')
+GO
+INSERT INTO [TiposImpresiones] ([NTipoDocumento], [Descripcion], [NomImpresion], [NomImpresionSinTC]) VALUES (N'4', N'Albarán Sin Valorar', N'AlbaranSinValorar', N'AlbaranSinValorarSinTallaColor')
+GO
+INSERT INTO [TiposImpresiones] ([NTipoDocumento], [Descripcion], [NomImpresion], [NomImpresionSinTC]) VALUES (N'5', N'Albarán Sin Descuento', N'AlbaranSinDto', N'AlbaranSinDtoSinTallaColor')
+GO
+INSERT INTO [TiposImpresiones] ([NTipoDocumento], [Descripcion], [NomImpresion], [NomImpresionSinTC]) VALUES (N'6', N'Albarán', N'Albaran', N'AlbaranSinTallaColor')
+GO
+INSERT INTO [TiposImpresiones] ([NTipoDocumento], [Descripcion], [NomImpresion], [NomImpresionSinTC]) VALUES (N'7', N'Factura Sin Descuento', N'FacturaSinDto', N'FacturaSinDto')
+GO
+INSERT INTO [TiposImpresiones] ([NTipoDocumento], [Descripcion], [NomImpresion], [NomImpresionSinTC]) VALUES (N'8', N'Factura 1 Descuento', N'FacturaDto', N'FacturaDto')
+GO
+INSERT INTO [TiposImpresiones] ([NTipoDocumento], [Descripcion], [NomImpresion], [NomImpresionSinTC]) VALUES (N'9', N'Factura', N'Factura', N'Factura')
+GO
+INSERT INTO [TiposImpresiones] ([NTipoDocumento], [Descripcion], [NomImpresion], [NomImpresionSinTC]) VALUES (N'12', N'Pedido Entrada', N'PedidoEntrada', N'PedidoEntrada')
+GO
+INSERT INTO [TiposImpresiones] ([NTipoDocumento], [Descripcion], [NomImpresion], [NomImpresionSinTC]) VALUES (N'13', N'Presupuesto Sin Valorar', N'PresupuestoSinValorar', N'PresupuestoSinValorarSinTallaColor')
+GO
+INSERT INTO [TiposImpresiones] ([NTipoDocumento], [Descripcion], [NomImpresion], [NomImpresionSinTC]) VALUES (N'14', N'Presupuesto Sin Descuento', N'PresupuestoSinDto', N'PresupuestoSinDtoSinTallaColor')
+GO
+INSERT INTO [TiposImpresiones] ([NTipoDocumento], [Descripcion], [NomImpresion], [NomImpresionSinTC]) VALUES (N'15', N'Presupuesto', N'Presupuesto', N'PresupuestoSinTallaColor')
+GO
+INSERT INTO [TiposImpresiones] ([NTipoDocumento], [Descripcion], [NomImpresion], [NomImpresionSinTC]) VALUES (N'17', N'Materias Primas Orden Producción', N'MateriasPrimasOrden', N'MateriasPrimasOrden')
+GO
+INSERT INTO [TiposImpresiones] ([NTipoDocumento], [Descripcion], [NomImpresion], [NomImpresionSinTC]) VALUES (N'18', N'Resumen Orden Producción', N'ResumenOrden', N'ResumenOrden')
+GO
+INSERT INTO [TiposImpresiones] ([NTipoDocumento], [Descripcion], [NomImpresion], [NomImpresionSinTC]) VALUES (N'19', N'Parámetros Materias Primas Órdenes Producción', N'ParametrosMateriasPrimasOrden', N'ParametrosMateriasPrimasOrden')
+GO
+INSERT INTO [TiposImpresiones] ([NTipoDocumento], [Descripcion], [NomImpresion], [NomImpresionSinTC]) VALUES (N'21', N'Albarán Entrada Sin Valorar', N'AlbaranEntradaNV', N'AlbaranEntradaNVSinTallaColor')
+GO
+INSERT INTO [TiposImpresiones] ([NTipoDocumento], [Descripcion], [NomImpresion], [NomImpresionSinTC]) VALUES (N'22', N'Albarán Entrada', N'AlbaranEntrada', N'AlbaranEntradaSinTallaColor')
+GO
+INSERT INTO [TiposImpresiones] ([NTipoDocumento], [Descripcion], [NomImpresion], [NomImpresionSinTC]) VALUES (N'23', N'Packing List', N'PackingList', N'PackingListSinTallaColor')
 GO

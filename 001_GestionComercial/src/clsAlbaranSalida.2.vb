@@ -70,7 +70,7 @@ Partial Public Class clsAlbaranSalida
             ' TiposIVA is a LEFT OUTER JOIN, so the name is null when the albarán has no VAT type
             ' or the type no longer exists. In that case "<NINGUNO>" is shown.
             Me.NombreTipoIva = ExtraeCampo(filaActual.Item("NombreIVA"), "<NINGUNO>")
-            Me.NTipoRetencion = ExtraeCampo(filaActual.Item("TipoRetencion"))
+            Me.NTipoRetencion = ExtraeCampo(filaActual.Item("TipoRetencion"), "")
             ' Withholding types follow the same rule as the VAT name, through the LEFT OUTER JOIN
             ' on TiposRetencion.
             Me.NombreTipoRetencion = ExtraeCampo(filaActual.Item("NombreRetencion"), "<NINGUNO>")
@@ -92,7 +92,7 @@ Partial Public Class clsAlbaranSalida
             Me.NOperario = ExtraeCampo(filaActual.Item("NOperario"))
             Me.NombreOperario = ExtraeCampo(filaActual.Item("Operario"))
             Me.Bultos = ExtraeCampo(filaActual.Item("Bultos"), 0)
-            Me.NTransportista = ExtraeCampo(filaActual.Item("NTransportista"))
+            Me.NTransportista = ExtraeCampo(filaActual.Item("NTransportista"), "")
             Me.NombreTransportista = ExtraeCampo(filaActual.Item("Transportista"))
             Me.DireccionEntrega = ExtraeCampo(filaActual.Item("DireccionEntrega"))
             Me.NRepresentante = ExtraeCampo(filaActual.Item("NRepresentante"))
@@ -127,7 +127,7 @@ Partial Public Class clsAlbaranSalida
             Me.DatosImpresionCliente = GenerarCadenaDireccion()
             Me.ImprimirObservaciones = ExtraeCampo(filaActual.Item("ImprimirObservaciones"), True)
             Me.CopiarObservacionesALaFactura = ExtraeCampo(filaActual.Item("CopiarObservacionesALaFactura"), True)
-            Me.NCuentaBancaria = ExtraeCampo(filaActual.Item("NCuenta"))
+            Me.NCuentaBancaria = ExtraeCampo(filaActual.Item("NCuenta"), "")
             Me.NombreCuentaBancaria = ExtraeCampo(filaActual.Item("NombreCuenta"))
             Me.IBANCuentaBancaria = ExtraeCampo(filaActual.Item("IBANCuenta"))
             Me.EntidadCuentaBancaria = ExtraeCampo(filaActual.Item("EntidadCuenta"))

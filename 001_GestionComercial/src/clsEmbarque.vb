@@ -83,8 +83,8 @@ Public Class clsEmbarque
                  & "DetallePedidoEntrada.NMedida," _
                  & "DetallePedidoEntrada.CantidadMedida," _
                  & "DetallePedidoEntrada.Precio," _
-                 & "DetallePedidoEntrada.Precio * (DetallePedidoEntrada.Cantidad - DetallePedidoEntrada.CantidadEmbarcada) * (1 - CASE PedidoEntrada.Descuento WHEN '0' THEN 0 ELSE (DetallePedidoEntrada.Dto + PedidoEntrada.DtoPPago) END) AS Importe," _
-                 & "CASE PedidoEntrada.Descuento WHEN '0' THEN 0 ELSE (DetallePedidoEntrada.Dto + PedidoEntrada.DtoPPago) END AS Dto " _
+                 & "DetallePedidoEntrada.Precio * (DetallePedidoEntrada.Cantidad - DetallePedidoEntrada.CantidadEmbarcada) * (1 - CASE PedidosEntrada.Descuento WHEN '0' THEN 0 ELSE (DetallePedidoEntrada.Dto + PedidosEntrada.DtoPPago) END) AS Importe," _
+                 & "CASE PedidosEntrada.Descuento WHEN '0' THEN 0 ELSE (DetallePedidoEntrada.Dto + PedidosEntrada.DtoPPago) END AS Dto " _
                  & " FROM DetallePedidoEntrada" _
                  & " INNER JOIN PedidosEntrada ON DetallePedidoEntrada.NPedido=PedidosEntrada.NPedido" _
                  & " LEFT OUTER JOIN Proveedores ON PedidosEntrada.NProveedor=Proveedores.NProveedor" _

@@ -1,9 +1,10 @@
 ''' <summary>
-''' Kinds of raw-material movement a production terminal records against an order.
+''' Kinds of raw-material movement a production terminal records against an order, numbered as
+''' the actions of dlgEntregaRecepcionConsumoMP (2 consumption, 3 return) that they open.
 ''' </summary>
 Public Class clsMovimientos
     Public Enum TiposMovimiento
-        ConsumoMateriasPrimas = 0
-        DevoluciónMateriasPrimas = 1
+        ConsumoMateriasPrimas = 2
+        DevoluciónMateriasPrimas = 3
     End Enum
 End Class

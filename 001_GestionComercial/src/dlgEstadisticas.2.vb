@@ -285,11 +285,11 @@ Partial Public Class dlgEstadisticas
         CargarComboPaises2()
         CargaComboTallas()
         CargaComboColores()
-        udMes.Text = Month(Now)
-        udMes2.Text = Month(Now)
+        udMes.Value = Month(Now)
+        udMes2.Value = Month(Now)
 
-        udAño.Text = Year(Now)
-        udAño2.Text = Year(Now)
+        udAño.Value = Year(Now)
+        udAño2.Value = Year(Now)
     End Sub
 
     ''' <summary>

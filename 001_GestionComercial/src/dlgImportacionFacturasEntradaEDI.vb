@@ -349,7 +349,7 @@ Public Class dlgImportacionFacturasEntradaEDI
                                             NombreIva4 = ExtraeCampo(TablaIva7.Rows(0)("Nombre"), "", "dd/MM/yy")
                                         Else
                                             If DA.TipoIVA <> "" Then
-                                                IvaDef = DA.TipoIVA
+                                                IvaDef = DA.NIVA
                                                 ConsultaSQL("Select NIva,Nombre From TiposIva Where NIva='" & IvaDef & "'", TablaIva7)
                                                 If TablaIva7.Rows.Count > 0 Then
                                                     NombreIva4 = ExtraeCampo(TablaIva7.Rows(0)("Nombre"), "", "dd/MM/yy")

@@ -76,6 +76,7 @@ Public Class dlgNuevoArticulo
             chColores.Checked = True
             lbGrupoTallas.Text = "SIN TALLA - 00"
             lbGrupoColores.Text = "SIN COLOR - 00"
+            lbGrupoColores.Tag = "0"
             gbDatosGeneralesPrecios.Visible = False
             gbDatosGeneralesMateriasPrimas.Visible = False
             gbDatosGeneralesMedidas.Visible = False

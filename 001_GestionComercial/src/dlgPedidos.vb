@@ -39,7 +39,8 @@ Public Class dlgPedidos
     ' Web order ids already stored in Pedidos form a quoted, comma-separated list for the NOT IN
     ' filter of the shop query. An id of "0" is left out.
     ConsultaSQL("Select DISTINCT IdPedidoWeb from Pedidos order by IdPedidoWeb", Ds)
-    Pedidosrealizados = ""
+    ' Both lists start with an empty literal, so orders all of id "0" (none from the shop) still leave a valid list.
+    Pedidosrealizados = "'',"
     If Ds.Tables(0).Rows.Count > 0 Then
       For Each dtFila As DataRow In Ds.Tables(0).Rows
         If CStr(ExtraeCampo(dtFila("IdPedidoWeb"), "", "dd/MM/yy")) <> "0" Then Pedidosrealizados &= "'" & ExtraeCampo(dtFila("IdPedidoWeb"), "", "dd/MM/yy") & "',"
@@ -141,7 +142,7 @@ Public Class dlgPedidos
       ' The exclusion list is built again here, so the detail query leaves out orders imported
       ' since the grid was loaded.
       ConsultaSQL("Select DISTINCT IdPedidoWeb from Pedidos order by IdPedidoWeb", Ds)
-      Dim Pedidosrealizados As String = ""
+      Dim Pedidosrealizados As String = "'',"
       If Ds.Tables(0).Rows.Count > 0 Then
         For Each dtFila As DataRow In Ds.Tables(0).Rows
           If CStr(ExtraeCampo(dtFila("IdPedidoWeb"), "", "dd/MM/yy")) <> "0" Then Pedidosrealizados &= "'" & ExtraeCampo(dtFila("IdPedidoWeb"), "", "dd/MM/yy") & "',"

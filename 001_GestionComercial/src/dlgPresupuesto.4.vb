@@ -138,9 +138,9 @@ Partial Public Class dlgPresupuesto
                 Me.chCopiarObservacionesAlPedido.Checked = ExtraeCampo(RsClientes.Tables(0).Rows(0).Item("CopiarObservacionesAlPedido"), True, "dd/MM/yy")
 
                 If Aplicacion.FuncionamientoGruposTarifas Then
-                    Me.cbTarifas.SelectedValue = CInt(ExtraeCampo(RsClientes.Tables(0).Rows(0).Item("NGrupoTarifa"), 0, "dd/MM/yy"))
+                    Me.cbTarifas.SelectedValue = ExtraeCampo(RsClientes.Tables(0).Rows(0).Item("NGrupoTarifa"), 0, "dd/MM/yy")
                 Else
-                    Me.cbTarifas.SelectedValue = CInt(ExtraeCampo(RsClientes.Tables(0).Rows(0).Item("NTarifa"), 0, "dd/MM/yy"))
+                    Me.cbTarifas.SelectedValue = ExtraeCampo(RsClientes.Tables(0).Rows(0).Item("NTarifa"), 0, "dd/MM/yy")
                 End If
 
                 Presupuesto.DescuentoDefectoCliente = ExtraeCampo(RsClientes.Tables(0).Rows(0).Item("Dto"), 0, "dd/MM/yy")

@@ -300,7 +300,9 @@ Public Class dlgTeclado
     Private Sub Texto_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Texto.TextChanged
         ' Runs on every change to Texto, including those copied from Foco.
         If numerico Then
-            FormatoTextBox(sender, 1)
+            ' The keypad has a comma key and a sign key, so the number keeps them (type 1, digits only,
+            ' dropped the comma as soon as it was typed).
+            FormatoTextBox(sender, TipoDecimalesTextBox.DecimalConSigno)
         End If
     End Sub
 End Class

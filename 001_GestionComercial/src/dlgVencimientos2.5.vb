@@ -72,7 +72,7 @@ Partial Public Class dlgVencimientos2
                 tabla.Rows.Add(CStr(RowVioleta.DataBoundItem("NFactura")), CInt(RowVioleta.DataBoundItem("NVencimiento")))
             Next
         End If
-        If dgVencimientos.Rows.Count > 0 Then
+        If dgVencimientos.Rows.Count > 0 AndAlso dgVencimientos.FirstDisplayedCell IsNot Nothing Then
             VencSelecc = dgVencimientos.FirstDisplayedCell.RowIndex
             ColSelecc = dgVencimientos.FirstDisplayedCell.ColumnIndex
         End If

@@ -263,7 +263,9 @@ Partial Public Class frmDetalleOrdenProduccion
                     ' The machines tab goes back at index 1, its fixed position among the tabs.
                     If Not TabControl2.Contains(tpMaquinas) Then TabControl2.TabPages.Insert(1, tpMaquinas)
 
-                    If dgFasesProceso(cEspecificarUnidadesMolde.Index, dgFasesProceso.SelectedCells(0).RowIndex).Value Then
+                    ' Under Mono a grid filled while hidden has no selected cell; the first row is then the one
+                    ' selected, as Windows Forms selects it when the rows are added.
+                    If dgFasesProceso(cEspecificarUnidadesMolde.Index, If(dgFasesProceso.SelectedCells.Count > 0, dgFasesProceso.SelectedCells(0).RowIndex, 0)).Value Then
                         cCantidadMolde.Visible = True
                     Else
                         cCantidadMolde.Visible = False

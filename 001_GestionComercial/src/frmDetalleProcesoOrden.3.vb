@@ -143,6 +143,11 @@ Partial Public Class frmDetalleProcesoOrden
             End If
 
             '------ CONSUMOS AUTOMATICOS DE MP -------
+            ' Units created and finished in one step count as produced, as when Validar finishes them.
+            If Finalizacion Then
+                clsOrdenProduccion.ActualizarCantidadProducida(NOrden, IDLinea)
+            End If
+
             clsOrdenProduccion.ConsumoAutomaticoMP(NOrden, IDLinea, ContadorUnidadesMP, NOperario)
 
             ' The notice closes before the grids reload.

@@ -341,7 +341,7 @@ Partial Public Class frmGestionArticulos
 
     Private Sub cbAgrupar_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbAgrupar.SelectedIndexChanged
         ' The tree shows the grouping chosen here (columns Codigo, Referencia, Nombre and, below a
-        ' family, CodigoPadre); ActualizarTabla then lists the articles of the selected node.
+        ' family, CodigoPadre); selecting a node (AfterSelect) then lists its articles.
         Dim dt As New DataTable, dt2 As New DataTable, dt3 As New DataTable
         Select Case cbAgrupar.SelectedIndex
             Case AgrupacionesArbol.FamiliaSubfamilia
@@ -358,6 +358,5 @@ Partial Public Class frmGestionArticulos
                 ConsultaSQL("SELECT NCalidad AS Codigo, Referencia, Calidad AS Nombre FROM Calidades ORDER BY Referencia", dt, -1)
         End Select
         CargarArbol(dt, dt2, dt3)
-        ActualizarTabla()
     End Sub
 End Class

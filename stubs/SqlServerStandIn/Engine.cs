@@ -3,6 +3,7 @@
 // transactions, IF/BEGIN..END, DECLARE/SET, DDL and DML) and returns typed result sets.
 using System.Data.Common;
 using System.Globalization;
+using System.Text.RegularExpressions;
 using Microsoft.Data.Sqlite;
 
 namespace SqlServerStandIn;
@@ -22,6 +23,8 @@ class Server
             if (string.Equals(Path.GetFileNameWithoutExtension(f), name, StringComparison.OrdinalIgnoreCase)) return f;
         return null;
     }
+    /// <summary>The sessions connected now (for a write that meets another session's open transaction).</summary>
+    public readonly System.Collections.Concurrent.ConcurrentDictionary<Session, byte> Sessions = new();
     /// <summary>Bumped when a database file is dropped, so sessions still on it open it afresh.</summary>
     public readonly System.Collections.Concurrent.ConcurrentDictionary<string, int> Generation = new(StringComparer.OrdinalIgnoreCase);
     public string[] Databases() => Directory.GetFiles(DataDir, "*.sqlite").Select(Path.GetFileNameWithoutExtension).OrderBy(x => x).ToArray();
@@ -285,6 +288,8 @@ class Session : ISchema
     readonly string loginDb;
     SqliteConnection conn;
     public int TranCount { get; private set; }
+    /// <summary>The open transaction has written, so it holds SQLite's write lock.</summary>
+    public bool WroteInTran;
     bool noCount, browse, fmtOnly;
     int generation;
     Dictionary<string, object> vars;
@@ -298,6 +303,7 @@ class Session : ISchema
         srv = s;
         Open(db);
         loginDb = Db;
+        srv.Sessions[this] = 0;
     }
     public string CurrentDb => Db;
 
@@ -323,16 +329,16 @@ class Session : ISchema
         Exec(@"CREATE TEMP VIEW INFORMATION_SCHEMA_COLUMNS AS SELECT db_name() AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, m.name AS TABLE_NAME, CAST(p.name AS TEXT) AS COLUMN_NAME, p.cid + 1 AS ORDINAL_POSITION,
                p.dflt_value AS COLUMN_DEFAULT, CASE p.""notnull"" WHEN 1 THEN 'NO' ELSE 'YES' END AS IS_NULLABLE, lower(substr(p.type, 1, min(instr(p.type || '(', '('), instr(p.type || ' ', ' ')) - 1)) AS DATA_TYPE
                FROM main.sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type IN ('table','view') AND m.name NOT LIKE 'sqlite%'");
-        colCache.Clear(); viewTypes.Clear(); tables = null; attached.Clear(); TranCount = 0;
+        colCache.Clear(); viewTypes.Clear(); tables = null; attached.Clear(); TranCount = 0; WroteInTran = false;
     }
     void Exec(string sql) { using var c = conn.CreateCommand(); c.CommandText = sql; c.ExecuteNonQuery(); }
 
-    public void Close() { try { if (TranCount > 0) Exec("ROLLBACK"); } catch { } conn?.Dispose(); conn = null; }
+    public void Close() { srv.Sessions.TryRemove(this, out _); lock (this) { try { if (TranCount > 0) Exec("ROLLBACK"); } catch { } conn?.Dispose(); conn = null; } }
 
     /// <summary>A pooled connection taken again: back to the login's database, transaction dropped.</summary>
     public void Reset(bool full, TdsWriter w)
     {
-        if (full && TranCount > 0) { try { Exec("ROLLBACK"); } catch { } TranCount = 0; }
+        if (full && TranCount > 0) { try { Exec("ROLLBACK"); } catch { } TranCount = 0; WroteInTran = false; }
         noCount = browse = fmtOnly = false;
         if (!string.Equals(Db, loginDb, StringComparison.OrdinalIgnoreCase) && TranCount == 0) Open(loginDb);
     }
@@ -421,12 +427,12 @@ class Session : ISchema
     {
         if (TranCount == 0) throw new SqlError(3902, "The COMMIT TRANSACTION request has no corresponding BEGIN TRANSACTION.");
         TranCount--;
-        if (TranCount == 0) { Exec("COMMIT"); w.EnvChangeBin(9, Array.Empty<byte>(), TranId); }
+        if (TranCount == 0) { Exec("COMMIT"); WroteInTran = false; w.EnvChangeBin(9, Array.Empty<byte>(), TranId); }
     }
     public void Rollback(TdsWriter w)
     {
         if (TranCount == 0) throw new SqlError(3903, "The ROLLBACK TRANSACTION request has no corresponding BEGIN TRANSACTION.");
-        TranCount = 0;
+        TranCount = 0; WroteInTran = false;
         Exec("ROLLBACK"); SchemaChanged();
         w.EnvChangeBin(10, Array.Empty<byte>(), TranId);
     }
@@ -447,10 +453,24 @@ class Session : ISchema
         }
         List<List<Tok>> stmts = null;
         int pos = 0;
+        // SQLite locks the whole file for a writer, SQL Server only the rows it writes: a write outside a transaction
+        // while another session keeps one open on this database runs on that session's connection, inside its
+        // transaction, instead of waiting for it (the program writes stock through its main connection while an
+        // import keeps its own transaction open).
+        var own = conn;
+        bool write = Regex.IsMatch(sql, @"^\s*(INSERT|UPDATE|DELETE)\b", RegexOptions.IgnoreCase);
+        var holder = TranCount == 0 && write
+            ? srv.Sessions.Keys.FirstOrDefault(o => o != this && o.TranCount > 0 && o.WroteInTran && string.Equals(o.Db, Db, StringComparison.OrdinalIgnoreCase)) : null;
+        if (TranCount > 0 && write) WroteInTran = true;
+        if (holder != null) Monitor.Enter(holder);
         try
         {
-            stmts = Lexer.Split(Lexer.Lex(sql));
-            while (pos < stmts.Count) RunOne(stmts, ref pos, true);
+            if (holder != null && holder.conn != null) conn = holder.conn;
+            lock (this)
+            {
+                stmts = Lexer.Split(Lexer.Lex(sql));
+                while (pos < stmts.Count) RunOne(stmts, ref pos, true);
+            }
         }
         catch (Exception e)
         {
@@ -462,6 +482,7 @@ class Session : ISchema
             w.Message(true, num, msg);
             status = TdsWriter.ERROR;
         }
+        finally { conn = own; if (holder != null) Monitor.Exit(holder); }
         if (rpc) { w.B(0x79); w.I32(status == 0 ? 0 : -6); w.Done(0xFE, status, 0, 0); }
         else w.Done(0xFD, status, 0, 0);
         lastSql = null;

@@ -293,6 +293,15 @@ static class Translator
             switch (x.U)
             {
                 case "ISNULL": x.T = "IFNULL"; break;
+                case "YEAR": case "MONTH": case "DAY":
+                    {
+                        // An int, as SQL Server's: a cast gives it INTEGER affinity, so MONTH(x) IN ('10','11') compares as numbers.
+                        int e = Match(t, i + 1);
+                        t.InsertRange(e + 1, Lexer.Lex(" AS INTEGER)"));
+                        t.Insert(i, new Tok(TK.Sym, "(", false)); t.Insert(i, new Tok(TK.Word, "CAST", x.Sp)); x.Sp = false;
+                        i += 2;
+                        break;
+                    }
                 case "LEFT": x.T = "T_LEFT"; break;
                 case "RIGHT": x.T = "T_RIGHT"; break;
                 case "SCOPE_IDENTITY": { int e = Match(t, i + 1); t.RemoveRange(i, e - i + 1); t.Insert(i, new Tok(TK.Word, "last_insert_rowid()", x.Sp)); break; }
@@ -365,6 +374,7 @@ static class Translator
             }
         }
         Collate(t);
+        CompoundParens(t);
         // INSERT t VALUES -> INSERT INTO t; DELETE t WHERE -> DELETE FROM t
         if (t.Count > 1 && t[0].Is("INSERT") && !t[1].Is("INTO")) t.Insert(1, new Tok(TK.Word, "INTO"));
         if (t.Count > 1 && t[0].Is("DELETE") && !t[1].Is("FROM")) t.Insert(1, new Tok(TK.Word, "FROM"));
@@ -377,6 +387,21 @@ static class Translator
         Concat(t, db);
         Coerce(t, db);
         return t;
+    }
+
+    /// <summary>A member of UNION/EXCEPT/INTERSECT written in parentheses, "(SELECT ..) UNION ALL (SELECT ..)", which
+    /// SQLite refuses: each such member becomes "SELECT * FROM (SELECT ..)".</summary>
+    static void CompoundParens(List<Tok> t)
+    {
+        static bool SetWord(Tok x) => x.Is("UNION") || x.Is("EXCEPT") || x.Is("INTERSECT");
+        for (int i = t.Count - 2; i >= 0; i--)
+        {
+            if (!t[i].IsSym("(") || !t[i + 1].Is("SELECT")) continue;
+            int j = Match(t, i);
+            bool after = j + 1 < t.Count && SetWord(t[j + 1]);
+            bool before = i > 0 && (SetWord(t[i - 1]) || (t[i - 1].Is("ALL") && i > 1 && SetWord(t[i - 2])));
+            if (after || before) t.InsertRange(i, new[] { new Tok(TK.Word, "SELECT", t[i].Sp), new Tok(TK.Sym, "*"), new Tok(TK.Word, "FROM") });
+        }
     }
 
     static int TopLevel(List<Tok> t, int from, Func<Tok, bool> f)

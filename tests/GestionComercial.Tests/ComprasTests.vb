@@ -46,9 +46,9 @@ Public Class ComprasTests
         NuevoArticulo(8201)
         Dim Pedido = NuevoPedido(8201, 10, 2.5D)
         Assert.Equal("PENDIENTE", CStr(Valor("SELECT Estado FROM PedidosEntrada WHERE NPedido='" & Pedido.NPedido & "'")))
-        ' 10 x 2.50 = 25.00, plus 21% VAT (5.25) and the VAT type's 5.2% surcharge (1.30).
+        ' 10 x 2.50 = 25.00, plus 21% VAT (5.25).
         Assert.Equal(25D, Pedido.BaseImponible)
-        Assert.Equal(31.55D, CDec(Valor("SELECT Total FROM PedidosEntrada WHERE NPedido='" & Pedido.NPedido & "'")))
+        Assert.Equal(30.25D, CDec(Valor("SELECT Total FROM PedidosEntrada WHERE NPedido='" & Pedido.NPedido & "'")))
 
         Dim Albaran = RecibirPedido(Pedido.NPedido)
         Assert.Equal(10D, StockEnUbicacion(8201))
@@ -99,6 +99,18 @@ Public Class ComprasTests
     End Sub
 
     <Fact>
+    Public Sub UnEmbarqueSeHaceConLoPendienteDeLosPedidosDeProveedor()
+        NuevoArticulo(8204)
+        Dim Pedido = NuevoPedido(8204, 12, 3D)
+        Dim Pedidos As New dsAplicacion.PedidosDataTable
+        Pedidos.AddPedidosRow(Pedido.NPedido)
+        Dim Embarque As New clsEmbarque(Pedidos)
+        ' The order's line, with its supplier (the query joins the order's header for its discounts).
+        Assert.Equal(1, Embarque.dtDetalleEmbarque.Rows.Count)
+        Assert.Equal("000900", CStr(Embarque.dtDetalleEmbarque.Rows(0)("NProveedor")))
+    End Sub
+
+    <Fact>
     Public Sub UnaFacturaDeProveedorGeneraVencimientosPorSuTotal()
         Dim Factura As New clsFacturaEntrada
         Factura.NProveedor = "000900"
@@ -108,12 +120,12 @@ Public Class ComprasTests
         Factura.dtDetalleFactura.AddDetalleFacturaEntradaRow(1, 0, "", "Servicio", "", "", 4, 25, 0, 0, False, "1", "IVA 21%", 1, "ARTICULO",
                                                              "", "", "", "", "", "", "", 1, "", "")
         Factura.CalcularImportes()
-        ' 100 + 21% VAT + 5.2% surcharge.
-        Assert.Equal(126.2D, Factura.Total)
+        ' 100 + 21% VAT.
+        Assert.Equal(121D, Factura.Total)
         Factura.GenerarVencimientos()
         ' "RECIBO 30-60 DIAS": two due dates that add up to the total.
         Assert.Equal(2, Factura.dtVencimientos.Rows.Count)
-        Assert.Equal(126.2D, CDec(Factura.dtVencimientos.Compute("SUM(Total)", "")))
+        Assert.Equal(121D, CDec(Factura.dtVencimientos.Compute("SUM(Total)", "")))
         Dim Mensaje As String = ""
         Assert.True(Factura.Guardar(Mensaje), Mensaje)
         Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM VencimientosFacturasEntrada WHERE NFactura='" & Factura.NFactura & "'")))

@@ -47,9 +47,9 @@ Public Class ContabilidadTests
         Dim Res = New Contabilidad().Contabilizar(Lista("Z260901", "Z260902"), Ruta, "7000000000", "", New DataSet, Retenciones(), Digitos)
         Assert.Equal("", Res)
         Dim Lineas = File.ReadAllLines(Ruta)
-        ' Per invoice: customer (debit total), sales (credit base), VAT (credit quota and its base), and the
-        ' surcharge line of the VAT type (5.20%; 0.00 for these customers).
-        Assert.Equal(8, Lineas.Length)
+        ' Per invoice: customer (debit total), sales (credit base), VAT (credit quota and its base); the VAT type
+        ' (IVA 21%) has no equivalence surcharge, so no surcharge line.
+        Assert.Equal(6, Lineas.Length)
         Dim Debe = Function(l As String) l.Substring(238, 16).Trim()
         Dim Haber = Function(l As String) l.Substring(254, 16).Trim()
         Dim Subcuenta = Function(l As String) l.Substring(14, 12).Trim()
@@ -66,18 +66,16 @@ Public Class ContabilidadTests
         Assert.Equal("4300002001", Lineas(2).Substring(26, 12).Trim())
         Assert.Equal("21.00", Haber(Lineas(2)))
         Assert.Equal("100.00", Lineas(2).Substring(270, 16).Trim())
-        Assert.Equal("21.0005.20", Lineas(2).Substring(119, 10))
-        Assert.Equal("4770000052", Subcuenta(Lineas(3)))
-        Assert.Equal("0.00", Haber(Lineas(3)))
+        Assert.Equal("21.0000.00", Lineas(2).Substring(119, 10))
         ' Entry 2, invoice Z260902: 4 x 12.50.
-        Assert.Equal("     220261112", Lineas(4).Substring(0, 14))
-        Assert.Equal("60.50", Debe(Lineas(4)))
-        Assert.Equal("50.00", Haber(Lineas(5)))
-        Assert.Equal("10.50", Haber(Lineas(6)))
+        Assert.Equal("     220261112", Lineas(3).Substring(0, 14))
+        Assert.Equal("60.50", Debe(Lineas(3)))
+        Assert.Equal("50.00", Haber(Lineas(4)))
+        Assert.Equal("10.50", Haber(Lineas(5)))
         ' Debits equal credits in each entry.
-        For Each Asiento In {0, 4}
+        For Each Asiento In {0, 3}
             Dim d As Decimal = 0, h As Decimal = 0
-            For k = Asiento To Asiento + 3
+            For k = Asiento To Asiento + 2
                 d += Decimal.Parse(Debe(Lineas(k)), Globalization.CultureInfo.InvariantCulture)
                 h += Decimal.Parse(Haber(Lineas(k)), Globalization.CultureInfo.InvariantCulture)
             Next

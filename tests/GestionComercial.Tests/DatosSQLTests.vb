@@ -29,6 +29,11 @@ Public Class DatosSQLTests
         Assert.Equal(GetType(Boolean), Tabla.Columns("Baja").DataType)
         Assert.False(CBool(Fila("Baja")))
         Assert.Equal("Camisa", ModuloComun.ExtraeCampo(Fila("Nombre"), ""))
+        ' MONTH is an int compared with text as SQL Server does (the 347's quarters: MONTH(Fecha) IN ('10','11','12')).
+        Dim Trimestre As New DataTable
+        ModuloComun.ConsultaSQL("SELECT MONTH(Alta) AS Mes FROM Articulos WHERE MONTH(Alta) IN ('10','11','12')", Trimestre, -1)
+        Assert.Equal(1, Trimestre.Rows.Count)
+        Assert.Equal(GetType(Integer), Trimestre.Columns("Mes").DataType)
     End Sub
 
     <Fact>
@@ -55,6 +60,23 @@ Public Class DatosSQLTests
         Dim Despues As New DataTable
         ModuloComun.ConsultaSQL("SELECT * FROM Articulos", Despues, -1)
         Assert.Equal(0, Despues.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub UnaEscrituraDeOtraConexionNoEsperaALaTransaccionAbierta()
+        ' As the TPV import does: its own transaction open, and the stock written through another connection meanwhile.
+        Dim Con As SqlConnection = Nothing
+        Dim Transaccion As SqlTransaction = Nothing
+        ModuloComun.IniciaTransaccion(Con, Transaccion)
+        Assert.Equal("", ModuloComun.EjecutaSQLTransaccion("INSERT INTO Articulos (Nombre) VALUES ('Ticket')", Transaccion))
+        Dim Reloj = Stopwatch.StartNew()
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO Articulos (Nombre) VALUES ('Stock')"))
+        Assert.True(Reloj.Elapsed.TotalSeconds < 5)
+        Transaccion.Commit()
+        Con.Close()
+        Dim Despues As New DataTable
+        ModuloComun.ConsultaSQL("SELECT * FROM Articulos", Despues, -1)
+        Assert.Equal(2, Despues.Rows.Count)
     End Sub
 
     <Fact>

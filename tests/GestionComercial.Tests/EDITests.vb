@@ -117,12 +117,12 @@ Public Class EDITests
         ModuloComun.EjecutaSQL("DELETE FROM StockArticulos WHERE NArticulo='92101'")
         Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO StockArticulos (NArticulo, Talla, Color, NAlmacen, CodBarras) VALUES ('92101', '', '', '01', '8412345921013')"))
         ' The supplier's INVOIC D96A (the dialog finds the supplier by the GLN of the NAD+BY): 10 towels at 8.00 and one unit
-        ' of an EAN the program doesn't know, at 5.00, both at 21% VAT.
+        ' of an EAN the program doesn't know, at 5.00, both at 21% VAT, and a towel at 2.00 with a rate (7%) the program hasn't.
         File.WriteAllText(Path.Combine(Entrada, "INVOIC_7001.edi"),
             "UNA:+.? 'UNB+UNOA:2+8400000000031:14+8400000000017:14+261121:1200+INV7001'UNH+1+INVOIC:D:96A:UN:EAN008'" &
             "BGM+380+F7001+9'DTM+137:20261121:102'NAD+SU+8400000000031::9'NAD+BY+8400000000031::9'CUX+2:EUR:4'" &
-            "LIN+1++8412345921013:EN'QTY+47:10'MOA+66:80.00'PRI+AAB:8.00'TAX+7+VAT+++:::21.00'LIN+2++8499999999994:EN'QTY+47:1'PRI+AAB:5.00'TAX+7+VAT+++:::21.00'" &
-            "UNS+S'CNT+2:2'MOA+125:85.00'MOA+139:102.85'TAX+7+VAT+++:::21.00'UNT+21+1'UNZ+1+INV7001'")
+            "LIN+1++8412345921013:EN'QTY+47:10'MOA+66:80.00'PRI+AAB:8.00'TAX+7+VAT+++:::21.00'LIN+2++8499999999994:EN'QTY+47:1'PRI+AAB:5.00'TAX+7+VAT+++:::21.00'LIN+3++8412345921013:EN'QTY+47:1'PRI+AAB:2.00'TAX+7+VAT+++:::7.00'" &
+            "UNS+S'CNT+2:3'MOA+125:87.00'MOA+139:105.27'TAX+7+VAT+++:::21.00'UNT+25+1'UNZ+1+INV7001'")
         Dim Dialogo As New dlgImportacionFacturasEntradaEDI
         Dim Aviso As New Avisos(DialogResult.OK)
         Try
@@ -139,20 +139,21 @@ Public Class EDITests
             Dialogo.Close()
             Aviso.Dispose()
         End Try
-        ' Saved as the supplier's invoice: the towel line (VAT type 1 found by the rate 21.00) and the line of the unknown EAN,
-        ' kept with no article and the EAN as its text; base 85, 21% VAT 17.85, the 5.2% surcharge 4.42.
+        ' Saved as the supplier's invoice: the towel line (VAT type 1 found by the rate 21.00), the line of the unknown EAN,
+        ' kept with no article and the EAN as its text, and the 7% line with the towel's own VAT type; base 87, 21% VAT 18.27.
         Dim Factura As New DataTable
         ModuloComun.ConsultaSQL("SELECT FacturasEntrada.BaseImponible, FacturasEntrada.ImporteIVA, FacturasEntrada.Total, DetalleFacturaEntrada.NArticulo, DetalleFacturaEntrada.Concepto, DetalleFacturaEntrada.Cantidad, DetalleFacturaEntrada.TipoIva " &
                                 "FROM FacturasEntrada INNER JOIN DetalleFacturaEntrada ON DetalleFacturaEntrada.NFactura=FacturasEntrada.NFactura WHERE FacturasEntrada.NProveedor='002107' ORDER BY DetalleFacturaEntrada.NConcepto", Factura, -1)
-        Assert.Equal(2, Factura.Rows.Count)
+        Assert.Equal(3, Factura.Rows.Count)
         Assert.Equal("92101", CStr(Factura.Rows(0)("NArticulo")))
         Assert.Equal(10D, CDec(Factura.Rows(0)("Cantidad")))
         Assert.Equal("1", CStr(Factura.Rows(0)("TipoIva")))
         Assert.Equal("0", CStr(Factura.Rows(1)("NArticulo")))
         Assert.Equal("8499999999994", CStr(Factura.Rows(1)("Concepto")))
-        Assert.Equal(85D, CDec(Factura.Rows(0)("BaseImponible")))
-        Assert.Equal(17.85D, CDec(Factura.Rows(0)("ImporteIVA")))
-        Assert.Equal(107.27D, CDec(Factura.Rows(0)("Total")))
+        Assert.Equal("1", CStr(Factura.Rows(2)("TipoIva")))
+        Assert.Equal(87D, CDec(Factura.Rows(0)("BaseImponible")))
+        Assert.Equal(18.27D, CDec(Factura.Rows(0)("ImporteIVA")))
+        Assert.Equal(105.27D, CDec(Factura.Rows(0)("Total")))
         Assert.Single(Directory.GetFiles(Path.Combine(Entrada, "Importados")))
     End Sub
     <Fact>

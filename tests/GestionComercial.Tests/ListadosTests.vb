@@ -141,4 +141,18 @@ Public Class ListadosTests
             End Try
         End Using
     End Sub
+
+    <Fact>
+    Public Sub LasEstadisticasMensualesEmpiezanEnElMesYAñoActuales()
+        Dim Dialogo As New dlgEstadisticas
+        Using Aviso As New Avisos(DialogResult.OK)
+            Try
+                Dialogo.Show()
+                Assert.Equal(CDec(Year(Now)), Control(Of NumericUpDown)(Dialogo, "udAño2").Value)
+                Assert.Equal(CDec(Month(Now)), Control(Of NumericUpDown)(Dialogo, "udMes2").Value)
+            Finally
+                Dialogo.Close()
+            End Try
+        End Using
+    End Sub
 End Class

@@ -76,6 +76,48 @@ Public Class PDATests
     End Sub
 
     <Fact>
+    Public Sub UnPortatilSinLimiteDeUnidadesSeGuardaEnTerminalesMoviles()
+        ModuloComun.EjecutaSQL("DELETE FROM TerminalesPDARepresentantes")
+        Dim Ventana = Abrir(New frmPDARepresentantes)
+        Using Respuestas As New Avisos()
+            Try
+                Miembro(Of ToolStripButton)(Ventana, "btnNuevo").PerformClick()
+                Miembro(Of RadioButton)(Ventana, "rbPC").Checked = True
+                Escribir(Ventana, "txtNombre", "Portatil 1")
+                Escribir(Ventana, "txtRutaSincronizacion", Carpeta)
+                Escribir(Ventana, "txtRutaHistorico", Carpeta)
+                ' The units box (hidden for a PC, empty after Nuevo) is only read when the limit is on.
+                Miembro(Of ToolStripButton)(Ventana, "btnGuardar").PerformClick()
+            Finally
+                Ventana.Dispose()
+            End Try
+            Assert.Empty(Respuestas.Textos)
+        End Using
+        Assert.Equal("Portatil 1", CStr(FormulariosPrueba.Valor("SELECT Nombre FROM TerminalesPDARepresentantes")))
+        Assert.Equal(1, CInt(FormulariosPrueba.Valor("SELECT TipoTerminal FROM TerminalesPDARepresentantes")))
+        Assert.Equal(0, CInt(FormulariosPrueba.Valor("SELECT CantidadImpedirUnidades FROM TerminalesPDARepresentantes")))
+    End Sub
+
+    <Fact>
+    Public Sub LosPedidosMarcadosSiguenMarcadosCuandoLaListaSeRecargaCadaSegundo()
+        ' dlgImportarPedidosPDA reloads its grid every second (ActualizarDatosTabla) while the user ticks the orders.
+        Using Rejilla As New DataGridView With {.AllowUserToAddRows = False}
+            Rejilla.Columns.Add(New DataGridViewCheckBoxColumn With {.Name = "cSeleccion2"})
+            Rejilla.Columns.Add(New DataGridViewTextBoxColumn With {.Name = "cNPedido", .Tag = "NPedido"})
+            Dim Pedidos As New DataTable
+            Pedidos.Columns.Add("NPedido")
+            Pedidos.Rows.Add("PDA000001")
+            Pedidos.Rows.Add("PDA000002")
+            ModuloComun.ActualizarDatosTabla(Pedidos, Rejilla)
+            Rejilla.Rows(1).Cells(0).Value = True
+            Pedidos.Rows.Add("PDA000003")
+            ModuloComun.ActualizarDatosTabla(Pedidos, Rejilla)
+            Assert.Equal({"PDA000001", "PDA000002", "PDA000003"}, Rejilla.Rows.Cast(Of DataGridViewRow).Select(Function(f) CStr(f.Cells(1).Value)).ToArray())
+            Assert.Equal({False, True, False}, Rejilla.Rows.Cast(Of DataGridViewRow).Select(Function(f) f.Cells(0).Value IsNot Nothing AndAlso CBool(f.Cells(0).Value)).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ElModoEnvioDatosGeneraLosDatosDelTerminalYSeLosEnviaPorCorreo()
         Module1.TipoActualizacionPDAS = 1
         Module1.MostrarMensajeAvisoActualizacionPDAS = 0

@@ -1,3 +1,4 @@
+Imports System.Windows.Forms
 Imports GestionComercial
 
 ' Job 9 (sales orders): an order made from a quote as frmControlPresupuestos / dlgPedido make it (clsPedidoSalida built
@@ -102,5 +103,25 @@ Public Class PedidosTests
         Assert.Equal(10D, CDec(Pendiente.Rows(0)("CantidadPendienteServir")))
         AlbaranesTests.AlbaranDesdePedido(Pedido.NPedido)
         Assert.Equal(0, clsPedidoSalida.CargarTablaCantidadesPendientesArticulo("8903", "NINGUNA", "NINGUNO").Rows.Count)
+    End Sub
+
+    ''' <summary>The sales grids' CellEndEdit on the new row with no value yet runs again later (sender Nothing), so the typed article is looked up.</summary>
+    <Fact>
+    Public Sub ElFinDeEdicionDeLaFilaNuevaSinValorSeRepiteCuandoLlegaElValor()
+        Using Rejilla As New DataGridView
+            Rejilla.Columns.Add("cArticulo", "Artículo")
+            Dim Manejador As IntPtr = Rejilla.Handle
+            Dim Vistos As New List(Of Object)
+            Dim Fin As Action(Of Object, DataGridViewCellEventArgs) = Sub(s, ev) Vistos.Add(If(s, "Nothing"))
+            Dim e As New DataGridViewCellEventArgs(0, 0)
+            Assert.True(Rejilla.Rows(0).IsNewRow)
+            Assert.True(ModuloComun.RepetirFinEdicionFilaNueva(Rejilla, Rejilla, e, Fin))
+            Assert.Empty(Vistos)
+            Application.DoEvents()
+            Assert.Equal({CObj("Nothing")}, Vistos.ToArray())
+            Assert.False(ModuloComun.RepetirFinEdicionFilaNueva(Nothing, Rejilla, e, Fin))
+            Rejilla.Rows.Insert(0, "TORN")
+            Assert.False(ModuloComun.RepetirFinEdicionFilaNueva(Rejilla, Rejilla, e, Fin))
+        End Using
     End Sub
 End Class

@@ -6,7 +6,7 @@ Imports GestionComercial
 ''' every column set (empty text, 0, False) before the test fills what it needs.
 ''' </summary>
 Public Module DatosVentasPruebas
-    ''' <summary>NIVA 9: 21% VAT without the equivalence surcharge (the seeded NIVA 1 carries 5.2% of surcharge).</summary>
+    ''' <summary>NIVA 9: 21% VAT without the equivalence surcharge (the seeded NIVA 5 is the one with the 5.2% surcharge).</summary>
     Public Const IvaSinRecargo As String = "9"
 
     Public Sub Preparar()
@@ -137,11 +137,11 @@ Public Class PresupuestosTests
     <Fact>
     Public Sub ElProntoPagoElRecargoDeEquivalenciaYLaRetencionEntranEnElTotal()
         Dim Presupuesto = NuevoPresupuesto("C800")
-        Presupuesto.NTipoIva = "1"                           ' seeded IVA 21% with 5.2% surcharge
+        Presupuesto.NTipoIva = "5"                           ' seeded IVA 21% + R.E. (5.2% surcharge)
         Presupuesto.NTipoRetencion = "2"
         Presupuesto.NombreTipoRetencion = "IRPF 15%"
         Presupuesto.DescuentoProntoPago = 2
-        LineaPresupuesto(Presupuesto, 8801, 10, 10D, NIVA:="1")
+        LineaPresupuesto(Presupuesto, 8801, 10, 10D, NIVA:="5")
         LineaPresupuesto(Presupuesto, 8802, 1, 50D, NIVA:=IvaSinRecargo)
         Presupuesto.CalcularImportes()
         Assert.Equal(150D, Presupuesto.Importe)

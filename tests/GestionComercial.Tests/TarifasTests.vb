@@ -42,4 +42,25 @@ Public Class TarifasTests
             d.Close()
         End Using
     End Sub
+
+    <Fact>
+    Public Sub LaVentanaDeTarifasListaLosPreciosDeLaTarifaElegida()
+        BaseDatosPruebas.Preparar()
+        ModuloComun.EjecutaSQL("DELETE FROM TarifasArticulos WHERE NArticulo='931'")
+        ModuloComun.EjecutaSQL("DELETE FROM Articulos WHERE NArticulo=931")
+        ModuloComun.EjecutaSQL("INSERT INTO Articulos (NArticulo,Nombre,Referencia) VALUES (931,'GORRA','GOR931')")
+        ModuloComun.EjecutaSQL("INSERT INTO TarifasArticulos (NTarifa,NArticulo,Color,Talla,FijarPrecio,Precio,PrecioOferta,OfertaActiva) VALUES ('1','931','NINGUNO','NINGUNA',0,14.5,0,0)")
+        ' The list is one query of two parts joined by UNION ALL: single prices by size and colour, and
+        ' articles with one price for all their combinations.
+        Using f = Abrir(New frmTarifas)
+            Elegir(f, "cbTarifa", "GENERAL")
+            Llamar(f, "GeneraTabla")
+            Dim Filas = Miembro(Of DataTable)(f, "dtArticulos").Select("Referencia='GOR931'")
+            Assert.Single(Filas)
+            Assert.Equal(14.5D, CDec(Filas(0)("NuevoPrecio")))
+            f.Close()
+        End Using
+        ModuloComun.EjecutaSQL("DELETE FROM TarifasArticulos WHERE NArticulo='931'")
+        ModuloComun.EjecutaSQL("DELETE FROM Articulos WHERE NArticulo=931")
+    End Sub
 End Class

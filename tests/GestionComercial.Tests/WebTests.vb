@@ -79,6 +79,22 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub ConSoloPedidosDelProgramaLosDeLaTiendaSeListanYSeImportan()
+        ' The program saves its own orders with IdPedidoWeb 0: with only those, no shop order counts as imported yet.
+        ModuloComun.EjecutaSQL("UPDATE Tarifas SET TarifaWeb=1 WHERE NTarifa=1")
+        ModuloComun.EjecutaSQL("UPDATE Pedidos SET IdPedidoWeb=0 WHERE IdPedidoWeb IS NULL")
+        ModuloComun.EjecutaSQL("INSERT INTO Pedidos (NPedido, NCliente, IdPedidoWeb) VALUES ('W2600001', '1', 0)")
+        Dim Listados As List(Of String) = Nothing
+        Dim Dichos = ImportarPedidosWeb(Listados)
+
+        Assert.Equal({"1"}, Listados.ToArray())
+        Assert.Contains("Importacion terminada correctamente.", Dichos)
+        Dim Pedido As New DataTable
+        ModuloComun.ConsultaSQL("SELECT NPedido FROM Pedidos WHERE IdPedidoWeb=1", Pedido)
+        Assert.Single(Pedido.Rows.Cast(Of DataRow))
+    End Sub
+
+    <Fact>
     Public Sub SinTarifaWebNoSeImportaNingunPedido()
         ModuloComun.EjecutaSQL("UPDATE Tarifas SET TarifaWeb=0")
         Dim Listados As List(Of String) = Nothing
