@@ -1154,7 +1154,9 @@ Public Module ModuloComun
         ' shows the same data: windows refresh their grids on a timer while the user ticks rows.
         Dim Previos As New Dictionary(Of String, Object())
         For Each r As DataGridViewRow In Rejilla.Rows
-            If Not r.IsNewRow Then Previos(DatosFilaRejilla(r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value).ToList(), Campos)) = r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value).ToArray()
+            If r.IsNewRow Then Continue For
+            Dim Celdas = r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value).ToArray()
+            Previos(DatosFilaRejilla(Celdas, Campos)) = Celdas
         Next
         Rejilla.SuspendLayout()
         Rejilla.Rows.Clear()

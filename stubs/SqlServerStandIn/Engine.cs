@@ -288,7 +288,7 @@ class Session : ISchema
     readonly string loginDb;
     SqliteConnection conn;
     public int TranCount { get; private set; }
-    /// <summary>The open transaction has written, so it holds SQLite's write lock.</summary>
+    /// <summary>The open transaction has written, so it holds SQLite's write lock (read only while TranCount > 0).</summary>
     public bool WroteInTran;
     bool noCount, browse, fmtOnly;
     int generation;
@@ -329,7 +329,7 @@ class Session : ISchema
         Exec(@"CREATE TEMP VIEW INFORMATION_SCHEMA_COLUMNS AS SELECT db_name() AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, m.name AS TABLE_NAME, CAST(p.name AS TEXT) AS COLUMN_NAME, p.cid + 1 AS ORDINAL_POSITION,
                p.dflt_value AS COLUMN_DEFAULT, CASE p.""notnull"" WHEN 1 THEN 'NO' ELSE 'YES' END AS IS_NULLABLE, lower(substr(p.type, 1, min(instr(p.type || '(', '('), instr(p.type || ' ', ' ')) - 1)) AS DATA_TYPE
                FROM main.sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type IN ('table','view') AND m.name NOT LIKE 'sqlite%'");
-        colCache.Clear(); viewTypes.Clear(); tables = null; attached.Clear(); TranCount = 0; WroteInTran = false;
+        colCache.Clear(); viewTypes.Clear(); tables = null; attached.Clear(); TranCount = 0;
     }
     void Exec(string sql) { using var c = conn.CreateCommand(); c.CommandText = sql; c.ExecuteNonQuery(); }
 
@@ -338,7 +338,7 @@ class Session : ISchema
     /// <summary>A pooled connection taken again: back to the login's database, transaction dropped.</summary>
     public void Reset(bool full, TdsWriter w)
     {
-        if (full && TranCount > 0) { try { Exec("ROLLBACK"); } catch { } TranCount = 0; WroteInTran = false; }
+        if (full && TranCount > 0) { try { Exec("ROLLBACK"); } catch { } TranCount = 0; }
         noCount = browse = fmtOnly = false;
         if (!string.Equals(Db, loginDb, StringComparison.OrdinalIgnoreCase) && TranCount == 0) Open(loginDb);
     }
@@ -419,7 +419,7 @@ class Session : ISchema
     // ---------------------------------------------------------------- transactions
     public void Begin(TdsWriter w)
     {
-        if (TranCount == 0) Exec("BEGIN");
+        if (TranCount == 0) { Exec("BEGIN"); WroteInTran = false; }
         TranCount++;
         w.EnvChangeBin(8, TranId, Array.Empty<byte>());
     }
@@ -427,12 +427,12 @@ class Session : ISchema
     {
         if (TranCount == 0) throw new SqlError(3902, "The COMMIT TRANSACTION request has no corresponding BEGIN TRANSACTION.");
         TranCount--;
-        if (TranCount == 0) { Exec("COMMIT"); WroteInTran = false; w.EnvChangeBin(9, Array.Empty<byte>(), TranId); }
+        if (TranCount == 0) { Exec("COMMIT"); w.EnvChangeBin(9, Array.Empty<byte>(), TranId); }
     }
     public void Rollback(TdsWriter w)
     {
         if (TranCount == 0) throw new SqlError(3903, "The ROLLBACK TRANSACTION request has no corresponding BEGIN TRANSACTION.");
-        TranCount = 0; WroteInTran = false;
+        TranCount = 0;
         Exec("ROLLBACK"); SchemaChanged();
         w.EnvChangeBin(10, Array.Empty<byte>(), TranId);
     }
@@ -454,7 +454,7 @@ class Session : ISchema
         List<List<Tok>> stmts = null;
         int pos = 0;
         // SQLite locks the whole file for a writer, SQL Server only the rows it writes: a write outside a transaction
-        // while another session keeps one open on this database runs on that session's connection, inside its
+        // while another session's open transaction has written to this database runs on that session's connection, inside its
         // transaction, instead of waiting for it (the program writes stock through its main connection while an
         // import keeps its own transaction open).
         var own = conn;
