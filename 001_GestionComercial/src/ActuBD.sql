@@ -4206,6 +4206,10 @@ INSERT INTO [Menu] ([ID], [IDGrupo], [IDPadre], [Orden], [Texto], [Formulario], 
 GO
 INSERT INTO [PermisosMenu] ([IDMenu], [Permiso]) VALUES (113, 42)
 GO
+INSERT INTO [Menu] ([ID], [IDGrupo], [IDPadre], [Orden], [Texto], [Formulario], [Dialogo], [ParametroFormulario]) VALUES (194, 8, NULL, 194, N'Familias', N'dlgFamilias', 1, NULL)
+GO
+INSERT INTO [PermisosMenu] ([IDMenu], [Permiso]) VALUES (194, 42)
+GO
 INSERT INTO [Menu] ([ID], [IDGrupo], [IDPadre], [Orden], [Texto], [Formulario], [Dialogo], [ParametroFormulario]) VALUES (114, 8, NULL, 114, N'Formas de pago', N'dlgFpago', 1, NULL)
 GO
 INSERT INTO [PermisosMenu] ([IDMenu], [Permiso]) VALUES (114, 42)
@@ -4213,6 +4217,10 @@ GO
 INSERT INTO [Menu] ([ID], [IDGrupo], [IDPadre], [Orden], [Texto], [Formulario], [Dialogo], [ParametroFormulario]) VALUES (115, 8, NULL, 115, N'Generar Archivo Intrastat de Facturación Emitida', N'dlgGenerarArchivoIntrastatFacturasEmitidas', 1, NULL)
 GO
 INSERT INTO [PermisosMenu] ([IDMenu], [Permiso]) VALUES (115, 37)
+GO
+INSERT INTO [Menu] ([ID], [IDGrupo], [IDPadre], [Orden], [Texto], [Formulario], [Dialogo], [ParametroFormulario]) VALUES (195, 8, NULL, 195, N'Marcas', N'dlgMarcas', 1, NULL)
+GO
+INSERT INTO [PermisosMenu] ([IDMenu], [Permiso]) VALUES (195, 42)
 GO
 INSERT INTO [Menu] ([ID], [IDGrupo], [IDPadre], [Orden], [Texto], [Formulario], [Dialogo], [ParametroFormulario]) VALUES (116, 8, NULL, 116, N'Modalidades de Transporte (Intrastat)', N'dlgModosTransporteIntrastat', 1, NULL)
 GO
@@ -4249,6 +4257,10 @@ GO
 INSERT INTO [Menu] ([ID], [IDGrupo], [IDPadre], [Orden], [Texto], [Formulario], [Dialogo], [ParametroFormulario]) VALUES (124, 8, NULL, 124, N'Representantes', N'dlgRepresentantes', 1, NULL)
 GO
 INSERT INTO [PermisosMenu] ([IDMenu], [Permiso]) VALUES (124, 32)
+GO
+INSERT INTO [Menu] ([ID], [IDGrupo], [IDPadre], [Orden], [Texto], [Formulario], [Dialogo], [ParametroFormulario]) VALUES (196, 8, NULL, 196, N'Subfamilias', N'dlgSubFamilias', 1, NULL)
+GO
+INSERT INTO [PermisosMenu] ([IDMenu], [Permiso]) VALUES (196, 42)
 GO
 INSERT INTO [Menu] ([ID], [IDGrupo], [IDPadre], [Orden], [Texto], [Formulario], [Dialogo], [ParametroFormulario]) VALUES (125, 8, NULL, 125, N'Tallas', N'dlgTallas', 1, NULL)
 GO

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Picks a family; after Ok, NFamilia, Referencia and Nombre hold it.
+''' Keeps the families; opened to pick one, after Ok NFamilia, Referencia and Nombre hold it.
 ''' </summary>
 Public Class dlgFamilias
     Inherits dlgSeleccionCatalogo
@@ -14,6 +14,27 @@ Public Class dlgFamilias
 
     Protected Overrides Function Consulta() As String
         Return "SELECT NFamilia AS Codigo, Referencia, Nombre FROM Familias ORDER BY NFamilia"
+    End Function
+
+    Protected Overrides Function TablaCatalogo() As String
+        Return "Familias"
+    End Function
+
+    Protected Overrides Function CampoCodigo() As String
+        Return "NFamilia"
+    End Function
+
+    Protected Overrides Function Elemento() As String
+        Return "familia"
+    End Function
+
+    ''' <summary>A family that has subfamilies is in use as well.</summary>
+    Protected Overrides Function EnUso() As String
+        Dim Motivo As String = MyBase.EnUso()
+        If Motivo = "" AndAlso ConsultaSQLParametros("SELECT NSubfamilia FROM Subfamilias WHERE NFamilia=@Codigo", Parametros()).Rows.Count > 0 Then
+            Motivo = "No se puede eliminar la familia porque tiene subfamilias"
+        End If
+        Return Motivo
     End Function
 
     Protected Overrides Sub Seleccionado()

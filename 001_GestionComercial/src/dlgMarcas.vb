@@ -1,5 +1,5 @@
 ''' <summary>
-''' Picks a brand; after Ok, Codigo, Referencia and Descripcion hold it.
+''' Keeps the brands; opened to pick one, after Ok Codigo, Referencia and Descripcion hold it.
 ''' </summary>
 Public Class dlgMarcas
     Inherits dlgSeleccionCatalogo
@@ -14,6 +14,22 @@ Public Class dlgMarcas
 
     Protected Overrides Function Consulta() As String
         Return "SELECT NMarca AS Codigo, Referencia, Marca AS Nombre FROM Marcas ORDER BY NMarca"
+    End Function
+
+    Protected Overrides Function TablaCatalogo() As String
+        Return "Marcas"
+    End Function
+
+    Protected Overrides Function CampoCodigo() As String
+        Return "NMarca"
+    End Function
+
+    Protected Overrides Function CampoNombre() As String
+        Return "Marca"
+    End Function
+
+    Protected Overrides Function Elemento() As String
+        Return "marca"
     End Function
 
     Protected Overrides Sub Seleccionado()

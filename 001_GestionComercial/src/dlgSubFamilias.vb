@@ -1,6 +1,7 @@
 ''' <summary>
-''' Picks a subfamily of the family the caller passes in NFamilia. As its callers read it, after
-''' Ok the chosen subfamily's code is returned in NFamilia, with Referencia and Nombre.
+''' Keeps the subfamilies, each of a family: from the menu those of every family, opened with a
+''' family in NFamilia those of that family. As its callers read it, after Ok the chosen
+''' subfamily's code is returned in NFamilia, with Referencia and Nombre.
 ''' </summary>
 Public Class dlgSubFamilias
     Inherits dlgSeleccionCatalogo
@@ -18,7 +19,24 @@ Public Class dlgSubFamilias
     End Function
 
     Protected Overrides Function FiltroFijo() As String
+        If CStr(NFamilia) = "" Then Return ""
         Return "NFamilia='" & CStr(NFamilia).Replace("'", "''") & "'"
+    End Function
+
+    Protected Overrides Function TablaCatalogo() As String
+        Return "Subfamilias"
+    End Function
+
+    Protected Overrides Function CampoCodigo() As String
+        Return "NSubfamilia"
+    End Function
+
+    Protected Overrides Function Elemento() As String
+        Return "subfamilia"
+    End Function
+
+    Protected Overrides Function FamiliaFija() As String
+        Return CStr(NFamilia)
     End Function
 
     Protected Overrides Sub Seleccionado()
