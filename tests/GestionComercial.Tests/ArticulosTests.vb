@@ -1,7 +1,8 @@
 Imports GestionComercial
 
 ' Job 6, articles and tariffs: the code generation of a new article (reference from the configured levels,
-' automatic EAN-13) and the price an article takes for a customer (own price, tariff, default tariff, tariff group).
+' automatic EAN-13), the price an article takes for a customer (own price, tariff, default tariff, tariff group),
+' and a family made in dlgFamilias from the article's own Familia button.
 Public Class ArticulosTests
 
     Private Shared Sub Configurar(ByVal TipoNumeracion As Integer)
@@ -80,5 +81,79 @@ Public Class ArticulosTests
         ModuloComun.EjecutaSQL("INSERT INTO DetalleGruposTarifas (NTarifa,NGrupo,Indice) VALUES ('922','907',1)")
         ModuloComun.EjecutaSQL("INSERT INTO DetalleGruposTarifas (NTarifa,NGrupo,Indice) VALUES ('1','907',2)")
         Assert.Equal(21.5D, clsDatosArticulo.PrecioCombinacionGrupoTarifas(907, "907", "", "").Precio)
+    End Sub
+
+    <Fact>
+    Public Sub UnaFamiliaHechaDesdeElArticuloNuevoSeGuardaConEl()
+        BaseDatosPruebas.Preparar()
+        ' The application settings, as frmSplash loads them at the start.
+        ModuloComun.Aplicacion = New clsAplicacion
+        ' The seeded operator logs in: his permissions let the article be saved.
+        Assert.True(ModuloComun.Validar("admin", "admin"))
+        ModuloComun.EjecutaSQL("DELETE FROM Articulos WHERE Referencia='FAM18-ART'")
+        ModuloComun.EjecutaSQL("DELETE FROM Familias WHERE Referencia='FAM18'")
+        ' The accounting set up (dlgConfigContabilidad's rows), so that Nuevo asks for nothing.
+        Dim SinContabilidad As Boolean = CInt(FormulariosPrueba.Valor("SELECT COUNT(*) FROM ConfigContabilidad")) = 0
+        If SinContabilidad Then
+            ModuloComun.EjecutaSQL("INSERT INTO ConfigContabilidad (TipoTraspaso) VALUES (0)")
+            ModuloComun.EjecutaSQL("INSERT INTO Subcuentas (Digitos) VALUES (8)")
+        End If
+        Dim Esperada As String = CStr(ModuloComun.ExtraeCampo(FormulariosPrueba.Valor("SELECT MAX(CAST(NFamilia AS int))+1 FROM Familias"), "1"))
+
+        ' The dialogs the article's buttons open modally are answered from a timer, as a user would: the new
+        ' article's definition is accepted; in dlgFamilias a new family is typed and saved. Past 15 s any dialog
+        ' left open is closed, so the test never waits on a window.
+        Dim Vistos As New List(Of System.Windows.Forms.Form)
+        Dim Ticks As Integer = 0
+        Dim Reloj As New System.Windows.Forms.Timer With {.Interval = 150}
+        AddHandler Reloj.Tick, Sub()
+                                   Ticks += 1
+                                   For Each d As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form)().ToArray()
+                                       If Not d.Visible OrElse Not d.Modal OrElse Vistos.Contains(d) Then Continue For
+                                       If Ticks > 100 Then d.Close() : Continue For
+                                       If TypeOf d Is dlgNuevoArticulo Then
+                                           Vistos.Add(d)
+                                           FormulariosPrueba.Miembro(Of System.Windows.Forms.Button)(d, "btnAceptar").PerformClick()
+                                       ElseIf TypeOf d Is dlgFamilias Then
+                                           Vistos.Add(d)
+                                           FormulariosPrueba.Miembro(Of System.Windows.Forms.ToolStripButton)(d, "btnNuevo").PerformClick()
+                                           FormulariosPrueba.Escribir(d, "txtReferencia", "FAM18")
+                                           FormulariosPrueba.Escribir(d, "txtDescripcion", "FAMILIA DEL DIALOGO")
+                                           FormulariosPrueba.Miembro(Of System.Windows.Forms.ToolStripButton)(d, "btnGuardar").PerformClick()
+                                       End If
+                                   Next
+                               End Sub
+        Dim f = FormulariosPrueba.Abrir(New frmArticulos)
+        Try
+            Using Mensajes As New Avisos(System.Windows.Forms.DialogResult.OK)
+                Reloj.Start()
+                FormulariosPrueba.Llamar(f, "Nuevo")
+                FormulariosPrueba.Escribir(f, "txtReferencia", "FAM18-ART")
+                FormulariosPrueba.Escribir(f, "txtNombre", "ARTICULO CON FAMILIA NUEVA")
+                FormulariosPrueba.Llamar(f, "btnFamilias_Click", Nothing, EventArgs.Empty)
+                Reloj.Stop()
+                ' The saved family came back to the article.
+                Assert.Equal(Esperada, CStr(FormulariosPrueba.Miembro(Of System.Windows.Forms.Label)(f, "lbRefFamilia").Tag))
+                Assert.Equal("FAMILIA DEL DIALOGO", FormulariosPrueba.Miembro(Of System.Windows.Forms.Label)(f, "lbFamilia").Text)
+                FormulariosPrueba.Llamar(f, "Guardar")
+                Assert.Empty(Mensajes.Textos)
+            End Using
+            Assert.Equal("FAMILIA DEL DIALOGO", CStr(FormulariosPrueba.Valor("SELECT Nombre FROM Familias WHERE NFamilia='" & Esperada & "'")))
+            Assert.Equal(Esperada, CStr(FormulariosPrueba.Valor("SELECT NFamilia FROM Articulos WHERE Referencia='FAM18-ART'")))
+        Finally
+            Reloj.Dispose()
+            f.Close()
+            f.Dispose()
+            ' The rows the saved article left, and its family.
+            Dim NArticulo = FormulariosPrueba.Valor("SELECT NArticulo FROM Articulos WHERE Referencia='FAM18-ART'")
+            For Each Tabla As String In {"MedidasArticulos", "MedidasArticulosPorDefecto", "PreciosCosteArticulos", "StockArticulos", "TarifasArticulos", "Articulos"}
+                If NArticulo IsNot Nothing Then ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo='" & CStr(NArticulo) & "'")
+            Next
+            ModuloComun.EjecutaSQL("DELETE FROM Familias WHERE Referencia='FAM18'")
+            If SinContabilidad Then
+                ModuloComun.EjecutaSQL("DELETE FROM ConfigContabilidad")
+                ModuloComun.EjecutaSQL("DELETE FROM Subcuentas")
+            End If
+        End Try
     End Sub
 End Class
