@@ -287,7 +287,7 @@ Partial Class dlgSeleccionCatalogo
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(254, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(218, Byte), Integer))
-        Me.ClientSize = New System.Drawing.Size(480, 476)
+        Me.ClientSize = New System.Drawing.Size(480, 500)
         Me.ControlBox = False
         Me.Controls.Add(Me.ToolStrip1)
         Me.Controls.Add(Me.Datos)
