@@ -109,8 +109,9 @@ Public Class ArticulosTests
         AddHandler Reloj.Tick, Sub()
                                    Ticks += 1
                                    For Each d As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form)().ToArray()
-                                       If Not d.Visible OrElse Not d.Modal OrElse Vistos.Contains(d) Then Continue For
+                                       If Not d.Visible OrElse Not d.Modal Then Continue For
                                        If Ticks > 100 Then d.Close() : Continue For
+                                       If Vistos.Contains(d) Then Continue For
                                        If TypeOf d Is dlgNuevoArticulo Then
                                            Vistos.Add(d)
                                            FormulariosPrueba.Miembro(Of System.Windows.Forms.Button)(d, "btnAceptar").PerformClick()
