@@ -28,15 +28,6 @@ Public Class dlgFamilias
         Return "familia"
     End Function
 
-    ''' <summary>A family that has subfamilies is in use as well.</summary>
-    Protected Overrides Function EnUso() As String
-        Dim Motivo As String = MyBase.EnUso()
-        If Motivo = "" AndAlso ConsultaSQLParametros("SELECT NSubfamilia FROM Subfamilias WHERE NFamilia=@Codigo", Parametros()).Rows.Count > 0 Then
-            Motivo = "No se puede eliminar la familia porque tiene subfamilias"
-        End If
-        Return Motivo
-    End Function
-
     Protected Overrides Sub Seleccionado()
         NFamilia = CodigoSeleccionado
         Referencia = ReferenciaSeleccionada

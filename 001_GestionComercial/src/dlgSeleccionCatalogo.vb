@@ -61,7 +61,7 @@ Public Class dlgSeleccionCatalogo
     ''' <summary>
     ''' Why the row on screen can't be deleted ("" when it can): the articles that use it.
     ''' </summary>
-    Protected Overridable Function EnUso() As String
+    Private Function EnUso() As String
         If ConsultaSQLParametros("SELECT NArticulo FROM Articulos WHERE " & CampoCodigo() & "=@Codigo" & IIf(FamiliaFija() Is Nothing, "", " AND NFamilia=@NFamilia"), Parametros()).Rows.Count > 0 Then
             Return "No se puede eliminar la " & Elemento() & " porque existen articulos de esta " & Elemento()
         End If
