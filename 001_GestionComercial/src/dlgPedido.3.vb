@@ -271,6 +271,9 @@ Partial Public Class dlgPedido
         gbTransportista.Enabled = activo
         gbDatosTransporte.Enabled = activo
         If VersionRepresentantes = False Then gbRepresentante.Enabled = activo
+        ' Out of editing the conversion factor (in gbRepresentante) can't have the focus, so Windows never validates it
+        ' on closing; Mono's Close validates every field, and Limpiar leaves this one empty.
+        txtFactorConversion.CausesValidation = activo
         btnReenviar.Enabled = Not activo
 
         If VersionRepresentantes = False Then

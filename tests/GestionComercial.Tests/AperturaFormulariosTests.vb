@@ -73,6 +73,13 @@ Public Class AperturaFormulariosTests
     Private ReadOnly Vistas As New List(Of Form)
     Private ReadOnly Registro As String = IO.Path.Combine(IO.Path.GetTempPath(), "AperturaFormularios-" & Diagnostics.Process.GetCurrentProcess().Id & ".log")
     Private Intentos As Integer
+    ''' <summary>True while Cerrar's tick runs: Mono doesn't tick a timer again inside its own tick, so a MsgBox opened
+    ''' inside it (by a close's Validating) is answered by the watchdog.</summary>
+    Private EnCerrar As Boolean
+    ''' <summary>The watchdog's modal window and since when it is up; one up longer than EsperaMaxima fails.</summary>
+    Private Esperando As Form
+    Private EsperandoDesde As Date
+    Private Shared ReadOnly EsperaMaxima As TimeSpan = TimeSpan.FromSeconds(30)
 
     <Fact>
     Public Sub CadaFormularioAbreDesdeAbrirVentana()
@@ -93,6 +100,8 @@ Public Class AperturaFormulariosTests
 
         Dim Reloj As New Timer With {.Interval = 150}
         AddHandler Reloj.Tick, AddressOf Cerrar
+        Dim Vigia As New Timer With {.Interval = 500}
+        AddHandler Vigia.Tick, AddressOf Vigilar
         AddHandler Application.ThreadException, AddressOf ErrorEnBucle
         Dim Abiertos As Integer = 0
         IO.File.WriteAllText(Registro, "")
@@ -111,6 +120,7 @@ Public Class AperturaFormulariosTests
         If Representante IsNot Nothing Then Ejecutar("INSERT INTO Representantes (NRepresentante, Nombre) VALUES (@p0, @p1)", Representante, "REPRESENTANTE DE PRUEBA")
         Try
             Reloj.Start()
+            Vigia.Start()
             Actual = "frmPrincipal"
             Previas = New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
             Principal = New frmPrincipal
@@ -183,6 +193,8 @@ Public Class AperturaFormulariosTests
         Finally
             Reloj.Stop()
             Reloj.Dispose()
+            Vigia.Stop()
+            Vigia.Dispose()
             RemoveHandler Application.ThreadException, AddressOf ErrorEnBucle
             Actual = Nothing
             If Principal IsNot Nothing Then Principal.Dispose()
@@ -235,16 +247,7 @@ Public Class AperturaFormulariosTests
             If Not Vistas.Contains(f) Then Vistas.Add(f)
             If Not f.Visible OrElse Not f.Modal Then Continue For
             If f.GetType().Name = "MessageBoxForm" Then
-                Dim Campo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                Dim Texto As String = If(Campo Is Nothing, f.Text, CStr(Campo.GetValue(f)))
-                If Texto.StartsWith(NoAbre) Then
-                    Anotar(Texto.Replace(vbCrLf, " "))
-                Else
-                    Avisos.Add(Actual & ": MsgBox """ & Texto.Replace(vbCrLf, " ") & """")
-                End If
-                Dim Botones = f.Controls.OfType(Of Button)().ToList()
-                Dim Boton = If(Botones.FirstOrDefault(Function(b) b.DialogResult = DialogResult.Cancel), If(Botones.FirstOrDefault(Function(b) b.DialogResult = DialogResult.No), Botones.FirstOrDefault()))
-                If Boton Is Nothing Then f.Close() Else Boton.PerformClick()
+                Responder(f)
             Else
                 Intentos += 1
                 If Intentos > 20 Then
@@ -252,12 +255,56 @@ Public Class AperturaFormulariosTests
                     Intentos = 0
                     f.Dispose()
                 Else
-                    CerrarVentana(f)
+                    EnCerrar = True
+                    Try
+                        CerrarVentana(f)
+                    Finally
+                        EnCerrar = False
+                    End Try
                     If f.IsDisposed OrElse Not f.Visible Then Intentos = 0
                 End If
             End If
             Exit Sub
         Next
+    End Sub
+
+    ''' <summary>Answers a MsgBox with Cancel/No/OK and notes its text (AbrirVentana's "no se ha podido acceder" as a failure).</summary>
+    Private Sub Responder(ByVal f As Form)
+        Dim Texto As String = TextoDe(f)
+        If Texto.StartsWith(NoAbre) Then
+            Anotar(Texto.Replace(vbCrLf, " "))
+        Else
+            Avisos.Add(Actual & ": MsgBox """ & Texto.Replace(vbCrLf, " ") & """")
+        End If
+        Dim Botones = f.Controls.OfType(Of Button)().ToList()
+        Dim Boton = If(Botones.FirstOrDefault(Function(b) b.DialogResult = DialogResult.Cancel), If(Botones.FirstOrDefault(Function(b) b.DialogResult = DialogResult.No), Botones.FirstOrDefault()))
+        If Boton Is Nothing Then f.Close() Else Boton.PerformClick()
+    End Sub
+
+    ''' <summary>A message box's text, or a window's title.</summary>
+    Private Shared Function TextoDe(ByVal f As Form) As String
+        Dim Campo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Return If(Campo Is Nothing, f.Text, CStr(Campo.GetValue(f)))
+    End Function
+
+    ''' <summary>The watchdog, a second timer that calls nothing that can wait: it answers a MsgBox opened inside
+    ''' Cerrar's tick, and a modal window up longer than EsperaMaxima is a failure naming it, and is disposed, so the
+    ''' test ends by itself.</summary>
+    Private Sub Vigilar(ByVal sender As Object, ByVal e As EventArgs)
+        If Actual Is Nothing Then Exit Sub
+        Dim f As Form = Application.OpenForms.Cast(Of Form).Reverse().FirstOrDefault(Function(x) Not Previas.Contains(x) AndAlso x IsNot Principal AndAlso x.Visible AndAlso x.Modal)
+        If f IsNot Esperando Then
+            Esperando = f
+            EsperandoDesde = Now
+        End If
+        If f Is Nothing Then Exit Sub
+        If EnCerrar AndAlso f.GetType().Name = "MessageBoxForm" Then
+            Responder(f)
+        ElseIf Now - EsperandoDesde > EsperaMaxima Then
+            Anotar("se queda esperando en " & f.GetType().Name & " """ & TextoDe(f).Replace(vbCrLf, " ") & """" & If(f.Owner Is Nothing, "", " sobre " & f.Owner.GetType().Name))
+            Esperando = Nothing
+            f.Dispose()
+        End If
     End Sub
 
     ''' <summary>Closes a window as its close box does; the windows whose closing ends the program lose that handler.</summary>
