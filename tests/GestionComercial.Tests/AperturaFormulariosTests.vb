@@ -5,7 +5,8 @@ Imports GestionComercial
 ' Issue 7: every form class of the program opens from the main window's own AbrirVentana (the path a menu item takes:
 ' the type found by name, made with no argument or with the item's one string, shown modally or as a tab) without an
 ' error. Each dialog is closed from a timer once it is shown, each tab after it opens; a MsgBox a form shows on opening
-' (a notice, "no data") is its behaviour: it is answered the same way and the form counts as opened.
+' (a notice, "no data") is its behaviour: it is answered the same way and the form counts as opened. The test never
+' waits on a window: one left up longer than EsperaMaxima is the form's failure, named, and is closed (Vigilar).
 ' A form no menu row names opens as its callers open it: a dlg as a dialog, a frm as a tab (Principal.AbrirForm),
 ' a form of the PDA menu (MenuPDA) as a dialog, as frmPrincipalPDA opens it.
 ' Forms left out, each for its reason:
@@ -288,8 +289,8 @@ Public Class AperturaFormulariosTests
     End Function
 
     ''' <summary>The watchdog, a second timer that calls nothing that can wait: it answers a MsgBox opened inside
-    ''' Cerrar's tick, and a modal window up longer than EsperaMaxima is a failure naming it, and is disposed, so the
-    ''' test ends by itself.</summary>
+    ''' Cerrar's tick; a modal window up longer than EsperaMaxima is a failure naming it, and is disposed, so the test
+    ''' ends by itself.</summary>
     Private Sub Vigilar(ByVal sender As Object, ByVal e As EventArgs)
         If Actual Is Nothing Then Exit Sub
         Dim f As Form = Application.OpenForms.Cast(Of Form).Reverse().FirstOrDefault(Function(x) Not Previas.Contains(x) AndAlso x IsNot Principal AndAlso x.Visible AndAlso x.Modal)
@@ -303,7 +304,10 @@ Public Class AperturaFormulariosTests
         ElseIf Now - EsperandoDesde > EsperaMaxima Then
             Anotar("se queda esperando en " & f.GetType().Name & " """ & TextoDe(f).Replace(vbCrLf, " ") & """" & If(f.Owner Is Nothing, "", " sobre " & f.Owner.GetType().Name))
             Esperando = Nothing
+            ' Only the newest window: one under it may be inside a call (its Close) that would undo its disposal. Cerrar's
+            ' next tick disposes a dialog still up, outside any call, instead of closing it again.
             f.Dispose()
+            Intentos = 20
         End If
     End Sub
 
