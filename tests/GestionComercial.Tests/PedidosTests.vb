@@ -105,6 +105,31 @@ Public Class PedidosTests
         Assert.Equal(0, clsPedidoSalida.CargarTablaCantidadesPendientesArticulo("8903", "NINGUNA", "NINGUNO").Rows.Count)
     End Sub
 
+    ''' <summary>A new order with its customer, cancelled, then closed: the window closes (Cancelar empties the conversion
+    ''' factor, and a close under Mono validates every field).</summary>
+    <Fact>
+    Public Sub UnPedidoNuevoCanceladoSeCierra()
+        NuevoCliente("000903")
+        ' The demo's limit of five orders, which other tests reach, would refuse the new order.
+        Dim Demo As Boolean = ModuloComun.versionDemo
+        ModuloComun.versionDemo = False
+        Try
+            Using Aviso As New Avisos(DialogResult.OK), Ventana = Abrir(New dlgPedido)
+                Escribir(Ventana, "txtNCliente", "903")
+                Llamar(Ventana, "txtNCliente_KeyDown", Ventana, New KeyEventArgs(Keys.Enter))
+                Assert.Equal("Cliente 000903", Miembro(Of TextBox)(Ventana, "txtCliente").Text)
+                Miembro(Of ToolStripButton)(Ventana, "btnCancelar").PerformClick()
+                Assert.Equal("", Miembro(Of TextBox)(Ventana, "txtFactorConversion").Text)
+                Miembro(Of ToolStripButton)(Ventana, "btnCerrar").PerformClick()
+                Application.DoEvents()
+                Assert.True(Ventana.IsDisposed, "dlgPedido sigue abierto: " & String.Join(" / ", Aviso.Textos))
+                Assert.DoesNotContain("Debe especificar el factor de conversión de la divisa especificada", Aviso.Textos)
+            End Using
+        Finally
+            ModuloComun.versionDemo = Demo
+        End Try
+    End Sub
+
     ''' <summary>The sales grids' CellEndEdit on the new row with no value yet runs again later (sender Nothing), so the typed article is looked up.</summary>
     <Fact>
     Public Sub ElFinDeEdicionDeLaFilaNuevaSinValorSeRepiteCuandoLlegaElValor()
