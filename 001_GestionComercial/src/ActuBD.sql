@@ -189,7 +189,7 @@ CREATE TABLE [dbo].[Articulos] (
 	[NCategoria] [nvarchar](50) NULL,
 	[NCalidad] [nvarchar](50) NULL,
 	[NIVA] [nvarchar](50) NULL,
-	[NPlantilla] [nvarchar](50) NULL,
+	[NPlantilla] [int] NULL,
 	[FichaUnica] [bit] NULL,
 	[NGrupoColores] [nvarchar](50) NULL,
 	[Referencia] [nvarchar](50) NULL,
@@ -1631,7 +1631,7 @@ CREATE TABLE [dbo].[Documentacion] (
 	[NDocumento] [nvarchar](50) NULL,
 	[NombreDocumento] [nvarchar](255) NULL,
 	[Descripcion] [nvarchar](4000) NULL,
-	[Documento] [nvarchar](255) NULL,
+	[Documento] [image] NULL,
 	[Extension] [nvarchar](255) NULL
 )
 GO

@@ -1,7 +1,10 @@
+Imports System.IO
+Imports System.Windows.Forms
 Imports GestionComercial
 
 ' Job 6, articles and tariffs: the code generation of a new article (reference from the configured levels,
-' automatic EAN-13) and the price an article takes for a customer (own price, tariff, default tariff, tariff group).
+' automatic EAN-13), the price an article takes for a customer (own price, tariff, default tariff, tariff group), and
+' the documents frmArticulos keeps with an article.
 Public Class ArticulosTests
 
     Private Shared Sub Configurar(ByVal TipoNumeracion As Integer)
@@ -80,5 +83,41 @@ Public Class ArticulosTests
         ModuloComun.EjecutaSQL("INSERT INTO DetalleGruposTarifas (NTarifa,NGrupo,Indice) VALUES ('922','907',1)")
         ModuloComun.EjecutaSQL("INSERT INTO DetalleGruposTarifas (NTarifa,NGrupo,Indice) VALUES ('1','907',2)")
         Assert.Equal(21.5D, clsDatosArticulo.PrecioCombinacionGrupoTarifas(907, "907", "", "").Precio)
+    End Sub
+
+    <Fact>
+    Public Sub LosDocumentosDeUnArticuloVuelvenByteAByteYSiguenTrasOtroGuardado()
+        DatosAlmacenPruebas.Preparar()
+        DatosAlmacenPruebas.NuevoArticulo(91001)
+        ModuloComun.EjecutaSQL("DELETE FROM Documentacion WHERE NArticulo='91001'")
+        ' frmArticulos saves an article of a family, with its sizes and colours (the first start's "none" groups).
+        ModuloComun.EjecutaSQL("DELETE FROM Familias WHERE NFamilia='91'")
+        ModuloComun.EjecutaSQL("INSERT INTO Familias (NFamilia,Referencia,Nombre) VALUES ('91','CAM','CAMISAS')")
+        ModuloComun.EjecutaSQL("UPDATE Articulos SET NFamilia='91', NGrupoTallas='00', NGrupoColores='00' WHERE NArticulo=91001")
+        Dim Fichero = Path.Combine(Path.GetTempPath(), "ficha_" & Guid.NewGuid().ToString("N") & ".pdf")
+        Dim Bytes As Byte() = {37, 80, 68, 70, 0, 1, 200, 255}
+        File.WriteAllBytes(Fichero, Bytes)
+        Dim f = FormulariosPrueba.Abrir(New frmArticulos With {.NArticuloInicial = 91001})
+        Using Aviso As New Avisos(DialogResult.OK)
+            Try
+                f.btnModificar.PerformClick()
+                ' The file chosen in the Documentos tab, then Añadir and Guardar.
+                f.AbrirDocumento.FileName = Fichero
+                FormulariosPrueba.Llamar(f, "AbrirDocumento_FileOk", f.AbrirDocumento, New System.ComponentModel.CancelEventArgs)
+                FormulariosPrueba.Llamar(f, "btnAñadirDocumento_Click_1", f.btnAñadirDocumento, EventArgs.Empty)
+                f.btnGuardar.PerformClick()
+                ' Saving reloads the article: its document comes back from the database as it was.
+                Assert.Equal(1, f.TablaDocumentacion.Items.Count)
+                Assert.Equal(Bytes, CType(f.TablaDocumentacion.Items(0).Tag, Byte()))
+                ' Another Modificar + Guardar writes it again instead of losing it.
+                f.btnModificar.PerformClick()
+                f.btnGuardar.PerformClick()
+                Assert.Equal(Bytes, CType(FormulariosPrueba.Valor("SELECT Documento FROM Documentacion WHERE NArticulo='91001'"), Byte()))
+                Assert.Empty(Aviso.Textos)
+            Finally
+                f.Close()
+                File.Delete(Fichero)
+            End Try
+        End Using
     End Sub
 End Class
