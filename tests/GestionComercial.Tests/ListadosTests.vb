@@ -155,4 +155,28 @@ Public Class ListadosTests
             End Try
         End Using
     End Sub
+
+    <Fact>
+    Public Sub LasVentasMensualesDeUnArticuloSumanSusFacturasDelMes()
+        Dim Dialogo As New dlgEstadisticas
+        Using Aviso As New Avisos(DialogResult.OK)
+            Try
+                Dialogo.Show()
+                Control(Of TabControl)(Dialogo, "chNombreBen").SelectedTab = Control(Of TabPage)(Dialogo, "tVentasArt")
+                Control(Of NumericUpDown)(Dialogo, "udAño").Value = 2026
+                Control(Of NumericUpDown)(Dialogo, "udMes").Value = 10
+                Control(Of CheckBox)(Dialogo, "chNombre2").Checked = True
+                Control(Of TextBox)(Dialogo, "txtArticulo2").Text = "Pantalon listado"
+                Control(Of Button)(Dialogo, "btnFiltrar2").PerformClick()
+                Dim Tabla = Control(Of ListView)(Dialogo, "Tabla2")
+                Assert.Equal(1, Tabla.Items.Count)
+                Assert.Equal("LST-01", Tabla.Items(0).SubItems(1).Text)
+                Assert.Equal((15D).ToString("#,##0.00"), Tabla.Items(0).SubItems(6).Text)
+                Assert.Equal((310D).ToString("#,##0.00"), Tabla.Items(0).SubItems(7).Text)
+                Assert.Empty(Aviso.Textos)
+            Finally
+                Dialogo.Close()
+            End Try
+        End Using
+    End Sub
 End Class
