@@ -1613,7 +1613,7 @@ CREATE TABLE [dbo].[DiseñosEtiquetas] (
 )
 GO
 CREATE TABLE [dbo].[DiseñosImpresiones] (
-	[NDiseño] [int] NULL,
+	[NDiseño] [nvarchar](50) NULL,
 	[Nombre] [nvarchar](255) NULL,
 	[Ingles] [bit] NULL,
 	[Referencia] [nvarchar](50) NULL

@@ -128,4 +128,30 @@ Public Class FacturasTests
         ModuloComun.EjecutaSQL("UPDATE VencimientosFacturas SET Cobrado='1', FechaCobro='" & Format(Now, "dd/MM/yyyy") & "' WHERE NFactura='X2600901'")
         Assert.Equal(121D, clsFacturaSalida.TotalCobrado("X2600901"))
     End Sub
+
+    <Fact>
+    Public Sub UnDiseñoDeImpresionSeOfreceYSeEligeAlImprimirFacturas()
+        ' A design as dlgDiseñosImpresiones saves it: its invoice template in the grid of document types.
+        Dim Diseño As New clsDiseñosImpresion With {.Referencia = "G10", .Nombre = "DISENO GRUPO 10"}
+        Dim Documentos As New Windows.Forms.DataGridView
+        Documentos.ColumnCount = 7
+        Dim Fila = Documentos.Rows(Documentos.Rows.Add(9, "Factura", "factura.rpt", "", "", "", False))
+        Fila.Cells(2).Tag = New Byte() {1, 2, 3}
+        Documentos.AllowUserToAddRows = False
+        Diseño.TablaDocumentos2 = Documentos
+        Dim Mensaje As String = ""
+        Assert.True(Diseño.Guardar(Mensaje), Mensaje)
+        ' Facturas Archivadas > Imprimir Facturas Seleccionadas: the dialog offers the design and gives its number.
+        Dim Dialogo As New dlgTipoImpresionFact
+        Try
+            Dialogo.Show()
+            Dim Texto = "DISENO GRUPO 10 - " & Diseño.NDiseño
+            Assert.Contains(Texto, Dialogo.cbDiseño.Items.Cast(Of Object).Select(Function(x) CStr(x)))
+            Dialogo.cbDiseño.Text = Texto
+            Dialogo.btnAceptar.PerformClick()
+            Assert.Equal(CStr(Diseño.NDiseño), Dialogo.NDiseño)
+        Finally
+            Dialogo.Close()
+        End Try
+    End Sub
 End Class
