@@ -95,9 +95,7 @@ Partial Public Class frmContabilidad
             ' The rows cleared are those checked in Tabla now, so the check state must not change
             ' between the export and this call.
             r = DescontabilizarIngresos()
-            If r = False Then
-                MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & res, vbCritical)
-            End If
+            MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & res, vbCritical)
         End If
 
     End Sub
@@ -122,9 +120,7 @@ Partial Public Class frmContabilidad
             'DESCONTABILIZAR SELECCIONADOS
             r = True
             r = DescontabilizarIngresos()
-            If r = False Then
-                MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & res, vbCritical)
-            End If
+            MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & res, vbCritical)
         End If
 
     End Sub
@@ -202,9 +198,7 @@ Partial Public Class frmContabilidad
             'DESCONTABILIZAR SELECCIONADOS
             r = True
             r = DescontabilizarIngresos()
-            If r = False Then
-                MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & res, vbCritical)
-            End If
+            MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & res, vbCritical)
         End If
 
     End Sub
@@ -227,9 +221,7 @@ Partial Public Class frmContabilidad
             'DESCONTABILIZAR SELECCIONADOS
             r = True
             r = DescontabilizarIngresos()
-            If r = False Then
-                MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & res, vbCritical)
-            End If
+            MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & res, vbCritical)
         End If
 
     End Sub
@@ -254,9 +246,7 @@ Partial Public Class frmContabilidad
             'DESCONTABILIZAR SELECCIONADOS
             r = True
             r = DescontabilizarFacturasProveedor()
-            If r = False Then
-                MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & res, vbCritical)
-            End If
+            MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & res, vbCritical)
         End If
 
     End Sub
@@ -279,9 +269,7 @@ Partial Public Class frmContabilidad
             'DESCONTABILIZAR SELECCIONADOS
             r = True
             r = DescontabilizarFacturasProveedor()
-            If r = False Then
-                MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & res, vbCritical)
-            End If
+            MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & res, vbCritical)
         End If
 
     End Sub
@@ -329,9 +317,7 @@ Partial Public Class frmContabilidad
             'DESCONTABILIZAR SELECCIONADOS
             r = True
             r = DescontabilizarPagos()
-            If r = False Then
-                MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & res, vbCritical)
-            End If
+            MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & res, vbCritical)
         End If
 
     End Sub
@@ -354,9 +340,7 @@ Partial Public Class frmContabilidad
             'DESCONTABILIZAR SELECCIONADOS
             r = True
             r = DescontabilizarPagos()
-            If r = False Then
-                MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & res, vbCritical)
-            End If
+            MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & res, vbCritical)
         End If
 
     End Sub

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports GestionComercial
 
 ' Job 20, accounting export: Contabilidad.Contabilizar writes the fixed-width accounting file of the ticked invoices
-' (as frmContabilidad.GenerarFichero calls it) and marks them as posted.
+' (as frmContabilidad.GenerarFichero calls it) and marks them as posted; where it stops, the window says why.
 Public Class ContabilidadTests
 
     Private Const Digitos As Integer = 10
@@ -157,5 +157,37 @@ Public Class ContabilidadTests
         Assert.Equal("Debe introducir el código contable para el proveedor 002002",
                      New Contabilidad().ContabilizarFacturasProveedor(Lista("E260902"), Ruta, "6000000000", "", "", New DataSet, Digitos))
         Assert.False(ProveedorContabilizada("E260902"))
+    End Sub
+
+    <Fact>
+    Public Sub GenerarFicheroConUnTipoDeIvaSinCuentaDiceElError()
+        ' The accounting settings (Utilidades > Configuración Contabilidad) and a VAT type left without its account.
+        ModuloComun.EjecutaSQL("DELETE FROM Subcuentas")
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO Subcuentas (Digitos, SubEmitidas) VALUES (10, '7000000000')"))
+        Assert.Equal(1, ModuloComun.EjecutaSQL("UPDATE TiposIva SET Subcuenta=NULL WHERE NIVA=1"))
+        Dim f = FormulariosPrueba.Abrir(New frmContabilidad)
+        ' dlgSubCuentas shows the settings; the user accepts them.
+        Dim Reloj As New Timer With {.Interval = 200}
+        AddHandler Reloj.Tick, Sub()
+                                   For Each d As Form In Application.OpenForms
+                                       If TypeOf d Is dlgSubCuentas AndAlso d.Visible Then CType(d, dlgSubCuentas).btnAceptar.PerformClick() : Exit For
+                                   Next
+                               End Sub
+        Using Aviso As New Avisos(DialogResult.Yes)
+            Try
+                For Each Item As ListViewItem In f.Tabla.Items
+                    Item.Checked = (Item.Text = "Z260901")
+                Next
+                f.lblRuta.Text = Path.Combine(Path.GetTempPath(), "contab_" & Guid.NewGuid().ToString("N") & ".txt")
+                Reloj.Start()
+                f.btnAceptar.PerformClick()
+                Assert.Contains(Aviso.Textos, Function(t) t.Contains("Debe introducir el código contable para el valor de tipo de IVA"))
+                Assert.False(Contabilizada("Z260901"))
+            Finally
+                Reloj.Dispose()
+                f.Close()
+                ModuloComun.EjecutaSQL("DELETE FROM Subcuentas")
+            End Try
+        End Using
     End Sub
 End Class
