@@ -333,6 +333,12 @@ Partial Public Class dlgAsociacionParametrosProcesosProduccion
         e.Effect = DragDropEffects.Copy
     End Sub
 
+    Private Sub dgParametros_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgParametros.MouseDown
+        ' As in the program's other ordered grids, the drag starts from the row header (the leftmost 38 pixels).
+        Dim fila As Integer = dgParametros.HitTest(e.X, e.Y).RowIndex
+        If e.Button = MouseButtons.Left AndAlso e.X < 38 AndAlso fila >= 0 Then dgParametros.DoDragDrop(dgParametros.Rows(fila), DragDropEffects.Copy)
+    End Sub
+
 #End Region
 
 #Region " Niveles de saldo "

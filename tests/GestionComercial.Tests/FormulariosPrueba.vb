@@ -82,4 +82,43 @@ Public Module FormulariosPrueba
         If Tabla.Rows.Count = 0 Then Return Nothing
         Return Tabla.Rows(0)(0)
     End Function
+
+    Private Declare Function XOpenDisplay Lib "libX11.so.6" (ByVal Nombre As IntPtr) As IntPtr
+    Private Declare Function XFlush Lib "libX11.so.6" (ByVal Pantalla As IntPtr) As Integer
+    Private Declare Function XCloseDisplay Lib "libX11.so.6" (ByVal Pantalla As IntPtr) As Integer
+    Private Declare Function XTestFakeMotionEvent Lib "libXtst.so.6" (ByVal Pantalla As IntPtr, ByVal Monitor As Integer, ByVal X As Integer, ByVal Y As Integer, ByVal Retardo As ULong) As Integer
+    Private Declare Function XTestFakeButtonEvent Lib "libXtst.so.6" (ByVal Pantalla As IntPtr, ByVal Boton As UInteger, ByVal Pulsado As Boolean, ByVal Retardo As ULong) As Integer
+
+    ''' <summary>
+    ''' Drags with the left mouse button as a user does, from one point of a control to another (client coordinates):
+    ''' the X server gets the pointer's moves and the button (XTest) from another thread, a step every 300 ms, while this
+    ''' thread keeps the windows' messages going until the button is released.
+    ''' </summary>
+    Public Sub Arrastrar(ByVal Control As Control, ByVal Desde As Drawing.Point, ByVal Hasta As Drawing.Point)
+        Dim Origen = Control.PointToScreen(Desde), Destino = Control.PointToScreen(Hasta)
+        Dim Pantalla = XOpenDisplay(IntPtr.Zero)
+        Assert.True(Pantalla <> IntPtr.Zero, "sin pantalla X")
+        Dim Raton As New Threading.Thread(
+            Sub()
+                Dim Paso = Sub(Accion As Action)
+                               Accion()
+                               XFlush(Pantalla)
+                               Threading.Thread.Sleep(300)
+                           End Sub
+                Paso(Sub() XTestFakeMotionEvent(Pantalla, -1, Origen.X, Origen.Y, 0))
+                Paso(Sub() XTestFakeButtonEvent(Pantalla, 1, True, 0))
+                For i = 1 To 4
+                    Dim k = i
+                    Paso(Sub() XTestFakeMotionEvent(Pantalla, -1, Origen.X + (Destino.X - Origen.X) * k \ 4, Origen.Y + (Destino.Y - Origen.Y) * k \ 4, 0))
+                Next
+                Paso(Sub() XTestFakeButtonEvent(Pantalla, 1, False, 0))
+            End Sub)
+        Raton.Start()
+        Do While Raton.IsAlive
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        XCloseDisplay(Pantalla)
+        Application.DoEvents()
+    End Sub
 End Module

@@ -2,7 +2,8 @@ Imports GestionComercial
 
 ' Jobs 15-16 (production): an order with its article line and raw material (clsOrdenProduccion), units created and
 ' finished as the production terminal records them (CrearDetalleUnidades), the raw material they consume
-' (ConsumoAutomaticoMP), the units produced counted on the order, and the machine's readings (clsMaquina).
+' (ConsumoAutomaticoMP), the units produced counted on the order, the machine's readings (clsMaquina), and the order of a
+' template's parameters (dlgAsociacionParametrosProcesosProduccion).
 Public Class ProduccionTests
 
     Public Sub New()
@@ -107,6 +108,45 @@ Public Class ProduccionTests
         Maquina.InsertarUnidades(2, False, ModuloComun.Conexion)
         Assert.Equal(12D, CDec(Valor("SELECT SUM(Cantidad) FROM ValidacionesMaquinas WHERE NMaquina='" & Maquina.Codigo & "' AND OK=1")))
         Assert.Equal(14D, CDec(Valor("SELECT SUM(Cantidad) FROM ValidacionesMaquinas WHERE NMaquina='" & Maquina.Codigo & "'")))
+    End Sub
+
+    <Fact>
+    Public Sub LosParametrosDeUnaPlantillaSeOrdenanArrastrandoSusFilas()
+        ' A production template of one phase (Moldeo) with two parameters, Temperatura then Presión.
+        ModuloComun.EjecutaSQL("DELETE FROM GruposProduccion WHERE Codigo=91")
+        ModuloComun.EjecutaSQL("DELETE FROM ProcesosProduccion WHERE Codigo=91")
+        ModuloComun.EjecutaSQL("DELETE FROM ProduccionProcesosGrupos WHERE NGrupo='91'")
+        ModuloComun.EjecutaSQL("DELETE FROM ProduccionGrupos WHERE NGrupo='91'")
+        ModuloComun.EjecutaSQL("DELETE FROM CaracteristicasEspecialesProduccion WHERE Codigo IN ('9101','9102')")
+        ModuloComun.EjecutaSQL("INSERT INTO GruposProduccion (Codigo,Nombre) VALUES (91,'INYECCION')")
+        ModuloComun.EjecutaSQL("INSERT INTO ProcesosProduccion (Codigo,Nombre,TipoProceso) VALUES (91,'MOLDEO',0)")
+        ModuloComun.EjecutaSQL("INSERT INTO ProduccionProcesosGrupos (NProceso,NGrupo,Indice) VALUES ('91','91',0)")
+        ModuloComun.EjecutaSQL("INSERT INTO CaracteristicasEspecialesProduccion (Codigo,Nombre,TipoDato) VALUES ('9101','Temperatura',1)")
+        ModuloComun.EjecutaSQL("INSERT INTO CaracteristicasEspecialesProduccion (Codigo,Nombre,TipoDato) VALUES ('9102','Presión',1)")
+        ModuloComun.EjecutaSQL("INSERT INTO ProduccionGrupos (NGrupo,Indice,NCaracteristica,NProceso) VALUES ('91',0,'9101','91')")
+        ModuloComun.EjecutaSQL("INSERT INTO ProduccionGrupos (NGrupo,Indice,NCaracteristica,NProceso) VALUES ('91',1,'9102','91')")
+        Dim f = FormulariosPrueba.Abrir(New dlgAsociacionParametrosProcesosProduccion)
+        Using Aviso As New Avisos(Windows.Forms.DialogResult.OK)
+            Try
+                For Each Fila As Windows.Forms.DataGridViewRow In f.Tabla.Rows
+                    If CStr(Fila.Cells(f.cNPlantilla.Index).Value) = "91" Then f.Tabla.CurrentCell = Fila.Cells(f.cNPlantilla.Index)
+                Next
+                f.btnModificar.PerformClick()
+                f.TabControl1.SelectedTab = f.tpParametros
+                Windows.Forms.Application.DoEvents()
+                Dim Grid = f.dgParametros
+                Assert.Equal("Temperatura", Grid.Rows(0).Cells(f.cParametro.Index).Value)
+                ' Presión is dragged by its row header onto the first row.
+                Dim Fila1 = Grid.GetRowDisplayRectangle(1, False), Fila0 = Grid.GetRowDisplayRectangle(0, False)
+                FormulariosPrueba.Arrastrar(Grid, New Drawing.Point(10, Fila1.Y + Fila1.Height \ 2), New Drawing.Point(10, Fila0.Y + Fila0.Height \ 2))
+                Assert.Equal("Presión", Grid.Rows(0).Cells(f.cParametro.Index).Value)
+                f.btnGuardar.PerformClick()
+                Assert.Equal("9102", CStr(Valor("SELECT NCaracteristica FROM ProduccionGrupos WHERE NGrupo='91' AND Indice=0")))
+                Assert.Empty(Aviso.Textos)
+            Finally
+                f.Close()
+            End Try
+        End Using
     End Sub
 End Class
 
