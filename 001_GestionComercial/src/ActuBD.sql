@@ -189,7 +189,7 @@ CREATE TABLE [dbo].[Articulos] (
 	[NCategoria] [nvarchar](50) NULL,
 	[NCalidad] [nvarchar](50) NULL,
 	[NIVA] [nvarchar](50) NULL,
-	[NPlantilla] [nvarchar](50) NULL,
+	[NPlantilla] [int] NULL,
 	[FichaUnica] [bit] NULL,
 	[NGrupoColores] [nvarchar](50) NULL,
 	[Referencia] [nvarchar](50) NULL,
@@ -1613,7 +1613,7 @@ CREATE TABLE [dbo].[DiseñosEtiquetas] (
 )
 GO
 CREATE TABLE [dbo].[DiseñosImpresiones] (
-	[NDiseño] [int] NULL,
+	[NDiseño] [nvarchar](50) NULL,
 	[Nombre] [nvarchar](255) NULL,
 	[Ingles] [bit] NULL,
 	[Referencia] [nvarchar](50) NULL
@@ -1631,7 +1631,7 @@ CREATE TABLE [dbo].[Documentacion] (
 	[NDocumento] [nvarchar](50) NULL,
 	[NombreDocumento] [nvarchar](255) NULL,
 	[Descripcion] [nvarchar](4000) NULL,
-	[Documento] [nvarchar](255) NULL,
+	[Documento] [image] NULL,
 	[Extension] [nvarchar](255) NULL
 )
 GO
@@ -3087,6 +3087,7 @@ CREATE TABLE [dbo].[StockArticulos] (
 	[NAlmacen] [nvarchar](50) NULL,
 	[StockMin] [decimal](18, 4) NULL,
 	[StockAct] [decimal](18, 4) NULL,
+	[PrecioCoste] [decimal](18, 4) NULL,
 	[CodBarras] [nvarchar](50) NULL,
 	[CodBarras2] [nvarchar](50) NULL
 )
