@@ -1643,6 +1643,7 @@ CREATE TABLE [dbo].[Embarques] (
 	[FechaEmbarque] [datetime] NULL,
 	[FechaDescarga] [datetime] NULL,
 	[NDivisa] [nvarchar](50) NULL,
+	[CambioDivisa] [decimal](18, 4) NULL,
 	[Barco] [nvarchar](255) NULL,
 	[NContenedor] [nvarchar](50) NULL,
 	[NBL] [nvarchar](50) NULL,

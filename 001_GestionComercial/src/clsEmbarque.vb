@@ -79,11 +79,11 @@ Public Class clsEmbarque
                  & "DetallePedidoEntrada.Concepto," _
                  & "DetallePedidoEntrada.Talla," _
                  & "DetallePedidoEntrada.Color," _
-                 & "(DetallePedidoEntrada.Cantidad - DetallePedidoEntrada.CantidadEmbarcada) as Cantidad," _
+                 & "(DetallePedidoEntrada.Cantidad - ISNULL(DetallePedidoEntrada.CantidadEmbarcada,0)) as Cantidad," _
                  & "DetallePedidoEntrada.NMedida," _
                  & "DetallePedidoEntrada.CantidadMedida," _
                  & "DetallePedidoEntrada.Precio," _
-                 & "DetallePedidoEntrada.Precio * (DetallePedidoEntrada.Cantidad - DetallePedidoEntrada.CantidadEmbarcada) * (1 - CASE PedidosEntrada.Descuento WHEN '0' THEN 0 ELSE (DetallePedidoEntrada.Dto + PedidosEntrada.DtoPPago) END) AS Importe," _
+                 & "DetallePedidoEntrada.Precio * (DetallePedidoEntrada.Cantidad - ISNULL(DetallePedidoEntrada.CantidadEmbarcada,0)) * (1 - CASE PedidosEntrada.Descuento WHEN '0' THEN 0 ELSE (DetallePedidoEntrada.Dto + PedidosEntrada.DtoPPago) END) AS Importe," _
                  & "CASE PedidosEntrada.Descuento WHEN '0' THEN 0 ELSE (DetallePedidoEntrada.Dto + PedidosEntrada.DtoPPago) END AS Dto " _
                  & " FROM DetallePedidoEntrada" _
                  & " INNER JOIN PedidosEntrada ON DetallePedidoEntrada.NPedido=PedidosEntrada.NPedido" _
@@ -136,11 +136,11 @@ Public Class clsEmbarque
             LC = ModuloComun.ExtraeCampo(drDatosEmbarque("LC"))
             Incoterm = ModuloComun.ExtraeCampo(drDatosEmbarque("Incoterm"))
             Observaciones = ModuloComun.ExtraeCampo(drDatosEmbarque("Observaciones"))
-            NOperario = ModuloComun.ExtraeCampo(drDatosEmbarque("Operario"))
+            NOperario = ModuloComun.ExtraeCampo(drDatosEmbarque("NOperario"))
             dtDetalleEmbarque = New dsAplicacion.DetalleEmbarqueDataTable
             ' Importe is recalculated from the order line's current pending quantity, not from the
             ' quantity on this shipment line.
-            ModuloComun.ConsultaSQL("SELECT DetalleEmbarque.*,Proveedores.Nombre as NombreProveedor,DetallePedidoEntrada.Precio,DetallePedidoEntrada.Precio * (DetallePedidoEntrada.Cantidad - DetallePedidoEntrada.CantidadEmbarcada) * (1 - CASE PedidoEntrada.Descuento WHEN '0' THEN 0 ELSE (DetallePedidoEntrada.Dto + PedidoEntrada.DtoPPago) END) AS Importe,CASE PedidoEntrada.Descuento WHEN '0' THEN 0 ELSE (DetallePedidoEntrada.Dto + PedidoEntrada.DtoPPago) END AS Dto " _
+            ModuloComun.ConsultaSQL("SELECT DetalleEmbarque.*,Proveedores.Nombre as NombreProveedor,DetallePedidoEntrada.Precio,DetallePedidoEntrada.Precio * (DetallePedidoEntrada.Cantidad - ISNULL(DetallePedidoEntrada.CantidadEmbarcada,0)) * (1 - CASE PedidosEntrada.Descuento WHEN '0' THEN 0 ELSE (DetallePedidoEntrada.Dto + PedidosEntrada.DtoPPago) END) AS Importe,CASE PedidosEntrada.Descuento WHEN '0' THEN 0 ELSE (DetallePedidoEntrada.Dto + PedidosEntrada.DtoPPago) END AS Dto " _
                                     & " FROM DetalleEmbarque LEFT OUTER JOIN Proveedores ON DetalleEmbarque.NProveedor=Proveedores.NProveedor" _
                                     & " LEFT OUTER JOIN DetallePedidoEntrada" _
                                     & " ON DetalleEmbarque.NPedido=DetallePedidoEntrada.NPedido" _
@@ -149,6 +149,7 @@ Public Class clsEmbarque
                                     & " AND DetalleEmbarque.Talla=DetallePedidoEntrada.Talla" _
                                     & " AND DetalleEmbarque.Color=DetallePedidoEntrada.Color" _
                                     & " AND DetalleEmbarque.NMedida=DetallePedidoEntrada.NMedida" _
+                                    & " LEFT OUTER JOIN PedidosEntrada ON DetalleEmbarque.NPedido=PedidosEntrada.NPedido" _
                                     & " WHERE NEmbarque='" & Replace(CodigoEmbarque, "'", "''") & "'", dtDetalleEmbarque)
         Else
             InicializarVariables()
@@ -354,10 +355,9 @@ Public Class clsEmbarque
                         & " (SELECT DetallePedidoEntrada.NPedido,DetallePedidoEntrada.Origen,DetallePedidoEntrada.NArticulo,ISNULL(DetallePedidoEntrada.Talla,'') as Talla,ISNULL(DetallePedidoEntrada.Color,'') as Color,ISNULL(DetallePedidoEntrada.NMedida,'') as NMedida,T1.CantidadEmbarcada FROM DetallePedidoEntrada" _
                       & " INNER JOIN" _
                       & " (SELECT SUM(DetalleEmbarque.Cantidad) as CantidadEmbarcada,DetalleEmbarque.NPedido,DetalleEmbarque.Origen,DetalleEmbarque.NArticulo,ISNULL(DetalleEmbarque.Talla,'') as Talla,ISNULL(DetalleEmbarque.Color,'') as Color,ISNULL(DetalleEmbarque.NMedida,'') as NMedida FROM DetalleEmbarque GROUP BY DetalleEmbarque.NPedido,DetalleEmbarque.Origen,DetalleEmbarque.NArticulo,ISNULL(DetalleEmbarque.Talla,''),ISNULL(DetalleEmbarque.Color,''),ISNULL(DetalleEmbarque.NMedida,'')) as T1" _
-                      & " ON DetallePedidoEntrada.NPedido=T1.NPedido,DetallePedidoEntrada.Origen=T1.Origen,DetallePedidoEntrada.NArticulo=T1.NArticulo,ISNULL(DetallePedidoEntrada.Talla,'')=T1.Talla ,ISNULL(DetallePedidoEntrada.Color,'')=T1.Color ,ISNULL(DetallePedidoEntrada.NMedida,'')=T1.NMedida" _
-                        & " FROM DetalleEmbarque" _
-                        & " WHERE NPedido IN(" & PedidosIN & ")" _
-                       & " ) as T2 WHERE T2.NPedido=DetallePedidoEntrada.NPedido AND T2.Origen=DetallePedidoEntrada.Origen AND T2.NArticulo=DetallePedidoEntrada.NArticulo AND T2.Talla=ISNULL(DetallePedidoEntrada.Talla,'') AND T2.Color=ISNULL(DetallePedidoEntrada.Color,'') AND T2.NMedida=ISNULL(DetallePedidoEntrada.NMedida,'')"
+                      & " ON DetallePedidoEntrada.NPedido=T1.NPedido AND DetallePedidoEntrada.Origen=T1.Origen AND DetallePedidoEntrada.NArticulo=T1.NArticulo AND ISNULL(DetallePedidoEntrada.Talla,'')=T1.Talla AND ISNULL(DetallePedidoEntrada.Color,'')=T1.Color AND ISNULL(DetallePedidoEntrada.NMedida,'')=T1.NMedida" _
+                        & " WHERE T1.NPedido IN(" & PedidosIN & ")" _
+                       & " ) as T2 WHERE T2.NPedido=DetallePedidoEntrada.NPedido AND T2.Origen=DetallePedidoEntrada.Origen AND T2.NArticulo=DetallePedidoEntrada.NArticulo AND T2.Talla=ISNULL(DetallePedidoEntrada.Talla,'') AND T2.Color=ISNULL(DetallePedidoEntrada.Color,'') AND T2.NMedida=ISNULL(DetallePedidoEntrada.NMedida,''))"
 
                 ModuloComun.EjecutaSQL(strConsulta)
 
@@ -371,10 +371,9 @@ Public Class clsEmbarque
                          & " FROM DetallePedidoEntrada" _
                          & " INNER JOIN" _
                          & " (SELECT SUM(DetalleEmbarque.Cantidad) as CantidadEmbarcada,DetalleEmbarque.NPedido,DetalleEmbarque.Origen,DetalleEmbarque.NArticulo,ISNULL(DetalleEmbarque.Talla,'') as Talla,ISNULL(DetalleEmbarque.Color,'') as Color,ISNULL(DetalleEmbarque.NMedida,'') as NMedida FROM DetalleEmbarque GROUP BY DetalleEmbarque.NPedido,DetalleEmbarque.Origen,DetalleEmbarque.NArticulo,ISNULL(DetalleEmbarque.Talla,''),ISNULL(DetalleEmbarque.Color,''),ISNULL(DetalleEmbarque.NMedida,'')) as T1" _
-                         & " ON DetallePedidoEntrada.NPedido=T1.NPedido,DetallePedidoEntrada.Origen=T1.Origen,DetallePedidoEntrada.NArticulo=T1.NArticulo,ISNULL(DetallePedidoEntrada.Talla,'')=T1.Talla ,ISNULL(DetallePedidoEntrada.Color,'')=T1.Color ,ISNULL(DetallePedidoEntrada.NMedida,'')=T1.NMedida" _
-                         & " FROM DetalleEmbarque" _
-                         & " WHERE NPedido IN(" & PedidosIN & ")" _
-                         & " GROUP BY DetallePedidoEntrada.NPedido) AS T2 WHERE T2.NPedido=PedidosEntrada.NPedido"
+                         & " ON DetallePedidoEntrada.NPedido=T1.NPedido AND DetallePedidoEntrada.Origen=T1.Origen AND DetallePedidoEntrada.NArticulo=T1.NArticulo AND ISNULL(DetallePedidoEntrada.Talla,'')=T1.Talla AND ISNULL(DetallePedidoEntrada.Color,'')=T1.Color AND ISNULL(DetallePedidoEntrada.NMedida,'')=T1.NMedida" _
+                         & " WHERE T1.NPedido IN(" & PedidosIN & ")" _
+                         & " GROUP BY DetallePedidoEntrada.NPedido) AS T2 WHERE T2.NPedido=PedidosEntrada.NPedido)"
 
                 ModuloComun.EjecutaSQL(strConsulta)
 

@@ -251,7 +251,7 @@ Public Class dlgBuscador
                 ConsultaSQL("SELECT Count(NPresupuesto) as Total  FROM Presupuestos", Dt, -1)
                 lbRegistros.Text = "Hay " & ExtraeCampo(Dt.Rows(0).Item("Total"), "", "dd/MM/yy") & " presupuestos dados de alta"
             Case Buscadores.PedidosCompra
-                ConsultaSQL("SELECT Count(Pedidos.NPedido) as Total FROM Pedidos ", Dt, -1)
+                ConsultaSQL("SELECT Count(PedidosEntrada.NPedido) as Total FROM PedidosEntrada ", Dt, -1)
                 lbRegistros.Text = "Hay " & ExtraeCampo(Dt.Rows(0)("Total"), "", "dd/MM/yy") & " pedidos de proveedor dados de alta"
             Case Buscadores.FacturasVenta
                 ConsultaSQL("SELECT Count(Facturas.NFactura) as Total FROM Facturas", Dt, -1)
@@ -574,10 +574,10 @@ Public Class dlgBuscador
                 Tabla.Columns(1).Width = 100
                 Tabla.Columns(2).Width = 470
             Case Buscadores.PedidosCompra
-                ConsultaSQL("SELECT Pedidos.NPedido as Código, Fecha, Proveedores.Nombre as Proveedor" & _
-                            " FROM Pedidos INNER JOIN Proveedores ON Pedidos.NProveedor = Proveedores.NProveedor WHERE Proveedores.Nombre LIKE '%" & Replace(Trim(txtNombre.Text), "'", "''") & _
-                            "%' AND Pedidos.NPedido LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & _
-                            "%' ORDER BY Pedidos.NPedido", Dt, -1)
+                ConsultaSQL("SELECT PedidosEntrada.NPedido as Código, FechaPedido AS Fecha, Proveedores.Nombre as Proveedor" & _
+                            " FROM PedidosEntrada INNER JOIN Proveedores ON PedidosEntrada.NProveedor = Proveedores.NProveedor WHERE Proveedores.Nombre LIKE '%" & Replace(Trim(txtNombre.Text), "'", "''") & _
+                            "%' AND PedidosEntrada.NPedido LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & _
+                            "%' ORDER BY PedidosEntrada.NPedido", Dt, -1)
                 Tabla.DataSource = Dt
                 Tabla.Columns(0).Width = 90
                 Tabla.Columns(1).Width = 100

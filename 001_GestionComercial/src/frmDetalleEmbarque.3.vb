@@ -156,8 +156,30 @@ Partial Public Class frmDetalleEmbarque
         NuevoAlbaran = True
     End Sub
 
+    ''' <summary>
+    ''' Shows the shipment (loaded by its code NAlbaran unless the caller gave one) and its lines.
+    ''' A shipment not saved yet opens ready to be saved.
+    ''' </summary>
     Private Sub CargarAlbaran()
+        If Embarque Is Nothing Then Embarque = New clsEmbarque(NAlbaran)
+        lbCodigo.Text = Embarque.NEmbarque
+        dtFecha.Value = Embarque.FechaEmbarque
+        txtObservaciones.Text = Embarque.Observaciones
+        dgConceptos.Rows.Clear()
+        For Each Linea As DataRow In Embarque.dtDetalleEmbarque.Rows
+            Dim FilaNueva As Integer = dgConceptos.Rows.Add
+            ' The grid's columns are named "c" and the line's field.
+            For Each Campo As String In {"NPedido", "Referencia", "Color", "Talla", "Cantidad", "Precio", "Dto", "Importe"}
+                dgConceptos.Rows(FilaNueva).Cells("c" & Campo).Value = ExtraeCampo(Linea(Campo))
+            Next
+            dgConceptos.Rows(FilaNueva).Cells(cArticulo.Name).Value = ExtraeCampo(Linea("Concepto"))
+            dgConceptos.Rows(FilaNueva).Cells(CMedida.Name).Value = ExtraeCampo(Linea("NMedida"))
+            dgConceptos.Rows(FilaNueva).Tag = ExtraeCampo(Linea("NArticulo"))
+        Next
+        Habilitar(Embarque.NEmbarqueModificando = "")
+        Bloquear(Embarque.NEmbarqueModificando = "")
     End Sub
+
 
     Private Sub CargarDatosProveedor()
         Dim rs As New DataSet

@@ -137,10 +137,25 @@ Partial Public Class frmDetalleEmbarque
     End Sub
 
 
+    ''' <summary>
+    ''' Saves the shipment through clsEmbarque with the date and notes of the header; a refusal
+    ''' (no shipping line or forwarder...) is shown and the window stays in edit mode.
+    ''' </summary>
     Private Sub Guardar(ByVal sender As Object, ByVal e As Object)
-
-
+        Dim MensajeError As String = ""
+        If Embarque Is Nothing Then Embarque = New clsEmbarque
+        Embarque.FechaEmbarque = dtFecha.Value
+        Embarque.Observaciones = txtObservaciones.Text
+        If Not Embarque.Guardar(MensajeError) Then
+            MsgBox(MensajeError, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        NAlbaran = Embarque.NEmbarque
+        lbCodigo.Text = NAlbaran
+        Habilitar(False)
+        Bloquear(False)
     End Sub
+
 
     Public Shared Function ExtraerStockAlbaran(ByVal NAlb As String) As Boolean
         ' An empty note number changes no stock.

@@ -24,6 +24,11 @@ Partial Public Class frmDetalleEmbarque
     Public Archivado As Boolean
     Public Facturado As Boolean
     Public NuevoPedido As Boolean
+    ''' <summary>
+    ''' The shipment shown: the caller's new one (frmEmbarques.Nuevo) or the one NAlbaran names.
+    ''' </summary>
+    Public Embarque As clsEmbarque
+
 
 
     ''' <summary>

@@ -615,7 +615,7 @@ Partial Class frmEmbarques
         Me.Name = "frmEmbarques"
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
-        Me.Text = "Pedidos Entrada"
+        Me.Text = "Embarques"
         Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         Me.ToolStrip1.ResumeLayout(False)
         Me.ToolStrip1.PerformLayout()

@@ -190,10 +190,12 @@ Public Class frmEmbarques
         Dim TablaDatos As New DataTable
         ' "Where 1=1" lets Filtro be appended unchanged, even when it is empty. ColorFila comes
         ' back as null and is filled in per row below.
-        ConsultaSQL("SELECT PedidosEntrada.*,Proveedores.Nombre AS Proveedor, " & _
-                                "Operarios.Nombre AS Operario,null as ColorFila " & _
-                                " FROM  PedidosEntrada LEFT OUTER JOIN  Operarios ON PedidosEntrada.NOperario = Operarios.NOperario LEFT OUTER JOIN  " & _
-                                "Proveedores ON PedidosEntrada.NProveedor = Proveedores.NProveedor Where 1=1 " & Filtro & " order by PedidosEntrada.NPedido", TablaDatos, -1)
+        ' One row per shipment; the filters choose the shipments by the supplier orders they carry.
+        ConsultaSQL("SELECT DISTINCT Embarques.*,Navieras.Nombre AS Naviera,Transitarios.Nombre AS Transitario,null as ColorFila " & _
+                                " FROM Embarques LEFT OUTER JOIN Navieras ON Embarques.NNaviera = Navieras.NNaviera LEFT OUTER JOIN Transitarios ON Embarques.NTransitario = Transitarios.NTransitario" & _
+                                " LEFT OUTER JOIN DetalleEmbarque ON Embarques.NEmbarque = DetalleEmbarque.NEmbarque LEFT OUTER JOIN PedidosEntrada ON DetalleEmbarque.NPedido = PedidosEntrada.NPedido" & _
+                                " LEFT OUTER JOIN  Operarios ON PedidosEntrada.NOperario = Operarios.NOperario LEFT OUTER JOIN  " & _
+                                "Proveedores ON PedidosEntrada.NProveedor = Proveedores.NProveedor Where 1=1 " & Filtro & " order by Embarques.NEmbarque", TablaDatos, -1)
         For Each Fila As DataRow In TablaDatos.Rows
             ' In the archived view, every row gets the same colour and shows "ARCHIVADO" whatever
             ' its stored state.
@@ -211,7 +213,7 @@ Public Class frmEmbarques
             End If
         Next
 
-        ' An empty OrdenDatos keeps the row order from the query, which is by NPedido.
+        ' An empty OrdenDatos keeps the row order from the query, which is by NEmbarque.
         Dim DV As New DataView(TablaDatos, "", OrdenDatos, DataViewRowState.CurrentRows)
         ActualizarDatosTabla(DV.ToTable, Tabla, "ColorFila", 0, False, Nothing)
 
@@ -220,32 +222,58 @@ Public Class frmEmbarques
     Private Sub btnNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNuevo.Click
         Nuevo()
     End Sub
+    ''' <summary>
+    ''' A new shipment of what is pending on the supplier orders chosen in the search, with the
+    ''' shipping line and forwarder picked (double-click) in their dialogs, which this window owns.
+    ''' </summary>
     Private Sub Nuevo()
-        Dim NuevoPedidoEntrada As dlgDetallePedidoEntrada
+        Dim NuevoEmbarque As frmDetalleEmbarque
+        Dim Buscador As New dlgBuscador
+        Dim Navieras As New dlgNavieras
+        Dim Transitarios As New dlgTransitarios
+        Dim dtPedidos As New dsAplicacion.PedidosDataTable
 
-        NuevoPedidoEntrada = New dlgDetallePedidoEntrada
-        NuevoPedidoEntrada.Text = "Nuevo Pedido Ent."
-        NuevoPedidoEntrada.NuevoPedido = True
-        NuevoPedidoEntrada.WindowState = FormWindowState.Maximized
+        Buscador.Owner = Me
+        Buscador.TipoBuscador = dlgBuscador.Buscadores.PedidosCompra
+        Buscador.SeleccionMultiple = True
+        If Buscador.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+        For Each Pedido As dsAplicacion.ElementosRow In Buscador.dtSeleccion.Rows
+            dtPedidos.AddPedidosRow(Pedido.Codigo)
+        Next
+        Navieras.Owner = Me
+        Navieras.ShowDialog()
+        If Not Navieras.Ok Then Exit Sub
+        Transitarios.Owner = Me
+        Transitarios.ShowDialog()
+        If Not Transitarios.Ok Then Exit Sub
+
+        NuevoEmbarque = New frmDetalleEmbarque
+        NuevoEmbarque.Embarque = New clsEmbarque(dtPedidos)
+        NuevoEmbarque.Embarque.NNaviera = Navieras.Naviera.NNaviera
+        NuevoEmbarque.Embarque.NTransitario = Transitarios.Transitario.NTransitario
+        NuevoEmbarque.NAlbaran = NuevoEmbarque.Embarque.NEmbarque
+        NuevoEmbarque.Text = "Nuevo Embarque"
+        NuevoEmbarque.NuevoPedido = True
+        NuevoEmbarque.WindowState = FormWindowState.Maximized
         ' For an MDI child, ParentForm is the MDI container, so the new window opens alongside
         ' this one.
-        NuevoPedidoEntrada.MdiParent = Me.ParentForm
-        Principal.AbrirForm(NuevoPedidoEntrada, "Nuevo Pedido Ent.")
+        NuevoEmbarque.MdiParent = Me.ParentForm
+        Principal.AbrirForm(NuevoEmbarque, "Nuevo Embarque")
     End Sub
     Private Sub btnVer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVer.Click
         Ver()
     End Sub
     Private Sub Ver()
-        Dim VerPedidoEntrada As dlgDetallePedidoEntrada
+        Dim VerEmbarque As frmDetalleEmbarque
         If Tabla.SelectedRows.Count > 0 Then
-            VerPedidoEntrada = New dlgDetallePedidoEntrada
+            VerEmbarque = New frmDetalleEmbarque
             ' Only the first selected row is opened, even when several are selected.
-            VerPedidoEntrada.Text = "Pedido Ent. " + Tabla.SelectedRows(0).Cells(cNEmbarque.Name).Value
+            VerEmbarque.Text = "Embarque " + Tabla.SelectedRows(0).Cells(cNEmbarque.Name).Value
             NPedido = Tabla.SelectedRows(0).Cells(cNEmbarque.Name).Value
-            VerPedidoEntrada.NPedido = Tabla.SelectedRows(0).Cells(cNEmbarque.Name).Value
-            VerPedidoEntrada.WindowState = FormWindowState.Maximized
-            VerPedidoEntrada.MdiParent = Me.ParentForm
-            Principal.AbrirForm(VerPedidoEntrada, "Pedido Ent. " + Tabla.SelectedRows(0).Cells(cNEmbarque.Name).Value)
+            VerEmbarque.NAlbaran = Tabla.SelectedRows(0).Cells(cNEmbarque.Name).Value
+            VerEmbarque.WindowState = FormWindowState.Maximized
+            VerEmbarque.MdiParent = Me.ParentForm
+            Principal.AbrirForm(VerEmbarque, "Embarque " + Tabla.SelectedRows(0).Cells(cNEmbarque.Name).Value)
         End If
     End Sub
 
@@ -360,7 +388,31 @@ Public Class frmEmbarques
     Private Sub btnAlbaranar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAlbaranar.Click
         Albaranar()
     End Sub
+    ''' <summary>
+    ''' Opens a new goods-received note of the supplier orders the selected shipment carries, as
+    ''' the supplier orders' list does with its selected orders (what is still to be received; the
+    ''' note takes the supplier from the orders).
+    ''' </summary>
     Private Sub Albaranar()
+        If Tabla.SelectedRows.Count = 0 Then Exit Sub
+        Dim Embarque As New clsEmbarque(CStr(Tabla.SelectedRows(0).Cells(cNEmbarque.Name).Value))
+        Dim Pedidos As DataTable = Embarque.dtDetalleEmbarque.DefaultView.ToTable(True, "NPedido")
+        If Pedidos.Rows.Count = 0 Then Exit Sub
+        ' One slot more than the orders, as frmPedidosEntrada passes them.
+        Dim Ped(Pedidos.Rows.Count) As String
+        For i As Integer = 0 To Pedidos.Rows.Count - 1
+            Ped(i) = Pedidos.Rows(i)("NPedido")
+        Next
+        Dim frmAlbaranEntrada As New dlgDetalleAlbaranEntrada
+        frmAlbaranEntrada.Text = "Nuevo Albarán Ent."
+        frmAlbaranEntrada.WindowState = FormWindowState.Maximized
+        frmAlbaranEntrada.variosPedidos = Pedidos.Rows.Count > 1
+        frmAlbaranEntrada.ProcedentePedido = True
+        frmAlbaranEntrada.NPedidos = Pedidos.Rows.Count
+        frmAlbaranEntrada.NAlbaran = ""
+        frmAlbaranEntrada.Pedidos = Ped
+        frmAlbaranEntrada.MdiParent = Me.ParentForm
+        Principal.AbrirForm(frmAlbaranEntrada, "Nuevo Albarán Ent.")
     End Sub
 
     Private Sub btnArchivar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnArchivar.Click
@@ -409,7 +461,7 @@ Public Class frmEmbarques
         btnArchivar.Visible = True
         btnDesarchivar.Visible = False
 
-        Me.Text = "Pedidos de Entrada"
+        Me.Text = "Embarques"
         btnNuevo.Enabled = True
         Tabla.Rows.Clear()
         btnVer.Enabled = False
@@ -427,7 +479,7 @@ Public Class frmEmbarques
         btnArchivar.Visible = False
         btnDesarchivar.Visible = True
 
-        Me.Text = "Pedidos de Entrada Archivados"
+        Me.Text = "Embarques Archivados"
         btnNuevo.Enabled = False
         Tabla.Rows.Clear()
         btnVer.Enabled = False
@@ -586,7 +638,8 @@ Public Class frmEmbarques
         End If
     End Sub
 
-    Private Sub Tabla_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tabla_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tabla.SelectionChanged
+
         ' View, delete and archive stay enabled only while at least one row is selected.
         If Tabla.SelectedRows.Count > 0 Then
             btnVer.Enabled = True

@@ -1,4 +1,5 @@
 Imports GestionComercial
+Imports System.Windows.Forms
 
 ' Job 12 (purchases): an order to a supplier (clsPedidoEntrada), the goods received against it (clsAlbaranEntrada, as
 ' frmIndicarArticulosRecibidos joins them: the order's lines, the location each line goes to, the stock raised there)
@@ -98,17 +99,66 @@ Public Class ComprasTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Shipments (frmEmbarques, frmDetalleEmbarque): a shipment of what is pending on two supplier orders, made as
+    ''' frmEmbarques.Nuevo makes it (clsEmbarque with the shipping line and forwarder picked), saved from its window,
+    ''' listed in Embarques, reopened there with its lines, and its Albaranar opens the entry note of both orders.
+    ''' </summary>
     <Fact>
-    Public Sub UnEmbarqueSeHaceConLoPendienteDeLosPedidosDeProveedor()
+    Public Sub UnEmbarqueDeDosPedidosSeGuardaSeVuelveAAbrirYSeAlbarana()
         NuevoArticulo(8204)
-        Dim Pedido = NuevoPedido(8204, 12, 3D)
+        Dim Primero = NuevoPedido(8204, 12, 3D)
+        Dim Segundo = NuevoPedido(8204, 5, 3D)
+        Dim Naviera As New clsNaviera With {.Referencia = "NAV" & Primero.NPedido, .Nombre = "Naviera " & Primero.NPedido}
+        Dim Transitario As New clsTransitario With {.Referencia = "TRA" & Primero.NPedido, .Nombre = "Transitario " & Primero.NPedido}
+        Assert.True(Naviera.Guardar() AndAlso Transitario.Guardar())
         Dim Pedidos As New dsAplicacion.PedidosDataTable
-        Pedidos.AddPedidosRow(Pedido.NPedido)
-        Dim Embarque As New clsEmbarque(Pedidos)
-        ' The order's line, with its supplier (the query joins the order's header for its discounts).
-        Assert.Equal(1, Embarque.dtDetalleEmbarque.Rows.Count)
-        Assert.Equal("000900", CStr(Embarque.dtDetalleEmbarque.Rows(0)("NProveedor")))
+        Pedidos.AddPedidosRow(Primero.NPedido)
+        Pedidos.AddPedidosRow(Segundo.NPedido)
+
+        ' The main window the menu opens these windows in, for the operator who logged in; closing it asks whether to
+        ' leave the program: No.
+        Assert.True(ModuloComun.Validar("admin", "admin"))
+        Dim Principal As New frmPrincipal
+        Dim Mensajes As New Avisos(DialogResult.No)
+        ModuloComun.Principal = Principal
+        Principal.Show()
+        Try
+            Dim Nuevo = New frmDetalleEmbarque With {.Embarque = New clsEmbarque(Pedidos)}
+            Nuevo.Embarque.NNaviera = Naviera.NNaviera
+            Nuevo.Embarque.NTransitario = Transitario.NTransitario
+            Nuevo.NAlbaran = Nuevo.Embarque.NEmbarque
+            Nuevo.MdiParent = Principal
+            Abrir(Nuevo)
+            Llamar(Nuevo, "Guardar", Nothing, Nothing)
+            Dim NEmbarque As String = Nuevo.NAlbaran
+            Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM DetalleEmbarque WHERE NEmbarque='" & NEmbarque & "'")))
+
+            Dim Embarques As New frmEmbarques With {.MdiParent = Principal}
+            Abrir(Embarques)
+            Dim Tabla = Miembro(Of DataGridView)(Embarques, "Tabla")
+            Dim Fila = Tabla.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("cNEmbarque").Value) = NEmbarque)
+            Tabla.ClearSelection()
+            Fila.Selected = True
+            Assert.Equal("Naviera " & Primero.NPedido, CStr(Fila.Cells("cNaviera").Value))
+
+            Llamar(Embarques, "Ver")
+            Dim Visto = Principal.MdiChildren.OfType(Of frmDetalleEmbarque).Single(Function(f) f IsNot Nuevo)
+            Dim Lineas = Miembro(Of DataGridView)(Visto, "dgConceptos").Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow)
+            Assert.Equal({"12", "5"}, Lineas.Select(Function(r) CDec(r.Cells("cCantidad").Value).ToString("0")).ToArray())
+
+            Llamar(Embarques, "Albaranar")
+            Dim Albaran = Principal.MdiChildren.OfType(Of dlgDetalleAlbaranEntrada).Single()
+            Dim Recibir = Miembro(Of DataGridView)(Albaran, "dgConceptos").Rows.Cast(Of DataGridViewRow).Where(Function(r) CStr(r.Cells("cNPedido").Value) <> "")
+            Assert.Equal({Primero.NPedido, Segundo.NPedido}, Recibir.Select(Function(r) CStr(r.Cells("cNPedido").Value)).ToArray())
+            Assert.Empty(Mensajes.Textos)
+        Finally
+            Principal.Dispose()
+            Mensajes.Dispose()
+            ModuloComun.Principal = Nothing
+        End Try
     End Sub
+
 
     <Fact>
     Public Sub UnaFacturaDeProveedorGeneraVencimientosPorSuTotal()
