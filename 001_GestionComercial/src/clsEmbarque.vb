@@ -258,12 +258,14 @@ Public Class clsEmbarque
                 strTalla = "'" & Replace(drDetalleEmbarque(dtDetalleEmbarque.TallaColumn.ColumnName), "'", "''") & "'"
             End If
 
+            ' Origen is stored as 2 for raw material, 1 otherwise: the lines read from the orders or from a
+            ' saved shipment carry that code, the grid's text for it is "Mat. Prima".
             If ErrorSQL = "" Then
                 ErrorSQL = EjecutaSQLTransaccion("INSERT INTO DetalleEmbarque " _
                                      & "(NEmbarque,NConcepto,NPedido,Origen,Referencia,CodBarras,CodBarras2,ReferenciaCliente,CodBarrasCliente,ReferenciaProveedor,CodBarrasProveedor,NArticulo,Concepto," _
                                      & "Color,Talla,Cantidad,NMedida,CantidadMedida)" _
                                      & " VALUES ('" & Replace(NEmbarque, "'", "''") & "','" & Secuencia & "','" & Replace(NPedido, "'", "''") & "','" _
-                                     & IIf(ModuloComun.ExtraeCampo(drDetalleEmbarque(dtDetalleEmbarque.OrigenColumn.ColumnName), "Artículo") = "Mat. Prima", "2", "1") & "','" _
+                                     & IIf(ModuloComun.ExtraeCampo(drDetalleEmbarque(dtDetalleEmbarque.OrigenColumn.ColumnName), "Artículo") = "Mat. Prima" OrElse ModuloComun.ExtraeCampo(drDetalleEmbarque(dtDetalleEmbarque.OrigenColumn.ColumnName)) = "2", "2", "1") & "','" _
                                      & Replace(ModuloComun.ExtraeCampo(drDetalleEmbarque(dtDetalleEmbarque.ReferenciaColumn.ColumnName)), "'", "''") & "','" _
                                      & Replace(ModuloComun.ExtraeCampo(drDetalleEmbarque(dtDetalleEmbarque.CodBarrasColumn.ColumnName)), "'", "''") & "','" _
                                      & Replace(ModuloComun.ExtraeCampo(drDetalleEmbarque(dtDetalleEmbarque.CodBarras2Column.ColumnName)), "'", "''") & "','" _

@@ -172,10 +172,12 @@ Partial Public Class frmDetalleEmbarque
             For Each Campo As String In {"NPedido", "Referencia", "Color", "Talla", "Cantidad", "Precio", "Dto", "Importe"}
                 dgConceptos.Rows(FilaNueva).Cells("c" & Campo).Value = ExtraeCampo(Linea(Campo))
             Next
+            dgConceptos.Rows(FilaNueva).Cells(cOrigen.Name).Value = IIf(ExtraeCampo(Linea("Origen")) = "2", "Mat. Prima", "Artículo")
             dgConceptos.Rows(FilaNueva).Cells(cArticulo.Name).Value = ExtraeCampo(Linea("Concepto"))
             dgConceptos.Rows(FilaNueva).Cells(CMedida.Name).Value = ExtraeCampo(Linea("NMedida"))
             dgConceptos.Rows(FilaNueva).Tag = ExtraeCampo(Linea("NArticulo"))
         Next
+        CalculaImporte()
         Habilitar(Embarque.NEmbarqueModificando = "")
         Bloquear(Embarque.NEmbarqueModificando = "")
     End Sub
