@@ -146,9 +146,9 @@ Public Class clsEmbarque
                                     & " ON DetalleEmbarque.NPedido=DetallePedidoEntrada.NPedido" _
                                     & " AND DetalleEmbarque.Origen=DetallePedidoEntrada.Origen" _
                                     & " AND DetalleEmbarque.NArticulo=DetallePedidoEntrada.NArticulo" _
-                                    & " AND DetalleEmbarque.Talla=DetallePedidoEntrada.Talla" _
-                                    & " AND DetalleEmbarque.Color=DetallePedidoEntrada.Color" _
-                                    & " AND DetalleEmbarque.NMedida=DetallePedidoEntrada.NMedida" _
+                                    & " AND ISNULL(DetalleEmbarque.Talla,'')=ISNULL(DetallePedidoEntrada.Talla,'')" _
+                                    & " AND ISNULL(DetalleEmbarque.Color,'')=ISNULL(DetallePedidoEntrada.Color,'')" _
+                                    & " AND ISNULL(DetalleEmbarque.NMedida,'')=ISNULL(DetallePedidoEntrada.NMedida,'')" _
                                     & " LEFT OUTER JOIN PedidosEntrada ON DetalleEmbarque.NPedido=PedidosEntrada.NPedido" _
                                     & " WHERE NEmbarque='" & Replace(CodigoEmbarque, "'", "''") & "'", dtDetalleEmbarque)
         Else
