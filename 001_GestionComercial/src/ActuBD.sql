@@ -874,7 +874,7 @@ CREATE TABLE [dbo].[DetalleAlbaran] (
 	[Concepto] [nvarchar](4000) NULL,
 	[Referencia] [nvarchar](50) NULL,
 	[NPedido] [nvarchar](50) NULL,
-	[NArticulo] [nvarchar](50) NULL,
+	[NArticulo] [int] NULL,
 	[NMedida] [nvarchar](50) NULL,
 	[CantidadMedida] [decimal](18, 4) NULL,
 	[TipoIva] [nvarchar](50) NULL,
@@ -2382,7 +2382,7 @@ GO
 CREATE TABLE [dbo].[MovimientosArticulos] (
 	[NDocumento] [nvarchar](50) NULL,
 	[TipoDocumento] [int] NULL,
-	[NArticulo] [nvarchar](50) NULL,
+	[NArticulo] [int] NULL,
 	[Talla] [nvarchar](255) NULL,
 	[Color] [nvarchar](255) NULL,
 	[NLote] [nvarchar](50) NULL,
@@ -3101,7 +3101,7 @@ CREATE TABLE [dbo].[StockMateriasPrimas] (
 )
 GO
 CREATE TABLE [dbo].[StockUbicacion] (
-	[NArticulo] [nvarchar](50) NULL,
+	[NArticulo] [int] NULL,
 	[Color] [nvarchar](255) NULL,
 	[Talla] [nvarchar](255) NULL,
 	[Cantidad] [decimal](18, 4) NULL,
@@ -3120,8 +3120,8 @@ CREATE TABLE [dbo].[StockUbicacionMP] (
 	[hilera] [int] NULL,
 	[altura] [int] NULL,
 	[cantidad] [decimal](18, 4) NULL,
-	[Color] [nvarchar](255) NULL,
-	[NLote] [nvarchar](50) NULL,
+	[Color] [nvarchar](255) NULL DEFAULT 'NINGUNO',
+	[NLote] [nvarchar](50) NULL DEFAULT '',
 	[Ubicacion] [nvarchar](255) NULL
 )
 GO

@@ -1167,6 +1167,8 @@ Public Module ModuloComun
             Dim Valores(Rejilla.Columns.Count - 1) As Object
             For i As Integer = 0 To Campos.Length - 1
                 If Campos(i) <> "" Then Valores(i) = IIf(IsDBNull(Fila(Campos(i))), Nothing, Fila(Campos(i)))
+                ' A date goes in as its text (with the time when it has one): the windows compare date cells with "" and CDate them.
+                If TypeOf Valores(i) Is Date Then Valores(i) = CStr(Valores(i))
             Next
             Dim Previo As Object() = Nothing
             If Previos.TryGetValue(DatosFilaRejilla(Valores, Campos), Previo) Then

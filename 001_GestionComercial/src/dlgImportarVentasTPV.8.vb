@@ -40,6 +40,7 @@ Partial Public Class dlgImportarVentasTPV
 
         dlgConfigImpVentasTPV.Owner = Me
         dlgConfigImpVentasTPV.ShowDialog()
+        CargaConfigUbi()
     End Sub
 
     'Buscar el cliente que compra en contado

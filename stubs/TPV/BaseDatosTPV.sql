@@ -26,9 +26,9 @@ INSERT INTO TiposIva (Codigo, Nombre, Valor, Defecto) VALUES (1, 'General', 21, 
 GO
 INSERT INTO Clientes (NCliente, CIF, Nombre, Direccion, CPostal, Poblacion, Provincia, Pais) VALUES ('1', '12345678Z', 'Cliente del TPV', 'Calle Mayor 1', '46001', 'Valencia', 'Valencia', 'España')
 GO
-INSERT INTO Articulos (CodArticulo, Descripcion, CodigoBarras, RefFab, Impuestos, Observaciones) VALUES ('A1', 'Camiseta', NULL, 'CAM-1', 21, NULL)
+INSERT INTO Articulos (CodArticulo, Descripcion, CodigoBarras, RefFab, Impuestos, Observaciones) VALUES ('A1', 'Camiseta', '1', 'CAM-1', 21, NULL)
 GO
-INSERT INTO Articulos (CodArticulo, Descripcion, CodigoBarras, RefFab, Impuestos, Observaciones) VALUES ('A2', 'Gorra', NULL, 'GOR-1', 21, NULL)
+INSERT INTO Articulos (CodArticulo, Descripcion, CodigoBarras, RefFab, Impuestos, Observaciones) VALUES ('A2', 'Gorra', '2', 'GOR-1', 21, NULL)
 GO
 INSERT INTO CabTicket (NTicket, Fecha_Hora, Cliente, Vendedor, TotalSinDescuento, Descuento, Total) VALUES ('T2601000001', '01/12/2026 10:15:00', NULL, '1', 36.3, 0, 36.3)
 GO

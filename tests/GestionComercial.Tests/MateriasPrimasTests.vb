@@ -114,4 +114,37 @@ Public Class MateriasPrimasTests
         Assert.Equal(4D, clsMateriasPrimas.StockMateria(Codigo, "ROJO"))
         clsMateriasPrimas.Eliminar(Codigo)
     End Sub
+    <Fact>
+    Public Sub ElStockFijadoEnControlDeStockEsElQueGastaLaProduccion()
+        BaseDatosPruebas.Preparar()
+        Dim mp = Nueva("ETIQUETA TEJIDA", "BLANCO")
+        Dim Mensaje As String = ""
+        Assert.True(mp.Guardar(Mensaje), Mensaje)
+        Dim Codigo = CStr(mp.NMateriaPrima)
+        ' Almacén > Control de Stock, tab Materias Primas, location 1-1-1-1: new stock 20, Regularizar.
+        Dim Modulos = {ModuloComun.moduloAlmacen, ModuloComun.moduloProduccion}
+        ModuloComun.moduloAlmacen = True
+        ModuloComun.moduloProduccion = True
+        Try
+            ' It opens inside the main window (its Load focuses the MDI parent).
+            Using Principal = Abrir(New Form With {.IsMdiContainer = True}), f = Abrir(New frmStock With {.MdiParent = Principal})
+                Miembro(Of CheckBox)(f, "ckMateriasPrimasSinStock").Checked = True
+                Llamar(f, "GeneraTablaMaterias")
+                Dim Fila = Miembro(Of DataGridView)(f, "TablaMaterias").Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("cNMatPrima").Value) = Codigo)
+                Fila.Cells("cNStockMatPrima").Value = "20"
+                Using New Avisos()
+                    Llamar(f, "RegularizarM")
+                End Using
+                f.Close()
+            End Using
+        Finally
+            ModuloComun.moduloAlmacen = Modulos(0)
+            ModuloComun.moduloProduccion = Modulos(1)
+        End Try
+        ' The production terminal consumes 4,6 of it there, with no colour and no lot (clsOrdenProduccion).
+        clsMateriasPrimas.OperacionStock(Codigo, "", "1", "1", "1", "1", 4.6D, clsMateriasPrimas.OperacionesStock.Restar, clsMateriasPrimas.TiposDocumentos.Consumo, "", 0, Now, 1)
+        Assert.Equal(15.4D, clsMateriasPrimas.StockMateria(Codigo))
+        Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM StockUbicacionMP WHERE NMateriaPrima='" & Codigo & "'")))
+        clsMateriasPrimas.Eliminar(Codigo)
+    End Sub
 End Class

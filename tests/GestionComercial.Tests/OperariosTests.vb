@@ -78,4 +78,33 @@ Public Class OperariosTests
         End Using
         ModuloComun.EjecutaSQL("DELETE FROM ValidacionOperariosProduccion WHERE NOrden='OP-PRESENCIA'")
     End Sub
+    <Fact>
+    Public Sub UnaJornadaTerminadaSeResumeConSusTareas()
+        BaseDatosPruebas.Preparar()
+        Module1.NOperarioActual = "1"
+        If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
+        ModuloComun.EjecutaSQL("DELETE FROM JornadasOperarios WHERE NOperario=1")
+        ModuloComun.EjecutaSQL("DELETE FROM ValidacionOperariosProduccion WHERE NOperario=1")
+        Dim Tarea As New clsTareaProduccion
+        Tarea.SerieTarea = "A"
+        Tarea.FechaTarea = Now.Date
+        Tarea.NTarea = clsTareaProduccion.AsignarCodigo("A", Now.Date)
+        Tarea.Descripcion = "LIMPIEZA PRESENCIA"
+        Dim Mensaje As String = ""
+        Assert.True(Tarea.Guardar(Mensaje), Mensaje)
+        ' In the terminal the operator enters a task, leaves it and ends the day.
+        clsTareaProduccion.ValidarOperario(1, 1, Tarea.NTarea)
+        clsTareaProduccion.SalidaOperarioTarea(Tarea.NTarea, 1)
+        clsOrdenProduccion.FinalizarJornada(1)
+        Using f = Abrir(New frmControlPresencia)
+            Dim Resumen = Miembro(Of DataGridView)(f, "dgResumenJornada").Rows.Cast(Of DataGridViewRow)().Single()
+            Assert.Equal("LIMPIEZA PRESENCIA", CStr(Resumen.Cells("cDescripcionResumen").Value))
+            Dim Detalle = Miembro(Of DataGridView)(f, "dgDetalleJornadaTareas").Rows.Cast(Of DataGridViewRow)().Single()
+            Assert.True(IsDate(Detalle.Cells("cFechaEntradaTarea").Value))
+            Assert.True(IsDate(Detalle.Cells("cFechaSalidaTarea").Value))
+            f.Close()
+        End Using
+        clsTareaProduccion.Eliminar(Tarea.NTarea)
+        ModuloComun.EjecutaSQL("DELETE FROM ValidacionOperariosProduccion WHERE NOperario=1")
+    End Sub
 End Class

@@ -124,4 +124,50 @@ Public Class TPVTests
         ModuloComun.ConsultaSQL("SELECT * FROM TICKETS", Tickets)
         Assert.Equal(0, Tickets.Rows.Count)
     End Sub
+    <Fact>
+    Public Sub LaUbicacionConfiguradaEnLaVentanaRecibeLasVentasDeCadaArticulo()
+        ' A new company has no import configuration: it is chosen in "Configurar Importación", then the same window
+        ' imports. The TPV's articles carry the barcodes 1 and 2 of the program's articles 1 and 2.
+        ModuloComun.EjecutaSQL("DELETE FROM ConfiguracionImpVentasTPV")
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('9001', 'VENTAS CONTADO', 'VENTAS CONTADO', '1', 1, 1, 1)")
+        Dim Antes = {clsDatosArticulo.StockArticulo("1"), clsDatosArticulo.StockArticulo("2")}
+        Dim Ventana As New dlgImportarVentasTPV
+        Dim Reloj As New Timer With {.Interval = 100}
+        AddHandler Reloj.Tick, Sub()
+                                   For Each d As Form In Application.OpenForms
+                                       If TypeOf d Is dlgConfigImpVentasTPV AndAlso d.Visible Then
+                                           Reloj.Stop()
+                                           Try
+                                               Miembro(Of RadioButton)(d, "rbUbicacionUnica").Checked = True
+                                               Elegir(d, "cbUbicacion", "ALMACEN GENERAL P.1 H.1 A.1- 1-1-1-1")
+                                               Miembro(Of Button)(d, "btnAceptar").PerformClick()
+                                           Finally
+                                               d.Close()
+                                           End Try
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        Using Respuestas As New Avisos()
+            Try
+                Ventana.Show()
+                Application.DoEvents()
+                Reloj.Start()
+                Miembro(Of Button)(Ventana, "btnConfigImp").PerformClick()
+                Reloj.Stop()
+                Assert.Equal("ALMACEN GENERAL P.1 H.1 A.1- 1-1-1-1", Miembro(Of Label)(Ventana, "lbUbicacion").Text)
+                Miembro(Of DateTimePicker)(Ventana, "dtFecha").Value = New Date(2026, 12, 1)
+                Miembro(Of ComboBox)(Ventana, "cmbSerie").SelectedItem = "T"
+                Miembro(Of Button)(Ventana, "btnExportar").PerformClick()
+                Application.DoEvents()
+            Finally
+                Reloj.Dispose()
+                Ventana.Dispose()
+            End Try
+            Assert.Contains("Los Tickets han sido exportados correctamente", Respuestas.Textos)
+        End Using
+        ' Two tickets sold 4 of article 1 and 1 of article 2: the stock the program reads for each goes down by that.
+        Assert.Equal(Antes(0) - 4D, clsDatosArticulo.StockArticulo("1"))
+        Assert.Equal(Antes(1) - 1D, clsDatosArticulo.StockArticulo("2"))
+    End Sub
 End Class
