@@ -146,5 +146,8 @@ Public Class MateriasPrimasTests
         Assert.Equal(15.4D, clsMateriasPrimas.StockMateria(Codigo))
         Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM StockUbicacionMP WHERE NMateriaPrima='" & Codigo & "'")))
         clsMateriasPrimas.Eliminar(Codigo)
+        ' The next material takes this code again.
+        ModuloComun.EjecutaSQL("DELETE FROM StockUbicacionMP WHERE NMateriaPrima='" & Codigo & "'")
+        ModuloComun.EjecutaSQL("DELETE FROM MovimientosMateriasPrimas WHERE NMateriaPrima='" & Codigo & "'")
     End Sub
 End Class
