@@ -37,8 +37,8 @@ Partial Public Class frmArticulos
             drw.Cells(cNTarifa.Index).Value = ExtraeCampo(dr("NTarifa"))
             drw.Cells(cReferenciaTarifa.Index).Value = ExtraeCampo(dr("Referencia"))
             drw.Cells(cNomTarifa.Index).Value = ExtraeCampo(dr("Nombre"))
-            drw.Cells(cPrecioTarifa.Index).Value = 0
-            drw.Cells(cPrecioOfertaTarifa.Index).Value = 0
+            drw.Cells(cPrecioTarifa.Index).Value = "0"
+            drw.Cells(cPrecioOfertaTarifa.Index).Value = "0"
             drw.Cells(cOfertaActivaTarifa.Index).Value = False
 
             dgTarifas.Rows.Add(drw)

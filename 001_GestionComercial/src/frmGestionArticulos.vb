@@ -143,8 +143,8 @@ Partial Public Class frmGestionArticulos
     End If
 
     If dgArticulos.Rows.Count > 0 Then
-      FilaSel = dgArticulos.FirstDisplayedCell.RowIndex
-      ColSel = dgArticulos.FirstDisplayedCell.ColumnIndex
+      FilaSel = dgArticulos.FirstDisplayedScrollingRowIndex
+      ColSel = dgArticulos.FirstDisplayedScrollingColumnIndex
     End If
 
     dgArticulos.AutoGenerateColumns = False

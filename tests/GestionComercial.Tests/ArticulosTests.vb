@@ -1,3 +1,4 @@
+Imports System.Windows.Forms
 Imports GestionComercial
 
 ' Job 6, articles and tariffs: the code generation of a new article (reference from the configured levels,
@@ -80,5 +81,41 @@ Public Class ArticulosTests
         ModuloComun.EjecutaSQL("INSERT INTO DetalleGruposTarifas (NTarifa,NGrupo,Indice) VALUES ('922','907',1)")
         ModuloComun.EjecutaSQL("INSERT INTO DetalleGruposTarifas (NTarifa,NGrupo,Indice) VALUES ('1','907',2)")
         Assert.Equal(21.5D, clsDatosArticulo.PrecioCombinacionGrupoTarifas(907, "907", "", "").Precio)
+    End Sub
+    ''' <summary>
+    ''' A price typed in a new article's tariff grid, still being edited when Guardar is pressed, is saved (under
+    ''' Mono the grid's 0 was a number the typed "0,10" could not be parsed into, so the edit never ended).
+    ''' </summary>
+    <Fact>
+    Public Sub UnPrecioEscritoEnLaRejillaDeUnArticuloNuevoSeGuarda()
+        DatosAlmacenPruebas.Preparar()
+        ' The accounting set up and a family, as dlgConfigContabilidad and dlgFamilias leave them.
+        If CInt(Valor("SELECT COUNT(*) FROM ConfigContabilidad")) = 0 Then ModuloComun.EjecutaSQL("INSERT INTO ConfigContabilidad (TipoTraspaso) VALUES (0)")
+        If CInt(Valor("SELECT COUNT(*) FROM Subcuentas")) = 0 Then ModuloComun.EjecutaSQL("INSERT INTO Subcuentas (Digitos) VALUES (8)")
+        ModuloComun.EjecutaSQL("DELETE FROM Familias WHERE NFamilia='922'")
+        ModuloComun.EjecutaSQL("INSERT INTO Familias (NFamilia,Referencia,Nombre) VALUES ('922','F922','FAMILIA 922')")
+        ModuloComun.EjecutaSQL("DELETE FROM Articulos WHERE Referencia='PRECIO22'")
+        ' dlgNuevoArticulo, which Nuevo opens modally, is accepted from a timer; one left open is closed.
+        Using Reloj As New Timer With {.Interval = 100}, f = Abrir(New frmArticulos), Avisos As New Avisos(DialogResult.OK)
+            AddHandler Reloj.Tick, Sub()
+                                       For Each d In Application.OpenForms.OfType(Of dlgNuevoArticulo)().ToArray()
+                                           If d.Tag Is Nothing Then d.Tag = "" : Miembro(Of Button)(d, "btnAceptar").PerformClick() Else d.Close()
+                                       Next
+                                   End Sub
+            Reloj.Start()
+            Llamar(f, "Nuevo")
+            Reloj.Stop()
+            Escribir(f, "txtReferencia", "PRECIO22")
+            Escribir(f, "txtNombre", "ARTICULO CON PRECIO")
+            Miembro(Of Label)(f, "lbRefFamilia").Tag = "922"
+            Dim Rejilla = Miembro(Of DataGridView)(f, "dgTarifas")
+            Rejilla.CurrentCell = Rejilla(Miembro(Of DataGridViewColumn)(f, "cPrecioTarifa").Index, 0)
+            Rejilla.BeginEdit(True)
+            Rejilla.EditingControl.Text = "0,10"
+            Llamar(f, "Guardar")
+            Assert.Empty(Avisos.Textos)
+            Assert.Equal(0.1D, CDec(Valor("SELECT t.Precio FROM TarifasArticulos t INNER JOIN Articulos a ON t.NArticulo=a.NArticulo WHERE a.Referencia='PRECIO22' AND t.NTarifa='1'")))
+            f.Close()
+        End Using
     End Sub
 End Class
