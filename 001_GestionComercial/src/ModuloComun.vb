@@ -1252,9 +1252,16 @@ Public Module ModuloComun
     ''' Under Mono the first edit of a grid's new row ends before the typed value reaches the cell.
     ''' Then this queues the CellEndEdit handler to run again once the value is there (sender Nothing
     ''' marks that second run) and returns True, so the handler leaves the first run at once.
+    ''' The edited cell already holds what was typed (a copy of it shows it). With nothing typed
+    ''' (the new row opened with F2 or a double click), Mono would still make that row a real, empty
+    ''' one: moving to the row above keeps it the new row, and there is nothing to run again.
     ''' </summary>
     Public Function RepetirFinEdicionFilaNueva(ByVal sender As Object, ByVal Rejilla As DataGridView, ByVal e As DataGridViewCellEventArgs, ByVal Manejador As Action(Of Object, DataGridViewCellEventArgs)) As Boolean
         If sender Is Nothing OrElse Not Rejilla.Rows(e.RowIndex).IsNewRow OrElse Rejilla.Item(e.ColumnIndex, e.RowIndex).Value IsNot Nothing Then Return False
+        If e.RowIndex > 0 AndAlso CStr(ExtraeCampo(CType(Rejilla.CurrentCell.Clone(), DataGridViewCell).Value, "")) = "" Then
+            Rejilla.CurrentCell = Rejilla.Item(e.ColumnIndex, e.RowIndex - 1)
+            Return True
+        End If
         Rejilla.BeginInvoke(Manejador, Nothing, e)
         Return True
     End Function

@@ -261,6 +261,7 @@ Partial Public Class frmArticulos
         If Not EditingControlNum Is Nothing Then
             RemoveHandler EditingControlNum.TextChanged, AddressOf textoDgDecimal_TextChanged
         End If
+        RepetirFinEdicionFilaNueva(sender, dgMedidas, e, AddressOf dgMedidas_CellEndEdit)
     End Sub
 
     ''' <summary>
