@@ -82,6 +82,7 @@ Public Class ArticulosTests
         ModuloComun.EjecutaSQL("INSERT INTO DetalleGruposTarifas (NTarifa,NGrupo,Indice) VALUES ('1','907',2)")
         Assert.Equal(21.5D, clsDatosArticulo.PrecioCombinacionGrupoTarifas(907, "907", "", "").Precio)
     End Sub
+
     ''' <summary>
     ''' A price typed in a new article's tariff grid, still being edited when Guardar is pressed, is saved (under
     ''' Mono the grid's 0 was a number the typed "0,10" could not be parsed into, so the edit never ended).
