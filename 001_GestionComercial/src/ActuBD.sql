@@ -77,7 +77,7 @@ CREATE TABLE [dbo].[AlbaranesEntrada] (
 	[NFactura] [nvarchar](50) NULL,
 	[NAlbaran] [nvarchar](50) NULL,
 	[NOrden] [nvarchar](50) NULL,
-	[NProceso] [nvarchar](50) NULL,
+	[NProceso] [int] NULL,
 	[Fecha] [datetime] NULL,
 	[NProveedor] [nvarchar](50) NULL,
 	[NOperario] [int] NULL,
