@@ -561,7 +561,7 @@ Partial Class frmMovimientos
     Me.dgMovimientos.ReadOnly = True
     Me.dgMovimientos.RowHeadersVisible = False
     Me.dgMovimientos.RowHeadersWidth = 42
-    Me.dgMovimientos.RowTemplate.Height = 18
+    Me.dgMovimientos.RowTemplate.Height = 24
     Me.dgMovimientos.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
     Me.dgMovimientos.ShowEditingIcon = False
     Me.dgMovimientos.Size = New System.Drawing.Size(1267, 392)
