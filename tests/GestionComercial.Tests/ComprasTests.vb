@@ -1,4 +1,5 @@
 Imports GestionComercial
+Imports System.Windows.Forms
 
 ' Job 12 (purchases): an order to a supplier (clsPedidoEntrada), the goods received against it (clsAlbaranEntrada, as
 ' frmIndicarArticulosRecibidos joins them: the order's lines, the location each line goes to, the stock raised there)
@@ -147,5 +148,85 @@ Public Class ComprasTests
             Assert.Equal("Uni", Linea.NMedida)
             Assert.Equal(3D, CDec(Linea.Cantidad))
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' The purchase from the windows, as they open one another: the order received in dlgDetalleAlbaranEntrada (as
+    ''' frmPedidosEntrada.Albaranar opens it) and invoiced in frmDetalleFacturaEntrada (as frmAlbaranesEntrada.Facturar
+    ''' opens it); the invoice is listed in frmFacturasEntrada and its due date in dlgVencimientosFacturasProveedor, and
+    ''' the entry note reopens with its two lines from frmMovimientos' Ver Documento.
+    ''' </summary>
+    <Fact>
+    Public Sub UnaCompraSeFacturaYSuAlbaranSeReabreDesdeLosMovimientos()
+        NuevoArticulo(8501) : NuevoArticulo(8502)
+        If CInt(Valor("SELECT COUNT(*) FROM TiposGastos")) = 0 Then ModuloComun.EjecutaSQL("INSERT INTO TiposGastos (Codigo,Nombre) VALUES ('1','COMPRAS')")
+        Dim Pedido As New clsPedidoEntrada
+        Pedido.NProveedor = "000900"
+        Pedido.dtDetallePedido.AddDetallePedidoEntradaRow(1, 8501, "REF8501", "Artículo 8501", "NINGUNA", "NINGUNO", 100, 0, 0.5D, 0, 0, False, "1", "IVA 21%", 1, "ARTICULO", "", "", "", "", "", "", "Uni", 1, 0)
+        Pedido.dtDetallePedido.AddDetallePedidoEntradaRow(2, 8502, "REF8502", "Artículo 8502", "NINGUNA", "NINGUNO", 200, 0, 0.2D, 0, 0, False, "1", "IVA 21%", 1, "ARTICULO", "", "", "", "", "", "", "Uni", 1, 0)
+        Dim Mensaje As String = ""
+        Assert.True(Pedido.Guardar(Mensaje), Mensaje)
+
+        If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
+        Assert.True(ModuloComun.Validar("admin", "admin"))
+        Dim Guardada As frmPrincipal = ModuloComun.Principal
+        Dim Ventana As New frmPrincipal
+        ModuloComun.Principal = Ventana
+        ' An error in a window's handler is kept here, so it fails the test instead of showing the error window.
+        Dim Errores As New List(Of String)
+        Dim AlFallar As Threading.ThreadExceptionEventHandler = Sub(o, e) Errores.Add(e.Exception.Message)
+        AddHandler Application.ThreadException, AlFallar
+        Try
+            Ventana.Show()
+            Application.DoEvents()
+            Dim Albaran As New dlgDetalleAlbaranEntrada With {.NProveedor = "000900", .ProcedentePedido = True, .NPedidos = 1, .NAlbaran = "", .Pedidos = {Pedido.NPedido, Nothing}}
+            Ventana.AbrirForm(Albaran, "Nuevo Albarán Ent.")
+            Application.DoEvents()
+            Using New Avisos
+                Llamar(Albaran, "btnGuardar_Click", Nothing, EventArgs.Empty)
+            End Using
+            Dim NAlbaran = CStr(Valor("SELECT NAlbaran FROM AlbaranesEntrada WHERE NProveedor='000900' ORDER BY NAlbaran DESC"))
+            Albaran.Close()
+
+            Dim Factura As New frmDetalleFacturaEntrada With {.NProveedor = "000900", .ProcedenteAlbaran = True, .NAlbaranes = 1, .NFactura = "", .Albaranes = {NAlbaran, Nothing}}
+            Ventana.AbrirForm(Factura, "Nueva Fact. Ent.")
+            Application.DoEvents()
+            Elegir(Factura, "cbTipoRetencion", "SIN")
+            Elegir(Factura, "cbTipoGasto", "COMPRAS")
+            Using a As New Avisos
+                Llamar(Factura, "btnGuardar_Click", Nothing, EventArgs.Empty)
+                Assert.Empty(a.Textos)
+            End Using
+            Dim NFactura = CStr(Valor("SELECT NFactura FROM AlbaranesEntrada WHERE NAlbaran='" & NAlbaran & "'"))
+            Factura.Close()
+
+            ' 90.00 + 21% VAT.
+            Dim Facturas As New frmFacturasEntrada
+            Ventana.AbrirForm(Facturas, "Facturas de Entrada")
+            Application.DoEvents()
+            Dim Fila = Miembro(Of ListView)(Facturas, "Tabla").Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(1).Text = NFactura)
+            Assert.Equal("108,90", Fila.SubItems(7).Text)
+            Using Vencimientos As New dlgVencimientosFacturasProveedor With {.NFactura = NFactura, .Owner = Ventana}
+                Vencimientos.Show()
+                Llamar(Vencimientos, "Filtrar")
+                Assert.Equal(108.9D, Miembro(Of DataGridView)(Vencimientos, "dgVencimientos").Rows.Cast(Of DataGridViewRow).Sum(Function(r) CDec(r.DataBoundItem("Total"))))
+            End Using
+
+            Dim Movimientos As New frmMovimientos
+            Ventana.AbrirForm(Movimientos, "Movimientos de Stock")
+            Application.DoEvents()
+            Dim Rejilla = Miembro(Of DataGridView)(Movimientos, "dgMovimientos")
+            Rejilla.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("cNDocumento").Value) = NAlbaran).Selected = True
+            Llamar(Movimientos, "btnVerDocumento_Click", Nothing, EventArgs.Empty)
+            Application.DoEvents()
+            Assert.Empty(Errores)
+            Dim Reabierto = Application.OpenForms.OfType(Of dlgDetalleAlbaranEntrada).Single()
+            Assert.Equal(2, Miembro(Of DataGridView)(Reabierto, "dgConceptos").Rows.Cast(Of DataGridViewRow).Count(Function(r) CStr(r.Cells("cArticulo").Value) Like "Artículo 850?"))
+        Finally
+            RemoveHandler Application.ThreadException, AlFallar
+            ' Disposed, not closed: closing asks whether to leave the program. Its windows go with it.
+            Ventana.Dispose()
+            ModuloComun.Principal = Guardada
+        End Try
     End Sub
 End Class
