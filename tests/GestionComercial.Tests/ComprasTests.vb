@@ -265,7 +265,9 @@ Public Class ComprasTests
             Ventana.AbrirForm(Movimientos, "Movimientos de Stock")
             Application.DoEvents()
             Dim Rejilla = Miembro(Of DataGridView)(Movimientos, "dgMovimientos")
-            Rejilla.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("cNDocumento").Value) = NAlbaran).Selected = True
+            ' The entry note's movement (type 2): a delivery note of the sales series may carry the same number.
+            Rejilla.ClearSelection()
+            Rejilla.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("cNDocumento").Value) = NAlbaran AndAlso CInt(r.Cells("cTipoDocumento").Tag) = 2).Selected = True
             Llamar(Movimientos, "btnVerDocumento_Click", Nothing, EventArgs.Empty)
             Application.DoEvents()
             Assert.Empty(Errores)
