@@ -41,7 +41,7 @@ Public Class TPVTests
         ModuloComun.EjecutaSQL("DELETE FROM AlmacenesImpVentasTPV")
         ModuloComun.EjecutaSQL("INSERT INTO AlmacenesImpVentasTPV (NAlmacen) VALUES ('1')")
         ModuloComun.EjecutaSQL("DELETE FROM TICKETS")
-        ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE NCliente IN ('9001','9002')")
+        ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE NCliente IN ('009001','009002')")
         If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
     End Sub
 
@@ -65,8 +65,8 @@ Public Class TPVTests
 
     <Fact>
     Public Sub LasVentasDelDiaDelTPVSeImportanComoAlbaranes()
-        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('9001', 'VENTAS CONTADO', 'VENTAS CONTADO', '1', 1, 1, 0)")
-        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('9002', 'VENTAS TARJETA', 'VENTAS TARJETA', '1', 1, 0, 1)")
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('009001', 'VENTAS CONTADO', 'VENTAS CONTADO', '1', 1, 1, 0)")
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('009002', 'VENTAS TARJETA', 'VENTAS TARJETA', '1', 1, 0, 1)")
         Dim Antes As New DataTable
         ModuloComun.ConsultaSQL("SELECT NAlbaran FROM Albaranes", Antes)
 
@@ -129,7 +129,7 @@ Public Class TPVTests
         ' A new company has no import configuration: it is chosen in "Configurar Importación", then the same window
         ' imports. The TPV's articles carry the barcodes 1 and 2 of the program's articles 1 and 2.
         ModuloComun.EjecutaSQL("DELETE FROM ConfiguracionImpVentasTPV")
-        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('9001', 'VENTAS CONTADO', 'VENTAS CONTADO', '1', 1, 1, 1)")
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('009001', 'VENTAS CONTADO', 'VENTAS CONTADO', '1', 1, 1, 1)")
         Dim Antes = {clsDatosArticulo.StockArticulo("1"), clsDatosArticulo.StockArticulo("2")}
         Dim Ventana As New dlgImportarVentasTPV
         Dim Reloj As New Timer With {.Interval = 100}
