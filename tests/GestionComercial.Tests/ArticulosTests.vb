@@ -164,6 +164,8 @@ Public Class ArticulosTests
     <Fact>
     Public Sub LosDocumentosDeUnArticuloVuelvenByteAByteYSiguenTrasOtroGuardado()
         DatosAlmacenPruebas.Preparar()
+        ' The operator logs in (his permissions let him save articles).
+        Assert.True(ModuloComun.Validar("admin", "admin"))
         DatosAlmacenPruebas.NuevoArticulo(91001)
         ModuloComun.EjecutaSQL("DELETE FROM Documentacion WHERE NArticulo='91001'")
         ' frmArticulos saves an article of a family, with its sizes and colours (the first start's "none" groups).
@@ -204,6 +206,8 @@ Public Class ArticulosTests
     <Fact>
     Public Sub UnPrecioEscritoEnLaRejillaDeUnArticuloNuevoSeGuarda()
         DatosAlmacenPruebas.Preparar()
+        ' The operator logs in (his permissions let him save articles).
+        Assert.True(ModuloComun.Validar("admin", "admin"))
         ' The accounting set up and a family, as dlgConfigContabilidad and dlgFamilias leave them.
         If CInt(Valor("SELECT COUNT(*) FROM ConfigContabilidad")) = 0 Then ModuloComun.EjecutaSQL("INSERT INTO ConfigContabilidad (TipoTraspaso) VALUES (0)")
         If CInt(Valor("SELECT COUNT(*) FROM Subcuentas")) = 0 Then ModuloComun.EjecutaSQL("INSERT INTO Subcuentas (Digitos) VALUES (8)")
