@@ -943,16 +943,21 @@ static class Types
         }
         if (f.Is("CASE"))
         {
-            // the branch results, by SQL Server's type precedence
-            SqlType top = null; int depth = 0;
+            // the branch results (each up to the next WHEN, ELSE or END of this CASE), by SQL Server's type precedence
+            SqlType top = null; int depth = 0, cases = 0;
             string[] order = { "nvarchar", "varbinary", "uniqueidentifier", "bit", "tinyint", "smallint", "int", "bigint", "decimal", "real", "float", "datetime" };
-            for (int k = 0; k + 1 < e.Count; k++)
+            for (int k = 1; k + 1 < e.Count; k++)
             {
-                if (e[k].IsSym("(")) depth++; else if (e[k].IsSym(")")) depth--;
-                if (depth != 0 || !(e[k].Is("THEN") || e[k].Is("ELSE"))) continue;
-                int j = k + 1;
-                while (j + 2 < e.Count && e[j + 1].IsSym(".") && e[j + 2].IsName) j += 2;
-                var r = e[k + 1].Is("NULL") ? null : FromExpr(e.GetRange(k + 1, j - k), db, all);
+                if (e[k].IsSym("(")) depth++; else if (e[k].IsSym(")")) depth--; else if (e[k].Is("CASE")) cases++; else if (e[k].Is("END") && cases > 0) cases--;
+                if (depth != 0 || cases != 0 || !(e[k].Is("THEN") || e[k].Is("ELSE"))) continue;
+                int j = k + 1, d = 0, c = 0;
+                for (; j < e.Count; j++)
+                {
+                    if (e[j].IsSym("(")) d++; else if (e[j].IsSym(")")) d--; else if (e[j].Is("CASE")) c++;
+                    else if (d == 0 && c == 0 && (e[j].Is("WHEN") || e[j].Is("ELSE") || e[j].Is("END"))) break;
+                    else if (e[j].Is("END")) c--;
+                }
+                var r = e[k + 1].Is("NULL") || j == k + 1 ? null : FromExpr(e.GetRange(k + 1, j - k - 1), db, all);
                 if (r != null && (top == null || Array.IndexOf(order, r.Name) > Array.IndexOf(order, top.Name))) top = r;
             }
             return top;

@@ -75,8 +75,11 @@ Public Class ProduccionTests
         NuevaMateriaPrima(8353, 10)
         Dim Orden = NuevaOrden(8303, 4, 8353, 2)
         ModuloComun.EjecutaSQL("INSERT INTO DetalleProcesosOrden (NOrden,IDLineaArticulo,NProceso,OrdenProceso,Estado) VALUES ('" & Orden.NOrden & "',1,7,1,1)")
-        ' A weighing of 2.5 kg consumed on the order (grouped consumption, as the terminal records it).
-        clsOrdenProduccion.InsertarNuevoConsumoMateriaPrima(Orden.NOrden, 1, 1, 8353, "", "", 2.5, 1, "1", 1, 1, 1)
+        ' Weighings of 0.4 and 2.1 kg consumed on the order (grouped consumption, as the terminal records it); after the
+        ' first, what is left to consume of the 2 kg keeps its decimals (the terminal offers it as the next weighing).
+        clsOrdenProduccion.InsertarNuevoConsumoMateriaPrima(Orden.NOrden, 1, 1, 8353, "", "", 0.4, 1, "1", 1, 1, 1)
+        Assert.Equal(1.6D, CDec(clsOrdenProduccion.ObtenerResumenConsumoMateriaPrima(Orden.NOrden, 1).Rows(0)("CantidadPendienteConsumir")))
+        clsOrdenProduccion.InsertarNuevoConsumoMateriaPrima(Orden.NOrden, 1, 1, 8353, "", "", 2.1, 1, "1", 1, 1, 1)
         Assert.Equal(7.5D, clsMateriasPrimas.StockMateria("8353"))
         Assert.False(clsOrdenProduccion.ComprobarFinalizacionUltimoProceso(Orden.NOrden, 7))
         clsOrdenProduccion.CambioEstadoProceso(Orden.NOrden, 1, 7, clsOrdenProduccion.EstadosProceso.FINALIZADO)
