@@ -271,22 +271,14 @@ Public Class AperturaFormulariosTests
 
     ''' <summary>Answers a MsgBox with Cancel/No/OK and notes its text (AbrirVentana's "no se ha podido acceder" as a failure).</summary>
     Private Sub Responder(ByVal f As Form)
-        Dim Texto As String = TextoDe(f)
+        Dim Texto As String = VigilanteVentanasAttribute.TextoDe(f)
         If Texto.StartsWith(NoAbre) Then
             Anotar(Texto.Replace(vbCrLf, " "))
         Else
             Avisos.Add(Actual & ": MsgBox """ & Texto.Replace(vbCrLf, " ") & """")
         End If
-        Dim Botones = f.Controls.OfType(Of Button)().ToList()
-        Dim Boton = If(Botones.FirstOrDefault(Function(b) b.DialogResult = DialogResult.Cancel), If(Botones.FirstOrDefault(Function(b) b.DialogResult = DialogResult.No), Botones.FirstOrDefault()))
-        If Boton Is Nothing Then f.Close() Else Boton.PerformClick()
+        VigilanteVentanasAttribute.Rechazar(f)
     End Sub
-
-    ''' <summary>A message box's text, or a window's title.</summary>
-    Private Shared Function TextoDe(ByVal f As Form) As String
-        Dim Campo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-        Return If(Campo Is Nothing, f.Text, CStr(Campo.GetValue(f)))
-    End Function
 
     ''' <summary>The watchdog, a second timer that calls nothing that can wait: it answers a MsgBox opened inside
     ''' Cerrar's tick; a modal window up longer than EsperaMaxima is a failure naming it, and is disposed, so the test
@@ -302,7 +294,7 @@ Public Class AperturaFormulariosTests
         If EnCerrar AndAlso f.GetType().Name = "MessageBoxForm" Then
             Responder(f)
         ElseIf Now - EsperandoDesde > EsperaMaxima Then
-            Anotar("se queda esperando en " & f.GetType().Name & " """ & TextoDe(f).Replace(vbCrLf, " ") & """" & If(f.Owner Is Nothing, "", " sobre " & f.Owner.GetType().Name))
+            Anotar("se queda esperando en " & f.GetType().Name & " """ & VigilanteVentanasAttribute.TextoDe(f).Replace(vbCrLf, " ") & """" & If(f.Owner Is Nothing, "", " sobre " & f.Owner.GetType().Name))
             Esperando = Nothing
             ' Only the newest window: one under it may be inside a call (its Close) that would undo its disposal. Cerrar's
             ' next tick disposes a dialog still up, outside any call, instead of closing it again.

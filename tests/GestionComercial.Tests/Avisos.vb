@@ -24,8 +24,7 @@ Public NotInheritable Class Avisos
         For Each Ventana As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             If Ventana.GetType().Name <> "MessageBoxForm" OrElse Atendidos.Contains(Ventana) Then Continue For
             Atendidos.Add(Ventana)
-            Dim Campo = Ventana.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-            Textos.Add(If(Campo Is Nothing, Ventana.Text, CStr(Campo.GetValue(Ventana))))
+            Textos.Add(VigilanteVentanasAttribute.TextoDe(Ventana))
             Dim Botones = Ventana.Controls.OfType(Of Button)()
             ' Mono's message box gives its buttons no DialogResult: they are then found by their text (Yes/Sí, No, OK...).
             Dim Nombres = If(Respuesta = DialogResult.Yes, {"yes", "sí", "si"}, If(Respuesta = DialogResult.No, {"no"}, {Respuesta.ToString().ToLower()}))

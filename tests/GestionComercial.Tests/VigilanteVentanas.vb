@@ -64,17 +64,27 @@ Public NotInheritable Class VigilanteVentanasAttribute
         Loop
     End Sub
 
-    ''' <summary>Notes the window (a MsgBox by its text) and closes it as its Cancel, No or OK button does.</summary>
+    ''' <summary>Notes the window (a MsgBox by its text) and closes it (a MsgBox as its Cancel, No or first button does).</summary>
     Private Shared Sub Cerrar(ByVal Ventana As Form)
         If Ventana.IsDisposed OrElse Not Ventana.Visible Then Exit Sub
-        Dim Campo = Ventana.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-        Dim Texto As String = Ventana.GetType().Name & " """ & If(Campo Is Nothing, Ventana.Text, CStr(Campo.GetValue(Ventana))).Replace(vbCrLf, " ") & """"
+        Dim Texto As String = Ventana.GetType().Name & " """ & TextoDe(Ventana).Replace(vbCrLf, " ") & """"
         SyncLock Esperadas
             Esperadas.Add(Texto)
         End SyncLock
         Console.WriteLine("    " & Prueba & ": cerrada la ventana que esperaba, " & Texto)
-        Dim Botones = Ventana.Controls.OfType(Of Button)().ToList()
+        If Ventana.GetType().Name = "MessageBoxForm" Then Rechazar(Ventana) Else Ventana.Close()
+    End Sub
+
+    ''' <summary>A message box's text, or a window's title.</summary>
+    Friend Shared Function TextoDe(ByVal f As Form) As String
+        Dim Campo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Return If(Campo Is Nothing, f.Text, CStr(Campo.GetValue(f)))
+    End Function
+
+    ''' <summary>Answers a message box as its Cancel, No or first button does (one with no button is closed).</summary>
+    Friend Shared Sub Rechazar(ByVal f As Form)
+        Dim Botones = f.Controls.OfType(Of Button)().ToList()
         Dim Boton = If(Botones.FirstOrDefault(Function(b) b.DialogResult = DialogResult.Cancel), If(Botones.FirstOrDefault(Function(b) b.DialogResult = DialogResult.No), Botones.FirstOrDefault()))
-        If Boton IsNot Nothing AndAlso Ventana.GetType().Name = "MessageBoxForm" Then Boton.PerformClick() Else Ventana.Close()
+        If Boton Is Nothing Then f.Close() Else Boton.PerformClick()
     End Sub
 End Class
