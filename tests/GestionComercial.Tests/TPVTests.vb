@@ -46,12 +46,14 @@ Public Class TPVTests
     End Sub
 
 
-    Private Shared Function Importar() As List(Of String)
+    ''' <summary>Imports the TPV's sales of 1/12/2026 from its window; Preparar, if given, acts in the window first.</summary>
+    Private Shared Function Importar(Optional ByVal Preparar As Action(Of dlgImportarVentasTPV) = Nothing) As List(Of String)
         Dim Ventana As New dlgImportarVentasTPV
         Using Respuestas As New Avisos()
             Try
                 Ventana.Show()
                 Application.DoEvents()
+                If Preparar IsNot Nothing Then Preparar(Ventana)
                 Miembro(Of DateTimePicker)(Ventana, "dtFecha").Value = New Date(2026, 12, 1)
                 Miembro(Of ComboBox)(Ventana, "cmbSerie").SelectedItem = "T"
                 Miembro(Of Button)(Ventana, "btnExportar").PerformClick()
@@ -131,7 +133,6 @@ Public Class TPVTests
         ModuloComun.EjecutaSQL("DELETE FROM ConfiguracionImpVentasTPV")
         ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('009001', 'VENTAS CONTADO', 'VENTAS CONTADO', '1', 1, 1, 1)")
         Dim Antes = {clsDatosArticulo.StockArticulo("1"), clsDatosArticulo.StockArticulo("2")}
-        Dim Ventana As New dlgImportarVentasTPV
         Dim Reloj As New Timer With {.Interval = 100}
         AddHandler Reloj.Tick, Sub()
                                    For Each d As Form In Application.OpenForms
@@ -148,24 +149,17 @@ Public Class TPVTests
                                        End If
                                    Next
                                End Sub
-        Using Respuestas As New Avisos()
-            Try
-                Ventana.Show()
-                Application.DoEvents()
-                Reloj.Start()
-                Miembro(Of Button)(Ventana, "btnConfigImp").PerformClick()
-                Reloj.Stop()
-                Assert.Equal("ALMACEN GENERAL P.1 H.1 A.1- 1-1-1-1", Miembro(Of Label)(Ventana, "lbUbicacion").Text)
-                Miembro(Of DateTimePicker)(Ventana, "dtFecha").Value = New Date(2026, 12, 1)
-                Miembro(Of ComboBox)(Ventana, "cmbSerie").SelectedItem = "T"
-                Miembro(Of Button)(Ventana, "btnExportar").PerformClick()
-                Application.DoEvents()
-            Finally
-                Reloj.Dispose()
-                Ventana.Dispose()
-            End Try
-            Assert.Contains("Los Tickets han sido exportados correctamente", Respuestas.Textos)
-        End Using
+        Try
+            Dim Dichos = Importar(Sub(Ventana)
+                                      Reloj.Start()
+                                      Miembro(Of Button)(Ventana, "btnConfigImp").PerformClick()
+                                      Reloj.Stop()
+                                      Assert.Equal("ALMACEN GENERAL P.1 H.1 A.1- 1-1-1-1", Miembro(Of Label)(Ventana, "lbUbicacion").Text)
+                                  End Sub)
+            Assert.Contains("Los Tickets han sido exportados correctamente", Dichos)
+        Finally
+            Reloj.Dispose()
+        End Try
         ' Two tickets sold 4 of article 1 and 1 of article 2: the stock the program reads for each goes down by that.
         Assert.Equal(Antes(0) - 4D, clsDatosArticulo.StockArticulo("1"))
         Assert.Equal(Antes(1) - 1D, clsDatosArticulo.StockArticulo("2"))
