@@ -643,6 +643,7 @@ Partial Public Class Contabilidad
                                 ApunteContaplus(StreamW, NumApunte, FechaPasados, Subcuenta, "", "FRA. " & NFactura & "Vto.: " & Format(FechaCobro, "dd/MM/yy") & " " & DocCobr, Right(NFactura, 6), 0, 0, Documento, "", TotalPago, 0, 0)
                             End If
                             NumApunte += 1
+                            TotalPago = 0
                         End If
 
                         NuevoVto = False

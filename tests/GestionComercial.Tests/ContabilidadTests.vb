@@ -190,4 +190,52 @@ Public Class ContabilidadTests
             End Try
         End Using
     End Sub
+
+    <Fact>
+    Public Sub DosCobrosDeBancosDistintosDanAsientosCuadrados()
+        ' Two collected receipts (Remesa), one with the bank account 01 and one with <NINGUNO>, as dlgCobrarVencimiento
+        ' stores them (NEntidad '01' and '<N'): each is an entry of its own, whose bank line carries its own amount.
+        ModuloComun.EjecutaSQL("DELETE FROM Subcuentas")
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO Subcuentas (Digitos, SubEmitidas, SubCobros) VALUES (10, '7000000000', '5700000000')"))
+        ModuloComun.EjecutaSQL("DELETE FROM Entidades WHERE Codigo='01'")
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO Entidades (Codigo, Nombre, Subcuenta) VALUES ('01', 'Banco Prueba', '5720000001')"))
+        For Each Cobro In {({"Z260904", "01"}), ({"Z260905", "<N"})}
+            DatosFacturasPruebas.Factura(Cobro(0), "002001", "001", New Date(2026, 11, 14), 92001, "CAM-01", "61051000", 10, 10D)
+            Assert.Equal(1, ModuloComun.EjecutaSQL("UPDATE VencimientosFacturas SET Cobrado='1', FechaCobro='15/12/2026', CantidadCobrada=Total, Clase='2', NEntidad='" &
+                                                   Cobro(1) & "' WHERE NFactura='" & Cobro(0) & "'"))
+        Next
+        Dim f = FormulariosPrueba.Abrir(New frmContabilidad)
+        Dim Reloj As New Timer With {.Interval = 200}
+        AddHandler Reloj.Tick, Sub()
+                                   For Each d As Form In Application.OpenForms
+                                       If TypeOf d Is dlgSubCuentas AndAlso d.Visible Then CType(d, dlgSubCuentas).btnAceptar.PerformClick() : Exit For
+                                   Next
+                               End Sub
+        Dim Ruta = Path.Combine(Path.GetTempPath(), "contab_" & Guid.NewGuid().ToString("N") & ".txt")
+        Using Aviso As New Avisos(DialogResult.Yes)
+            Try
+                f.Tabcontrol1.SelectedTab = f.TabPage1
+                For Each Item As ListViewItem In f.Tabla2.Items
+                    Item.Checked = Item.Text.StartsWith("Z26090")
+                Next
+                f.lblRuta.Text = Ruta
+                f.lblRuta2.Text = Path.ChangeExtension(Ruta, ".sub")
+                Reloj.Start()
+                f.btnAceptar.PerformClick()
+                Assert.Contains(Aviso.Textos, Function(t) t.Contains("El archivo ha sido generado con éxito"))
+            Finally
+                Reloj.Dispose()
+                f.Close()
+                ModuloComun.EjecutaSQL("DELETE FROM Subcuentas")
+            End Try
+        End Using
+        Dim Lineas = File.ReadAllLines(Ruta)
+        Dim Importe = Function(l As String, Desde As Integer) Decimal.Parse(l.Substring(Desde, 16).Trim(), Globalization.CultureInfo.InvariantCulture)
+        Assert.Equal(4, Lineas.Length)
+        For Each Asiento In Lineas.GroupBy(Function(l) l.Substring(0, 6))
+            Assert.Equal(121D, Asiento.Sum(Function(l) Importe(l, 238)))
+            Assert.Equal(121D, Asiento.Sum(Function(l) Importe(l, 254)))
+        Next
+        Assert.Contains(Lineas, Function(l) l.Substring(14, 12).Trim() = "5720000001" AndAlso Importe(l, 238) = 121D)
+    End Sub
 End Class
