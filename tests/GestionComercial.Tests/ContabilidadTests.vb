@@ -159,14 +159,10 @@ Public Class ContabilidadTests
         Assert.False(ProveedorContabilizada("E260902"))
     End Sub
 
-    <Fact>
-    Public Sub GenerarFicheroConUnTipoDeIvaSinCuentaDiceElError()
-        ' The accounting settings (Utilidades > Configuración Contabilidad) and a VAT type left without its account.
-        ModuloComun.EjecutaSQL("DELETE FROM Subcuentas")
-        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO Subcuentas (Digitos, SubEmitidas) VALUES (10, '7000000000')"))
-        Assert.Equal(1, ModuloComun.EjecutaSQL("UPDATE TiposIva SET Subcuenta=NULL WHERE NIVA=1"))
+    ' Generar Fichero in frmContabilidad, on the rows and paths Marcar sets; dlgSubCuentas shows the accounting
+    ' settings and the user accepts them. Gives the messages shown.
+    Private Shared Function GenerarFichero(ByVal Marcar As Action(Of frmContabilidad)) As List(Of String)
         Dim f = FormulariosPrueba.Abrir(New frmContabilidad)
-        ' dlgSubCuentas shows the settings; the user accepts them.
         Dim Reloj As New Timer With {.Interval = 200}
         AddHandler Reloj.Tick, Sub()
                                    For Each d As Form In Application.OpenForms
@@ -175,20 +171,32 @@ Public Class ContabilidadTests
                                End Sub
         Using Aviso As New Avisos(DialogResult.Yes)
             Try
-                For Each Item As ListViewItem In f.Tabla.Items
-                    Item.Checked = (Item.Text = "Z260901")
-                Next
-                f.lblRuta.Text = Path.Combine(Path.GetTempPath(), "contab_" & Guid.NewGuid().ToString("N") & ".txt")
+                Marcar(f)
                 Reloj.Start()
                 f.btnAceptar.PerformClick()
-                Assert.Contains(Aviso.Textos, Function(t) t.Contains("Debe introducir el código contable para el valor de tipo de IVA"))
-                Assert.False(Contabilizada("Z260901"))
+                Return Aviso.Textos
             Finally
                 Reloj.Dispose()
                 f.Close()
                 ModuloComun.EjecutaSQL("DELETE FROM Subcuentas")
             End Try
         End Using
+    End Function
+
+    <Fact>
+    Public Sub GenerarFicheroConUnTipoDeIvaSinCuentaDiceElError()
+        ' The accounting settings (Utilidades > Configuración Contabilidad) and a VAT type left without its account.
+        ModuloComun.EjecutaSQL("DELETE FROM Subcuentas")
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO Subcuentas (Digitos, SubEmitidas) VALUES (10, '7000000000')"))
+        Assert.Equal(1, ModuloComun.EjecutaSQL("UPDATE TiposIva SET Subcuenta=NULL WHERE NIVA=1"))
+        Dim Textos = GenerarFichero(Sub(f)
+                                        For Each Item As ListViewItem In f.Tabla.Items
+                                            Item.Checked = (Item.Text = "Z260901")
+                                        Next
+                                        f.lblRuta.Text = Path.Combine(Path.GetTempPath(), "contab_" & Guid.NewGuid().ToString("N") & ".txt")
+                                    End Sub)
+        Assert.Contains(Textos, Function(t) t.Contains("Debe introducir el código contable para el valor de tipo de IVA"))
+        Assert.False(Contabilizada("Z260901"))
     End Sub
 
     <Fact>
@@ -204,31 +212,16 @@ Public Class ContabilidadTests
             Assert.Equal(1, ModuloComun.EjecutaSQL("UPDATE VencimientosFacturas SET Cobrado='1', FechaCobro='15/12/2026', CantidadCobrada=Total, Clase='2', NEntidad='" &
                                                    Cobro(1) & "' WHERE NFactura='" & Cobro(0) & "'"))
         Next
-        Dim f = FormulariosPrueba.Abrir(New frmContabilidad)
-        Dim Reloj As New Timer With {.Interval = 200}
-        AddHandler Reloj.Tick, Sub()
-                                   For Each d As Form In Application.OpenForms
-                                       If TypeOf d Is dlgSubCuentas AndAlso d.Visible Then CType(d, dlgSubCuentas).btnAceptar.PerformClick() : Exit For
-                                   Next
-                               End Sub
         Dim Ruta = Path.Combine(Path.GetTempPath(), "contab_" & Guid.NewGuid().ToString("N") & ".txt")
-        Using Aviso As New Avisos(DialogResult.Yes)
-            Try
-                f.Tabcontrol1.SelectedTab = f.TabPage1
-                For Each Item As ListViewItem In f.Tabla2.Items
-                    Item.Checked = Item.Text.StartsWith("Z26090")
-                Next
-                f.lblRuta.Text = Ruta
-                f.lblRuta2.Text = Path.ChangeExtension(Ruta, ".sub")
-                Reloj.Start()
-                f.btnAceptar.PerformClick()
-                Assert.Contains(Aviso.Textos, Function(t) t.Contains("El archivo ha sido generado con éxito"))
-            Finally
-                Reloj.Dispose()
-                f.Close()
-                ModuloComun.EjecutaSQL("DELETE FROM Subcuentas")
-            End Try
-        End Using
+        Dim Textos = GenerarFichero(Sub(f)
+                                        f.Tabcontrol1.SelectedTab = f.TabPage1
+                                        For Each Item As ListViewItem In f.Tabla2.Items
+                                            Item.Checked = Item.Text.StartsWith("Z26090")
+                                        Next
+                                        f.lblRuta.Text = Ruta
+                                        f.lblRuta2.Text = Path.ChangeExtension(Ruta, ".sub")
+                                    End Sub)
+        Assert.Contains(Textos, Function(t) t.Contains("El archivo ha sido generado con éxito"))
         Dim Lineas = File.ReadAllLines(Ruta)
         Dim Importe = Function(l As String, Desde As Integer) Decimal.Parse(l.Substring(Desde, 16).Trim(), Globalization.CultureInfo.InvariantCulture)
         Assert.Equal(4, Lineas.Length)
