@@ -878,7 +878,7 @@ static class Translator
     }
 
     /// <summary>A string literal set against a number or bit (col = 'True', ISNULL(bit,'0') = '0',
-    /// DATEDIFF(..) > '5', INSERT .. VALUES ('False')) becomes the number, as SQL Server converts it.</summary>
+    /// DATEDIFF(..) > '5', INSERT .. VALUES ('False'), CASE ISNULL(bit,'0') WHEN '1') becomes the number, as SQL Server converts it.</summary>
     static void Coerce(List<Tok> t, ISchema db)
     {
         void Lit(Tok lit, List<Tok> other)
@@ -925,6 +925,18 @@ static class Translator
                 int e = Match(t, i + 1);
                 var args = SplitTop(t, i + 2, e);
                 if (args.Count == 2 && args[1].Count == 1 && args[1][0].K == TK.Str) Lit(args[1][0], args[0]);
+            }
+            else if (x.Is("CASE") && !t[i + 1].Is("WHEN"))
+            {
+                // CASE a WHEN '1' THEN ..: each WHEN value of this CASE against a (THEN and ELSE values are results)
+                int w = TopLevel(t, i + 1, y => y.Is("WHEN"));
+                if (w < 0) continue;
+                var operand = t.GetRange(i + 1, w - i - 1);
+                for (int k = w, depth = 0, cases = 0; k + 2 < t.Count && !(depth == 0 && cases == 0 && t[k].Is("END")); k++)
+                {
+                    if (t[k].IsSym("(")) depth++; else if (t[k].IsSym(")")) depth--; else if (t[k].Is("CASE")) cases++; else if (t[k].Is("END")) cases--;
+                    else if (depth == 0 && cases == 0 && t[k].Is("WHEN") && t[k + 2].Is("THEN")) Lit(t[k + 1], operand);
+                }
             }
         }
         // INSERT INTO t (a, b) VALUES (..): each value against its column

@@ -86,6 +86,21 @@ Public Class ContabilidadTests
         Assert.False(Contabilizada("Z260903"))
     End Sub
 
+    ''' <summary>The invoices window lists a posted invoice as posted (CASE ISNULL(Contabilizada,'0') WHEN '1') and its
+    ''' commissions as not settled (CASE ISNULL(ComisionesLiquidadas,'False') WHEN 'False').</summary>
+    <Fact>
+    Public Sub UnaFacturaContabilizadaSeListaComoContabilizada()
+        Assert.Equal("", New Contabilidad().Contabilizar(Lista("Z260901"), Path.Combine(Path.GetTempPath(), "contab_" & Guid.NewGuid().ToString("N") & ".txt"),
+                                                         "7000000000", "", New DataSet, Retenciones(), Digitos))
+        Using Principal = FormulariosPrueba.Abrir(New Form With {.IsMdiContainer = True}), f = FormulariosPrueba.Abrir(New frmFacturas With {.MdiParent = Principal})
+            FormulariosPrueba.Llamar(f, "RedibujaTabla")
+            Dim Fila = Function(NFactura As String) f.dgFacturas.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(f.cNFactura.Index).Value) = NFactura)
+            Assert.Equal("Sí", CStr(Fila("Z260901").Cells(f.cContabilidad.Index).Value))
+            Assert.Equal("No", CStr(Fila("Z260903").Cells(f.cContabilidad.Index).Value))
+            Assert.Equal("NO", CStr(Fila("Z260901").Cells(f.cComisionesLiquidadas.Index).Value))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub UnClienteSinCodigoContableDetieneLaExportacionSinMarcarNada()
         Dim Ruta = Path.Combine(Path.GetTempPath(), "contab_" & Guid.NewGuid().ToString("N") & ".txt")

@@ -105,6 +105,20 @@ Public Class PedidosTests
         Assert.Equal(0, clsPedidoSalida.CargarTablaCantidadesPendientesArticulo("8903", "NINGUNA", "NINGUNO").Rows.Count)
     End Sub
 
+    ''' <summary>The orders window's served amount of a delivered order counts its line discount (CASE Descuento WHEN '1').</summary>
+    <Fact>
+    Public Sub LoServidoDeUnPedidoAlbaranadoLlevaSuDescuento()
+        NuevoArticulo(8905)
+        NuevoArticulo(8906)
+        AlbaranesTests.Existencias(8905, 20)
+        AlbaranesTests.Existencias(8906, 20)
+        Dim Pedido = PedidoDesdePresupuesto("C900", 8905, 8906)
+        AlbaranesTests.AlbaranDesdePedido(Pedido.NPedido)
+        Dim Fila = clsPedidoSalida.CargarTablaPedidos(" AND Pedidos.NPedido='" & Pedido.NPedido & "'").Rows(0)
+        ' 10 x 12.50 at 10% + 4 x 25.
+        Assert.Equal(212.5D, CDec(Fila("ImporteServido")))
+    End Sub
+
     ''' <summary>A new order with its customer, cancelled, then closed: the window closes (Cancelar empties the conversion
     ''' factor, and a close under Mono validates every field).</summary>
     <Fact>
