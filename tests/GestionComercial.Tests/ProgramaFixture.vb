@@ -12,6 +12,8 @@ Public Class ProgramaFixture
     ''' <summary>The program's switches (licence demo, modules of the version, ...) and main window as they were before
     ''' this start, given back when the collection ends so later tests see the program as they found it.</summary>
     Private ReadOnly Antes As New Dictionary(Of Reflection.FieldInfo, Object)
+    ''' <summary>The registry keys the windows opened in the collection write, given back at its end.</summary>
+    Private ReadOnly Registro As New RegistroComoEstaba
 
     Public Sub New()
         For Each Modulo As Type In {GetType(ModuloComun), GetType(Module1)}
@@ -65,6 +67,7 @@ Public Class ProgramaFixture
         For Each Campo In Antes
             Campo.Key.SetValue(Nothing, Campo.Value)
         Next
+        Registro.Dispose()
     End Sub
 End Class
 

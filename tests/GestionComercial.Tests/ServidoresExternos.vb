@@ -81,10 +81,12 @@ Public Class ColeccionCorreo
     Implements ICollectionFixture(Of ServidoresCorreo)
 End Class
 
-''' <summary>The web shop's MySQL on 127.0.0.1 for the web link (stubs/MySQLTienda: mariadb, database "tienda").</summary>
+''' <summary>The web shop's MySQL on 127.0.0.1 for the web link (stubs/MySQLTienda: mariadb, database "tienda"); the
+''' program's connection to it, which the tests write in the registry, is given back as it was at the end.</summary>
 Public Class ServidorMySQL
     Implements IDisposable
     Public ReadOnly Carpeta As String = CarpetaTemporal("mysql")
+    Private ReadOnly Registro As New RegistroComoEstaba
 
     Public Sub New()
         EjecutarGuion("stubs/MySQLTienda/servidor-mysql.sh", "start", Carpeta, CStr(PuertoMySQL))
@@ -92,5 +94,6 @@ Public Class ServidorMySQL
 
     Public Sub Dispose() Implements IDisposable.Dispose
         EjecutarGuion("stubs/MySQLTienda/servidor-mysql.sh", "stop", Carpeta)
+        Registro.Dispose()
     End Sub
 End Class
