@@ -87,7 +87,7 @@ Public Class frmInventarioPDA
         ' already be in its list.
         cbAlmacen.SelectedValue = NAlmacen
         cbPasillo.SelectedValue = NPasillo
-        cbHilera.SelectedValue = Hilera
+        cbHilera.SelectedValue = CInt(Hilera)
     End Sub
 
     Private Sub frmInventario_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -1,3 +1,4 @@
+Imports System.Windows.Forms
 Imports GestionComercial
 
 ''' <summary>
@@ -109,5 +110,60 @@ Public Class StockTests
         Inventario.FinalizarInventario()
         Assert.False(clsInventario.ComprobarInventarioActivo())
         Assert.Equal(4D, CDec(Valor("SELECT Cantidad FROM DetalleInventario WHERE NInventario='" & Inventario.NInventario & "' AND NArticulo='8105'")))
+    End Sub
+
+    <Fact>
+    Public Sub ElInventarioDeLaPDACuentaDosUbicacionesSeguidas()
+        ' Warehouse 98 has two levels in aisle 1, row 1, each holding some of the article when the PDA opens the
+        ' inventory; the PDA counts one level, then the other, from its list (frmInventarioPDA > Seleccionar).
+        NuevoArticulo(8106)
+        ModuloComun.EjecutaSQL("INSERT INTO Almacenes (NAlmacen,Nombre) VALUES ('98','ALMACEN PDA')")
+        For Altura = 1 To 2
+            ModuloComun.EjecutaSQL("INSERT INTO Alturas (NAlmacen,NPasillo,Hilera,Altura,Activo,EAN) VALUES ('98','1',1," & Altura & ",1,'98-1-1-" & Altura & "')")
+            clsDatosArticulo.OperacionStock("8106", "NINGUNA", "NINGUNO", "98", "1", "1", Altura, 9, clsDatosArticulo.OperacionesStock.Sumar,
+                                            clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Now, 1)
+        Next
+        Dim Cuenta As String = ""
+        Dim Atendidas As New HashSet(Of Form)
+        ' Each location's dialog modifies its article's line with the count, confirmed, and closes (Salir).
+        Dim Reloj As New Timer With {.Interval = 100}
+        AddHandler Reloj.Tick, Sub()
+                                   For Each d As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                       If Not d.Visible OrElse Not Atendidas.Add(d) Then Continue For
+                                       If TypeOf d Is dlgArticuloInventario Then
+                                           Escribir(d, "txtStock", Cuenta)
+                                           Miembro(Of CheckBox)(d, "chConfirmacion").Checked = True
+                                           Miembro(Of Button)(d, "btnAceptar").PerformClick()
+                                       ElseIf TypeOf d Is dlgInventarioUbicacion Then
+                                           Dim Lineas = Miembro(Of ListView)(d, "Tabla")
+                                           d.BeginInvoke(Sub()
+                                                             If Lineas.Items.Count > 0 Then Lineas.Items(0).Selected = True : Miembro(Of Button)(d, "btnModificar").PerformClick()
+                                                             Miembro(Of Button)(d, "btnSalir").PerformClick()
+                                                         End Sub)
+                                       End If
+                                   Next
+                               End Sub
+        Dim Ventana As frmInventarioPDA = Nothing
+        Try
+            Using New Avisos(DialogResult.Yes)
+                Ventana = Abrir(New frmInventarioPDA)
+            End Using
+            Elegir(Ventana, "cbAlmacen", "ALMACEN PDA")
+            Reloj.Start()
+            ' Level 1 is counted as 11 units, level 2 as 12 (9 of each in stock before).
+            For Each Ubicacion In {"1", "2"}
+                Cuenta = "1" & Ubicacion
+                Dim Lista = Miembro(Of ListView)(Ventana, "Tabla")
+                Lista.Items.Cast(Of ListViewItem)().Single(Function(i) i.SubItems(3).Text = Ubicacion).Selected = True
+                Miembro(Of Button)(Ventana, "btnSeleccionar").PerformClick()
+            Next
+            Assert.Equal(11D, clsDatosArticulo.StockArticulo("8106", "NINGUNA", "NINGUNO", "98", "1", "1", "1"))
+            Assert.Equal(12D, clsDatosArticulo.StockArticulo("8106", "NINGUNA", "NINGUNO", "98", "1", "1", "2"))
+        Finally
+            Reloj.Dispose()
+            If Ventana IsNot Nothing Then Miembro(Of clsInventario)(Ventana, "Inventario").FinalizarInventario() : Ventana.Dispose()
+            ModuloComun.EjecutaSQL("DELETE FROM Almacenes WHERE NAlmacen='98'")
+            ModuloComun.EjecutaSQL("DELETE FROM Alturas WHERE NAlmacen='98'")
+        End Try
     End Sub
 End Class
