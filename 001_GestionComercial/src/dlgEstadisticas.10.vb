@@ -86,13 +86,13 @@ Partial Public Class dlgEstadisticas
         TablaArt6.ListViewItemSorter = Nothing
         TablaArt6.Items.Clear()
         If chTallasColores6.Checked Then
-            ' ImporteCoste is the average cost of the matching stock rows times the quantity sold.
+            ' ImporteCoste is the average cost of the matching cost rows times the quantity sold.
             ' For example, 5 units sold for 100 at an average cost of 12 gives a cost of 60 and a
-            ' profit of 40. Order lines with no stock row count as cost 0 and still take part in
-            ' the average.
-            ConsultaSQL(" SELECT     Articulos.Nombre, Articulos.Referencia2, Articulos.Referencia,ArticulosPedidos.Talla,ArticulosPedidos.Color, Articulos.NArticulo, ISNULL(SUM(ArticulosPedidos.Importe), 0) AS Imp, ISNULL(SUM(ArticulosPedidos.Cantidad), 0)  AS Cant ,AVG(IsNull(StockArticulos.PrecioCoste,0))*ISNULL(SUM(ArticulosPedidos.Cantidad), 0) AS ImporteCoste " & _
+            ' profit of 40. Order lines with no PreciosCosteArticulos row count as cost 0 and still
+            ' take part in the average.
+            ConsultaSQL(" SELECT     Articulos.Nombre, Articulos.Referencia2, Articulos.Referencia,ArticulosPedidos.Talla,ArticulosPedidos.Color, Articulos.NArticulo, ISNULL(SUM(ArticulosPedidos.Importe), 0) AS Imp, ISNULL(SUM(ArticulosPedidos.Cantidad), 0)  AS Cant ,AVG(IsNull(PreciosCosteArticulos.PrecioCoste,0))*ISNULL(SUM(ArticulosPedidos.Cantidad), 0) AS ImporteCoste " & _
 " FROM ArticulosPedidos INNER JOIN  Pedidos ON ArticulosPedidos.NPedido = Pedidos.NPedido INNER JOIN  Articulos ON ArticulosPedidos.NArticulo = Articulos.NArticulo LEFT OUTER JOIN Clientes On Pedidos.NCliente=Clientes.NCliente " & _
-" LEFT OUTER JOIN  StockArticulos ON StockArticulos.NArticulo=ArticulosPedidos.NArticulo And StockArticulos.Talla=ArticulosPedidos.Talla and StockArticulos.Color=ArticulosPedidos.Color " & _
+" LEFT OUTER JOIN  PreciosCosteArticulos ON PreciosCosteArticulos.NArticulo=ArticulosPedidos.NArticulo And PreciosCosteArticulos.Talla=ArticulosPedidos.Talla and PreciosCosteArticulos.Color=ArticulosPedidos.Color " & _
 " WHERE  1=1 " & TextoBuscaArt & "" & BuscaArt2 & BuscaCA & BuscaEstados & BuscaEnt & BuscaClt3 & _
 " GROUP BY Articulos.NArticulo, Articulos.Nombre, Articulos.Referencia2, Articulos.Referencia,ArticulosPedidos.Talla,ArticulosPedidos.Color Order By NArticulo", Datos3)
             If Datos3.Tables(0).Rows.Count > 0 Then
@@ -121,9 +121,9 @@ Partial Public Class dlgEstadisticas
         Else
             ' Without size and colour in the GROUP BY, all variants of an article are summed into
             ' one row.
-            ConsultaSQL(" SELECT     Articulos.Nombre, Articulos.Referencia2, Articulos.Referencia, Articulos.NArticulo, ISNULL(SUM(ArticulosPedidos.Importe), 0) AS Imp, ISNULL(SUM(ArticulosPedidos.Cantidad), 0)  AS Cant ,AVG(IsNull(StockArticulos.PrecioCoste,0))*ISNULL(SUM(ArticulosPedidos.Cantidad), 0) AS ImporteCoste " & _
+            ConsultaSQL(" SELECT     Articulos.Nombre, Articulos.Referencia2, Articulos.Referencia, Articulos.NArticulo, ISNULL(SUM(ArticulosPedidos.Importe), 0) AS Imp, ISNULL(SUM(ArticulosPedidos.Cantidad), 0)  AS Cant ,AVG(IsNull(PreciosCosteArticulos.PrecioCoste,0))*ISNULL(SUM(ArticulosPedidos.Cantidad), 0) AS ImporteCoste " & _
 " FROM ArticulosPedidos INNER JOIN  Pedidos ON ArticulosPedidos.NPedido = Pedidos.NPedido INNER JOIN  Articulos ON ArticulosPedidos.NArticulo = Articulos.NArticulo LEFT OUTER JOIN Clientes On Pedidos.NCliente=Clientes.NCliente " & _
-" LEFT OUTER JOIN  StockArticulos ON StockArticulos.NArticulo=ArticulosPedidos.NArticulo And StockArticulos.Talla=ArticulosPedidos.Talla and StockArticulos.Color=ArticulosPedidos.Color " & _
+" LEFT OUTER JOIN  PreciosCosteArticulos ON PreciosCosteArticulos.NArticulo=ArticulosPedidos.NArticulo And PreciosCosteArticulos.Talla=ArticulosPedidos.Talla and PreciosCosteArticulos.Color=ArticulosPedidos.Color " & _
 " WHERE   1=1 " & TextoBuscaArt & "" & BuscaEnt & BuscaArt2 & BuscaCA & BuscaEstados & BuscaClt3 & _
 " GROUP BY Articulos.NArticulo, Articulos.Nombre, Articulos.Referencia2, Articulos.Referencia Order By NArticulo", Datos3)
 

@@ -130,17 +130,17 @@ Partial Public Class dlgEstadisticas
         ' Without the breakdown, rows are grouped per item. With it, each size and colour of an
         ' item gets its own row.
         If chTallasColores6.Checked = False Then
-            ' ImporteCoste is the average cost price of the matching stock rows times the quantity
+            ' ImporteCoste is the average cost price of the matching cost rows times the quantity
             ' ordered. For example, costs 4 and 6 average 5, and 10 units give 50. Items with no
-            ' stock row count at zero cost.
-            ConsultaSQL(" SELECT     Articulos.Nombre, Articulos.Referencia,Articulos.Referencia2, Articulos.NArticulo, ISNULL(SUM(ArticulosPedidos.Importe), 0) AS Imp, ISNULL(SUM(ArticulosPedidos.Cantidad), 0)  AS Cant ,AVG(IsNull(StockArticulos.PrecioCoste,0))*ISNULL(SUM(ArticulosPedidos.Cantidad), 0) AS ImporteCoste " _
+            ' PreciosCosteArticulos row count at zero cost.
+            ConsultaSQL(" SELECT     Articulos.Nombre, Articulos.Referencia,Articulos.Referencia2, Articulos.NArticulo, ISNULL(SUM(ArticulosPedidos.Importe), 0) AS Imp, ISNULL(SUM(ArticulosPedidos.Cantidad), 0)  AS Cant ,AVG(IsNull(PreciosCosteArticulos.PrecioCoste,0))*ISNULL(SUM(ArticulosPedidos.Cantidad), 0) AS ImporteCoste " _
                     & " FROM ArticulosPedidos INNER JOIN " _
                     & " Pedidos ON ArticulosPedidos.NPedido = Pedidos.NPedido INNER JOIN " _
                     & " Articulos ON ArticulosPedidos.NArticulo = Articulos.NArticulo " _
                     & " LEFT OUTER JOIN " _
                       & "Clientes On Pedidos.NCliente=Clientes.NCliente " _
                       & " LEFT OUTER JOIN " _
-                      & " StockArticulos ON StockArticulos.NArticulo=ArticulosPedidos.NArticulo And StockArticulos.Talla=ArticulosPedidos.Talla and StockArticulos.Color=ArticulosPedidos.Color " _
+                      & " PreciosCosteArticulos ON PreciosCosteArticulos.NArticulo=ArticulosPedidos.NArticulo And PreciosCosteArticulos.Talla=ArticulosPedidos.Talla and PreciosCosteArticulos.Color=ArticulosPedidos.Color " _
                     & " WHERE   1=1 " & condEstado & "" & condDatos & condArticulo & condColor & condTalla & condCliente & " GROUP BY Articulos.NArticulo, Articulos.Nombre, Articulos.Referencia,Articulos.Referencia2 Order By NArticulo", registros)
             ' When no order line matches, nothing is shown and no message is given.
             If registros.Tables(0).Rows.Count > 0 Then
@@ -169,14 +169,14 @@ Partial Public Class dlgEstadisticas
             End If
         Else
 
-            ConsultaSQL(" SELECT Articulos.Nombre, Articulos.Referencia,Articulos.Referencia2,ArticulosPedidos.Talla,ArticulosPedidos.Color, Articulos.NArticulo, ISNULL(SUM(ArticulosPedidos.Importe), 0) AS Imp, ISNULL(SUM(ArticulosPedidos.Cantidad), 0)  AS Cant ,AVG(IsNull(StockArticulos.PrecioCoste,0))*ISNULL(SUM(ArticulosPedidos.Cantidad), 0) AS ImporteCoste " _
+            ConsultaSQL(" SELECT Articulos.Nombre, Articulos.Referencia,Articulos.Referencia2,ArticulosPedidos.Talla,ArticulosPedidos.Color, Articulos.NArticulo, ISNULL(SUM(ArticulosPedidos.Importe), 0) AS Imp, ISNULL(SUM(ArticulosPedidos.Cantidad), 0)  AS Cant ,AVG(IsNull(PreciosCosteArticulos.PrecioCoste,0))*ISNULL(SUM(ArticulosPedidos.Cantidad), 0) AS ImporteCoste " _
                      & " FROM ArticulosPedidos INNER JOIN " _
                      & " Pedidos ON ArticulosPedidos.NPedido = Pedidos.NPedido INNER JOIN " _
                      & " Articulos ON ArticulosPedidos.NArticulo = Articulos.NArticulo " _
                     & " LEFT OUTER JOIN " _
                       & "Clientes On Pedidos.NCliente=Clientes.NCliente " _
                     & " LEFT OUTER JOIN " _
-                    & " StockArticulos ON StockArticulos.NArticulo=ArticulosPedidos.NArticulo And StockArticulos.Talla=ArticulosPedidos.Talla and StockArticulos.Color=ArticulosPedidos.Color " _
+                    & " PreciosCosteArticulos ON PreciosCosteArticulos.NArticulo=ArticulosPedidos.NArticulo And PreciosCosteArticulos.Talla=ArticulosPedidos.Talla and PreciosCosteArticulos.Color=ArticulosPedidos.Color " _
                     & " WHERE   1=1 " & condEstado & "" & condDatos & condArticulo & condColor & condTalla & condCliente & " GROUP BY Articulos.NArticulo, Articulos.Nombre, Articulos.Referencia,Articulos.Referencia2,ArticulosPedidos.Talla,ArticulosPedidos.Color Order By NArticulo", registros)
             If registros.Tables(0).Rows.Count > 0 Then
                 Dim miDataSet As New DataSetImp

@@ -74,12 +74,12 @@ Partial Public Class dlgEstadisticas
         ' prints a different report.
         If Not chTallasColores.Checked Then
 
-            ' The cost is the average PrecioCoste of the joined stock rows times the total
+            ' The cost is the average PrecioCoste of the joined cost rows times the total
             ' quantity. Example: quantities 2, 3 and 5 at an average cost of 4 give 10 × 4 = 40;
             ' with Imp = 100 the profit is 60. Lines with no matching size and colour in
-            ' StockArticulos cost 0, so their whole amount counts as profit.
+            ' PreciosCosteArticulos cost 0, so their whole amount counts as profit.
             ConsultaSQL(" SELECT     Articulos.Nombre, Articulos.Referencia,Articulos.Referencia2, Articulos.NArticulo, ISNULL(SUM(DetalleFactura.Importe), 0) AS Imp, ISNULL(SUM(DetalleFactura.Cantidad), 0)  AS Cant " & _
-                         ",AVG(IsNull(StockArticulos.PrecioCoste,0))*ISNULL(SUM(DetalleFactura.Cantidad), 0) AS ImporteCoste " & _
+                         ",AVG(IsNull(PreciosCosteArticulos.PrecioCoste,0))*ISNULL(SUM(DetalleFactura.Cantidad), 0) AS ImporteCoste " & _
                          " FROM DetalleFactura INNER JOIN " & _
                  " Facturas ON DetalleFactura.NFactura = Facturas.NFactura INNER JOIN " & _
                  " Articulos ON DetalleFactura.NArticulo = Articulos.NArticulo LEFT OUTER JOIN " & _
@@ -87,7 +87,7 @@ Partial Public Class dlgEstadisticas
                  " LEFT OUTER JOIN " & _
                  " Familias ON Articulos.NFamilia = Familias.NFamilia " & _
                  " LEFT OUTER JOIN " & _
-                         " StockArticulos ON StockArticulos.NArticulo=DetalleFactura.NArticulo And StockArticulos.Talla=DetalleFactura.Talla and StockArticulos.Color=DetalleFactura.Color " & _
+                         " PreciosCosteArticulos ON PreciosCosteArticulos.NArticulo=DetalleFactura.NArticulo And PreciosCosteArticulos.Talla=DetalleFactura.Talla and PreciosCosteArticulos.Color=DetalleFactura.Color " & _
                             " WHERE   1=1 " & condSerie & " AND (isNull(SeriesFacturas.proforma,'False') = 'False') " & condFecha & condRef & condColor & condTalla & condFamilia & _
                             " GROUP BY Articulos.NArticulo,Articulos.Referencia2, Articulos.Nombre, Articulos.Referencia Order By NArticulo", dsArticulos)
             ' With no matching rows, no report is shown and no message appears.
@@ -118,7 +118,7 @@ Partial Public Class dlgEstadisticas
         Else
 
             ConsultaSQL(" SELECT Articulos.Nombre,Articulos.Referencia2, Articulos.Referencia,DetalleFactura.Talla,DetalleFactura.Color, Articulos.NArticulo, ISNULL(SUM(DetalleFactura.Importe), 0) AS Imp, ISNULL(SUM(DetalleFactura.Cantidad), 0)  AS Cant " & _
-                         ",AVG(IsNull(StockArticulos.PrecioCoste,0))*ISNULL(SUM(DetalleFactura.Cantidad), 0) AS ImporteCoste " & _
+                         ",AVG(IsNull(PreciosCosteArticulos.PrecioCoste,0))*ISNULL(SUM(DetalleFactura.Cantidad), 0) AS ImporteCoste " & _
                          " FROM DetalleFactura INNER JOIN " & _
                  " Facturas ON DetalleFactura.NFactura = Facturas.NFactura INNER JOIN " & _
                  " Articulos ON DetalleFactura.NArticulo = Articulos.NArticulo LEFT OUTER JOIN " & _
@@ -126,7 +126,7 @@ Partial Public Class dlgEstadisticas
                  " LEFT OUTER JOIN " & _
                  " Familias ON Articulos.NFamilia = Familias.NFamilia " & _
                  " LEFT OUTER JOIN " & _
-                         " StockArticulos ON StockArticulos.NArticulo=DetalleFactura.NArticulo And StockArticulos.Talla=DetalleFactura.Talla and StockArticulos.Color=DetalleFactura.Color " & _
+                         " PreciosCosteArticulos ON PreciosCosteArticulos.NArticulo=DetalleFactura.NArticulo And PreciosCosteArticulos.Talla=DetalleFactura.Talla and PreciosCosteArticulos.Color=DetalleFactura.Color " & _
                             " WHERE   1=1 " & condSerie & "   AND (isNull(SeriesFacturas.proforma,'False') = 'False') " & condFecha & condRef & condColor & condTalla & condFamilia & _
                             " GROUP BY Articulos.NArticulo,Articulos.Referencia2, Articulos.Nombre, Articulos.Referencia,DetalleFactura.Talla,DetalleFactura.Color Order By NArticulo", dsArticulos)
             If dsArticulos.Tables(0).Rows.Count > 0 Then

@@ -80,16 +80,16 @@ Partial Public Class dlgEstadisticas
         If chTallasColores2.Checked Then
 
             ' Proforma series are excluded. An invoice whose series has no SeriesFacturas row is
-            ' kept, because the NULL flag is read as 'false'. StockArticulos is LEFT joined, so a
-            ' line with no stock row counts at cost 0 and its whole amount shows as profit.
+            ' kept, because the NULL flag is read as 'false'. PreciosCosteArticulos is LEFT joined, so
+            ' a line with no cost row counts at cost 0 and its whole amount shows as profit.
             ModuloComun.ConsultaSQL(" SELECT     Articulos.Nombre, Articulos.Referencia, Articulos.Referencia2,DetalleFactura.Talla,DetalleFactura.Color, Articulos.NArticulo, ISNULL(SUM(DetalleFactura.Importe), 0) AS Imp, ISNULL(SUM(DetalleFactura.Cantidad), 0) " & _
-                                " AS Cant ,AVG(IsNull(StockArticulos.PrecioCoste,0))*ISNULL(SUM(DetalleFactura.Cantidad), 0) AS ImporteCoste " & _
+                                " AS Cant ,AVG(IsNull(PreciosCosteArticulos.PrecioCoste,0))*ISNULL(SUM(DetalleFactura.Cantidad), 0) AS ImporteCoste " & _
                                 " FROM DetalleFactura INNER JOIN " & _
                               " Facturas ON DetalleFactura.NFactura = Facturas.NFactura INNER JOIN " & _
                               " Articulos ON DetalleFactura.NArticulo = Articulos.NArticulo LEFT OUTER JOIN " & _
                                " SeriesFacturas ON LEFT(Facturas.NFactura, 1) = SeriesFacturas.Serie " & _
                                " LEFT OUTER JOIN " & _
-                        " StockArticulos ON StockArticulos.NArticulo=DetalleFactura.NArticulo And StockArticulos.Talla=DetalleFactura.Talla and StockArticulos.Color=DetalleFactura.Color " & _
+                        " PreciosCosteArticulos ON PreciosCosteArticulos.NArticulo=DetalleFactura.NArticulo And PreciosCosteArticulos.Talla=DetalleFactura.Talla and PreciosCosteArticulos.Color=DetalleFactura.Color " & _
                                " WHERE  1=1 " & condicionTipo & "  AND (isNull(SeriesFacturas.proforma,'false') = 'False') " & condicion4 & condicion3 & condicion5 & _
                               condicion & " GROUP BY Articulos.NArticulo, Articulos.Nombre, Articulos.Referencia, Articulos.Referencia2,DetalleFactura.Talla,DetalleFactura.Color Order By NArticulo", Tabla3)
 
@@ -123,13 +123,13 @@ Partial Public Class dlgEstadisticas
             ' Cost is the average cost price over the joined lines times the total quantity, not a
             ' per-unit sum. Lines at cost 10 (qty 1) and 20 (qty 3) give 15 × 4 = 60.
             ModuloComun.ConsultaSQL(" SELECT     Articulos.Nombre, Articulos.Referencia, Articulos.Referencia2, Articulos.NArticulo, ISNULL(SUM(DetalleFactura.Importe), 0) AS Imp, ISNULL(SUM(DetalleFactura.Cantidad), 0) " & _
-                                " AS Cant ,AVG(IsNull(StockArticulos.PrecioCoste,0))*ISNULL(SUM(DetalleFactura.Cantidad), 0) AS ImporteCoste " & _
+                                " AS Cant ,AVG(IsNull(PreciosCosteArticulos.PrecioCoste,0))*ISNULL(SUM(DetalleFactura.Cantidad), 0) AS ImporteCoste " & _
                                 " FROM DetalleFactura INNER JOIN " & _
                               " Facturas ON DetalleFactura.NFactura = Facturas.NFactura INNER JOIN " & _
                               " Articulos ON DetalleFactura.NArticulo = Articulos.NArticulo LEFT OUTER JOIN " & _
                                " SeriesFacturas ON LEFT(Facturas.NFactura, 1) = SeriesFacturas.Serie " & _
                                " LEFT OUTER JOIN " & _
-                        " StockArticulos ON StockArticulos.NArticulo=DetalleFactura.NArticulo And StockArticulos.Talla=DetalleFactura.Talla and StockArticulos.Color=DetalleFactura.Color " & _
+                        " PreciosCosteArticulos ON PreciosCosteArticulos.NArticulo=DetalleFactura.NArticulo And PreciosCosteArticulos.Talla=DetalleFactura.Talla and PreciosCosteArticulos.Color=DetalleFactura.Color " & _
                                " WHERE   1=1 " & condicionTipo & "  AND (isNull(SeriesFacturas.proforma,'false') = 'False') " & _
                               condicion & condicion4 & condicion3 & condicion5 & " GROUP BY Articulos.NArticulo, Articulos.Nombre, Articulos.Referencia, Articulos.Referencia2 Order By NArticulo", Tabla3)
 

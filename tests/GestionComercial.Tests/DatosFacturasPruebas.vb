@@ -32,10 +32,11 @@ Public NotInheritable Class DatosFacturasPruebas
     End Sub
 
     ''' <summary>An invoice of one article line at 21% VAT (NIVA 1): base = Cantidad * Precio. The tests' invoices are of a
-    ''' series of their own (Z), so they don't move the numbering of series A that other tests' invoices take.</summary>
+    ''' series of their own (Z), so they don't move the numbering of series A that other tests' invoices take. The line's
+    ''' size and colour are empty unless given.</summary>
     Public Shared Sub Factura(ByVal NFactura As String, ByVal NCliente As String, ByVal NPais As String, ByVal Fecha As Date,
                        ByVal NArticulo As Integer, ByVal Referencia As String, ByVal CodigoIntrastat As String,
-                       ByVal Cantidad As Decimal, ByVal Precio As Decimal)
+                       ByVal Cantidad As Decimal, ByVal Precio As Decimal, Optional ByVal Talla As String = "", Optional ByVal Color As String = "")
         For Each Tabla In {"Facturas", "DetalleFactura", "IvaFactura", "VencimientosFacturas"}
             ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NFactura='" & NFactura & "'")
         Next
@@ -49,8 +50,8 @@ Public NotInheritable Class DatosFacturasPruebas
                  "VALUES (@p0, @p1, @p2, @p3, @p3, @p4, 0, 0, @p5, 0, 0, 0, 1, 0, @p6, 1, 'EXW', '11', '3', '', '1', @p7)",
                  NFactura, NCliente, Fecha, Base, Cuota, Base + Cuota, NPais, "Cliente " & NCliente)
         Ejecutar("INSERT INTO DetalleFactura (NFactura, NConcepto, NArticulo, Referencia, Concepto, Talla, Color, Cantidad, CantidadMedida, NMedida, Precio, Importe, Dto, Dto2, TipoIva, CodigoIntrastat, CodBarras) " &
-                 "VALUES (@p0, '1', @p1, @p2, @p3, '', '', @p4, 1, 'UD', @p5, @p6, 0, 0, 1, @p7, @p8)",
-                 NFactura, CStr(NArticulo), Referencia, "Articulo " & Referencia, Cantidad, Precio, Base, CodigoIntrastat, "8412345678905")
+                 "VALUES (@p0, '1', @p1, @p2, @p3, @p9, @p10, @p4, 1, 'UD', @p5, @p6, 0, 0, 1, @p7, @p8)",
+                 NFactura, CStr(NArticulo), Referencia, "Articulo " & Referencia, Cantidad, Precio, Base, CodigoIntrastat, "8412345678905", Talla, Color)
         Ejecutar("INSERT INTO IvaFactura (NFactura, TipoIva, BaseImponible, CuotaIva, CuotaRecargo, Total) VALUES (@p0, 1, @p1, @p2, 0, @p3)",
                  NFactura, Base, Cuota, Base + Cuota)
         Ejecutar("INSERT INTO VencimientosFacturas (NFactura, Numero, Fecha, Total, Cobrado) VALUES (@p0, 1, @p1, @p2, 0)",

@@ -34,6 +34,29 @@ Public Class ListadosTests
         Return f
     End Function
 
+    ''' <summary>Runs Imprimir (a print button's click) and gives back the report that dlgImprimir's viewer was given,
+    ''' closing the dialog: the report stand-in keeps the data the program set on it.</summary>
+    Private Shared Function InformeImpreso(ByVal Imprimir As Action) As Object
+        Dim Informe As Object = Nothing
+        Dim Reloj As New Timer With {.Interval = 200}
+        AddHandler Reloj.Tick, Sub()
+                                   For Each d As Form In Application.OpenForms
+                                       If d.GetType().Name = "dlgImprimir" AndAlso d.Visible Then
+                                           Reloj.Stop()
+                                           Dim Visor As Object = d.Controls.Find("Impresora", True)(0)
+                                           Informe = Visor.ReportSource
+                                           d.Close()
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        Reloj.Start()
+        Imprimir()
+        Reloj.Stop()
+        Assert.True(Informe IsNot Nothing, "dlgImprimir no se abrió")
+        Return Informe
+    End Function
+
     <Fact>
     Public Sub LasVentasDeDosFacturasSeSumanPorArticuloYSeImprimen()
         Dim f = Filtrar(New Date(2026, 10, 1), New Date(2026, 10, 31))
@@ -42,31 +65,11 @@ Public Class ListadosTests
             Assert.Equal("15", Control(Of Label)(f, "lbTotalVendido").Text)
             Assert.Equal((310D).ToString("#,##0.00"), Control(Of Label)(f, "lbImporteVendido").Text)
 
-            ' Print: the report goes to dlgImprimir's viewer; the test exports it from there and closes the dialog.
+            ' Print: the report goes to dlgImprimir's viewer; the test exports it from there.
             Dim Ruta = Path.Combine(Path.GetTempPath(), "listado_" & Guid.NewGuid().ToString("N") & ".csv")
-            Dim Exportado As Boolean = False
-            Dim Reloj As New Timer With {.Interval = 200}
-            AddHandler Reloj.Tick, Sub()
-                                       For Each d As Form In Application.OpenForms
-                                           If d.GetType().Name = "dlgImprimir" AndAlso d.Visible Then
-                                               Reloj.Stop()
-                                               Try
-                                                   Dim Visor As Object = d.Controls.Find("Impresora", True)(0)
-                                                   Dim Informe As Object = Visor.ReportSource
-                                                   Informe.ExportToDisk(10, Ruta) ' CharacterSeparatedValues
-                                                   Exportado = True
-                                               Finally
-                                                   d.Close()
-                                               End Try
-                                               Exit For
-                                           End If
-                                       Next
-                                   End Sub
-            Reloj.Start()
             ' The print button is on the window's tool strip.
-            CType(f.GetType().GetProperty("btnImprimir", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f), ToolStripButton).PerformClick()
-            Reloj.Stop()
-            Assert.True(Exportado)
+            Dim Informe = InformeImpreso(Sub() FormulariosPrueba.Miembro(Of ToolStripButton)(f, "btnImprimir").PerformClick())
+            Informe.ExportToDisk(10, Ruta) ' CharacterSeparatedValues
             Dim Texto = File.ReadAllText(Ruta)
             Assert.Contains("LST-01", Texto)
             Assert.Contains("Pantalon listado", Texto)
@@ -156,23 +159,61 @@ Public Class ListadosTests
         End Using
     End Sub
 
+    ''' <summary>The article statistics printed from the Artículos tab, and the month's sales: each article's profit is
+    ''' its amount less its cost, the cost typed in frmArticulos (which keeps it per size and colour).</summary>
     <Fact>
-    Public Sub LasVentasMensualesDeUnArticuloSumanSusFacturasDelMes()
+    Public Sub ElBeneficioDeLasEstadisticasDeArticulosRestaSuCoste()
+        DatosAlmacenPruebas.Preparar()
+        Assert.True(ModuloComun.Validar("admin", "admin"))
+        DatosAlmacenPruebas.NuevoArticulo(91803)
+        ' frmArticulos saves an article of a family, with its sizes and colours (the no-group codes of dlgNuevoArticulo).
+        ModuloComun.EjecutaSQL("DELETE FROM Familias WHERE NFamilia='93'")
+        ModuloComun.EjecutaSQL("INSERT INTO Familias (NFamilia,Referencia,Nombre) VALUES ('93','EST','ESTADISTICAS')")
+        ModuloComun.EjecutaSQL("UPDATE Articulos SET NFamilia='93', NGrupoTallas='00', NGrupoColores='00' WHERE NArticulo=91803")
+        Dim Ficha = FormulariosPrueba.Abrir(New frmArticulos With {.NArticuloInicial = 91803})
+        Using Aviso As New Avisos(DialogResult.OK)
+            Try
+                Ficha.btnModificar.PerformClick()
+                FormulariosPrueba.Escribir(Ficha, "txtPrecioCoste", "5")
+                Ficha.btnGuardar.PerformClick()
+                Assert.Empty(Aviso.Textos)
+            Finally
+                Ficha.Close()
+            End Try
+        End Using
+        Dim Coste As New DataTable
+        ModuloComun.ConsultaSQL("SELECT Talla, Color FROM PreciosCosteArticulos WHERE NArticulo='91803' AND PrecioCoste=5", Coste, -1)
+        Assert.Equal(1, Coste.Rows.Count)
+        ' 3 units at 10.00 of the size and colour that cost 5: amount 30, profit 15.
+        DatosFacturasPruebas.Factura("Z261803", "001801", "001", New Date(2026, 11, 5), 91803, "REF91803", "62034235", 3, 10D, CStr(Coste.Rows(0)("Talla")), CStr(Coste.Rows(0)("Color")))
+
         Dim Dialogo As New dlgEstadisticas
         Using Aviso As New Avisos(DialogResult.OK)
             Try
                 Dialogo.Show()
+                Control(Of TabControl)(Dialogo, "chNombreBen").SelectedTab = Control(Of TabPage)(Dialogo, "tArticulos")
+                Control(Of CheckBox)(Dialogo, "chNombre").Checked = True
+                Control(Of TextBox)(Dialogo, "txtArticulo").Text = "91803"
+                FormulariosPrueba.Llamar(Dialogo, "txtArticulo_KeyDown", Dialogo, New KeyEventArgs(Keys.Enter))
+                Control(Of CheckBox)(Dialogo, "chFecha").Checked = True
+                Control(Of DateTimePicker)(Dialogo, "dtDesde").Value = New Date(2026, 11, 1)
+                Control(Of DateTimePicker)(Dialogo, "dtHasta").Value = New Date(2026, 11, 30)
+                Dim Informe = InformeImpreso(Sub() FormulariosPrueba.Miembro(Of ToolStripButton)(Dialogo, "btnImprimir").PerformClick())
+                Dim Datos As DataSet = Informe.DataSource
+                Assert.Equal(1, Datos.Tables("Listado").Rows.Count)
+                Assert.Equal((15D).ToString("#,##0.00"), Datos.Tables("Listado").Rows(0)("Campo7"))
+                Assert.Equal((15D).ToString("#,##0.00"), Datos.Tables("CondicionesListado").Rows(0)("Condiciones4"))
+
                 Control(Of TabControl)(Dialogo, "chNombreBen").SelectedTab = Control(Of TabPage)(Dialogo, "tVentasArt")
                 Control(Of NumericUpDown)(Dialogo, "udAño").Value = 2026
-                Control(Of NumericUpDown)(Dialogo, "udMes").Value = 10
+                Control(Of NumericUpDown)(Dialogo, "udMes").Value = 11
                 Control(Of CheckBox)(Dialogo, "chNombre2").Checked = True
-                Control(Of TextBox)(Dialogo, "txtArticulo2").Text = "Pantalon listado"
+                Control(Of TextBox)(Dialogo, "txtArticulo2").Text = "Artículo 91803"
                 Control(Of Button)(Dialogo, "btnFiltrar2").PerformClick()
                 Dim Tabla = Control(Of ListView)(Dialogo, "Tabla2")
                 Assert.Equal(1, Tabla.Items.Count)
-                Assert.Equal("LST-01", Tabla.Items(0).SubItems(1).Text)
-                Assert.Equal((15D).ToString("#,##0.00"), Tabla.Items(0).SubItems(6).Text)
-                Assert.Equal((310D).ToString("#,##0.00"), Tabla.Items(0).SubItems(7).Text)
+                Assert.Equal((30D).ToString("#,##0.00"), Tabla.Items(0).SubItems(7).Text)
+                Assert.Equal((15D).ToString("#,##0.00"), Tabla.Items(0).SubItems(8).Text)
                 Assert.Empty(Aviso.Textos)
             Finally
                 Dialogo.Close()
