@@ -3088,7 +3088,6 @@ CREATE TABLE [dbo].[StockArticulos] (
 	[NAlmacen] [nvarchar](50) NULL,
 	[StockMin] [decimal](18, 4) NULL,
 	[StockAct] [decimal](18, 4) NULL,
-	[PrecioCoste] [decimal](18, 4) NULL,
 	[CodBarras] [nvarchar](50) NULL,
 	[CodBarras2] [nvarchar](50) NULL
 )

@@ -110,4 +110,31 @@ Public Class StockTests
         Assert.False(clsInventario.ComprobarInventarioActivo())
         Assert.Equal(4D, CDec(Valor("SELECT Cantidad FROM DetalleInventario WHERE NInventario='" & Inventario.NInventario & "' AND NArticulo='8105'")))
     End Sub
+
+    ''' <summary>A new warehouse saved in frmAlmacenes gets a zero-stock row for each article size and colour the others
+    ''' hold. The demo allows one warehouse: the test begins behind that check, where Nuevo goes on.</summary>
+    <Fact>
+    Public Sub UnAlmacenNuevoRecibeLasCombinacionesDeLosArticulos()
+        NuevoArticulo(8106)
+        Dim f = FormulariosPrueba.Abrir(New frmAlmacenes)
+        Dim Codigo As String = ""
+        Try
+            Using Aviso As New Avisos(System.Windows.Forms.DialogResult.OK)
+                FormulariosPrueba.Asignar(f, "Modificado", False)
+                FormulariosPrueba.Llamar(f, "DesBloquear")
+                FormulariosPrueba.Llamar(f, "Limpiar")
+                Codigo = CStr(FormulariosPrueba.Llamar(f, "AsignarCodigo"))
+                FormulariosPrueba.Escribir(f, "txtCodigo", Codigo)
+                FormulariosPrueba.Escribir(f, "txtDescripcion", "Almacén " & Codigo)
+                FormulariosPrueba.Miembro(Of System.Windows.Forms.ToolStripButton)(f, "btnGuardar").PerformClick()
+                Assert.Empty(Aviso.Textos)
+            End Using
+            Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM StockArticulos WHERE NArticulo='8106' AND StockAct=0 AND NAlmacen='" & Codigo & "'")))
+        Finally
+            f.Close()
+            For Each Tabla In {"StockArticulos", "Alturas", "Hileras", "Pasillos", "Almacenes"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NAlmacen='" & Codigo & "'")
+            Next
+        End Try
+    End Sub
 End Class
