@@ -4552,29 +4552,29 @@ INSERT INTO [DatosEmpresa] ([Nombre], [Cif], [Direccion], [CPostal], [Poblacion]
 GO
 INSERT INTO [ConfiguracionGeneral] ([DecimalesCompras], [DecimalesVentas], [ImpedirActualizacionBD], [TipoLecturaCodigoBarras], [AlbaranesCosteMedio]) VALUES (2, 2, 0, 0, 1)
 GO
-INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'1', N'IVA 21%', 21.0, 0.0, 1)
+INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'01', N'IVA 21%', 21.0, 0.0, 1)
 GO
-INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'2', N'IVA 10%', 10.0, 0.0, 0)
+INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'02', N'IVA 10%', 10.0, 0.0, 0)
 GO
-INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'3', N'IVA 4%', 4.0, 0.0, 0)
+INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'03', N'IVA 4%', 4.0, 0.0, 0)
 GO
-INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'4', N'EXENTO', 0.0, 0.0, 0)
+INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'04', N'EXENTO', 0.0, 0.0, 0)
 GO
-INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'5', N'IVA 21% + R.E.', 21.0, 5.2, 0)
+INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'05', N'IVA 21% + R.E.', 21.0, 5.2, 0)
 GO
-INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'6', N'IVA 10% + R.E.', 10.0, 1.4, 0)
+INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'06', N'IVA 10% + R.E.', 10.0, 1.4, 0)
 GO
-INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'7', N'IVA 4% + R.E.', 4.0, 0.5, 0)
+INSERT INTO [TiposIVA] ([NIVA], [Nombre], [Valor], [ValorRecargo], [Predefinido]) VALUES (N'07', N'IVA 4% + R.E.', 4.0, 0.5, 0)
 GO
-INSERT INTO [TiposRetencion] ([NRetencion], [Nombre], [Valor], [Predefinido]) VALUES (N'1', N'SIN RETENCION', 0.0, 1)
+INSERT INTO [TiposRetencion] ([NRetencion], [Nombre], [Valor], [Predefinido]) VALUES (N'01', N'SIN RETENCION', 0.0, 1)
 GO
-INSERT INTO [TiposRetencion] ([NRetencion], [Nombre], [Valor], [Predefinido]) VALUES (N'2', N'IRPF 15%', 15.0, 0)
+INSERT INTO [TiposRetencion] ([NRetencion], [Nombre], [Valor], [Predefinido]) VALUES (N'02', N'IRPF 15%', 15.0, 0)
 GO
-INSERT INTO [FormasPago] ([CPago], [Descripcion], [Clase], [Tipo], [Dias]) VALUES (N'1', N'CONTADO', 3, 0, N'')
+INSERT INTO [FormasPago] ([CPago], [Descripcion], [Clase], [Tipo], [Dias]) VALUES (N'001', N'CONTADO', 3, 0, N'')
 GO
-INSERT INTO [FormasPago] ([CPago], [Descripcion], [Clase], [Tipo], [Dias]) VALUES (N'2', N'TRANSFERENCIA 30 DIAS', 4, 1, N'30')
+INSERT INTO [FormasPago] ([CPago], [Descripcion], [Clase], [Tipo], [Dias]) VALUES (N'002', N'TRANSFERENCIA 30 DIAS', 4, 1, N'30')
 GO
-INSERT INTO [FormasPago] ([CPago], [Descripcion], [Clase], [Tipo], [Dias]) VALUES (N'3', N'RECIBO 30-60 DIAS', 2, 2, N'30,60')
+INSERT INTO [FormasPago] ([CPago], [Descripcion], [Clase], [Tipo], [Dias]) VALUES (N'003', N'RECIBO 30-60 DIAS', 2, 2, N'30,60')
 GO
 INSERT INTO [SeriesFacturas] ([Serie]) VALUES (N'A')
 GO
@@ -4602,14 +4602,14 @@ INSERT INTO [SeriesPreparacionesArticulosCompuestos] ([Serie]) VALUES (N'A')
 GO
 INSERT INTO [Divisas] ([NDivisa], [Nombre], [Simbolo], [Defecto]) VALUES (N'1', N'EURO', N'€', 1)
 GO
-INSERT INTO [Almacenes] ([NAlmacen], [Nombre], [Defecto]) VALUES (N'1', N'ALMACEN GENERAL', 1)
+INSERT INTO [Almacenes] ([NAlmacen], [Nombre], [Defecto]) VALUES (N'01', N'ALMACEN GENERAL', 1)
 GO
 -- The default warehouse's first location, as frmAlmacenes makes it for a new warehouse: aisle 1, row 1, height 1.
-INSERT INTO [Pasillos] ([NAlmacen], [NPasillo]) VALUES (N'1', 1)
+INSERT INTO [Pasillos] ([NAlmacen], [NPasillo]) VALUES (N'01', 1)
 GO
-INSERT INTO [Hileras] ([NAlmacen], [NPasillo], [Hilera]) VALUES (N'1', N'1', 1)
+INSERT INTO [Hileras] ([NAlmacen], [NPasillo], [Hilera]) VALUES (N'01', N'1', 1)
 GO
-INSERT INTO [Alturas] ([NAlmacen], [NPasillo], [Hilera], [Altura], [Activo], [EAN]) VALUES (N'1', N'1', 1, 1, 1, N'1-1-1-1')
+INSERT INTO [Alturas] ([NAlmacen], [NPasillo], [Hilera], [Altura], [Activo], [EAN]) VALUES (N'01', N'1', 1, 1, 1, N'01-1-1-1')
 GO
 INSERT INTO [Tarifas] ([NTarifa], [Referencia], [Nombre], [NDivisa], [Defecto], [Desactivada]) VALUES (N'1', N'GENERAL', N'TARIFA GENERAL', N'1', 1, 0)
 GO

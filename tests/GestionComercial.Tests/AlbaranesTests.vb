@@ -12,9 +12,9 @@ Public Class AlbaranesTests
         NuevoArticulo(9102)
     End Sub
 
-    ''' <summary>Puts Cantidad of the article at the default location (1-1-1-1).</summary>
+    ''' <summary>Puts Cantidad of the article at the default location (01-1-1-1).</summary>
     Public Shared Sub Existencias(ByVal NArticulo As Integer, ByVal Cantidad As Decimal)
-        clsDatosArticulo.OperacionStock(NArticulo.ToString, "NINGUNA", "NINGUNO", "1", "1", "1", "1", Cantidad, clsDatosArticulo.OperacionesStock.Sumar,
+        clsDatosArticulo.OperacionStock(NArticulo.ToString, "NINGUNA", "NINGUNO", "01", "1", "1", "1", Cantidad, clsDatosArticulo.OperacionesStock.Sumar,
                                         clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Now, 1)
     End Sub
 

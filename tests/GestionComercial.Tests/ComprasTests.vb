@@ -15,7 +15,7 @@ Public Class ComprasTests
         Dim Pedido As New clsPedidoEntrada
         Pedido.NProveedor = "000900"
         Pedido.dtDetallePedido.AddDetallePedidoEntradaRow(1, NArticulo, "REF" & NArticulo, "Artículo " & NArticulo, "NINGUNA", "NINGUNO", Cantidad, 0, Precio, 0, 0,
-                                                          False, "1", "IVA 21%", 1, "ARTICULO", "", "", "", "", "", "", "Uni", 1, 0)
+                                                          False, "01", "IVA 21%", 1, "ARTICULO", "", "", "", "", "", "", "Uni", 1, 0)
         Dim Mensaje As String = ""
         Assert.True(Pedido.Guardar(Mensaje), Mensaje)
         Return Pedido
@@ -165,9 +165,9 @@ Public Class ComprasTests
         Dim Factura As New clsFacturaEntrada
         Factura.NProveedor = "000900"
         Factura.Valorado = True
-        Factura.NFormaPago = "3"
+        Factura.NFormaPago = "003"
         Factura.TipoFormaPago = clsFacturaEntrada.TiposFormasPago.FormaPago
-        Factura.dtDetalleFactura.AddDetalleFacturaEntradaRow(1, 0, "", "Servicio", "", "", 4, 25, 0, 0, False, "1", "IVA 21%", 1, "ARTICULO",
+        Factura.dtDetalleFactura.AddDetalleFacturaEntradaRow(1, 0, "", "Servicio", "", "", 4, 25, 0, 0, False, "01", "IVA 21%", 1, "ARTICULO",
                                                              "", "", "", "", "", "", "", 1, "", "")
         Factura.CalcularImportes()
         ' 100 + 21% VAT.
@@ -211,8 +211,8 @@ Public Class ComprasTests
         If CInt(Valor("SELECT COUNT(*) FROM TiposGastos")) = 0 Then ModuloComun.EjecutaSQL("INSERT INTO TiposGastos (Codigo,Nombre) VALUES ('1','COMPRAS')")
         Dim Pedido As New clsPedidoEntrada
         Pedido.NProveedor = "000900"
-        Pedido.dtDetallePedido.AddDetallePedidoEntradaRow(1, 8501, "REF8501", "Artículo 8501", "NINGUNA", "NINGUNO", 100, 0, 0.5D, 0, 0, False, "1", "IVA 21%", 1, "ARTICULO", "", "", "", "", "", "", "Uni", 1, 0)
-        Pedido.dtDetallePedido.AddDetallePedidoEntradaRow(2, 8502, "REF8502", "Artículo 8502", "NINGUNA", "NINGUNO", 200, 0, 0.2D, 0, 0, False, "1", "IVA 21%", 1, "ARTICULO", "", "", "", "", "", "", "Uni", 1, 0)
+        Pedido.dtDetallePedido.AddDetallePedidoEntradaRow(1, 8501, "REF8501", "Artículo 8501", "NINGUNA", "NINGUNO", 100, 0, 0.5D, 0, 0, False, "01", "IVA 21%", 1, "ARTICULO", "", "", "", "", "", "", "Uni", 1, 0)
+        Pedido.dtDetallePedido.AddDetallePedidoEntradaRow(2, 8502, "REF8502", "Artículo 8502", "NINGUNA", "NINGUNO", 200, 0, 0.2D, 0, 0, False, "01", "IVA 21%", 1, "ARTICULO", "", "", "", "", "", "", "Uni", 1, 0)
         Dim Mensaje As String = ""
         Assert.True(Pedido.Guardar(Mensaje), Mensaje)
 

@@ -10,7 +10,7 @@ Public Class ContabilidadTests
 
     Public Sub New()
         BaseDatosPruebas.Preparar()
-        Assert.Equal(1, ModuloComun.EjecutaSQL("UPDATE TiposIva SET Subcuenta='4770000021', SubcuentaRecargo='4770000052' WHERE NIVA=1"))
+        Assert.Equal(1, ModuloComun.EjecutaSQL("UPDATE TiposIva SET Subcuenta='4770000021', SubcuentaRecargo='4770000052' WHERE NIVA='01'"))
         DatosFacturasPruebas.Cliente("002001", "Tejidos Norte SL", "4300002001", "001")
         DatosFacturasPruebas.Cliente("002002", "Sin Cuenta SA", "", "001")
         DatosFacturasPruebas.Articulo(92001, "CAM-01", "Camisa", "61051000", 0.25D)
@@ -118,11 +118,11 @@ Public Class ContabilidadTests
                                                If(CodContable = "", "NULL", "'" & CodContable & "'") & ", 'B7654321')"))
         Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO FacturasEntrada (NFactura, NProveedor, FacturaProveedor, Fecha, Importe, BaseImponible, ImporteIVA, ImporteRecargo, ImporteRetencion, " &
                                                "Total, Descuento2, TipoIva, TipoRetencion, NGasto, GastosPorLinea, Contabilizada) VALUES ('" & NFactura & "', '" & NProveedor & "', 'FP-77', " &
-                                               "'15/11/2026', 100, 100, 21, 0, 0, 121, 0, '1', 1, '9', 0, 0)"))
+                                               "'15/11/2026', 100, 100, 21, 0, 0, 121, 0, '01', '01', '9', 0, 0)"))
         Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO DetalleFacturaEntrada (NFactura, NConcepto, Concepto, Cantidad, Precio, Importe, TipoGasto, TipoIva) " &
-                                               "VALUES ('" & NFactura & "', 1, 'Hilo', 10, 10, 100, 9, '1')"))
-        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO IvaFacturaEntrada (NFactura, TipoIva, BaseImponible, CuotaIva, CuotaRecargo, Total) VALUES ('" & NFactura & "', '1', 100, 21, 0, 121)"))
-        ModuloComun.EjecutaSQL("UPDATE TiposIva SET SubCuentaIVASoportado='4720000021' WHERE NIVA='1'")
+                                               "VALUES ('" & NFactura & "', 1, 'Hilo', 10, 10, 100, 9, '01')"))
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO IvaFacturaEntrada (NFactura, TipoIva, BaseImponible, CuotaIva, CuotaRecargo, Total) VALUES ('" & NFactura & "', '01', 100, 21, 0, 121)"))
+        ModuloComun.EjecutaSQL("UPDATE TiposIva SET SubCuentaIVASoportado='4720000021' WHERE NIVA='01'")
     End Sub
 
     Private Shared Function ProveedorContabilizada(ByVal NFactura As String) As Boolean
@@ -184,11 +184,30 @@ Public Class ContabilidadTests
     End Function
 
     <Fact>
+    Public Sub ElIvaSembradoSeGuardaConSusCuentasDesdeTiposDeIva()
+        ' Tablas auxiliares > Tipos de IVA: IVA 21%, Modificar, its four accounts, Guardar.
+        Using d = FormulariosPrueba.Abrir(New dlgTiposIVA), Aviso As New Avisos()
+            d.Tabla.Items.Cast(Of ListViewItem)().Single(Function(i) i.SubItems(1).Text = "IVA 21%").Selected = True
+            Application.DoEvents()
+            d.btnModificar.PerformClick()
+            d.txtCuenta.Text = "4770000121"
+            d.txtCuentaRecargo.Text = "4770000152"
+            d.txtCuentaIVASoportado.Text = "4720000121"
+            d.txtCuentaRecSoportado.Text = "4720000152"
+            d.btnGuardar.PerformClick()
+            Assert.Empty(Aviso.Textos)
+        End Using
+        Dim Cuentas As New DataTable
+        ModuloComun.ConsultaSQL("SELECT Subcuenta, SubcuentaRecargo, SubCuentaIVASoportado, SubcuentaRecargoSoportado FROM TiposIva WHERE Nombre='IVA 21%'", Cuentas, -1)
+        Assert.Equal({"4770000121", "4770000152", "4720000121", "4720000152"}, Cuentas.Rows(0).ItemArray.Select(Function(c) CStr(c)).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub GenerarFicheroConUnTipoDeIvaSinCuentaDiceElError()
         ' The accounting settings (Utilidades > Configuración Contabilidad) and a VAT type left without its account.
         ModuloComun.EjecutaSQL("DELETE FROM Subcuentas")
         Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO Subcuentas (Digitos, SubEmitidas) VALUES (10, '7000000000')"))
-        Assert.Equal(1, ModuloComun.EjecutaSQL("UPDATE TiposIva SET Subcuenta=NULL WHERE NIVA=1"))
+        Assert.Equal(1, ModuloComun.EjecutaSQL("UPDATE TiposIva SET Subcuenta=NULL WHERE NIVA='01'"))
         Dim Textos = GenerarFichero(Sub(f)
                                         For Each Item As ListViewItem In f.Tabla.Items
                                             Item.Checked = (Item.Text = "Z260901")

@@ -18,20 +18,20 @@ Public NotInheritable Class DatosFacturasPruebas
 
     Public Shared Sub Cliente(ByVal NCliente As String, ByVal Nombre As String, ByVal CodContable As String, ByVal NPais As String, Optional ByVal GLN As String = "")
         ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE NCliente='" & NCliente & "'")
-        Ejecutar("INSERT INTO Clientes (NCliente, Nombre, NIF, CodContable, NPais, GLN_EDI, Direccion, CPostal, NIVA) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, '1')",
+        Ejecutar("INSERT INTO Clientes (NCliente, Nombre, NIF, CodContable, NPais, GLN_EDI, Direccion, CPostal, NIVA) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, '01')",
                  NCliente, Nombre, "B1234567" & Right(NCliente, 1), If(CodContable = "", Nothing, CodContable), NPais, GLN, "C/ Mayor 1", "28001")
     End Sub
 
     Public Shared Sub Articulo(ByVal NArticulo As Integer, ByVal Referencia As String, ByVal Nombre As String, ByVal CodigoIntrastat As String, ByVal PesoUnidad As Decimal)
         ModuloComun.EjecutaSQL("DELETE FROM Articulos WHERE NArticulo=" & NArticulo)
         ModuloComun.EjecutaSQL("DELETE FROM MedidasArticulos WHERE NArticulo='" & NArticulo & "'")
-        Ejecutar("INSERT INTO Articulos (NArticulo, Referencia, Nombre, CodigoIntrastat, IncluirEnIntrastat, NIVA) VALUES (@p0, @p1, @p2, @p3, 1, 1)",
+        Ejecutar("INSERT INTO Articulos (NArticulo, Referencia, Nombre, CodigoIntrastat, IncluirEnIntrastat, NIVA) VALUES (@p0, @p1, @p2, @p3, 1, '01')",
                  NArticulo, Referencia, Nombre, CodigoIntrastat)
         Ejecutar("INSERT INTO MedidasArticulos (NArticulo, Talla, Color, NMedida, Cantidad, Peso) VALUES (@p0, '', '', 'UD', 1, @p1)",
                  CStr(NArticulo), PesoUnidad)
     End Sub
 
-    ''' <summary>An invoice of one article line at 21% VAT (NIVA 1): base = Cantidad * Precio. The tests' invoices are of a
+    ''' <summary>An invoice of one article line at 21% VAT (NIVA 01): base = Cantidad * Precio. The tests' invoices are of a
     ''' series of their own (Z), so they don't move the numbering of series A that other tests' invoices take.</summary>
     Public Shared Sub Factura(ByVal NFactura As String, ByVal NCliente As String, ByVal NPais As String, ByVal Fecha As Date,
                        ByVal NArticulo As Integer, ByVal Referencia As String, ByVal CodigoIntrastat As String,
@@ -46,12 +46,12 @@ Public NotInheritable Class DatosFacturasPruebas
         Dim Cuota As Decimal = Math.Round(Base * 21D / 100D, 2)
         Ejecutar("INSERT INTO Facturas (NFactura, NCliente, Fecha, Importe, BaseImponible, ImporteIVA, ImporteRecargo, ImporteRetencion, Total, DtoPPago, Descuento2, Portes, " &
                  "TipoIVA, Contabilizada, NPaisCliente, IncluirEnIntrastat, NIncotermIntrastat, NNaturalezaTransaccionIntrastat, NModoTransporteIntrastat, NPuertoIntrastat, NRegimenEstadisticoIntrastat, Cliente) " &
-                 "VALUES (@p0, @p1, @p2, @p3, @p3, @p4, 0, 0, @p5, 0, 0, 0, 1, 0, @p6, 1, 'EXW', '11', '3', '', '1', @p7)",
+                 "VALUES (@p0, @p1, @p2, @p3, @p3, @p4, 0, 0, @p5, 0, 0, 0, '01', 0, @p6, 1, 'EXW', '11', '3', '', '1', @p7)",
                  NFactura, NCliente, Fecha, Base, Cuota, Base + Cuota, NPais, "Cliente " & NCliente)
         Ejecutar("INSERT INTO DetalleFactura (NFactura, NConcepto, NArticulo, Referencia, Concepto, Talla, Color, Cantidad, CantidadMedida, NMedida, Precio, Importe, Dto, Dto2, TipoIva, CodigoIntrastat, CodBarras) " &
-                 "VALUES (@p0, '1', @p1, @p2, @p3, '', '', @p4, 1, 'UD', @p5, @p6, 0, 0, 1, @p7, @p8)",
+                 "VALUES (@p0, '1', @p1, @p2, @p3, '', '', @p4, 1, 'UD', @p5, @p6, 0, 0, '01', @p7, @p8)",
                  NFactura, CStr(NArticulo), Referencia, "Articulo " & Referencia, Cantidad, Precio, Base, CodigoIntrastat, "8412345678905")
-        Ejecutar("INSERT INTO IvaFactura (NFactura, TipoIva, BaseImponible, CuotaIva, CuotaRecargo, Total) VALUES (@p0, 1, @p1, @p2, 0, @p3)",
+        Ejecutar("INSERT INTO IvaFactura (NFactura, TipoIva, BaseImponible, CuotaIva, CuotaRecargo, Total) VALUES (@p0, '01', @p1, @p2, 0, @p3)",
                  NFactura, Base, Cuota, Base + Cuota)
         Ejecutar("INSERT INTO VencimientosFacturas (NFactura, Numero, Fecha, Total, Cobrado) VALUES (@p0, 1, @p1, @p2, 0)",
                  NFactura, Fecha.AddDays(30), Base + Cuota)

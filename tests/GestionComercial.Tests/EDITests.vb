@@ -139,7 +139,7 @@ Public Class EDITests
             Dialogo.Close()
             Aviso.Dispose()
         End Try
-        ' Saved as the supplier's invoice: the towel line (VAT type 1 found by the rate 21.00), the line of the unknown EAN,
+        ' Saved as the supplier's invoice: the towel line (VAT type 01 found by the rate 21.00), the line of the unknown EAN,
         ' kept with no article and the EAN as its text, and the 7% line with the towel's own VAT type; base 87, 21% VAT 18.27.
         Dim Factura As New DataTable
         ModuloComun.ConsultaSQL("SELECT FacturasEntrada.BaseImponible, FacturasEntrada.ImporteIVA, FacturasEntrada.Total, DetalleFacturaEntrada.NArticulo, DetalleFacturaEntrada.Concepto, DetalleFacturaEntrada.Cantidad, DetalleFacturaEntrada.TipoIva " &
@@ -147,10 +147,10 @@ Public Class EDITests
         Assert.Equal(3, Factura.Rows.Count)
         Assert.Equal("92101", CStr(Factura.Rows(0)("NArticulo")))
         Assert.Equal(10D, CDec(Factura.Rows(0)("Cantidad")))
-        Assert.Equal("1", CStr(Factura.Rows(0)("TipoIva")))
+        Assert.Equal("01", CStr(Factura.Rows(0)("TipoIva")))
         Assert.Equal("0", CStr(Factura.Rows(1)("NArticulo")))
         Assert.Equal("8499999999994", CStr(Factura.Rows(1)("Concepto")))
-        Assert.Equal("1", CStr(Factura.Rows(2)("TipoIva")))
+        Assert.Equal("01", CStr(Factura.Rows(2)("TipoIva")))
         Assert.Equal(87D, CDec(Factura.Rows(0)("BaseImponible")))
         Assert.Equal(18.27D, CDec(Factura.Rows(0)("ImporteIVA")))
         Assert.Equal(105.27D, CDec(Factura.Rows(0)("Total")))

@@ -6,7 +6,7 @@ Public Class FacturasTests
 
     Public Sub New()
         DatosVentasPruebas.Preparar()
-        NuevoCliente("C110", "3")
+        NuevoCliente("C110", "003")
         NuevoArticulo(9201)
         NuevoArticulo(9202)
     End Sub
@@ -24,7 +24,7 @@ Public Class FacturasTests
     Public Sub UnPresupuestoLlegaAFacturaConSusVencimientosYSeImprime()
         AlbaranesTests.Existencias(9201, 10)
         AlbaranesTests.Existencias(9202, 10)
-        Dim Presupuesto = NuevoPresupuesto("C110", "3")      ' payment method 3: receipts at 30 and 60 days
+        Dim Presupuesto = NuevoPresupuesto("C110", "003")    ' payment method 003: receipts at 30 and 60 days
         LineaPresupuesto(Presupuesto, 9201, 10, 12.5D, 10)
         LineaPresupuesto(Presupuesto, 9202, 4, 25D)
         Dim Mensaje As String = ""
@@ -75,23 +75,23 @@ Public Class FacturasTests
     Public Sub LosVencimientosSiguenLaFormaDePagoYLosDiasDePagoDelCliente()
         ' Transfer at 30 days: 10/01/2027 + 30 = 09/02/2027.
         NuevoCliente("C111")
-        Dim Vtos = Vencimientos("C111", New Date(2027, 1, 10), "2", 100)
+        Dim Vtos = Vencimientos("C111", New Date(2027, 1, 10), "002", 100)
         Assert.Equal(1, Vtos.Rows.Count)
         Assert.Equal(New Date(2027, 2, 9), Vtos(0).Fecha)
         Assert.Equal("Transferencia", Vtos(0).NombreClase)
         ' The customer pays on the 5th and the 20th: the 9th moves to the 20th; February is his month without payments.
         NuevoCliente("C112", DiaPago1:=5, DiaPago2:=20)
-        Assert.Equal(New Date(2027, 2, 20), Vencimientos("C112", New Date(2027, 1, 10), "2", 100)(0).Fecha)
+        Assert.Equal(New Date(2027, 2, 20), Vencimientos("C112", New Date(2027, 1, 10), "002", 100)(0).Fecha)
         NuevoCliente("C113", DiaPago1:=5, DiaPago2:=20, MesNoPago:=2)
-        Assert.Equal(New Date(2027, 3, 20), Vencimientos("C113", New Date(2027, 1, 10), "2", 100)(0).Fecha)
+        Assert.Equal(New Date(2027, 3, 20), Vencimientos("C113", New Date(2027, 1, 10), "002", 100)(0).Fecha)
         ' Receipts at 30 and 60 days, the total split between them.
-        Dim Recibos = Vencimientos("C111", New Date(2027, 1, 10), "3", 100.01D)
+        Dim Recibos = Vencimientos("C111", New Date(2027, 1, 10), "003", 100.01D)
         Assert.Equal(2, Recibos.Rows.Count)
         Assert.Equal(New Date(2027, 2, 9), Recibos(0).Fecha)
         Assert.Equal(New Date(2027, 3, 11), Recibos(1).Fecha)
         Assert.Equal(100.01D, Recibos(0).Total + Recibos(1).Total)
         ' Cash: one due date on the invoice date.
-        Dim Contado = Vencimientos("C111", New Date(2027, 1, 10), "1", 50)
+        Dim Contado = Vencimientos("C111", New Date(2027, 1, 10), "001", 50)
         Assert.Equal(New Date(2027, 1, 10), Contado(0).Fecha)
         Assert.Equal(50D, Contado(0).Total)
     End Sub

@@ -104,13 +104,13 @@ Public Class MateriasPrimasTests
         Dim Mensaje As String = ""
         Assert.True(mp.Guardar(Mensaje), Mensaje)
         Dim Codigo = CStr(mp.NMateriaPrima)
-        clsMateriasPrimas.OperacionStock(Codigo, "ROJO", "1", "1", "1", "1", 10D, clsMateriasPrimas.OperacionesStock.Sumar, clsMateriasPrimas.TiposDocumentos.AjusteStock, "", 0, Now, 1)
-        clsMateriasPrimas.OperacionStock(Codigo, "ROJO", "1", "1", "1", "1", 2.5D, clsMateriasPrimas.OperacionesStock.Restar, clsMateriasPrimas.TiposDocumentos.AjusteStock, "", 0, Now, 1)
+        clsMateriasPrimas.OperacionStock(Codigo, "ROJO", "01", "1", "1", "1", 10D, clsMateriasPrimas.OperacionesStock.Sumar, clsMateriasPrimas.TiposDocumentos.AjusteStock, "", 0, Now, 1)
+        clsMateriasPrimas.OperacionStock(Codigo, "ROJO", "01", "1", "1", "1", 2.5D, clsMateriasPrimas.OperacionesStock.Restar, clsMateriasPrimas.TiposDocumentos.AjusteStock, "", 0, Now, 1)
         Assert.Equal(7.5D, clsMateriasPrimas.StockMateria(Codigo, "ROJO"))
         Assert.Equal(2L, CLng(Valor("SELECT COUNT(*) FROM MovimientosMateriasPrimas WHERE NMateriaPrima='" & Codigo & "'")))
         Assert.Equal(-2.5D, CDec(Valor("SELECT SUM(Cantidad) FROM MovimientosMateriasPrimas WHERE NMateriaPrima='" & Codigo & "' AND Cantidad<0")))
         ' The inventory sets the stock to the counted quantity.
-        clsMateriasPrimas.AjusteStockMateriaPrima(CInt(Codigo), "ROJO", "1", 1, 1, 1, 4D)
+        clsMateriasPrimas.AjusteStockMateriaPrima(CInt(Codigo), "ROJO", "01", 1, 1, 1, 4D)
         Assert.Equal(4D, clsMateriasPrimas.StockMateria(Codigo, "ROJO"))
         clsMateriasPrimas.Eliminar(Codigo)
     End Sub
@@ -121,7 +121,7 @@ Public Class MateriasPrimasTests
         Dim Mensaje As String = ""
         Assert.True(mp.Guardar(Mensaje), Mensaje)
         Dim Codigo = CStr(mp.NMateriaPrima)
-        ' Almacén > Control de Stock, tab Materias Primas, location 1-1-1-1: new stock 20, Regularizar.
+        ' Almacén > Control de Stock, tab Materias Primas, location 01-1-1-1: new stock 20, Regularizar.
         Dim Modulos = {ModuloComun.moduloAlmacen, ModuloComun.moduloProduccion}
         ModuloComun.moduloAlmacen = True
         ModuloComun.moduloProduccion = True
@@ -142,7 +142,7 @@ Public Class MateriasPrimasTests
             ModuloComun.moduloProduccion = Modulos(1)
         End Try
         ' The production terminal consumes 4,6 of it there, with no colour and no lot (clsOrdenProduccion).
-        clsMateriasPrimas.OperacionStock(Codigo, "", "1", "1", "1", "1", 4.6D, clsMateriasPrimas.OperacionesStock.Restar, clsMateriasPrimas.TiposDocumentos.Consumo, "", 0, Now, 1)
+        clsMateriasPrimas.OperacionStock(Codigo, "", "01", "1", "1", "1", 4.6D, clsMateriasPrimas.OperacionesStock.Restar, clsMateriasPrimas.TiposDocumentos.Consumo, "", 0, Now, 1)
         Assert.Equal(15.4D, clsMateriasPrimas.StockMateria(Codigo))
         Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM StockUbicacionMP WHERE NMateriaPrima='" & Codigo & "'")))
         clsMateriasPrimas.Eliminar(Codigo)

@@ -54,7 +54,7 @@ Public Class PDATests
     <Fact>
     Public Sub UnPedidoDeLaPDALlegaALaTablaDePedidos()
         ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE NCliente='009101'")
-        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NIVA, NTarifa) VALUES ('009101', 'Cliente de la PDA', '1', 1)")
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NIVA, NTarifa) VALUES ('009101', 'Cliente de la PDA', '01', 1)")
         ' The order is saved by the operator logged in at the office (admin, as frmSplash leaves it).
         Module1.NOperarioActual = "1"
         Module1.OperarioActual = "admin"

@@ -8,7 +8,7 @@ Public Class PreparacionTests
     Public Sub New()
         DatosAlmacenPruebas.Preparar()
         ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE NCliente='009300'")
-        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente,Nombre,NIF,NIVA,CPago,FPago,AlbValorado) VALUES ('009300','Cliente C900','B11111111','1','1','0',1)")
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente,Nombre,NIF,NIVA,CPago,FPago,AlbValorado) VALUES ('009300','Cliente C900','B11111111','01','001','0',1)")
     End Sub
 
     ''' <summary>A customer's order for Cantidad units of the article, as frmControlPedidos leaves it.</summary>
@@ -16,10 +16,10 @@ Public Class PreparacionTests
         ModuloComun.EjecutaSQL("DELETE FROM Pedidos WHERE NPedido='" & NPedido & "'")
         ModuloComun.EjecutaSQL("DELETE FROM ArticulosPedidos WHERE NPedido='" & NPedido & "'")
         ModuloComun.EjecutaSQL("INSERT INTO Pedidos (NPedido,NCliente,Cliente,FechaPedido,FechaEntrega,Estado,Valorado,TipoIva,CPago,FPago,NOperario,Archivado) " &
-                               "VALUES (@P,'009300','Cliente C900',@F,@F,'PENDIENTE',1,'1','1','0',1,0)", False,
+                               "VALUES (@P,'009300','Cliente C900',@F,@F,'PENDIENTE',1,'01','001','0',1,0)", False,
                                {New SqlClient.SqlParameter("@P", NPedido), New SqlClient.SqlParameter("@F", Today)})
         ModuloComun.EjecutaSQL("INSERT INTO ArticulosPedidos (NPedido,NConcepto,NArticulo,Referencia,Concepto,Talla,Color,Cantidad,CantidadServida,CantidadPreparar,NMedida,CantidadMedida,Precio,Importe,ImporteConDto1,TipoIva) " &
-                               "VALUES (@P,1,@A,@R,'Artículo','NINGUNA','NINGUNO',@C,0,0,'Uni',1,5,@I,@I,'1')", False,
+                               "VALUES (@P,1,@A,@R,'Artículo','NINGUNA','NINGUNO',@C,0,0,'Uni',1,5,@I,@I,'01')", False,
                                {New SqlClient.SqlParameter("@P", NPedido), New SqlClient.SqlParameter("@A", NArticulo), New SqlClient.SqlParameter("@R", "REF" & NArticulo),
                                 New SqlClient.SqlParameter("@C", Cantidad), New SqlClient.SqlParameter("@I", Cantidad * 5)})
         Dim Pedidos As New dsAplicacion.PedidosDataTable
@@ -37,23 +37,23 @@ Public Class PreparacionTests
     <Fact>
     Public Sub UnPedidoPreparadoBajaElStockDeSuUbicacionAlAlbaranarse()
         NuevoArticulo(8401)
-        clsDatosArticulo.OperacionStock("8401", "NINGUNA", "NINGUNO", "1", "1", "1", "1", 6, clsDatosArticulo.OperacionesStock.Sumar,
+        clsDatosArticulo.OperacionStock("8401", "NINGUNA", "NINGUNO", "01", "1", "1", "1", 6, clsDatosArticulo.OperacionesStock.Sumar,
                                         clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Now, 1)
         ModuloComun.EjecutaSQL("UPDATE ConfiguracionGeneral SET CargarStockDisponibleAlbaranarPedidos=1")
         Try
             Dim Preparacion As New clsPreparacionPedidos(NuevoPedidoCliente("A2690001", 8401, 10))
             Dim Linea = LineaArticulo(Preparacion, 8401)
             Assert.NotNull(Linea)
-            ' 10 ordered, 6 in stock: only 6 are to be prepared, picked from 1-1-1-1.
+            ' 10 ordered, 6 in stock: only 6 are to be prepared, picked from 01-1-1-1.
             Assert.Equal(6D, Linea.CantidadPreparar)
             Assert.Equal(1, Preparacion.dtDetalleUbicacionesPreparar.Rows.Count)
             Dim Ubicacion = CType(Preparacion.dtDetalleUbicacionesPreparar.Rows(0), dsAplicacion.DetalleUbicacionesRow)
-            Assert.Equal("1", Ubicacion.NAlmacen)
+            Assert.Equal("01", Ubicacion.NAlmacen)
             Assert.Equal(6.0, Ubicacion.Cantidad)
 
             ' The warehouse confirms what it picked, where it picked it.
             Linea.CantidadPreparada = 6
-            Preparacion.dtDetalleUbicacionesPreparado.AddDetalleUbicacionesPreparadoRow(Linea.NConcepto, 0, "1", "ALMACEN GENERAL", 1, 1, 1, 6, False, "")
+            Preparacion.dtDetalleUbicacionesPreparado.AddDetalleUbicacionesPreparadoRow(Linea.NConcepto, 0, "01", "ALMACEN GENERAL", 1, 1, 1, 6, False, "")
             Dim Mensaje As String = ""
             Assert.True(Preparacion.Guardar(Mensaje), Mensaje)
             Assert.True(clsPreparacionPedidos.ExistePreparacion(Preparacion.NPreparacion))

@@ -6,7 +6,7 @@ Imports GestionComercial
 ''' every column set (empty text, 0, False) before the test fills what it needs.
 ''' </summary>
 Public Module DatosVentasPruebas
-    ''' <summary>NIVA 9: 21% VAT without the equivalence surcharge (the seeded NIVA 5 is the one with the 5.2% surcharge).</summary>
+    ''' <summary>NIVA 9: 21% VAT without the equivalence surcharge (the seeded NIVA 05 is the one with the 5.2% surcharge).</summary>
     Public Const IvaSinRecargo As String = "9"
 
     Public Sub Preparar()
@@ -15,11 +15,11 @@ Public Module DatosVentasPruebas
         ModuloComun.EjecutaSQL("INSERT INTO TiposIva (NIVA,Nombre,Valor,ValorRecargo,Predefinido) VALUES ('" & IvaSinRecargo & "','IVA 21% SIN RE',21,0,0)")
     End Sub
 
-    Public Sub NuevoCliente(ByVal NCliente As String, Optional ByVal CPago As String = "2", Optional ByVal RiesgoMaximo As Decimal = 0,
+    Public Sub NuevoCliente(ByVal NCliente As String, Optional ByVal CPago As String = "002", Optional ByVal RiesgoMaximo As Decimal = 0,
                             Optional ByVal DiaPago1 As Integer = 0, Optional ByVal DiaPago2 As Integer = 0, Optional ByVal MesNoPago As Integer = 0)
         ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE NCliente='" & NCliente & "'")
         Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente,Nombre,NIF,CPago,FPago,NIVA,RiesgoMaximo,DiaPago1,DiaPago2,MesNoPago,Direccion,CPostal,Poblacion) " &
-                                               "VALUES (@N,@Nombre,'B11111111',@CPago,'1','1',@Riesgo,@D1,@D2,@Mes,'C/ Mayor 1','28001','Madrid')", False,
+                                               "VALUES (@N,@Nombre,'B11111111',@CPago,'1','01',@Riesgo,@D1,@D2,@Mes,'C/ Mayor 1','28001','Madrid')", False,
                                                {New SqlClient.SqlParameter("@N", NCliente), New SqlClient.SqlParameter("@Nombre", "Cliente " & NCliente),
                                                 New SqlClient.SqlParameter("@CPago", CPago), New SqlClient.SqlParameter("@Riesgo", RiesgoMaximo),
                                                 New SqlClient.SqlParameter("@D1", DiaPago1), New SqlClient.SqlParameter("@D2", DiaPago2),
@@ -63,7 +63,7 @@ Public Module DatosVentasPruebas
     End Sub
 
     ''' <summary>A quote of the customer as dlgPresupuesto fills one: valued, payment method of the customer, VAT 21%.</summary>
-    Public Function NuevoPresupuesto(ByVal NCliente As String, Optional ByVal CPago As String = "2") As clsPresupuesto
+    Public Function NuevoPresupuesto(ByVal NCliente As String, Optional ByVal CPago As String = "002") As clsPresupuesto
         Dim Presupuesto As New clsPresupuesto
         Presupuesto.NCliente = NCliente
         Presupuesto.NombreCliente = "Cliente " & NCliente
@@ -137,11 +137,11 @@ Public Class PresupuestosTests
     <Fact>
     Public Sub ElProntoPagoElRecargoDeEquivalenciaYLaRetencionEntranEnElTotal()
         Dim Presupuesto = NuevoPresupuesto("C800")
-        Presupuesto.NTipoIva = "5"                           ' seeded IVA 21% + R.E. (5.2% surcharge)
-        Presupuesto.NTipoRetencion = "2"
+        Presupuesto.NTipoIva = "05"                          ' seeded IVA 21% + R.E. (5.2% surcharge)
+        Presupuesto.NTipoRetencion = "02"
         Presupuesto.NombreTipoRetencion = "IRPF 15%"
         Presupuesto.DescuentoProntoPago = 2
-        LineaPresupuesto(Presupuesto, 8801, 10, 10D, NIVA:="5")
+        LineaPresupuesto(Presupuesto, 8801, 10, 10D, NIVA:="05")
         LineaPresupuesto(Presupuesto, 8802, 1, 50D, NIVA:=IvaSinRecargo)
         Presupuesto.CalcularImportes()
         Assert.Equal(150D, Presupuesto.Importe)

@@ -15,7 +15,7 @@ Public Class ProduccionTests
         ModuloComun.EjecutaSQL("DELETE FROM MateriasPrimas WHERE NMateriaPrima='" & Cod & "'")
         ModuloComun.EjecutaSQL("DELETE FROM StockUbicacionMP WHERE NMateriaPrima='" & Cod & "'")
         ModuloComun.EjecutaSQL("INSERT INTO MateriasPrimas (NMateriaPrima,Nombre,Referencia,Medida) VALUES ('" & Cod & "','Granza " & Cod & "','MP" & Cod & "','Kg')")
-        clsMateriasPrimas.OperacionStock(Cod, "", "1", "1", "1", "1", Stock, clsMateriasPrimas.OperacionesStock.Sumar,
+        clsMateriasPrimas.OperacionStock(Cod, "", "01", "1", "1", "1", Stock, clsMateriasPrimas.OperacionesStock.Sumar,
                                          clsMateriasPrimas.TiposDocumentos.AlbaranProveedor, "INICIAL", 0, Now, 1)
     End Sub
 
@@ -33,7 +33,7 @@ Public Class ProduccionTests
 
     Private Sub FinalizarUnidades(ByVal NOrden As String, ByVal Desde As Integer, ByVal Unidades As Integer)
         clsOrdenProduccion.CrearDetalleUnidades(NOrden, 1, 1, True, False, -1, 1, False, False, False, 0, 0, 0, False, False, False, 0, 0, 0,
-                                                True, "", "", "", "1", "1", 1, 1, 1, Nothing, Desde, Unidades)
+                                                True, "", "", "", "1", "01", 1, 1, 1, Nothing, Desde, Unidades)
     End Sub
 
     <Fact>
@@ -63,7 +63,7 @@ Public Class ProduccionTests
         NuevaMateriaPrima(8352, 1)
         Dim Orden = NuevaOrden(8302, 5, 8352, 1)
         clsOrdenProduccion.CrearDetalleUnidades(Orden.NOrden, 1, 1, True, False, -1, 1, False, False, False, 0, 0, 0, False, False, False, 0, 0, 0,
-                                                False, "", "", "", "1", "1", 1, 1, 1, Nothing, 1, 3)
+                                                False, "", "", "", "1", "01", 1, 1, 1, Nothing, 1, 3)
         clsOrdenProduccion.ActualizarCantidadProducida(Orden.NOrden, 1)
         Assert.Equal(0, CInt(Valor("SELECT CantidadProducida FROM DetalleArticulosOrden WHERE NOrden='" & Orden.NOrden & "' AND Indice=1")))
         Assert.Equal(0D, StockEnUbicacion(8302))
@@ -77,9 +77,9 @@ Public Class ProduccionTests
         ModuloComun.EjecutaSQL("INSERT INTO DetalleProcesosOrden (NOrden,IDLineaArticulo,NProceso,OrdenProceso,Estado) VALUES ('" & Orden.NOrden & "',1,7,1,1)")
         ' Weighings of 0.4 and 2.1 kg consumed on the order (grouped consumption, as the terminal records it); after the
         ' first, what is left to consume of the 2 kg keeps its decimals (the terminal offers it as the next weighing).
-        clsOrdenProduccion.InsertarNuevoConsumoMateriaPrima(Orden.NOrden, 1, 1, 8353, "", "", 0.4, 1, "1", 1, 1, 1)
+        clsOrdenProduccion.InsertarNuevoConsumoMateriaPrima(Orden.NOrden, 1, 1, 8353, "", "", 0.4, 1, "01", 1, 1, 1)
         Assert.Equal(1.6D, CDec(clsOrdenProduccion.ObtenerResumenConsumoMateriaPrima(Orden.NOrden, 1).Rows(0)("CantidadPendienteConsumir")))
-        clsOrdenProduccion.InsertarNuevoConsumoMateriaPrima(Orden.NOrden, 1, 1, 8353, "", "", 2.1, 1, "1", 1, 1, 1)
+        clsOrdenProduccion.InsertarNuevoConsumoMateriaPrima(Orden.NOrden, 1, 1, 8353, "", "", 2.1, 1, "01", 1, 1, 1)
         Assert.Equal(7.5D, clsMateriasPrimas.StockMateria("8353"))
         Assert.False(clsOrdenProduccion.ComprobarFinalizacionUltimoProceso(Orden.NOrden, 7))
         clsOrdenProduccion.CambioEstadoProceso(Orden.NOrden, 1, 7, clsOrdenProduccion.EstadosProceso.FINALIZADO)

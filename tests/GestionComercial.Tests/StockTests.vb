@@ -2,7 +2,7 @@ Imports GestionComercial
 
 ''' <summary>
 ''' Rows the stock, purchase and production tests share: an article as frmArticulos leaves it (its size/colour
-''' combination in StockArticulos, its unit measure), a supplier, a raw material. The default warehouse "1" and its
+''' combination in StockArticulos, its unit measure), a supplier, a raw material. The default warehouse "01" and its
 ''' location 1-1-1 come with ActuBD.sql.
 ''' </summary>
 Public Module DatosAlmacenPruebas
@@ -18,10 +18,10 @@ Public Module DatosAlmacenPruebas
         ModuloComun.EjecutaSQL("DELETE FROM Articulos WHERE NArticulo='" & Cod & "'")
         ModuloComun.EjecutaSQL("DELETE FROM StockUbicacion WHERE NArticulo='" & Cod & "'")
         ModuloComun.EjecutaSQL("DELETE FROM MovimientosArticulos WHERE NArticulo='" & Cod & "'")
-        ModuloComun.EjecutaSQL("INSERT INTO Articulos (NArticulo,Referencia,Nombre,NIVA,ControlLotes) VALUES (@N,@R,@Nombre,'1',@L)", False,
+        ModuloComun.EjecutaSQL("INSERT INTO Articulos (NArticulo,Referencia,Nombre,NIVA,ControlLotes) VALUES (@N,@R,@Nombre,'01',@L)", False,
                                {New SqlClient.SqlParameter("@N", NArticulo), New SqlClient.SqlParameter("@R", "REF" & Cod),
                                 New SqlClient.SqlParameter("@Nombre", "Artículo " & Cod), New SqlClient.SqlParameter("@L", ControlLotes)})
-        ModuloComun.EjecutaSQL("INSERT INTO StockArticulos (NArticulo,Color,Talla,NAlmacen,StockMin,StockAct,CodBarras) VALUES ('" & Cod & "','NINGUNO','NINGUNA','1',0,0,'" & Cod & "')")
+        ModuloComun.EjecutaSQL("INSERT INTO StockArticulos (NArticulo,Color,Talla,NAlmacen,StockMin,StockAct,CodBarras) VALUES ('" & Cod & "','NINGUNO','NINGUNA','01',0,0,'" & Cod & "')")
         ModuloComun.EjecutaSQL("INSERT INTO MedidasArticulos (NArticulo,Color,Talla,NMedida,Cantidad) VALUES ('" & Cod & "','NINGUNO','NINGUNA','Uni',1)")
         ModuloComun.EjecutaSQL("INSERT INTO MedidasArticulosPorDefecto (NArticulo,Color,Talla,NMedidaArticulo,NMedidaCompras,NMedidaVentas,NMedidaProduccion) VALUES ('" & Cod & "','NINGUNO','NINGUNA','Uni','Uni','Uni','Uni')")
     End Sub
@@ -31,9 +31,9 @@ Public Module DatosAlmacenPruebas
         ModuloComun.EjecutaSQL("INSERT INTO Proveedores (NProveedor,Nombre,CIF) VALUES ('" & NProveedor & "','Proveedor " & NProveedor & "','B00000000')")
     End Sub
 
-    ''' <summary>The stock the program reads for an article at the default location (1-1-1-1).</summary>
+    ''' <summary>The stock the program reads for an article at the default location (01-1-1-1).</summary>
     Public Function StockEnUbicacion(ByVal NArticulo As Integer) As Decimal
-        Return clsDatosArticulo.StockArticulo(NArticulo.ToString, "NINGUNA", "NINGUNO", "1", "1", "1", "1")
+        Return clsDatosArticulo.StockArticulo(NArticulo.ToString, "NINGUNA", "NINGUNO", "01", "1", "1", "1")
     End Function
 
 End Module
@@ -49,9 +49,9 @@ Public Class StockTests
     <Fact>
     Public Sub EntradasYSalidasCambianElStockDeSuUbicacionYDejanMovimientos()
         NuevoArticulo(8101)
-        clsDatosArticulo.OperacionStock("8101", "NINGUNA", "NINGUNO", "1", "1", "1", "1", 10, clsDatosArticulo.OperacionesStock.Sumar,
+        clsDatosArticulo.OperacionStock("8101", "NINGUNA", "NINGUNO", "01", "1", "1", "1", 10, clsDatosArticulo.OperacionesStock.Sumar,
                                         clsDatosArticulo.TiposDocumentos.AjusteStock, "E1", 1, Now, 1)
-        clsDatosArticulo.OperacionStock("8101", "NINGUNA", "NINGUNO", "1", "1", "1", "1", 3, clsDatosArticulo.OperacionesStock.Restar,
+        clsDatosArticulo.OperacionStock("8101", "NINGUNA", "NINGUNO", "01", "1", "1", "1", 3, clsDatosArticulo.OperacionesStock.Restar,
                                         clsDatosArticulo.TiposDocumentos.AjusteStock, "S1", 1, Now, 1)
         Assert.Equal(7D, StockEnUbicacion(8101))
         Assert.Equal(7D, clsDatosArticulo.StockArticulo("8101"))
@@ -64,9 +64,9 @@ Public Class StockTests
     <Fact>
     Public Sub UnaSalidaMayorQueElStockDejaLaUbicacionEnNegativo()
         NuevoArticulo(8102)
-        clsDatosArticulo.OperacionStock("8102", "NINGUNA", "NINGUNO", "1", "1", "1", "1", 2, clsDatosArticulo.OperacionesStock.Sumar,
+        clsDatosArticulo.OperacionStock("8102", "NINGUNA", "NINGUNO", "01", "1", "1", "1", 2, clsDatosArticulo.OperacionesStock.Sumar,
                                         clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Now, 1)
-        clsDatosArticulo.OperacionStock("8102", "NINGUNA", "NINGUNO", "1", "1", "1", "1", 5, clsDatosArticulo.OperacionesStock.Restar,
+        clsDatosArticulo.OperacionStock("8102", "NINGUNA", "NINGUNO", "01", "1", "1", "1", 5, clsDatosArticulo.OperacionesStock.Restar,
                                         clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Now, 1)
         Assert.Equal(-3D, StockEnUbicacion(8102))
     End Sub
@@ -74,10 +74,10 @@ Public Class StockTests
     <Fact>
     Public Sub ElStockEnUnaUbicacionQueNoExisteNoSeOfreceParaSalidas()
         NuevoArticulo(8103)
-        ' 1-9-9-9 has no row in Alturas: the stock counts but no exit is offered from there.
-        clsDatosArticulo.OperacionStock("8103", "NINGUNA", "NINGUNO", "1", "9", "9", "9", 4, clsDatosArticulo.OperacionesStock.Sumar,
+        ' 01-9-9-9 has no row in Alturas: the stock counts but no exit is offered from there.
+        clsDatosArticulo.OperacionStock("8103", "NINGUNA", "NINGUNO", "01", "9", "9", "9", 4, clsDatosArticulo.OperacionesStock.Sumar,
                                         clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Now, 1)
-        clsDatosArticulo.OperacionStock("8103", "NINGUNA", "NINGUNO", "1", "1", "1", "1", 6, clsDatosArticulo.OperacionesStock.Sumar,
+        clsDatosArticulo.OperacionStock("8103", "NINGUNA", "NINGUNO", "01", "1", "1", "1", 6, clsDatosArticulo.OperacionesStock.Sumar,
                                         clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Now, 1)
         Assert.Equal(10D, clsDatosArticulo.StockArticulo("8103"))
         Dim Ubicaciones = clsDatosArticulo.CargarUbicacionesStockDisponible("8103", "NINGUNA", "NINGUNO")
@@ -89,21 +89,21 @@ Public Class StockTests
     <Fact>
     Public Sub UnAjusteDejaElStockEnLaCantidadIndicada()
         NuevoArticulo(8104)
-        clsDatosArticulo.OperacionStock("8104", "NINGUNA", "NINGUNO", "1", "1", "1", "1", 8, clsDatosArticulo.OperacionesStock.Sumar,
+        clsDatosArticulo.OperacionStock("8104", "NINGUNA", "NINGUNO", "01", "1", "1", "1", 8, clsDatosArticulo.OperacionesStock.Sumar,
                                         clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Now, 1)
-        clsDatosArticulo.AjusteStockArticulo(8104, "NINGUNA", "NINGUNO", "1", 1, 1, 1, 5)
+        clsDatosArticulo.AjusteStockArticulo(8104, "NINGUNA", "NINGUNO", "01", 1, 1, 1, 5)
         Assert.Equal(5D, StockEnUbicacion(8104))
     End Sub
 
     <Fact>
     Public Sub UnInventarioFijaElStockContadoYSeCierra()
         NuevoArticulo(8105)
-        clsDatosArticulo.OperacionStock("8105", "NINGUNA", "NINGUNO", "1", "1", "1", "1", 7, clsDatosArticulo.OperacionesStock.Sumar,
+        clsDatosArticulo.OperacionStock("8105", "NINGUNA", "NINGUNO", "01", "1", "1", "1", 7, clsDatosArticulo.OperacionesStock.Sumar,
                                         clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Now, 1)
         Dim Inventario As New clsInventario
         Assert.True(clsInventario.ComprobarInventarioActivo())
         ' The count (4) replaces the stock (7) at the location: the inventory moves the difference.
-        Inventario.ActualizarCantidadRecuento(8105, "1-1-1-1", "NINGUNA", "NINGUNO", "", "Uni", "4", True)
+        Inventario.ActualizarCantidadRecuento(8105, "01-1-1-1", "NINGUNA", "NINGUNO", "", "Uni", "4", True)
         Assert.Equal(4D, StockEnUbicacion(8105))
         Assert.Equal(-3D, CDec(Valor("SELECT SUM(Cantidad) FROM MovimientosArticulos WHERE NArticulo='8105' AND TipoDocumento='" & CInt(clsDatosArticulo.TiposDocumentos.Inventario) & "'")))
         Inventario.FinalizarInventario()

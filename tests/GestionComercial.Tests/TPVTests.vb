@@ -37,9 +37,9 @@ Public Class TPVTests
         Locales.Guardar()
         ' As dlgConfigImpVentasTPV stores it: stock is taken from the chosen warehouses.
         ModuloComun.EjecutaSQL("DELETE FROM ConfiguracionImpVentasTPV")
-        ModuloComun.EjecutaSQL("INSERT INTO ConfiguracionImpVentasTPV (NAlmacen, ExtraerUnicaUbicacion) VALUES ('1', 'False')")
+        ModuloComun.EjecutaSQL("INSERT INTO ConfiguracionImpVentasTPV (NAlmacen, ExtraerUnicaUbicacion) VALUES ('01', 'False')")
         ModuloComun.EjecutaSQL("DELETE FROM AlmacenesImpVentasTPV")
-        ModuloComun.EjecutaSQL("INSERT INTO AlmacenesImpVentasTPV (NAlmacen) VALUES ('1')")
+        ModuloComun.EjecutaSQL("INSERT INTO AlmacenesImpVentasTPV (NAlmacen) VALUES ('01')")
         ModuloComun.EjecutaSQL("DELETE FROM TICKETS")
         ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE NCliente IN ('009001','009002')")
         If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
@@ -67,8 +67,8 @@ Public Class TPVTests
 
     <Fact>
     Public Sub LasVentasDelDiaDelTPVSeImportanComoAlbaranes()
-        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('009001', 'VENTAS CONTADO', 'VENTAS CONTADO', '1', 1, 1, 0)")
-        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('009002', 'VENTAS TARJETA', 'VENTAS TARJETA', '1', 1, 0, 1)")
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('009001', 'VENTAS CONTADO', 'VENTAS CONTADO', '01', 1, 1, 0)")
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('009002', 'VENTAS TARJETA', 'VENTAS TARJETA', '01', 1, 0, 1)")
         Dim Antes As New DataTable
         ModuloComun.ConsultaSQL("SELECT NAlbaran FROM Albaranes", Antes)
 
@@ -98,6 +98,30 @@ Public Class TPVTests
         Importar()
         ModuloComun.ConsultaSQL("SELECT NUMERO FROM TICKETS WHERE SERIE='T'", Tickets)
         Assert.Equal(2, Tickets.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub UnAlbaranImportadoDelTPVSeFacturaConSuIva()
+        DatosAlmacenPruebas.Preparar()      ' the operator who invoices
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('009001', 'VENTAS CONTADO', 'VENTAS CONTADO', '01', 1, 1, 1)")
+        ' Versión Pymes has no sizes or colours: its import takes each line's VAT type from the line's rate, and the
+        ' stock from the single location chosen in Configurar Importación. One VAT type a rate, as seeded (the sales tests add
+        ' a second 21 %).
+        ModuloComun.EjecutaSQL("DELETE FROM TiposIva WHERE NIVA='" & DatosVentasPruebas.IvaSinRecargo & "'")
+        ModuloComun.EjecutaSQL("UPDATE ConfiguracionImpVentasTPV SET ExtraerUnicaUbicacion='True', Pasillo='1', Hilera=1, Altura=1")
+        ModuloComun.moduloSinTallaColor = True
+        Try
+            Assert.Contains("Los Tickets han sido exportados correctamente", Importar())
+        Finally
+            ModuloComun.moduloSinTallaColor = False
+        End Try
+        ' The cash ticket T2601000001: 3 x 12,10 with 21 % VAT, invoiced from Ventas > Albaranes > Facturar.
+        Dim Factura = FacturasTests.FacturaDesdeAlbaran(CStr(Valor("SELECT Albaran FROM TICKETS WHERE SERIE='T' AND NUMERO=1")))
+        Dim Leida As New clsFacturaSalida(Factura.NFactura)
+        Assert.Equal("IVA 21%", Leida.NombreTipoIva)
+        Assert.Equal(30D, Leida.BaseImponible)
+        Assert.Equal(6.3D, Leida.ImporteIva)
+        Assert.Equal(36.3D, Leida.Total)
     End Sub
 
     <Fact>
@@ -131,7 +155,7 @@ Public Class TPVTests
         ' A new company has no import configuration: it is chosen in "Configurar Importación", then the same window
         ' imports. The TPV's articles carry the barcodes 1 and 2 of the program's articles 1 and 2.
         ModuloComun.EjecutaSQL("DELETE FROM ConfiguracionImpVentasTPV")
-        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('009001', 'VENTAS CONTADO', 'VENTAS CONTADO', '1', 1, 1, 1)")
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('009001', 'VENTAS CONTADO', 'VENTAS CONTADO', '01', 1, 1, 1)")
         Dim Antes = {clsDatosArticulo.StockArticulo("1"), clsDatosArticulo.StockArticulo("2")}
         Dim Reloj As New Timer With {.Interval = 100}
         AddHandler Reloj.Tick, Sub()
@@ -140,7 +164,7 @@ Public Class TPVTests
                                            Reloj.Stop()
                                            Try
                                                Miembro(Of RadioButton)(d, "rbUbicacionUnica").Checked = True
-                                               Elegir(d, "cbUbicacion", "ALMACEN GENERAL P.1 H.1 A.1- 1-1-1-1")
+                                               Elegir(d, "cbUbicacion", "ALMACEN GENERAL P.1 H.1 A.1- 01-1-1-1")
                                                Miembro(Of Button)(d, "btnAceptar").PerformClick()
                                            Finally
                                                d.Close()
@@ -154,7 +178,7 @@ Public Class TPVTests
                                       Reloj.Start()
                                       Miembro(Of Button)(Ventana, "btnConfigImp").PerformClick()
                                       Reloj.Stop()
-                                      Assert.Equal("ALMACEN GENERAL P.1 H.1 A.1- 1-1-1-1", Miembro(Of Label)(Ventana, "lbUbicacion").Text)
+                                      Assert.Equal("ALMACEN GENERAL P.1 H.1 A.1- 01-1-1-1", Miembro(Of Label)(Ventana, "lbUbicacion").Text)
                                   End Sub)
             Assert.Contains("Los Tickets han sido exportados correctamente", Dichos)
         Finally
