@@ -47,7 +47,7 @@ Partial Public Class clsFacturaSalida
             Descuento2 = ExtraeCampo(drAuxiliar("Descuento2"), False)
             NTipoIva = ExtraeCampo(drAuxiliar("TipoIva"))
             NombreTipoIva = ExtraeCampo(drAuxiliar("NombreIVA"), "<NINGUNO>")
-            NTipoRetencion = ExtraeCampo(drAuxiliar("TipoRetencion"))
+            NTipoRetencion = ExtraeCampo(drAuxiliar("TipoRetencion"), "")
             NombreTipoRetencion = ExtraeCampo(drAuxiliar("NombreRetencion"), "<NINGUNO>")
             Importe = ExtraeCampo(drAuxiliar("Importe"), 0)
             DescuentoProntoPago = ExtraeCampo(drAuxiliar("DtoPPago"), 0)

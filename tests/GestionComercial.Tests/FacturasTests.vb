@@ -58,6 +58,45 @@ Public Class FacturasTests
         Assert.Contains(Factura.NFactura, Texto)
         Assert.Contains("257,13", Texto)
     End Sub
+    ''' <summary>
+    ''' Ventas > Albaranes > Facturar: the invoice window as frmAlbaranes.Facturar opens it, saved with Guardar (F4). After the
+    ''' save it shows the invoice read back; one without retention shows the retention combo's empty row again (its NULL
+    ''' TipoRetencion was read as Nothing and the combo threw; Mono ends an unhandled error with Application.Exit, so the
+    ''' program asked whether to close).
+    ''' </summary>
+    <Fact>
+    Public Sub UnAlbaranSeFacturaDesdeLaVentanaYLaFacturaGuardadaSeMuestra()
+        ' A six-digit customer code, as frmClientes gives it: the window's code box keeps digits only.
+        NuevoCliente("001101", "003")
+        AlbaranesTests.Existencias(9201, 10)
+        AlbaranesTests.Existencias(9202, 10)
+        Dim Albaran = AlbaranesTests.AlbaranDesdePedido(PedidosTests.PedidoDesdePresupuesto("001101", 9201, 9202).NPedido)
+        Dim Albaranes As New dsAplicacion.AlbaranesDataTable
+        Albaranes.AddAlbaranesRow(Albaran.NAlbaran)
+        Assert.True(ModuloComun.Validar("admin", "admin"))
+        Dim Guardada As frmPrincipal = ModuloComun.Principal
+        Dim Ventana As New frmPrincipal
+        ModuloComun.Principal = Ventana
+        Dim Factura As New frmDetalleFactura With {.NFacturaCargar = "", .dtAlbaranes = Albaranes}
+        Try
+            Ventana.Show()
+            Using New Avisos
+                Ventana.AbrirForm(Factura, "Nueva Factura")
+                Windows.Forms.Application.DoEvents()
+                Factura.btnGuardar.PerformClick()
+                Assert.False(Factura.btnGuardar.Enabled)
+                Assert.Equal("<NINGUNO>", Factura.cbTipoRetencion.Text)
+                Dim NFactura = CStr(Valor("SELECT NFactura FROM Albaranes WHERE NAlbaran='" & Albaran.NAlbaran & "'"))
+                Assert.Equal(257.13D, CDec(Valor("SELECT Total FROM Facturas WHERE NFactura='" & NFactura & "'")))
+            End Using
+        Finally
+            ' Closed, so its serial-reader timer stops.
+            Factura.Close()
+            ' Disposed, not closed: closing asks whether to leave the program. Its windows go with it.
+            Ventana.Dispose()
+            ModuloComun.Principal = Guardada
+        End Try
+    End Sub
     ''' <summary>An invoice of the customer for Total on Fecha with payment method CPago, its due dates generated.</summary>
     Private Shared Function Vencimientos(ByVal NCliente As String, ByVal Fecha As Date, ByVal CPago As String, ByVal Total As Decimal) As dsAplicacion.VencimientosDataTable
         Dim Factura As New clsFacturaSalida
