@@ -3111,7 +3111,7 @@ CREATE TABLE [dbo].[StockUbicacion] (
 	[Hilera] [int] NULL,
 	[Altura] [int] NULL,
 	[NLote] [nvarchar](50) NULL,
-	[EAN] [nvarchar](255) NULL
+	[EAN] AS ([NAlmacen] + '-' + [NPasillo] + '-' + CAST([Hilera] AS nvarchar) + '-' + CAST([Altura] AS nvarchar))
 )
 GO
 CREATE TABLE [dbo].[StockUbicacionMP] (

@@ -1040,6 +1040,8 @@ static class Translator
     public static (string name, string decl, string rest, bool ident, long seed, bool pk) ColumnDef(List<Tok> p, ISchema db)
     {
         string name = p[0].T;
+        // a computed column, "name AS (expr)": SQLite's generated column, left out of INSERTs without a column list as in SQL Server
+        if (p.Count > 2 && p[1].Is("AS") && p[2].IsSym("(")) return (name, "", "GENERATED ALWAYS AS " + Lexer.Join(Rewrite(p.GetRange(2, Match(p, 2) - 1), db)), false, 1, false);
         int k = 1;
         string decl = "";
         if (k < p.Count && p[k].IsName && !p[k].Is("IDENTITY") && !p[k].Is("NOT") && !p[k].Is("NULL"))

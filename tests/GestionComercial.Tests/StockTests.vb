@@ -193,4 +193,23 @@ Public Class StockTests
             Next
         End Try
     End Sub
+
+    ''' <summary>Stock put at a level is counted in that level's cell of Almacén > Almacenes (frmAlmacenes joins it on the
+    ''' location's EAN, 01-1-1-1 as in Alturas).</summary>
+    <Fact>
+    Public Sub ElStockDeUnaUbicacionSeCuentaEnSuCeldaDeAlmacenes()
+        NuevoArticulo(8108)
+        clsDatosArticulo.OperacionStock("8108", "NINGUNA", "NINGUNO", "01", "1", "1", "1", 5, clsDatosArticulo.OperacionesStock.Sumar,
+                                        clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Now, 1)
+        Dim Registros As Integer = CInt(Valor("SELECT COUNT(Cantidad) FROM StockUbicacion WHERE NAlmacen='01' AND NPasillo='1' AND Hilera=1 AND Altura=1"))
+        Assert.True(Registros > 0)
+        Dim f = FormulariosPrueba.Abrir(New frmAlmacenes)
+        Try
+            FormulariosPrueba.Llamar(f, "CargarTablaHileras", "01", "1")
+            Dim Celda = FormulariosPrueba.Miembro(Of DataGridView)(f, "TablaHileras").Rows(0).Cells(0)
+            Assert.Equal(Registros.ToString, CStr(Celda.Value))
+        Finally
+            f.Close()
+        End Try
+    End Sub
 End Class
