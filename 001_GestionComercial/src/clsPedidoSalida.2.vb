@@ -69,7 +69,7 @@ Partial Public Class clsPedidoSalida
             NTipoIva = ExtraeCampo(dr.Item("TipoIva"))
             ' "<NINGUNO>" is shown when the order has no tax type or the type has no name.
             NombreTipoIva = ExtraeCampo(dr.Item("NombreIVA"), "<NINGUNO>")
-            NTipoRetencion = ExtraeCampo(dr.Item("TipoRetencion"))
+            NTipoRetencion = ExtraeCampo(dr.Item("TipoRetencion"), "")
             NombreTipoRetencion = ExtraeCampo(dr.Item("NombreRetencion"), "<NINGUNO>")
             Importe = ExtraeCampo(dr.Item("Importe"), 0)
             ImporteDivisa = ExtraeCampo(dr.Item("ImporteDivisa"), 0)

@@ -121,7 +121,7 @@ Public Class clsPresupuesto
             Descuento2 = ExtraeCampo(MiDataRow("Descuento2"), False)
             NTipoIva = ExtraeCampo(MiDataRow("TipoIva"))
             NombreTipoIva = ExtraeCampo(MiDataRow("NombreIVA"), "<NINGUNO>")
-            NTipoRetencion = ExtraeCampo(MiDataRow("TipoRetencion"))
+            NTipoRetencion = ExtraeCampo(MiDataRow("TipoRetencion"), "")
             NombreTipoRetencion = ExtraeCampo(MiDataRow("NombreRetencion"), "<NINGUNO>")
             Importe = ExtraeCampo(MiDataRow("Importe"), 0)
             ImporteDivisa = ExtraeCampo(MiDataRow("ImporteDivisa"), 0)

@@ -12,9 +12,12 @@ Public Class PedidosTests
         NuevoArticulo(8902)
     End Sub
 
-    ''' <summary>A saved quote of two lines (10 x 12.50 at 10% discount, 4 x 25) passed to an order and saved.</summary>
-    Public Shared Function PedidoDesdePresupuesto(ByVal NCliente As String, ByVal NArticulo1 As Integer, ByVal NArticulo2 As Integer) As clsPedidoSalida
+    ''' <summary>A saved quote of two lines (10 x 12.50 at 10% discount, 4 x 25) passed to an order and saved; SinRetencion
+    ''' gives the quote no retention, as dlgPresupuesto does for the retention combo's "&lt;NINGUNO&gt;" row.</summary>
+    Public Shared Function PedidoDesdePresupuesto(ByVal NCliente As String, ByVal NArticulo1 As Integer, ByVal NArticulo2 As Integer,
+                                                  Optional ByVal SinRetencion As Boolean = False) As clsPedidoSalida
         Dim Presupuesto = NuevoPresupuesto(NCliente)
+        If SinRetencion Then Presupuesto.NTipoRetencion = ""
         LineaPresupuesto(Presupuesto, NArticulo1, 10, 12.5D, 10)
         LineaPresupuesto(Presupuesto, NArticulo2, 4, 25D)
         Dim Mensaje As String = ""
@@ -52,6 +55,41 @@ Public Class PedidosTests
         Dim Texto = IO.File.ReadAllText(Nuevas(0))
         Assert.Contains(Pedido.NPedido, Texto)
         Assert.Contains("257,13", Texto)
+    End Sub
+
+    ''' <summary>
+    ''' A quote and its order with no retention (the combo's "&lt;NINGUNO&gt;" row) are stored with TipoRetencion NULL; each
+    ''' reopens in its window as frmControlPresupuestos / frmControlPedidos open it, showing that row again (read as Nothing,
+    ''' the combo threw, and Mono, which ends an unhandled error with Application.Exit, asked whether to close the program).
+    ''' </summary>
+    <Fact>
+    Public Sub UnPresupuestoYSuPedidoSinRetencionSeReabrenEnSusVentanas()
+        Dim Pedido = PedidoDesdePresupuesto("C900", 8901, 8902, SinRetencion:=True)
+        Assert.IsType(Of DBNull)(Valor("SELECT TipoRetencion FROM Presupuestos WHERE NPresupuesto='" & Pedido.NPresupuestoOrigen & "'"))
+        Assert.IsType(Of DBNull)(Valor("SELECT TipoRetencion FROM Pedidos WHERE NPedido='" & Pedido.NPedido & "'"))
+        If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
+        Assert.True(ModuloComun.Validar("admin", "admin"))
+        Dim Guardada As frmPrincipal = ModuloComun.Principal
+        Dim Ventana As New frmPrincipal
+        ModuloComun.Principal = Ventana
+        ' An error in a window's handler is kept here, so it fails the test instead of showing the error window.
+        Dim Errores As New List(Of String)
+        Dim AlFallar As Threading.ThreadExceptionEventHandler = Sub(o, e) Errores.Add(e.Exception.Message)
+        AddHandler Application.ThreadException, AlFallar
+        Try
+            Ventana.Show()
+            clsPresupuesto.AbrirFormDetallePresupuesto(Pedido.NPresupuestoOrigen)
+            clsPedidoSalida.AbrirFormDetallePedido(Pedido.NPedido)
+            Application.DoEvents()
+            Assert.Empty(Errores)
+            Assert.Equal("<NINGUNO>", Ventana.MdiChildren.OfType(Of dlgPresupuesto).Single().cbTipoRetencion.Text)
+            Assert.Equal("<NINGUNO>", Ventana.MdiChildren.OfType(Of dlgPedido).Single().cbTipoRetencion.Text)
+        Finally
+            RemoveHandler Application.ThreadException, AlFallar
+            ' Disposed, not closed: closing asks whether to leave the program. Its windows go with it.
+            Ventana.Dispose()
+            ModuloComun.Principal = Guardada
+        End Try
     End Sub
     <Fact>
     Public Sub UnPedidoDeUnClienteQueNoExisteNoSeGuarda()
