@@ -4616,6 +4616,10 @@ INSERT INTO [UnidadesMedida] ([NMedida], [Descripcion], [Defecto]) VALUES (N'1',
 GO
 INSERT INTO [TiposClientes] ([Codigo], [Nombre]) VALUES (N'1', N'GENERAL')
 GO
+-- One expense type, as dlgTiposGastos makes the first one: code 1 and a subaccount (600. gives 6000000 with the default
+-- seven digits). A purchase invoice's line takes the first expense type, and the invoice is saved with one.
+INSERT INTO [TiposGastos] ([Codigo], [Nombre], [Subcuenta]) VALUES (1, N'COMPRAS', N'6000000')
+GO
 INSERT INTO [ComunicacionMaquinas] ([Valor]) VALUES (0)
 GO
 INSERT INTO [Paises] ([Codigo], [Nombre], [CodigoIntrastat]) VALUES (N'001', N'ESPAÑA', N'ES')

@@ -200,6 +200,40 @@ Public Class ComprasTests
     End Sub
 
     ''' <summary>
+    ''' Compras > Facturas de Entrada > Nuevo (frmFacturasEntrada.Nuevo): a reference typed in a line of the new invoice
+    ''' fills the line with the article, and the line takes the first expense type, COMPRAS, which a new company has
+    ''' (without one the line's expense type, cTipoGasto.Items(0), threw).
+    ''' </summary>
+    <Fact>
+    Public Sub UnaFacturaDeEntradaNuevaTomaUnArticuloConElTipoDeGastoDeLaEmpresaNueva()
+        NuevoArticulo(8503)
+        If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
+        Assert.True(ModuloComun.Validar("admin", "admin"))
+        Dim Guardada As frmPrincipal = ModuloComun.Principal
+        Dim Ventana As New frmPrincipal
+        ModuloComun.Principal = Ventana
+        ' The demo's limit of five purchase invoices, which other tests reach, would refuse the new invoice.
+        Dim Demo As Boolean = ModuloComun.versionDemo
+        ModuloComun.versionDemo = False
+        Try
+            Ventana.Show()
+            Dim Factura As New frmDetalleFacturaEntrada With {.NProveedor = "000900"}
+            Ventana.AbrirForm(Factura, "Nueva Fact. Ent.")
+            Application.DoEvents()
+            Dim Fila As Integer = Factura.dgConceptos.Rows.Add()
+            Factura.dgConceptos.Rows(Fila).Cells(Factura.cReferencia.Name).Value = "REF8503"
+            Llamar(Factura, "dgConceptos_CellEndEdit", Factura.dgConceptos, New DataGridViewCellEventArgs(Factura.cReferencia.Index, Fila))
+            Assert.Equal("Artículo 8503", CStr(Factura.dgConceptos.Rows(Fila).Cells(Factura.cArticulo.Name).Value))
+            Assert.Equal("COMPRAS", CStr(Factura.dgConceptos.Rows(Fila).Cells(Factura.cTipoGasto.Name).Value))
+        Finally
+            ' Disposed, not closed: closing asks whether to leave the program. Its windows go with it.
+            Ventana.Dispose()
+            ModuloComun.Principal = Guardada
+            ModuloComun.versionDemo = Demo
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The purchase from the windows, as they open one another: the order received in dlgDetalleAlbaranEntrada (as
     ''' frmPedidosEntrada.Albaranar opens it) and invoiced in frmDetalleFacturaEntrada (as frmAlbaranesEntrada.Facturar
     ''' opens it); the invoice is listed in frmFacturasEntrada and its due date in dlgVencimientosFacturasProveedor, and
@@ -208,7 +242,6 @@ Public Class ComprasTests
     <Fact>
     Public Sub UnaCompraSeFacturaYSuAlbaranSeReabreDesdeLosMovimientos()
         NuevoArticulo(8501) : NuevoArticulo(8502)
-        If CInt(Valor("SELECT COUNT(*) FROM TiposGastos")) = 0 Then ModuloComun.EjecutaSQL("INSERT INTO TiposGastos (Codigo,Nombre) VALUES ('1','COMPRAS')")
         Dim Pedido As New clsPedidoEntrada
         Pedido.NProveedor = "000900"
         Pedido.dtDetallePedido.AddDetallePedidoEntradaRow(1, 8501, "REF8501", "Artículo 8501", "NINGUNA", "NINGUNO", 100, 0, 0.5D, 0, 0, False, "01", "IVA 21%", 1, "ARTICULO", "", "", "", "", "", "", "Uni", 1, 0)
