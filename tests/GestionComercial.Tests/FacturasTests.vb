@@ -70,7 +70,7 @@ Public Class FacturasTests
         NuevoCliente("001101", "003")
         AlbaranesTests.Existencias(9201, 10)
         AlbaranesTests.Existencias(9202, 10)
-        Dim Albaran = AlbaranesTests.AlbaranDesdePedido(PedidosTests.PedidoDesdePresupuesto("001101", 9201, 9202).NPedido)
+        Dim Albaran = AlbaranesTests.AlbaranDesdePedido(PedidosTests.PedidoDesdePresupuesto("001101", 9201, 9202, SinRetencion:=True).NPedido)
         Dim Albaranes As New dsAplicacion.AlbaranesDataTable
         Albaranes.AddAlbaranesRow(Albaran.NAlbaran)
         Assert.True(ModuloComun.Validar("admin", "admin"))

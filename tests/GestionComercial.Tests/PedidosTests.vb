@@ -58,15 +58,18 @@ Public Class PedidosTests
     End Sub
 
     ''' <summary>
-    ''' A quote and its order with no retention (the combo's "&lt;NINGUNO&gt;" row) are stored with TipoRetencion NULL; each
-    ''' reopens in its window as frmControlPresupuestos / frmControlPedidos open it, showing that row again (read as Nothing,
-    ''' the combo threw, and Mono, which ends an unhandled error with Application.Exit, asked whether to close the program).
+    ''' A quote and its order with no retention (the combo's "&lt;NINGUNO&gt;" row) are stored with TipoRetencion NULL, and with
+    ''' the predefined one with its code '01'; each reopens in its window as frmControlPresupuestos / frmControlPedidos open it,
+    ''' showing its retention again (NULL read as Nothing made the combo throw, and Mono, which ends an unhandled error with
+    ''' Application.Exit, asked whether to close the program; '01' stored in an int column came back as 1, which no row has).
     ''' </summary>
-    <Fact>
-    Public Sub UnPresupuestoYSuPedidoSinRetencionSeReabrenEnSusVentanas()
-        Dim Pedido = PedidoDesdePresupuesto("C900", 8901, 8902, SinRetencion:=True)
-        Assert.IsType(Of DBNull)(Valor("SELECT TipoRetencion FROM Presupuestos WHERE NPresupuesto='" & Pedido.NPresupuestoOrigen & "'"))
-        Assert.IsType(Of DBNull)(Valor("SELECT TipoRetencion FROM Pedidos WHERE NPedido='" & Pedido.NPedido & "'"))
+    <Theory>
+    <InlineData(True, "", "<NINGUNO>")>
+    <InlineData(False, "01", "SIN RETENCION")>
+    Public Sub UnPresupuestoYSuPedidoSeReabrenEnSusVentanasConSuRetencion(ByVal SinRetencion As Boolean, ByVal Codigo As String, ByVal Retencion As String)
+        Dim Pedido = PedidoDesdePresupuesto("C900", 8901, 8902, SinRetencion)
+        Assert.Equal(Codigo, CStr(ModuloComun.ExtraeCampo(Valor("SELECT TipoRetencion FROM Presupuestos WHERE NPresupuesto='" & Pedido.NPresupuestoOrigen & "'"), "")))
+        Assert.Equal(Codigo, CStr(ModuloComun.ExtraeCampo(Valor("SELECT TipoRetencion FROM Pedidos WHERE NPedido='" & Pedido.NPedido & "'"), "")))
         If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
         Assert.True(ModuloComun.Validar("admin", "admin"))
         Dim Guardada As frmPrincipal = ModuloComun.Principal
@@ -82,8 +85,8 @@ Public Class PedidosTests
             clsPedidoSalida.AbrirFormDetallePedido(Pedido.NPedido)
             Application.DoEvents()
             Assert.Empty(Errores)
-            Assert.Equal("<NINGUNO>", Ventana.MdiChildren.OfType(Of dlgPresupuesto).Single().cbTipoRetencion.Text)
-            Assert.Equal("<NINGUNO>", Ventana.MdiChildren.OfType(Of dlgPedido).Single().cbTipoRetencion.Text)
+            Assert.Equal(Retencion, Ventana.MdiChildren.OfType(Of dlgPresupuesto).Single().cbTipoRetencion.Text)
+            Assert.Equal(Retencion, Ventana.MdiChildren.OfType(Of dlgPedido).Single().cbTipoRetencion.Text)
         Finally
             RemoveHandler Application.ThreadException, AlFallar
             ' Disposed, not closed: closing asks whether to leave the program. Its windows go with it.
