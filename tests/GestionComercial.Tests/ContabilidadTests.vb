@@ -121,14 +121,14 @@ Public Class ContabilidadTests
                      New Contabilidad().Contabilizar(Lista("Z260901"), Ruta, "70000000", "", New DataSet, Retenciones(), 8))
         Assert.False(Contabilizada("Z260901"))
     End Sub
-    ''' <summary>A purchase invoice of supplier NProveedor: 100.00 of goods of expense type 9 (purchases), 21% VAT.</summary>
+    ''' <summary>A purchase invoice of supplier NProveedor: 100.00 of goods of expense type 9 (purchases of yarn; its name differs from the seeded COMPRAS, as dlgTiposGastos keeps names apart), 21% VAT.</summary>
     Private Shared Sub FacturaProveedor(ByVal NFactura As String, ByVal NProveedor As String, ByVal CodContable As String)
         For Each Orden In {"DELETE FROM Proveedores WHERE NProveedor='" & NProveedor & "'", "DELETE FROM FacturasEntrada WHERE NFactura='" & NFactura & "'",
                          "DELETE FROM DetalleFacturaEntrada WHERE NFactura='" & NFactura & "'", "DELETE FROM IvaFacturaEntrada WHERE NFactura='" & NFactura & "'",
                          "DELETE FROM TiposGastos WHERE Codigo=9"}
             ModuloComun.EjecutaSQL(Orden)
         Next
-        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO TiposGastos (Codigo, Nombre, Subcuenta) VALUES (9, 'Compras', '6000000000')"))
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO TiposGastos (Codigo, Nombre, Subcuenta) VALUES (9, 'Compras de hilo', '6000000000')"))
         Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO Proveedores (NProveedor, Nombre, CodContable, CIF) VALUES ('" & NProveedor & "', 'Hilaturas Sur', " &
                                                If(CodContable = "", "NULL", "'" & CodContable & "'") & ", 'B7654321')"))
         Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO FacturasEntrada (NFactura, NProveedor, FacturaProveedor, Fecha, Importe, BaseImponible, ImporteIVA, ImporteRecargo, ImporteRetencion, " &
