@@ -207,28 +207,21 @@ Public Class ComprasTests
     <Fact>
     Public Sub UnaFacturaDeEntradaNuevaTomaUnArticuloConElTipoDeGastoDeLaEmpresaNueva()
         NuevoArticulo(8503)
-        If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
-        Assert.True(ModuloComun.Validar("admin", "admin"))
-        Dim Guardada As frmPrincipal = ModuloComun.Principal
-        Dim Ventana As New frmPrincipal
-        ModuloComun.Principal = Ventana
         ' The demo's limit of five purchase invoices, which other tests reach, would refuse the new invoice.
         Dim Demo As Boolean = ModuloComun.versionDemo
         ModuloComun.versionDemo = False
         Try
-            Ventana.Show()
-            Dim Factura As New frmDetalleFacturaEntrada With {.NProveedor = "000900"}
-            Ventana.AbrirForm(Factura, "Nueva Fact. Ent.")
-            Application.DoEvents()
-            Dim Fila As Integer = Factura.dgConceptos.Rows.Add()
-            Factura.dgConceptos.Rows(Fila).Cells(Factura.cReferencia.Name).Value = "REF8503"
-            Llamar(Factura, "dgConceptos_CellEndEdit", Factura.dgConceptos, New DataGridViewCellEventArgs(Factura.cReferencia.Index, Fila))
-            Assert.Equal("Artículo 8503", CStr(Factura.dgConceptos.Rows(Fila).Cells(Factura.cArticulo.Name).Value))
-            Assert.Equal("COMPRAS", CStr(Factura.dgConceptos.Rows(Fila).Cells(Factura.cTipoGasto.Name).Value))
+            EnVentanaPrincipal(Sub(Ventana)
+                                   Dim Factura As New frmDetalleFacturaEntrada With {.NProveedor = "000900"}
+                                   Ventana.AbrirForm(Factura, "Nueva Fact. Ent.")
+                                   Application.DoEvents()
+                                   Dim Fila As Integer = Factura.dgConceptos.Rows.Add()
+                                   Factura.dgConceptos.Rows(Fila).Cells(Factura.cReferencia.Name).Value = "REF8503"
+                                   Llamar(Factura, "dgConceptos_CellEndEdit", Factura.dgConceptos, New DataGridViewCellEventArgs(Factura.cReferencia.Index, Fila))
+                                   Assert.Equal("Artículo 8503", CStr(Factura.dgConceptos.Rows(Fila).Cells(Factura.cArticulo.Name).Value))
+                                   Assert.Equal("COMPRAS", CStr(Factura.dgConceptos.Rows(Fila).Cells(Factura.cTipoGasto.Name).Value))
+                               End Sub)
         Finally
-            ' Disposed, not closed: closing asks whether to leave the program. Its windows go with it.
-            Ventana.Dispose()
-            ModuloComun.Principal = Guardada
             ModuloComun.versionDemo = Demo
         End Try
     End Sub
@@ -249,68 +242,51 @@ Public Class ComprasTests
         Dim Mensaje As String = ""
         Assert.True(Pedido.Guardar(Mensaje), Mensaje)
 
-        If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
-        Assert.True(ModuloComun.Validar("admin", "admin"))
-        Dim Guardada As frmPrincipal = ModuloComun.Principal
-        Dim Ventana As New frmPrincipal
-        ModuloComun.Principal = Ventana
-        ' An error in a window's handler is kept here, so it fails the test instead of showing the error window.
-        Dim Errores As New List(Of String)
-        Dim AlFallar As Threading.ThreadExceptionEventHandler = Sub(o, e) Errores.Add(e.Exception.Message)
-        AddHandler Application.ThreadException, AlFallar
-        Try
-            Ventana.Show()
-            Application.DoEvents()
-            Dim Albaran As New dlgDetalleAlbaranEntrada With {.NProveedor = "000900", .ProcedentePedido = True, .NPedidos = 1, .NAlbaran = "", .Pedidos = {Pedido.NPedido, Nothing}}
-            Ventana.AbrirForm(Albaran, "Nuevo Albarán Ent.")
-            Application.DoEvents()
-            Using New Avisos
-                Llamar(Albaran, "btnGuardar_Click", Nothing, EventArgs.Empty)
-            End Using
-            Dim NAlbaran = CStr(Valor("SELECT NAlbaran FROM AlbaranesEntrada WHERE NProveedor='000900' ORDER BY NAlbaran DESC"))
-            Albaran.Close()
+        EnVentanaPrincipal(Sub(Ventana)
+                               Dim Albaran As New dlgDetalleAlbaranEntrada With {.NProveedor = "000900", .ProcedentePedido = True, .NPedidos = 1, .NAlbaran = "", .Pedidos = {Pedido.NPedido, Nothing}}
+                               Ventana.AbrirForm(Albaran, "Nuevo Albarán Ent.")
+                               Application.DoEvents()
+                               Using New Avisos
+                                   Llamar(Albaran, "btnGuardar_Click", Nothing, EventArgs.Empty)
+                               End Using
+                               Dim NAlbaran = CStr(Valor("SELECT NAlbaran FROM AlbaranesEntrada WHERE NProveedor='000900' ORDER BY NAlbaran DESC"))
+                               Albaran.Close()
 
-            Dim Factura As New frmDetalleFacturaEntrada With {.NProveedor = "000900", .ProcedenteAlbaran = True, .NAlbaranes = 1, .NFactura = "", .Albaranes = {NAlbaran, Nothing}}
-            Ventana.AbrirForm(Factura, "Nueva Fact. Ent.")
-            Application.DoEvents()
-            Elegir(Factura, "cbTipoRetencion", "SIN")
-            Elegir(Factura, "cbTipoGasto", "COMPRAS")
-            Using a As New Avisos
-                Llamar(Factura, "btnGuardar_Click", Nothing, EventArgs.Empty)
-                Assert.Empty(a.Textos)
-            End Using
-            Dim NFactura = CStr(Valor("SELECT NFactura FROM AlbaranesEntrada WHERE NAlbaran='" & NAlbaran & "'"))
-            Factura.Close()
+                               Dim Factura As New frmDetalleFacturaEntrada With {.NProveedor = "000900", .ProcedenteAlbaran = True, .NAlbaranes = 1, .NFactura = "", .Albaranes = {NAlbaran, Nothing}}
+                               Ventana.AbrirForm(Factura, "Nueva Fact. Ent.")
+                               Application.DoEvents()
+                               Elegir(Factura, "cbTipoRetencion", "SIN")
+                               Elegir(Factura, "cbTipoGasto", "COMPRAS")
+                               Using a As New Avisos
+                                   Llamar(Factura, "btnGuardar_Click", Nothing, EventArgs.Empty)
+                                   Assert.Empty(a.Textos)
+                               End Using
+                               Dim NFactura = CStr(Valor("SELECT NFactura FROM AlbaranesEntrada WHERE NAlbaran='" & NAlbaran & "'"))
+                               Factura.Close()
 
-            ' 90.00 + 21% VAT.
-            Dim Facturas As New frmFacturasEntrada
-            Ventana.AbrirForm(Facturas, "Facturas de Entrada")
-            Application.DoEvents()
-            Dim Fila = Miembro(Of ListView)(Facturas, "Tabla").Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(1).Text = NFactura)
-            Assert.Equal("108,90", Fila.SubItems(7).Text)
-            Using Vencimientos As New dlgVencimientosFacturasProveedor With {.NFactura = NFactura, .Owner = Ventana}
-                Vencimientos.Show()
-                Llamar(Vencimientos, "Filtrar")
-                Assert.Equal(108.9D, Miembro(Of DataGridView)(Vencimientos, "dgVencimientos").Rows.Cast(Of DataGridViewRow).Sum(Function(r) CDec(r.DataBoundItem("Total"))))
-            End Using
+                               ' 90.00 + 21% VAT.
+                               Dim Facturas As New frmFacturasEntrada
+                               Ventana.AbrirForm(Facturas, "Facturas de Entrada")
+                               Application.DoEvents()
+                               Dim Fila = Miembro(Of ListView)(Facturas, "Tabla").Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(1).Text = NFactura)
+                               Assert.Equal("108,90", Fila.SubItems(7).Text)
+                               Using Vencimientos As New dlgVencimientosFacturasProveedor With {.NFactura = NFactura, .Owner = Ventana}
+                                   Vencimientos.Show()
+                                   Llamar(Vencimientos, "Filtrar")
+                                   Assert.Equal(108.9D, Miembro(Of DataGridView)(Vencimientos, "dgVencimientos").Rows.Cast(Of DataGridViewRow).Sum(Function(r) CDec(r.DataBoundItem("Total"))))
+                               End Using
 
-            Dim Movimientos As New frmMovimientos
-            Ventana.AbrirForm(Movimientos, "Movimientos de Stock")
-            Application.DoEvents()
-            Dim Rejilla = Miembro(Of DataGridView)(Movimientos, "dgMovimientos")
-            ' The entry note's movement (type 2): a delivery note of the sales series may carry the same number.
-            Rejilla.ClearSelection()
-            Rejilla.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("cNDocumento").Value) = NAlbaran AndAlso CInt(r.Cells("cTipoDocumento").Tag) = 2).Selected = True
-            Llamar(Movimientos, "btnVerDocumento_Click", Nothing, EventArgs.Empty)
-            Application.DoEvents()
-            Assert.Empty(Errores)
-            Dim Reabierto = Application.OpenForms.OfType(Of dlgDetalleAlbaranEntrada).Single()
-            Assert.Equal(2, Miembro(Of DataGridView)(Reabierto, "dgConceptos").Rows.Cast(Of DataGridViewRow).Count(Function(r) CStr(r.Cells("cArticulo").Value) Like "Artículo 850?"))
-        Finally
-            RemoveHandler Application.ThreadException, AlFallar
-            ' Disposed, not closed: closing asks whether to leave the program. Its windows go with it.
-            Ventana.Dispose()
-            ModuloComun.Principal = Guardada
-        End Try
+                               Dim Movimientos As New frmMovimientos
+                               Ventana.AbrirForm(Movimientos, "Movimientos de Stock")
+                               Application.DoEvents()
+                               Dim Rejilla = Miembro(Of DataGridView)(Movimientos, "dgMovimientos")
+                               ' The entry note's movement (type 2): a delivery note of the sales series may carry the same number.
+                               Rejilla.ClearSelection()
+                               Rejilla.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("cNDocumento").Value) = NAlbaran AndAlso CInt(r.Cells("cTipoDocumento").Tag) = 2).Selected = True
+                               Llamar(Movimientos, "btnVerDocumento_Click", Nothing, EventArgs.Empty)
+                               Application.DoEvents()
+                               Dim Reabierto = Application.OpenForms.OfType(Of dlgDetalleAlbaranEntrada).Single()
+                               Assert.Equal(2, Miembro(Of DataGridView)(Reabierto, "dgConceptos").Rows.Cast(Of DataGridViewRow).Count(Function(r) CStr(r.Cells("cArticulo").Value) Like "Artículo 850?"))
+                           End Sub)
     End Sub
 End Class

@@ -73,29 +73,23 @@ Public Class FacturasTests
         Dim Albaran = AlbaranesTests.AlbaranDesdePedido(PedidosTests.PedidoDesdePresupuesto("001101", 9201, 9202, SinRetencion:=True).NPedido)
         Dim Albaranes As New dsAplicacion.AlbaranesDataTable
         Albaranes.AddAlbaranesRow(Albaran.NAlbaran)
-        Assert.True(ModuloComun.Validar("admin", "admin"))
-        Dim Guardada As frmPrincipal = ModuloComun.Principal
-        Dim Ventana As New frmPrincipal
-        ModuloComun.Principal = Ventana
-        Dim Factura As New frmDetalleFactura With {.NFacturaCargar = "", .dtAlbaranes = Albaranes}
-        Try
-            Ventana.Show()
-            Using New Avisos
-                Ventana.AbrirForm(Factura, "Nueva Factura")
-                Windows.Forms.Application.DoEvents()
-                Factura.btnGuardar.PerformClick()
-                Assert.False(Factura.btnGuardar.Enabled)
-                Assert.Equal("<NINGUNO>", Factura.cbTipoRetencion.Text)
-                Dim NFactura = CStr(Valor("SELECT NFactura FROM Albaranes WHERE NAlbaran='" & Albaran.NAlbaran & "'"))
-                Assert.Equal(257.13D, CDec(Valor("SELECT Total FROM Facturas WHERE NFactura='" & NFactura & "'")))
-            End Using
-        Finally
-            ' Closed, so its serial-reader timer stops.
-            Factura.Close()
-            ' Disposed, not closed: closing asks whether to leave the program. Its windows go with it.
-            Ventana.Dispose()
-            ModuloComun.Principal = Guardada
-        End Try
+        EnVentanaPrincipal(Sub(Ventana)
+                               Dim Factura As New frmDetalleFactura With {.NFacturaCargar = "", .dtAlbaranes = Albaranes}
+                               Try
+                                   Using New Avisos
+                                       Ventana.AbrirForm(Factura, "Nueva Factura")
+                                       Windows.Forms.Application.DoEvents()
+                                       Factura.btnGuardar.PerformClick()
+                                       Assert.False(Factura.btnGuardar.Enabled)
+                                       Assert.Equal("<NINGUNO>", Factura.cbTipoRetencion.Text)
+                                       Dim NFactura = CStr(Valor("SELECT NFactura FROM Albaranes WHERE NAlbaran='" & Albaran.NAlbaran & "'"))
+                                       Assert.Equal(257.13D, CDec(Valor("SELECT Total FROM Facturas WHERE NFactura='" & NFactura & "'")))
+                                   End Using
+                               Finally
+                                   ' Closed, so its serial-reader timer stops.
+                                   Factura.Close()
+                               End Try
+                           End Sub)
     End Sub
     ''' <summary>An invoice of the customer for Total on Fecha with payment method CPago, its due dates generated.</summary>
     Private Shared Function Vencimientos(ByVal NCliente As String, ByVal Fecha As Date, ByVal CPago As String, ByVal Total As Decimal) As dsAplicacion.VencimientosDataTable

@@ -10,6 +10,35 @@ Imports GestionComercial
 Public Module FormulariosPrueba
     Private Const Todo As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.FlattenHierarchy
 
+    ''' <summary>Runs Prueba in a new main window with the operator logged in, where the windows open one another (AbrirForm) as
+    ''' in the program. An error in a window's handler is kept and fails the test instead of showing the error window. The
+    ''' window is disposed, not closed (closing asks whether to leave the program); its windows go with it.</summary>
+    Public Sub EnVentanaPrincipal(ByVal Prueba As Action(Of frmPrincipal))
+        If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
+        Assert.True(ModuloComun.Validar("admin", "admin"))
+        Dim Guardada As frmPrincipal = ModuloComun.Principal
+        Dim Ventana As New frmPrincipal
+        ModuloComun.Principal = Ventana
+        Dim Errores As New List(Of String)
+        Dim AlFallar As Threading.ThreadExceptionEventHandler = Sub(o, e) Errores.Add(e.Exception.Message)
+        AddHandler Application.ThreadException, AlFallar
+        Try
+            Ventana.Show()
+            Application.DoEvents()
+            Try
+                Prueba(Ventana)
+                Application.DoEvents()
+            Finally
+                ' An error in a window's handler is told first: a later failure follows from it.
+                Assert.Empty(Errores)
+            End Try
+        Finally
+            RemoveHandler Application.ThreadException, AlFallar
+            Ventana.Dispose()
+            ModuloComun.Principal = Guardada
+        End Try
+    End Sub
+
     ''' <summary>A member of the form (a control, a field) by its name.</summary>
     Public Function Miembro(Of T)(ByVal Formulario As Object, ByVal Nombre As String) As T
         Dim Tipo = Formulario.GetType()

@@ -70,29 +70,13 @@ Public Class PedidosTests
         Dim Pedido = PedidoDesdePresupuesto("C900", 8901, 8902, SinRetencion)
         Assert.Equal(Codigo, CStr(ModuloComun.ExtraeCampo(Valor("SELECT TipoRetencion FROM Presupuestos WHERE NPresupuesto='" & Pedido.NPresupuestoOrigen & "'"), "")))
         Assert.Equal(Codigo, CStr(ModuloComun.ExtraeCampo(Valor("SELECT TipoRetencion FROM Pedidos WHERE NPedido='" & Pedido.NPedido & "'"), "")))
-        If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
-        Assert.True(ModuloComun.Validar("admin", "admin"))
-        Dim Guardada As frmPrincipal = ModuloComun.Principal
-        Dim Ventana As New frmPrincipal
-        ModuloComun.Principal = Ventana
-        ' An error in a window's handler is kept here, so it fails the test instead of showing the error window.
-        Dim Errores As New List(Of String)
-        Dim AlFallar As Threading.ThreadExceptionEventHandler = Sub(o, e) Errores.Add(e.Exception.Message)
-        AddHandler Application.ThreadException, AlFallar
-        Try
-            Ventana.Show()
-            clsPresupuesto.AbrirFormDetallePresupuesto(Pedido.NPresupuestoOrigen)
-            clsPedidoSalida.AbrirFormDetallePedido(Pedido.NPedido)
-            Application.DoEvents()
-            Assert.Empty(Errores)
-            Assert.Equal(Retencion, Ventana.MdiChildren.OfType(Of dlgPresupuesto).Single().cbTipoRetencion.Text)
-            Assert.Equal(Retencion, Ventana.MdiChildren.OfType(Of dlgPedido).Single().cbTipoRetencion.Text)
-        Finally
-            RemoveHandler Application.ThreadException, AlFallar
-            ' Disposed, not closed: closing asks whether to leave the program. Its windows go with it.
-            Ventana.Dispose()
-            ModuloComun.Principal = Guardada
-        End Try
+        EnVentanaPrincipal(Sub(Ventana)
+                               clsPresupuesto.AbrirFormDetallePresupuesto(Pedido.NPresupuestoOrigen)
+                               clsPedidoSalida.AbrirFormDetallePedido(Pedido.NPedido)
+                               Application.DoEvents()
+                               Assert.Equal(Retencion, Ventana.MdiChildren.OfType(Of dlgPresupuesto).Single().cbTipoRetencion.Text)
+                               Assert.Equal(Retencion, Ventana.MdiChildren.OfType(Of dlgPedido).Single().cbTipoRetencion.Text)
+                           End Sub)
     End Sub
     <Fact>
     Public Sub UnPedidoDeUnClienteQueNoExisteNoSeGuarda()
