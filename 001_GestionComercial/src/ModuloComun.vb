@@ -138,7 +138,8 @@ Public Module ModuloComun
 #Region "Lectura de campos"
     ''' <summary>
     ''' Value of a field read from the database: the default when it is DBNull or Nothing, a date
-    ''' written with the given pattern, and any other value as it is.
+    ''' written with the given pattern, and any other value as it is. With no default it is Nothing, which a
+    ''' number takes as 0 and a date as its empty value; a list column's Add can't take Nothing, so its callers pass "".
     ''' </summary>
     Public Function ExtraeCampo(ByVal Campo As Object, Optional ByVal PorDefecto As Object = Nothing, Optional ByVal FormatoFecha As String = "") As Object
         If Campo Is Nothing OrElse IsDBNull(Campo) Then Return PorDefecto

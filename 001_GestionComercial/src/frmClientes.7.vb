@@ -47,18 +47,18 @@ Partial Public Class frmClientes
         ' With no matching rows the list stays empty and the total shows 0.00.
         If ds.Tables(0).Rows.Count > 0 Then
             For Each oRow In ds.Tables(0).Rows
-                Item = TablaArticulos.Items.Add(ExtraeCampo(oRow("Referencia")))
-                Item.SubItems.Add(ExtraeCampo(oRow("Concepto")))
-                Item.SubItems.Add(ExtraeCampo(oRow("Talla")))
-                Item.SubItems.Add(ExtraeCampo(oRow("Color")))
-                Item.SubItems.Add(ExtraeCampo(oRow("Cantidad")))
+                Item = TablaArticulos.Items.Add(ExtraeCampo(oRow("Referencia"), ""))
+                Item.SubItems.Add(ExtraeCampo(oRow("Concepto"), ""))
+                Item.SubItems.Add(ExtraeCampo(oRow("Talla"), ""))
+                Item.SubItems.Add(ExtraeCampo(oRow("Color"), ""))
+                Item.SubItems.Add(ExtraeCampo(oRow("Cantidad"), ""))
                 Item.SubItems.Add(Format(ExtraeCampo(oRow("Precio"), 0), "0.00"))
                 Item.SubItems.Add(Format(ExtraeCampo(oRow("Dto"), 0), "0.00"))
                 Item.SubItems.Add(ExtraeCampo(oRow("Dto2"), 0))
                 Item.SubItems.Add(Format(ExtraeCampo(oRow("Importe"), 0), "0.00"))
                 Item.SubItems.Add(ExtraeCampo(oRow("Fecha")))
                 Item.SubItems.Add(ExtraeCampo(oRow("NFactura")))
-                Item.SubItems.Add(ExtraeCampo(oRow("Referencia2")))
+                Item.SubItems.Add(ExtraeCampo(oRow("Referencia2"), ""))
                 Item = Nothing
                 ' The total adds the raw amounts, with a missing amount counted as 0, not the
                 ' rounded text shown in the column.
@@ -97,19 +97,19 @@ Partial Public Class frmClientes
                     " WHERE Pedidos.NCliente='" & Replace(txtCodigo.Text, "'", "''") & "' AND  ArticulosPedidos.NArticulo<>'' " & SQL & sSerie & " ORDER BY ArticulosPedidos.NPedido,ArticulosPedidos.NConcepto", ds)
         If ds.Tables(0).Rows.Count > 0 Then
             For Each oRow In ds.Tables(0).Rows
-                Item = tablaArticulosPedidos.Items.Add(ExtraeCampo(oRow("Referencia")))
+                Item = tablaArticulosPedidos.Items.Add(ExtraeCampo(oRow("Referencia"), ""))
 
-                Item.SubItems.Add(ExtraeCampo(oRow("Concepto")))
-                Item.SubItems.Add(ExtraeCampo(oRow("Talla")))
-                Item.SubItems.Add(ExtraeCampo(oRow("Color")))
-                Item.SubItems.Add(ExtraeCampo(oRow("Cantidad")))
+                Item.SubItems.Add(ExtraeCampo(oRow("Concepto"), ""))
+                Item.SubItems.Add(ExtraeCampo(oRow("Talla"), ""))
+                Item.SubItems.Add(ExtraeCampo(oRow("Color"), ""))
+                Item.SubItems.Add(ExtraeCampo(oRow("Cantidad"), ""))
                 Item.SubItems.Add(Format(ExtraeCampo(oRow("Precio"), 0), "0.00"))
                 Item.SubItems.Add(Format(ExtraeCampo(oRow("Dto"), 0), "0.00"))
                 Item.SubItems.Add(ExtraeCampo(oRow("Dto2"), 0))
                 Item.SubItems.Add(Format(ExtraeCampo(oRow("Importe"), 0), "0.00"))
                 Item.SubItems.Add(ExtraeCampo(oRow("FechaPedido")))
                 Item.SubItems.Add(ExtraeCampo(oRow("NPedido")))
-                Item.SubItems.Add(ExtraeCampo(oRow("Referencia2")))
+                Item.SubItems.Add(ExtraeCampo(oRow("Referencia2"), ""))
                 Item = Nothing
                 total = total + ExtraeCampo(oRow("Importe"), 0)
             Next

@@ -38,7 +38,7 @@ Partial Public Class frmContabilidad
             Tabla5.Items(Tabla5.Items.Count - 1).SubItems.Add(Format(ExtraeCampo(dw("Total")), "0.00"))
             ' A return with no collection date shows the current date instead.
             Tabla5.Items(Tabla5.Items.Count - 1).SubItems.Add(Format(CDate(ExtraeCampo(dw("FechaCobro"), Now)), "dd/MM/yyyy"))
-            Tabla5.Items(Tabla5.Items.Count - 1).SubItems.Add(ExtraeCampo(dw("NRemesa")))
+            Tabla5.Items(Tabla5.Items.Count - 1).SubItems.Add(ExtraeCampo(dw("NRemesa"), ""))
             Tabla5.Items(Tabla5.Items.Count - 1).SubItems.Add(Format(ExtraeCampo(dw("GastoDev")), "0.00"))
 
             ' Every loaded row starts checked, so the full total and the selected total begin

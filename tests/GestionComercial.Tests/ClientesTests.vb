@@ -99,6 +99,32 @@ Public Class ClientesTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Buscar loads the customer's documents: an invoice made from a delivery note, and the order made from a quote, carry
+    ''' heading and closing lines with no reference, concept, size or colour; the Artículos tabs list them with the
+    ''' invoiced and ordered articles (a null there went to the list's Add as Nothing, which matches two overloads).
+    ''' </summary>
+    <Fact>
+    Public Sub UnClienteConUnaFacturaDeAlbaranSeCargaConSusArticulos()
+        DatosVentasPruebas.Preparar()
+        DatosVentasPruebas.NuevoCliente("001104")
+        NuevoArticulo(9203)
+        NuevoArticulo(9204)
+        AlbaranesTests.Existencias(9203, 10)
+        AlbaranesTests.Existencias(9204, 10)
+        Dim Pedido = PedidosTests.PedidoDesdePresupuesto("001104", 9203, 9204)
+        Dim Factura = FacturasTests.FacturaDesdeAlbaran(AlbaranesTests.AlbaranDesdePedido(Pedido.NPedido).NAlbaran)
+        Using f = Abrir(New frmClientes)
+            Llamar(f, "CargarCliente", "001104")
+            Dim Facturados = Miembro(Of ListView)(f, "TablaArticulos").Items.Cast(Of ListViewItem)().Where(Function(i) i.SubItems(10).Text = Factura.NFactura).ToList()
+            Assert.Equal({"REF9203 10 112,50", "REF9204 4 100,00"}, Facturados.Where(Function(i) i.Text <> "").Select(Function(i) i.Text & " " & CInt(i.SubItems(4).Text) & " " & i.SubItems(8).Text))
+            Assert.Contains(Facturados, Function(i) i.Text = "" AndAlso i.SubItems(1).Text.StartsWith("ALBARAN Nº "))
+            Dim Pedidos = Miembro(Of ListView)(f, "tablaArticulosPedidos").Items.Cast(Of ListViewItem)().Where(Function(i) i.SubItems(10).Text = Pedido.NPedido)
+            Assert.Equal({"REF9203", "REF9204"}, Pedidos.Where(Function(i) i.Text <> "").Select(Function(i) i.Text))
+            f.Close()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub LaDireccionDeEntregaYLaCuentaSeLeenDelCliente()
         BaseDatosPruebas.Preparar()
