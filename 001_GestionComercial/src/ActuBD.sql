@@ -3771,7 +3771,7 @@ INSERT INTO [Menu] ([ID], [IDGrupo], [IDPadre], [Orden], [Texto], [Formulario], 
 GO
 INSERT INTO [PermisosMenu] ([IDMenu], [Permiso]) VALUES (4, 7)
 GO
-INSERT INTO [Menu] ([ID], [IDGrupo], [IDPadre], [Orden], [Texto], [Formulario], [Dialogo], [ParametroFormulario]) VALUES (5, 1, NULL, 5, N'Facturas Archivadas', N'frmFacturas', 0, NULL)
+INSERT INTO [Menu] ([ID], [IDGrupo], [IDPadre], [Orden], [Texto], [Formulario], [Dialogo], [ParametroFormulario]) VALUES (5, 1, NULL, 5, N'Facturas', N'frmFacturas', 0, NULL)
 GO
 INSERT INTO [PermisosMenu] ([IDMenu], [Permiso]) VALUES (5, 8)
 GO

@@ -78,6 +78,37 @@ Public Class ListadosTests
         End Try
     End Sub
 
+    ''' <summary>Listados > Listado de Artículos > Generar Lista, printed with Imprimir on its viewer's toolbar (the window
+    ''' has no print button of its own): the printed pages hold the listed articles.</summary>
+    <Fact>
+    Public Sub ElListadoDeArticulosSeImprimeDesdeLaBarraDeSuVisor()
+        DatosAlmacenPruebas.Preparar()
+        DatosAlmacenPruebas.NuevoArticulo(91811)
+        DatosAlmacenPruebas.NuevoArticulo(91812)
+        Dim Antes = PresupuestosTests.Impresiones()
+        FormulariosPrueba.EnVentanaPrincipal(
+            Sub(Ventana)
+                FormulariosPrueba.Llamar(Ventana, "AbrirVentana", "frmListadoArticulos", False, "")
+                Dim f = Ventana.MdiChildren.OfType(Of frmListadoArticulos)().Single()
+                Control(Of Button)(f, "btnFiltrar").PerformClick()
+                Dim Barra = Control(Of Control)(f, "Impresora").Controls.OfType(Of ToolStrip)().Single()
+                ' The viewer asks for a printer: its dialog is answered with OK.
+                Dim Reloj As New Timer With {.Interval = 200}
+                AddHandler Reloj.Tick, Sub()
+                                           For Each d In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToArray()
+                                               Reloj.Stop()
+                                               d.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                                           Next
+                                       End Sub
+                Reloj.Start()
+                Barra.Items.Cast(Of ToolStripItem)().Single(Function(b) b.Text = "Imprimir").PerformClick()
+                Reloj.Stop()
+            End Sub)
+        Dim Texto = File.ReadAllText(PresupuestosTests.Impresiones().Except(Antes).Single())
+        Assert.Contains("REF91811", Texto)
+        Assert.Contains("REF91812", Texto)
+    End Sub
+
     <Fact>
     Public Sub UnPeriodoSinVentasDaCero()
         Dim f = Filtrar(New Date(2030, 1, 1), New Date(2030, 1, 31))

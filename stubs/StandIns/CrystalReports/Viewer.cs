@@ -1,7 +1,8 @@
 // Stand-in for the report engine's CrystalDecisions.Windows.Forms.CrystalReportViewer (Crystal
 // Reports runtime, not available here): shows the report's title, parameters and texts, and each
 // table of its data source in a DataGridView (one tab per table with rows). Pages are screenfuls
-// of grid rows. Print and export go through the report stand-in.
+// of grid rows. Print and export go through the report stand-in; while DisplayToolbar is true a
+// plain toolbar above the report offers them (Imprimir, Exportar).
 using System;
 using System.Data;
 using System.Drawing;
@@ -25,6 +26,8 @@ namespace CrystalDecisions.Windows.Forms
     {
         private readonly Label _title = new Label();
         private readonly TabControl _tabs = new TabControl();
+        private readonly ToolStrip _toolbar = new ToolStrip();
+        private bool _displayToolbar;
         private object _source;
         private ReportDocument _report;
         private float _baseFontSize;
@@ -38,6 +41,10 @@ namespace CrystalDecisions.Windows.Forms
             _tabs.Dock = DockStyle.Fill;
             Controls.Add(_tabs);
             Controls.Add(_title);
+            _toolbar.GripStyle = ToolStripGripStyle.Hidden;
+            _toolbar.Items.Add(new ToolStripButton("Imprimir", null, (s, e) => PrintReport()));
+            _toolbar.Items.Add(new ToolStripButton("Exportar", null, (s, e) => ExportReport()));
+            Controls.Add(_toolbar);
             _baseFontSize = Font.Size;
             ActiveViewIndex = -1;
             DisplayToolbar = true;
@@ -72,7 +79,11 @@ namespace CrystalDecisions.Windows.Forms
         public ReportDocument Report { get { return _report; } }
 
         public int ActiveViewIndex { get; set; }
-        public bool DisplayToolbar { get; set; }
+        public bool DisplayToolbar
+        {
+            get { return _displayToolbar; }
+            set { _displayToolbar = value; _toolbar.Visible = value; }
+        }
         public bool DisplayGroupTree { get; set; }
         public string SelectionFormula { get; set; }
         public string ViewTimeSelectionFormula { get; set; }
