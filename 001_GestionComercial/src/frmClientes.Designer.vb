@@ -770,9 +770,9 @@ Partial Class frmClientes
         Me.Panel9.Controls.Add(Me.Label204)
         Me.Panel9.Controls.Add(Me.lbTotalPteFacturas)
         Me.GroupBox8.Controls.Add(Me.TablaFacturas)
+        Me.tpArticulosVendidos.Controls.Add(Me.TablaArticulos)
         Me.tpArticulosVendidos.Controls.Add(Me.PanelFiltroArticulos)
         Me.tpArticulosVendidos.Controls.Add(Me.PanelTotalArticulos)
-        Me.tpArticulosVendidos.Controls.Add(Me.TablaArticulos)
         Me.PanelFiltroArticulos.Controls.Add(Me.dtArticulosInicio)
         Me.PanelFiltroArticulos.Controls.Add(Me.dtArticulosFin)
         Me.PanelFiltroArticulos.Controls.Add(Me.ckArticulo)
@@ -782,9 +782,9 @@ Partial Class frmClientes
         Me.PanelArticulo.Controls.Add(Me.lbNomArticulo)
         Me.PanelTotalArticulos.Controls.Add(Me.Label205)
         Me.PanelTotalArticulos.Controls.Add(Me.lbArticulosTotal)
+        Me.tpArticulosPedidos.Controls.Add(Me.tablaArticulosPedidos)
         Me.tpArticulosPedidos.Controls.Add(Me.Panel13)
         Me.tpArticulosPedidos.Controls.Add(Me.Panel14)
-        Me.tpArticulosPedidos.Controls.Add(Me.tablaArticulosPedidos)
         Me.Panel13.Controls.Add(Me.dtDesdePedido)
         Me.Panel13.Controls.Add(Me.dtHastaPedido)
         Me.Panel13.Controls.Add(Me.ckArticulo2)
@@ -3761,10 +3761,18 @@ Partial Class frmClientes
         Me.ColumnHeader107.Width = 130
         Me.ColumnHeader108.Text = "Artículo"
         Me.ColumnHeader108.Width = 330
-        Me.ColumnHeader109.Text = "Cantidad"
-        Me.ColumnHeader109.Width = 100
-        Me.ColumnHeader110.Text = "Importe"
-        Me.ColumnHeader110.Width = 110
+        Me.ColumnHeader109.Text = "Talla"
+        Me.ColumnHeader109.Width = 70
+        Me.ColumnHeader110.Text = "Color"
+        Me.ColumnHeader110.Width = 70
+        Me.TablaArticulos.Columns.Add("Cantidad", 70)
+        Me.TablaArticulos.Columns.Add("Precio", 70)
+        Me.TablaArticulos.Columns.Add("Dto", 50)
+        Me.TablaArticulos.Columns.Add("Dto 2", 50)
+        Me.TablaArticulos.Columns.Add("Importe", 80)
+        Me.TablaArticulos.Columns.Add("Fecha", 90)
+        Me.TablaArticulos.Columns.Add("Nº Factura", 90)
+        Me.TablaArticulos.Columns.Add("Referencia 2", 110)
         '
         'Panel13
         '
@@ -3889,10 +3897,18 @@ Partial Class frmClientes
         Me.ColumnHeader111.Width = 130
         Me.ColumnHeader112.Text = "Artículo"
         Me.ColumnHeader112.Width = 330
-        Me.ColumnHeader113.Text = "Cantidad"
-        Me.ColumnHeader113.Width = 100
-        Me.ColumnHeader114.Text = "Importe"
-        Me.ColumnHeader114.Width = 110
+        Me.ColumnHeader113.Text = "Talla"
+        Me.ColumnHeader113.Width = 70
+        Me.ColumnHeader114.Text = "Color"
+        Me.ColumnHeader114.Width = 70
+        Me.tablaArticulosPedidos.Columns.Add("Cantidad", 70)
+        Me.tablaArticulosPedidos.Columns.Add("Precio", 70)
+        Me.tablaArticulosPedidos.Columns.Add("Dto", 50)
+        Me.tablaArticulosPedidos.Columns.Add("Dto 2", 50)
+        Me.tablaArticulosPedidos.Columns.Add("Importe", 80)
+        Me.tablaArticulosPedidos.Columns.Add("Fecha Pedido", 90)
+        Me.tablaArticulosPedidos.Columns.Add("Nº Pedido", 90)
+        Me.tablaArticulosPedidos.Columns.Add("Referencia 2", 110)
         '
         'GroupBoxEntregas
         '

@@ -116,8 +116,11 @@ Public Class ClientesTests
         Dim Factura = FacturasTests.FacturaDesdeAlbaran(AlbaranesTests.AlbaranDesdePedido(Pedido.NPedido).NAlbaran)
         Using f = Abrir(New frmClientes)
             Llamar(f, "CargarCliente", "001104")
-            Dim Facturados = Miembro(Of ListView)(f, "TablaArticulos").Items.Cast(Of ListViewItem)().Where(Function(i) i.SubItems(10).Text = Factura.NFactura).ToList()
-            Assert.Equal({"REF9203 10 112,50", "REF9204 4 100,00"}, Facturados.Where(Function(i) i.Text <> "").Select(Function(i) i.Text & " " & CInt(i.SubItems(4).Text) & " " & i.SubItems(8).Text))
+            ' Read under the list's own column headers, as the tab shows them.
+            Dim Lista = Miembro(Of ListView)(f, "TablaArticulos")
+            Dim Columna = Function(Texto As String) Lista.Columns.Cast(Of ColumnHeader)().Single(Function(c) c.Text = Texto).Index
+            Dim Facturados = Lista.Items.Cast(Of ListViewItem)().Where(Function(i) i.SubItems(Columna("Nº Factura")).Text = Factura.NFactura).ToList()
+            Assert.Equal({"REF9203 10 112,50", "REF9204 4 100,00"}, Facturados.Where(Function(i) i.Text <> "").Select(Function(i) i.Text & " " & CInt(i.SubItems(Columna("Cantidad")).Text) & " " & i.SubItems(Columna("Importe")).Text))
             Assert.Contains(Facturados, Function(i) i.Text = "" AndAlso i.SubItems(1).Text.StartsWith("ALBARAN Nº "))
             Dim Pedidos = Miembro(Of ListView)(f, "tablaArticulosPedidos").Items.Cast(Of ListViewItem)().Where(Function(i) i.SubItems(10).Text = Pedido.NPedido)
             Assert.Equal({"REF9203", "REF9204"}, Pedidos.Where(Function(i) i.Text <> "").Select(Function(i) i.Text))
