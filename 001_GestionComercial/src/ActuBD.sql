@@ -451,8 +451,8 @@ CREATE TABLE [dbo].[Clientes] (
 	[EMail] [nvarchar](255) NULL,
 	[Fax] [nvarchar](255) NULL,
 	[Telefono] [nvarchar](255) NULL,
-	[NTarifa] [nvarchar](50) NULL,
-	[NGrupoTarifa] [nvarchar](50) NULL,
+	[NTarifa] [int] NULL,
+	[NGrupoTarifa] [int] NULL,
 	[CPago] [nvarchar](50) NULL,
 	[NCliente] [nvarchar](50) NULL,
 	[NPoblacion] [nvarchar](50) NULL,
@@ -1991,7 +1991,7 @@ CREATE TABLE [dbo].[GruposTallas] (
 )
 GO
 CREATE TABLE [dbo].[GruposTarifas] (
-	[NDivisa] [nvarchar](50) NULL,
+	[NDivisa] [int] NULL,
 	[NGrupo] [int] NULL,
 	[Referencia] [nvarchar](50) NULL,
 	[Nombre] [nvarchar](255) NULL
@@ -3177,7 +3177,7 @@ GO
 CREATE TABLE [dbo].[Tarifas] (
 	[NTarifa] [int] NULL,
 	[TarifaWeb] [bit] NULL,
-	[NDivisa] [nvarchar](50) NULL,
+	[NDivisa] [int] NULL,
 	[Referencia] [nvarchar](50) NULL,
 	[Nombre] [nvarchar](255) NULL,
 	[Desactivada] [bit] NULL,
@@ -4599,7 +4599,7 @@ INSERT INTO [SeriesPreparacionesPedidos] ([Serie]) VALUES (N'A')
 GO
 INSERT INTO [SeriesPreparacionesArticulosCompuestos] ([Serie]) VALUES (N'A')
 GO
-INSERT INTO [Divisas] ([NDivisa], [Nombre], [Simbolo], [Defecto]) VALUES (N'1', N'EURO', N'€', 1)
+INSERT INTO [Divisas] ([NDivisa], [Nombre], [Simbolo], [Defecto]) VALUES (N'0', N'EURO', N'€', 1)
 GO
 INSERT INTO [Almacenes] ([NAlmacen], [Nombre], [Defecto]) VALUES (N'01', N'ALMACEN GENERAL', 1)
 GO
@@ -4610,7 +4610,7 @@ INSERT INTO [Hileras] ([NAlmacen], [NPasillo], [Hilera]) VALUES (N'01', N'1', 1)
 GO
 INSERT INTO [Alturas] ([NAlmacen], [NPasillo], [Hilera], [Altura], [Activo], [EAN]) VALUES (N'01', N'1', 1, 1, 1, N'01-1-1-1')
 GO
-INSERT INTO [Tarifas] ([NTarifa], [Referencia], [Nombre], [NDivisa], [Defecto], [Desactivada]) VALUES (N'1', N'GENERAL', N'TARIFA GENERAL', N'1', 1, 0)
+INSERT INTO [Tarifas] ([NTarifa], [Referencia], [Nombre], [NDivisa], [Defecto], [Desactivada]) VALUES (N'1', N'GENERAL', N'TARIFA GENERAL', N'0', 1, 0)
 GO
 INSERT INTO [UnidadesMedida] ([NMedida], [Descripcion], [Defecto]) VALUES (N'1', N'UNIDAD', 1)
 GO

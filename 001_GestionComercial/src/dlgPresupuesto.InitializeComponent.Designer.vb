@@ -2497,7 +2497,7 @@ Partial Class dlgPresupuesto
         'Label38
         '
         Me.Label38.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label38.Location = New System.Drawing.Point(0, 5)
+        Me.Label38.Location = New System.Drawing.Point(930, 19)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(50, 21)
         Me.Label38.Text = "Divisa:"
@@ -2507,13 +2507,13 @@ Partial Class dlgPresupuesto
         '
         Me.cbDivisa.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbDivisa.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cbDivisa.Location = New System.Drawing.Point(53, 5)
+        Me.cbDivisa.Location = New System.Drawing.Point(983, 19)
         Me.cbDivisa.Name = "cbDivisa"
         Me.cbDivisa.Size = New System.Drawing.Size(120, 21)
         '
         'pFactorConversion
         '
-        Me.pFactorConversion.Location = New System.Drawing.Point(178, 0)
+        Me.pFactorConversion.Location = New System.Drawing.Point(1108, 14)
         Me.pFactorConversion.Name = "pFactorConversion"
         Me.pFactorConversion.Size = New System.Drawing.Size(160, 30)
         '
@@ -2556,6 +2556,10 @@ Partial Class dlgPresupuesto
         Me.gbDatosPresupuesto.Controls.Add(Me.lbEstado)
         Me.gbDatosPresupuesto.Controls.Add(Me.lblFechaRespuesta)
         Me.gbDatosPresupuesto.Controls.Add(Me.dtFechaRespuesta)
+        Me.tpDatosFinancieros.Controls.Add(Me.GroupBox1)
+        Me.gbRepresentante.Controls.Add(Me.Label38)
+        Me.gbRepresentante.Controls.Add(Me.cbDivisa)
+        Me.gbRepresentante.Controls.Add(Me.pFactorConversion)
         Me.pFactorConversion.Controls.Add(Me.Label39)
         Me.pFactorConversion.Controls.Add(Me.txtFactorConversion)
         Me.Panel4.Controls.Add(Me.gbVisualizacionDivisa)

@@ -1,8 +1,48 @@
 Imports System.Windows.Forms
 Imports GestionComercial
 
-' Job 6, tariffs: dlgGruposTarifas (a group of tariffs in order, saved and read back from the list).
+' Job 6, tariffs: dlgGruposTarifas (a group of tariffs in order, saved and read back from the list), dlgTarifas.
 Public Class TarifasTests
+
+    ''' <summary>Tariff 933 in a second currency, 933 DOLAR, as dlgDivisas and dlgTarifas make them.</summary>
+    Private Shared Sub TarifaEnDolares()
+        ModuloComun.EjecutaSQL("DELETE FROM Divisas WHERE NDivisa=933")
+        ModuloComun.EjecutaSQL("INSERT INTO Divisas (NDivisa,Simbolo,Nombre) VALUES ('933','$','DOLAR')")
+        ModuloComun.EjecutaSQL("DELETE FROM Tarifas WHERE NTarifa=933")
+        ModuloComun.EjecutaSQL("INSERT INTO Tarifas (NTarifa,Referencia,Nombre,NDivisa,Defecto,Desactivada) VALUES ('933','USD','DOLARES','933',0,0)")
+    End Sub
+
+    <Fact>
+    Public Sub UnaTarifaModificadaYGuardadaConservaSuDivisa()
+        BaseDatosPruebas.Preparar()
+        TarifaEnDolares()
+        Using d = Abrir(New dlgTarifas)
+            Miembro(Of ListView)(d, "Tabla").Items.Cast(Of ListViewItem).First(Function(x) x.Text = "933").Selected = True
+            Application.DoEvents()
+            Assert.Equal(933, CInt(Miembro(Of ComboBox)(d, "cbDivisa").SelectedValue))
+            Llamar(d, "Modificar")
+            Llamar(d, "Guardar")
+            Assert.Equal(933, CInt(Valor("SELECT NDivisa FROM Tarifas WHERE NTarifa=933")))
+            d.Close()
+        End Using
+    End Sub
+
+    ''' <summary>A new quote for a customer whose tariff is in a second currency takes that currency (the customer's
+    ''' tariff, stored as frmClientes stores it, selects the tariff in dlgPresupuesto, and the tariff its currency).</summary>
+    <Fact>
+    Public Sub UnPresupuestoNuevoTomaLaDivisaDeLaTarifaDelCliente()
+        DatosVentasPruebas.Preparar()
+        TarifaEnDolares()
+        NuevoCliente("C933")
+        ModuloComun.EjecutaSQL("UPDATE Clientes SET NTarifa='933' WHERE NCliente='C933'")
+        EnVentanaPrincipal(Sub(Ventana)
+                               clsPresupuesto.AbrirFormDetallePresupuesto()
+                               Dim d = Ventana.MdiChildren.OfType(Of dlgPresupuesto).Single()
+                               d.txtNCliente.Text = "C933"
+                               Llamar(d, "CargarDatosCliente")
+                               Assert.Equal(933, CInt(d.cbDivisa.SelectedValue))
+                           End Sub)
+    End Sub
 
     <Fact>
     Public Sub UnGrupoDeTarifasGuardaSusTarifasEnOrdenYSeVuelveALeer()
@@ -10,8 +50,8 @@ Public Class TarifasTests
         ModuloComun.EjecutaSQL("DELETE FROM DetalleGruposTarifas WHERE NGrupo IN (SELECT NGrupo FROM GruposTarifas WHERE Referencia='NAC')")
         ModuloComun.EjecutaSQL("DELETE FROM GruposTarifas WHERE Referencia='NAC'")
         ModuloComun.EjecutaSQL("DELETE FROM Tarifas WHERE NTarifa IN (931,932)")
-        ModuloComun.EjecutaSQL("INSERT INTO Tarifas (NTarifa,Referencia,Nombre,NDivisa,Defecto) VALUES (931,'PVP','PUBLICO','1',0)")
-        ModuloComun.EjecutaSQL("INSERT INTO Tarifas (NTarifa,Referencia,Nombre,NDivisa,Defecto) VALUES (932,'MAY','MAYORISTAS','1',0)")
+        ModuloComun.EjecutaSQL("INSERT INTO Tarifas (NTarifa,Referencia,Nombre,NDivisa,Defecto) VALUES (931,'PVP','PUBLICO','0',0)")
+        ModuloComun.EjecutaSQL("INSERT INTO Tarifas (NTarifa,Referencia,Nombre,NDivisa,Defecto) VALUES (932,'MAY','MAYORISTAS','0',0)")
         ' The next group code follows the highest one (1 on an empty table).
         Dim Codigo = CStr(CInt(ModuloComun.ExtraeCampo(Valor("SELECT MAX(NGrupo) FROM GruposTarifas"), 0)) + 1)
         Using d = Abrir(New dlgGruposTarifas)
@@ -26,7 +66,7 @@ Public Class TarifasTests
                 Dim Fila = Lista.Items.Add(t(1))
                 Fila.Tag = t(0)
                 Fila.SubItems.Add(t(2))
-                Fila.SubItems.Add("EURO").Tag = 1
+                Fila.SubItems.Add("EURO").Tag = 0
             Next
             Llamar(d, "Guardar")
             Assert.Equal("NACIONAL", Valor("SELECT Nombre FROM GruposTarifas WHERE NGrupo=" & Codigo))
