@@ -2556,6 +2556,8 @@ Partial Class dlgPresupuesto
         Me.gbDatosPresupuesto.Controls.Add(Me.lbEstado)
         Me.gbDatosPresupuesto.Controls.Add(Me.lblFechaRespuesta)
         Me.gbDatosPresupuesto.Controls.Add(Me.dtFechaRespuesta)
+        Me.tpDatosFinancieros.Controls.Add(Me.frFormaPago)
+        Me.tpDatosFinancieros.Controls.Add(Me.frVencimientos)
         Me.tpDatosFinancieros.Controls.Add(Me.GroupBox1)
         Me.gbRepresentante.Controls.Add(Me.Label38)
         Me.gbRepresentante.Controls.Add(Me.cbDivisa)
