@@ -3405,7 +3405,7 @@ Partial Class frmClientes
         Me.TablaAlbaranes.Name = "TablaAlbaranes"
         Me.TablaAlbaranes.Size = New System.Drawing.Size(980, 423)
         Me.TablaAlbaranes.TabIndex = 0
-        Me.TablaAlbaranes.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader68, Me.cAlbNFecha, Me.cAlbNFactura, Me.ColumnHeader69, Me.cAlbImporteTotal})
+        Me.TablaAlbaranes.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader68, Me.cAlbNFecha, Me.ColumnHeader69, Me.cAlbImporteTotal, Me.cAlbNFactura})
         Me.ColumnHeader68.Text = "Nº Albarán"
         Me.ColumnHeader68.Width = 120
         Me.cAlbNFecha.Text = "Fecha"
@@ -3627,16 +3627,18 @@ Partial Class frmClientes
         Me.ColumnHeader71.Width = 120
         Me.ColumnHeader101.Text = "Fecha"
         Me.ColumnHeader101.Width = 100
-        Me.ColumnHeader102.Text = "Base Imponible"
+        Me.ColumnHeader102.Text = "Representante"
         Me.ColumnHeader102.Width = 110
-        Me.ColumnHeader103.Text = "IVA"
+        Me.ColumnHeader103.Text = "Base Imponible"
         Me.ColumnHeader103.Width = 90
-        Me.ColumnHeader104.Text = "Total"
+        Me.ColumnHeader104.Text = "IVA"
         Me.ColumnHeader104.Width = 110
-        Me.ColumnHeader105.Text = "Cobrado"
+        Me.ColumnHeader105.Text = "Total"
         Me.ColumnHeader105.Width = 110
-        Me.ColumnHeader106.Text = "Pendiente"
+        Me.ColumnHeader106.Text = "Cobrado"
         Me.ColumnHeader106.Width = 110
+        Me.TablaFacturas.Columns.Add("Pendiente", 110)
+        Me.TablaFacturas.Columns.Add("Importe IVA", 100)
         '
         'PanelFiltroArticulos
         '

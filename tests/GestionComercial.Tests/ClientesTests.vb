@@ -124,6 +124,11 @@ Public Class ClientesTests
             Assert.Contains(Facturados, Function(i) i.Text = "" AndAlso i.SubItems(1).Text.StartsWith("ALBARAN Nº "))
             Dim Pedidos = Miembro(Of ListView)(f, "tablaArticulosPedidos").Items.Cast(Of ListViewItem)().Where(Function(i) i.SubItems(10).Text = Pedido.NPedido)
             Assert.Equal({"REF9203", "REF9204"}, Pedidos.Where(Function(i) i.Text <> "").Select(Function(i) i.Text))
+            ' The invoices' tab, under its headers too.
+            Dim Facturas = Miembro(Of ListView)(f, "TablaFacturas")
+            Dim Fila = Facturas.Items.Cast(Of ListViewItem)().Single(Function(i) i.SubItems(1).Text = Factura.NFactura)
+            Dim Bajo = Function(Texto As String) Fila.SubItems(Facturas.Columns.Cast(Of ColumnHeader)().Single(Function(c) c.Text = Texto).Index).Text
+            Assert.Equal({"212,50", Format(CDec(Valor("SELECT Total FROM Facturas WHERE NFactura='" & Factura.NFactura & "'")), "0.00")}, {Bajo("Base Imponible"), Bajo("Total")})
             f.Close()
         End Using
     End Sub
