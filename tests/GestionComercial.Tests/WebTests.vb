@@ -106,6 +106,32 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub LosArticulosExportadosLleganALaTiendaConSusPreciosYSusIVA()
+        ' Two articles for the web in the web tariff, the second without a brand.
+        ModuloComun.EjecutaSQL("UPDATE Tarifas SET TarifaWeb=1 WHERE NTarifa=1")
+        ModuloComun.EjecutaSQL("INSERT INTO Articulos (NArticulo, Nombre, Referencia, NFamilia, NIVA, NMarca, ExportarAWEB, FechaCreacion, FechaModificacion) VALUES (9901, 'Camiseta', 'W-1', '1', '01', '1', 1, GETDATE(), GETDATE())")
+        ModuloComun.EjecutaSQL("INSERT INTO Articulos (NArticulo, Nombre, Referencia, NFamilia, NIVA, ExportarAWEB, FechaCreacion, FechaModificacion) VALUES (9902, 'Gorra', 'W-2', '1', '02', 1, GETDATE(), GETDATE())")
+        ModuloComun.EjecutaSQL("INSERT INTO TarifasArticulos (NTarifa, NArticulo, Talla, Color, Precio) VALUES ('1', '9901', 'NINGUNA', 'NINGUNO', 12.5)")
+        ModuloComun.EjecutaSQL("INSERT INTO TarifasArticulos (NTarifa, NArticulo, Talla, Color, Precio) VALUES ('1', '9902', 'NINGUNA', 'NINGUNO', 7.25)")
+        Try
+            Using Respuestas As New Avisos(DialogResult.Yes)
+                Dim Inicio = Abrir(New dlgInicio)
+                Miembro(Of Button)(Inicio, "btnArticulos").PerformClick()
+                Inicio.Dispose()
+            End Using
+            Dim Tienda As DataSet = Nothing
+            ModuloComun.ConsultaMySQL("SELECT CONCAT(id_product, ':', price) FROM ps_product WHERE id_product IN (9901, 9902) ORDER BY id_product", Tienda)
+            Assert.Equal({"9901:12.500000", "9902:7.250000"}, Tienda.Tables(0).Rows.Cast(Of DataRow).Select(Function(f) CStr(f(0))).ToArray())
+            ModuloComun.ConsultaMySQL("SELECT CONCAT(id_tax, ':', rate) FROM ps_tax ORDER BY id_tax", Tienda)
+            Assert.Equal({"1:21.000", "2:10.000", "3:4.000", "4:0.000"}, Tienda.Tables(0).Rows.Cast(Of DataRow).Select(Function(f) CStr(f(0))).ToArray())
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM TarifasArticulos WHERE NArticulo IN ('9901', '9902')")
+            ModuloComun.EjecutaSQL("DELETE FROM Articulos WHERE NArticulo IN (9901, 9902)")
+            ModuloComun.EjecutaSQL("DELETE FROM ActualizacionWeb")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LaConexionConLaTiendaSeCompruebaAlAceptarSuConfiguracion()
         Dim Dialogo = Abrir(New dlgConfigMySQL)
         Using Respuestas As New Avisos()
