@@ -122,7 +122,8 @@ Public Class WebTests
             Dim Tienda As DataSet = Nothing
             ModuloComun.ConsultaMySQL("SELECT CONCAT(id_product, ':', price) FROM ps_product WHERE id_product IN (9901, 9902) ORDER BY id_product", Tienda)
             Assert.Equal({"9901:12.500000", "9902:7.250000"}, Tienda.Tables(0).Rows.Cast(Of DataRow).Select(Function(f) CStr(f(0))).ToArray())
-            ModuloComun.ConsultaMySQL("SELECT CONCAT(id_tax, ':', rate) FROM ps_tax ORDER BY id_tax", Tienda)
+            ' The seeded VAT types (other tests add more).
+            ModuloComun.ConsultaMySQL("SELECT CONCAT(id_tax, ':', rate) FROM ps_tax WHERE id_tax <= 4 ORDER BY id_tax", Tienda)
             Assert.Equal({"1:21.000", "2:10.000", "3:4.000", "4:0.000"}, Tienda.Tables(0).Rows.Cast(Of DataRow).Select(Function(f) CStr(f(0))).ToArray())
         Finally
             ModuloComun.EjecutaSQL("DELETE FROM TarifasArticulos WHERE NArticulo IN ('9901', '9902')")
