@@ -116,19 +116,18 @@ Public Class ClientesTests
         Dim Factura = FacturasTests.FacturaDesdeAlbaran(AlbaranesTests.AlbaranDesdePedido(Pedido.NPedido).NAlbaran)
         Using f = Abrir(New frmClientes)
             Llamar(f, "CargarCliente", "001104")
-            ' Read under the list's own column headers, as the tab shows them.
+            ' Read under the lists' own column headers, as the tabs show them.
+            Dim Columna = Function(Tabla As ListView, Texto As String) Tabla.Columns.Cast(Of ColumnHeader)().Single(Function(c) c.Text = Texto).Index
             Dim Lista = Miembro(Of ListView)(f, "TablaArticulos")
-            Dim Columna = Function(Texto As String) Lista.Columns.Cast(Of ColumnHeader)().Single(Function(c) c.Text = Texto).Index
-            Dim Facturados = Lista.Items.Cast(Of ListViewItem)().Where(Function(i) i.SubItems(Columna("Nº Factura")).Text = Factura.NFactura).ToList()
-            Assert.Equal({"REF9203 10 112,50", "REF9204 4 100,00"}, Facturados.Where(Function(i) i.Text <> "").Select(Function(i) i.Text & " " & CInt(i.SubItems(Columna("Cantidad")).Text) & " " & i.SubItems(Columna("Importe")).Text))
+            Dim Facturados = Lista.Items.Cast(Of ListViewItem)().Where(Function(i) i.SubItems(Columna(Lista, "Nº Factura")).Text = Factura.NFactura).ToList()
+            Assert.Equal({"REF9203 10 112,50", "REF9204 4 100,00"}, Facturados.Where(Function(i) i.Text <> "").Select(Function(i) i.Text & " " & CInt(i.SubItems(Columna(Lista, "Cantidad")).Text) & " " & i.SubItems(Columna(Lista, "Importe")).Text))
             Assert.Contains(Facturados, Function(i) i.Text = "" AndAlso i.SubItems(1).Text.StartsWith("ALBARAN Nº "))
             Dim Pedidos = Miembro(Of ListView)(f, "tablaArticulosPedidos").Items.Cast(Of ListViewItem)().Where(Function(i) i.SubItems(10).Text = Pedido.NPedido)
             Assert.Equal({"REF9203", "REF9204"}, Pedidos.Where(Function(i) i.Text <> "").Select(Function(i) i.Text))
             ' The invoices' tab, under its headers too.
             Dim Facturas = Miembro(Of ListView)(f, "TablaFacturas")
             Dim Fila = Facturas.Items.Cast(Of ListViewItem)().Single(Function(i) i.SubItems(1).Text = Factura.NFactura)
-            Dim Bajo = Function(Texto As String) Fila.SubItems(Facturas.Columns.Cast(Of ColumnHeader)().Single(Function(c) c.Text = Texto).Index).Text
-            Assert.Equal({"212,50", Format(CDec(Valor("SELECT Total FROM Facturas WHERE NFactura='" & Factura.NFactura & "'")), "0.00")}, {Bajo("Base Imponible"), Bajo("Total")})
+            Assert.Equal({"212,50", Format(CDec(Valor("SELECT Total FROM Facturas WHERE NFactura='" & Factura.NFactura & "'")), "0.00")}, {Fila.SubItems(Columna(Facturas, "Base Imponible")).Text, Fila.SubItems(Columna(Facturas, "Total")).Text})
             f.Close()
         End Using
     End Sub
