@@ -1479,12 +1479,12 @@ Partial Class dlgPedido
         '
         'frFormaPago
         '
-        Me.frFormaPago.Controls.Add(Me.btnBuscarFPago)
+        Me.pFPago.Controls.Add(Me.btnBuscarFPago)
         Me.frFormaPago.Controls.Add(Me.cbFormaPago)
         Me.frFormaPago.Controls.Add(Me.Label37)
-        Me.frFormaPago.Controls.Add(Me.btnFPago)
-        Me.frFormaPago.Controls.Add(Me.lbNFPago)
-        Me.frFormaPago.Controls.Add(Me.lbFPago)
+        Me.pFPago.Controls.Add(Me.btnFPago)
+        Me.pFPago.Controls.Add(Me.lbNFPago)
+        Me.pFPago.Controls.Add(Me.lbFPago)
         Me.frFormaPago.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.frFormaPago.Location = New System.Drawing.Point(6, 6)
         Me.frFormaPago.Name = "frFormaPago"
@@ -1498,12 +1498,11 @@ Partial Class dlgPedido
         Me.btnBuscarFPago.BackColor = System.Drawing.Color.White
         Me.btnBuscarFPago.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btnBuscarFPago.Image = CType(resources.GetObject("btnBuscarFPago.Image"), System.Drawing.Image)
-        Me.btnBuscarFPago.Location = New System.Drawing.Point(667, 15)
+        Me.btnBuscarFPago.Location = New System.Drawing.Point(472, 0)
         Me.btnBuscarFPago.Name = "btnBuscarFPago"
         Me.btnBuscarFPago.Size = New System.Drawing.Size(24, 22)
         Me.btnBuscarFPago.TabIndex = 193
         Me.btnBuscarFPago.UseVisualStyleBackColor = False
-        Me.btnBuscarFPago.Visible = False
         '
         'cbFormaPago
         '
@@ -1530,37 +1529,34 @@ Partial Class dlgPedido
         Me.btnFPago.BackColor = System.Drawing.Color.White
         Me.btnFPago.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btnFPago.Image = CType(resources.GetObject("btnFPago.Image"), System.Drawing.Image)
-        Me.btnFPago.Location = New System.Drawing.Point(693, 15)
+        Me.btnFPago.Location = New System.Drawing.Point(498, 0)
         Me.btnFPago.Name = "btnFPago"
         Me.btnFPago.Size = New System.Drawing.Size(28, 22)
         Me.btnFPago.TabIndex = 2
         Me.btnFPago.UseVisualStyleBackColor = False
-        Me.btnFPago.Visible = False
         '
         'lbNFPago
         '
         Me.lbNFPago.BackColor = System.Drawing.SystemColors.Info
         Me.lbNFPago.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lbNFPago.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbNFPago.Location = New System.Drawing.Point(195, 15)
+        Me.lbNFPago.Location = New System.Drawing.Point(0, 0)
         Me.lbNFPago.Name = "lbNFPago"
         Me.lbNFPago.Size = New System.Drawing.Size(35, 21)
         Me.lbNFPago.TabIndex = 190
         Me.lbNFPago.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.lbNFPago.Visible = False
         '
         'lbFPago
         '
         Me.lbFPago.BackColor = System.Drawing.SystemColors.Info
         Me.lbFPago.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lbFPago.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lbFPago.Location = New System.Drawing.Point(236, 15)
+        Me.lbFPago.Location = New System.Drawing.Point(41, 0)
         Me.lbFPago.Name = "lbFPago"
         Me.lbFPago.Size = New System.Drawing.Size(425, 21)
         Me.lbFPago.TabIndex = 189
         Me.lbFPago.Text = "<NINGUNA>"
         Me.lbFPago.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.lbFPago.Visible = False
         '
         'TabControl1
         '
@@ -1590,9 +1586,9 @@ Partial Class dlgPedido
         '
         'tpFormaPago
         '
-        Me.pFPago.Controls.Add(Me.gbCuentaBancaria)
-        Me.pFPago.Controls.Add(Me.frFormaPago)
-        Me.pFPago.Controls.Add(Me.frVencimientos)
+        Me.tpDatosFinancieros.Controls.Add(Me.gbCuentaBancaria)
+        Me.tpDatosFinancieros.Controls.Add(Me.frFormaPago)
+        Me.tpDatosFinancieros.Controls.Add(Me.frVencimientos)
         Me.tpDatosFinancieros.Location = New System.Drawing.Point(4, 22)
         Me.tpDatosFinancieros.Name = "tpDatosFinancieros"
         Me.tpDatosFinancieros.Padding = New System.Windows.Forms.Padding(3)
@@ -2869,10 +2865,9 @@ Partial Class dlgPedido
         '
         'pFPago
         '
-        Me.pFPago.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.pFPago.Location = New System.Drawing.Point(0, 0)
+        Me.pFPago.Location = New System.Drawing.Point(195, 15)
         Me.pFPago.Name = "pFPago"
-        Me.pFPago.Size = New System.Drawing.Size(1270, 318)
+        Me.pFPago.Size = New System.Drawing.Size(526, 22)
         '
         'pEnvio
         '
@@ -3005,9 +3000,9 @@ Partial Class dlgPedido
         Me.Panel1.Controls.Add(Me.btnBuscadorVisual)
         Me.Panel1.Controls.Add(Me.btnRevisarDisponibilidad)
         Me.tpObservaciones.Controls.Add(Me.GroupBox3)
-        Me.tpDatosFinancieros.Controls.Add(Me.pFPago)
+        Me.frFormaPago.Controls.Add(Me.pFPago)
         Me.tpEnvio.Controls.Add(Me.pEnvio)
-        Me.pFPago.Controls.Add(Me.gbTarifa)
+        Me.tpDatosFinancieros.Controls.Add(Me.gbTarifa)
         Me.GroupBox2.Controls.Add(Me.ckNuevoCliente)
         Me.gbRepresentante.Controls.Add(Me.btnRecalcularComisiones)
         Me.gbRepresentante.Controls.Add(Me.pRepresentanteDivisa)
