@@ -3,7 +3,14 @@ Imports GestionComercial
 
 ' The program's data functions (ConsultaSQL, EjecutaSQL, transactions) against the SQL Server stand-in (issue 3).
 Public Class DatosSQLTests
+    Implements IDisposable
     Private Const Base As String = "PruebasDatos"
+    ''' <summary>The connection the other tests use, given back when each test ends.</summary>
+    Private ReadOnly CadenaAntes As String = ModuloComun.CadenaConexion
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ModuloComun.CadenaConexion = CadenaAntes
+    End Sub
 
     Public Sub New()
         Using Maestra As New SqlConnection(Cadena("master"))

@@ -104,6 +104,16 @@ Public Module FormulariosPrueba
         Next
     End Sub
 
+    ''' <summary>Deletes the orders that Condicion picks, whole, as the program deletes one (clsPedidoSalida.Eliminar: lines,
+    ''' due dates, VAT, taxes and history), so a later order that takes the same number finds none of them.</summary>
+    Public Sub EliminarPedidos(ByVal Condicion As String)
+        Dim Pedidos As New DataTable
+        ModuloComun.ConsultaSQL("SELECT NPedido FROM Pedidos WHERE " & Condicion, Pedidos, -1)
+        For Each Fila As DataRow In Pedidos.Rows
+            clsPedidoSalida.Eliminar(CStr(Fila(0)))
+        Next
+    End Sub
+
     ''' <summary>One value of the company database (Nothing when no row).</summary>
     Public Function Valor(ByVal SQL As String) As Object
         Dim Tabla As New DataTable

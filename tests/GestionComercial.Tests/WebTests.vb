@@ -27,8 +27,8 @@ Public Class WebTests
         Clave.SetValue("Prefijo", "ps")
         Clave.SetValue("ExportacionFichero", "0")
         Clave.Close()
-        ModuloComun.EjecutaSQL("DELETE FROM ArticulosPedidos WHERE NPedido IN (SELECT NPedido FROM Pedidos WHERE IdPedidoWeb IS NOT NULL)")
-        ModuloComun.EjecutaSQL("DELETE FROM Pedidos WHERE IdPedidoWeb IS NOT NULL")
+        ' The shop's orders (the program saves its own with IdPedidoWeb 0) and the program's order a test here adds.
+        EliminarPedidos("(IdPedidoWeb IS NOT NULL AND IdPedidoWeb<>0) OR NPedido='W2600001'")
         ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE IdClienteWeb IS NOT NULL")
         ' The import numbers a new customer from the highest code, so codes that are not numbers (other tests' rows) go.
         QuitarCodigosNoNumericos("Clientes", "NCliente")
