@@ -43,6 +43,7 @@ Partial Public Class frmArticulos
 
     Private Sub AbrirDocumento_FileOk(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles AbrirDocumento.FileOk
         Dim Documento As FileStream
+        If strDocumento IsNot Nothing Then strDocumento.Close()
         Documento = AbrirDocumento.OpenFile()
         ' The stream stays open so btnAñadirDocumento_Click_1 can read the file later.
         strDocumento = Documento
@@ -172,6 +173,7 @@ Partial Public Class frmArticulos
                         tiponombre = "Lista Valores"
                         Dim Lista As New DataGridViewComboBoxCell
                         Dim ds3 As New DataSet
+                        valorComboActual = Nothing
                         ' ahora debemos crear celda de tipo comboxBox
                         dgListaColumnas.Rows.Add()
                         ' vamos a seleccionar primero todos los valores posibles de la caracteristica
@@ -236,6 +238,7 @@ Partial Public Class frmArticulos
         ' alphanumeric cell.
         If Not textoDgFichaTecnica Is Nothing Then
             RemoveHandler textoDgFichaTecnica.TextChanged, AddressOf editingControlNum_TextChanged
+            RemoveHandler textoDgFichaTecnica.TextChanged, AddressOf editingControlCar_TextChanged
         End If
         ' Only list cells in the Valor column map the shown text back to its indice in
         ' cValorCombo. If no value matches, cValorCombo keeps its old index.
