@@ -231,6 +231,7 @@ Public Class DataGridTexto
         'sale del modo edicion
         If _EsEdicion = True Then
             _EsEdicion = False
+            If Tipo = 5 And ColumnTexto.Text = "" Then ColumnTexto.Text = "0,00"
             SetColumnValueAtRow(dataSource, rowNum, ColumnTexto.Text)
         End If
         Return True
@@ -339,7 +340,10 @@ Public Class DataGridTexto2
 
     Private Sub Ocultar(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         ' Si se presionó la tecla ESC, oculta el textbox sin salvar los cambios
-        If e.KeyCode = Keys.Escape Then ColumnTexto.Hide()
+        If e.KeyCode = Keys.Escape Then
+            _EsEdicion = False
+            ColumnTexto.Hide()
+        End If
     End Sub
 End Class
 
@@ -427,7 +431,10 @@ Public Class DataGridTextoF
 
     Private Sub Ocultar(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         ' Si se presionó la tecla ESC, oculta el textbox sin salvar los cambios
-        If e.KeyCode = Keys.Escape Then ColumnTexto.Hide()
+        If e.KeyCode = Keys.Escape Then
+            _EsEdicion = False
+            ColumnTexto.Hide()
+        End If
     End Sub
 End Class
 #End Region
