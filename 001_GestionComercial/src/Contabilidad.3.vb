@@ -26,6 +26,7 @@ Partial Public Class Contabilidad
         ' ASCII encoding cannot hold accented letters, which is why supplier and entity names pass
         ' through QuitaAcentos first.
         Dim Fichero As New IO.StreamWriter(Ruta, False, System.Text.Encoding.ASCII, 10000)
+        Try
         Dim Clase As Integer
         Dim NumEfectos As Integer
         Dim Total As Double
@@ -132,6 +133,9 @@ Partial Public Class Contabilidad
         Mensaje = ""
 
         Return Mensaje
+        Finally
+            Fichero.Close()
+        End Try
     End Function
 #End Region
 
