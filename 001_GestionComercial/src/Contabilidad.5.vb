@@ -262,7 +262,7 @@ Partial Public Class Contabilidad
                     ' This is the same layout as the type 1 line, written for a zero or negative
                     ' Total.
                     sw.WriteLine("3" & IdEmp & Format(Fecha, "yyyyMMdd") & "2" & RellenaCar2(CuentaProveedor, 12, "0") _
-                                     & Mid(RellenaCar2(DescripcionProveedor, 30, " "), 1, 30) & "2" & RellenaCar2(NumFacturaPdte, 10, " ") & "I" & RellenaCar2(Pstasal, 30, " ") & "+" & Replace(RellenaCar(Format(CDbl(BaseImp2), "##.00"), 13, "0"), ",", ".") & RellenaCar("", 139, " ") & "EN")
+                                     & Mid(RellenaCar2(DescripcionProveedor, 30, " "), 1, 30) & "2" & RellenaCar2(NumFacturaPdte, 10, " ") & "I" & RellenaCar2(Pstasal, 30, " ") & IIf(BaseImp2 < 0, "-", "+") & Replace(RellenaCar(Format(Math.Abs(CDbl(BaseImp2)), "##.00"), 13, "0"), ",", ".") & RellenaCar("", 139, " ") & "EN")
 
                 End If
 
@@ -307,11 +307,11 @@ Partial Public Class Contabilidad
                                              RellenaCar2(SubcuentaGasto, 12, "0") & RellenaCar2(DescripcionGasto, 30, " ") & _
                                              "C" & RellenaCar2(NumFacturaPdte, 10, " ") & _
                                              "M" & RellenaCar2("" & Concepto1, 30, " ") & _
-                                             "01+" & Replace(RellenaCar(Format(CDbl(BaseIva), "##.00"), 13, "0"), ",", ".") & _
-                                             Replace(RellenaCar(Format(CDbl(ValorIva2), "##.00"), 5, "0"), ",", ".") & "+" & _
-                                             Replace(RellenaCar(Format(CDbl(CuotaIva), "##.00"), 13, "0"), ",", ".") & _
-                                             Replace(RellenaCar(Format(CDbl(valor2), "##.00"), 5, "0"), ",", ".") & "+" & _
-                                             Replace(RellenaCar(Format(CDbl(CuotaRecargo), "##.00"), 13, "0"), ",", ".") & _
+                                             "01" & IIf(BaseIva < 0, "-", "+") & Replace(RellenaCar(Format(Math.Abs(CDbl(BaseIva)), "##.00"), 13, "0"), ",", ".") & _
+                                             Replace(RellenaCar(Format(CDbl(ValorIva2), "##.00"), 5, "0"), ",", ".") & IIf(CuotaIva < 0, "-", "+") & _
+                                             Replace(RellenaCar(Format(Math.Abs(CDbl(CuotaIva)), "##.00"), 13, "0"), ",", ".") & _
+                                             Replace(RellenaCar(Format(CDbl(valor2), "##.00"), 5, "0"), ",", ".") & IIf(CuotaRecargo < 0, "-", "+") & _
+                                             Replace(RellenaCar(Format(Math.Abs(CDbl(CuotaRecargo)), "##.00"), 13, "0"), ",", ".") & _
                                              Replace(RellenaCar(Format(CDbl(0), "##.00"), 5, "0"), ",", ".") & "+" & _
                                              Replace(RellenaCar(Format(CDbl(0), "##.00"), 13, "0"), ",", ".") & _
                                              TipoRetencionImpreso & "S" & RellenaCar("", 76, " ") & " EN")
@@ -323,13 +323,13 @@ Partial Public Class Contabilidad
                                          RellenaCar2(SubcuentaGasto, 12, "0") & RellenaCar2(DescripcionGasto, 30, " ") & _
                                          "C" & RellenaCar2(NumFacturaPdte, 10, " ") & _
                                          "M" & RellenaCar2("" & Concepto1, 30, " ") & _
-                                         "01+" & Replace(RellenaCar(Format(CDbl(BaseIva), "##.00"), 13, "0"), ",", ".") & _
-                                         Replace(RellenaCar(Format(CDbl(ValorIva2), "##.00"), 5, "0"), ",", ".") & "+" & _
-                                         Replace(RellenaCar(Format(CDbl(CuotaIva), "##.00"), 13, "0"), ",", ".") & _
-                                         Replace(RellenaCar(Format(CDbl(valor2), "##.00"), 5, "0"), ",", ".") & "+" & _
-                                         Replace(RellenaCar(Format(CDbl(CuotaRecargo), "##.00"), 13, "0"), ",", ".") & _
-                                         Replace(RellenaCar(Format(CDbl(ValorRetencion2), "##.00"), 5, "0"), ",", ".") & "+" & _
-                                         Replace(RellenaCar(Format(CDbl(TotalRetencion), "##.00"), 13, "0"), ",", ".") & _
+                                         "01" & IIf(BaseIva < 0, "-", "+") & Replace(RellenaCar(Format(Math.Abs(CDbl(BaseIva)), "##.00"), 13, "0"), ",", ".") & _
+                                         Replace(RellenaCar(Format(CDbl(ValorIva2), "##.00"), 5, "0"), ",", ".") & IIf(CuotaIva < 0, "-", "+") & _
+                                         Replace(RellenaCar(Format(Math.Abs(CDbl(CuotaIva)), "##.00"), 13, "0"), ",", ".") & _
+                                         Replace(RellenaCar(Format(CDbl(valor2), "##.00"), 5, "0"), ",", ".") & IIf(CuotaRecargo < 0, "-", "+") & _
+                                         Replace(RellenaCar(Format(Math.Abs(CDbl(CuotaRecargo)), "##.00"), 13, "0"), ",", ".") & _
+                                         Replace(RellenaCar(Format(CDbl(ValorRetencion2), "##.00"), 5, "0"), ",", ".") & IIf(TotalRetencion < 0, "-", "+") & _
+                                         Replace(RellenaCar(Format(Math.Abs(CDbl(TotalRetencion)), "##.00"), 13, "0"), ",", ".") & _
                                          TipoRetencionImpreso & "S" & RellenaCar("", 76, " ") & " EN")
                             Else
                                 ' The last VAT row reaches this branch while ImportePartida2 is
@@ -337,13 +337,13 @@ Partial Public Class Contabilidad
                                 sw.WriteLine("3" & IdEmp & Format(Fecha, "yyyyMMdd") & _
                                                  "9" & RellenaCar2(SubcuentaGasto, 12, "0") & RellenaCar2(DescripcionGasto, 30, " ") & _
                                                  "C" & RellenaCar2(NumFacturaPdte, 10, " ") & "U" & RellenaCar2("" & Concepto1, 30, " ") & _
-                                                  "01+" & Replace(RellenaCar(Format(CDbl(BaseIva), "##.00"), 13, "0"), ",", ".") & _
-                                                 Replace(RellenaCar(Format(CDbl(ValorIva2), "##.00"), 5, "0"), ",", ".") & "+" & _
-                                                 Replace(RellenaCar(Format(CDbl(CuotaIva), "##.00"), 13, "0"), ",", ".") & _
-                                                 Replace(RellenaCar(Format(CDbl(valor2), "##.00"), 5, "0"), ",", ".") & "+" & _
-                                                 Replace(RellenaCar(Format(CDbl(CuotaRecargo), "##.00"), 13, "0"), ",", ".") & _
-                                                 Replace(RellenaCar(Format(CDbl(ValorRetencion2), "##.00"), 5, "0"), ",", ".") & "+" & _
-                                                 Replace(RellenaCar(Format(CDbl(TotalRetencion), "##.00"), 13, "0"), ",", ".") & _
+                                                  "01" & IIf(BaseIva < 0, "-", "+") & Replace(RellenaCar(Format(Math.Abs(CDbl(BaseIva)), "##.00"), 13, "0"), ",", ".") & _
+                                                 Replace(RellenaCar(Format(CDbl(ValorIva2), "##.00"), 5, "0"), ",", ".") & IIf(CuotaIva < 0, "-", "+") & _
+                                                 Replace(RellenaCar(Format(Math.Abs(CDbl(CuotaIva)), "##.00"), 13, "0"), ",", ".") & _
+                                                 Replace(RellenaCar(Format(CDbl(valor2), "##.00"), 5, "0"), ",", ".") & IIf(CuotaRecargo < 0, "-", "+") & _
+                                                 Replace(RellenaCar(Format(Math.Abs(CDbl(CuotaRecargo)), "##.00"), 13, "0"), ",", ".") & _
+                                                 Replace(RellenaCar(Format(CDbl(ValorRetencion2), "##.00"), 5, "0"), ",", ".") & IIf(TotalRetencion < 0, "-", "+") & _
+                                                 Replace(RellenaCar(Format(Math.Abs(CDbl(TotalRetencion)), "##.00"), 13, "0"), ",", ".") & _
                                                  TipoRetencionImpreso & "S" & RellenaCar("", 76, " ") & " EN")
                             End If
                             J = J + 1
@@ -384,8 +384,8 @@ Partial Public Class Contabilidad
                                 DescripcionGasto = ExtraeCampo(ds.Tables(0).Rows(K)("NomGasto"), "", "dd/MM/yy")
                                 Subcuenta = ExtraeCampo(ds.Tables(0).Rows(K)("SubcuentaGastos"), "", "dd/MM/yy")
                                 CodSuplido = ExtraeCampo(ds.Tables(0).Rows(0)("SubcuentaSuplido"), "", "dd/MM/yy")
-                                Comentario = ExtraeCampo(ds.Tables(0).Rows(0)("Comentario"), "", "dd/MM/yy")
-                                ComentarioSuplido = ExtraeCampo(ds.Tables(0).Rows(0)("ComentarioSuplido"), "", "dd/MM/yy")
+                                Comentario = ExtraeCampo(ds.Tables(0).Rows(K)("Comentario"), "", "dd/MM/yy")
+                                ComentarioSuplido = ExtraeCampo(ds.Tables(0).Rows(K)("ComentarioSuplido"), "", "dd/MM/yy")
                                 ' Comment templates get the same &FP then &P substitution and
                                 ' 25-character cut as the VAT concept.
                                 Comentario = Mid(RellenaCar2(Replace(Replace(Comentario, "&FP", Concepto), "&P", DescripcionProveedor), 25, " "), 1, 25)
@@ -409,13 +409,13 @@ Partial Public Class Contabilidad
                                 If ImporteAcumuladoLineas <> 0 Then sw.WriteLine("3" & IdEmp & Format(Fecha, "yyyyMMdd") & _
                                       "9" & RellenaCar2(Subcuenta, 12, "0") & RellenaCar2(DescripcionGasto, 30, " ") & _
                                        "C" & RellenaCar2(NumFacturaPdte, 10, " ") & IIf(ImporteDescuento = 0, "U", "M") & RellenaCar2("" & Comentario, 30, " ") & _
-                                       "01+" & Replace(RellenaCar(Format(CDbl(ImporteAcumuladoLineas), "##.00"), 13, "0"), ",", ".") & _
-                                       Replace(RellenaCar(Format(CDbl(ValorIva2), "##.00"), 5, "0"), ",", ".") & "+" & _
-                                       Replace(RellenaCar(Format(CDbl(TotalIva), "##.00"), 13, "0"), ",", ".") & _
-                                       Replace(RellenaCar(Format(CDbl(valor2), "##.00"), 5, "0"), ",", ".") & "+" & _
-                                       Replace(RellenaCar(Format(CDbl(TotalRecargo), "##.00"), 13, "0"), ",", ".") & _
-                                       Replace(RellenaCar(Format(CDbl(ValorRetencion2), "##.00"), 5, "0"), ",", ".") & "+" & _
-                                       Replace(RellenaCar(Format(CDbl(TotalRetencion), "##.00"), 13, "0"), ",", ".") & _
+                                       "01" & IIf(ImporteAcumuladoLineas < 0, "-", "+") & Replace(RellenaCar(Format(Math.Abs(CDbl(ImporteAcumuladoLineas)), "##.00"), 13, "0"), ",", ".") & _
+                                       Replace(RellenaCar(Format(CDbl(ValorIva2), "##.00"), 5, "0"), ",", ".") & IIf(TotalIva < 0, "-", "+") & _
+                                       Replace(RellenaCar(Format(Math.Abs(CDbl(TotalIva)), "##.00"), 13, "0"), ",", ".") & _
+                                       Replace(RellenaCar(Format(CDbl(valor2), "##.00"), 5, "0"), ",", ".") & IIf(TotalRecargo < 0, "-", "+") & _
+                                       Replace(RellenaCar(Format(Math.Abs(CDbl(TotalRecargo)), "##.00"), 13, "0"), ",", ".") & _
+                                       Replace(RellenaCar(Format(CDbl(ValorRetencion2), "##.00"), 5, "0"), ",", ".") & IIf(TotalRetencion < 0, "-", "+") & _
+                                       Replace(RellenaCar(Format(Math.Abs(CDbl(TotalRetencion)), "##.00"), 13, "0"), ",", ".") & _
                                        TipoRetencionImpreso & "S" & RellenaCar("", 76, " ") & " " & "EN")
                             Else
                                 'Gasto
@@ -423,8 +423,8 @@ Partial Public Class Contabilidad
                                 ImporteAcumuladoLineas = ImporteAcumuladoLineas - ImporteLinea
                                 Subcuenta = ExtraeCampo(ds.Tables(0).Rows(K)("SubcuentaGastos"), "", "dd/MM/yy")
                                 CodSuplido = ExtraeCampo(ds.Tables(0).Rows(0)("SubcuentaSuplido"), "", "dd/MM/yy")
-                                Comentario = ExtraeCampo(ds.Tables(0).Rows(0)("Comentario"), "", "dd/MM/yy")
-                                ComentarioSuplido = ExtraeCampo(ds.Tables(0).Rows(0)("ComentarioSuplido"), "", "dd/MM/yy")
+                                Comentario = ExtraeCampo(ds.Tables(0).Rows(K)("Comentario"), "", "dd/MM/yy")
+                                ComentarioSuplido = ExtraeCampo(ds.Tables(0).Rows(K)("ComentarioSuplido"), "", "dd/MM/yy")
                                 Comentario = Mid(RellenaCar2(Replace(Replace(Comentario, "&FP", Concepto), "&P", DescripcionProveedor), 25, " "), 1, 25)
                                 ComentarioSuplido = Mid(RellenaCar2(Replace(Replace(ComentarioSuplido, "&FP", Concepto), "&P", DescripcionProveedor), 25, " "), 1, 25)
                                 ValorIva2 = ExtraeCampo(ds.Tables(0).Rows(K)("Valor"), 0, "dd/MM/yy")
@@ -445,11 +445,11 @@ Partial Public Class Contabilidad
                                     sw.WriteLine("3" & IdEmp & Format(Fecha, "yyyyMMdd") & _
                                           "9" & RellenaCar2(Subcuenta, 12, "0") & RellenaCar2(DescripcionGasto, 30, " ") & _
                                            "C" & RellenaCar2(NumFacturaPdte, 10, " ") & "M" & RellenaCar2("" & Comentario, 30, " ") & _
-                                           "01+" & Replace(RellenaCar(Format(CDbl(ImporteLinea), "##.00"), 13, "0"), ",", ".") & _
-                                           Replace(RellenaCar(Format(CDbl(ValorIva2), "##.00"), 5, "0"), ",", ".") & "+" & _
-                                           Replace(RellenaCar(Format(CDbl(TotalIva), "##.00"), 13, "0"), ",", ".") & _
-                                           Replace(RellenaCar(Format(CDbl(valor2), "##.00"), 5, "0"), ",", ".") & "+" & _
-                                           Replace(RellenaCar(Format(CDbl(TotalRecargo), "##.00"), 13, "0"), ",", ".") & _
+                                           "01" & IIf(ImporteLinea < 0, "-", "+") & Replace(RellenaCar(Format(Math.Abs(CDbl(ImporteLinea)), "##.00"), 13, "0"), ",", ".") & _
+                                           Replace(RellenaCar(Format(CDbl(ValorIva2), "##.00"), 5, "0"), ",", ".") & IIf(TotalIva < 0, "-", "+") & _
+                                           Replace(RellenaCar(Format(Math.Abs(CDbl(TotalIva)), "##.00"), 13, "0"), ",", ".") & _
+                                           Replace(RellenaCar(Format(CDbl(valor2), "##.00"), 5, "0"), ",", ".") & IIf(TotalRecargo < 0, "-", "+") & _
+                                           Replace(RellenaCar(Format(Math.Abs(CDbl(TotalRecargo)), "##.00"), 13, "0"), ",", ".") & _
                                            Replace(RellenaCar(Format(CDbl("0"), "##.00"), 5, "0"), ",", ".") & "+" & _
                                            Replace(RellenaCar(Format(CDbl("0"), "##.00"), 13, "0"), ",", ".") & _
                                            TipoRetencionImpreso & "S" & RellenaCar("", 76, " ") & " EN")
