@@ -49,6 +49,7 @@ Partial Public Class Contabilidad
         ' The file is overwritten, not appended to. With ASCII encoding, characters outside ASCII,
         ' such as accented letters in names, are written as '?'.
         sw = New System.IO.StreamWriter(Ruta, False, System.Text.Encoding.ASCII, 10000)
+        Try
 
         'contabilizamos el extracto de ventas
         For i = 0 To TablaI.Items.Count - 1           'usamos la tabla de factura
@@ -292,6 +293,9 @@ Partial Public Class Contabilidad
         sw.Close()
 
         Contabilizar = ""
+        Finally
+            sw.Close()
+        End Try
     End Function
 
     ''' <summary>

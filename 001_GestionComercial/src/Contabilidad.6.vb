@@ -38,6 +38,7 @@ Partial Public Class Contabilidad
         ' False overwrites any existing file. ASCII encoding writes every non-ASCII character as
         ' "?", and names and addresses go through QuitaAcentos before they are written.
         Dim Registro As StreamWriter = New StreamWriter(Ruta, False, System.Text.Encoding.ASCII, 10000)
+        Try
 
         ' Only ticked items are exported, in the order they appear in the list.
         For Linea = 0 To TablaI.Items.Count - 1
@@ -244,6 +245,9 @@ Partial Public Class Contabilidad
         Registro.Close()
 
         ContabilizarA3 = ""
+        Finally
+            Registro.Close()
+        End Try
     End Function
 
 #End Region
