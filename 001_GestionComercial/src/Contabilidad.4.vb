@@ -113,6 +113,7 @@ Partial Public Class Contabilidad
             ' outside ASCII such as accents come out as '?'. Every return after this point closes
             ' the file first.
             StreamW = New StreamWriter(Ruta, False, System.Text.Encoding.ASCII, 10000)
+            Try
 
             'Contabilizar vencimientos recibidos 
             If TipoContabilizacion = 1 Or TipoContabilizacion = 3 Then
@@ -827,6 +828,9 @@ Partial Public Class Contabilidad
             StreamW.Flush()
             StreamW.Close()
             Err = ""
+            Finally
+                StreamW.Close()
+            End Try
         End If
 
         Return Err

@@ -68,7 +68,11 @@ Partial Public Class Contabilidad
         End If
         ' ASCII encoding turns characters outside ASCII into "?", which is why address fields go
         ' through QuitaAcentos.
+        If TablaI.CheckedItems.Count = 0 Then
+            Return "Debe seleccionar al menos un vencimiento"
+        End If
         Dim sw As StreamWriter = New StreamWriter(Ruta, False, System.Text.Encoding.ASCII, 10000)
+        Try
         For i = 0 To TablaI.Items.Count - 1
             If TablaI.Items(i).Checked Then
                 'Recupera el código contable del cliente
@@ -125,7 +129,6 @@ Partial Public Class Contabilidad
             Banco = ExtraeCampo(dr2("NBancoEmisor"), "", "dd/MM/yy")
             Doc2 = Doc
             Doc = ExtraeCampo(dr2("Documento"), "", "dd/MM/yy")
-            NumVto = ExtraeCampo(dr2("Numero"), "0", "dd/MM/yy")
             FechaVencimiento = ExtraeCampo(dr2("Fecha"), "", "dd/MM/yy")
 
             'Si cambia el banco o la entidad, graba el pago con la subCuenta de la entidad o Banco
@@ -158,6 +161,7 @@ Partial Public Class Contabilidad
                 ImporteFac = 0
             End If
 
+            NumVto = ExtraeCampo(dr2("Numero"), "0", "dd/MM/yy")
             NFactura = ExtraeCampo(dr2("NFactura"), "", "dd/MM/yy")
             Cliente = ExtraeCampo(dr2("NCliente"), "", "dd/MM/yy")
             ' A null payment date becomes today.
@@ -227,7 +231,7 @@ Partial Public Class Contabilidad
             Else
                 ' Other classes post the debit to the cash account Cuenta, one pair per row.
                 sw.WriteLine("4" + CodigoEmpresaA3 + Format(Fecha, "yyyyMMdd") + "0" + RellenaCar2(SubCuenta, 12, "0") + RellenaCar2("CAJA", 30, " ") + "D" + RellenaCar2(NFactura, 10, " ") & IIf(FactoringAnterior = False, "I", "M") & RellenaCar2("FRA. " & NFactura & " Vto.: " & NumVto & " " & Format(Fecha, "dd/MM/yy"), 30, " ") & IIf(Valor < 0, "-", "+") & Replace(RellenaCar(Format(Math.Abs(Valor), "##.00"), 13, "0"), ",", ".") & RellenaCar("", 138, " ") & "SEN")
-                sw.WriteLine("4" + CodigoEmpresaA3 + Format(Fecha, "yyyyMMdd") + "0" + RellenaCar2(CodContable, 12, "0") + RellenaCar2(NombreCliente2, 30, " ") + "H" + RellenaCar2(NFactura, 10, " ") + "U" + RellenaCar2("FRA. " & NFactura & " Vto.: " & NumVto & " " & Format(Fecha, "dd/MM/yy"), 30, " ") + "+" + Replace(RellenaCar(Format(Math.Abs(Valor), "##.00"), 13, "0"), ",", ".") + RellenaCar("", 138, " ") + "SEN")
+                sw.WriteLine("4" + CodigoEmpresaA3 + Format(Fecha, "yyyyMMdd") + "0" + RellenaCar2(CodContable, 12, "0") + RellenaCar2(NombreCliente2, 30, " ") + "H" + RellenaCar2(NFactura, 10, " ") + "U" + RellenaCar2("FRA. " & NFactura & " Vto.: " & NumVto & " " & Format(Fecha, "dd/MM/yy"), 30, " ") + IIf(Valor < 0, "-", "+") + Replace(RellenaCar(Format(Math.Abs(Valor), "##.00"), 13, "0"), ",", ".") + RellenaCar("", 138, " ") + "SEN")
             End If
             j += 1
         Next
@@ -262,6 +266,9 @@ Partial Public Class Contabilidad
         sw.Flush()
         sw.Close()
         Return ""
+        Finally
+            sw.Close()
+        End Try
     End Function
 #End Region
 
