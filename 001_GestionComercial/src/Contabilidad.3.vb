@@ -40,8 +40,8 @@ Partial Public Class Contabilidad
             End If
         Next
 
-        ' Drops the trailing "OR ". At least one row must be checked, otherwise Cadena is Nothing
-        ' at this point.
+        ' Drops the trailing "OR ".
+        If Cadena = "" Then Return "No hay vencimientos seleccionados."
         Cadena = Mid(Cadena, 1, Cadena.Length - 3)
         Cadena = " (" & Cadena & ") "
         ConsultaSQL("SELECT VencimientosFacturasEntrada.NFactura, VencimientosFacturasEntrada.Total, FacturasEntrada.NProveedor,FacturasEntrada.FacturaProveedor, VencimientosFacturasEntrada.FechaCobro AS Fecha,Proveedores.Nombre as Proveedor, Proveedores.CodContable,  VencimientosFacturasEntrada.Clase, VencimientosFacturasEntrada.NEntidad, VencimientosFacturasEntrada.Documento, Entidades.Subcuenta,Entidades.Nombre as Entidad " & _
@@ -68,6 +68,11 @@ Partial Public Class Contabilidad
                     SubCuenta = Cuenta
                 Case Else
                     SubCuenta = ExtraeCampo(dr("SubCuenta"), "", "dd/MM/yy")
+                    If SubCuenta = "" And Entidad <> "" Then
+                        Mensaje = "Debe introducir la subcuenta para la entidad " & Documento
+                        Fichero.Close()
+                        Return Mensaje
+                    End If
             End Select
             ' Checked row by row. An error here leaves the lines already written in the file, and
             ' nothing is marked posted.

@@ -46,6 +46,7 @@ Partial Public Class Contabilidad
         cm = 1
         ' Overwrites any existing file. ASCII encoding is why accents are stripped before writing.
         Dim xw As New IO.StreamWriter(Ruta, False, System.Text.Encoding.ASCII, 10000)
+        Try
         For i = 0 To TablaI.Items.Count - 1
             If TablaI.Items(i).Checked Then
                 ' Each checked row adds one (NFactura, Numero) pair with quotes doubled. Every
@@ -85,6 +86,10 @@ Partial Public Class Contabilidad
             End If
         Next
         'Doy formato a las claves
+        If Clave = "" Then
+            ContabilizarPagosFacturasA3 = "No hay vencimientos seleccionados."
+            Exit Function
+        End If
         Clave = Mid(Clave, 1, Clave.Length - 3)
         ' At least one row must be checked by now, or Clave has no length to trim. The outer
         ' parentheses keep the OR list grouped after "WHERE 1=1 AND".
@@ -112,6 +117,11 @@ Partial Public Class Contabilidad
                     Subcuenta = Cuenta
                 Case Else
                     Subcuenta = ExtraeCampo(lineaVto("SubCuenta"), "", "dd/MM/yy")
+                    If Subcuenta = "" And Entidad <> "" Then
+                        ContabilizarPagosFacturasA3 = "Debe introducir la subcuenta para la entidad " & NEntidad
+                        xw.Close()
+                        Exit Function
+                    End If
             End Select
             ' These checks run after earlier payments' lines are already in the file. Returning
             ' here leaves a partial file and marks no payment as posted.
@@ -182,6 +192,9 @@ Partial Public Class Contabilidad
         xw.Flush()
         xw.Close()
         ContabilizarPagosFacturasA3 = ""
+        Finally
+            xw.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -203,6 +216,7 @@ Partial Public Class Contabilidad
         Dim Poblacion As String
         Dim i As Integer
         xx = New IO.StreamWriter(Ruta, False, System.Text.Encoding.ASCII, 10000)
+        Try
 
         For i = 0 To TablaI.Items.Count - 1
             rs = TablaI.Items(i).Checked
@@ -226,6 +240,9 @@ Partial Public Class Contabilidad
         Next
         xx.Flush()
         xx.Close()
+        Finally
+            xx.Close()
+        End Try
     End Function
 
 End Class

@@ -49,6 +49,7 @@ Partial Public Class Contabilidad
                 VarSQL = VarSQL & " (VencimientosFacturas.NFactura='" & Replace(TablaI.Items(i).Text, "'", "''") & "' AND VencimientosFacturas.Numero='" & Replace(TablaI.Items(i).SubItems(4).Text, "'", "''") & "') OR "
             End If
         Next
+        If VarSQL = "" Then Return "No hay vencimientos seleccionados."
 
         'quitamos el ultimo or 
         VarSQL = Mid(VarSQL, 1, VarSQL.Length - 3)
