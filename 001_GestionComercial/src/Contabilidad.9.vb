@@ -34,6 +34,7 @@ Partial Public Class Contabilidad
         ' False overwrites any existing file. ASCII turns every non-ASCII character into '?', so
         ' client, entity and bank names pass through QuitaAcentos before they are written.
         Dim fichero2 As New System.IO.StreamWriter(Ruta, False, System.Text.Encoding.ASCII, 10000)
+        Try
 
         Dim RsFacturas As DataSet
 
@@ -88,6 +89,7 @@ Partial Public Class Contabilidad
 
                 extra6 = "DEV. FRA. &F &C"
                 extra7 = "DEV. FRA. &F &C"
+                ConceptoRemesa = "DEV. FRA. &F &C"
 
                 ' ultimo is the previous row's Clase and cantidad the current one. VarEntidad
                 ' receives the previous row's NRemesa, because VarRemesa ends every Clase 2 row
@@ -272,6 +274,9 @@ RellenaCar(Replace(Format(extra8 + p1, "0.00"), ",", "."), 16, " ") & "         
         fichero2.Close()
 
         Return ""
+        Finally
+            fichero2.Close()
+        End Try
     End Function
 
 End Class
