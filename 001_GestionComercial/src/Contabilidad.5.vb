@@ -78,6 +78,7 @@ Partial Public Class Contabilidad
 
 
         'Se recorren todas las facturas seleccionadas
+        Try
         For i = 0 To TablaI.Items.Count - 1
             Seleccionada = TablaI.Items(i).Checked
             If Seleccionada = True Then
@@ -473,6 +474,10 @@ Partial Public Class Contabilidad
             End If
 
         Next
+        Catch
+            sw.Close()
+            Throw
+        End Try
         ' Invoices are marked posted only after all of them have been written, so any early return
         ' above leaves every one unposted. If an update fails here, the invoices earlier in the
         ' list stay marked while the file already holds them all.

@@ -69,6 +69,7 @@ Partial Public Class Contabilidad
 
 
         Dim GastosPorLinea As Boolean
+        Try
         For i = 0 To TablaI.Items.Count - 1
             Sel = TablaI.Items(i).Checked
             If Sel = True Then
@@ -285,6 +286,10 @@ Partial Public Class Contabilidad
                 NFra = NFra + 1
             End If
         Next
+        Catch
+            swEscritura.Close()
+            Throw
+        End Try
         ' Invoices are marked as posted only after every checked invoice has been written. An
         ' early return above therefore leaves none of them marked. Each UPDATE is separate, so if
         ' one fails, the invoices before it in the list stay marked.
