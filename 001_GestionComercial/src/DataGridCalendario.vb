@@ -28,7 +28,12 @@ Public Class DataGridCalendario
         ColumnCalendario.Location = TextBox.Location
         ' The width follows the cell, while the height stays the picker's own.
         ColumnCalendario.Size = New Size(TextBox.Size.Width, ColumnCalendario.Size.Height)
-        ColumnCalendario.Text = TextBox.Text
+        Dim fecha As DateTime
+        If DateTime.TryParse(TextBox.Text, fecha) Then
+            ColumnCalendario.Value = fecha
+        Else
+            ColumnCalendario.Value = Now
+        End If
         ColumnCalendario.Format = DateTimePickerFormat.Custom
         ' This affects display only, with a two-digit year such as 05/03/24. Value keeps the full
         ' date and time, and that is what gets stored.
