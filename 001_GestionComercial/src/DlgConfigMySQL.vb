@@ -33,7 +33,7 @@ Public Class dlgConfigMySQL
 
     Private Sub LeerRegistro()
         Dim myKey As RegistryKey
-        myKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\\Quavoria Technology\\GestionComercial\\MySQL", True)
+        myKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\\Quavoria Technology\\GestionComercial\\MySQL", False)
         If myKey Is Nothing Then myKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\\Quavoria Technology\\GestionComercial\\MySQL")
 
         If Not myKey Is Nothing Then
@@ -74,11 +74,11 @@ Public Class dlgConfigMySQL
         Dim error1 As Boolean
         Dim errorr As String
 
-        ' Settings are written before the connection test, so values that fail the test are still
+        ' Settings are written only once they are accepted, so values that fail the test are not
         ' stored.
-        GuardarRegistro()
         ' File export needs no server, so no connection is tried.
         If rbExportacionFichero.Checked Then
+            GuardarRegistro()
             Close()
             Exit Sub
         End If
@@ -107,14 +107,15 @@ Public Class dlgConfigMySQL
                    vbCrLf & "Revise que los datos introducidos sean correctos", MsgBoxStyle.Critical)
             SetFocus2(txtServidor)
         Else
+            GuardarRegistro()
             Close()
         End If
     End Sub
 
     ''' <summary>
-    ''' End stops the whole application, not only this dialog, and nothing typed here is saved.
+    ''' Closes only this dialog, and nothing typed here is saved.
     ''' </summary>
     Private Sub btnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
-        End
+        Close()
     End Sub
 End Class

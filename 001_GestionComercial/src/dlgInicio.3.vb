@@ -53,7 +53,7 @@ Partial Public Class dlgInicio
     End Function
     Private Sub MySQLToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MySQLToolStripMenuItem.Click
         Dim regkey As RegistryKey
-        regkey = Registry.LocalMachine.OpenSubKey("SOFTWARE\\Quavoria Technology\\GestionComercial\\MySQL", True)
+        regkey = Registry.LocalMachine.OpenSubKey("SOFTWARE\\Quavoria Technology\\GestionComercial\\MySQL", False)
         Dim base As String
         Dim usu As String
         Dim passw As String
@@ -85,7 +85,7 @@ Partial Public Class dlgInicio
     Private Sub SQLServerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SQLServerToolStripMenuItem.Click
 
         Dim regkey As RegistryKey
-        regkey = Registry.LocalMachine.OpenSubKey("SOFTWARE\\Quavoria Technology\\GestionComercial\\SQL", True)
+        regkey = Registry.LocalMachine.OpenSubKey("SOFTWARE\\Quavoria Technology\\GestionComercial\\SQL", False)
         Dim base As String
         Dim usu As String
         Dim passw As String

@@ -57,8 +57,8 @@ Partial Public Class dlgInicio
         Dim sUsuario As String
 
         Dim Reg As RegistryKey
-        ' The key is opened writable and created if absent, so later runs find it.
-        Reg = Registry.LocalMachine.OpenSubKey("SOFTWARE\\Quavoria Technology\\GestionComercial\\MySQL", True)
+        ' The key is opened read-only and created if absent, so later runs find it.
+        Reg = Registry.LocalMachine.OpenSubKey("SOFTWARE\\Quavoria Technology\\GestionComercial\\MySQL", False)
         If Reg Is Nothing Then
             Reg = Registry.LocalMachine.CreateSubKey("SOFTWARE\\Quavoria Technology\\GestionComercial\\MySQL")
         End If
