@@ -28,7 +28,7 @@ Partial Public Class frmDetalleEmbarque
                         ' literal. This is a prefix match that leaves out discontinued materials.
                         ConsultaSQL("SELECT * FROM MateriasPrimas WHERE NMateriaPrima LIKE '" & Replace(CStr(dgConceptos.Item(e.ColumnIndex, e.RowIndex).Value), "'", "''") & "%' AND isnull(Descatalogado,'0')='0' ORDER BY NMateriaPrima", _tActual)
                         If _tActual.Rows.Count > 0 Then
-                            AsignarDatosFilaConceptosMateriasPrimas(e.RowIndex, _tActual, "", cArticulo.Name)
+                            AsignarDatosFilaConceptosMateriasPrimas(e.RowIndex, _tActual, "", cReferencia.Name)
                         End If
                     Else
                         ' The row Tag holds the article number used by the size, colour and
