@@ -37,6 +37,10 @@ Partial Public Class frmFacturas
             btnCambioNFactura.Enabled = True
             btnCambioComisiones.Enabled = True
         ElseIf dgFacturas.SelectedRows.Count > 1 Then
+            btnVer.Enabled = False
+            btnModificarRepresentante.Enabled = False
+            btnCambioNFactura.Enabled = False
+            btnCambioComisiones.Enabled = False
             btnEliminar.Enabled = True
             btnArchivar.Enabled = True
             btnDesarchivar.Enabled = True
@@ -108,7 +112,9 @@ Partial Public Class frmFacturas
                         Next drv
                     End If
                 End If
+                pdPrintDialog.Dispose()
             End If
+            dlgTipoImpresion.Dispose()
         Else
             MsgBox("Seleccione una o mas facturas a imprimir.", MsgBoxStyle.Information)
         End If
@@ -135,6 +141,7 @@ Partial Public Class frmFacturas
                 Next fila
                 MsgBox("Exportación realizada correctamente.", MsgBoxStyle.Information)
             End If
+            dlgTipoImpresion.Dispose()
         End If
     End Sub
 
