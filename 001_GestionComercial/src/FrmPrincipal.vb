@@ -88,12 +88,15 @@ Public Class frmPrincipal
             ' from activating another child and MdiChildActivate from moving the selected tab
             ' while the tab strip changes.
             RemoveHandler f.Closing, AddressOf ChildFormClosing
+            Dim indiceCerrado As Integer = TabControl1.TabPages.IndexOf(CType(f.Tag, TabPage))
             tabs.Remove(f.Tag)
             TabControl1.TabPages.Remove(CType(f.Tag, TabPage))
             'Redimensionar el TabControl
             TabControl1_Resize(Me, EventArgs.Empty)
             ' The closed tab is replaced by the tab that was active before it, using the index
             ' stored in UltimoMDIChildActivo.
+            If indiceCerrado <> -1 AndAlso UltimoMDIChildActivo > indiceCerrado Then UltimoMDIChildActivo -= 1
+            If UltimoMDIChildActivo >= TabControl1.TabCount Then UltimoMDIChildActivo = TabControl1.TabCount - 1
             TabControl1.SelectedIndex = UltimoMDIChildActivo
             'Avisar que se ha cerrado la ventana hija
             EliminandoMDIChild = False
@@ -342,6 +345,7 @@ Public Class frmPrincipal
                 OStream.Position = 0
                 Dim BImagen() As Byte = New Byte((OStream.Length() - 1)) {}
                 OStream.Read(BImagen, 0, OStream.Length)
+                OStream.Position = 0
                 ' GDI+ needs the source stream to stay open for the lifetime of the image, so
                 ' OStream must not be disposed while the logo is shown.
                 Me.Imagen.Image = Image.FromStream(OStream)
@@ -434,6 +438,11 @@ Public Class frmPrincipal
     ''' <param name="e">Argumentos del formulario (Cancel=true cancela la acción)</param>
     ''' <remarks></remarks>
     Sub ChildFormClosing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+        Dim f As Form = CType(sender, Form)
+        RemoveHandler f.FormClosed, AddressOf ChildFormClosed
+        AddHandler f.FormClosed, AddressOf ChildFormClosed
+    End Sub
+    Private Sub ChildFormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs)
         RemoveChildForm(CType(sender, Form))
     End Sub
     Private Sub SalirToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -531,8 +540,10 @@ Public Class frmPrincipal
                 arbol.Nodes(arbol.Nodes.Count - 1).Tag = Nuevo
             Else
                 ' The parent must already be in the tree when its child row is read. If Find
-                ' returns an empty array, nodoHijo(0) throws.
+                ' returns an empty array, the row is skipped here and is added later when its
+                ' parent's own children are queried.
                 nodoHijo = arbol.Nodes.Find(ExtraeCampo(fila("IDPadre"), "", "dd/MM/yy"), True)
+                If nodoHijo.Length = 0 Then Continue For
                 ' A node that gains a child is turned black and given image 0. Leaves keep image
                 ' 1, or image 3 when selected.
                 nodoHijo(0).ForeColor = Color.Black
@@ -583,6 +594,7 @@ Public Class frmPrincipal
                     CargarEstadoControlesForm(ventana, "")
                     ventana.ShowDialog()
                     GuardarEstadoControlesForm(ventana, "")
+                    ventana.Dispose()
                 Catch ex As Exception
                     MsgBox("No se ha podido acceder a la ventana solicitada. Consulte con su administrador" & vbCrLf & "Detalles: no se encuentra el formulario '" & Formulario & " " & ex.Message & "'", MsgBoxStyle.Exclamation)
                 End Try
