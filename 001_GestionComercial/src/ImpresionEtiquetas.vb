@@ -62,6 +62,7 @@ ByVal filename As String) As Long
         ' case.
         If isready() = 0 Then
             MsgBox("La impresora de etiquetas está apagada o no se han configurado correctamente las comunicaciones", MsgBoxStyle.Information)
+            closeport()
             Return False
         End If
 
@@ -279,6 +280,7 @@ ByVal filename As String) As Long
 
         If isready() = 0 Then
             MsgBox("La impresora de etiquetas está apagada o no se han configurado correctamente las comunicaciones", MsgBoxStyle.Information)
+            closeport()
             Exit Function
         End If
 

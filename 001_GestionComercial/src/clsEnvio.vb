@@ -437,6 +437,7 @@ Public Class clsEnvio
 
         If ImpresionEtiquetas.isready() = 0 Then
             MsgBox("La impresora de etiquetas está apagada o no se han configurado correctamente las comunicaciones", MsgBoxStyle.Information)
+            ImpresionEtiquetas.closeport()
             Return False
         End If
 

@@ -141,6 +141,7 @@ Partial Public Class frmAlmacenes
             'verificar conexion
             If ImpresionEtiquetas.isready() = 0 Then
                 MsgBox("La impresora de etiquetas está apagada o no se han configurado correctamente las comunicaciones", 64)
+                ImpresionEtiquetas.closeport()
                 Return False
             End If
 
