@@ -84,8 +84,8 @@ Module Module1
         End If
     End Function
     ''' <summary>
-    ''' Picks the check by the first character: a digit means NIF, X or x means NIE, and anything
-    ''' else, including an empty string, goes to the CIF check.
+    ''' Picks the check by the first character: a digit means NIF, X, Y or Z (either case) means
+    ''' NIE, and anything else, including an empty string, goes to the CIF check.
     ''' </summary>
     Public Function ComprobarDocumento(ByVal Texto As String) As Boolean
         If IsNumeric(Mid(Texto, 1, 1)) = True Then
@@ -95,11 +95,12 @@ Module Module1
                 Return True
             End If
         Else
-            ' The X is replaced so the number fits the NIF check. Example: "X1234567L" (9
-            ' characters) becomes "01234567L". For other lengths the X is just dropped.
-            If Mid(Texto, 1, 1) = "X" Or Mid(Texto, 1, 1) = "x" Then
+            ' The X, Y or Z is replaced by 0, 1 or 2 so the number fits the NIF check. Example:
+            ' "X1234567L" (9 characters) becomes "01234567L". For other lengths the letter is just
+            ' dropped.
+            If Mid(Texto, 1, 1) = "X" Or Mid(Texto, 1, 1) = "x" Or UCase(Mid(Texto, 1, 1)) = "Y" Or UCase(Mid(Texto, 1, 1)) = "Z" Then
                 If Texto.Length = 9 Then
-                    Texto = "0" & Mid(Texto, 2, 9)
+                    Texto = CStr(InStr("XYZ", UCase(Mid(Texto, 1, 1))) - 1) & Mid(Texto, 2, 9)
                 Else
                     Texto = Mid(Texto, 2, 9)
                 End If
@@ -138,6 +139,7 @@ Module Module1
         Dim CodPostal As String
         ' With ASCII encoding, characters such as ñ or accented vowels are written as '?'.
         Stream = New IO.StreamWriter(Ruta, False, System.Text.Encoding.ASCII, 10000)
+        Try
         For i = 0 To TablaI.Items.Count - 1
             If TablaI.Items(i).Checked = True Then
                 NCliente = TablaI.Items(i).Text
@@ -167,21 +169,23 @@ Module Module1
                 End If
             End If
         Next
+        Finally
         Stream.Flush()
         Stream.Close()
+        End Try
     End Function
     ''' <summary>
-    ''' The risk figure is the sum of three amounts for the customer. Example: 1000 collected in due
-    ''' dates + 250 in uninvoiced delivery notes + 400 in undelivered orders = 1650.
+    ''' The risk figure is the sum of three amounts for the customer. Example: 1000 uncollected in
+    ''' due dates + 250 in uninvoiced delivery notes + 400 in undelivered orders = 1650.
     ''' </summary>
     Public Function ComprobarRiesgoMaximo(ByVal NCliente As String) As Double
         Dim Tabla As DataSet = New DataSet
         Dim SumaAlbaranes As Double
         Dim SumaPedidos As Double
         Dim SumaVtoPagados As Double
-        ' Only due dates marked Cobrado='1' count here. SUM over no matching rows still returns
+        ' Only due dates not marked Cobrado='1' count here. SUM over no matching rows still returns
         ' one row, whose value is NULL.
-        ConsultaSQL("SELECT SUM(VencimientosFacturas.Total) AS Suma FROM VencimientosFacturas INNER JOIN Facturas ON VencimientosFacturas.NFactura = Facturas.NFactura WHERE Facturas.NCliente = '" & Replace(NCliente, "'", "''") & "' AND VencimientosFacturas.Cobrado='1'", Tabla)
+        ConsultaSQL("SELECT SUM(VencimientosFacturas.Total) AS Suma FROM VencimientosFacturas INNER JOIN Facturas ON VencimientosFacturas.NFactura = Facturas.NFactura WHERE Facturas.NCliente = '" & Replace(NCliente, "'", "''") & "' AND ISNULL(VencimientosFacturas.Cobrado,'0')<>'1'", Tabla)
         If Tabla.Tables(0).Rows.Count <> 0 Then
             SumaVtoPagados = ExtraeCampo(Tabla.Tables(0).Rows(0).Item("Suma"), 0, "dd/MM/yy")
         End If
@@ -486,6 +490,7 @@ Module Module1
                     ms.Position = 0
                     ReDim Logoblanco(CInt(ms.Length - 1))
                     ms.Read(Logoblanco, 0, CInt(ms.Length))
+                    ms.Position = 0
                     ImagenLogo = Image.FromStream(ms)
                     ' The rotation is applied before AdaptarImagenImpresion, so AnchoImagen and
                     ' AltoImagen refer to the rotated image.
@@ -839,12 +844,12 @@ salir:
         Dim DatosConexion As dsDatosLocales.ConexionSQLRow = DatosLocales.DatosLocales.ConexionSQL(0)
 
         If DatosConexion.Servidor = "(local)\QUAVORIA" Then
-            ' Opening HKLM for writing needs administrator rights. Without them the exception is
-            ' swallowed and the local values are kept.
+            ' HKLM is opened read-only. If it cannot be read, the exception is swallowed and the
+            ' local values are kept.
             Try
                 Dim RegKey As Microsoft.Win32.RegistryKey
                 'Abre la clave del registro de Windows. Lo busca en LOCAL_MACHINE
-                RegKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(RutaRegistro & "SQL", True)
+                RegKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(RutaRegistro & "SQL", False)
                 If Not RegKey Is Nothing Then
                     DatosConexion.Servidor = RegKey.GetValue("Servidor", "(local)\QUAVORIA")
                     DatosConexion.Base = RegKey.GetValue("Base", BaseDatosApli)
@@ -919,7 +924,7 @@ salir:
             Try
                 Dim RegKey As Microsoft.Win32.RegistryKey
                 'Abre la clave del registro de Windows. Lo busca en LOCAL_MACHINE
-                RegKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(RutaRegistro & "SQL", True)
+                RegKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(RutaRegistro & "SQL", False)
                 If Not RegKey Is Nothing Then
                     ConexionSQL.Servidor = RegKey.GetValue("Servidor", "(local)\QUAVORIA")
                     ConexionSQL.Base = RegKey.GetValue("Base", BaseDatosApli)

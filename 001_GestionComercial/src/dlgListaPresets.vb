@@ -18,7 +18,7 @@ Public Class dlgListaPresets
 
         Dim RegistroPlantilla As RegistryKey
 
-        RegistroPlantilla = Registry.LocalMachine.OpenSubKey(RutaRegistroPlantilla & StrPrinterDriverData & "\\PrinterDriverData\\Presets\\", True)
+        RegistroPlantilla = Registry.LocalMachine.OpenSubKey(RutaRegistroPlantilla & StrPrinterDriverData & "\\PrinterDriverData\\Presets\\", False)
 
         ' OpenSubKey returns Nothing when the printer has no Presets key.
         If RegistroPlantilla Is Nothing Then

@@ -325,7 +325,7 @@ Public NotInheritable Class frmSplash
         If fila.Servidor = "(local)\QUAVORIA" Then
             Try
                 Dim micolec As Microsoft.Win32.RegistryKey
-                micolec = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\\Quavoria Technology\\GestionComercial\\SQL", True)
+                micolec = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\\Quavoria Technology\\GestionComercial\\SQL", False)
                 If micolec IsNot Nothing Then
                     fila.Servidor = micolec.GetValue("Servidor", "(local)\QUAVORIA")
                     fila.Base = micolec.GetValue("Base", BaseDatosApli)
