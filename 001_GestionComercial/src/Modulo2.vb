@@ -23,7 +23,8 @@ Public Module Modulo2
 
             Select Case Fix(numero)
                 Case 0
-                    Return "cero con " & decimales & " centimos"
+                    If decimales = "" Then Return "cero"
+                    Return "cero con " & Replace(decimales, "uno", "un") & " centimos"
                 Case 1
                     ' With no cents, Millones(0) spells nothing, so decimales is "" and only the
                     ' whole part is returned.
