@@ -59,14 +59,14 @@ Public Class clsAECOCXMLBase
     Public Sub AddElement(ByRef ElementName As String, ByRef ElementValue As String)
         ' An empty value writes nothing, so the element is left out.
         If ElementValue <> "" Then
-            PrintLine(1, "<" & ElementName & ">" & Trim(ElementValue) & "</" & ElementName & ">")
+            PrintLine(1, "<" & ElementName & ">" & System.Security.SecurityElement.Escape(Trim(ElementValue)) & "</" & ElementName & ">")
         End If
     End Sub
 
     'Add attribute
     Public Sub AddAttribute(ByRef AttributeName As String, ByRef AttributeValue As String)
         If AttributeValue <> "" Then
-            Print(1, " " & AttributeName & "='" & AttributeValue & "'")
+            Print(1, " " & AttributeName & "='" & System.Security.SecurityElement.Escape(AttributeValue) & "'")
         End If
     End Sub
     Public Sub AddElementAndAttribute(ByRef ElementName As String, ByRef ElementValue As String, ByRef AttributeName As String, ByRef AttributeValue As String, ByRef CloseElement As Boolean)
@@ -75,18 +75,20 @@ Public Class clsAECOCXMLBase
         Dim strElementEnd As String
 
         If AttributeValue <> "" Then
-            strAttribute = AttributeName & "='" & AttributeValue & "'"
+            strAttribute = AttributeName & "='" & System.Security.SecurityElement.Escape(AttributeValue) & "'"
         End If
 
         If CloseElement Then
             strElementEnd = "</" & ElementName & ">"
         End If
 
-        ' With an attribute and CloseElement False, only the start tag and value are written,
+        ' With CloseElement False, only the start tag and value are written,
         ' leaving the element open for child elements.
         If ElementValue <> "" Or CloseElement = False Then
             If strAttribute <> "" Then
-                PrintLine(1, "<" & ElementName & " " & strAttribute & ">" & Trim(ElementValue) & strElementEnd)
+                PrintLine(1, "<" & ElementName & " " & strAttribute & ">" & System.Security.SecurityElement.Escape(Trim(ElementValue)) & strElementEnd)
+            ElseIf CloseElement = False Then
+                PrintLine(1, "<" & ElementName & ">" & System.Security.SecurityElement.Escape(Trim(ElementValue)))
             Else
                 AddElement(ElementName, ElementValue)
             End If

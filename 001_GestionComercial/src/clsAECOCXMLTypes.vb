@@ -547,9 +547,10 @@
     End Sub
 
     ''' <summary>
-    ''' Replaces grave, acute, diaeresis and circumflex vowels and ñ, ç with plain letters, escapes
-    ''' &lt; and &gt;, and removes CR and LF. Replace compares case-sensitively here, so upper and
-    ''' lower case need separate lines. Other accented letters pass unchanged.
+    ''' Replaces grave, acute, diaeresis and circumflex vowels and ñ, ç with plain letters, and
+    ''' removes CR and LF; AddElement escapes the markup characters. Replace compares
+    ''' case-sensitively here, so upper and lower case need separate lines. Other accented letters
+    ''' pass unchanged.
     ''' </summary>
     Function LimpiaTextoLibre(ByRef TextoATratar As String) As String
 
@@ -603,8 +604,6 @@
         oTextoLibreTratado = Replace(oTextoLibreTratado, "ç", "c")
         oTextoLibreTratado = Replace(oTextoLibreTratado, "Ç", "C")
 
-        oTextoLibreTratado = Replace(oTextoLibreTratado, "<", "&lt;")
-        oTextoLibreTratado = Replace(oTextoLibreTratado, ">", "&gt;")
         ' Line breaks are removed here because FreeTextType has already split the text at them.
         oTextoLibreTratado = Replace(oTextoLibreTratado, Chr(10), "")
         oTextoLibreTratado = Replace(oTextoLibreTratado, Chr(13), "")
