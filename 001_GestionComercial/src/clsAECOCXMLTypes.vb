@@ -141,9 +141,10 @@
             oDatosXML.CloseElement("freeText")
             If Len(oTextoLibre) > 350 Or lSaltoLinea Then
                 If lSaltoLinea Then
-                    ' Drops the chunk, the CR and one more character, the LF of a CR+LF pair. For
+                    ' Drops the chunk, the CR and, when it follows, the LF of a CR+LF pair. For
                     ' "AB" & CR & LF & "CD" (length 6, CR at 3) the rest is Right(text, 2) = "CD".
-                    oTextoLibre = Right(oTextoLibre, Len(oTextoLibre) - oSaltoLinea - 1)
+                    If Mid(oTextoLibre, oSaltoLinea + 1, 1) = Chr(10) Then oSaltoLinea = oSaltoLinea + 1S
+                    oTextoLibre = Right(oTextoLibre, Len(oTextoLibre) - oSaltoLinea)
                 Else
                     ' Without a usable CR the text advances by exactly 350 characters, so 800
                     ' characters give chunks of 350, 350 and 100.
