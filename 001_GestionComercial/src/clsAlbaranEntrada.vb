@@ -390,7 +390,7 @@ Public Class clsAlbaranEntrada
         Dim ImporteIVA As Decimal = 0
         Dim ImporteRecargo As Decimal = 0
         For Each FilaIva As dsAplicacion.IvaRow In Me.dtIva.Rows
-            FilaIva.BaseImponible = Math.Round(FilaIva.BaseImponible - ((FilaIva.BaseImponible * CType(Me.Descuento, Decimal)) / 100), 2, MidpointRounding.AwayFromZero)
+            FilaIva.BaseImponible = Math.Round(FilaIva.BaseImponible - ((FilaIva.BaseImponible * Me.DescuentoProntoPago) / 100), 2, MidpointRounding.AwayFromZero)
             ConsultaSQL("SELECT NIva,Valor,valorRecargo FROM TiposIva WHERE Nombre='" & SqlStr(FilaIva.NombreTipoIva) & "'", dt)
             If dt.Rows.Count > 0 Then
                 tIva = ExtraeCampo(dt.Rows(0).Item("Valor"), 0, "dd/MM/yy")
@@ -399,8 +399,8 @@ Public Class clsAlbaranEntrada
                 FilaIva.CuotaIva = Math.Round(FilaIva.BaseImponible * (tIva / 100), 2, MidpointRounding.AwayFromZero)
                 FilaIva.CuotaRecargo = Math.Round(FilaIva.BaseImponible * (tRecargo / 100), 2, MidpointRounding.AwayFromZero)
                 FilaIva.Total = Math.Round(FilaIva.BaseImponible + FilaIva.CuotaIva + FilaIva.CuotaRecargo, 2, MidpointRounding.AwayFromZero)
-                ImporteIVA += Math.Round(FilaIva.BaseImponible * (tIva / 100), 2)
-                ImporteRecargo += Math.Round(FilaIva.BaseImponible * (tRecargo / 100), 2)
+                ImporteIVA += Math.Round(FilaIva.BaseImponible * (tIva / 100), 2, MidpointRounding.AwayFromZero)
+                ImporteRecargo += Math.Round(FilaIva.BaseImponible * (tRecargo / 100), 2, MidpointRounding.AwayFromZero)
             End If
         Next
         Me.ImporteIva = ImporteIVA
@@ -471,7 +471,7 @@ Public Class clsAlbaranEntrada
                             Me.dtVencimientos.AddVencimientosRow(1, Primera.Date, Me.Total, NombreClase, NClase, Me.TotalDivisa, "")
 
                         Else
-                            Fecha = Fecha.AddDays(CInt(DiasGiro))
+                            Fecha = Fecha.AddDays(CInt(TextoNumerico(DiasGiro)))
                             If Fecha.Day <= CInt(TextoNumerico(CStr(Dia1))) Then
                                 While System.DateTime.DaysInMonth(Fecha.Year, Fecha.Month) < Dia1
                                     Fecha = Fecha.AddMonths(1)
