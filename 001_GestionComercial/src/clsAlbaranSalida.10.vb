@@ -271,6 +271,8 @@ Partial Public Class clsAlbaranSalida
                 ' placed in the temp folder. An earlier export of the same note is overwritten.
                 Informe.ExportToDisk(TipoExportacion, System.IO.Path.GetTempPath() & "Albaran" & NAlbaran & Ext)
             End If
+            Informe.Close()
+            Informe.Dispose()
 
         End If
 

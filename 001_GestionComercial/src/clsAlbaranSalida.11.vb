@@ -215,6 +215,8 @@ Partial Public Class clsAlbaranSalida
                     ' for the export format.
                     informe.ExportToDisk(TipoExportacion, Path.GetTempPath & "Albaran" & NAlbaran & extension)
                 End If
+                informe.Close()
+                informe.Dispose()
             End If
         End If
 
