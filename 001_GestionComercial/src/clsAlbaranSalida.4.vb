@@ -339,10 +339,10 @@ Partial Public Class clsAlbaranSalida
                                                         ElseIf ExtraeCampo(drPedidoLinea("CantidadReservadaLinea"), 0, "dd/MM/yy") >= StockDisponiblePrioridad + ExtraeCampo(drPedidoLinea("CantidadReservadaLinea"), 0, "dd/MM/yy") Then
                                                             drArticulo.Cantidad = ExtraeCampo(drPedidoLinea("CantidadReservadaLinea"), 0, "dd/MM/yy") / drArticulo.CantidadMedida
                                                         Else
-                                                            drArticulo.Cantidad = StockDisponiblePrioridad + ExtraeCampo(drPedidoLinea("CantidadReservadaLinea"), 0, "dd/MM/yy")
+                                                            drArticulo.Cantidad = (StockDisponiblePrioridad + ExtraeCampo(drPedidoLinea("CantidadReservadaLinea"), 0, "dd/MM/yy")) / drArticulo.CantidadMedida
                                                         End If
                                                     ElseIf StockDisponiblePrioridad + ExtraeCampo(drPedidoLinea("CantidadReservadaLinea"), 0, "dd/MM/yy") > 0 Then
-                                                        drArticulo.Cantidad = StockDisponiblePrioridad + ExtraeCampo(drPedidoLinea("CantidadReservadaLinea"), 0, "dd/MM/yy")
+                                                        drArticulo.Cantidad = (StockDisponiblePrioridad + ExtraeCampo(drPedidoLinea("CantidadReservadaLinea"), 0, "dd/MM/yy")) / drArticulo.CantidadMedida
                                                     Else
                                                         drArticulo.Cantidad = 0
                                                     End If
@@ -414,7 +414,7 @@ Partial Public Class clsAlbaranSalida
                                         ' Each split line starts at one order unit. The stock
                                         ' check can still lower it or set it to 0.
                                         drArticulo.Cantidad = 1
-                                        drArticulo.NConcepto = NLinea - 1
+                                        drArticulo.NConcepto = NLinea
                                         drArticulo.NArticulo = ExtraeCampo(drPedidoLinea("NArticulo"), Nothing, "dd/MM/yy")
                                         drArticulo.Referencia = ExtraeCampo(drPedidoLinea("Referencia"), "", "dd/MM/yy")
                                         drArticulo.Concepto = ExtraeCampo(drPedidoLinea("Concepto"), "", "dd/MM/yy")
@@ -495,10 +495,10 @@ Partial Public Class clsAlbaranSalida
                                                             ElseIf ExtraeCampo(drPedidoLinea("CantidadReservadaLinea"), 0, "dd/MM/yy") >= StockDisponiblePrioridad + ExtraeCampo(drPedidoLinea("CantidadReservadaLinea"), 0, "dd/MM/yy") Then
                                                                 drArticulo.Cantidad = ExtraeCampo(drPedidoLinea("CantidadReservadaLinea"), 0, "dd/MM/yy") / drArticulo.CantidadMedida
                                                             Else
-                                                                drArticulo.Cantidad = StockDisponiblePrioridad + ExtraeCampo(drPedidoLinea("CantidadReservadaLinea"), 0, "dd/MM/yy")
+                                                                drArticulo.Cantidad = (StockDisponiblePrioridad + ExtraeCampo(drPedidoLinea("CantidadReservadaLinea"), 0, "dd/MM/yy")) / drArticulo.CantidadMedida
                                                             End If
                                                         ElseIf StockDisponiblePrioridad + ExtraeCampo(drPedidoLinea("CantidadReservadaLinea"), 0, "dd/MM/yy") > 0 Then
-                                                            drArticulo.Cantidad = StockDisponiblePrioridad + ExtraeCampo(drPedidoLinea("CantidadReservadaLinea"), 0, "dd/MM/yy")
+                                                            drArticulo.Cantidad = (StockDisponiblePrioridad + ExtraeCampo(drPedidoLinea("CantidadReservadaLinea"), 0, "dd/MM/yy")) / drArticulo.CantidadMedida
                                                         Else
                                                             drArticulo.Cantidad = 0
                                                         End If
