@@ -82,9 +82,9 @@ Partial Public Class clsAlbaranSalida
         Next
 
         For Each reg As dsAplicacion.DetalleAlbaranSalidaRow In dtDetalleAlbaran.Rows
-            If TextoSQL = "" Then TextoSQL = EjecutaSQLTransaccion("INSERT INTO DetalleAlbaran (NAlbaran,NConcepto,NPedido,Referencia,CodBarras,CodBarras2,ReferenciaCliente,CodBarrasCliente,ReferenciaProveedor,CodBarrasProveedor,NArticulo,Concepto,Color,Talla,Cantidad,NMedida,CantidadMedida,Precio,Dto,Dto2,TipoIva,Importe,ImporteConDto1,PorcComision,ValorComision,NMotivoDevolucion,Coste,PrecioTarifa,PrecioOfertaTarifa,OfertaActivaTarifa,NLote) VALUES ('" & NAlbaran & "','" & CStr(reg.NConcepto) & "','" & reg.NPedido & "','" & reg.Referencia & "','" & reg.CodBarras & "','" & reg.CodBarras2 & "','" & reg.ReferenciaCliente & "','" & reg.CodBarrasCliente & "','" & reg.ReferenciaProveedor & "','" & reg.CodBarrasProveedor & "','" & CStr(reg.NArticulo) & "','" & reg.Concepto & "'," & _
-                IIf(reg.Color = "", "null", "'" & reg.Color & "'") & "," & _
-                IIf(reg.Talla = "", "null", "'" & reg.Talla & "'") & "," & _
+            If TextoSQL = "" Then TextoSQL = EjecutaSQLTransaccion("INSERT INTO DetalleAlbaran (NAlbaran,NConcepto,NPedido,Referencia,CodBarras,CodBarras2,ReferenciaCliente,CodBarrasCliente,ReferenciaProveedor,CodBarrasProveedor,NArticulo,Concepto,Color,Talla,Cantidad,NMedida,CantidadMedida,Precio,Dto,Dto2,TipoIva,Importe,ImporteConDto1,PorcComision,ValorComision,NMotivoDevolucion,Coste,PrecioTarifa,PrecioOfertaTarifa,OfertaActivaTarifa,NLote) VALUES ('" & NAlbaran & "','" & CStr(reg.NConcepto) & "','" & SqlStr(reg.NPedido) & "','" & SqlStr(reg.Referencia) & "','" & SqlStr(reg.CodBarras) & "','" & SqlStr(reg.CodBarras2) & "','" & SqlStr(reg.ReferenciaCliente) & "','" & SqlStr(reg.CodBarrasCliente) & "','" & SqlStr(reg.ReferenciaProveedor) & "','" & SqlStr(reg.CodBarrasProveedor) & "','" & CStr(reg.NArticulo) & "','" & SqlStr(reg.Concepto) & "'," & _
+                IIf(reg.Color = "", "null", "'" & SqlStr(reg.Color) & "'") & "," & _
+                IIf(reg.Talla = "", "null", "'" & SqlStr(reg.Talla) & "'") & "," & _
                 IIf(reg.Cantidad = 0, "null", "'" & Str(reg.Cantidad) & "'") & ",'" & reg.NMedida & "','" & Str(reg.CantidadMedida) & "'," & _
                 IIf(reg.Precio = 0, "null", "'" & Str(reg.Precio) & "'") & "," & _
                 IIf(reg.Dto = 0, "null", "'" & Str(reg.Dto) & "'") & "," & _
@@ -92,7 +92,7 @@ Partial Public Class clsAlbaranSalida
                 IIf(reg.Importe = 0, "null", "'" & Str(reg.Importe) & "'") & "," & _
                 "" & IIf(reg.ImporteConDto1 = 0, "null", "'" & Str(reg.ImporteConDto1) & "'") & "," & _
                 "" & IIf(reg.PorcentajeComision = 0, "null", "'" & Str(reg.PorcentajeComision) & "'") & "," & _
-                "" & IIf(reg.ValorComision = 0, "null", "'" & Str(reg.ValorComision) & "'") & ",'" & CStr(reg.NMotivoDevolucion) & "','" & Str(reg.Coste) & "'," & Str(reg.PrecioTarifa) & "," & Str(reg.PrecioOfertaTarifa) & ",'" & SqlBooleano(reg.OfertaActivaTarifa) & "','" & reg.NLote & "')", Transaccion)
+                "" & IIf(reg.ValorComision = 0, "null", "'" & Str(reg.ValorComision) & "'") & ",'" & CStr(reg.NMotivoDevolucion) & "','" & Str(reg.Coste) & "'," & Str(reg.PrecioTarifa) & "," & Str(reg.PrecioOfertaTarifa) & ",'" & SqlBooleano(reg.OfertaActivaTarifa) & "','" & SqlStr(reg.NLote) & "')", Transaccion)
 
             If TextoSQL <> "" Then Exit For
         Next
