@@ -119,10 +119,10 @@ Partial Public Class clsAlbaranSalida
             End If
         Next
 
-        For Each row_iva As dsAplicacion.IvaRow In dtIva.Rows
+        For i As Integer = dtIva.Rows.Count - 1 To 0 Step -1
+            Dim row_iva As dsAplicacion.IvaRow = CType(dtIva.Rows(i), dsAplicacion.IvaRow)
             If row_iva.BaseImponible = 0 Then
                 Me.dtIva.Rows.Remove(row_iva)
-                Exit For
             End If
         Next
 
