@@ -91,7 +91,7 @@ Partial Public Class clsAlbaranSalida
                             dtVencimientos.AddVencimientosRow(1, issPROV.Date, Total, NombreClase, NClase, TotalDivisa, "")
                         Else
 
-                            fvenc = fvenc.AddDays(CInt(Dias))
+                            fvenc = fvenc.AddDays(CInt(TextoNumerico(Dias, "0", -1, False)))
                             ' The due date goes to the first payment day on or after its day of
                             ' the month. If it falls after all of them, it goes to the first
                             ' payment day of the next month. This assumes diapago1 <= diapago2 <=
@@ -292,7 +292,8 @@ Partial Public Class clsAlbaranSalida
 
             ' Runs for every schedule generated here, including cash.
             CalcularTotalVencimientos()
-
+        Else
+            CalcularTotalVencimientos()
         End If
 
     End Sub

@@ -409,7 +409,7 @@ Public Class clsAlbaranSalidaP
                             End If
                             dtVencimientos.AddVencimientosRow(1, Fec2.Date, Me.Total, Clase, ClaseVencimiento, Me.TotalDivisa, "")
                         Else
-                            FechaAsig = FechaAsig.AddDays(CInt(Dias))
+                            FechaAsig = FechaAsig.AddDays(CInt(TextoNumerico(Dias)))
                             If FechaAsig.Day <= TextoNumerico(DiaPago1) Then
                                 While System.DateTime.DaysInMonth(FechaAsig.Year, FechaAsig.Month) < DiaPago1
                                     FechaAsig = FechaAsig.AddMonths(1)

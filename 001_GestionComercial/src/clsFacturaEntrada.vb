@@ -612,7 +612,7 @@ Public Class clsFacturaEntrada
                             End If
                             dtVencimientos.AddVencimientosRow(1, FVencimiento.Date, Total, NombreClase, NClase, TotalDivisa, "")
                         Else
-                            FBase = FBase.AddDays(CInt(DiasVenc))
+                            FBase = FBase.AddDays(CInt(TextoNumerico(DiasVenc, "0", -1, False)))
                             If FBase.Day <= CInt(TextoNumerico(DiaPago1, "0", -1, False)) Then
                                 While DateTime.DaysInMonth(FBase.Year, FBase.Month) < DiaPago1
                                     FBase = FBase.AddMonths(1)

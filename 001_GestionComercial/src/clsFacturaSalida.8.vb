@@ -118,10 +118,7 @@ Partial Public Class clsFacturaSalida
                             End If
                             dtVencimientos.AddVencimientosRow(1, FechaAAnadir.Date, Total, NombreClase, Clase, TotalDivisa, "") 'Añadimos un nuevo vencimiento
                         Else
-                            ' Here Dias is passed straight to CInt, so it must be a plain number.
-                            ' In the branch above, a non-numeric value falls back to "0" through
-                            ' TextoNumerico.
-                            FechaFactura = FechaFactura.AddDays(CInt(Dias))
+                            FechaFactura = FechaFactura.AddDays(CInt(ModuloComun.TextoNumerico(Dias, "0", -1, False)))
                             ' The due date moves forward to the first client pay day that is not
                             ' before its day of month. With pay days 5, 15 and 25, a date on the
                             ' 20th becomes the 25th. A pay day of 0 never matches, because Day is

@@ -113,9 +113,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
                             dgVencimientos.Rows(FilaVencimiento).Cells(cTotal.Name).Value = ImporteTotal
                             dgVencimientos.Rows(FilaVencimiento).Cells(cClase.Name).Value = Clase
                         Else
-                            ' Dias must hold a single whole number for this type, since it goes
-                            ' straight through CInt.
-                            Desde = Desde.AddDays(CInt(Dias))
+                            Desde = Desde.AddDays(CInt(TextoNumerico(Dias, "0", -1, False)))
                             'Dia Vencimiento 1
 
                             If Desde.Day <= CInt(TextoNumerico(DiaPago1, "0", -1, False)) Then

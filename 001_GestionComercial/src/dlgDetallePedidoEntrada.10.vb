@@ -81,7 +81,7 @@ Partial Public Class dlgDetallePedidoEntrada
                             dgVencimientos.Rows(IndiceNuevaFila).Cells(cTotal.Name).Value = ImportePrimero
                             dgVencimientos.Rows(IndiceNuevaFila).Cells(cClase.Name).Value = Clase
                         Else
-                            Fecha = Fecha.AddDays(CInt(Dias))
+                            Fecha = Fecha.AddDays(CInt(TextoNumerico(Dias, "0", -1, False)))
                             ' The fixed days are tried in the order D1, D2, D3, so they are
                             ' expected in ascending order. A zero D2 or D3 never matches, since a
                             ' day is at least 1. A date past every fixed day moves to D1 of the
