@@ -182,8 +182,8 @@ Partial Public Class clsAlbaranSalida
 
                     Module1.ProgresoActualizacionEnvioCorreoAlbaran = "ENVIANDO CORREO"
                     ' The attachment path is rebuilt from the temp folder and the note number. The
-                    ' mail is attempted whatever the export returned.
-                    If EnvioCorreoConfirmacion(System.IO.Path.GetTempPath + "Albaran" + Me.NAlbaran + ".pdf", Correos, "Confirmacion albaran " & Me.NAlbaran, ConsultaEnvio) Then
+                    ' mail is attempted only when the export succeeded.
+                    If ExportacionRealizada AndAlso EnvioCorreoConfirmacion(System.IO.Path.GetTempPath + "Albaran" + Me.NAlbaran + ".pdf", Correos, "Confirmacion albaran " & Me.NAlbaran, ConsultaEnvio) Then
                         Enviado = True
                     Else
                         Enviado = False
@@ -202,12 +202,13 @@ Partial Public Class clsAlbaranSalida
     Private Function ExportarAlbaran() As Boolean
 
         Try
-            ' The layout is chosen per client. Any exception during printing or export is reported
-            ' only as False.
+            ' The layout is chosen per client. Any exception during printing or export is shown to
+            ' the user and reported as False.
             Dim RutaDiseño As String = clsDiseñosImpresion.CargarDiseñoCliente(Me.NCliente)
             Me.Imprimir(Me.NAlbaran, True, True, RutaDiseño, False, Nothing, 1, True, CrystalDecisions.[Shared].ExportFormatType.PortableDocFormat)
             Return True
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation + vbApplicationModal)
             Return False
         End Try
 
