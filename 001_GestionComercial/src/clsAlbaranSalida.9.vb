@@ -223,6 +223,8 @@ Partial Public Class clsAlbaranSalida
                                                     End With
                                                 End If
                                             End If
+
+                                            If CantidadResto = 0 Then Exit For
                                         Next
                                     End If
                                 End If
