@@ -130,9 +130,9 @@ Public Class clsAlbaranSalidaP
                     Estado = "ARCHIVADO"
                     ColorEstado = System.Drawing.Color.FromArgb(148, 184, 250)
             End Select
-            ConsultaSQL("SELECT Numero,Fecha,Total,CASE Clase WHEN " & ClasesVencimientos.Talon & " THEN 'Talón' WHEN " & ClasesVencimientos.Pagare & " THEN 'Pagaré' WHEN " & ClasesVencimientos.Remesa & " THEN 'Remesa' WHEN " & ClasesVencimientos.Contado & " THEN 'Contado' WHEN " & ClasesVencimientos.Transferencia & " THEN 'Transferencia' END as Clase FROM VencimientosAlbaranesSalidaP WHERE NAlbaran='" & CodigoAlbaran & "' ORDER BY Numero", dtVencimientos)
+            ConsultaSQL("SELECT Numero,Fecha,Total,Clase as NClase,CASE Clase WHEN " & ClasesVencimientos.Talon & " THEN 'Talón' WHEN " & ClasesVencimientos.Pagare & " THEN 'Pagaré' WHEN " & ClasesVencimientos.Remesa & " THEN 'Remesa' WHEN " & ClasesVencimientos.Contado & " THEN 'Contado' WHEN " & ClasesVencimientos.Transferencia & " THEN 'Transferencia' END as Clase FROM VencimientosAlbaranesSalidaP WHERE NAlbaran='" & CodigoAlbaran & "' ORDER BY Numero", dtVencimientos)
             TotalVencimientos = ExtraeCampo(dtVencimientos.Compute("SUM(Total)", ""), 0)
-            ConsultaSQL("SELECT IvaAlbaranesSalidaP.TipoIva as NTipoIva,TiposIva.Nombre as NombreTipoIva,IvaAlbaranesSalidaP.BaseImponible,IvaAlbaranesSalidaP.CuotaIva,IvaAlbaranesSalidaP.CuotaRecargo,IvaAlbaranesSalidaP.Total FROM IvaAlbaranesSalidaP LEFT OUTER JOIN TiposIva ON IvaAlbaranesSalidaP.TipoIva=TiposIva.NIva WHERE IvaAlbaranesSalidaP.NAlbaran='" & CodigoAlbaran & "'", dtIva)
+            ConsultaSQL("SELECT IvaAlbaranSalidaP.TipoIva as NTipoIva,TiposIva.Nombre as NombreTipoIva,IvaAlbaranSalidaP.BaseImponible,IvaAlbaranSalidaP.CuotaIva,IvaAlbaranSalidaP.CuotaRecargo,IvaAlbaranSalidaP.Total FROM IvaAlbaranSalidaP LEFT OUTER JOIN TiposIva ON IvaAlbaranSalidaP.TipoIva=TiposIva.NIva WHERE IvaAlbaranSalidaP.NAlbaran='" & CodigoAlbaran & "'", dtIva)
             ConsultaSQL("SELECT DetalleAlbaranSalidaP.NConcepto,DetalleAlbaranSalidaP.Origen,DetalleAlbaranSalidaP.NArticulo,DetalleAlbaranSalidaP.Referencia,DetalleAlbaranSalidaP.CodBarras,DetalleAlbaranSalidaP.CodBarras2,DetalleAlbaranSalidaP.ReferenciaCliente,DetalleAlbaranSalidaP.CodBarrasCliente,DetalleAlbaranSalidaP.ReferenciaProveedor,DetalleAlbaranSalidaP.CodBarrasProveedor,DetalleAlbaranSalidaP.Concepto,DetalleAlbaranSalidaP.Color,DetalleAlbaranSalidaP.Talla,DetalleAlbaranSalidaP.Cantidad,DetalleAlbaranSalidaP.NMedida,DetalleAlbaranSalidaP.CantidadMedida,DetalleAlbaranSalidaP.Precio,DetalleAlbaranSalidaP.Dto,DetalleAlbaranSalidaP.Importe,DetalleAlbaranSalidaP.TipoIva as NTipoIva,TiposIva.Nombre as NombreTipoIva,DetalleAlbaranSalidaP.NPedido,ISNULL(DetalleAlbaranSalidaP.NLote,'') as NLote FROM DetalleAlbaranSalidaP  LEFT OUTER JOIN TiposIva ON DetalleAlbaranSalidaP.TipoIva=TiposIva.NIva WHERE NAlbaran='" & CodigoAlbaran & "' ORDER BY NConcepto", dtDetalleAlbaran)
             ConsultaSQL("SELECT DetalleAlbaranSalidaPUbicaciones.*,Almacenes.Nombre as NombreAlmacen FROM DetalleAlbaranSalidaPUbicaciones LEFT OUTER JOIN Almacenes ON DetalleAlbaranSalidaPUbicaciones.NAlmacen = Almacenes.NAlmacen " & _
                         " WHERE DetalleAlbaranSalidaPUbicaciones.NAlbaran='" & CodigoAlbaran & "' ORDER BY DetalleAlbaranSalidaPUbicaciones.NConcepto,DetalleAlbaranSalidaPUbicaciones.Indice", dtDetalleUbicaciones)
@@ -149,7 +149,7 @@ Public Class clsAlbaranSalidaP
         End If
         If NAlbaranModificando <> NAlbaran Then
             TablaProveedor = New DataTable
-            ConsultaSQL("SELECT * FROM AlbaranesSalidaP WHERE NAlbaran='" & NAlbaran & "'", TablaProveedor)
+            ConsultaSQL("SELECT * FROM AlbaranesSalidaP WHERE NAlbaran='" & SqlStr(NAlbaran) & "'", TablaProveedor)
             If TablaProveedor.Rows.Count > 0 Then
                 NAlbaran = AsignarCodigo(SerieAlbaran, Fecha)
             End If
@@ -172,7 +172,7 @@ Public Class clsAlbaranSalidaP
         If Total <> TotalVencimientos Then
             Call GenerarVencimientos()
         End If
-        clsAlbaranEntrada.ExtraerStockAlbaran(NAlbaranModificando)
+        ExtraerStockAlbaran(NAlbaranModificando)
         Conexion.Open()
         Dim MensajeTransaccion As String = ""
         Dim TransaccionAlbaran As SqlTransaction
@@ -188,7 +188,7 @@ Public Class clsAlbaranSalidaP
                                                     SqlFecha(Fecha, True) & "','" & _
                                                     SqlStr(Estado) & "','" & SqlStr(Observaciones) & "','" & _
                                                     IIf(Valorado, "1", "0") & "','" & _
-                                                    IIf(IvaXLinea, "1", "0") & "','False','" & _
+                                                    IIf(IvaXLinea, "1", "0") & "','" & IIf(Archivado, "1", "0") & "','" & _
                                                     IIf(Valorado, Replace(Replace(BaseImponible, ".", ""), ",", "."), "0") & "'," & _
                                                     IIf(NTipoIva = "", "null", "'" & NTipoIva & "'") & ",'" & _
                                                     IIf(Valorado, Str(ImporteIva), "0") & "','" & _
@@ -266,9 +266,9 @@ Public Class clsAlbaranSalidaP
             If VistaDetalleAlbaran.Count > 0 Then
                 FilaVista = VistaDetalleAlbaran.Item(0)
                 If FilaVista.Item("Origen") = clsAlbaranSalidaP.TipoOrigen.MateriaPrima Then
-                    clsMateriasPrimas.OperacionStock(FilaVista.Item("NArticulo"), FilaVista.Item("Color"), Fila3.NAlmacen, Fila3.NPasillo, Fila3.Hilera, Fila3.Altura, Fila3.Cantidad * FilaVista.Item("CantidadMedida"), clsMateriasPrimas.OperacionesStock.Sumar, clsMateriasPrimas.TiposDocumentos.AlbaranProveedor, NAlbaran, Fila3.NConcepto, Fecha, NOperario, True, "", Nothing)
+                    clsMateriasPrimas.OperacionStock(FilaVista.Item("NArticulo"), FilaVista.Item("Color"), Fila3.NAlmacen, Fila3.NPasillo, Fila3.Hilera, Fila3.Altura, Fila3.Cantidad * FilaVista.Item("CantidadMedida"), clsMateriasPrimas.OperacionesStock.Sumar, clsMateriasPrimas.TiposDocumentos.AlbaranSalidaP, NAlbaran, Fila3.NConcepto, Fecha, NOperario, True, "", Nothing)
                 Else
-                    clsDatosArticulo.OperacionStock(FilaVista.Item("NArticulo"), FilaVista.Item("Talla"), FilaVista.Item("Color"), Fila3.NAlmacen, Fila3.NPasillo, Fila3.Hilera, Fila3.Altura, Fila3.Cantidad * FilaVista.Item("CantidadMedida"), clsDatosArticulo.OperacionesStock.Sumar, clsDatosArticulo.TiposDocumentos.AlbaranProveedor, NAlbaran, Fila3.NConcepto, Fecha, NOperarioActual, True, Nothing, "")
+                    clsDatosArticulo.OperacionStock(FilaVista.Item("NArticulo"), FilaVista.Item("Talla"), FilaVista.Item("Color"), Fila3.NAlmacen, Fila3.NPasillo, Fila3.Hilera, Fila3.Altura, Fila3.Cantidad * FilaVista.Item("CantidadMedida"), clsDatosArticulo.OperacionesStock.Sumar, clsDatosArticulo.TiposDocumentos.AlbaranSalidaP, NAlbaran, Fila3.NConcepto, Fecha, NOperarioActual, True, Nothing, "")
                 End If
                 EjecutaSQL("INSERT INTO DetalleAlbaranSalidaPUbicaciones(NAlbaran,NConcepto,Indice,NAlmacen,NPasillo,Hilera,Altura,Cantidad) VALUES('" & NAlbaran & "','" & Fila3.NConcepto & "','" & Fila3.Indice & "','" & Fila3.NAlmacen & "','" & Fila3.NPasillo & "','" & Fila3.Hilera & "','" & Fila3.Altura & "','" & Str(Fila3.Cantidad) & "')")
             End If
@@ -340,8 +340,8 @@ Public Class clsAlbaranSalidaP
                 Fila.CuotaRecargo = Math.Round(Fila.BaseImponible * (PorRecargo / 100), 2, MidpointRounding.AwayFromZero)
                 Fila.Total = Math.Round(Fila.BaseImponible + Fila.CuotaIva + Fila.CuotaRecargo, 2, MidpointRounding.AwayFromZero)
 
-                ImporteIvaTotal += Math.Round(Fila.BaseImponible * (PorIva / 100), 2)
-                ImporteRecargoTotal += Math.Round(Fila.BaseImponible * (PorRecargo / 100), 2)
+                ImporteIvaTotal += Math.Round(Fila.BaseImponible * (PorIva / 100), 2, MidpointRounding.AwayFromZero)
+                ImporteRecargoTotal += Math.Round(Fila.BaseImponible * (PorRecargo / 100), 2, MidpointRounding.AwayFromZero)
             End If
         Next
         ImporteIva = ImporteIvaTotal
@@ -488,17 +488,17 @@ Public Class clsAlbaranSalidaP
                                 If Mid(Dias, i, 1) = "," Or Len(Dias) = i Then
                                     If Len(Dias) = i Then DiasPlazo = CInt(DiasPlazo & CInt(Mid(Dias, i, 1)))
                                     Dim FechaPlazo As Date = FechaAsig.AddDays(DiasPlazo)
-                                    If Fecha.Day <= DiaPago1 Then
+                                    If FechaPlazo.Day <= DiaPago1 Then
                                         While System.DateTime.DaysInMonth(FechaPlazo.Year, FechaPlazo.Month) < DiaPago1
                                             FechaPlazo = FechaPlazo.AddMonths(1)
                                         End While
                                         FechaPlazo = DiaPago1 & "/" & FechaPlazo.Month & "/" & FechaPlazo.Year
-                                    ElseIf Fecha.Day <= DiaPago2 Then
+                                    ElseIf FechaPlazo.Day <= DiaPago2 Then
                                         While System.DateTime.DaysInMonth(FechaPlazo.Year, FechaPlazo.Month) < DiaPago2
                                             FechaPlazo = FechaPlazo.AddMonths(1)
                                         End While
                                         FechaPlazo = DiaPago2 & "/" & FechaPlazo.Month & "/" & FechaPlazo.Year
-                                    ElseIf Fecha.Day <= DiaPago3 Then
+                                    ElseIf FechaPlazo.Day <= DiaPago3 Then
                                         While System.DateTime.DaysInMonth(FechaPlazo.Year, FechaPlazo.Month) < DiaPago3
                                             FechaPlazo = FechaPlazo.AddMonths(1)
                                         End While
@@ -645,6 +645,7 @@ Public Class clsAlbaranSalidaP
         EjecutaSQL("DELETE FROM VencimientosAlbaranesSalidaP WHERE NAlbaran='" & NAlbaran & "'")
         EjecutaSQL("DELETE FROM IvaAlbaranSalidaP WHERE NAlbaran='" & NAlbaran & "'")
         EjecutaSQL("DELETE FROM DetalleAlbaranSalidaPUbicaciones WHERE NAlbaran='" & NAlbaran & "'")
+        clsAlbaranEntrada.ActualizarCantidadesServidasPedidos(TablaPedidosAfectados)
     End Sub
 
     Public Shared Function CargarTablaAlbaranes(ByVal Filtro As String) As DataTable

@@ -99,7 +99,7 @@ Public Class clsFacturaEntrada
                 ImporteRetencion = ExtraeCampo(.Item("ImporteRetencion"), 0, "dd/MM/yy")
                 ImporteRecargo = ExtraeCampo(.Item("ImporteRecargo"), 0, "dd/MM/yy")
                 NOperario = ExtraeCampo(.Item("NOperario"), "", "dd/MM/yy")
-                ConsultaSQL("SELECT Numero,Fecha,Total,CASE Clase WHEN 0 THEN 'Talón' WHEN 1 THEN 'Pagaré' " &
+                ConsultaSQL("SELECT Numero,Fecha,Total,Clase as NClase,CASE Clase WHEN 0 THEN 'Talón' WHEN 1 THEN 'Pagaré' " &
                              "WHEN 2 THEN 'Remesa' WHEN 3 THEN 'Contado' WHEN 4 THEN 'Transferencia' END as Clase FROM VencimientosFacturasEntrada " &
                              "WHERE NFactura='" & CodigoFactura & "' ORDER BY Numero", dtVencimientos)
                 TotalVencimientos = ExtraeCampo(dtVencimientos.Compute("SUM(Total)", ""), 0, "dd/MM/yy")

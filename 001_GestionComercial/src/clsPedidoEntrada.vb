@@ -128,7 +128,7 @@ Public Class clsPedidoEntrada
                     ColorEstado = System.Drawing.Color.FromArgb(148, 184, 250)     ' Azul
             End Select
 
-            ConsultaSQL("SELECT Numero,Fecha,Total,CASE Clase WHEN 0 THEN 'Talón' WHEN 1 THEN 'Pagaré' WHEN 2 THEN 'Remesa' WHEN 3 THEN 'Contado' WHEN 4 THEN 'Transferencia' END as Clase FROM VencimientosPedidosEntrada WHERE NPedido='" & SqlStr(CodigoPedido) & "' ORDER BY Numero", dtVencimientos)
+            ConsultaSQL("SELECT Numero,Fecha,Total,Clase as NClase,CASE Clase WHEN 0 THEN 'Talón' WHEN 1 THEN 'Pagaré' WHEN 2 THEN 'Remesa' WHEN 3 THEN 'Contado' WHEN 4 THEN 'Transferencia' END as Clase FROM VencimientosPedidosEntrada WHERE NPedido='" & SqlStr(CodigoPedido) & "' ORDER BY Numero", dtVencimientos)
             TotalVencimientos = ExtraeCampo(dtVencimientos.Compute("SUM(Total)", ""), 0)
 
             ConsultaSQL("SELECT IvaPedidosEntrada.TipoIva as NTipoIva,TiposIva.Nombre as NombreTipoIva," &
