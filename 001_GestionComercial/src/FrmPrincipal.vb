@@ -827,7 +827,8 @@ Public Class frmPrincipal
                 ' for Paridad below.
                 Select Case LectorPuertoSerie.Parada
                     Case "0"
-                        PuertoSerie.StopBits = IO.Ports.StopBits.None
+                        ' The port does not accept StopBits.None; its default of one stop bit is used.
+                        PuertoSerie.StopBits = IO.Ports.StopBits.One
                     Case "1"
                         PuertoSerie.StopBits = IO.Ports.StopBits.One
                     Case "1.5"

@@ -48,7 +48,8 @@ Public Class clsBasculaProduccion
                 ' Values not listed here leave the port's current setting unchanged.
                 Select Case DatosLocales.DatosLocales.BasculaProduccion(0).Parada
                     Case "0"
-                        Me.PuertoSerie.StopBits = StopBits.None
+                        ' The port does not accept StopBits.None; its default of one stop bit is used.
+                        Me.PuertoSerie.StopBits = StopBits.One
                     Case "1"
                         Me.PuertoSerie.StopBits = StopBits.One
                     Case "1.5"

@@ -60,7 +60,8 @@ Partial Public Class frmTerminalProduccion
                     BitsStop = TerminalProduccion.LectorPuertoSerie.Parada
                     ' A stop-bit value not listed here keeps the port's current setting.
                     If BitsStop = "0" Then
-                        PuertoSerie.StopBits = IO.Ports.StopBits.None
+                        ' The port does not accept StopBits.None; its default of one stop bit is used.
+                        PuertoSerie.StopBits = IO.Ports.StopBits.One
                     ElseIf BitsStop = "1" Then
                         PuertoSerie.StopBits = IO.Ports.StopBits.One
                     ElseIf BitsStop = "1.5" Then
