@@ -55,6 +55,8 @@ Public Class clsComunicacionDispositivo
         ' A copy of the input rows for this module's IP, taken once when the thread starts.
         Dim VistaEntradas As DataView = New DataView(DatosLocales.DatosLocales.EntradasDispositivos, "IP='" & TerminalProduccion.Dispositivos(indice).IP & "'", "", DataViewRowState.CurrentRows)
         Dim EntradasTerminal As DataTable = VistaEntradas.ToTable
+        ' Units already read and cleared from each of the 8 counters that are not yet recorded.
+        Dim UnidadesPendientes(7) As Integer
 
         AdamTCP = New AdamSocket
         AdamTCP.SetTimeout(10000, 10000, 10000)
@@ -84,6 +86,7 @@ Public Class clsComunicacionDispositivo
                 Else : GoTo Recon
                 End If
 
+                Try
                 For Each dr As DataRow In EntradasTerminal.Rows
                     'Obtenemos las propiedades de las entradas que nos interesan
                     CodMaq = ExtraeCampo(dr("NMaquina"))
@@ -108,11 +111,15 @@ Public Class clsComunicacionDispositivo
                             'Obtenemos el valor absoluto del contador
                             Dim valor As Integer = ObtenerValorContador(ID)
 
-                            ' The counter is cleared only after its units have been recorded.
+                            ' The counter is cleared as soon as it is read, and its units are kept as
+                            ' pending until they have been recorded.
                             If valor > 0 Then
-                                TerminalProduccion.Maquinas(ObtenerIDMatrizMaquinas(CodMaq)).InsertarUnidades(valor, True, ConexionHilo)
-
                                 BorrarContador(ID)
+                                UnidadesPendientes(ID) += valor
+                            End If
+                            If UnidadesPendientes(ID) > 0 Then
+                                TerminalProduccion.Maquinas(ObtenerIDMatrizMaquinas(CodMaq)).InsertarUnidades(UnidadesPendientes(ID), True, ConexionHilo)
+                                UnidadesPendientes(ID) = 0
                             End If
 
                         Case SeñalesEntrada.ValidacionSaldo  'Señal de incrementar el KO
@@ -120,13 +127,18 @@ Public Class clsComunicacionDispositivo
                             Dim valor As Integer = ObtenerValorContador(ID)
 
                             If valor > 0 Then
-                                TerminalProduccion.Maquinas(ObtenerIDMatrizMaquinas(CodMaq)).InsertarUnidades(valor, False, ConexionHilo)
-
                                 BorrarContador(ID)
-
+                                UnidadesPendientes(ID) += valor
+                            End If
+                            If UnidadesPendientes(ID) > 0 Then
+                                TerminalProduccion.Maquinas(ObtenerIDMatrizMaquinas(CodMaq)).InsertarUnidades(UnidadesPendientes(ID), False, ConexionHilo)
+                                UnidadesPendientes(ID) = 0
                             End If
                     End Select
                 Next
+                Catch ex As Exception
+                    ' The cycle is retried on the next pass; pending units and cached states are kept.
+                End Try
 
                 ' One polling cycle per second.
                 Threading.Thread.Sleep(1000)
@@ -157,7 +169,9 @@ Recon:
     End Function
     Private Sub BorrarContador(ByVal IDEntrada As Integer)
         ' The coil for input ID is at 34+ID*4, e.g. ID 2 gives coil 42.
-        AdamTCP.Modbus().ForceSingleCoil(34 + IDEntrada * 4, CInt(1))
+        If Not AdamTCP.Modbus().ForceSingleCoil(34 + IDEntrada * 4, CInt(1)) Then
+            Throw New ApplicationException("No se pudo borrar el contador " & IDEntrada)
+        End If
     End Sub
 
 End Class
