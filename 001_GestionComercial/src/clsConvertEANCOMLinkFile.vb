@@ -18,9 +18,9 @@ Public Class clsConvertEANCOMLinkFile
         If EANCOMFilePath = "" Then
             EANCOMFilePath = My.Application.Info.DirectoryPath & "\documentos\generados\DOCUMENTOLinkFileToEANCOM" & GeneraFechaHoraYValorAleatorio() & ".edi"
         End If
-        ' This uses and closes file number 1 before the loop below reopens it.
-        ObtieneMensajeDirectorioVersionEAN(LinkFilePath, Mensaje, Directorio, VersionEAN, Delimiter)
         If ExisteFichero(LinkFilePath) Then
+            ' This uses and closes file number 1 before the loop below reopens it.
+            ObtieneMensajeDirectorioVersionEAN(LinkFilePath, Mensaje, Directorio, VersionEAN, Delimiter)
             FileOpen(1, LinkFilePath, OpenMode.Input)
             FileOpen(2, EANCOMFilePath, OpenMode.Output)
             Do While Not EOF(1)
@@ -127,7 +127,7 @@ Public Class clsConvertEANCOMLinkFile
                         ' the number of separators are replaced by nothing. Only the first
                         ' character of Delimiter is replaced.
                         SegmentoEnLote = Left(SegmentoEnLote, LongitudTAG - 1) & Mid(EstructuraLimpia, numero, 1) & Right(SegmentoEnLote, Len(SegmentoEnLote) - LongitudTAG)
-                        LongitudTAG = InStr(LongitudTAG + 1, SegmentoEnLote, Delimiter)
+                        LongitudTAG = InStr(LongitudTAG + Len(Mid(EstructuraLimpia, numero, 1)), SegmentoEnLote, Delimiter)
                     Loop
                     LineaSalidaFicheroEANCOM = LimpiarSegmento(LineaSalidaFicheroEANCOM & SegmentoEnLote & "'")
                 Else
@@ -201,6 +201,7 @@ Public Class clsConvertEANCOMLinkFile
             Dim NombreFicheroEntrada As String = IntroduceEnters(EANCOMFilePath)
             ObtenerMensajeYDirectorio(NombreFicheroEntrada, Mensaje, Directorio, VersionEAN)
             FileOpen(20, LinkFilePath, OpenMode.Output)
+            Try
             FileOpen(3, NombreFicheroEntrada, OpenMode.Input)
 
             Do While Not EOF(3)
@@ -222,8 +223,11 @@ Public Class clsConvertEANCOMLinkFile
                     End If
                 End If
             Loop
+            Finally
             FileClose(3)
             FileClose(20)
+            Kill(NombreFicheroEntrada)
+            End Try
             If ConversionError = "" Then
                 ConvertEANCOMToLinkFile = "0"
             Else
@@ -247,9 +251,11 @@ Public Class clsConvertEANCOMLinkFile
         ' Released apostrophes are parked under a placeholder so that only unescaped segment
         ' terminators get a line break. Only the first line of the file is read, so the
         ' interchange is expected on a single line.
+        Linea = Replace(Linea, "??", "$&$&")
         Linea = Replace(Linea, "?'", "$%$%")
         Linea = Replace(Linea, "'", "'" & vbNewLine)
         Linea = Replace(Linea, "$%$%", "?'")
+        Linea = Replace(Linea, "$&$&", "??")
         PrintLine(2, Linea)
         FileClose(2)
         FileClose(1)
@@ -289,10 +295,10 @@ Public Class clsConvertEANCOMLinkFile
         Dim Valor As String
 
         Valor = Mid(Cadena, Inicio, 1)
-        ' The scan stops only at an unescaped '+', ':' or ''', so every element must be followed
-        ' by one of them. For "UNH+1+ORDERS:D:96A:UN:EAN008'" the successive calls return 1,
+        ' The scan stops at an unescaped '+', ':' or ''', or at the end of the line. For
+        ' "UNH+1+ORDERS:D:96A:UN:EAN008'" the successive calls return 1,
         ' ORDERS, D, 96A, UN and EAN008.
-        Do While Valor <> "+" And Valor <> ":" And Valor <> "'"
+        Do While Valor <> "+" And Valor <> ":" And Valor <> "'" And Valor <> ""
             Inicio = Inicio + 1
             If Valor = "Ñ" Then Valor = "N"
             If Valor = "ñ" Then Valor = "n"
@@ -347,7 +353,7 @@ Public Class clsConvertEANCOMLinkFile
                 inde1 = InStr(EstructuraLote, "+")
                 EstructuraLote = Right(EstructuraLote, Len(EstructuraLote) - inde1)
 
-                inde2 = InStr(Segmento, "+")
+                inde2 = BuscaSeparador(Segmento, "+")
                 ' The loop runs until both lists are used up. Missing trailing elements are
                 ' checked as empty, so mandatory ones are reported. Surplus elements are reported
                 ' once and dropped.
@@ -395,7 +401,7 @@ Public Class clsConvertEANCOMLinkFile
                         Segmento = ""
                     End If
 
-                    inde2 = InStr(Segmento, "+")
+                    inde2 = BuscaSeparador(Segmento, "+")
                 Loop
             Else
                 If ErrorSegmento <> "" Then
@@ -421,7 +427,7 @@ Public Class clsConvertEANCOMLinkFile
         ' optional composite is not required.
         Valor = Valor & ":"
         Estructura = Estructura & ":"
-        inde1 = InStr(Valor, ":")
+        inde1 = BuscaSeparador(Valor, ":")
         Do While inde1 > 0 Or Estructura <> ""
             inde2 = InStr(Estructura, ":")
             EstructuraSimple = Left(Estructura, inde2 - 1)
@@ -450,7 +456,7 @@ Public Class clsConvertEANCOMLinkFile
                 Valor = ""
             End If
 
-            inde1 = InStr(Valor, ":")
+            inde1 = BuscaSeparador(Valor, ":")
         Loop
 
         If ErrorDECompuesto = "" Then
@@ -526,6 +532,22 @@ Public Class clsConvertEANCOMLinkFile
         EliminaCaracteresEscape = Replace(EliminaCaracteresEscape, "?'", "'")
         EliminaCaracteresEscape = Replace(EliminaCaracteresEscape, "?+", "+")
         EliminaCaracteresEscape = Replace(EliminaCaracteresEscape, "?:", ":")
+    End Function
+
+    Private Function BuscaSeparador(ByVal Cadena As String, ByVal Separador As String) As Integer
+        Dim inde As Integer
+        inde = 1
+        BuscaSeparador = 0
+        Do While inde <= Len(Cadena)
+            If Mid(Cadena, inde, 1) = "?" Then
+                inde = inde + 2
+            ElseIf Mid(Cadena, inde, 1) = Separador Then
+                BuscaSeparador = inde
+                Exit Do
+            Else
+                inde = inde + 1
+            End If
+        Loop
     End Function
 
 End Class
