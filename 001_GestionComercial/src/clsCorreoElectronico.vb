@@ -126,8 +126,9 @@ Public Class clsCorreoElectronico
         Me.EjecutandoInstrucciones = True
         'numero de mensajes
         Dim myMessages() As Pop3.RxMailMessage
+        Dim p3 As Pop3.Pop3MimeClient = Nothing
         Try
-            Dim p3 As New Pop3.Pop3MimeClient(Me.Pop3, puertoPOP3, BoolUsarSSL, Me.Usuario, Me.Contraseña)
+            p3 = New Pop3.Pop3MimeClient(Me.Pop3, puertoPOP3, BoolUsarSSL, Me.Usuario, Me.Contraseña)
 
             p3.ReadTimeout = 60000
             p3.Connect()
@@ -166,6 +167,14 @@ Public Class clsCorreoElectronico
             End If
 
         Catch ex As Exception
+            If p3 IsNot Nothing Then
+                Try
+                    ' Without QUIT the server keeps the messages marked for deletion, which were
+                    ' not processed.
+                    p3.Disconnect(False)
+                Catch
+                End Try
+            End If
             If Not IsNothing(HiloRecepcionCorreos) Then
                 Do While HiloRecepcionCorreos.IsAlive
                     HiloRecepcionCorreos.Abort()
@@ -211,10 +220,11 @@ Public Class clsCorreoElectronico
                                     If File.Exists(ExtraeCampo(drTerminal("RutaSincronizacion"), "") & "\" & NombreFichero) = True Then
                                         File.Delete(ExtraeCampo(drTerminal("RutaSincronizacion"), "") & "\" & NombreFichero)
                                     End If
-                                    Dim fstr As New FileStream(ExtraeCampo(drTerminal("RutaSincronizacion"), "") & "\" & NombreFichero, FileMode.CreateNew)
-                                    astr.WriteTo(fstr)
-                                    fstr.Flush()
-                                    fstr.Close()
+                                    Using fstr As New FileStream(ExtraeCampo(drTerminal("RutaSincronizacion"), "") & "\" & NombreFichero, FileMode.CreateNew)
+                                        astr.WriteTo(fstr)
+                                        fstr.Flush()
+                                        fstr.Close()
+                                    End Using
                                     astr.Flush()
                                     astr.Close()
                                     Dim DatosPedido As DataSet = New DataSet
@@ -259,12 +269,13 @@ Public Class clsCorreoElectronico
                             If File.Exists(Application.StartupPath & "\" & "ImportacionDatos\" & NombreFichero) = True Then
                                 File.Delete(Application.StartupPath & "\" & "ImportacionDatos\" & NombreFichero)
                             End If
-                            Dim fstr As New FileStream(Application.StartupPath & "\" & "ImportacionDatos\" & NombreFichero, FileMode.CreateNew)
-                            astr.WriteTo(fstr)
-                            fstr.Flush()
+                            Using fstr As New FileStream(Application.StartupPath & "\" & "ImportacionDatos\" & NombreFichero, FileMode.CreateNew)
+                                astr.WriteTo(fstr)
+                                fstr.Flush()
 
-                            'cerramos las conexiones .
-                            fstr.Close()
+                                'cerramos las conexiones .
+                                fstr.Close()
+                            End Using
                             astr.Flush()
                             astr.Close()
 

@@ -107,10 +107,13 @@ Namespace Pop3
             Return Correcta(Orden("DELE " & Numero))
         End Function
 
-        ''' <summary>Ends the session (deleting the marked messages) and closes the connection.</summary>
-        Public Sub Disconnect()
+        ''' <summary>
+        ''' Ends the session (deleting the marked messages) and closes the connection. With Borrar
+        ''' False the connection is only closed, so the server keeps every message.
+        ''' </summary>
+        Public Sub Disconnect(Optional ByVal Borrar As Boolean = True)
             Try
-                If _estado = Pop3ConnectionStateEnum.Connected OrElse _estado = Pop3ConnectionStateEnum.Authorization Then
+                If Borrar AndAlso (_estado = Pop3ConnectionStateEnum.Connected OrElse _estado = Pop3ConnectionStateEnum.Authorization) Then
                     _estado = Pop3ConnectionStateEnum.Closed
                     Orden("QUIT")
                 End If
