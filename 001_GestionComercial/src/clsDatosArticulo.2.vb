@@ -142,7 +142,7 @@ Partial Public Class clsDatosArticulo
                         ' RefClientes is only joined when NCliente is given, so without a customer
                         ' this filter cannot name that table and starts from 1=0 instead. The
                         ' three cases below follow the same rule.
-                        FiltroConsultaArticulo = "WHERE 1=0" & CadenaFiltro
+                        FiltroConsultaArticulo = "WHERE 1=0"
                         OrdenConsultaArticulo = ""
                     Else
                         FiltroConsultaArticulo = "WHERE RefClientes.Referencia" & CadenaFiltro
@@ -151,7 +151,7 @@ Partial Public Class clsDatosArticulo
 
                 Case ColumnasDatos.CodBarrasCliente
                     If NCliente = "" Then
-                        FiltroConsultaArticulo = "WHERE 1=0" & CadenaFiltro
+                        FiltroConsultaArticulo = "WHERE 1=0"
                         OrdenConsultaArticulo = ""
                     Else
                         FiltroConsultaArticulo = "WHERE RefClientes.CodBarras" & CadenaFiltro
@@ -162,7 +162,7 @@ Partial Public Class clsDatosArticulo
                     If NProveedor = "" Then
                         ' RefProveedores exists in the query only when NProveedor is given, hence
                         ' the same 1=0 filter.
-                        FiltroConsultaArticulo = "WHERE 1=0" & CadenaFiltro
+                        FiltroConsultaArticulo = "WHERE 1=0"
                         OrdenConsultaArticulo = ""
                     Else
                         FiltroConsultaArticulo = "WHERE RefProveedores.Referencia" & CadenaFiltro
@@ -171,7 +171,7 @@ Partial Public Class clsDatosArticulo
 
                 Case ColumnasDatos.CodBarrasProveedor
                     If NProveedor = "" Then
-                        FiltroConsultaArticulo = "WHERE 1=0" & CadenaFiltro
+                        FiltroConsultaArticulo = "WHERE 1=0"
                         OrdenConsultaArticulo = ""
                     Else
                         FiltroConsultaArticulo = "WHERE RefProveedores.CodBarras" & CadenaFiltro
@@ -312,8 +312,8 @@ Partial Public Class clsDatosArticulo
             'Preparamos el string con la informacion del articulo que se ha obtenido
             InformacionArticulo = "Referencia: " & Referencia & vbNewLine & "Nombre: " & Nombre & vbNewLine _
                     & IIf(UsarTallasColores = True, "Talla: " & Talla & "    Color: " & Color & vbNewLine, "") _
-                    & IIf(PrecioVenta <> 0, "PVP: " & Format(PrecioVenta, "#,##" & Aplicacion.Decimales.DecimCompra) & vbNewLine, "") _
-                    & "Precio Coste: " & Format(PrecioCoste, "#,##" & Aplicacion.Decimales.DecimVenta) & vbNewLine _
+                    & IIf(PrecioVenta <> 0, "PVP: " & Format(PrecioVenta, "#,##" & Aplicacion.Decimales.DecimVenta) & vbNewLine, "") _
+                    & "Precio Coste: " & Format(PrecioCoste, "#,##" & Aplicacion.Decimales.DecimCompra) & vbNewLine _
                     & "Stock Actual: " & Math.Round(StockActualCombinacion.StockActual, 2, MidpointRounding.AwayFromZero).ToString & " " & NMedidaArticuloDefecto & vbNewLine _
                     & "Stock Mínimo: " & Math.Round(StockActualCombinacion.StockMinimo, 2, MidpointRounding.AwayFromZero).ToString & " " & NMedidaArticuloDefecto & vbNewLine _
                     & "Cant. Reservada: " & Math.Round(StockActualCombinacion.CantidadReservada, 2, MidpointRounding.AwayFromZero).ToString & " " & NMedidaArticuloDefecto & vbNewLine _
@@ -497,10 +497,8 @@ Partial Public Class clsDatosArticulo
         Else
             'Cargamos las propiedades con valores vacíos
             NArticulo = 0
-            ' This branch does not reset NSubfamilia, the Ref and description fields for category,
-            ' family, subfamily, brand, season and quality, TallaIngles, ColorIngles, CodBarras,
-            ' CodBarras2, UnidadesLector, PrecioEscandallado, NPlantillaProduccion, NPlantillaFT,
-            ' Descomponer, dtLotes, InformacionLotes, NProveedorUltimo or NombreProveedorUltimo.
+            ' This branch does not reset TallaIngles, ColorIngles, UnidadesLector,
+            ' PrecioEscandallado, NPlantillaProduccion, NPlantillaFT or Descomponer.
             ' They keep the values of the previously loaded article.
             Nombre = ""
             NombreIngles = ""
@@ -513,6 +511,19 @@ Partial Public Class clsDatosArticulo
             NMarca = ""
             NTemporada = ""
             NCalidad = ""
+            NSubfamilia = ""
+            RefCategoria = ""
+            RefFamilia = ""
+            RefSubfamilia = ""
+            RefMarca = ""
+            RefTemporada = ""
+            RefCalidad = ""
+            Categoria = ""
+            Familia = ""
+            Subfamilia = ""
+            Marca = ""
+            Temporada = ""
+            Calidad = ""
             TCode = ""
             UsarTallasColores = False
             Tallas = False
@@ -532,6 +543,8 @@ Partial Public Class clsDatosArticulo
             FechaBaja = Now.ToString("dd/MM/yyyy")
             Talla = ""
             Color = ""
+            CodBarras = ""
+            CodBarras2 = ""
             NMedida = ""
             'Vaciamos las medidas por defecto del articulo
             NMedidaArticuloDefecto = ""
@@ -560,6 +573,10 @@ Partial Public Class clsDatosArticulo
             InformacionColores = ""
             InformacionMedidas = ""
             InformacionUbicaciones = ""
+            InformacionLotes = ""
+            dtLotes = New DataTable
+            NProveedorUltimo = ""
+            NombreProveedorUltimo = ""
             dtTallas = New DataTable
             dtColores = New DataTable
             dtMedidas = New DataTable

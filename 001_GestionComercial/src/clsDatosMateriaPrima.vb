@@ -281,14 +281,23 @@ Public Class clsDatosMateriaPrima
                 ColorFiltrado = False
             End If
         Else
-            ' Fields not set here, such as NSubfamilia, the Ref* and name texts, ColorIngles,
-            ' NPlantillaFT, dtLotes and InformacionLotes, keep the values of the previous lookup.
+            ' Fields not set here, ColorIngles and NPlantillaFT, keep the values of the previous
+            ' lookup.
             NMateriaPrima = 0
             Nombre = ""
             Referencia = ""
             NFamilia = ""
             NMarca = ""
             NCalidad = ""
+            NSubfamilia = ""
+            RefFamilia = ""
+            RefSubfamilia = ""
+            RefMarca = ""
+            RefCalidad = ""
+            Familia = ""
+            Subfamilia = ""
+            Marca = ""
+            Calidad = ""
             NGrupoColores = ""
             Descatalogado = False
             Color = ""
@@ -308,6 +317,8 @@ Public Class clsDatosMateriaPrima
             InformacionColores = ""
             InformacionMedidas = ""
             InformacionUbicaciones = ""
+            InformacionLotes = ""
+            dtLotes = New DataTable
             dtColores = New DataTable
             dtUbicacionStock = New DataTable
             ColorFiltrado = False
