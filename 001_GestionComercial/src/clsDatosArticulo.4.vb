@@ -159,7 +159,7 @@ Partial Public Class clsDatosArticulo
             ' The decimal becomes text in the current culture and any comma becomes a dot for SQL,
             ' so 12,5 becomes 12.5.
             If EjecutaSQL("Update StockUbicacion set Cantidad=isnull(Cantidad,0) " & IIf(Operacion = OperacionesStock.Sumar, "+", "-") & " '" & _
-                      Replace(Cantidad, ",", ".") & "' where NArticulo='" & SqlStr(NArticulo) & "' and ISNULL(Color,'')='" & SqlStr(Color) & "' and ISNULL(Talla,'')='" & SqlStr(Talla) & "' and NAlmacen='" & SqlStr(NAlmacen) & "' and nPasillo='" & _
+                      Replace(Cantidad, ",", ".") & "' where NArticulo='" & SqlStr(NArticulo) & "' and ISNULL(Color,'')='" & IIf(Color = "", "NINGUNO", SqlStr(Color)) & "' and ISNULL(Talla,'')='" & IIf(Talla = "", "NINGUNA", SqlStr(Talla)) & "' and NAlmacen='" & SqlStr(NAlmacen) & "' and nPasillo='" & _
                       SqlStr(Pasillo) & "' and hilera='" & SqlStr(Hilera) & "' and altura='" & SqlStr(Altura) & "'" & " AND NLote='" & SqlStr(NLote) & "'", True, Nothing, Conex) <= 0 Then
 
                 ' A subtraction on a location with no row inserts a negative quantity, so
