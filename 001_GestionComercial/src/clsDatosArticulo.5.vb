@@ -157,6 +157,7 @@ Partial Public Class clsDatosArticulo
         If dlgAgregarCombinaciones.ShowDialog = Windows.Forms.DialogResult.OK Then
             dtCombinacionesSeleccionadas = dlgAgregarCombinaciones.CombinacionesSeleccionadas
         End If
+        dlgAgregarCombinaciones.Dispose()
         Return dtCombinacionesSeleccionadas
     End Function
 #End Region
