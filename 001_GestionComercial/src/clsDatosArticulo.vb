@@ -172,7 +172,7 @@ Partial Public Class clsDatosArticulo
                                        "LEFT OUTER JOIN Categorias ON Articulos.NCategoria=Categorias.NCategoria " & _
                                        "LEFT OUTER JOIN Calidades ON Articulos.NCalidad=Calidades.NCalidad " & _
                                        "LEFT OUTER JOIN Temporadas ON Articulos.NTemporada=Temporadas.NTemporada " & _
-                                       "LEFT OUTER JOIN StockUbicacion ON StockArticulos.NArticulo=StockUbicacion.NArticulo AND StockArticulos.Talla=StockUbicacion.Talla AND StockArticulos.Color=StockUbicacion.Color AND StockArticulos.NAlmacen=StockUbicacion.NAlmacen " & _
+                                       "LEFT OUTER JOIN (SELECT NArticulo,Talla,Color,NAlmacen,SUM(Cantidad) AS Cantidad FROM StockUbicacion GROUP BY NArticulo,Talla,Color,NAlmacen) StockUbicacion ON StockArticulos.NArticulo=StockUbicacion.NArticulo AND StockArticulos.Talla=StockUbicacion.Talla AND StockArticulos.Color=StockUbicacion.Color AND StockArticulos.NAlmacen=StockUbicacion.NAlmacen " & _
                                        "LEFT OUTER JOIN Tallas ON StockArticulos.Talla = Tallas.Talla AND Articulos.NGrupoTallas=Tallas.NGrupoTallas " & _
                                        "LEFT OUTER JOIN Colores ON StockArticulos.Color = Colores.Color AND Articulos.NGrupoColores=Colores.NGrupoColores " & _
                                        "LEFT OUTER JOIN MedidasArticulosPorDefecto ON StockArticulos.NArticulo=MedidasArticulosPorDefecto.NArticulo AND StockArticulos.Talla=MedidasArticulosPorDefecto.Talla AND StockArticulos.Color=MedidasArticulosPorDefecto.Color " & _
