@@ -155,7 +155,7 @@ Public Class clsDatosMateriaPrima
                     ConsultaSQL(SqlConsulta & TablasConsulta & Campo & FiltroColor & FiltroDescatalogados & Agrupacion & Ordenacion, dt, -1)
                 Case ColumnasDatos.ReferenciaProveedor
                     If NProveedor = "" Then
-                        Campo = "WHERE 1=0" & sSimb
+                        Campo = "WHERE 1=0"
                         Ordenacion = ""
                     Else
                         Campo = "WHERE dp.Referencia" & sSimb
@@ -163,7 +163,7 @@ Public Class clsDatosMateriaPrima
                     End If
                 Case ColumnasDatos.CodBarrasProveedor
                     If NProveedor = "" Then
-                        Campo = "WHERE 1=0" & sSimb
+                        Campo = "WHERE 1=0"
                         Ordenacion = ""
                     Else
                         Campo = "WHERE dp.CodBarras" & sSimb
@@ -248,9 +248,9 @@ Public Class clsDatosMateriaPrima
                 InformacionColores = ""
             End If
 
-            ' This text is appended to whatever InformacionMedidas already held. It is only
+            ' This text replaces whatever InformacionMedidas already held. It is only
             ' cleared when a lookup finds nothing.
-            InformacionMedidas = InformacionMedidas & vbNewLine & "MEDIDAS POR DEFECTO" & vbNewLine & "COMPRAS:  " & NMedidaCompraDefecto & "    CANT: 1" & vbNewLine & "PRODUCCIÓN:   " & NMedidaProduccionDefecto & "    CANT: " & CantidadMedidaProduccionDefecto.ToString
+            InformacionMedidas = vbNewLine & "MEDIDAS POR DEFECTO" & vbNewLine & "COMPRAS:  " & NMedidaCompraDefecto & "    CANT: 1" & vbNewLine & "PRODUCCIÓN:   " & NMedidaProduccionDefecto & "    CANT: " & CantidadMedidaProduccionDefecto.ToString
 
             ' Lots are filtered by the requested colour. An empty ColorActual is passed as it is.
             dtLotes = clsMateriasPrimas.CargarTablaLotes(NMateriaPrima, ColorActual, Nothing, Nothing, Nothing, Nothing)
