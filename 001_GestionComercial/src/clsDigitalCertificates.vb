@@ -35,7 +35,7 @@ Imports System.Runtime.InteropServices
             EjecutaYEspera(My.Application.Info.DirectoryPath & "\" & strCadenaTemporal & "crl.bat", AppWinStyle.Hide)
             BorraFichero(strFicheroCRL)
 
-            If FileLen(My.Application.Info.DirectoryPath & "\" & strCadenaTemporal & "crl.txt") > 0 Then
+            If ExisteFichero(My.Application.Info.DirectoryPath & "\" & strCadenaTemporal & "crl.txt") AndAlso FileLen(My.Application.Info.DirectoryPath & "\" & strCadenaTemporal & "crl.txt") > 0 Then
                 ProcesaListaCertificadosRevocados(My.Application.Info.DirectoryPath & "\" & strCadenaTemporal & "crl.txt")
                 AddCeritificateRevocationList = "0"
             Else
@@ -153,19 +153,23 @@ Imports System.Runtime.InteropServices
             BorraFichero(My.Application.Info.DirectoryPath & "\" & strCadenaTemporal & "ProcesaFicheroPKCS12.bat")
             BorraFichero(strFicheroClave)
 
-            If (FileLen(My.Application.Info.DirectoryPath & "\" & strCadenaTemporal & "certificado.txt") = 0) Or
+            If Not (ExisteFichero(My.Application.Info.DirectoryPath & "\" & strCadenaTemporal & "certificado.txt") And ExisteFichero(My.Application.Info.DirectoryPath & "\" & strCadenaTemporal & "claveprivada.txt") And ExisteFichero(My.Application.Info.DirectoryPath & "\" & strCadenaTemporal & "certificadodestripado.txt") And ExisteFichero(My.Application.Info.DirectoryPath & "\" & strCadenaTemporal & "claveprivadadestripada.txt")) OrElse
+                    ((FileLen(My.Application.Info.DirectoryPath & "\" & strCadenaTemporal & "certificado.txt") = 0) Or
                     (FileLen(My.Application.Info.DirectoryPath & "\" & strCadenaTemporal & "claveprivada.txt") = 0) Or
                     (FileLen(My.Application.Info.DirectoryPath & "\" & strCadenaTemporal & "certificadodestripado.txt") = 0) Or
-                    (FileLen(My.Application.Info.DirectoryPath & "\" & strCadenaTemporal & "claveprivadadestripada.txt") = 0) Then
+                    (FileLen(My.Application.Info.DirectoryPath & "\" & strCadenaTemporal & "claveprivadadestripada.txt") = 0)) Then
                 AddPKCS12DigitalCertificateToRepository = 1
             Else
                 'Es necesario que el destino sea un fichero con certificado PKCS7). Procedemos pues a pasar el nuevo fichero generado a PKCS7.
-                AddPKCS7orCERorDERDigitalCertificateToRepository(True, My.Application.Info.DirectoryPath & "\" & strCadenaTemporal & "certificado.p7b", GLNCertificatOwner, strCadenaTemporal)
-                AddPKCS12DigitalCertificateToRepository = ProcesarCertificado(strNombreCodigoGenerado, True, strCadenaTemporal)
-                FileOpen(1, My.Application.Info.DirectoryPath & "\Certificados\CertificadosPropios\" & GLNCertificatOwner & ".gln", OpenMode.Output)
-                PrintLine(1, AddPKCS12DigitalCertificateToRepository)
-                FileClose(1)
-                AddPKCS12DigitalCertificateToRepository = 0
+                If AddPKCS7orCERorDERDigitalCertificateToRepository(True, My.Application.Info.DirectoryPath & "\" & strCadenaTemporal & "certificado.p7b", GLNCertificatOwner, strCadenaTemporal) <> 0 Then
+                    AddPKCS12DigitalCertificateToRepository = 1
+                Else
+                    AddPKCS12DigitalCertificateToRepository = ProcesarCertificado(strNombreCodigoGenerado, True, strCadenaTemporal)
+                    FileOpen(1, My.Application.Info.DirectoryPath & "\Certificados\CertificadosPropios\" & GLNCertificatOwner & ".gln", OpenMode.Output)
+                    PrintLine(1, AddPKCS12DigitalCertificateToRepository)
+                    FileClose(1)
+                    AddPKCS12DigitalCertificateToRepository = 0
+                End If
             End If
 
             'Borramos los ficheros temporales generados con posterioridad.
