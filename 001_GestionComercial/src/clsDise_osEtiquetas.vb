@@ -288,13 +288,17 @@ Public Class clsDiseñosEtiquetas
                 Conexion.Open()
                 ' The shared Conexion is opened and closed once per row. It must be closed when
                 ' Guardar starts, or Open throws.
-                cmd.CommandText = sql
-                ' ejecuto la sentencia SQL
-                cmd.ExecuteNonQuery()
-                'Vacío la colección de parámetros de 'cmd' para la siguiente iteración del bucle
-                cmd.Parameters.Clear()
-                'Cierro la conexión para la siguiente iteración del bucle
-                Conexion.Close()
+                Try
+                    cmd.CommandText = sql
+                    ' ejecuto la sentencia SQL
+                    cmd.ExecuteNonQuery()
+                    'Vacío la colección de parámetros de 'cmd' para la siguiente iteración del bucle
+                    cmd.Parameters.Clear()
+                Finally
+                    'Cierro la conexión para la siguiente iteración del bucle
+                    Conexion.Close()
+                    cmd.Dispose()
+                End Try
 
             End If
         Next

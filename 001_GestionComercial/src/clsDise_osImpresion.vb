@@ -70,7 +70,7 @@ Public Class clsDiseñosImpresion
             ' The left joins list every document type in NTipoDocumento order. A type with no
             ' detail row at all still appears, with empty Nombre and Informe and ImpresionExterna
             ' as 0, so the grid can show it for filling in.
-            ConsultaSQL("Select  TiposImpresiones.NTipoDocumento AS NTipo, TiposImpresiones.Descripcion,DetalleDiseñoImpresion.Nombre,DetalleDiseñoImpresion.Informe, ISNULL(DetalleDiseñoImpresion.ImpresionExterna,'0') AS ImpresionExterna from TiposImpresiones LEFT OUTER JOIN DetalleDiseñoImpresion  ON TiposImpresiones.NTipoDocumento=DetalleDiseñoImpresion.NTipoDiseño LEFT OUTER JOIN DiseñosImpresiones  ON DetalleDiseñoImpresion.NDiseño=DiseñosImpresiones.NDiseño Where  DetalleDiseñoImpresion.NDiseño='" & CodigoDiseño & "' OR (DiseñosImpresiones.NDiseño IS NULL) order by NTipoDocumento", TablaDocumentos, -1)
+            ConsultaSQL("Select  TiposImpresiones.NTipoDocumento AS NTipo, TiposImpresiones.Descripcion,DetalleDiseñoImpresion.Nombre,DetalleDiseñoImpresion.Informe, ISNULL(DetalleDiseñoImpresion.ImpresionExterna,'0') AS ImpresionExterna from TiposImpresiones LEFT OUTER JOIN DetalleDiseñoImpresion  ON TiposImpresiones.NTipoDocumento=DetalleDiseñoImpresion.NTipoDiseño AND DetalleDiseñoImpresion.NDiseño='" & CodigoDiseño & "' LEFT OUTER JOIN DiseñosImpresiones  ON DetalleDiseñoImpresion.NDiseño=DiseñosImpresiones.NDiseño order by NTipoDocumento", TablaDocumentos, -1)
          Else
             InicializarVariables()
          End If
@@ -195,10 +195,14 @@ Public Class clsDiseñosImpresion
          ' The connection is opened and closed for each row, so it must be closed when this loop
          ' starts.
          Conexion.Open()
-         comando.CommandText = Consulta
-         comando.ExecuteNonQuery()
-         comando.Parameters.Clear()
-         Conexion.Close()
+         Try
+            comando.CommandText = Consulta
+            comando.ExecuteNonQuery()
+            comando.Parameters.Clear()
+         Finally
+            Conexion.Close()
+            comando.Dispose()
+         End Try
       Next
       ' Later calls on this object update the saved design instead of inserting a new one.
       NDiseñoModificando = NDiseño
