@@ -122,10 +122,14 @@ Public Class clsDivisa
 
             ' A row deleted since it was loaded makes the save fail instead of turning into an
             ' insert.
-            If ExisteDivisa(NDivisa) Then
-                EjecutaSQL("UPDATE Divisas SET  Simbolo='" & SqlStr(Simbolo.Trim) & "', " & _
+            If NDivisa <> NDivisaModificando AndAlso ExisteDivisa(NDivisa) Then
+                MensajeError = "Ya existe una divisa con el mismo código"
+                Return False
+            ElseIf ExisteDivisa(NDivisaModificando) Then
+                EjecutaSQL("UPDATE Divisas SET  NDivisa='" & NDivisa & "', " & _
+                                                "Simbolo='" & SqlStr(Simbolo.Trim) & "', " & _
                                                 "Nombre='" & SqlStr(Nombre.Trim) & "' " & _
-                            "WHERE NDivisa='" & NDivisa & "'")
+                            "WHERE NDivisa='" & NDivisaModificando & "'")
             Else
                 MensajeError = "No existe la divisa a modificar en la base de datos"
                 Return False
