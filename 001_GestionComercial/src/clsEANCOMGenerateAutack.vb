@@ -21,6 +21,7 @@ Friend Class clsEANCOMGenerateAutack
         Dim sFichero As String
         sFichero = My.Application.Info.DirectoryPath & "\Documentos\Generados\" & "DOCUMENTOAUTACK" & GeneraFechaHoraYValorAleatorio() & ".edi"
         FileOpen(1, sFichero, OpenMode.Output)
+        oSegmentos = New clsEANCOMSegmentos
         ' UNB takes a two-digit year and an HHmm time; USB below takes a four-digit year and
         ' seconds.
         oSegmentos.SegmentUNB("UNOA", "2", GLNEmisor, "14", "", GLNReceptor, "14", "", Format(Today, "yyMMdd"), Format(TimeOfDay, "HHmm"), NumeroUNB, "", "", "", "", "", "", "")
