@@ -26,8 +26,9 @@ Friend Class clsEANCOMSegmentos
 
         'Guarda el Juego de Caracteres
         JuegoCaracteres = DE0001
-        SegmentoS = "UNA:+? '"
-        EscribeSegmento(SegmentoS)
+        SegmentoS = "UNA:+.? '"
+        Print(1, SegmentoS)
+        NumeroSegmento = NumeroSegmento + 1
         'Grabamos el Segmento UNB
         SegmentoS = "UNB+" & DEComp(DE0001, DE0002) & DEComp(DE0004, DE0007_1, DE0008) & DEComp(DE0010, DE0007_2, DE0014) & DEComp(DE0017, DE0019) & DESimp(DE0020) & DEComp(DE0022, DE0025) & DESimp(DE0026) & DESimp(DE0029) & DESimp(DE0031) & DESimp(DE0032) & DESimp(DE0035) & "'"
         EscribeSegmento(SegmentoS)
@@ -37,6 +38,7 @@ Friend Class clsEANCOMSegmentos
         Dim SegmentoS As String
 
         'Segmento UNH
+        NumeroSegmento = 0
         SegmentoS = "UNH+" & DESimp(DE0062) & DEComp(DE0065, DE0052, DE0054, DE0051, DE0057) & DESimp(DE0068) & DEComp(DE0070, DE0073) & "'"
         EscribeSegmento(SegmentoS)
     End Sub
