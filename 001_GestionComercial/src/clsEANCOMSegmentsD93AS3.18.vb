@@ -6,12 +6,13 @@ Partial Public Class clsEANCOMSegmentsD93AS3
     Public Sub SegmentQVRWrite(ByRef DE6064 As String, ByRef DE6063 As String, ByRef DE4221 As String, ByRef DE4295 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE4294 As String)
         'Quantity variances
         Dim Segment As String
-        ' Unlike the other writers, QVR has no guard, so the segment is written even when every
-        ' value is empty.
-        Segment = "QVR" & "+" & DEComp(DE6064, TratarTexto(DE6063, 3), "", "", "", "", "", "", "", "") & DESimp(TratarTexto(DE4221, 3)) & DEComp(TratarTexto(DE4295, 3), TratarTexto(DE1131, 3), TratarTexto(DE3055, 3), TratarTexto(DE4294, 35), "", "", "", "", "", "") & "'"
-        ' The extra parentheses pass Segment by value, so EscribeSegmento cannot change this local
-        ' even if it takes its argument ByRef.
-        EscribeSegmento((Segment))
+        ' The segment is written when at least one value is non-empty.
+        If (DE6064 & DE6063 & DE4221 & DE4295 & DE1131 & DE3055 & DE4294) <> "" Then
+            Segment = "QVR" & "+" & DEComp(DE6064, TratarTexto(DE6063, 3), "", "", "", "", "", "", "", "") & DESimp(TratarTexto(DE4221, 3)) & DEComp(TratarTexto(DE4295, 3), TratarTexto(DE1131, 3), TratarTexto(DE3055, 3), TratarTexto(DE4294, 35), "", "", "", "", "", "") & "'"
+            ' The extra parentheses pass Segment by value, so EscribeSegmento cannot change this local
+            ' even if it takes its argument ByRef.
+            EscribeSegmento((Segment))
+        End If
     End Sub
     Public Sub SegmentQVRRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE6064 As String, ByRef DE6063 As String, ByRef DE4221 As String, ByRef DE4295 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE4294 As String)
         'Quantity variances
