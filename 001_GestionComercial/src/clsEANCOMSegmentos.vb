@@ -104,23 +104,15 @@ Friend Class clsEANCOMSegmentos
     Private Function LimpiarSegmento(ByRef Segmento As String) As String
         'Eliminar los DataElements vacios compuestos seguidos de elemento fin de Segmento
         'solo si tienen 2 o más elementos vacios : '
-        While InStr(Segmento, ":'") <> 0
-            ' Replace does not rescan its own output, so "A:::'" loses one colon per pass; the
-            ' loop repeats until none is left.
-            Segmento = Replace(Segmento, ":'", "'")
-        End While
-        While InStr(Segmento, ":+") <> 0
-            ' Also drops empty trailing components of composites in mid-segment.
-            ' "UNOA:2::::::::+" shrinks to "UNOA:2+" after eight passes. Colons go first so an
-            ' empty composite becomes a bare "+" that the next loop can remove.
-            Segmento = Replace(Segmento, ":+", "+")
-        End While
+        Segmento = QuitarSeparador(Segmento, ":'")
+        ' Also drops empty trailing components of composites in mid-segment, "UNOA:2::::::::+"
+        ' gives "UNOA:2+". Colons go first so an empty composite becomes a bare "+" that the next
+        ' call can remove.
+        Segmento = QuitarSeparador(Segmento, ":+")
         'Eliminar los DataElements vacios simples seguidos de elemento fin de Segmento
-        While InStr(Segmento, "+'") <> 0
-            ' Only trailing empty elements go. An empty element between filled ones stays as
-            ' "++", so later elements keep their position.
-            Segmento = Replace(Segmento, "+'", "'")
-        End While
+        ' Only trailing empty elements go. An empty element between filled ones stays as
+        ' "++", so later elements keep their position.
+        Segmento = QuitarSeparador(Segmento, "+'")
         'Si el segmento contiene solo la etiqueta y el elemento fin de segmento es vacio.
         LimpiarSegmento = Segmento
         ' A segment left as tag plus apostrophe, such as "UNS'" (4 characters), becomes empty.

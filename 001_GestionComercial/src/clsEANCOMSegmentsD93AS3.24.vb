@@ -202,24 +202,18 @@ Partial Public Class clsEANCOMSegmentsD93AS3
         End Sub
 
         ''' <summary>
-        ''' Drops empty trailing components and elements. The loops are needed because one Replace
-        ''' pass removes only one separator of a run: "A:::'" becomes "A::'", then "A:'", then "A'".
+        ''' Drops empty trailing components and elements, a whole run at a time: "A:::'" becomes
+        ''' "A'". A separator released by "?" is data and stays.
         ''' </summary>
         Private Function LimpiarSegmento(ByRef Segmento As String) As String
 
-            While InStr(Segmento, ":'") <> 0
-                Segmento = Replace(Segmento, ":'", "'")
-            End While
+            Segmento = QuitarSeparador(Segmento, ":'")
 
             ' Must run after the ":'" pass and before the "+'" pass. Then "X+A::+'" becomes
             ' "X+A+'" and then "X+A'".
-            While InStr(Segmento, ":+") <> 0
-                Segmento = Replace(Segmento, ":+", "+")
-            End While
+            Segmento = QuitarSeparador(Segmento, ":+")
 
-            While InStr(Segmento, "+'") <> 0
-                Segmento = Replace(Segmento, "+'", "'")
-            End While
+            Segmento = QuitarSeparador(Segmento, "+'")
 
             LimpiarSegmento = Segmento
             ' A line of five characters or fewer has only a tag and terminators left, for example

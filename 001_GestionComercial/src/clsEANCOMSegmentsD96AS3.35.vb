@@ -245,21 +245,15 @@ Partial Public Class clsEANCOMSegmentsD96AS3
 
         'A veces puede generarse una cadena del tipo ...:'
         'y esto es on válido, limpiar quitando los dos ultimos caracteres
-        While InStr(Segmento, ":'") <> 0
-            Segmento = Replace(Segmento, ":'", "'")
-        End While
+        Segmento = QuitarSeparador(Segmento, ":'")
 
         'A veces puede generarse una cadena del tipo ...:+
         'y esto es on válido, limpiar quitando los dos ultimos caracteres
-        While InStr(Segmento, ":+") <> 0
-            Segmento = Replace(Segmento, ":+", "+")
-        End While
+        Segmento = QuitarSeparador(Segmento, ":+")
 
         'A veces puede generarse una cadena del tipo ...+'
         'y esto es on válido, limpiar quitando los dos ultimos caracteres
-        While InStr(Segmento, "+'") <> 0
-            Segmento = Replace(Segmento, "+'", "'")
-        End While
+        Segmento = QuitarSeparador(Segmento, "+'")
 
         'Si el mensaje solo tiene las funciones UNB y UNZ, no escribir nada
         LimpiarSegmento = Segmento

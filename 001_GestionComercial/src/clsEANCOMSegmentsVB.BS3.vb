@@ -70,19 +70,13 @@ Partial Public Class clsEANCOMSegmentsD01BS3
 
     Private Function LimpiarSegmento(ByRef Segmento As String) As String
 
-        ' Each loop repeats because one pass can expose another trailing separator, e.g. "X:::'"
+        ' Each pass repeats because one removal can expose another trailing separator, e.g. "X:::'"
         ' becomes "X'".
-        Do While InStr(Segmento, ":'") <> 0
-            Segmento = Replace(Segmento, ":'", "'")
-        Loop
+        Segmento = QuitarSeparador(Segmento, ":'")
 
-        Do While InStr(Segmento, ":+") <> 0
-            Segmento = Replace(Segmento, ":+", "+")
-        Loop
+        Segmento = QuitarSeparador(Segmento, ":+")
 
-        Do While InStr(Segmento, "+'") <> 0
-            Segmento = Replace(Segmento, "+'", "'")
-        Loop
+        Segmento = QuitarSeparador(Segmento, "+'")
 
         LimpiarSegmento = Segmento
         ' A segment of five characters or fewer is returned empty, so a bare tag and terminator is

@@ -235,6 +235,24 @@ NoFichero:
 
     End Function
 
+    Public Function QuitarSeparador(ByVal Segmento As String, ByVal Patron As String) As String
+        ' Removes the first character of Patron unless an odd run of "?" releases it.
+        Dim Pos As Integer = InStr(Segmento, Patron)
+        Do While Pos <> 0
+            Dim Previos As Integer = 0
+            Do While Pos - Previos > 1 AndAlso Mid(Segmento, Pos - Previos - 1, 1) = "?"
+                Previos = Previos + 1
+            Loop
+            If Previos Mod 2 = 0 Then
+                Segmento = Microsoft.VisualBasic.Left(Segmento, Pos - 1) & Mid(Segmento, Pos + 1)
+                Pos = InStr(Segmento, Patron)
+            Else
+                Pos = InStr(Pos + 1, Segmento, Patron)
+            End If
+        Loop
+        QuitarSeparador = Segmento
+    End Function
+
     Public Function EsCodigoUnGLN(ByRef GLN As String) As Boolean
         Dim Suma As Short
         Dim DigitoControl As Short
