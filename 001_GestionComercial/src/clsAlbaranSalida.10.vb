@@ -289,12 +289,16 @@ Partial Public Class clsAlbaranSalida
         Next
     End Function
     ''' <summary>
-    ''' With several tax rows, the last row's Nombre wins. With none, the result is Nothing.
+    ''' With several tax rows, their names are joined with ", ". With none, the result is Nothing.
     ''' </summary>
     Private Shared Function ObtenerNombreTasasLinea(ByVal TablaTasas As dsAplicacion.TasasDocumentosDataTable, ByVal nlinea As String) As String
         Dim dv As New DataView(TablaTasas, "NLinea=" & nlinea, "", DataViewRowState.CurrentRows)
         For Each dr As DataRow In dv.ToTable.Rows
-            ObtenerNombreTasasLinea = dr("Nombre")
+            If String.IsNullOrEmpty(ObtenerNombreTasasLinea) Then
+                ObtenerNombreTasasLinea = dr("Nombre")
+            Else
+                ObtenerNombreTasasLinea &= ", " & dr("Nombre")
+            End If
         Next
     End Function
 

@@ -24,6 +24,7 @@ Partial Public Class clsFacturaSalida
 
     Public Shared Sub Desarchivar(ByVal NFactura As String)
         EjecutaSQL("UPDATE Facturas SET Archivado='0' WHERE NFactura=@NFactura", True, ParametrosFactura(NFactura), Nothing)
+        EjecutaSQL("UPDATE Albaranes SET Archivado='0' WHERE NFactura=@NFactura", True, ParametrosFactura(NFactura), Nothing)
     End Sub
 
     Public Shared Function CargarTablaFacturas(ByVal Filtro As String) As DataTable
@@ -73,7 +74,11 @@ Partial Public Class clsFacturaSalida
 
         Dim Nombre As String
         For Each filaSegmento As DataRow In viewSegmentos.ToTable.Rows
-            Nombre = filaSegmento("Nombre")
+            If String.IsNullOrEmpty(Nombre) Then
+                Nombre = filaSegmento("Nombre")
+            Else
+                Nombre &= ", " & filaSegmento("Nombre")
+            End If
         Next
         Return Nombre
 

@@ -182,7 +182,7 @@ Partial Public Class clsPedidoSalida
 
     End Function
     ''' <summary>
-    ''' Returns the Nombre of the last matching row, or Nothing when no row matches.
+    ''' Returns the Nombre of the matching rows joined with ", ", or Nothing when no row matches.
     ''' </summary>
     Private Shared Function ObtenerNombreTasasLinea(ByVal TablaTasas As dsAplicacion.TasasDocumentosDataTable, ByVal nlinea As String) As String
         Dim view As New DataView(TablaTasas, "NLinea=" & nlinea, "", DataViewRowState.CurrentRows)
@@ -191,7 +191,11 @@ Partial Public Class clsPedidoSalida
         Dim Nombre As String
         ftable = view.ToTable
         For Each r In ftable.Rows
-            Nombre = r("Nombre")
+            If String.IsNullOrEmpty(Nombre) Then
+                Nombre = r("Nombre")
+            Else
+                Nombre &= ", " & r("Nombre")
+            End If
         Next
         Return Nombre
 
