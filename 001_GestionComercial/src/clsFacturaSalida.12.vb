@@ -287,16 +287,17 @@ Partial Public Class clsFacturaSalida
                         ds.DetalleFactura.AddDetalleFacturaRow(rEmpty("Indice"), rEmpty("Cantidad"), rEmpty("CantidadServ"), rEmpty("Concepto"), rEmpty("CodigoBarras"), rEmpty("Tcode"), rEmpty("Color"), rEmpty("Talla"), rEmpty("Precio"), rEmpty("Descuento"), rEmpty("Descuento2"), rEmpty("Total"), rEmpty("Caja"), rEmpty("Referencia"), rEmpty("TotalFac"), rEmpty("Piezas"), rEmpty("NMedida"), rEmpty("CodBarras1"), rEmpty("Codbarras2"), rEmpty("RefCliente"), rEmpty("CodBarrasCli"), rEmpty("RefCli"), rEmpty("RefProv"), rEmpty("CodBarrasProv"), rEmpty("Importe"), rEmpty("NArticulo"), "", 0, "")
                     ElseIf rEmpty("Referencia") <> "" And IsNothing(Referencia) = False Then
 
-                        ' Same key as the previous row: quantity, served quantity and total are
-                        ' summed into it. Two rows of ref A at the same price, with quantities 2
-                        ' and 3, become one row of quantity 5.
+                        ' Same key as the previous row: quantity, served quantity, total and
+                        ' amount are summed into it. Two rows of ref A at the same price, with
+                        ' quantities 2 and 3, become one row of quantity 5.
                         ds.DetalleFactura.Rows(ds.DetalleFactura.Rows.Count - 1)("Cantidad") = ds.DetalleFactura.Rows(ds.DetalleFactura.Rows.Count - 1)("Cantidad") + rEmpty("Cantidad")
                         ds.DetalleFactura.Rows(ds.DetalleFactura.Rows.Count - 1)("CantidadServ") = CDbl(ds.DetalleFactura.Rows(ds.DetalleFactura.Rows.Count - 1)("CantidadServ")) + CDbl(rEmpty("CantidadServ"))
                         ds.DetalleFactura.Rows(ds.DetalleFactura.Rows.Count - 1)("Total") = CDbl(ds.DetalleFactura.Rows(ds.DetalleFactura.Rows.Count - 1)("Total")) + CDbl(rEmpty("Total"))
+                        ds.DetalleFactura.Rows(ds.DetalleFactura.Rows.Count - 1)("Importe") = CDbl(ds.DetalleFactura.Rows(ds.DetalleFactura.Rows.Count - 1)("Importe")) + CDbl(rEmpty("Importe"))
                         ' Once a merged row mixes colours or sizes, it shows "VARIOS" and "VARIAS"
                         ' instead of one value.
-                        If rEmpty("Color") <> "" Then ds.DetalleFactura.Rows(ds.DetalleFactura.Rows.Count - 1)("Color") = "VARIOS"
-                        If rEmpty("Talla") <> "" Then ds.DetalleFactura.Rows(ds.DetalleFactura.Rows.Count - 1)("Talla") = "VARIAS"
+                        If rEmpty("Color") <> "" And rEmpty("Color") <> ds.DetalleFactura.Rows(ds.DetalleFactura.Rows.Count - 1)("Color") Then ds.DetalleFactura.Rows(ds.DetalleFactura.Rows.Count - 1)("Color") = "VARIOS"
+                        If rEmpty("Talla") <> "" And rEmpty("Talla") <> ds.DetalleFactura.Rows(ds.DetalleFactura.Rows.Count - 1)("Talla") Then ds.DetalleFactura.Rows(ds.DetalleFactura.Rows.Count - 1)("Talla") = "VARIAS"
 
                     Else
                         ' Rows without a reference are never merged, and their colour and size are
