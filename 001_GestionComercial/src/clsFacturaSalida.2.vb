@@ -147,8 +147,8 @@ Partial Public Class clsFacturaSalida
             ConsultaSQL("Select NArticulo,TasasFactura.NTasa,Tasas.Nombre,TasasFactura.Precio,TasasFactura.NConcepto as NLinea from TasasFactura INNER JOIN Tasas ON Tasas.NTasa=TasasFactura.NTasa  WHere NFactura='" & CodigoFacturaSQL & "' ", dtTasas)
 
             ' The conversion needs the loaded data but keeps the original code in
-            ' CodigoFacturaSQL. The sending history queried after this block therefore still
-            ' belongs to the original invoice, even on a corrective one.
+            ' CodigoFacturaSQL. The sending history queried after this block is therefore only
+            ' loaded when no corrective invoice is generated.
             If GenerarRectificativa Then
                 ' This must run before NFactura is overwritten below, or the link to the rectified
                 ' invoice would point at the new number.
@@ -193,7 +193,9 @@ Partial Public Class clsFacturaSalida
             End If
 
             '6º Registro dtHistorialEnvios
-            ConsultaSQL("Select NFactura,FechaEnvio as Fecha,isnull(ACliente,0) as ACliente,isnull(ARepresentante,0) as ARepresentante  from HistorialEnvioFacturas where NFactura='" & CodigoFacturaSQL & "'", dtHistorialEnvios)
+            If Not GenerarRectificativa Then
+                ConsultaSQL("Select NFactura,FechaEnvio as Fecha,isnull(ACliente,0) as ACliente,isnull(ARepresentante,0) as ARepresentante  from HistorialEnvioFacturas where NFactura='" & CodigoFacturaSQL & "'", dtHistorialEnvios)
+            End If
 
 
         End If
