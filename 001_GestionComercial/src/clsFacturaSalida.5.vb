@@ -83,6 +83,7 @@ Partial Public Class clsFacturaSalida
 
             Dim Err As String = ""
             Dim Transaccion As SqlClient.SqlTransaction
+            Try
             IniciaTransaccion(Conexion, Transaccion)
 
             'Se borra por el número con el que se cargó la factura, por si el número ha cambiado
@@ -187,6 +188,9 @@ Partial Public Class clsFacturaSalida
                 MensajeError = "Error creando la factura. No se ha realizado ningún cambio en la base de datos" & vbCrLf & "Detalle del error: " & Err
                 Return False
             End If
+            Finally
+                Conexion.Close()
+            End Try
 
             ' Copies are sent only after the commit, and only when HistorialEnvioFacturas has no
             ' row for this invoice, so saving again does not send a second copy.
