@@ -55,7 +55,7 @@ Partial Public Class clsFacturaSalida
 
                 ProgresoActualizacionEnvioCorreoPedido = "ENVIANDO CORREO"
                 ' The path uses the same temp folder that ExportarFactura passes to Imprimir.
-                If EnvioCorreoConfirmacion(System.IO.Path.GetTempPath & "Factura " & NFactura & ".pdf", ArrayCorreos, "Confirmacion factura " & NFactura, SqlIns) Then
+                If EnviarCopias AndAlso EnvioCorreoConfirmacion(System.IO.Path.GetTempPath & "Factura " & NFactura & ".pdf", ArrayCorreos, "Confirmacion factura " & NFactura, SqlIns) Then
                     EnviarCopias = True
                 Else
                     EnviarCopias = False
