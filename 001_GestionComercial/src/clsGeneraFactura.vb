@@ -451,7 +451,7 @@ Imports System.Xml
         ' Interchange reference is an 8-digit date followed by a 6-digit time, 14 characters with
         ' no separators. It is reused in the file name and must match in UNB and UNZ. Two runs in
         ' the same second with the same NFactura resolve to the same path.
-        NumeroUNB = Format(Today, "yyyyMMdd") & Format(TimeOfDay, "HHmmss")
+        NumeroUNB = Format(Now, "yyyyMMddHHmmss")
         NombreFichero = CrearFacturaD93A(NFactura, NumeroUNB, DatosCabeceraFactura.GLNEmisor, DatosCabeceraFactura.GLNReceptor, NombreFichero)
         CabeceraFacturaD93A(DatosCabeceraFactura.TipoMensaje, DatosCabeceraFactura.Numero, DatosCabeceraFactura.Funcion, DatosCabeceraFactura.FechaDocumento, DatosCabeceraFactura.FechaEfectivaServicio, DatosCabeceraFactura.NumeroPedido, DatosCabeceraFactura.NumeroAlbaran, DatosCabeceraFactura.NumeroFacturaRectificada, DatosCabeceraFactura.NumeroContrato, DatosCabeceraFactura.MetodoPago)
         ' Parties go out in insertion order, including blank roles added by
@@ -516,7 +516,7 @@ Imports System.Xml
         Dim oFacturaEANCOMFunciones As clsEANCOMFunciones = New clsEANCOMFunciones
 
         ' Same 14-character reference as the D93A path, built from the current date and time.
-        NumeroUNB = Format(Today, "yyyyMMdd") & Format(TimeOfDay, "HHmmss")
+        NumeroUNB = Format(Now, "yyyyMMddHHmmss")
         NombreFichero = CrearFacturaD96A(NFactura, NumeroUNB, DatosCabeceraFactura.GLNEmisor, DatosCabeceraFactura.GLNReceptor, NombreFichero)
         CabeceraFacturaD96A(DatosCabeceraFactura.TipoMensaje, DatosCabeceraFactura.Numero, DatosCabeceraFactura.Funcion, DatosCabeceraFactura.FechaDocumento, DatosCabeceraFactura.FechaEfectivaServicio, DatosCabeceraFactura.NumeroPedido, DatosCabeceraFactura.NumeroAlbaran, DatosCabeceraFactura.NumeroFacturaRectificada, DatosCabeceraFactura.NumeroContrato, DatosCabeceraFactura.MetodoPago)
         For i = 1 To UBound(DatosPartesInvolucradas)
@@ -788,7 +788,7 @@ Imports System.Xml
         Dim oDatosXML As clsAECOCXMLTypes = New clsAECOCXMLTypes
         Dim oFacturaXMLFunciones As clsAECOCXMLBase = New clsAECOCXMLBase
         Dim oPartesInvolucradas As clsAECOCXMLBusTerms = New clsAECOCXMLBusTerms
-        NumeroUNB = Format(Today, "yyyyMMdd") & Format(TimeOfDay, "HHmmss")
+        NumeroUNB = Format(Now, "yyyyMMddHHmmss")
         ' Unlike the EDI paths, the XML file name does not contain the invoice number.
         NombreFichero = CrearFacturaXMLAECOCv10(NumeroUNB, NombreFichero)
 

@@ -16,7 +16,7 @@ Partial Public Class clsGeneraPedido
 
         ' Builds a 14-digit yyyyMMddHHmmss stamp. The same value must reach CrearPedidoD96A and
         ' CerrarPedidoD96A, so it is computed once here.
-        IdentificadorEnvio = Format(Today, "yyyyMMdd") & Format(TimeOfDay, "HHmmss")
+        IdentificadorEnvio = Format(Now, "yyyyMMddHHmmss")
 
         ' Creates the output file and returns its name through the ByRef parameter. This must run
         ' before any other step writes segments.

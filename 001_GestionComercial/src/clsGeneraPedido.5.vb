@@ -24,7 +24,7 @@ Partial Public Class clsGeneraPedido
 
 
         '******** INICIO NOMBRE DEL FICHERO ****************
-        nombreFichr = Format(Today, "yyyyMMdd") & Format(TimeOfDay, "HHmmss")
+        nombreFichr = Format(Now, "yyyyMMddHHmmss")
 
         ' NombreFichero is ByRef and its incoming value is ignored; the caller gets back the name
         ' that CrearPedidoXMLAECOCv10 returns. The file is created here, before any element is
