@@ -200,7 +200,7 @@ Option Explicit On
         NombreDocumento = My.Application.Info.DirectoryPath & "\Documentos\Generados\DOCUMENTOGENRALXML" & NumeroUNB & ".xml"
 
         ' Generamos la cabecera del documento
-        oDatosBasicosXML.CreateAECOCXMLFile(NombreDocumento, "genralxml", Format(Today, "YYYY-MM-DDTHH:MM:SS"), "ORIGINAL")
+        oDatosBasicosXML.CreateAECOCXMLFile(NombreDocumento, "genralxml", Format(Now, "yyyy-MM-dd'T'HH:mm:ss"), "ORIGINAL")
 
         CrearTextoLibreXMLAECOCv10 = NombreDocumento
     End Function
@@ -218,7 +218,7 @@ Option Explicit On
         Puntero = 1
         ' Puntero = 1 forces the first pass, so a line of 350 characters or fewer, even an empty
         ' one, always yields exactly one free text element.
-        Do Until Not (Len(Texto) > 350 Or Puntero = 1)
+        Do Until Not (Len(Texto) > 0 Or Puntero = 1)
             ' Incrementamos el puntero
             Puntero = Puntero + 1
 
@@ -273,7 +273,7 @@ Option Explicit On
             ' This is syntax level UNOC, version 3. Qualifier "14" marks the sender and receiver
             ' identifiers as EAN location codes (GLN).
             .SegmentUNBWrite("UNOC", "3", GLNEmisor, "14", "", GLNReceptor, "14", "", _
-                    Format(Today, "YYMMDD"), Format(TimeOfDay, "HHMM"), NumeroUNB, _
+                    Format(Today, "yyMMdd"), Format(TimeOfDay, "HHmm"), NumeroUNB, _
                     "", "", "", "", "", "", "")
         End With
 
@@ -310,7 +310,7 @@ Option Explicit On
         Puntero = 1
         ' Puntero = 1 forces the first pass, so a line of 350 characters or fewer, even an empty
         ' one, always yields exactly one FTX segment.
-        Do Until Not (Len(Texto) > 350 Or Puntero = 1)
+        Do Until Not (Len(Texto) > 0 Or Puntero = 1)
             ' Incrementamos el puntero
             Puntero = Puntero + 1
 
