@@ -64,7 +64,7 @@ Public Class clsIntrastat
 
             End If
 
-            ViewFacturacion.RowFilter = "PesoNetoUnidad<=0"
+            ViewFacturacion.RowFilter = "ISNULL(PesoNetoUnidad,0)<=0"
             If ViewFacturacion.Count > 0 Then
                 'Hay artículos sin peso unitario asignado
                 Dim TablaArticulos As DataTable = ViewFacturacion.ToTable(True, "Referencia")
@@ -154,7 +154,7 @@ Public Class clsIntrastat
 
                 For Each rLineaTotal In TablaFacturacionFiltrada
                     'Repartimos el error de redondeo entre las diferentes líneas
-                    rLineaTotal.Row.Item("ImporteFacturado") = Math.Round(ExtraeCampo(rLineaTotal.Row.Item("ImporteFacturado"), 0, "dd/MM/yy") + (Ajuste * (ExtraeCampo(rLineaTotal.Row.Item("ImporteFacturado"), 0, "dd/MM/yy") / BaseImponibleCalculado)), 2, MidpointRounding.AwayFromZero)
+                    rLineaTotal.Row.Item("ImporteFacturado") = Math.Round(ExtraeCampo(rLineaTotal.Row.Item("ImporteFacturado"), 0, "dd/MM/yy") + If(BaseImponibleCalculado = 0, 0D, (Ajuste * (ExtraeCampo(rLineaTotal.Row.Item("ImporteFacturado"), 0, "dd/MM/yy") / BaseImponibleCalculado))), 2, MidpointRounding.AwayFromZero)
                 Next
 
                 'Volvemos a calcular la base imponible
