@@ -60,6 +60,7 @@ Public Class clsInventario
                  ";pwd=" & dtConexDatos.Contraseña & ";Connect Timeout=30;initial catalog=" & Base & ";"
         sql.ConnectionString = strCon
         sql.Open()
+        Try
 
         ConsultaSQL("SELECT SUM(MovimientosArticulos.Cantidad/MedidasArticulos.Cantidad) AS Mov, MovimientosArticulos.NArticulo, MovimientosArticulos.Talla, MovimientosArticulos.Color, isnull(MovimientosArticulos.NLote,'') AS NLote, " & _
                                 "MovimientosArticulos.NAlmacen + '-' + CAST(MovimientosArticulos.NPasillo AS varchar) + '-' + CAST(MovimientosArticulos.Hilera AS varchar) + '-' + CAST(MovimientosArticulos.Altura AS varchar) AS Ubicacion " & _
@@ -69,7 +70,9 @@ Public Class clsInventario
                                 "MovimientosArticulos ON MedidasArticulosPorDefecto.NArticulo = MovimientosArticulos.NArticulo AND MedidasArticulosPorDefecto.Talla = MovimientosArticulos.Talla AND MedidasArticulosPorDefecto.Color = MovimientosArticulos.Color LEFT OUTER JOIN " & _
                                 "DetalleInventario ON MovimientosArticulos.NArticulo = DetalleInventario.NArticulo AND MovimientosArticulos.Color = DetalleInventario.Color AND MovimientosArticulos.Talla = DetalleInventario.Talla AND MovimientosArticulos.NLote = DetalleInventario.NLote AND MovimientosArticulos.NPasillo = DetalleInventario.NPasillo AND MovimientosArticulos.Hilera = DetalleInventario.Hilera AND MovimientosArticulos.Altura = DetalleInventario.Altura AND MovimientosArticulos.NAlmacen = DetalleInventario.NAlmacen " & _
                                 "WHERE DetalleInventario.NInventario='" & NInventario & "' AND  MovimientosArticulos.TipoDocumento<>'" & clsDatosArticulo.TiposDocumentos.Inventario & "' AND  MovimientosArticulos.Fecha > ISNULL(DetalleInventario.FechaConfirmacion,'" & ObtenerFechaServidor & "') GROUP BY MovimientosArticulos.NArticulo, MovimientosArticulos.Talla, MovimientosArticulos.Color, MovimientosArticulos.NLote, MovimientosArticulos.NAlmacen, MovimientosArticulos.NPasillo, MovimientosArticulos.Hilera, MovimientosArticulos.Altura", ds, sql, True, 100000)
-        sql.Close()
+        Finally
+            sql.Close()
+        End Try
 
         ComprobarMovimientosDespuesConfirmacion = ds.Tables(0)
     End Function
@@ -81,13 +84,16 @@ Public Class clsInventario
         sql.ConnectionString = CadenaConexion
 
         sql.Open()
+        Try
         ConsultaSQL("SELECT SUM(DetallePreparacionPedidosUbicacionesPreparado.Cantidad) AS Cant, DetallePreparacionPedidos.NArticulo, DetallePreparacionPedidos.Talla, DetallePreparacionPedidos.Color, " & _
                     "DetallePreparacionPedidosUbicacionesPreparado.NAlmacen + '-' + CAST(DetallePreparacionPedidosUbicacionesPreparado.NPasillo AS varchar) + '-' + CAST(DetallePreparacionPedidosUbicacionesPreparado.Hilera AS varchar) + " & _
                     "'-' + CAST(DetallePreparacionPedidosUbicacionesPreparado.Altura AS varchar) AS Ubicacion FROM PreparacionesPedidos INNER JOIN DetallePreparacionPedidos ON PreparacionesPedidos.NPreparacion = DetallePreparacionPedidos.NPreparacion LEFT OUTER JOIN " & _
                     "DetallePreparacionPedidosUbicacionesPreparado ON DetallePreparacionPedidos.NConcepto = DetallePreparacionPedidosUbicacionesPreparado.NConcepto AND DetallePreparacionPedidos.NPreparacion = DetallePreparacionPedidosUbicacionesPreparado.NPreparacion " & _
                     "WHERE(PreparacionesPedidos.Estado = '" & clsPreparacionPedidos.EstadosPreparacion.EnCurso & "') GROUP BY DetallePreparacionPedidos.NArticulo, DetallePreparacionPedidos.Talla, DetallePreparacionPedidos.Color, DetallePreparacionPedidosUbicacionesPreparado.NAlmacen, " & _
                     "DetallePreparacionPedidosUbicacionesPreparado.NPasillo, DetallePreparacionPedidosUbicacionesPreparado.Hilera, DetallePreparacionPedidosUbicacionesPreparado.Altura", ds, sql)
-        sql.Close()
+        Finally
+            sql.Close()
+        End Try
 
         ComprobarPreparacionesEnCurso = ds.Tables(0)
     End Function

@@ -54,9 +54,12 @@ Public Class clsInventarioMateriasPrimas
         cnn.Open()
 
         Dim ds As DataSet
+        Try
 
         ConsultaSQL("SELECT sum(MovimientosMateriasPrimas.Cantidad) as Mov,DetalleInventarioMateriasPrimas.NMateriaPrima, DetalleInventarioMateriasPrimas.Color,isnull(DetalleInventarioMateriasPrimas.NLote,'') AS NLote,MovimientosMateriasPrimas.NAlmacen + '-' + CAST(MovimientosMateriasPrimas.NPasillo AS varchar)  + '-' + CAST(MovimientosMateriasPrimas.Hilera AS varchar) + '-' + CAST(MovimientosMateriasPrimas.Altura AS varchar) AS Ubicacion  FROM DetalleInventarioMateriasPrimas INNER JOIN  MovimientosMateriasPrimas ON DetalleInventarioMateriasPrimas.NMateriaPrima = MovimientosMateriasPrimas.NMateriaPrima AND  DetalleInventarioMateriasPrimas.Color = MovimientosMateriasPrimas.Color AND  DetalleInventarioMateriasPrimas.NAlmacen = MovimientosMateriasPrimas.NAlmacen AND  DetalleInventarioMateriasPrimas.NPasillo = MovimientosMateriasPrimas.NPasillo AND  DetalleInventarioMateriasPrimas.Hilera = MovimientosMateriasPrimas.Hilera AND  DetalleInventarioMateriasPrimas.Altura = MovimientosMateriasPrimas.Altura AND  DetalleInventarioMateriasPrimas.NLote = MovimientosMateriasPrimas.NLote WHERE (DetalleInventarioMateriasPrimas.NInventario = '" & NInventario & "') AND (MovimientosMateriasPrimas.TipoDocumento <> '" & clsMateriasPrimas.TiposDocumentos.Inventario & "') AND  (MovimientosMateriasPrimas.Fecha > ISNULL(DetalleInventarioMateriasPrimas.FechaConfirmacion, '" & ObtenerFechaServidor & "'))  GROUP BY DetalleInventarioMateriasPrimas.NMateriaPrima, DetalleInventarioMateriasPrimas.Color, DetalleInventarioMateriasPrimas.NLote, MovimientosMateriasPrimas.NAlmacen,  MovimientosMateriasPrimas.NPasillo, MovimientosMateriasPrimas.Hilera, MovimientosMateriasPrimas.Altura", ds, cnn, True)
-        cnn.Close()
+        Finally
+            cnn.Close()
+        End Try
 
         Return ds.Tables(0)
     End Function
