@@ -144,14 +144,14 @@ Public Class clsListadoDiseñado
 
 
         ' Comprueba la existencia de otro valor con la misma referencia
-        ConsultaSQL("SELECT Referencia FROM ListadosDiseñados WHERE Referencia like '" & SqlStr(Referencia.Trim) & "' AND NListado<>'" & NListado & "'", dsDatos)
+        ConsultaSQL("SELECT Referencia FROM ListadosDiseñados WHERE Referencia = '" & SqlStr(Referencia.Trim) & "' AND NListado<>'" & NListado & "'", dsDatos)
         If dsDatos.Tables(0).Rows.Count > 0 Then
             MensajeError = "Ya existe un listado con la misma referencia"
             Return False
         End If
 
         ' Comprueba la existencia de otro valor con el mismo nombre
-        ConsultaSQL("SELECT Nombre FROM ListadosDiseñados WHERE Nombre like '" & SqlStr(Nombre.Trim) & "' AND NListado<>'" & NListado & "'", dsDatos)
+        ConsultaSQL("SELECT Nombre FROM ListadosDiseñados WHERE Nombre = '" & SqlStr(Nombre.Trim) & "' AND NListado<>'" & NListado & "'", dsDatos)
         If dsDatos.Tables(0).Rows.Count > 0 Then
             MensajeError = "Ya existe un listado con el mismo nombre"
             Return False
@@ -228,6 +228,7 @@ Public Class clsListadoDiseñado
         Me.Nombre = ""
         Me.Observaciones = ""
         Me.CodigoSQL = ""
+        Me.NombreInforme = ""
         Me.Informe = Nothing
 
         Me.dtFiltros = New dsAplicacion.FiltrosListadoDiseñadoDataTable
@@ -345,7 +346,7 @@ Public Class clsListadoDiseñado
         ' passes.
         While Consulta.IndexOf("@") > 0
             Dim Inicio As Integer = Consulta.IndexOf("@")
-            Dim SepEspacio As Integer = Consulta.IndexOf(" ", Inicio) - Inicio
+            Dim SepEspacio As Integer = Consulta.IndexOfAny(New Char() {" "c, ","c, ControlChars.Cr, ControlChars.Lf, ControlChars.Tab}, Inicio) - Inicio
             Dim SepParent As Integer = Consulta.IndexOf(")", Inicio) - Inicio
             Dim Separador As Integer
             ' And binds tighter than Or, so the space is chosen when it comes before ')' or when
