@@ -140,12 +140,15 @@ Public Class clsMateriasPrimas
         ElseIf dtColores.Rows.Count <= 0 Then
             MensajeError = "Debe indicar uno o mas colores"
             Return False
+        ElseIf NMateriaPrimaModificando > 0 AndAlso NMateriaPrima <> NMateriaPrimaModificando AndAlso ExisteMateriaPrima(NMateriaPrima) Then
+            MensajeError = "Ya existe otra materia prima con el código introducido"
+            Return False
         Else
-            EjecutaSQL("Delete from CaracteristicasMateriasPrimas where nMateriaPrima='" & NMateriaPrima & "'")
-            EjecutaSQL("Delete from DatosProveedoresMateriasPrimas where nMateriaPrima='" & NMateriaPrima & "'")
-            EjecutaSQL("Delete from SoportesMateriasPrimas where nMateriaPrima='" & NMateriaPrima & "'")
+            EjecutaSQL("Delete from CaracteristicasMateriasPrimas where nMateriaPrima='" & NMateriaPrimaModificando & "'")
+            EjecutaSQL("Delete from DatosProveedoresMateriasPrimas where nMateriaPrima='" & NMateriaPrimaModificando & "'")
+            EjecutaSQL("Delete from SoportesMateriasPrimas where nMateriaPrima='" & NMateriaPrimaModificando & "'")
             If NMateriaPrimaModificando > 0 Then
-                If ExisteMateriaPrima(NMateriaPrima) Then
+                If ExisteMateriaPrima(NMateriaPrimaModificando) Then
 
                     EjecutaSQL("UPDATE MateriasPrimas SET NMateriaPrima='" & NMateriaPrima & "',NFamilia='" & NFamilia & "',NSubFamilia='" & NSubFamilia & "',NMarca='" & NMarca & "',NCalidad='" & NCalidad & "',Medida='" & SqlStr(MedidaCompras) & "',MedidaProduccion='" & SqlStr(MedidaProduccion) & "',CantidadMedidaProduccion='" & Str(CantidadMedidaProduccion) & "',Nombre='" & SqlStr(Nombre) & "',NPlantilla='" & NPlantilla & "',Referencia='" & SqlStr(Referencia) & "',Descatalogado='" & SqlBooleano(Descatalogado) & "',ControlLotes='" & SqlBooleano(ControlLotes) & "',NGrupoColores='" & NGrupoColores & "',Observaciones='" & SqlStr(Observaciones) & "',CosteMedio='" & Str(PrecioCoste) & "' Where NMateriaPrima='" & NMateriaPrimaModificando & "'")
 
@@ -551,6 +554,7 @@ Public Class clsMateriasPrimas
         If DlgCombinacionesArticulo.ShowDialog = DialogResult.OK Then
             dtCombinaciones = DlgCombinacionesArticulo.CombinacionesSeleccionadas
         End If
+        DlgCombinacionesArticulo.Dispose()
 
         Return dtCombinaciones
     End Function
@@ -793,7 +797,7 @@ Public Class clsMateriasPrimas
         Dim dt As New DataTable
         ConsultaSQL("SELECT SUM(df.Importe * (1- (f.Descuento2/100))) / SUM(df.Cantidad) as PrecioCoste" & _
                     " FROM DetalleFacturaEntrada df INNER JOIN (SELECT TOP " & NumFacturas & " NFactura,NProveedor,Descuento2" & _
-                    " FROM FacturasEntrada ORDER BY Fecha DESC, NFactura DESC) f ON df.NFactura=f.NFactura" & _
+                    " FROM FacturasEntrada WHERE NProveedor='" & SqlStr(NProveedor) & "' ORDER BY Fecha DESC, NFactura DESC) f ON df.NFactura=f.NFactura" & _
                     " WHERE df.Origen=2 AND df.NArticulo='" & SqlStr(NMateriaPrima) & "'" & _
                     " AND f.NProveedor='" & SqlStr(NProveedor) & "' AND df.Color='" & SqlStr(Color) & "' AND df.Cantidad <> 0 ", dt)
         If dt.Rows.Count > 0 Then
