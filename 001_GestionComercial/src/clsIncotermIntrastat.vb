@@ -63,8 +63,8 @@ Public Class clsIncotermIntrastat
         End If
 
         ' An empty NIncotermModificando means an insert, so the code must not exist yet. Edits
-        ' skip this check.
-        If NIncotermModificando = "" Then
+        ' that change the code check it too.
+        If NIncotermModificando = "" OrElse NIncoterm <> NIncotermModificando Then
             ConsultaSQL("SELECT NIncoterm FROM IncotermsIntrastat WHERE NIncoterm='" & Replace(NIncoterm, "'", "''") & "'", Dataset)
             If Dataset.Tables(0).Rows.Count > 0 Then
                 MensajeError = "Ya existe un incoterm con el mismo código"
@@ -72,9 +72,9 @@ Public Class clsIncotermIntrastat
             End If
         End If
 
-        ' The row with this same code is excluded, so saving a record again with an unchanged name
+        ' The row with the loaded code is excluded, so saving a record again with an unchanged name
         ' is not rejected as a duplicate.
-        ConsultaSQL("SELECT Nombre FROM IncotermsIntrastat WHERE Nombre like '" & SqlStr(Me.Nombre.Trim) & "' AND NIncoterm<>'" & Replace(NIncoterm, "'", "''") & "'", Dataset)
+        ConsultaSQL("SELECT Nombre FROM IncotermsIntrastat WHERE Nombre = '" & SqlStr(Me.Nombre.Trim) & "' AND NIncoterm<>'" & Replace(NIncotermModificando, "'", "''") & "'", Dataset)
         If Dataset.Tables(0).Rows.Count > 0 Then
             MensajeError = "Ya existe un incoterm con el mismo nombre"
             Return False
@@ -83,7 +83,7 @@ Public Class clsIncotermIntrastat
 
         ' Clearing every default first keeps at most one row with Defecto='1'. This runs only
         ' after the code and name checks have passed.
-        If Me.Defecto Then
+        If Me.Defecto AndAlso (NIncotermModificando = "" OrElse ExisteIncoterm(NIncotermModificando)) Then
             EjecutaSQL("UPDATE IncotermsIntrastat SET Defecto='0'", True, Nothing, Nothing)
         End If
 
@@ -95,7 +95,7 @@ Public Class clsIncotermIntrastat
                         "','" & IIf(Defecto, "1", "0") & "')", True, Nothing, Nothing)
         Else
             'EDICION
-            If ExisteIncoterm(NIncoterm) Then
+            If ExisteIncoterm(NIncotermModificando) Then
                 ' The WHERE uses the code as loaded, so the same update can also rename the code.
                 EjecutaSQL("UPDATE IncotermsIntrastat SET " &
                         " NIncoterm='" & Replace(NIncoterm, "'", "''") & "'," &

@@ -61,8 +61,8 @@ Public Class clsModoTransporteIntrastat
             Return False
         End If
 
-        ' The duplicate code check runs only for inserts, when no loaded code exists.
-        If NModoTransporteModificando = "" Then
+        ' The duplicate code check runs for inserts and whenever the code differs from the loaded one.
+        If NModoTransporteModificando = "" OrElse NModoTransporte <> NModoTransporteModificando Then
             ConsultaSQL("SELECT NModoTransporte FROM ModosTransporteIntrastat WHERE NModoTransporte='" & Replace(NModoTransporte, "'", "''") & "'", Dataset)
             If Dataset.Tables(0).Rows.Count > 0 Then
                 MensajeError = "Ya existe un modo de transporte con el mismo código"
@@ -71,7 +71,7 @@ Public Class clsModoTransporteIntrastat
         End If
 
         ' The record's own code is excluded, so re-saving with an unchanged name is allowed.
-        ConsultaSQL("SELECT Nombre FROM ModosTransporteIntrastat WHERE Nombre like '" & SqlStr(Me.Nombre.Trim) & "' AND NModoTransporte<>'" & Replace(NModoTransporte, "'", "''") & "'", Dataset)
+        ConsultaSQL("SELECT Nombre FROM ModosTransporteIntrastat WHERE Nombre = '" & SqlStr(Me.Nombre.Trim) & "' AND NModoTransporte<>'" & Replace(NModoTransporteModificando, "'", "''") & "'", Dataset)
         If Dataset.Tables(0).Rows.Count > 0 Then
             MensajeError = "Ya existe un modo de transporte con el mismo nombre"
             Return False
@@ -80,7 +80,7 @@ Public Class clsModoTransporteIntrastat
 
         ' Resetting all defaults before the write leaves at most one default row. It is reached
         ' only after validation, so a rejected save never clears the current default.
-        If Me.Defecto Then
+        If Me.Defecto AndAlso (NModoTransporteModificando = "" OrElse ExisteModoTransporte(NModoTransporteModificando)) Then
             EjecutaSQL("UPDATE ModosTransporteIntrastat SET Defecto='0'", True, Nothing, Nothing)
         End If
 
@@ -92,7 +92,7 @@ Public Class clsModoTransporteIntrastat
                         "','" & IIf(Defecto, "1", "0") & "')", True, Nothing, Nothing)
         Else
             'EDICION
-            If ExisteModoTransporte(NModoTransporte) Then
+            If ExisteModoTransporte(NModoTransporteModificando) Then
                 ' The row is matched by the code it was loaded with, which lets the code itself
                 ' change.
                 EjecutaSQL("UPDATE ModosTransporteIntrastat SET " &
