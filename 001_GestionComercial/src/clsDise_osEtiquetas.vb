@@ -172,7 +172,7 @@ Public Class clsDiseñosEtiquetas
         End If
 
         'Comprobamos que no hay otro diseño con la misma referencia
-        ConsultaSQL("SELECT Referencia FROM DiseñosEtiquetas WHERE Referencia like '" & SqlStr(Referencia.Trim) & "' AND NDiseño<>'" & NDiseño & "'", Tabla)
+        ConsultaSQL("SELECT Referencia FROM DiseñosEtiquetas WHERE Referencia = '" & SqlStr(Referencia.Trim) & "' AND NDiseño<>'" & NDiseño & "'", Tabla)
 
         ' The query above leaves out the design's own row through NDiseño<>, so saving a design
         ' with its own unchanged reference passes. The comparison uses LIKE, so it follows the
@@ -183,7 +183,7 @@ Public Class clsDiseñosEtiquetas
         End If
 
         'Comprobamos que no hay otro diseño con el mismo nombre
-        ConsultaSQL("SELECT Nombre FROM DiseñosEtiquetas WHERE Nombre like '" & SqlStr(Nombre.Trim) & "' AND NDiseño<>'" & NDiseño & "'", Tabla)
+        ConsultaSQL("SELECT Nombre FROM DiseñosEtiquetas WHERE Nombre = '" & SqlStr(Nombre.Trim) & "' AND NDiseño<>'" & NDiseño & "'", Tabla)
 
         ' Same rule for the name. A new design is compared against its proposed code, which no
         ' stored row has yet, so all rows count.

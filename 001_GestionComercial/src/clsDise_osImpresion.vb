@@ -123,12 +123,12 @@ Public Class clsDiseñosImpresion
       End If
       ' The design's own row is excluded, so saving it with unchanged values is not reported as a
       ' duplicate.
-      ConsultaSQL("SELECT Referencia FROM DiseñosImpresiones WHERE Referencia like '" & SqlStr(Referencia.Trim) & "' AND NDiseño<>'" & NDiseño & "'", Datset)
+      ConsultaSQL("SELECT Referencia FROM DiseñosImpresiones WHERE Referencia = '" & SqlStr(Referencia.Trim) & "' AND NDiseño<>'" & NDiseño & "'", Datset)
       If Datset.Tables(0).Rows.Count > 0 Then
          MensajeError = "Ya existe un diseño con la misma referencia"
          Return False
       End If
-      ConsultaSQL("SELECT Nombre FROM DiseñosImpresiones WHERE Nombre like '" & SqlStr(Nombre.Trim) & "' AND NDiseño<>'" & NDiseño & "'", Datset)
+      ConsultaSQL("SELECT Nombre FROM DiseñosImpresiones WHERE Nombre = '" & SqlStr(Nombre.Trim) & "' AND NDiseño<>'" & NDiseño & "'", Datset)
       If Datset.Tables(0).Rows.Count > 0 Then
          MensajeError = "Ya existe un diseño con el mismo nombre"
          Return False

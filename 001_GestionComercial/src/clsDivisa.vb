@@ -98,13 +98,13 @@ Public Class clsDivisa
 
         ' Leaves out the record's own code, so saving unchanged values does not find itself as a
         ' duplicate.
-        ConsultaSQL("SELECT Simbolo FROM Divisas WHERE Simbolo like '" & SqlStr(Simbolo.Trim) & "' AND NDivisa<>'" & NDivisa & "'", RS)
+        ConsultaSQL("SELECT Simbolo FROM Divisas WHERE Simbolo = '" & SqlStr(Simbolo.Trim) & "' AND NDivisa<>'" & NDivisa & "'", RS)
         If RS.Tables(0).Rows.Count > 0 Then
             MensajeError = "Ya existe una divisa con la misma referencia"
             Return False
         End If
 
-        ConsultaSQL("SELECT Nombre FROM Divisas WHERE Nombre like '" & SqlStr(Nombre.Trim) & "' AND NDivisa<>'" & NDivisa & "'", RS)
+        ConsultaSQL("SELECT Nombre FROM Divisas WHERE Nombre = '" & SqlStr(Nombre.Trim) & "' AND NDivisa<>'" & NDivisa & "'", RS)
         If RS.Tables(0).Rows.Count > 0 Then
             MensajeError = "Ya existe una divisa con el mismo nombre"
             Return False

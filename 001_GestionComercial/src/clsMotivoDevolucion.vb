@@ -102,13 +102,13 @@ Public Class clsMotivoDevolucion
 
         ' Leaves out the record's own code, so saving unchanged values does not find itself as a
         ' duplicate.
-        ConsultaSQL("SELECT Referencia FROM MotivosDevolucion WHERE Referencia like '" & SqlStr(Referencia.Trim) & "' AND NMotivo<>'" & NMotivo & "'", RS)
+        ConsultaSQL("SELECT Referencia FROM MotivosDevolucion WHERE Referencia = '" & SqlStr(Referencia.Trim) & "' AND NMotivo<>'" & NMotivo & "'", RS)
         If RS.Tables(0).Rows.Count > 0 Then
             MensajeError = "Ya existe un motivo de devolución con la misma referencia"
             Return False
         End If
 
-        ConsultaSQL("SELECT Nombre FROM MotivosDevolucion WHERE Nombre like '" & SqlStr(Nombre.Trim) & "' AND NMotivo<>'" & NMotivo & "'", RS)
+        ConsultaSQL("SELECT Nombre FROM MotivosDevolucion WHERE Nombre = '" & SqlStr(Nombre.Trim) & "' AND NMotivo<>'" & NMotivo & "'", RS)
         If RS.Tables(0).Rows.Count > 0 Then
             MensajeError = "Ya existe un motivo de devolución con el mismo nombre"
             Return False
@@ -117,7 +117,7 @@ Public Class clsMotivoDevolucion
         ' This clears the flag on every row, this one included, before the insert or update below
         ' writes it back, so one reason at most stays default. Saving with Defecto False leaves
         ' any existing default as it is.
-        If Defecto Then
+        If Defecto AndAlso (NMotivoModificando <= 0 OrElse ExisteMotivoDevolucion(NMotivo)) Then
             'Anulamos el resto de motivos por defecto
             EjecutaSQL("UPDATE MotivosDevolucion SET Defecto='0'")
         End If
