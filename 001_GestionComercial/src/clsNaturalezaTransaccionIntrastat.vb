@@ -61,10 +61,10 @@ Public Class clsNaturalezaTransaccionIntrastat
             Return False
         End If
 
-        ' Only inserts check for an existing row with the same code. Edits go straight to the name
-        ' check.
-        If NNaturalezaTransaccionModificando = "" Then
-            ConsultaSQL("SELECT NNaturalezaTransaccion FROM NaturalezasTransaccionesIntrastat WHERE NNaturalezaTransaccion='" & Replace(NNaturalezaTransaccion, "'", "''") & "'", Dataset)
+        ' Inserts, and edits that change the code, check for another row with the same code. Edits
+        ' keeping their code go straight to the name check.
+        If NNaturalezaTransaccionModificando = "" OrElse NNaturalezaTransaccion <> NNaturalezaTransaccionModificando Then
+            ConsultaSQL("SELECT NNaturalezaTransaccion FROM NaturalezasTransaccionesIntrastat WHERE NNaturalezaTransaccion='" & Replace(NNaturalezaTransaccion, "'", "''") & "' AND NNaturalezaTransaccion<>'" & Replace(NNaturalezaTransaccionModificando, "'", "''") & "'", Dataset)
             If Dataset.Tables(0).Rows.Count > 0 Then
                 MensajeError = "Ya existe una naturaleza de la transaccion con el mismo código"
                 Return False
@@ -73,7 +73,7 @@ Public Class clsNaturalezaTransaccionIntrastat
 
         ' The condition on the code leaves out the record's own row, so keeping the same name on
         ' re-save does not count as a duplicate.
-        ConsultaSQL("SELECT Nombre FROM NaturalezasTransaccionesIntrastat WHERE Nombre like '" & SqlStr(Me.Nombre.Trim) & "' AND NNaturalezaTransaccion<>'" & Replace(NNaturalezaTransaccion, "'", "''") & "'", Dataset)
+        ConsultaSQL("SELECT Nombre FROM NaturalezasTransaccionesIntrastat WHERE Nombre = '" & SqlStr(Me.Nombre.Trim) & "' AND NNaturalezaTransaccion<>'" & Replace(NNaturalezaTransaccionModificando, "'", "''") & "'", Dataset)
         If Dataset.Tables(0).Rows.Count > 0 Then
             MensajeError = "Ya existe una naturaleza de la transaccion con el mismo nombre"
             Return False
@@ -82,6 +82,10 @@ Public Class clsNaturalezaTransaccionIntrastat
 
         ' All rows lose the default flag before this one is written, so the table never gains a
         ' second default through Guardar. This comes after the code and name checks.
+        If NNaturalezaTransaccionModificando <> "" AndAlso Not ExisteNaturalezaTransaccion(NNaturalezaTransaccionModificando) Then
+            MensajeError = "No existe la naturaleza de la transaccion a modificar en la base de datos"
+            Return False
+        End If
         If Me.Defecto Then
             EjecutaSQL("UPDATE NaturalezasTransaccionesIntrastat SET Defecto='0'", True, Nothing, Nothing)
         End If
@@ -94,7 +98,7 @@ Public Class clsNaturalezaTransaccionIntrastat
                         "','" & IIf(Defecto, "1", "0") & "')", True, Nothing, Nothing)
         Else
             'EDICION
-            If ExisteNaturalezaTransaccion(NNaturalezaTransaccion) Then
+            If ExisteNaturalezaTransaccion(NNaturalezaTransaccionModificando) Then
                 ' The WHERE targets the code as loaded rather than the new value, so the code can
                 ' be changed in place.
                 EjecutaSQL("UPDATE NaturalezasTransaccionesIntrastat SET " &
