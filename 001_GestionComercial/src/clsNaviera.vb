@@ -47,12 +47,12 @@ Public Class clsNaviera
         End If
         ' Excluding the record's own code lets an unchanged record be saved again. Reference and
         ' name are compared and stored trimmed.
-        ConsultaSQL("SELECT Referencia FROM Navieras WHERE Referencia like '" & SqlStr(Referencia.Trim) & "' AND NNaviera<>'" & NNaviera & "'", DsDatos)
+        ConsultaSQL("SELECT Referencia FROM Navieras WHERE Referencia = '" & SqlStr(Referencia.Trim) & "' AND NNaviera<>'" & NNavieraModificando & "'", DsDatos)
         If DsDatos.Tables(0).Rows.Count > 0 Then
             MensajeError = "Ya existe una naviera con la misma referencia"
             Return False
         End If
-        ConsultaSQL("SELECT Nombre FROM Navieras WHERE Nombre like '" & SqlStr(Nombre.Trim) & "' AND NNaviera<>'" & NNaviera & "'", DsDatos)
+        ConsultaSQL("SELECT Nombre FROM Navieras WHERE Nombre = '" & SqlStr(Nombre.Trim) & "' AND NNaviera<>'" & NNavieraModificando & "'", DsDatos)
         If DsDatos.Tables(0).Rows.Count > 0 Then
             MensajeError = "Ya existe una naviera con el mismo nombre"
             Return False
@@ -64,8 +64,12 @@ Public Class clsNaviera
             EjecutaSQL("INSERT INTO Navieras (NNaviera,Referencia,Nombre) VALUES ('" & NNaviera & "','" & SqlStr(Referencia.Trim) & "','" & SqlStr(Nombre.Trim) & "')")
         Else
             ' A record deleted since it was loaded is reported, not created again.
-            If ExisteNaviera(NNaviera) Then ' Guardar Naviera modificada en BBDD
-                EjecutaSQL("UPDATE Navieras SET  Referencia='" & SqlStr(Referencia.Trim) & "', Nombre='" & SqlStr(Nombre.Trim) & "' WHERE NNaviera='" & NNaviera & "'")
+            If NNaviera <> NNavieraModificando AndAlso ExisteNaviera(NNaviera) Then
+                MensajeError = "Ya existe una naviera con el mismo código"
+                Return False
+            End If
+            If ExisteNaviera(NNavieraModificando) Then ' Guardar Naviera modificada en BBDD
+                EjecutaSQL("UPDATE Navieras SET  NNaviera='" & NNaviera & "', Referencia='" & SqlStr(Referencia.Trim) & "', Nombre='" & SqlStr(Nombre.Trim) & "' WHERE NNaviera='" & NNavieraModificando & "'")
             Else
                 MensajeError = "No existe la naviera a modificar en la base de datos"
                 Return False
