@@ -14,7 +14,7 @@ Partial Public Class clsOrdenProduccion
         ConsultaSQL("SELECT * FROM UnidadesProduccion WHERE  OK=1 AND NOrden='" & NOrdenSQL & "' and IDLineaArticulo='" & IDLinea & "' AND ID<'" & IDUnidadInicio & "' ORDER BY ID", dtUnidades)
         Dim Indice As Integer
         Dim IndiceNOOK As Integer
-        If dtUnidades.Rows.Count > 0 Then Indice = ExtraeCampo(dtUnidades.Rows(0)("IndiceOK"))
+        If dtUnidades.Rows.Count > 0 Then Indice = ExtraeCampo(dtUnidades.Rows(dtUnidades.Rows.Count - 1)("IndiceOK"))
 
         ConsultaSQL("SELECT * FROM UnidadesProduccion WHERE  OK=1 AND NOrden='" & NOrdenSQL & "' and IDLineaArticulo='" & IDLinea & "' AND ID>='" & IDUnidadInicio & "' ORDER BY ID", dtUnidades)
 
@@ -269,7 +269,7 @@ Partial Public Class clsOrdenProduccion
 
                         If NEnvases3 Mod CantidadAutomaticaEnvase3 = 0 And NEnvases3 > 0 Or NEnvases3 > CantidadAutomaticaEnvase3 Then
                             ImprimirEtiquetaEnvase(NOrden, IDLinea, NProceso, 3, Envase3, EtiquetadoraEnvasado3)
-                            CrearNuevoEnvase(NOrden, IDLinea, 3)
+                            CrearNuevoEnvase(NOrden, IDLinea, 3, Conex)
                             NEnvases3 = 0
                             Envase3 = Envase3 + 1
                         End If
