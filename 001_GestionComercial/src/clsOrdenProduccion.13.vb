@@ -155,7 +155,7 @@ Partial Public Class clsOrdenProduccion
     Public Shared Function ObtenerListadoEnvases(ByVal NOrden As String, ByVal IDLinea As Integer, ByVal TipoEnvase As Integer, Optional ByVal Todos As Boolean = False) As DataTable
         Dim dtEnvases As New DataTable
         If Todos Then
-            ConsultaSQL("SELECT '' AS NEnvase UNION SELECT CAST(NEnvase as varchar) AS NEnvase FROM Envases WHERE NOrden='" & Replace(NOrden, "'", "''") & "' AND IDLineaArticulo='" & IDLinea & "' AND TipoEnvase='" & TipoEnvase & "' ORDER BY NEnvase", dtEnvases, -1)
+            ConsultaSQL("SELECT NEnvase FROM (SELECT '' AS NEnvase, NULL AS NumEnvase UNION SELECT CAST(NEnvase as varchar) AS NEnvase, NEnvase AS NumEnvase FROM Envases WHERE NOrden='" & Replace(NOrden, "'", "''") & "' AND IDLineaArticulo='" & IDLinea & "' AND TipoEnvase='" & TipoEnvase & "') AS T ORDER BY NumEnvase", dtEnvases, -1)
         Else
             ConsultaSQL("SELECT NEnvase FROM Envases WHERE NOrden='" & Replace(NOrden, "'", "''") & "' AND IDLineaArticulo='" & IDLinea & "' AND TipoEnvase='" & TipoEnvase & "' ORDER BY NEnvase", dtEnvases, -1)
         End If
