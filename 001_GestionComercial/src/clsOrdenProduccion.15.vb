@@ -203,8 +203,9 @@ Partial Public Class clsOrdenProduccion
         For Each Linea As DataRow In dtDatos1.Rows
             ' Each key has the form material/colour/lot. For example, material 12, colour "AZ",
             ' lot "L7" gives "12/AZ/L7".
-            sqlWhere &= " AND cast(ConsumosMateriasPrimas.NMateriaPrima as varchar) + '/' + ConsumosMateriasPrimas.Color + '/' + ConsumosMateriasPrimas.NLote ='" & ExtraeCampo(Linea.Item("NMateriaPrima")).ToString & "/" & Replace(ExtraeCampo(Linea.Item("Color")), "'", "''") & "/" & Replace(ExtraeCampo(Linea.Item("NLote")), "'", "''") & "' "
+            sqlWhere &= " OR cast(ConsumosMateriasPrimas.NMateriaPrima as varchar) + '/' + ConsumosMateriasPrimas.Color + '/' + ConsumosMateriasPrimas.NLote ='" & ExtraeCampo(Linea.Item("NMateriaPrima")).ToString & "/" & Replace(ExtraeCampo(Linea.Item("Color")), "'", "''") & "/" & Replace(ExtraeCampo(Linea.Item("NLote")), "'", "''") & "' "
         Next
+        If sqlWhere <> "" Then sqlWhere = " AND (" & sqlWhere.Substring(4) & ")"
 
         'Obtenemos los Lotes que han sido utilizados en otra Órden de Producción para el consumo de materias primas
         Dim sql As String = "SELECT DISTINCT ISNULL(DetalleArticulosOrden.NLote, '') AS NLote FROM ConsumosMateriasPrimas LEFT OUTER JOIN DetalleArticulosOrden ON ConsumosMateriasPrimas.NOrden = DetalleArticulosOrden.NOrden AND ConsumosMateriasPrimas.IDLineaArticulo = DetalleArticulosOrden.Indice WHERE ConsumosMateriasPrimas.NOrden <> '" & Replace(NOrden, "'", "''") & "'" & sqlWhere & " ORDER BY NLote DESC"
@@ -213,6 +214,10 @@ Partial Public Class clsOrdenProduccion
         'Calculamos el siguente Lote no utilizado
         If dtDatos2.Rows.Count > 0 Then
             Dim NLote As String = ExtraeCampo(dtDatos2.Rows(0).Item("NLote"))
+            For Each Fila As DataRow In dtDatos2.Rows
+                Dim Candidato As String = ExtraeCampo(Fila.Item("NLote"))
+                If Candidato.Split("/")(0) = NLote.Split("/")(0) AndAlso (Candidato.Length > NLote.Length OrElse (Candidato.Length = NLote.Length AndAlso String.CompareOrdinal(Candidato, NLote) > 0)) Then NLote = Candidato
+            Next
 
             If NLote.Contains("/") Then
                 ' Increments the numeric suffix, so "A23/4" becomes "A23/5". Only the first two
