@@ -95,6 +95,7 @@ Partial Public Class clsOrdenProduccion
                 dlgImprimirFactura.Impresora.ReportSource = Listado
                 dlgImprimirFactura.Impresora.Refresh()
                 dlgImprimirFactura.ShowDialog()
+                dlgImprimirFactura.Dispose()
             ElseIf SolicitarImpresora Then
                 Dim printDialog1 As New PrintDialog
                 ' The dialog starts from a fresh PrinterSettings, which means the system default
@@ -112,6 +113,8 @@ Partial Public Class clsOrdenProduccion
                 ' Start and end page 0 make Crystal Reports print every page.
                 Listado.PrintToPrinter(1, False, 0, 0)
             End If
+            Listado.Close()
+            Listado.Dispose()
 
         Else
             MsgBox("No se ha especificado el diseño de impresión.", MsgBoxStyle.Exclamation)
@@ -181,6 +184,7 @@ Partial Public Class clsOrdenProduccion
                 dlgImprimirFactura.Impresora.ReportSource = Listado
                 dlgImprimirFactura.Impresora.Refresh()
                 dlgImprimirFactura.ShowDialog()
+                dlgImprimirFactura.Dispose()
             ElseIf SolicitarImpresora Then
                 Dim printDialog1 As New PrintDialog
                 printDialog1.PrinterSettings = New System.Drawing.Printing.PrinterSettings()
@@ -194,6 +198,8 @@ Partial Public Class clsOrdenProduccion
             Else
                 Listado.PrintToPrinter(1, False, 0, 0)
             End If
+            Listado.Close()
+            Listado.Dispose()
 
         Else
             MsgBox("No se ha especificado el diseño de impresión.", MsgBoxStyle.Exclamation)
