@@ -217,7 +217,7 @@ Partial Public Class clsOrdenProduccion
             strProceso = " AND DM.NProceso='" & NProceso & "' "
         End If
         Dim strSql() As String = {"SELECT DM.NProceso,ProcesosProduccion.Nombre as NombreProceso,REM.EstadoMaquina as Estado, REM.FechaInicio, REM.FechaFin" _
-                    & " FROM DetalleMaquinasArticulosOrden AS DM INNER JOIN RegistroEstadoMaquinas as REM ON DM.NOrden=REM.NOrden AND DM.IDLineaArticulo=REM.IDLineaArticulo AND DM.NMaquina=REM.NMaquina" _
+                    & " FROM DetalleMaquinasArticulosOrden AS DM INNER JOIN RegistroEstadoMaquinas as REM ON DM.NOrden=REM.NOrden AND DM.IDLineaArticulo=REM.IDLineaArticulo AND DM.NMaquina=REM.NMaquina AND DM.NProceso=REM.NProceso" _
                     & " INNER JOIN ProcesosProduccion ON DM.NProceso = ProcesosProduccion.Codigo" _
                     & " WHERE DM.NOrden='", LiteralSQL(NOrden), "' AND DM.IDLineaArticulo='", IDLinea, "' AND DM.NMaquina='", NMaquina, "' ", strProceso _
                     , " ORDER BY REM.FechaInicio "}
