@@ -1149,6 +1149,7 @@ Public Class clsAlbaranEntrada
         Dim dtMax As New DataTable
         Dim Contador1 As String
         Dim Contador2 As String
+        Dim LongContador As Integer
         Dim CodigoLote As String
         Dim FilaDatos As DataRow
         ConsultaSQL("SELECT * FROM ConfiguracionCodificacionLotesAlbaranEntrada ORDER BY Indice", dtDatos)
@@ -1169,6 +1170,7 @@ Public Class clsAlbaranEntrada
                     Case 3 'Constante
                         CodigoLote = CodigoLote & Format(Mid(NAlbaran, 2), "0".PadLeft(CInt(ExtraeCampo(FilaDatos.Item("Longitud"), "", "dd/MM/yy")), "0"))
                     Case 4 'Numeración
+                        LongContador = ExtraeCampo(FilaDatos.Item("Longitud"), "", "dd/MM/yy")
                         If MaxLote = "" Then
                             ConsultaSQL("SELECT MAX(NLote) as max FROM DetalleAlbaranEntrada WHERE NLote LIKE '" & SqlStr(CodigoLote & Contador1) & "%'", dtMax)
                             If dtMax.Rows.Count > 0 Then
@@ -1208,7 +1210,7 @@ Public Class clsAlbaranEntrada
                         End If
                 End Select
             Next
-            If Contador2 = "9".PadLeft(ExtraeCampo(FilaDatos.Item("Longitud"), "", "dd/MM/yy"), "9") Then
+            If Contador2 = "9".PadLeft(LongContador, "9") Then
                 Contador1 = Chr(Asc(Contador1) + 1)
                 Contador2 = 1
             Else

@@ -150,6 +150,9 @@ Partial Public Class clsOrdenProduccion
         Impresion.Impresora.ReportSource = Report
         Impresion.Impresora.Refresh()
         Impresion.ShowDialog()
+        Impresion.Dispose()
+        Report.Close()
+        Report.Dispose()
 
     End Sub
 
@@ -162,6 +165,7 @@ Partial Public Class clsOrdenProduccion
         Dim NLote As String
         Dim Num As String
         Dim Let1 As String
+        Dim LongNum As Integer
         Dim TablaNumeracion As New DataTable
         Dim TablaBusqueda As New DataTable
         Dim Trabajo As DataRow
@@ -191,6 +195,7 @@ Partial Public Class clsOrdenProduccion
                     NLote = NLote & Format(Mid(NOrden, 2), "0".PadLeft(ExtraeCampo(Trabajo.Item("Longitud"), "", "dd/MM/yy"), "0"))
 
                 Case 4
+                    LongNum = ExtraeCampo(Trabajo.Item("Longitud"), "", "dd/MM/yy")
                     ' Let1 is only set here if a letter part came earlier in Indice order.
                     ConsultaSQL("SELECT MAX(NLote) as max FROM DetalleArticulosOrden WHERE NLote LIKE '" & Replace(NLote & Let1, "'", "''") & "%'", TablaBusqueda, -1)
 
@@ -226,10 +231,9 @@ Partial Public Class clsOrdenProduccion
             End Select
         Next
 
-        ' Trabajo still holds the last configuration row here, so the all-nines width comes from
-        ' that row's Longitud. For example, with Longitud 3, "999" moves the letter from A to B
-        ' and resets the counter to 1. Otherwise "041" becomes 42.
-        If Num = "9".PadLeft(ExtraeCampo(Trabajo.Item("Longitud"), "", "dd/MM/yy"), "9") Then
+        ' The all-nines width comes from the counter row's Longitud. For example, with Longitud 3,
+        ' "999" moves the letter from A to B and resets the counter to 1. Otherwise "041" becomes 42.
+        If Num = "9".PadLeft(LongNum, "9") Then
             Let1 = Chr(Asc(Let1) + 1)
             Num = 1
         Else
