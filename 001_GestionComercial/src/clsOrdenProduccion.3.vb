@@ -51,18 +51,19 @@ Partial Public Class clsOrdenProduccion
         Dim transaccion As SqlTransaction
         Dim errores As String = ""
 
+        Try
         IniciaTransaccion(Conexion, transaccion)
 
         'borro las ordenes porque podria haberse modificado
         errores = EjecutaSQLTransaccion("DELETE FROM Ordenes WHERE NOrden='" & Replace(NOrdenModificando, "'", "''") & "'", transaccion)
-        errores = EjecutaSQLTransaccion("DELETE FROM DetalleArticulosOrden WHERE NOrden='" & Replace(NOrdenModificando, "'", "''") & "'", transaccion)
-        errores = EjecutaSQLTransaccion("DELETE FROM DetalleParametrosArticulosOrden WHERE NOrden='" & Replace(NOrdenModificando, "'", "''") & "'", transaccion)
-        errores = EjecutaSQLTransaccion("DELETE FROM DetalleMaquinasArticulosOrden WHERE NOrden='" & Replace(NOrdenModificando, "'", "''") & "'", transaccion)
-        errores = EjecutaSQLTransaccion("DELETE FROM DetalleMateriasPrimasArticulosOrden WHERE NOrden='" & Replace(NOrdenModificando, "'", "''") & "'", transaccion)
-        errores = EjecutaSQLTransaccion("DELETE FROM DetalleNivelesSaldoOrden WHERE NOrden='" & Replace(NOrdenModificando, "'", "''") & "'", transaccion)
-        errores = EjecutaSQLTransaccion("DELETE from DetalleDocumentacionOrden WHERE NOrden='" & Replace(NOrdenModificando, "'", "''") & "'", transaccion)
-        errores = EjecutaSQLTransaccion("DELETE from DetalleProcesosOrden WHERE NOrden='" & Replace(NOrdenModificando, "'", "''") & "'", transaccion)
-        errores = EjecutaSQLTransaccion("DELETE from DetalleEtiquetadoOrden WHERE NOrden='" & Replace(NOrdenModificando, "'", "''") & "'", transaccion)
+        If errores = "" Then errores = EjecutaSQLTransaccion("DELETE FROM DetalleArticulosOrden WHERE NOrden='" & Replace(NOrdenModificando, "'", "''") & "'", transaccion)
+        If errores = "" Then errores = EjecutaSQLTransaccion("DELETE FROM DetalleParametrosArticulosOrden WHERE NOrden='" & Replace(NOrdenModificando, "'", "''") & "'", transaccion)
+        If errores = "" Then errores = EjecutaSQLTransaccion("DELETE FROM DetalleMaquinasArticulosOrden WHERE NOrden='" & Replace(NOrdenModificando, "'", "''") & "'", transaccion)
+        If errores = "" Then errores = EjecutaSQLTransaccion("DELETE FROM DetalleMateriasPrimasArticulosOrden WHERE NOrden='" & Replace(NOrdenModificando, "'", "''") & "'", transaccion)
+        If errores = "" Then errores = EjecutaSQLTransaccion("DELETE FROM DetalleNivelesSaldoOrden WHERE NOrden='" & Replace(NOrdenModificando, "'", "''") & "'", transaccion)
+        If errores = "" Then errores = EjecutaSQLTransaccion("DELETE from DetalleDocumentacionOrden WHERE NOrden='" & Replace(NOrdenModificando, "'", "''") & "'", transaccion)
+        If errores = "" Then errores = EjecutaSQLTransaccion("DELETE from DetalleProcesosOrden WHERE NOrden='" & Replace(NOrdenModificando, "'", "''") & "'", transaccion)
+        If errores = "" Then errores = EjecutaSQLTransaccion("DELETE from DetalleEtiquetadoOrden WHERE NOrden='" & Replace(NOrdenModificando, "'", "''") & "'", transaccion)
 
         If errores = "" Then
             errores = EjecutaSQLTransaccion("INSERT INTO Ordenes(NOrden,NOperario,Fecha,FechaFinalizacion,NCliente,Estado,Descripcion,Observaciones,Archivado,ConsumoMateriaPrima) VALUES ('" & SqlStr(NOrden) & "','" & Replace(NOperario, "'", "''") & "','" & SqlFecha(FechaOrden, False) & "','" & SqlFecha(FechaFinalizacion, False) & "','" & Replace(NCliente, "'", "''") & "','" & SqlNumero(Estado) & "','" & SqlStr(Descripcion) & "','" & SqlStr(Observaciones) & "','" & SqlBooleano(Archivado) & "','" & ConsumoMateriaPrima & "')", transaccion)
@@ -206,6 +207,9 @@ Partial Public Class clsOrdenProduccion
             MensajeError = "Error creando la orden. No se ha realizado ningún cambio en la base de datos" & vbCrLf & "Detalle del error: " & errores
             Return False
         End If
+        Finally
+            Conexion.Close()
+        End Try
 
         For Each detalleArticulo As dsAplicacion.DetalleArticulosOrdenRow In dtDetalleArticulos
             Call ActualizarCantidadProducida(NOrden, detalleArticulo.IDLinea, Nothing)
