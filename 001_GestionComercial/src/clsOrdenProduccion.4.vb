@@ -7,7 +7,7 @@ Partial Public Class clsOrdenProduccion
         If ExtraeCampo(dtOrden.Rows(0).Item(0), "", "dd/MM/yy") = "" Then
             Return Serie + Fecha.ToString("yy") + "00001"
         Else
-            Return Serie + Fecha.ToString("yy") + Format(CDbl(Mid(CStr(ExtraeCampo(dtOrden.Rows(0).Item(0), "", "dd/MM/yy")), 4, 5)) + 1, "00000")
+            Return Serie + Fecha.ToString("yy") + Format(CDbl(Mid(CStr(ExtraeCampo(dtOrden.Rows(0).Item(0), "", "dd/MM/yy")), Len(Serie) + 3, 5)) + 1, "00000")
         End If
 
     End Function

@@ -169,7 +169,7 @@ Public Class clsTareaProduccion
 
         Else
 
-            AsignarCodigo = Serie & Fecha.ToString("yy") & Format(CDbl(Mid(ExtraeCampo(Tabla.Rows(0)(0), , "dd/MM/yy"), 4, 5)) + 1, "00000")
+            AsignarCodigo = Serie & Fecha.ToString("yy") & Format(CDbl(Mid(ExtraeCampo(Tabla.Rows(0)(0), , "dd/MM/yy"), Len(Serie) + 3, 5)) + 1, "00000")
 
         End If
 
