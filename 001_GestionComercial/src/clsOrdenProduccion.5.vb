@@ -92,6 +92,7 @@ Partial Public Class clsOrdenProduccion
                 dlgVisualizar.Impresora.ReportSource = oRS
                 dlgVisualizar.Impresora.Refresh()
                 dlgVisualizar.ShowDialog()
+                dlgVisualizar.Dispose()
             ElseIf SolicitarImpresora = True Then
                 Dim oDialogo As New PrintDialog
                 ' Fresh settings make the dialog start from the default printer, not from
@@ -164,6 +165,7 @@ Partial Public Class clsOrdenProduccion
                 dlgVisualizar.Impresora.ReportSource = oRS
                 dlgVisualizar.Impresora.Refresh()
                 dlgVisualizar.ShowDialog()
+                dlgVisualizar.Dispose()
             ElseIf SolicitarImpresora = True Then
                 Dim oDialogo As New PrintDialog
                 oDialogo.PrinterSettings = New PrinterSettings
