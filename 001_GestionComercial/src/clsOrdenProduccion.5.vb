@@ -122,6 +122,8 @@ Partial Public Class clsOrdenProduccion
                     oRS.PrintToPrinter(1, False, 0, 0)
                 End If
             End If
+            oRS.Close()
+            oRS.Dispose()
         Else
             MsgBox("No se ha especificado el diseño de impresión.", MsgBoxStyle.Exclamation)
         End If
@@ -190,6 +192,8 @@ Partial Public Class clsOrdenProduccion
                     oRS.PrintToPrinter(1, False, 0, 0)
                 End If
             End If
+            oRS.Close()
+            oRS.Dispose()
         Else
             MsgBox("No se ha especificado el diseño de impresión.", MsgBoxStyle.Exclamation)
         End If

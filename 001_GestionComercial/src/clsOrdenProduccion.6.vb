@@ -73,6 +73,7 @@ Partial Public Class clsOrdenProduccion
                 c.Impresora.ReportSource = Name
                 c.Impresora.Refresh()
                 c.ShowDialog()
+                c.Dispose()
 
             ElseIf SolicitarImpresora Then
                 'solicitamos los valores de la impresora mediante el diálogo predeterminado.
@@ -97,7 +98,8 @@ Partial Public Class clsOrdenProduccion
 
             End If
 
-
+            Name.Close()
+            Name.Dispose()
 
         Else
             MsgBox("No se ha especificado el diseño de impresión.", MsgBoxStyle.Exclamation)
@@ -189,6 +191,7 @@ Partial Public Class clsOrdenProduccion
                 c.Impresora.ReportSource = Name
                 c.Impresora.Refresh()
                 c.ShowDialog()
+                c.Dispose()
             ElseIf SolicitarImpresora Then
 
                 'solicitamos los valores de la impresora mediante el diálogo predeterminado.
@@ -210,6 +213,8 @@ Partial Public Class clsOrdenProduccion
                 Name.PrintToPrinter(1, False, 0, 0)
 
             End If
+            Name.Close()
+            Name.Dispose()
         Else
             MsgBox("No se ha especificado el diseño de impresión.", MsgBoxStyle.Exclamation)
         End If

@@ -33,6 +33,7 @@ Partial Public Class clsOrdenProduccion
                 Impresora.Impresora.ReportSource = ImpresoAsignacionOrdenes
                 Impresora.Impresora.Refresh()
                 Impresora.ShowDialog()
+                Impresora.Dispose()
             ElseIf SolicitarImpresora Then
                 Dim dlgImpresion As New PrintDialog
                 ' A fresh PrinterSettings opens the dialog on the system default printer. If the
