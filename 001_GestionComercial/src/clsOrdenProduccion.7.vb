@@ -53,6 +53,8 @@ Partial Public Class clsOrdenProduccion
                     ImpresoAsignacionOrdenes.PrintToPrinter(1, False, 0, 0)
                 End If
             End If
+            ImpresoAsignacionOrdenes.Close()
+            ImpresoAsignacionOrdenes.Dispose()
 
         Else
             MsgBox("No se ha especificado el diseño de impresión.", MsgBoxStyle.Exclamation)
