@@ -70,7 +70,7 @@ Partial Public Class clsOrdenProduccion
             If tbAuxEquipos.Rows.Count > 0 Then
                 Return (tbAuxEquipos.Rows(0).Item("NEquipo"))
             End If
-            NEquipo = AsignarIDEquipo(Nothing)
+            NEquipo = AsignarIDEquipo(Conex)
             For Each Operario As DataRow In tbAuxOperarios.Rows
                 EjecutaSQL("INSERT INTO Equipos(NEquipo,NOperario) VALUES ( '" & NEquipo & "','" & LiteralSQL(Operario("NOperario")) & "')", Conex, True, True, 30)
             Next

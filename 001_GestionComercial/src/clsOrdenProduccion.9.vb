@@ -47,7 +47,7 @@ Partial Public Class clsOrdenProduccion
         If IsNothing(Conex) Then Conex = Conexion
         NOrden = Replace(NOrden, "'", "''")
 
-        ConsultaSQL("SELECT MAX(IndiceNOOK) as Maximo FROM UnidadesProduccion WHERE NOrden='" & NOrden & "' AND IDLineaArticulo='" & IDLinea & "'", dtOperaciones)
+        ConsultaSQL("SELECT MAX(IndiceNOOK) as Maximo FROM UnidadesProduccion WHERE NOrden='" & NOrden & "' AND IDLineaArticulo='" & IDLinea & "'", dtOperaciones, Conex)
         If dtOperaciones.Rows.Count = 0 Then
             Return 1
         Else
@@ -253,7 +253,7 @@ Partial Public Class clsOrdenProduccion
         If Not IsNothing(NNivel) Then
             Filtro = " AND NivelSaldo='" & NNivel & "'"
         End If
-        ConsultaSQL("SELECT count(*) as Cantidad FROM UnidadesProduccion WHERE NOrden='" & NOrden & "' AND IDLineaArticulo='" & IDLinea & "' AND Envase" & TipoEnvase & "='" & NEnvase & "'" & Filtro, dtUnidades)
+        ConsultaSQL("SELECT count(*) as Cantidad FROM UnidadesProduccion WHERE NOrden='" & NOrden & "' AND IDLineaArticulo='" & IDLinea & "' AND Envase" & TipoEnvase & "='" & NEnvase & "'" & Filtro, dtUnidades, Conex)
         If dtUnidades.Rows.Count = 0 Then
             Return 0
         Else
