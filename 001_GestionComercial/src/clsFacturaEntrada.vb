@@ -503,7 +503,7 @@ Public Class clsFacturaEntrada
                 drDet.NombreTipoIva = NombreTipoIva
             End If
 
-            If Importe <> 0 Then
+            If drDet.Importe <> 0 Then
                 vwIva.RowFilter = "NTipoIva='" & drDet.NTipoIva & "'"
                 If vwIva.Count > 0 Then
                     vwIva(0).Item("BaseImponible") = ExtraeCampo(vwIva(0).Item("BaseImponible"), 0, "dd/MM/yy") + drDet.Importe

@@ -205,6 +205,7 @@ Public Class clsPedidoEntrada
 
 
         Conexion.Open()
+        Try
         Resultado = ""
         Call IniciaTransaccion(Conexion, Tran)
 
@@ -232,7 +233,7 @@ Public Class clsPedidoEntrada
                                      "FechaPedido,FechaEntrega,Estado,Observaciones,Valorado,IvaXLinea, Archivado,BaseImponible,TipoIva,ImporteIva,Total," &
                                      "CPago,FPago,Importe,Descuento,DtoPPago,TipoRetencion,ImporteRetencion,ImporteRecargo) " &
                                      "VALUES ('" & SqlStr(NPedido) & "','" & SqlStr(NPedidoProveedor) & "','" & SqlStr(NProveedor) & "'," & NOperario & ",'" & SqlFecha(Fecha) & "','" & SqlFecha(FechaEntrega) & "'," &
-                                     "'" & SqlStr(Estado) & "','" & SqlStr(Observaciones) & "','" & IIf(Valorado, "1", "0") & "','" & IIf(IvaXLinea = True, "1", "0") & "','False','" & Str(BaseImponible) & "'," &
+                                     "'" & SqlStr(Estado) & "','" & SqlStr(Observaciones) & "','" & IIf(Valorado, "1", "0") & "','" & IIf(IvaXLinea = True, "1", "0") & "','" & IIf(Archivado, "1", "0") & "','" & Str(BaseImponible) & "'," &
                                       IIf(NTipoIva = "", "null", "'" & SqlStr(NTipoIva) & "'") & ",'" & Str(ImporteIva) & "','" & Str(Total) & "'," &
                                       "" & IIf(TipoFormaPago = TiposFormasPago.FormaPago, "'" & SqlStr(NFormaPago) & "'", "null") & ",'" & TipoFormaPago & "','" & Str(Importe) & "','" & IIf(Descuento, "1", "0") & "','" & Str(DescuentoProntoPago) & "'," &
                                       IIf(NTipoRetencion = "", "null", "'" & SqlStr(NTipoRetencion) & "'") & ",'" & Str(ImporteRetencion) & "','" & Str(ImporteRecargo) & "')", Tran)
@@ -275,6 +276,10 @@ Public Class clsPedidoEntrada
                 End If
             Next
         End If
+
+        Catch ex As Exception
+            Resultado = ex.Message
+        End Try
 
         If Resultado = "" Then
             Tran.Commit()
@@ -355,7 +360,7 @@ Public Class clsPedidoEntrada
 
                             dtVencimientos.AddVencimientosRow(1, FechaPago.Date, Total, Nombre, Clase, TotalDivisa, "")
                         Else
-                            FechaBase = FechaBase.AddDays(CInt(Dias))
+                            FechaBase = FechaBase.AddDays(CInt(TextoNumerico(Dias)))
 
                             If FechaBase.Day <= CInt(TextoNumerico(DiaPago1)) Then
                                 Do Until DateTime.DaysInMonth(FechaBase.Year, FechaBase.Month) >= DiaPago1
@@ -582,7 +587,7 @@ Public Class clsPedidoEntrada
                 FilaDetalle.NombreTipoIva = NombreTipoIva
             End If
 
-            If Importe <> 0 Then
+            If FilaDetalle.Importe <> 0 Then
                 DvIva.RowFilter = "NTipoIva='" & FilaDetalle.NTipoIva & "'"
 
                 If DvIva.Count > 0 Then
@@ -668,7 +673,7 @@ Public Class clsPedidoEntrada
                             "ON DetallePedidoEntrada.NPedido=T1.NPedido and DetallePedidoEntrada.Origen=T1.Origen and DetallePedidoEntrada.NArticulo=T1.NArticulo and ISNULL(DetallePedidoEntrada.Talla,'')=T1.Talla  and ISNULL(DetallePedidoEntrada.Color,'')=T1.Color and ISNULL(DetallePedidoEntrada.NMedida,'')=T1.NMedida " & _
                             "WHERE T1.NPedido IN(" & Pedidos & ") ) as T2 " & _
                             "WHERE T2.NPedido=DetallePedidoEntrada.NPedido AND T2.Origen=DetallePedidoEntrada.Origen AND T2.NArticulo=DetallePedidoEntrada.NArticulo AND T2.Talla=ISNULL(DetallePedidoEntrada.Talla,'') " & _
-                            "AND T2.Color=ISNULL(DetallePedidoEntrada.Color,'') AND T2.NMedida=ISNULL(DetallePedidoEntrada.NMedida,'')"
+                            "AND T2.Color=ISNULL(DetallePedidoEntrada.Color,'') AND T2.NMedida=ISNULL(DetallePedidoEntrada.NMedida,'')) WHERE DetallePedidoEntrada.NPedido IN(" & Pedidos & ")"
                 EjecutaSQL(StrSql, True)
 
                 StrSql = "UPDATE PedidosEntrada SET Estado=(SELECT CASE WHEN CantidadPendiente=0 THEN 'SERVIDO' WHEN CantidadPendiente >=CantidadTotal THEN 'PENDIENTE' ELSE 'SERVIDO PARC' END as Estado FROM " & _
@@ -680,7 +685,7 @@ Public Class clsPedidoEntrada
                             "GROUP BY DetalleAlbaranEntrada.NPedido,DetalleAlbaranEntrada.Origen,DetalleAlbaranEntrada.NArticulo,ISNULL(DetalleAlbaranEntrada.Talla,''),ISNULL(DetalleAlbaranEntrada.Color,''),ISNULL(DetalleAlbaranEntrada.NMedida,'')) as T1 " & _
                             "ON DetallePedidoEntrada.NPedido=T1.NPedido AND DetallePedidoEntrada.Origen=T1.Origen AND DetallePedidoEntrada.NArticulo=T1.NArticulo" & _
                             " AND ISNULL(DetallePedidoEntrada.Talla,'')=T1.Talla AND ISNULL(DetallePedidoEntrada.Color,'')=T1.Color AND ISNULL(DetallePedidoEntrada.NMedida,'')=T1.NMedida " & _
-                            "WHERE T1.NPedido IN(" & Pedidos & ") GROUP BY DetallePedidoEntrada.NPedido) AS T2 WHERE T2.NPedido=PedidosEntrada.NPedido"
+                            "WHERE T1.NPedido IN(" & Pedidos & ") GROUP BY DetallePedidoEntrada.NPedido) AS T2 WHERE T2.NPedido=PedidosEntrada.NPedido) WHERE PedidosEntrada.NPedido IN(" & Pedidos & ")"
                 EjecutaSQL(StrSql, True)
             End If
         End If
@@ -742,7 +747,7 @@ Public Class clsPedidoEntrada
 
         dtDetallePedido = New dsAplicacion.DetallePedidoEntradaDataTable
         dtVencimientos = New dsAplicacion.VencimientosDataTable
-        dtIva = New dsAplicacion.IvaDataTable
+        Me.dtIva = New dsAplicacion.IvaDataTable
     End Sub
 
     Public Shared Function CargarTablaSeries() As DataTable
@@ -819,8 +824,8 @@ Public Class clsPedidoEntrada
         ' Dado que un mismo artículo no puede existir dos veces en el detalle del pedido
         ' si ya existe el artículo en el DT del detalle del pedido se suman las cantidades.
         Dim DvDetalle As New DataView(dtDetallePedido, "NArticulo='" & filaSalida.NArticulo.ToString & _
-                                      "' AND Talla='" & filaSalida.Talla & _
-                                      "' AND Color='" & filaSalida.Color & _
+                                      "' AND Talla='" & Replace(filaSalida.Talla, "'", "''") & _
+                                      "' AND Color='" & Replace(filaSalida.Color, "'", "''") & _
                                       "' AND NMedida='" & filaSalida.NMedida & "'", _
                                       "", DataViewRowState.CurrentRows)
 
@@ -874,8 +879,8 @@ Public Class clsPedidoEntrada
         ' Dado que un mismo artículo no puede existir dos veces en el detalle del pedido
         ' si ya existe el artículo en el DT del detalle del pedido se suman las cantidades.
         Dim DvDetalle As New DataView(dtDetallePedido, "NArticulo='" & Fila.NArticulo.ToString & _
-                                      "' AND Talla='" & Fila.Talla & _
-                                      "' AND Color='" & Fila.Color & _
+                                      "' AND Talla='" & Replace(Fila.Talla, "'", "''") & _
+                                      "' AND Color='" & Replace(Fila.Color, "'", "''") & _
                                       "' AND NMedida='" & Fila.NMedida & "'", _
                                       "", DataViewRowState.CurrentRows)
 
@@ -945,7 +950,7 @@ Public Class clsPedidoEntrada
                                 " FROM Proveedores " & _
                                "LEFT OUTER JOIN FormasPago ON Proveedores.CPago = FormasPago.CPago " & _
                                "LEFT OUTER JOIN TiposIVA ON  Proveedores.NIVA = TiposIVA.NIVA " & _
-                               " WHERE NProveedor LIKE '%" & Replace(Trim(NProveedor), "'", "''") & "'", DsProveedor)
+                               " WHERE NProveedor = '" & Replace(Trim(NProveedor), "'", "''") & "'", DsProveedor)
 
             If DsProveedor.Tables(0).Rows.Count > 0 Then
                 NFormaPago = ExtraeCampo(DsProveedor.Tables(0).Rows(0).Item("CPago"), "")
