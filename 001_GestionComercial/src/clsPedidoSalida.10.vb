@@ -27,10 +27,10 @@ Partial Public Class clsPedidoSalida
         If ExtraeCampo(Tabla.Rows(0)(0)) = "" Then
             NPedido = Representante + Fecha.ToString("yy") + "0001"
         Else
-            ' The sequence is read from characters 5 to 8, which lines up with the number's layout
-            ' only when Representante is two characters long. After 9999 the Format result is five
+            ' The sequence is read from the four characters that follow Representante and the
+            ' two-digit year. After 9999 the Format result is five
             ' digits long.
-            NPedido = Representante + Fecha.ToString("yy") + Format(CDbl(Mid(CStr((ExtraeCampo(Tabla.Rows(0)(0)))), 5, 4)) + 1, "0000")
+            NPedido = Representante + Fecha.ToString("yy") + Format(CDbl(Mid(CStr((ExtraeCampo(Tabla.Rows(0)(0)))), Len(Representante) + 3, 4)) + 1, "0000")
         End If
         Return NPedido
     End Function
