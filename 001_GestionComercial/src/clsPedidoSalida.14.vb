@@ -207,7 +207,7 @@ Partial Public Class clsPedidoSalida
         End If
 
         ' Factura has no declared type, so the calls below are late-bound. Any object assigned to
-        ' it must expose SetDataSource, PrintOptions, PrintToPrinter and ExportToDisk.
+        ' it must expose SetDataSource, PrintOptions, PrintToPrinter, ExportToDisk, Close and Dispose.
         Dim Factura
         If NDiseño <> "" Then
             ' Printing the pending quantity always uses the unvalued layout, even when Valorado is
@@ -252,6 +252,7 @@ Partial Public Class clsPedidoSalida
 
         ' Factura can only be Nothing here when a stored design could not be loaded.
         If Not Factura Is Nothing Then
+            Try
             Factura.SetDataSource(DatosPedido)
 
             If Exportar = False Then
@@ -289,6 +290,10 @@ Partial Public Class clsPedidoSalida
                 ' the extension from FormatoExportacion, in the chosen folder.
                 Factura.ExportToDisk(TipoExportacion, CarpetaExportacion & "Pedido " & NPedido & _Formato)
             End If
+            Finally
+                Factura.Close()
+                Factura.Dispose()
+            End Try
         Else
             MsgBox("No se ha especificado el diseño de impresión.", MsgBoxStyle.Exclamation)
         End If
