@@ -53,6 +53,9 @@ Partial Public Class clsPedidoSalida
 
         Ventana.Impresora.ReportSource = Rpt
         Ventana.ShowDialog()
+        Ventana.Dispose()
+        Rpt.Close()
+        Rpt.Dispose()
 
     End Sub
     ''' <summary>
@@ -72,7 +75,7 @@ Partial Public Class clsPedidoSalida
                 TablaMP.AddDetalleMPArticuloOrdenRow(dr("NMateriaPrima"), dr("Referencia"), dr("Materia"), dr("Medida"), Cantidad * CDbl(dr("Cantidad")), dr("ColorMP"), 0, Cantidad * ExtraeCampo(dr("Costemedio"), 0, "dd/MM/yy"), False, False)
             Else
                 dv(0)("Cantidad") = dv(0)("Cantidad") + (Cantidad * CDbl(dr("Cantidad")))
-                dv(0)("Coste") = dv(0)("Coste") + (Cantidad * CDbl(dr("Costemedio")))
+                dv(0)("Coste") = dv(0)("Coste") + (Cantidad * ExtraeCampo(dr("Costemedio"), 0, "dd/MM/yy"))
             End If
         Next
 
@@ -216,7 +219,7 @@ Partial Public Class clsPedidoSalida
                                                           "Cant. Disponible Potencial:  " & vbTab & StockDisponible.CantidadDisponiblePotencialTotal / drDetalle.CantidadMedida & vbCrLf
 
                     ' A zero ordered quantity still passes this test.
-                    If CantidadPedida >= 0 Then
+                    If CantidadPedida >= 0 AndAlso dv3.Count > 0 AndAlso dv3(0).Row Is drDetalle Then
 
                         If StockDisponible.CantidadPendienteServir > 0 Then
 
