@@ -118,9 +118,9 @@ Partial Public Class clsPedidoSalida
 
         Dim dsLectura As DataSet
 
-        ' The retention name is looked up from the type the device sent, not from the customer's
-        ' type read later. Single quotes are doubled so a quote in the value stays inside the SQL
-        ' literal.
+        ' The retention name is first looked up from the type the device sent, and again below when
+        ' the customer's type replaces it. Single quotes are doubled so a quote in the value stays
+        ' inside the SQL literal.
         ConsultaSQL("SELECT * FROM TiposRetencion WHERE NRetencion='" & Replace(Convert.ToString(ExtraeCampo(drPedido("TipoRetencion"), , "dd/MM/yy")), "'", "''") & "'", dsLectura)
         If dsLectura.Tables(0).Rows.Count > 0 Then
             NombreTipoRetencion = ExtraeCampo(dsLectura.Tables(0).Rows(0)("Nombre"), , "dd/MM/yy")
@@ -156,6 +156,13 @@ Partial Public Class clsPedidoSalida
             NombreFormaPago = ExtraeCampo(dsLectura.Tables(0).Rows(0)("FormaPago"), , "dd/MM/yy")
             NTipoIva = ExtraeCampo(dsLectura.Tables(0).Rows(0)("NIVA"), , "dd/MM/yy")
             NTipoRetencion = ExtraeCampo(dsLectura.Tables(0).Rows(0)("NRetencion"), , "dd/MM/yy")
+            Dim dsRetencion As New DataSet
+            ConsultaSQL("SELECT * FROM TiposRetencion WHERE NRetencion='" & Replace(Convert.ToString(NTipoRetencion), "'", "''") & "'", dsRetencion)
+            If dsRetencion.Tables(0).Rows.Count > 0 Then
+                NombreTipoRetencion = ExtraeCampo(dsRetencion.Tables(0).Rows(0)("Nombre"), , "dd/MM/yy")
+            Else
+                NombreTipoRetencion = ""
+            End If
             DescuentoProntoPago = ExtraeCampo(dsLectura.Tables(0).Rows(0)("DtoProntoPago"), 0, "dd/MM/yy")
 
             ' For a customer flagged as new, the tariff sent with the order is used; otherwise the
