@@ -63,6 +63,7 @@ Partial Public Class clsPedidoSalida
         End If
 
         Conexion.Open()
+        Try
         Consulta = ""
         IniciaTransaccion(Conexion, Transact)
 
@@ -372,7 +373,7 @@ Partial Public Class clsPedidoSalida
                                                      "Precio" & _
                                                      ") VALUES ('" & SqlStr(NPedido) & "','" & _
                                                      Dr.NLinea & "','" & _
-                                                     Dr.NArticulo & "','" & _
+                                                     SqlStr(Dr.NArticulo) & "','" & _
                                                      Dr.NTasa & "','" & _
                                                      Str(Dr.Precio) & "')", Transact)
             End If
@@ -386,6 +387,14 @@ Partial Public Class clsPedidoSalida
             MensajeError = "Error creando el pedido. No se ha realizado ningún cambio en la base de datos" & vbCrLf & "Detalle del error: " & Consulta
             Return False
         End If
+        Catch
+            Try
+                If Transact IsNot Nothing AndAlso Transact.Connection IsNot Nothing Then Transact.Rollback()
+            Finally
+                Conexion.Close()
+            End Try
+            Throw
+        End Try
 
         If EnviarConfirmaciones Then
             If EnviarCopiaCliente Or EnviarCopiaRepresentante Then
