@@ -49,7 +49,7 @@ Partial Public Class clsPedidoSalida
                 ProgresoActualizacionEnvioCorreoPedido = "ENVIANDO CORREO"
                 ' The PDF is expected in the temp folder as "Pedido <NPedido>.pdf". This result
                 ' replaces the export result.
-                If EnvioCorreoConfirmacion(System.IO.Path.GetTempPath & "Pedido " & NPedido & ".pdf", Destinatarios, "Confirmación pedido " & NPedido, strCadenaInsert) Then
+                If EnviarCopias AndAlso EnvioCorreoConfirmacion(System.IO.Path.GetTempPath & "Pedido " & NPedido & ".pdf", Destinatarios, "Confirmación pedido " & NPedido, strCadenaInsert) Then
                     EnviarCopias = True
                 Else
                     EnviarCopias = False
@@ -273,10 +273,10 @@ Partial Public Class clsPedidoSalida
         Next
 
         'Eliminamos si hay bases imponibles 0
-        For Each rowIva As dsAplicacion.IvaRow In dtIva.Rows
+        For i As Integer = dtIva.Rows.Count - 1 To 0 Step -1
+            Dim rowIva As dsAplicacion.IvaRow = DirectCast(dtIva.Rows(i), dsAplicacion.IvaRow)
             If rowIva.BaseImponible = 0 Then
                 dtIva.Rows.Remove(rowIva)
-                Exit For
             End If
         Next
 
