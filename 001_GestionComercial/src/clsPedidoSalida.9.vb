@@ -73,7 +73,7 @@ Partial Public Class clsPedidoSalida
                                 End If
                                 Me.dtVencimientos.AddVencimientosRow(1, FechaVencimiento.Date, Me.Total, NombreClase, Clase, Me.TotalDivisa, "")
                             Else
-                                FechaPedido = FechaPedido.AddDays(CInt(Dias))
+                                FechaPedido = FechaPedido.AddDays(CInt(TextoNumerico(Dias)))
                                 ' Snaps the date to the first payment day that is not earlier than
                                 ' it. With payment days 5 and 20, day 12 becomes the 20th of the
                                 ' same month and day 25 becomes the 5th of the next month. Day is
@@ -532,10 +532,9 @@ Partial Public Class clsPedidoSalida
         If ExtraeCampo(dtPedidos.Rows(0).Item(0)) = "" Then
             Return Serie & Fecha.ToString("yy") & "00001"
         End If
-        ' Takes the five characters after a one-character series and two-digit year and adds one.
-        ' For example, "A2400041" gives "00041", so the next number is "A2400042". A series of any
-        ' other length shifts this window.
-        Return Serie & Fecha.ToString("yy") & Format((CDbl(Mid(ExtraeCampo(dtPedidos.Rows(0).Item(0)), 4, 5)) + 1), "00000")
+        ' Takes the five characters after the series and two-digit year and adds one.
+        ' For example, "A2400041" gives "00041", so the next number is "A2400042".
+        Return Serie & Fecha.ToString("yy") & Format((CDbl(Mid(ExtraeCampo(dtPedidos.Rows(0).Item(0)), Len(Serie) + 3, 5)) + 1), "00000")
 
     End Function
 
