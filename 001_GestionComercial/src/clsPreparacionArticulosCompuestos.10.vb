@@ -263,6 +263,7 @@ Partial Public Class clsPreparacionArticulosCompuestos
 			d.Impresora.ReportSource = reporte
 			d.Impresora.Refresh()
 			d.ShowDialog()
+			d.Dispose()
 
 		Else
 
