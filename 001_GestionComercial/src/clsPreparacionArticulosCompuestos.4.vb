@@ -33,6 +33,7 @@ Partial Public Class clsPreparacionArticulosCompuestos
 
         Dim MensajeErrorInterno As String = ""
 
+        Try
         Cnn.Open()
         Cmd.Connection = Cnn
 
@@ -242,13 +243,17 @@ Partial Public Class clsPreparacionArticulosCompuestos
         ' The transaction is committed only when no error text was collected.
         If MensajeErrorInterno = "" Then
             Tr.Commit()
-            Conexion.Close()
+            Cnn.Close()
         Else
-            Conexion.Close()
+            Cnn.Close()
             MensajeError = "Error creando la preparación de articulos compuestos. No se ha realizado ningún cambio en la base de datos" & vbCrLf &
                         "Detalle del error: " & MensajeErrorInterno
             Return False
         End If
+        Finally
+            ' Closing the connection also rolls back a transaction that was not committed.
+            Cnn.Close()
+        End Try
         If MensajeErrorInterno = "" Then
             ' From now on the order counts as stored under this number, so the next save replaces
             ' it.
