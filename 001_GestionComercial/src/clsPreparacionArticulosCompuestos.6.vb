@@ -83,6 +83,9 @@ Partial Public Class clsPreparacionArticulosCompuestos
                                     If VistaUbicacionesStock.Count > 0 Then
                                         Dim Encontrado As Boolean = False
                                         For Each VistaFila As DataRowView In VistaUbicacionesStock
+                                            If CantidadQuedaPreparar = 0 Then
+                                                Exit For
+                                            End If
                                             Encontrado = False
                                             For i As Integer = 0 To Ubicaciones.GetLength(0) - 1
                                                 If ExtraeCampo(VistaFila.Item("NAlmacen"), "", "dd/MM/yy") = Ubicaciones(i).NAlmacen And ExtraeCampo(VistaFila.Item("NPasillo"), "", "dd/MM/yy") = Ubicaciones(i).Pasillo And ExtraeCampo(VistaFila.Item("Hilera"), "", "dd/MM/yy") = Ubicaciones(i).Hilera And ExtraeCampo(VistaFila.Item("Altura"), "", "dd/MM/yy") = Ubicaciones(i).Altura Then
@@ -177,7 +180,7 @@ Partial Public Class clsPreparacionArticulosCompuestos
                             Ubicaciones(Ubicaciones.GetLength(0) - 1).Pasillo = ExtraeCampo(VistaFila.Item("NPasillo"), 1, "dd/MM/yy")
                             Ubicaciones(Ubicaciones.GetLength(0) - 1).Hilera = ExtraeCampo(VistaFila.Item("Hilera"), 1, "dd/MM/yy")
                             Ubicaciones(Ubicaciones.GetLength(0) - 1).Altura = ExtraeCampo(VistaFila.Item("Altura"), 1, "dd/MM/yy")
-                            Ubicaciones(Ubicaciones.GetLength(0) - 1).Bloqueo = ExtraeCampo(VistaFila.Item("BloqueoSalidas"), 1, "dd/MM/yy")
+                            Ubicaciones(Ubicaciones.GetLength(0) - 1).Bloqueo = ExtraeCampo(VistaFila.Item("BloqueoSalidas"), False, "dd/MM/yy")
                             If CantidadDividido > CantidadPreparar Or CantidadDividido < 0 Then
                                 Ubicaciones(Ubicaciones.GetLength(0) - 1).Cantidad = CantidadPreparar
                                 CantidadPreparar = 0

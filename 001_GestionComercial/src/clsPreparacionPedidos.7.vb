@@ -79,6 +79,9 @@ Partial Public Class clsPreparacionPedidos
                                     If DV.Count > 0 Then
                                         Dim ReposicionCargada As Boolean = False
                                         For Each DRWV As DataRowView In DV
+                                            If CantidadAsignar = 0 Then
+                                                Exit For
+                                            End If
                                             ReposicionCargada = False
                                             ' Locations that are already in the split are skipped,
                                             ' so no coordinate appears twice.
