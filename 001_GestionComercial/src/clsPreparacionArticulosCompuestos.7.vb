@@ -15,7 +15,7 @@ Partial Public Class clsPreparacionArticulosCompuestos
         Dim Cantidad As Decimal = IIf(TipoCantidad = TiposCantidad.Preparar, Fila.CantidadPreparar, Fila.CantidadPreparada)
 
         If clsDatosArticulo.ExisteMedida(Fila.NArticulo, Fila.Talla, Fila.Color, Fila.NMedida) Then
-            Dim dlg As New dlgUbicacionesLineaAlbaran
+            Using dlg As New dlgUbicacionesLineaAlbaran
             dlg.Text = "Ubicaciones donde ubicar el Stock del Artículo"
 
             dlg.NAlbaranAnt = ""
@@ -117,6 +117,7 @@ Partial Public Class clsPreparacionArticulosCompuestos
 
                 End If
             End If
+            End Using
         Else
             ' When the measure does not exist the dialog is never shown, and any locations passed
             ' in are dropped.
