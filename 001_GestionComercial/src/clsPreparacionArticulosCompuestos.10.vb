@@ -280,6 +280,7 @@ Partial Public Class clsPreparacionArticulosCompuestos
 					reporte.PrintToPrinter(pd.PrinterSettings.Copies, pd.PrinterSettings.Collate, pd.PrinterSettings.FromPage, pd.PrinterSettings.ToPage)
 
 				End If
+				pd.Dispose()
 
 			Else
 
@@ -289,6 +290,8 @@ Partial Public Class clsPreparacionArticulosCompuestos
 			End If
 
 		End If
+		reporte.Close()
+		reporte.Dispose()
 
 	End Sub
 

@@ -247,6 +247,7 @@ Partial Public Class clsPreparacionPedidos
             dlg.Impresora.ReportSource = rpt
             dlg.Impresora.Refresh()
             dlg.ShowDialog()
+            dlg.Dispose()
         ElseIf SolicitarImpresora Then
             Dim dlg As PrintDialog = New PrintDialog
             dlg.PrinterSettings = New System.Drawing.Printing.PrinterSettings
@@ -254,10 +255,13 @@ Partial Public Class clsPreparacionPedidos
                 rpt.PrintOptions.PrinterName = dlg.PrinterSettings.PrinterName
                 rpt.PrintToPrinter(dlg.PrinterSettings.Copies, dlg.PrinterSettings.Collate, dlg.PrinterSettings.FromPage, dlg.PrinterSettings.ToPage)
             End If
+            dlg.Dispose()
         Else
             ' One uncollated copy; page range 0 to 0 prints all pages.
             rpt.PrintToPrinter(1, False, 0, 0)
         End If
+        rpt.Close()
+        rpt.Dispose()
 
     End Sub
 
