@@ -39,8 +39,9 @@ Partial Public Class clsPreparacionPedidos
         dvDetalleLotes = New DataView(Preparacion.dtDetalleLotes)
         dvDetalleBultos = New DataView(Preparacion.dtDetalleBultos)
 
-        ' Distinct orders of the run. The rows keep the order of the source table and are not
-        ' sorted, so grouping depends on the order in which they arrive.
+        ' Distinct orders of the run. The rows are sorted by customer, so each customer's orders
+        ' arrive together.
+        dvDetallePreparacion.Sort = "NCliente,FechaPedido,NPedido"
         dtPedidos = dvDetallePreparacion.ToTable(True, "FechaPedido", "NCliente", "NPedido")
 
         For Each rowDetallePedidos In dtPedidos.Rows
@@ -68,6 +69,7 @@ Partial Public Class clsPreparacionPedidos
                 Generados = False
 
                 Albaran = New clsAlbaranSalida
+                NDetalle = 0
 
                 'Traer todos los pedidos que haya para ese cliente.
                 dtPedidosCliente = New DataView(dtPedidos, IIf(Preparacion.TipoAlbaranado = TiposAlbaranado.Cliente, "NCliente='" + NPedidoCliente + "'", "NPedido='" + NPedido + "'"), "FechaPedido,NPedido", DataViewRowState.CurrentRows).ToTable
