@@ -143,6 +143,7 @@ Partial Public Class clsPreparacionPedidos
                 clsAlbaranSalida.ImprimirEtiquetasBultosCrystal(ExtraeCampo(i("NAlbaran"), "", "dd/MM/yy"), Dlg.NombreDiseño)
             Next
         End If
+        Dlg.Dispose()
     End Sub
 
     ''' <summary>
