@@ -108,7 +108,7 @@ Partial Public Class clsPreparacionPedidos
                 ' Positional, like the line above. The order must match
                 ' AddDetalleBultosPreparacionRow.
                 dtDetalleBultos.AddDetalleBultosPreparacionRow(ExtraeCampo(dtr("NBulto"), 0, "dd/MM/yy"), ExtraeCampo(dtr("NArticulo"), 0, "dd/MM/yy"), ExtraeCampo(dtr("Referencia"), "", "dd/MM/yy"), ExtraeCampo(dtr("NombreArticulo"), "", "dd/MM/yy"), ExtraeCampo(dtr("Talla"), "", "dd/MM/yy"), ExtraeCampo(dtr("Color"), "", "dd/MM/yy"), ExtraeCampo(dtr("Cantidad"), 0, "dd/MM/yy"), ExtraeCampo(dtr("NMedida"), "", "dd/MM/yy"), ExtraeCampo(dtr("CantidadMedida"), 0, "dd/MM/yy"),
-                                        ExtraeCampo(dtr("NTipoBulto"), 0, "dd/MM/yy"), ExtraeCampo(dtr("ReferenciaTipoBulto"), "", "dd/MM/yy"), ExtraeCampo(dtr("NombreTipoBulto"), 0, "dd/MM/yy"), ExtraeCampo(dtr("Alto"), 0, "dd/MM/yy"), ExtraeCampo(dtr("Ancho"), 0, "dd/MM/yy"), ExtraeCampo(dtr("Profundo"), 0, "dd/MM/yy"), ExtraeCampo(dtr("NPedido"), "", "dd/MM/yy"), ExtraeCampo(dtr("NCliente"), "", "dd/MM/yy"), ExtraeCampo(dtr("NombreCliente"), "", "dd/MM/yy"))
+                                        ExtraeCampo(dtr("NTipoBulto"), 0, "dd/MM/yy"), ExtraeCampo(dtr("ReferenciaTipoBulto"), "", "dd/MM/yy"), ExtraeCampo(dtr("NombreTipoBulto"), "", "dd/MM/yy"), ExtraeCampo(dtr("Alto"), 0, "dd/MM/yy"), ExtraeCampo(dtr("Ancho"), 0, "dd/MM/yy"), ExtraeCampo(dtr("Profundo"), 0, "dd/MM/yy"), ExtraeCampo(dtr("NPedido"), "", "dd/MM/yy"), ExtraeCampo(dtr("NCliente"), "", "dd/MM/yy"), ExtraeCampo(dtr("NombreCliente"), "", "dd/MM/yy"))
             Next
 
             ' Both calls run only after every table above is filled, and only when the header
