@@ -34,6 +34,7 @@ Partial Public Class clsPreparacionPedidos
         ' a footer.
         Dim nPedidoAnterior As String = ""
         Dim nClienteAnterior As String = ""
+        Dim nPedidoClienteAnterior As String = ""
         ' CantidadReservadaLinea is the reservation not yet served or in preparation, in base
         ' units. Reserved 10, served 3 and preparing 2 gives 5, and with CantidadMedida 6 that is
         ' 30. It is 0 when served plus preparing already reach the reservation. The ORDER BY must
@@ -59,9 +60,10 @@ Partial Public Class clsPreparacionPedidos
                         Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing,
                         Nothing, Nothing, Nothing,
                         nPedidoAnterior, nClienteAnterior, Nothing, Nothing, Nothing, Nothing, 0, Nothing, Nothing, Nothing, Nothing, Nothing, Nothing,
-                        ExtraeCampo(drPedido("NPedidoCliente"), "", "dd/MM/yy"))
+                        nPedidoClienteAnterior)
                 End If
                 nPedidoAnterior = drPedido("NPedido")
+                nPedidoClienteAnterior = ExtraeCampo(drPedido("NPedidoCliente"), "", "dd/MM/yy")
                 ' Rows arrive sorted by client name, so consecutive orders of one client share a
                 ' single client header.
                 If drPedido("NCliente") <> nClienteAnterior Then
@@ -147,7 +149,7 @@ Partial Public Class clsPreparacionPedidos
 
                     If Aplicacion.ControlarPrioridadPedidos Then
                         'con control de prioridad en pedidos
-                        dvStockDisponible.RowFilter = "NArticulo='" & drDetallePedido.NArticulo & "' AND Talla='" & drDetallePedido.Talla & "' AND Color='" & drDetallePedido.Color & "'"
+                        dvStockDisponible.RowFilter = "NArticulo='" & drDetallePedido.NArticulo & "' AND Talla='" & Replace(drDetallePedido.Talla, "'", "''") & "' AND Color='" & Replace(drDetallePedido.Color, "'", "''") & "'"
                         dtStockDeCompraDeLaTalla = dvStockDisponible.ToTable
 
                         ' Only the first matching row is read; with no match the figures stay 0.
@@ -176,7 +178,7 @@ Partial Public Class clsPreparacionPedidos
                     ' so two lines of the same article, size and colour cannot both claim the same
                     ' stock. Under priority control only lines of the same order count, matching
                     ' the per-order stock table loaded when the order header was written.
-                    dvArticulosPedido.RowFilter = "NArticulo='" & drDetallePedido.NArticulo & "' AND Talla='" & drDetallePedido.Talla & "' AND Color='" & drDetallePedido.Color & "'" &
+                    dvArticulosPedido.RowFilter = "NArticulo='" & drDetallePedido.NArticulo & "' AND Talla='" & Replace(drDetallePedido.Talla, "'", "''") & "' AND Color='" & Replace(drDetallePedido.Color, "'", "''") & "'" &
                                                     IIf(Aplicacion.ControlarPrioridadPedidos, " AND NPedido='" & drDetallePedido.NPedido & "'", "")
 
                     If dvArticulosPedido.Count > 0 Then
@@ -220,14 +222,14 @@ Partial Public Class clsPreparacionPedidos
                                             drDetallePedido.CantidadPreparar = ExtraeCampo(drPedido("CantidadReservadaLinea"), 0, "dd/MM/yy") / drDetallePedido.CantidadMedida
                                         Else
                                             'Si la cantidad a reservar es menor que el stock con reservas, cogemos como cantidad a reservar, el stock disponible con reservas + la cantidad reservada
-                                            drDetallePedido.CantidadPreparar = stockDisponibleConReservas + ExtraeCampo(drPedido("CantidadReservadaLinea"), 0, "dd/MM/yy")
+                                            drDetallePedido.CantidadPreparar = (stockDisponibleConReservas + ExtraeCampo(drPedido("CantidadReservadaLinea"), 0, "dd/MM/yy")) / drDetallePedido.CantidadMedida
                                         End If
                                     End If
                                 Else
                                     'No hay reservas
                                     If stockDisponibleConReservas + ExtraeCampo(drPedido("CantidadReservadaLinea"), 0, "dd/MM/yy") > 0 Then
                                         'Habrá menos stock que lo que es en el pedido
-                                        drDetallePedido.CantidadPreparar = stockDisponibleConReservas + ExtraeCampo(drPedido("CantidadReservadaLinea"), 0, "dd/MM/yy")
+                                        drDetallePedido.CantidadPreparar = (stockDisponibleConReservas + ExtraeCampo(drPedido("CantidadReservadaLinea"), 0, "dd/MM/yy")) / drDetallePedido.CantidadMedida
                                     Else
                                         'No hay stock disponible
                                         drDetallePedido.CantidadPreparar = 0
