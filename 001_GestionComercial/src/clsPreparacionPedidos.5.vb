@@ -192,6 +192,9 @@ Partial Public Class clsPreparacionPedidos
                                                     "'" & DRVUbicaciones.Indice & "'," &
                                                     "'" & SqlStr(DRVUbicaciones.NAlmacen) & "','" & DRVUbicaciones.NPasillo & "','" & DRVUbicaciones.Hilera & "','" & DRVUbicaciones.Altura & "','" & Str(DRLote("CantidadPreparada")) & "','" & SqlStr(DRLote("NLote").ToString) & "')", Transaccion)
                             ContadorIndices += 1
+                            If Sql <> "" Then
+                                Exit For
+                            End If
                         Next
                     End If
 
