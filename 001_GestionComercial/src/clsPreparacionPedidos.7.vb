@@ -179,7 +179,7 @@ Partial Public Class clsPreparacionPedidos
                             Ubicaciones(Ubicaciones.GetLength(0) - 1).Pasillo = ExtraeCampo(DRW("NPasillo"), 1, "dd/MM/yy")
                             Ubicaciones(Ubicaciones.GetLength(0) - 1).Hilera = ExtraeCampo(DRW("Hilera"), 1, "dd/MM/yy")
                             Ubicaciones(Ubicaciones.GetLength(0) - 1).Altura = ExtraeCampo(DRW("Altura"), 1, "dd/MM/yy")
-                            Ubicaciones(Ubicaciones.GetLength(0) - 1).Bloqueo = ExtraeCampo(DRW("BloqueoSalidas"), 1, "dd/MM/yy")
+                            Ubicaciones(Ubicaciones.GetLength(0) - 1).Bloqueo = ExtraeCampo(DRW("BloqueoSalidas"), False, "dd/MM/yy")
                             ' Each location takes either its stock or what is still left,
                             ' whichever is smaller. For example, 10 to pick with stocks 4 and 8
                             ' gives 4, then 6.
