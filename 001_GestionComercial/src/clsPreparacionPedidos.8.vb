@@ -163,6 +163,7 @@ Partial Public Class clsPreparacionPedidos
 
                 End If
             End If
+            dlgUbicar.Dispose()
 
         Else
             Ubicaciones = Nothing
