@@ -192,7 +192,7 @@ Public Class clsPresupuesto
         'Si ha cambiado el nº del presupuesto comprobamos que no exista.
         If NPresupuestoModificando <> NPresupuesto Then
             dt = New DataTable
-            ConsultaSQL("SELECT * FROM Presupuestos WHERE NPresupuesto='" & NPresupuesto & "'", dt)
+            ConsultaSQL("SELECT * FROM Presupuestos WHERE NPresupuesto='" & SqlStr(NPresupuesto) & "'", dt)
             If dt.Rows.Count > 0 Then
                 NPresupuesto = AsignarCodigo(SeriePresupuesto, FechaPresupuesto)
             End If
@@ -258,7 +258,7 @@ Public Class clsPresupuesto
                 "','" & SqlStr(CPostal) & _
                 "','" & SqlStr(Poblacion) & _
                 "','" & SqlStr(Provincia) & _
-                "','" & SqlStr(Pais) & "','False','" & _
+                "','" & SqlStr(Pais) & "','" & IIf(Archivado, "True", "False") & "','" & _
                 Str(BaseImponible) & "','" & _
                 Str(BaseImponibleDivisa) & "'," & _
                 IIf(NTipoIva = "", "null", "'" & SqlStr(NTipoIva) & "'") & ",'" & _
@@ -440,7 +440,7 @@ Public Class clsPresupuesto
                 FilaConcepto.NTipoIva = NTipoIva
                 FilaConcepto.NombreTipoIva = NombreTipoIva
             End If
-            If Not Importe = 0 Then
+            If Not FilaConcepto.Importe = 0 Then
 
 
                 'Buscamos si ya existe un registro de ese tipo Iva
@@ -564,7 +564,7 @@ Public Class clsPresupuesto
 
                             'Se han indicado dias de pago por lo que se buscará la fecha de pago
                             'Primero sumamos los dias de la FormaPago
-                            FechaPaso = FechaPaso.AddDays(CInt(TipoDias))
+                            FechaPaso = FechaPaso.AddDays(CInt(TextoNumerico(TipoDias, "0")))
                             'Buscamos la que corresponda convirtiendonos en una espiral
                             If FechaPaso.Day <= CInt(TextoNumerico(DiasPago1, "0")) Then
                                 'El día de la fecha obtenida es menor que la del 1º plazo
