@@ -39,8 +39,8 @@ Public Class clsPuertoIntrastat
             MensajeError = "Debe introducir un nombre"
             Return False
         End If
-        ' The duplicate-code check runs only for new records.
-        If NPuertoModificando = "" Then
+        ' The duplicate-code check runs for new records and for records whose code has changed.
+        If NPuertoModificando = "" OrElse NPuerto <> NPuertoModificando Then
             ConsultaSQL("SELECT NPuerto FROM PuertosIntrastat WHERE NPuerto='" & SqlStr(NPuerto) & "'", ds)
             If ds.Tables(0).Rows.Count > 0 Then
                 MensajeError = "Ya existe un puerto/aeropuerto con el mismo código"
@@ -49,13 +49,17 @@ Public Class clsPuertoIntrastat
         End If
         ' Name clashes are searched among the other codes, so the record's own row never counts
         ' against it.
-        ConsultaSQL("SELECT Nombre FROM PuertosIntrastat WHERE Nombre like '" & SqlStr(Nombre.Trim) & "' AND NPuerto<>'" & SqlStr(NPuerto) & "'", ds)
+        ConsultaSQL("SELECT Nombre FROM PuertosIntrastat WHERE Nombre = '" & SqlStr(Nombre.Trim) & "' AND NPuerto<>'" & SqlStr(IIf(NPuertoModificando = "", NPuerto, NPuertoModificando)) & "'", ds)
         If ds.Tables(0).Rows.Count > 0 Then
             MensajeError = "Ya existe un puerto/aeropuerto con el mismo nombre"
             Return False
         End If
         ' Only one port may be the default. All flags are cleared before the insert or update
         ' writes this record, so it ends up as the only default.
+        If NPuertoModificando <> "" AndAlso Not ExistePuerto(NPuertoModificando) Then
+            MensajeError = "No existe el puerto/aeropuerto a modificar en la base de datos"
+            Return False
+        End If
         If Defecto Then
             EjecutaSQL("UPDATE PuertosIntrastat SET Defecto='0'", True, Nothing, Nothing)
         End If
