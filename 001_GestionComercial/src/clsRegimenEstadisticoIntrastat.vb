@@ -12,6 +12,7 @@ Public Class clsRegimenEstadisticoIntrastat
     Public Nombre As String
     Public Tipo As TiposRegimenesEstadisticos
     Public Defecto As Boolean
+    Private TipoModificando As Nullable(Of TiposRegimenesEstadisticos)
     Public Sub New()
         Call InicializarVariables()
     End Sub
@@ -28,6 +29,7 @@ Public Class clsRegimenEstadisticoIntrastat
                 Nombre = ExtraeCampo(.Item("Nombre"), 0, "dd/MM/yy")
                 ' A null Tipo is read as Expedicion.
                 Tipo = ExtraeCampo(.Item("Tipo"), TiposRegimenesEstadisticos.Expedicion, "dd/MM/yy")
+                TipoModificando = Tipo
                 Defecto = ExtraeCampo(.Item("Defecto"), False, "dd/MM/yy")
             End With
         Else
@@ -36,6 +38,7 @@ Public Class clsRegimenEstadisticoIntrastat
     End Sub
     Public Function Guardar(Optional ByRef MensajeError As String = "") As Boolean
         Dim ds As New DataSet
+        Dim TipoOriginal As TiposRegimenesEstadisticos = TipoModificando.GetValueOrDefault(Tipo)
         ' The code must be exactly one character.
         If NRegimen.Length <> 1 Then
             MensajeError = "El código introducido no es correcto"
@@ -45,36 +48,40 @@ Public Class clsRegimenEstadisticoIntrastat
             MensajeError = "Debe introducir un nombre"
             Return False
         End If
-        ' Duplicate codes are checked within the same type, excluding the record's original code.
+        ' Duplicate codes are checked within the same type, excluding the record's original row.
         ' This check runs for both new and edited records.
-        ConsultaSQL("SELECT NRegimen FROM RegimenesEstadisticosIntrastat WHERE NRegimen='" & SqlStr(NRegimen) & "' AND NRegimen<>'" & SqlStr(NRegimenModificando) & "' AND Tipo='" & Tipo & "'", ds)
+        ConsultaSQL("SELECT NRegimen FROM RegimenesEstadisticosIntrastat WHERE NRegimen='" & SqlStr(NRegimen) & "' AND NOT (NRegimen='" & SqlStr(NRegimenModificando) & "' AND Tipo='" & TipoOriginal & "') AND Tipo='" & Tipo & "'", ds)
         If ds.Tables(0).Rows.Count > 0 Then
             MensajeError = "Ya existe un régimen estadístico con el mismo código para el tipo seleccionado"
             Return False
         End If
         ' Names must be unique within a type, not across both types.
-        ConsultaSQL("SELECT Nombre FROM RegimenesEstadisticosIntrastat WHERE Nombre like '" & SqlStr(Nombre.Trim) & "' AND NRegimen<>'" & SqlStr(NRegimenModificando) & "' AND Tipo='" & Tipo & "'", ds)
+        ConsultaSQL("SELECT Nombre FROM RegimenesEstadisticosIntrastat WHERE Nombre = '" & SqlStr(Nombre.Trim) & "' AND NRegimen<>'" & SqlStr(NRegimenModificando) & "' AND Tipo='" & Tipo & "'", ds)
         If ds.Tables(0).Rows.Count > 0 Then
             MensajeError = "Ya existe un régimen estadístico con el mismo nombre"
             Return False
         End If
         ' The default is kept per type. Only flags of the same Tipo are cleared, so introductions
         ' and expeditions can each have their own default.
+        If NRegimenModificando <> "" AndAlso Not ExisteRegimen(NRegimenModificando, TipoOriginal) Then
+            MensajeError = "No existe el régimen estadístico a modificar en la base de datos"
+            Return False
+        End If
         If Defecto Then
             EjecutaSQL("UPDATE RegimenesEstadisticosIntrastat SET Defecto='0' WHERE Tipo='" & Tipo & "'", True, Nothing, Nothing)
         End If
         If NRegimenModificando = "" Then
             EjecutaSQL("INSERT INTO RegimenesEstadisticosIntrastat (NRegimen,Nombre,Tipo,Defecto) VALUES ('" & SqlStr(NRegimen) & "','" & SqlStr(Nombre.Trim) & "','" & Tipo & "','" & IIf(Defecto, "1", "0") & "')", True, Nothing, Nothing)
         Else
-            ' The row is located by the original code and the current Tipo, so Tipo is part of the
+            ' The row is located by the original code and the original Tipo, so Tipo is part of the
             ' key being updated.
-            If ExisteRegimen(NRegimenModificando, Tipo) Then
+            If ExisteRegimen(NRegimenModificando, TipoOriginal) Then
                 EjecutaSQL("UPDATE RegimenesEstadisticosIntrastat SET " & _
                                  " NRegimen='" & SqlStr(NRegimen) & "'," & _
                                  " Nombre='" & SqlStr(Nombre.Trim) & "'," & _
                                  " Tipo='" & Tipo & "'," & _
                                  " Defecto='" & IIf(Defecto, "1", "0") & "' " & _
-                            " WHERE NRegimen='" & SqlStr(NRegimenModificando) & "' AND Tipo='" & Tipo & "'", True, Nothing, Nothing)
+                            " WHERE NRegimen='" & SqlStr(NRegimenModificando) & "' AND Tipo='" & TipoOriginal & "'", True, Nothing, Nothing)
             Else
                 MensajeError = "No existe el régimen estadístico a modificar en la base de datos"
                 Return False
@@ -82,12 +89,14 @@ Public Class clsRegimenEstadisticoIntrastat
         End If
         ' After saving, further calls to Guardar update this row.
         NRegimenModificando = NRegimen
+        TipoModificando = Tipo
         Return True
     End Function
     Private Sub InicializarVariables()
         NRegimen = ""
         NRegimenModificando = ""
         Nombre = ""
+        TipoModificando = Nothing
         ' New records start as expeditions.
         Tipo = TiposRegimenesEstadisticos.Expedicion
         Defecto = False
