@@ -112,7 +112,7 @@ Public Class clsTareaProduccion
                                                 SqlFecha(FechaTarea, False) & "','" & _
                                                 SqlStr(Estado) & "','" & _
                                                 SqlStr(Descripcion) & "','" & _
-                                                SqlStr(Observaciones) & "','0')", Transaccion)
+                                                SqlStr(Observaciones) & "','" & IIf(Archivada, "1", "0") & "')", Transaccion)
 
         End If
 
@@ -309,6 +309,7 @@ Public Class clsTareaProduccion
                 dlgImp.Impresora.ReportSource = Resumen
                 dlgImp.Impresora.Refresh()
                 dlgImp.ShowDialog()
+                dlgImp.Dispose()
 
             ElseIf SolicitarImpresora = True Then
                 Dialogo = New System.Windows.Forms.PrintDialog
@@ -323,6 +324,9 @@ Public Class clsTareaProduccion
             Else
                 Resumen.PrintToPrinter(1, False, 0, 0)
             End If
+
+            Resumen.Close()
+            Resumen.Dispose()
 
         Else
 
