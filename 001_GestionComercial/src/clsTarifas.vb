@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Public Class clsTarifas
     ''' <summary>
-    ''' Returns True once the tariff being checked equals ValorAEvitar. Each call follows one
+    ''' Returns True once the tariff being checked equals ValorAEvitar. Each call follows every
     ''' TipoTarifa reference from the tariff details of nTarifaOrigen.
     ''' </summary>
     Public Shared Function ComprobarBucleTarifa(ByVal nNuevaTarifa As Integer, ByVal nTarifaOrigen As Integer, ByVal ValorAEvitar As Integer) As Boolean
@@ -17,11 +17,12 @@ Public Class clsTarifas
 
         For Each DrTarifaId As DataRow In dtTarifaId.Rows
             ' A TipoTarifa of 0, or a null one (which reads as 0), ends the chain without a loop.
-            If ExtraeCampo(DrTarifaId("TipoTarifa"), 0) = 0 Then Return False
+            If ExtraeCampo(DrTarifaId("TipoTarifa"), 0) = 0 Then Continue For
             ' Walks one link further: the origin becomes the tariff being checked, and the tariff
             ' it references becomes the new origin.
-            Return ComprobarBucleTarifa(nTarifaOrigen, ExtraeCampo(DrTarifaId("TipoTarifa"), 0), ValorAEvitar)
+            If ComprobarBucleTarifa(nTarifaOrigen, ExtraeCampo(DrTarifaId("TipoTarifa"), 0), ValorAEvitar) Then Return True
         Next
+        Return False
     End Function
 
     ''' <summary>
