@@ -280,7 +280,7 @@ Public Class clsTerminalPDARepresentante
         Next
 
         For Each dr2 In dtDetalleNoticiero.Rows
-            EjecutaSQL("INSERT INTO NoticieroRepresentantes (NTerminal,Indice,Noticia,Descripcion,FechaValidez) VALUES('" & Codigo & "', '" & dr2.Indice & "', '" & SqlStr(dr2.Noticia) & "','" & SqlStr(dr2.Descripcion) & "','" & dr2.FechaValidez & "')")
+            EjecutaSQL("INSERT INTO NoticieroRepresentantes (NTerminal,Indice,Noticia,Descripcion,FechaValidez,Fecha) VALUES('" & Codigo & "', '" & dr2.Indice & "', '" & SqlStr(dr2.Noticia) & "','" & SqlStr(dr2.Descripcion) & "','" & dr2.FechaValidez & "','" & dr2.Fecha & "')")
         Next
 
     End Function
@@ -289,6 +289,11 @@ Public Class clsTerminalPDARepresentante
 
 
         EjecutaSQL("DELETE FROM ObservacionesPredefinidasPDARepresentante WHERE NTerminal='" & Cod & "'")
+        EjecutaSQL("DELETE FROM SeleccionDatosPDARepresentantes WHERE NTerminal='" & Cod & "'")
+        EjecutaSQL("DELETE FROM SeleccionTarifasPDARepresentantes WHERE NTerminal='" & Cod & "'")
+        EjecutaSQL("DELETE FROM NoticieroRepresentantes WHERE NTerminal='" & Cod & "'")
+        EjecutaSQL("DELETE FROM ConfiguracionVersionRepresentantes WHERE NTerminal='" & Cod & "'")
+        EjecutaSQL("DELETE FROM HistoricoActualizacionPDARepresentantes WHERE NTerminal='" & Cod & "'")
         EjecutaSQL("DELETE FROM TerminalesPDARepresentantes WHERE Codigo='" & Cod & "'")
 
     End Function
@@ -385,7 +390,9 @@ Public Class clsTerminalPDARepresentante
                 ' Each filter is built as a chain of " OR cond" pieces. Mid(..., 4) drops the
                 ' leading " OR" (3 characters), so " OR A OR B" becomes " AND ( A OR B)". Mode 2
                 ' wraps the same list in NOT, which exports everything except the selection.
-                strFiltroSeleccion = " AND (" & Mid(strFiltroSeleccion, 4) & ")"
+                If strFiltroSeleccion <> "" Then
+                    strFiltroSeleccion = " AND (" & Mid(strFiltroSeleccion, 4) & ")"
+                End If
                 If strFiltroFamilias <> "" Then
                     strFiltroFamilias = " AND (" & Mid(strFiltroFamilias, 4) & ")"
                 End If
@@ -402,7 +409,9 @@ Public Class clsTerminalPDARepresentante
                     strFiltroTemporadas = " AND (" & Mid(strFiltroTemporadas, 4) & ")"
                 End If
             Case 2 ''invertido
-                strFiltroSeleccion = " AND NOT (" & Mid(strFiltroSeleccion, 4) & ")"
+                If strFiltroSeleccion <> "" Then
+                    strFiltroSeleccion = " AND NOT (" & Mid(strFiltroSeleccion, 4) & ")"
+                End If
                 If strFiltroFamilias <> "" Then
                     strFiltroFamilias = " AND NOT (" & Mid(strFiltroFamilias, 4) & ")"
                 End If
@@ -452,14 +461,14 @@ Public Class clsTerminalPDARepresentante
         ConsultaSQL("SELECT * FROM FormasPago", ds, "FormasPago", Conexion)
         ConsultaSQL("SELECT * FROM SeriesPedidos", ds, "SeriesPedidos", Conexion)
         ConsultaSQL("SELECT NArticulo, Nombre, Referencia, NTemporada, NMarca, NCalidad, UsarTallasColores,NGrupoTallas,NGrupoColores, NFamilia, NSubfamilia, NIVA, NCategoria, AExtinguir, Observaciones, PreciosUnicos FROM Articulos WHERE ISNULL(Descatalogado,'0')='0'" & strFiltroSeleccion, ds, "Articulos", Conexion)
-        ConsultaSQL("SELECT * FROM Categorias WHERE 1=1" & strFiltroCategorias, ds, "Categorias", Conexion)
+        ConsultaSQL("SELECT * FROM Categorias WHERE 1=1" & Replace(strFiltroCategorias, "Articulos.", "Categorias."), ds, "Categorias", Conexion)
         ' The INNER JOIN with DISTINCT keeps one row per family that has at least one article,
         ' whatever that article's Descatalogado state.
         ConsultaSQL("SELECT DISTINCT Familias.NFamilia,Familias.Nombre,Familias.Referencia FROM Familias INNER JOIN Articulos ON Articulos.NFamilia=Familias.NFamilia WHERE 1=1" & strFiltroFamilias, ds, "Familias", Conexion)
-        ConsultaSQL("SELECT NFamilia,NSubfamilia,Nombre,Referencia FROM Subfamilias WHERE 1=1" & strFiltroSubfamilias, ds, "Subfamilias", Conexion)
+        ConsultaSQL("SELECT NFamilia,NSubfamilia,Nombre,Referencia FROM Subfamilias WHERE 1=1" & Replace(strFiltroSubfamilias, "Articulos.", "Subfamilias."), ds, "Subfamilias", Conexion)
         ConsultaSQL("SELECT * FROM Marcas", ds, "Marcas", Conexion)
-        ConsultaSQL("SELECT * FROM Calidades WHERE 1=1" & strFiltroCalidades, ds, "Calidades", Conexion)
-        ConsultaSQL("SELECT * FROM Temporadas WHERE 1=1" & strFiltroTemporadas, ds, "Temporadas", Conexion)
+        ConsultaSQL("SELECT * FROM Calidades WHERE 1=1" & Replace(strFiltroCalidades, "Articulos.", "Calidades."), ds, "Calidades", Conexion)
+        ConsultaSQL("SELECT * FROM Temporadas WHERE 1=1" & Replace(strFiltroTemporadas, "Articulos.", "Temporadas."), ds, "Temporadas", Conexion)
         ConsultaSQL("SELECT * FROM Tallas", ds, "Tallas", Conexion)
         ConsultaSQL("SELECT * FROM Colores", ds, "Colores", Conexion)
         ' Defecto is 1 only when the measure equals the default sales measure for that article,
@@ -533,6 +542,7 @@ Public Class clsTerminalPDARepresentante
                 EnvioCorreo(RutaSincronizacion & "\Datos.xml")
 
             Catch ex As Exception
+                If MostrarMensajeAvisoActualizacionPDAS <> 0 Then MsgBox("Error al enviar correo al terminal " & Codigo & ". " & ex.Message)
                 Return
             End Try
 
@@ -557,10 +567,13 @@ Public Class clsTerminalPDARepresentante
             cmd.Parameters.Add(XML)
             cmd.Parameters.Add(Asunto)
             ModuloComun.Conexion.Open()
-            cmd.CommandText = Sql
-            cmd.ExecuteNonQuery()
-            cmd.Parameters.Clear()
-            ModuloComun.Conexion.Close()
+            Try
+                cmd.CommandText = Sql
+                cmd.ExecuteNonQuery()
+                cmd.Parameters.Clear()
+            Finally
+                ModuloComun.Conexion.Close()
+            End Try
         End If
 
 
@@ -624,9 +637,13 @@ Public Class clsTerminalPDARepresentante
             Case 0 ''si no hay selección se seleccionan todos los artículos
                 strFiltroSeleccion = ""
             Case 1 ''normal
-                strFiltroSeleccion = " AND (" & Mid(strFiltroSeleccion, 4) & ")"
+                If strFiltroSeleccion <> "" Then
+                    strFiltroSeleccion = " AND (" & Mid(strFiltroSeleccion, 4) & ")"
+                End If
             Case 2 ''invertido
-                strFiltroSeleccion = " AND NOT (" & Mid(strFiltroSeleccion, 4) & ")"
+                If strFiltroSeleccion <> "" Then
+                    strFiltroSeleccion = " AND NOT (" & Mid(strFiltroSeleccion, 4) & ")"
+                End If
         End Select
 
         ConsultaSQL("SELECT * FROM DatosEmpresa ", ds, "DatosEmpresa", Conexion)
@@ -691,6 +708,7 @@ Public Class clsTerminalPDARepresentante
                 EnvioCorreo(RutaSincronizacion & "\Datos.zi")
 
             Catch ex As Exception
+                If MostrarMensajeAvisoActualizacionPDAS <> 0 Then MsgBox("Error al enviar correo al terminal " & Codigo & ". " & ex.Message)
                 Return
             End Try
 
@@ -710,10 +728,13 @@ Public Class clsTerminalPDARepresentante
             cmd.Parameters.Add(XML)
             cmd.Parameters.Add(Asunto)
             ModuloComun.Conexion.Open()
-            cmd.CommandText = Sql
-            cmd.ExecuteNonQuery()
-            cmd.Parameters.Clear()
-            ModuloComun.Conexion.Close()
+            Try
+                cmd.CommandText = Sql
+                cmd.ExecuteNonQuery()
+                cmd.Parameters.Clear()
+            Finally
+                ModuloComun.Conexion.Close()
+            End Try
         End If
     End Sub
 
@@ -829,6 +850,8 @@ Public Class clsTerminalPDARepresentante
             InsertarHistorico(1)
         Catch ex As System.Exception
             If MostrarMensajeAvisoActualizacionPDAS <> 0 Then MsgBox("Error al enviar correo al terminal " & Codigo & ". " & ex.Message)
+        Finally
+            oMessage.Dispose()
         End Try
 
 
