@@ -65,24 +65,18 @@ Public Class clsTipoBulto
 
         ' The record's own code is excluded, so saving an edit with an unchanged reference does
         ' not count as a duplicate.
-        ConsultaSQL("SELECT Referencia FROM TiposBultosSalidas WHERE Referencia like '" & SqlStr(Referencia.Trim) & _
-                    "' AND NTipoBulto<>'" & NTipoBulto & "'", ds)
+        ConsultaSQL("SELECT Referencia FROM TiposBultosSalidas WHERE Referencia = '" & SqlStr(Referencia.Trim) & _
+                    "' AND NTipoBulto<>'" & NTipoBultoModificando & "'", ds)
         If ds.Tables(0).Rows.Count > 0 Then
             MensajeError = "Ya existe un tipo de bulto con la misma referencia"
             Return False
         End If
 
-        ConsultaSQL("SELECT Nombre FROM TiposBultosSalidas WHERE Nombre like '" & SqlStr(Nombre.Trim) & _
-                    "' AND NTipoBulto<>'" & NTipoBulto & "'", ds)
+        ConsultaSQL("SELECT Nombre FROM TiposBultosSalidas WHERE Nombre = '" & SqlStr(Nombre.Trim) & _
+                    "' AND NTipoBulto<>'" & NTipoBultoModificando & "'", ds)
         If ds.Tables(0).Rows.Count > 0 Then
             MensajeError = "Ya existe un tipo de bulto con el mismo nombre"
             Return False
-        End If
-
-        ' All rows are cleared before this row is written with Defecto='1', so at most one type
-        ' stays the default.
-        If Defecto Then
-            EjecutaSQL("UPDATE TiposBultosSalidas SET Defecto='0'", True, Nothing, Nothing)
         End If
 
         ' A new record gets its code again just before the insert, so the code shown at
@@ -95,20 +89,30 @@ Public Class clsTipoBulto
                        Str(Alto) & "','" & Str(Ancho) & "','" & Str(Profundo) & "','" & IIf(Defecto, "1", "0") & "')", True, Nothing, Nothing)
 
         Else
-            If ExisteTipoBulto(NTipoBulto) Then
+            If NTipoBulto <> NTipoBultoModificando AndAlso ExisteTipoBulto(NTipoBulto) Then
+                MensajeError = "Ya existe un tipo de bulto con el mismo código"
+                Return False
+            End If
+            If ExisteTipoBulto(NTipoBultoModificando) Then
                 EjecutaSQL("UPDATE TiposBultosSalidas SET " & _
+                           " NTipoBulto='" & NTipoBulto & "'," & _
                            " Referencia='" & SqlStr(Referencia.Trim) & "'," & _
                            " Nombre='" & SqlStr(Nombre.Trim) & "'," & _
                            " Alto='" & Str(Alto) & "'," & _
                            " Ancho='" & Str(Ancho) & "'," & _
                            " Profundo='" & Str(Profundo) & "'," & _
                            " Defecto='" & IIf(Defecto, "1", "0") & "' " & _
-                           " WHERE NTipoBulto='" & NTipoBulto & "'", True, Nothing, Nothing)
+                           " WHERE NTipoBulto='" & NTipoBultoModificando & "'", True, Nothing, Nothing)
             Else
                 MensajeError = "No existe el tipo de bulto a modificar en la base de datos"
                 Return False
             End If
 
+        End If
+        ' Once this row is written with Defecto='1', every other row is cleared, so at most one type
+        ' stays the default.
+        If Defecto Then
+            EjecutaSQL("UPDATE TiposBultosSalidas SET Defecto='0' WHERE NTipoBulto<>'" & NTipoBulto & "'", True, Nothing, Nothing)
         End If
         ' After a save the record counts as stored, so the next Guardar updates it instead of
         ' inserting it again.
