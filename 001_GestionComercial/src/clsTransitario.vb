@@ -48,12 +48,12 @@ Public Class clsTransitario
         End If
         ' Reference and name are compared and stored as typed, and only the emptiness checks trim
         ' them. The record's own code is excluded so an unchanged record can be saved again.
-        ConsultaSQL("SELECT Referencia FROM Transitarios WHERE Referencia like '" & SqlStr(Referencia) & "' AND NTransitario<>'" & NTransitario & "'", DsDatos)
+        ConsultaSQL("SELECT Referencia FROM Transitarios WHERE Referencia = '" & SqlStr(Referencia) & "' AND NTransitario<>'" & NTransitarioModificando & "'", DsDatos)
         If DsDatos.Tables(0).Rows.Count > 0 Then
             MensajeError = "Ya existe un transitario con la misma referencia"
             Return False
         End If
-        ConsultaSQL("SELECT Nombre FROM Transitarios WHERE Nombre like '" & SqlStr(Nombre) & "' AND NTransitario<>'" & NTransitario & "'", DsDatos)
+        ConsultaSQL("SELECT Nombre FROM Transitarios WHERE Nombre = '" & SqlStr(Nombre) & "' AND NTransitario<>'" & NTransitarioModificando & "'", DsDatos)
         If DsDatos.Tables(0).Rows.Count > 0 Then
             MensajeError = "Ya existe una transitario con el mismo nombre"
             Return False
@@ -65,8 +65,12 @@ Public Class clsTransitario
             EjecutaSQL("INSERT INTO Transitarios (NTransitario,Referencia,Nombre) VALUES ('" & NTransitario & "','" & SqlStr(Referencia) & "','" & SqlStr(Nombre) & "')")
         Else
             ' A record deleted since it was loaded is reported, not created again.
-            If ExisteTransitario(NTransitario) Then ' Guardar Transitario modificada en BBDD
-                EjecutaSQL("UPDATE Transitarios SET  Referencia='" & SqlStr(Referencia) & "', Nombre='" & SqlStr(Nombre) & "' WHERE NTransitario='" & NTransitario & "'")
+            If ExisteTransitario(NTransitarioModificando) Then ' Guardar Transitario modificada en BBDD
+                If NTransitario <> NTransitarioModificando AndAlso ExisteTransitario(NTransitario) Then
+                    MensajeError = "Ya existe un transitario con el mismo código"
+                    Return False
+                End If
+                EjecutaSQL("UPDATE Transitarios SET NTransitario='" & NTransitario & "', Referencia='" & SqlStr(Referencia) & "', Nombre='" & SqlStr(Nombre) & "' WHERE NTransitario='" & NTransitarioModificando & "'")
             Else
                 MensajeError = "No existe el transitario a modificar en la base de datos"
                 Return False
