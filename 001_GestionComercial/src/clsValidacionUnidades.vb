@@ -59,7 +59,7 @@ Public Class clsValidacionUnidades
 
         'Obtener pendientes de Controlar
 
-        ConsultaSQL("SELECT TOP 1 DetalleProcesosOrden.*,DetalleMaquinasArticulosOrden.PiezasMolde, " & _
+        ConsultaSQL("SELECT DetalleProcesosOrden.*,DetalleMaquinasArticulosOrden.PiezasMolde, " & _
         "ValidacionesMaquinas.NMaquina, ValidacionesMaquinas.ID, ValidacionesMaquinas.Cantidad, ValidacionesMaquinas.Fecha " & _
         "FROM DetalleProcesosOrden INNER JOIN DetalleMaquinasArticulosOrden ON " & _
         "DetalleProcesosOrden.NOrden = DetalleMaquinasArticulosOrden.NOrden AND " & _
@@ -69,8 +69,8 @@ Public Class clsValidacionUnidades
        " WHERE DetalleProcesosOrden.Estado = '" & 1 & "' ORDER BY isnull(DetalleProcesosOrden.Prioridad,1000), DetalleProcesosOrden.NOrden, DetalleProcesosOrden.IDLineaArticulo", UniProd, ConexionHilo)
 
 
-        ' TOP 1 means at most one signal per pass, taken from the step with the lowest Prioridad,
-        ' where a null Prioridad counts as 1000.
+        ' At most one signal is processed per pass: the first, in order of the step's Prioridad
+        ' (a null Prioridad counts as 1000), that has units to record.
         For Each Row As DataRow In UniProd.Rows
             NumeroDeEnvase1Actual = clsOrdenProduccion.ObtenerEnvaseActual(Row("NOrden"), Row("IDLineaArticulo"), 1, ConexionHilo)
             NumeroDeEnvase2Actual = clsOrdenProduccion.ObtenerEnvaseActual(Row("NOrden"), Row("IDLineaArticulo"), 2, ConexionHilo)
@@ -94,9 +94,9 @@ Public Class clsValidacionUnidades
                 'Obtener Unidades Pendientes Antes de crear en cada maquinas.
                 clsOrdenProduccion.ObtenerUnidadesPendientesValidar(Row("NOrden"), Row("IDLineaArticulo"), Row("NProceso"), False, -1, 0, 0, 0, UnidadesPendientes, ConexionHilo)
                 ' With no pending units the signal is neither processed nor deleted, so it stays
-                ' and is picked up again on the next pass.
+                ' for a later pass, and the next signal is looked at instead.
                 If UnidadesPendientes.Rows.Count = 0 Then
-                    Exit For
+                    Continue For
                 End If
 
             End If
@@ -108,6 +108,7 @@ Public Class clsValidacionUnidades
             ' The signal is removed only after the units and the produced quantity are recorded; a
             ' pass that stops earlier leaves it for the next poll.
             EjecutaSQL("DELETE ValidacionesMaquinas WHERE ID='" & Row("ID") & "'", ConexionHilo, True)
+            Exit For
         Next
     End Sub
 
