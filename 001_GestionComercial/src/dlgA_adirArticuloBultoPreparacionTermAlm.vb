@@ -76,7 +76,7 @@ Public Class dlgAñadirArticuloBultoPreparacionTermAlm
         ' filters below repeat this condition so the totals cover the same rows.
         Dim dvPreparacion As New DataView(PreparacionPedido.dtDetallePreparacion, _
                                           IIf(PreparacionPedido.TipoAlbaranado = clsPreparacionPedidos.TiposAlbaranado.Cliente, "NCliente='" & NCliente & "'", "NPedido='" & lbNPedido.Text & "'"), _
-                                          "Referencia,Talla,Color", DataViewRowState.CurrentRows)
+                                          "Referencia,Talla,Color,NMedida", DataViewRowState.CurrentRows)
 
         For Each RowPrep In dvPreparacion
 
