@@ -76,7 +76,7 @@ Public Class dlgAñadirArticuloUbicacionInventario
         ConsultaSQL("SELECT DISTINCT NPasillo AS Codigo, cast(NPasillo as varchar) AS NPasillo " & _
                              "FROM Alturas " & _
                              "Where NAlmacen='" & Replace(Convert.ToString(Me.cbAlmacen.SelectedValue), "'", "''") & "' " & _
-                             "ORDER BY NPasillo", tabla, -1)
+                             "ORDER BY Codigo", tabla, -1)
 
         Me.cbPasillo.ValueMember = "Codigo"
         Me.cbPasillo.DisplayMember = "NPasillo"
@@ -97,7 +97,7 @@ Public Class dlgAñadirArticuloUbicacionInventario
         ConsultaSQL("SELECT DISTINCT Hilera AS Codigo, cast(Hilera as varchar) AS Hilera " & _
                              "FROM Alturas " & _
                              "Where NAlmacen='" & Replace(Convert.ToString(Me.cbAlmacen.SelectedValue), "'", "''") & "' AND NPasillo='" & Replace(Convert.ToString(Me.cbPasillo.SelectedValue), "'", "''") & "' " & _
-                             "ORDER BY Hilera", tabla, -1)
+                             "ORDER BY Codigo", tabla, -1)
 
         Me.cbHilera.DisplayMember = "Hilera"
         Me.cbHilera.ValueMember = "Codigo"
@@ -117,7 +117,7 @@ Public Class dlgAñadirArticuloUbicacionInventario
         ConsultaSQL("SELECT DISTINCT Altura AS Codigo, cast(Altura as varchar) AS Altura " & _
                              "FROM Alturas " & _
                              "Where NAlmacen='" & Replace(Convert.ToString(Me.cbAlmacen.SelectedValue), "'", "''") & "' AND NPasillo='" & Replace(Convert.ToString(Me.cbPasillo.SelectedValue), "'", "''") & "' AND Hilera='" & Replace(Convert.ToString(Me.cbHilera.SelectedValue), "'", "''") & "' " & _
-                             "ORDER BY Altura", tabla, -1)
+                             "ORDER BY Codigo", tabla, -1)
 
         Me.cbAltura.DisplayMember = "Altura"
         Me.cbAltura.ValueMember = "Codigo"

@@ -515,7 +515,7 @@ Public Class frmInventario
         Dim tabla As New DataTable
         ' Setting DataSource raises SelectedIndexChanged. That cascades to hileras, then alturas,
         ' then CargarTabla.
-        ConsultaSQL("SELECT 0 AS Codigo, '' AS NPasillo UNION SELECT DISTINCT NPasillo AS Codigo, cast(NPasillo as varchar) AS NPasillo FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' ORDER BY NPasillo", tabla, -1)
+        ConsultaSQL("SELECT 0 AS Codigo, '' AS NPasillo UNION SELECT DISTINCT NPasillo AS Codigo, cast(NPasillo as varchar) AS NPasillo FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' ORDER BY Codigo", tabla, -1)
         cbPasillo.ValueMember = "Codigo"
         cbPasillo.DisplayMember = "NPasillo"
         cbPasillo.DataSource = tabla
@@ -529,7 +529,7 @@ Public Class frmInventario
     Private Sub CargarHileras()
 
         Dim tabla As New DataTable
-        ConsultaSQL("SELECT 0 AS Codigo, '' AS Hilera UNION SELECT DISTINCT Hilera AS Codigo, cast(Hilera as varchar) AS Hilera FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' ORDER BY Hilera", tabla, -1)
+        ConsultaSQL("SELECT 0 AS Codigo, '' AS Hilera UNION SELECT DISTINCT Hilera AS Codigo, cast(Hilera as varchar) AS Hilera FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' ORDER BY Codigo", tabla, -1)
         Me.cbHilera.DisplayMember = "Hilera"
         Me.cbHilera.ValueMember = "Codigo"
         Me.cbHilera.DataSource = tabla
@@ -543,7 +543,7 @@ Public Class frmInventario
 
     Private Sub CargarAlturas()
         Dim tabla As New DataTable
-        ConsultaSQL("SELECT 0 AS Codigo, '' AS Altura UNION SELECT DISTINCT Altura AS Codigo, cast(Altura as varchar) AS Altura FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' AND Hilera='" & cbHilera.SelectedValue & "' ORDER BY Altura", tabla, -1)
+        ConsultaSQL("SELECT 0 AS Codigo, '' AS Altura UNION SELECT DISTINCT Altura AS Codigo, cast(Altura as varchar) AS Altura FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' AND Hilera='" & cbHilera.SelectedValue & "' ORDER BY Codigo", tabla, -1)
         cbAltura.DisplayMember = "Altura"
         cbAltura.ValueMember = "Codigo"
         cbAltura.DataSource = tabla

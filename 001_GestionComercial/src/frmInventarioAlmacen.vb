@@ -74,7 +74,7 @@ Partial Public Class frmInventarioAlmacen
         Dim Tabla As New DataTable
         ' Codigo keeps the numeric value for comparisons like "> 0". The varchar copy is used only
         ' for display.
-        ConsultaSQL("SELECT DISTINCT NPasillo AS Codigo, cast(NPasillo as varchar) AS NPasillo FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' ORDER BY NPasillo", Tabla, -1)
+        ConsultaSQL("SELECT DISTINCT NPasillo AS Codigo, cast(NPasillo as varchar) AS NPasillo FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' ORDER BY Codigo", Tabla, -1)
         cbPasillo.ValueMember = "Codigo"
         cbPasillo.DisplayMember = "NPasillo"
         cbPasillo.DataSource = Tabla
@@ -90,7 +90,7 @@ Partial Public Class frmInventarioAlmacen
 #Region "Hilera"
     Private Sub CargarHileras()
         Dim Tabla As New DataTable
-        ConsultaSQL("SELECT DISTINCT Hilera AS Codigo, cast(Hilera as varchar) AS Hilera FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' ORDER BY Hilera", Tabla, -1)
+        ConsultaSQL("SELECT DISTINCT Hilera AS Codigo, cast(Hilera as varchar) AS Hilera FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' ORDER BY Codigo", Tabla, -1)
         cbHilera.DisplayMember = "Hilera"
         cbHilera.ValueMember = "Codigo"
         cbHilera.DataSource = Tabla
@@ -107,7 +107,7 @@ Partial Public Class frmInventarioAlmacen
 #Region "Altura"
     Private Sub CargarAlturas()
         Dim Tabla As New DataTable
-        ConsultaSQL("SELECT DISTINCT Altura AS Codigo, cast(Altura as varchar) AS Altura FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' AND Hilera='" & cbHilera.SelectedValue & "' ORDER BY Altura", Tabla, -1)
+        ConsultaSQL("SELECT DISTINCT Altura AS Codigo, cast(Altura as varchar) AS Altura FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' AND Hilera='" & cbHilera.SelectedValue & "' ORDER BY Codigo", Tabla, -1)
         cbAltura.DisplayMember = "Altura"
         cbAltura.ValueMember = "Codigo"
         cbAltura.DataSource = Tabla

@@ -488,7 +488,7 @@ Public Class frmInventarioMateriasPrimas
     Private Sub CargarPasillos()
         Dim T As New DataTable
         ' The first row (0, '') stands for all aisles. CargarTabla skips the aisle filter for it.
-        ConsultaSQL("SELECT 0 AS Codigo, '' AS NPasillo UNION SELECT DISTINCT NPasillo AS Codigo, cast(NPasillo as varchar) AS NPasillo FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' ORDER BY NPasillo", T, -1)
+        ConsultaSQL("SELECT 0 AS Codigo, '' AS NPasillo UNION SELECT DISTINCT NPasillo AS Codigo, cast(NPasillo as varchar) AS NPasillo FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' ORDER BY Codigo", T, -1)
         cbPasillo.ValueMember = "Codigo"
         cbPasillo.DisplayMember = "NPasillo"
         cbPasillo.DataSource = T
@@ -500,7 +500,7 @@ Public Class frmInventarioMateriasPrimas
 
     Private Sub CargarHileras()
         Dim T As New DataTable
-        ConsultaSQL("SELECT 0 AS Codigo, '' AS Hilera UNION SELECT DISTINCT Hilera AS Codigo, cast(Hilera as varchar) AS Hilera FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' ORDER BY Hilera", T, -1)
+        ConsultaSQL("SELECT 0 AS Codigo, '' AS Hilera UNION SELECT DISTINCT Hilera AS Codigo, cast(Hilera as varchar) AS Hilera FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' ORDER BY Codigo", T, -1)
         cbHilera.DisplayMember = "Hilera"
         cbHilera.ValueMember = "Codigo"
         cbHilera.DataSource = T
@@ -512,7 +512,7 @@ Public Class frmInventarioMateriasPrimas
 
     Private Sub CargarAlturas()
         Dim T As New DataTable
-        ConsultaSQL("SELECT 0 AS Codigo, '' AS Altura UNION SELECT DISTINCT Altura AS Codigo, cast(Altura as varchar) AS Altura FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' AND Hilera='" & cbHilera.SelectedValue & "' ORDER BY Altura", T, -1)
+        ConsultaSQL("SELECT 0 AS Codigo, '' AS Altura UNION SELECT DISTINCT Altura AS Codigo, cast(Altura as varchar) AS Altura FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' AND Hilera='" & cbHilera.SelectedValue & "' ORDER BY Codigo", T, -1)
         cbAltura.DisplayMember = "Altura"
         cbAltura.ValueMember = "Codigo"
         cbAltura.DataSource = T

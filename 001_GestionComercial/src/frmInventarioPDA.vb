@@ -180,7 +180,7 @@ Public Class frmInventarioPDA
         Dim TSQL As String
         Dim tblPasillos As New DataTable
         ' Codigo keeps the raw value for SelectedValue. The varchar copy is used only for display.
-        TSQL = "SELECT DISTINCT NPasillo AS Codigo, cast(NPasillo as varchar) AS NPasillo FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' ORDER BY NPasillo"
+        TSQL = "SELECT DISTINCT NPasillo AS Codigo, cast(NPasillo as varchar) AS NPasillo FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' ORDER BY Codigo"
         ModuloComun.ConsultaSQL(TSQL, tblPasillos, -1)
 
         cbPasillo.ValueMember = "Codigo"
@@ -196,7 +196,7 @@ Public Class frmInventarioPDA
     Private Sub CargarHileras()
         Dim TSQL As String
         Dim tblHileras As New DataTable
-        TSQL = "SELECT DISTINCT Hilera AS Codigo, cast(Hilera as varchar) AS Hilera FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' ORDER BY Hilera"
+        TSQL = "SELECT DISTINCT Hilera AS Codigo, cast(Hilera as varchar) AS Hilera FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' ORDER BY Codigo"
         ModuloComun.ConsultaSQL(TSQL, tblHileras, -1)
 
         cbHilera.DisplayMember = "Hilera"

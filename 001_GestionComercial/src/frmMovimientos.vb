@@ -343,9 +343,9 @@ Public Class frmMovimientos
     Dim dtConsulta As New DataTable
 
     ' The UNION adds a first row with Codigo 0 and blank text, which means "any pasillo". ORDER BY
-    ' uses the varchar alias, so values sort as text: blank, 1, 10, 2.
+    ' uses Codigo, so values sort as numbers: blank, 1, 2, 10.
     ConsultaSQL("SELECT 0 AS Codigo, '' AS NPasillo UNION SELECT DISTINCT NPasillo AS Codigo, cast(NPasillo as varchar) AS NPasillo FROM Alturas " & _
-                "Where NAlmacen='" & cbAlmacen.SelectedValue & "' ORDER BY NPasillo", dtConsulta, -1)
+                "Where NAlmacen='" & cbAlmacen.SelectedValue & "' ORDER BY Codigo", dtConsulta, -1)
 
     cbPasillo.ValueMember = "Codigo"
     cbPasillo.DisplayMember = "NPasillo"
@@ -358,7 +358,7 @@ Public Class frmMovimientos
     Dim dtConsulta As New DataTable
 
     ConsultaSQL("SELECT 0 AS Codigo, '' AS Hilera UNION SELECT DISTINCT Hilera AS Codigo, cast(Hilera as varchar) AS Hilera FROM Alturas Where " & _
-                "NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' ORDER BY Hilera", dtConsulta, -1)
+                "NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' ORDER BY Codigo", dtConsulta, -1)
 
     cbHilera.DisplayMember = "Hilera"
     cbHilera.ValueMember = "Codigo"
@@ -372,7 +372,7 @@ Public Class frmMovimientos
 
     ConsultaSQL("SELECT 0 AS Codigo, '' AS Altura UNION SELECT DISTINCT Altura AS Codigo, cast(Altura as varchar) AS Altura FROM Alturas Where " & _
                 "NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' AND Hilera='" & cbHilera.SelectedValue & "'" & _
-                " ORDER BY Altura", dtConsulta, -1)
+                " ORDER BY Codigo", dtConsulta, -1)
 
     cbAltura.DisplayMember = "Altura"
     cbAltura.ValueMember = "Codigo"

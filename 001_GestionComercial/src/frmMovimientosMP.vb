@@ -344,7 +344,7 @@ Public Class frmMovimientosMP
         Dim oDt As New DataTable
         ' The blank row with code 0 stands for "any". Its '' text sorts before the other values
         ' cast to varchar, so it is first in the list.
-        ConsultaSQL("SELECT 0 AS Codigo, '' AS NPasillo UNION SELECT DISTINCT NPasillo AS Codigo, cast(NPasillo as varchar) AS NPasillo FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' ORDER BY NPasillo", oDt, -1)
+        ConsultaSQL("SELECT 0 AS Codigo, '' AS NPasillo UNION SELECT DISTINCT NPasillo AS Codigo, cast(NPasillo as varchar) AS NPasillo FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' ORDER BY Codigo", oDt, -1)
         cbPasillo.ValueMember = "Codigo"
         cbPasillo.DisplayMember = "NPasillo"
         ' DisplayMember and ValueMember are set before DataSource so the SelectedIndexChanged
@@ -358,7 +358,7 @@ Public Class frmMovimientosMP
     End Sub
     Private Sub CargarHileras()
         Dim oDt As New DataTable
-        ConsultaSQL("SELECT 0 AS Codigo, '' AS Hilera UNION SELECT DISTINCT Hilera AS Codigo, cast(Hilera as varchar) AS Hilera FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' ORDER BY Hilera", oDt, -1)
+        ConsultaSQL("SELECT 0 AS Codigo, '' AS Hilera UNION SELECT DISTINCT Hilera AS Codigo, cast(Hilera as varchar) AS Hilera FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' ORDER BY Codigo", oDt, -1)
         cbHilera.DisplayMember = "Hilera"
         cbHilera.ValueMember = "Codigo"
         cbHilera.DataSource = oDt
@@ -369,7 +369,7 @@ Public Class frmMovimientosMP
     End Sub
     Private Sub CargarAlturas()
         Dim oDt As New DataTable
-        ConsultaSQL("SELECT 0 AS Codigo, '' AS Altura UNION SELECT DISTINCT Altura AS Codigo, cast(Altura as varchar) AS Altura FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' AND Hilera='" & cbHilera.SelectedValue & "' ORDER BY Altura", oDt, -1)
+        ConsultaSQL("SELECT 0 AS Codigo, '' AS Altura UNION SELECT DISTINCT Altura AS Codigo, cast(Altura as varchar) AS Altura FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' AND Hilera='" & cbHilera.SelectedValue & "' ORDER BY Codigo", oDt, -1)
         cbAltura.DisplayMember = "Altura"
         cbAltura.ValueMember = "Codigo"
         ' Binding the height list ends the location cascade in cbAltura_SelectedIndexChanged,

@@ -393,7 +393,7 @@ Public Class frmMovimientosTactil
 
         ' The first row is a blank with code 0 meaning "any aisle". Its empty text sorts ahead of
         ' the numbers, so it heads the list and is selected by default.
-        ConsultaSQL("SELECT 0 AS Codigo, '' AS NPasillo UNION SELECT DISTINCT NPasillo AS Codigo, cast(NPasillo as varchar) AS NPasillo FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' ORDER BY NPasillo", dt, -1)
+        ConsultaSQL("SELECT 0 AS Codigo, '' AS NPasillo UNION SELECT DISTINCT NPasillo AS Codigo, cast(NPasillo as varchar) AS NPasillo FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' ORDER BY Codigo", dt, -1)
 
         cbPasillo.ValueMember = "Codigo"
         cbPasillo.DisplayMember = "NPasillo"
@@ -408,7 +408,7 @@ Public Class frmMovimientosTactil
     Private Sub CargarHileras()
         Dim dt As New Data.DataTable
 
-        ConsultaSQL("SELECT 0 AS Codigo, '' AS Hilera UNION SELECT DISTINCT Hilera AS Codigo, cast(Hilera as varchar) AS Hilera FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' ORDER BY Hilera", dt, -1)
+        ConsultaSQL("SELECT 0 AS Codigo, '' AS Hilera UNION SELECT DISTINCT Hilera AS Codigo, cast(Hilera as varchar) AS Hilera FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' ORDER BY Codigo", dt, -1)
 
         cbHilera.DisplayMember = "Hilera"
         cbHilera.ValueMember = "Codigo"
@@ -423,7 +423,7 @@ Public Class frmMovimientosTactil
     Private Sub CargarAlturas()
         Dim dt As New Data.DataTable
 
-        ConsultaSQL("SELECT 0 AS Codigo, '' AS Altura UNION SELECT DISTINCT Altura AS Codigo, cast(Altura as varchar) AS Altura FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' AND Hilera='" & cbHilera.SelectedValue & "' ORDER BY Altura", dt, -1)
+        ConsultaSQL("SELECT 0 AS Codigo, '' AS Altura UNION SELECT DISTINCT Altura AS Codigo, cast(Altura as varchar) AS Altura FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' AND Hilera='" & cbHilera.SelectedValue & "' ORDER BY Codigo", dt, -1)
 
         cbAltura.DisplayMember = "Altura"
         cbAltura.ValueMember = "Codigo"
