@@ -33,7 +33,6 @@ Public Class dlgAñadirImagen
 
     Private Sub Abrir_FileOk(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Abrir.FileOk
         txtArchivo.Text = Abrir.FileName
-        Imagen1 = Image.FromFile(Abrir.FileName)
         cargarImagen()
     End Sub
 
@@ -62,6 +61,7 @@ Public Class dlgAñadirImagen
             Pie = txtPie.Text
             imgPrincipal = chImagenPrincipal.Checked
             ReduceImagen(Imagen1)
+            If Imagen1 Is Nothing Then Exit Sub
             Ok = True
             Me.Close()
         End If
@@ -79,6 +79,8 @@ Public Class dlgAñadirImagen
                 Dim bmp As New Bitmap(CInt(img.Width * factor), CInt(img.Height * factor))
                 Dim g1 As Graphics = Graphics.FromImage(bmp)
                 g1.DrawImage(img, 0, 0, bmp.Width + 1, bmp.Height + 1)
+                g1.Dispose()
+                img.Dispose()
                 vista.Image = bmp
                 vista.Show()
             Catch ex As Exception
@@ -126,12 +128,17 @@ Public Class dlgAñadirImagen
 
 
             g.DrawImage(bmpImg, 0, 0, bmp.Width + 1, bmp.Height + 1)
+            g.Dispose()
             bmpPeq = New Bitmap(img)
+            bmpPeq.Dispose()
             ' The thumbnail is always 100x75, whatever the proportions of the source.
             bmpPeq = New Bitmap(100, 75)
             Dim g1 As Graphics = Graphics.FromImage(bmpPeq)
             g1.DrawImage(bmpImg, 0, 0, bmpPeq.Width + 1, bmpPeq.Height + 1)
+            g1.Dispose()
+            bmpImg.Dispose()
             ImagenPeq = bmpPeq
+            Imagen1 = bmp
 
         Catch ex As Exception
             MsgBox("Error cargando la imagen seleccionada." & vbNewLine & _

@@ -46,7 +46,6 @@ Public Class dlgDatosEmpresa
 
     Private Sub Abrir_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Abrir.FileOk
         txtArchivo.Text = Abrir.FileName
-        Imagen1 = Image.FromFile(Abrir.FileName)
         cargarImagen()
 
     End Sub
@@ -769,7 +768,6 @@ Public Class dlgDatosEmpresa
 
     Private Sub Abrir2_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Abrir2.FileOk
         txtArchivo2.Text = Abrir2.FileName
-        Imagen2 = Image.FromFile(Abrir2.FileName)
         cargarImagen3()
     End Sub
 
