@@ -262,6 +262,8 @@ Public Class dlgAñadirMPConsumo
 
             If f.Texto.Text <> "" Then
 
+                txtLote.Text = f.Texto.Text
+
                 ' A failed check only shows the message. The lot is checked again on Aceptar.
                 If ValidarLote(Errores) = False Then
 
@@ -393,7 +395,7 @@ Public Class dlgAñadirMPConsumo
                                 f.NOrden = NOrden
                                 f.IDLinea = IDLinea
                                 f.NMateriaPrima = NMateriaPrima
-                                f.Color = Color
+                                f.Color = CStr(cbColor.SelectedValue)
                                 f.NLote = txtLote.Text
                                 f.Owner = Me
 
@@ -422,6 +424,8 @@ Public Class dlgAñadirMPConsumo
                 End If
 
             Catch ex As Exception
+
+                MsgBox(ex.Message, vbExclamation)
 
             End Try
 
