@@ -37,8 +37,8 @@ Public Class dlgAñadirMateria
                 txtCantidad.Focus()
             Else
                 NMateria = txtNArticulo.Text
-                ' The name comes from the label, not from this query's row.
-                Materia = lbArticulo.Text
+                ' The name comes from this query's row, not from the label.
+                Materia = ExtraeCampo(ds.Tables(0).Rows.Item(0)("Nombre"), "", "dd/MM/yy")
                 ' The text is converted to Double implicitly.
                 Cantidad = txtCantidad.Text
                 Ok = True
@@ -77,6 +77,7 @@ Public Class dlgAñadirMateria
             Else
                 lbUnidad.Text = ""
                 Me.txtNArticulo.Text = ""
+                Me.lbArticulo.Text = ""
                 Me.lbArticulo.Focus()
             End If
         ElseIf e.KeyCode = Keys.Enter And txtNArticulo.Text = "" Then
@@ -108,6 +109,7 @@ Public Class dlgAñadirMateria
                 Me.lbArticulo.Focus()
             End If
         End If
+        dlg.Dispose()
     End Sub
 
     Private Sub dlgAñadirMateria_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
