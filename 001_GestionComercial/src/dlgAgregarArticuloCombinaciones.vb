@@ -175,8 +175,8 @@ Public Class dlgAgregarArticuloCombinaciones
                     ' column used when the article has no sizes or colours still match. A
                     ' combination with no StockArticulos row becomes a read-only red "X"; one that
                     ' exists starts at "0".
-                    vista.RowFilter = "ISNULL(Talla,'')='" & Fila.Cells(0).Value & "' AND ISNULL(Color,'')='" & _
-                        dgTallasColores.Columns(Cel.ColumnIndex).HeaderText & "'"
+                    vista.RowFilter = "ISNULL(Talla,'')='" & Replace(CStr(Fila.Cells(0).Value), "'", "''") & "' AND ISNULL(Color,'')='" & _
+                        Replace(dgTallasColores.Columns(Cel.ColumnIndex).HeaderText, "'", "''") & "'"
 
                     Dim nuevaTabla As DataTable = vista.ToTable()
                     If nuevaTabla.Rows.Count > 0 Then
@@ -309,7 +309,9 @@ Public Class dlgAgregarArticuloCombinaciones
         Next
         ' The totals cell under the clicked column and the totals row beside the clicked row are
         ' highlighted; all others are cleared first, so only one of each stays selected.
-        dgTotalesFilas.Rows(0).Cells(e.ColumnIndex).Selected = True
+        If e.ColumnIndex >= 0 Then
+            dgTotalesFilas.Rows(0).Cells(e.ColumnIndex).Selected = True
+        End If
         dgTotalesColumnas.Rows(e.RowIndex).Selected = True
 
     End Sub

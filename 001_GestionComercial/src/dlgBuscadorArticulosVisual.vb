@@ -269,7 +269,7 @@ Public Class dlgBuscadorArticulosVisual
                     ' label) and colour (column header). Otherwise it shows a red "X" and is
                     ' read-only. ISNULL maps NULL sizes and colours to "", which matches the empty
                     ' row or column used for articles without sizes or colours.
-                    dvtStockArticulos.RowFilter = "ISNULL(Talla,'')='" & x.Cells(0).Value & "' AND ISNULL(Color,'')='" & dgTallasColores.Columns(y.ColumnIndex).HeaderText & "'"
+                    dvtStockArticulos.RowFilter = "ISNULL(Talla,'')='" & Replace(CStr(x.Cells(0).Value), "'", "''") & "' AND ISNULL(Color,'')='" & Replace(dgTallasColores.Columns(y.ColumnIndex).HeaderText, "'", "''") & "'"
                     Dim DtFilt As DataTable = dvtStockArticulos.ToTable
                     If DtFilt.Rows.Count > 0 Then
                         y.Value = "0"

@@ -54,7 +54,7 @@ Partial Public Class frmArticulos
                     ' string, so a grid row with an empty size matches rows where Talla is null.
                     ' When several rows match, for example because of more than one default
                     ' measure, only the first is shown.
-                    dvCombinacionesStock.RowFilter = "ISNULL(Talla,'')='" & SqlStr(RowArticulo.Cells(0).Value) & "' AND ISNULL(Color,'')='" & dgCombinacionesStock.Columns(cell.ColumnIndex).HeaderText & "'"
+                    dvCombinacionesStock.RowFilter = "ISNULL(Talla,'')='" & SqlStr(RowArticulo.Cells(0).Value) & "' AND ISNULL(Color,'')='" & SqlStr(dgCombinacionesStock.Columns(cell.ColumnIndex).HeaderText) & "'"
                     Dim dtCombinacionesStockFiltrado As DataTable = dvCombinacionesStock.ToTable()
                     If dtCombinacionesStockFiltrado.Rows.Count > 0 Then
                         ' The cell shows "quantity/minimum", followed by the default measure when
@@ -133,7 +133,7 @@ Partial Public Class frmArticulos
                 For Each cell As DataGridViewCell In RowArticulo.Cells
                     If cell.ColumnIndex > 0 Then
                         If cell.Value <> "X" Then
-                            dvCombinacionesTarifas.RowFilter = "ISNULL(Talla,'')='" & SqlStr(RowArticulo.Cells(0).Value) & "' AND ISNULL(Color,'')='" & dgCombinacionesPrecios.Columns(cell.ColumnIndex).HeaderText & "'"
+                            dvCombinacionesTarifas.RowFilter = "ISNULL(Talla,'')='" & SqlStr(RowArticulo.Cells(0).Value) & "' AND ISNULL(Color,'')='" & SqlStr(dgCombinacionesPrecios.Columns(cell.ColumnIndex).HeaderText) & "'"
                             Dim dtCombinacionesTarifasFiltrado As DataTable = dvCombinacionesTarifas.ToTable()
 
                             Dim PrecioTarifa As Decimal
@@ -146,7 +146,7 @@ Partial Public Class frmArticulos
                                 PrecioTarifa = 0
                             End If
 
-                            dvPrecioCoste.RowFilter = "ISNULL(Talla,'')='" & SqlStr(RowArticulo.Cells(0).Value) & "' AND ISNULL(Color,'')='" & dgCombinacionesPrecios.Columns(cell.ColumnIndex).HeaderText & "'"
+                            dvPrecioCoste.RowFilter = "ISNULL(Talla,'')='" & SqlStr(RowArticulo.Cells(0).Value) & "' AND ISNULL(Color,'')='" & SqlStr(dgCombinacionesPrecios.Columns(cell.ColumnIndex).HeaderText) & "'"
                             Dim dtPrecioCosteFiltrado As DataTable = dvPrecioCoste.ToTable()
                             Dim PrecioCoste As Decimal
                             If dtPrecioCosteFiltrado.Rows.Count > 0 Then
@@ -218,7 +218,7 @@ Partial Public Class frmArticulos
             For Each cell As DataGridViewCell In RowArticulo.Cells
                 If cell.ColumnIndex > 0 Then
                     If cell.Value <> "X" Then
-                        dvCombinacionesMatPrimas.RowFilter = "ISNULL(Talla,'')='" & SqlStr(RowArticulo.Cells(0).Value) & "' AND ISNULL(Color,'')='" & dgCombinacionesMatPrimas.Columns(cell.ColumnIndex).HeaderText & "'"
+                        dvCombinacionesMatPrimas.RowFilter = "ISNULL(Talla,'')='" & SqlStr(RowArticulo.Cells(0).Value) & "' AND ISNULL(Color,'')='" & SqlStr(dgCombinacionesMatPrimas.Columns(cell.ColumnIndex).HeaderText) & "'"
                         Dim dtCombinacionesStockFiltrado As DataTable = dvCombinacionesMatPrimas.ToTable()
                         Dim NumMatPrimas As Decimal
                         Dim PrecioCoste As Decimal
@@ -257,7 +257,7 @@ Partial Public Class frmArticulos
             For Each cell As DataGridViewCell In RowArticulo.Cells
                 If cell.ColumnIndex > 0 Then
                     If cell.Value <> "X" Then
-                        dvCombinacionesMedidas.RowFilter = "ISNULL(Talla,'')='" & SqlStr(RowArticulo.Cells(0).Value) & "' AND ISNULL(Color,'')='" & dgCombinacionesMedidas.Columns(cell.ColumnIndex).HeaderText & "'"
+                        dvCombinacionesMedidas.RowFilter = "ISNULL(Talla,'')='" & SqlStr(RowArticulo.Cells(0).Value) & "' AND ISNULL(Color,'')='" & SqlStr(dgCombinacionesMedidas.Columns(cell.ColumnIndex).HeaderText) & "'"
 
                         Dim dtCombinacionesStockFiltrado As DataTable = dvCombinacionesMedidas.ToTable()
                         If dtCombinacionesStockFiltrado.Rows.Count > 0 Then

@@ -193,7 +193,7 @@ Partial Public Class frmArticulos
 
                             ' Rows whose Talla or Color is null become '', so they only match when
                             ' the size or colour is empty.
-                            v1.RowFilter = "ISNULL(Talla,'')='" & fila.Cells(0).Value & "' AND ISNULL(Color,'')='" & dgCombinacionesEscandallo.Columns(celda.ColumnIndex).HeaderText & "'"
+                            v1.RowFilter = "ISNULL(Talla,'')='" & SqlStr(fila.Cells(0).Value) & "' AND ISNULL(Color,'')='" & SqlStr(dgCombinacionesEscandallo.Columns(celda.ColumnIndex).HeaderText) & "'"
                             Dim TablaFiltrada As DataTable = v1.ToTable
 
                             If TablaFiltrada.Rows.Count > 0 Then
