@@ -265,4 +265,48 @@ Public Class ContabilidadTests
         Next
         Assert.Contains(Lineas, Function(l) l.Substring(14, 12).Trim() = "5720000001" AndAlso Importe(l, 238) = 121D)
     End Sub
+
+    ''' <summary>A credit note (negative amounts) exported for A3: every amount field carries its own sign before its zero
+    ''' padding ("-0000000121.00"), never a "+" with the minus inside the padding ("+0000000-121.00").</summary>
+    <Fact>
+    Public Sub UnAbonoSeExportaAA3ConSuSigno()
+        FacturaProveedor("E260903", "002003", "4000002003")
+        ModuloComun.EjecutaSQL("UPDATE FacturasEntrada SET Importe=-100, BaseImponible=-100, ImporteIVA=-21, Total=-121 WHERE NFactura='E260903'")
+        ModuloComun.EjecutaSQL("UPDATE IvaFacturaEntrada SET BaseImponible=-100, CuotaIva=-21, Total=-121 WHERE NFactura='E260903'")
+        DatosFacturasPruebas.Factura("Z260906", "002001", "001", New Date(2026, 11, 16), 92001, "CAM-01", "61051000", -2, 10D)
+        Try
+            Dim Proveedor = Path.Combine(Path.GetTempPath(), "contab_" & Guid.NewGuid().ToString("N") & ".txt")
+            Dim Cliente = Path.Combine(Path.GetTempPath(), "contab_" & Guid.NewGuid().ToString("N") & ".txt")
+            Assert.Equal("", New Contabilidad().ContabilizarFacturasProveedorA3(Lista("E260903"), Proveedor, "6000000000", "", "", New DataSet, Digitos))
+            Assert.Equal("", New Contabilidad().ContabilizarA3(Lista("Z260906"), Cliente, "7000000000", "", "", New DataSet, Retenciones(), Digitos))
+            Dim Lineas = File.ReadAllLines(Proveedor).Concat(File.ReadAllLines(Cliente)).ToList()
+            Assert.DoesNotContain(Lineas, Function(l) Text.RegularExpressions.Regex.IsMatch(l, "[+-]0*-"))
+            ' Supplier: total, base and VAT; customer: total, sales and VAT.
+            For Each Importe In {"-0000000121.00", "-0000000100.00", "-0000000021.00", "-0000000024.20", "-0000000020.00", "-0000000004.20"}
+                Assert.Contains(Lineas, Function(l) l.Contains(Importe))
+            Next
+        Finally
+            For Each Tabla In {"Facturas", "DetalleFactura", "IvaFactura", "VencimientosFacturas"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NFactura='Z260906'")
+            Next
+            For Each Tabla In {"FacturasEntrada", "DetalleFacturaEntrada", "IvaFacturaEntrada"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NFactura='E260903'")
+            Next
+            ModuloComun.EjecutaSQL("DELETE FROM Proveedores WHERE NProveedor='002003'")
+        End Try
+    End Sub
+
+    ''' <summary>Generar Fichero on the collections, payments or returns tab with no row ticked: the export says so instead of
+    ''' failing.</summary>
+    <Fact>
+    Public Sub SinVencimientosMarcadosLaExportacionLoDice()
+        Dim Ruta = Path.Combine(Path.GetTempPath(), "contab_" & Guid.NewGuid().ToString("N") & ".txt")
+        Dim Bancos As New DataSet
+        Bancos.Tables.Add("Bancos")
+        Dim Cont As New Contabilidad
+        Assert.NotEqual("", Cont.ContabilizarPagosA3(Lista(), Ruta, "5700000000", Digitos, Bancos))
+        Assert.NotEqual("", Cont.ContabilizarPagosFacturasA3(Lista(), Ruta, "5700000000", Digitos, Bancos))
+        Assert.NotEqual("", Cont.ContabilizarPagosFacturas(Lista(), Ruta, "5700000000", Digitos, Bancos))
+        Assert.NotEqual("", Cont.ContabilizarDevoluciones(Lista(), Ruta))
+    End Sub
 End Class

@@ -43,6 +43,14 @@ Public Class ReglasModuloComunTests
         Assert.False(ComprobarDocumento(""))
     End Sub
 
+    ''' <summary>A NIE may begin with Y or Z (read as 1 and 2 for its check letter), as well as X.</summary>
+    <Fact>
+    Public Sub ComprobarDocumento_AceptaNIEConYyZ()
+        Assert.True(ComprobarDocumento("Y1234567X"))
+        Assert.True(ComprobarDocumento("Z1234567R"))
+        Assert.False(ComprobarDocumento("Y1234567L"))
+    End Sub
+
     <Fact>
     Public Sub CuentaBancaria_CompruebaLosDigitosDeControlYCalculaElIBAN()
         Assert.True(ModuloComun.CalcularCuentaCorrecta("2100", "0418", "45", "0200051332"))
