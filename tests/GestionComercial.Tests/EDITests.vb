@@ -105,6 +105,29 @@ Public Class EDITests
         Assert.Single(Directory.GetFiles(Path.Combine(Pedidos, "Importados")))
     End Sub
     <Fact>
+    Public Sub UnaNotaQueAcabaEnInterrogacionNoSeComeElSegmentoSiguiente()
+        ' An ORDERS whose free text ends in "?" (released as "??" right before the terminator): the NAD+BY after it is
+        ' still read on its own, so the order is the customer's.
+        Dim Pedidos = Path.Combine(Carpeta, "pedidos")
+        Directory.CreateDirectory(Pedidos)
+        Assert.Equal(1, ModuloComun.EjecutaSQL("UPDATE ConfiguracionEDI SET RutaPedidosSalida=@Ruta", False, {New SqlClient.SqlParameter("@Ruta", Pedidos)}))
+        File.WriteAllText(Path.Combine(Pedidos, "ORDERS_4513.edi"),
+            "UNA:+.? 'UNB+UNOA:2+8400000000024:14+8400000000017:14+261120:1200+ORD4513'UNH+1+ORDERS:D:96A:UN:EAN008'" &
+            "BGM+220+PED4513+9'DTM+137:20261120:102'DTM+63:20261127:102'FTX+AAI+++ENTREGA URGENTE??'NAD+BY+8400000000024::9'NAD+SU+8400000000017::9'" &
+            "LIN+1++8412345921013:EN'QTY+21:12'UNS+S'UNT+12+1'UNZ+1+ORD4513'")
+        Dim Dialogo As New dlgImportacionEDI
+        Dim Aviso As New Avisos(DialogResult.OK)
+        Try
+            Dialogo.Show()
+            Assert.True(Aviso.Textos.Count = 0, String.Join(" | ", Aviso.Textos))
+            Dim Tabla = CType(Dialogo.Controls.Find("TablaPedidos", True)(0), DataGridView)
+            Assert.Equal("002101", CStr(Assert.Single(Tabla.Rows.Cast(Of DataGridViewRow)).Cells("cNCliente").Value))
+        Finally
+            Dialogo.Close()
+            Aviso.Dispose()
+        End Try
+    End Sub
+    <Fact>
     Public Sub UnaFacturaINVOICDelProveedorSeImportaComoFacturaDeEntrada()
         Dim Entrada = Path.Combine(Carpeta, "entrada")
         Directory.CreateDirectory(Entrada)
@@ -184,5 +207,21 @@ Public Class EDITests
         Assert.Contains("8400000000024", Texto)
         Assert.Contains("8412345678905", Texto)
         Assert.Contains("29.04", Texto)
+    End Sub
+    <Fact>
+    Public Sub UnNombreConAmpersandDejaElXMLAECOCBienFormado()
+        ' A buyer whose name holds "&": the AECOC XML invoice stays a well-formed document with the name as typed.
+        Dim Factura As New clsGeneraFactura
+        Factura.DefinirCabeceraDocumento("8400000000017", "8400000000024", "380", "Z262101", "9", "20261120", "20261120", "PED4512", "", "", "", "", "EUR")
+        Factura.AnadirParteInvolucrada("SU", "8400000000017", "EMPRESA DEMO", "", "C/ Mayor 1", "Madrid", "28001", "B00000000", "", "", "")
+        Factura.AnadirParteInvolucrada("BY", "8400000000024", "Hermanos Sur & Hijos", "", "C/ Mayor 1", "Sevilla", "41001", "B12345671", "", "", "")
+        Factura.AnadirLineaFactura("8412345678905", "TOA-01", "", "Toalla", "3", "3", "0", "0", "3", "PCE", "8.00", "8.00", "24.00", "PED4512",
+                                   TipoImpuesto1:="VAT", TasaImpuesto1:="21.00", BIImpuesto1:="24.00", ImporteImpuesto1:="5.04")
+        Factura.DefinirImportesTotales("24.00", "24.00", "0", "0", "0", "5.04", "29.04", "24.00", "")
+        Dim Ruta As String = Carpeta
+        Assert.Equal(1S, Factura.GenerarAECOCINVOICXMLv10(Ruta))
+        Dim Xml As New Xml.XmlDocument
+        Xml.Load(Directory.GetFiles(Carpeta, "FACTURA_XML*.xml").Single())
+        Assert.Contains("Hermanos Sur & Hijos", Xml.DocumentElement.InnerText)
     End Sub
 End Class

@@ -151,6 +151,36 @@ Public Class PDATests
     End Sub
 
     <Fact>
+    Public Sub UnaSeleccionPorSubfamiliaYCategoriaSaleEnLosDatosDelTerminal()
+        ' The terminal takes the articles of one subfamily and one category (normal selection): its data file
+        ' carries those subfamily and category rows.
+        Dim TipoAntes = Module1.TipoActualizacionPDAS
+        Dim AvisoAntes = Module1.MostrarMensajeAvisoActualizacionPDAS
+        ModuloComun.EjecutaSQL("UPDATE TerminalesPDARepresentantes SET TipoSeleccionArticulos=1 WHERE Codigo=1")
+        ModuloComun.EjecutaSQL("INSERT INTO SeleccionDatosPDARepresentantes (NTerminal, Indice, TipoEleccion, CodigoEleccion) VALUES ('1', 0, 2, '9301/1')")
+        ModuloComun.EjecutaSQL("INSERT INTO SeleccionDatosPDARepresentantes (NTerminal, Indice, TipoEleccion, CodigoEleccion) VALUES ('1', 1, 3, '9301')")
+        ModuloComun.EjecutaSQL("INSERT INTO Subfamilias (NFamilia, NSubfamilia, Nombre) VALUES ('9301', '1', 'Toallas de playa')")
+        ModuloComun.EjecutaSQL("INSERT INTO Categorias (NCategoria, Nombre) VALUES (9301, 'Verano')")
+        Try
+            Module1.TipoActualizacionPDAS = 0
+            Module1.MostrarMensajeAvisoActualizacionPDAS = 0
+            Dim Terminal As New clsTerminalPDARepresentante(1)
+            Terminal.GenerarDatos()
+            Dim Datos As New DataSet
+            Datos.ReadXml(Path.Combine(Carpeta, "Datos.xml"))
+            Assert.Equal("Toallas de playa", CStr(Assert.Single(Datos.Tables("Subfamilias").Rows.Cast(Of DataRow))("Nombre")))
+            Assert.Equal("Verano", CStr(Assert.Single(Datos.Tables("Categorias").Rows.Cast(Of DataRow))("Nombre")))
+        Finally
+            Module1.TipoActualizacionPDAS = TipoAntes
+            Module1.MostrarMensajeAvisoActualizacionPDAS = AvisoAntes
+            ModuloComun.EjecutaSQL("DELETE FROM SeleccionDatosPDARepresentantes WHERE NTerminal='1'")
+            ModuloComun.EjecutaSQL("DELETE FROM HistoricoActualizacionPDARepresentantes WHERE NTerminal='1'")
+            ModuloComun.EjecutaSQL("DELETE FROM Subfamilias WHERE NFamilia='9301'")
+            ModuloComun.EjecutaSQL("DELETE FROM Categorias WHERE NCategoria=9301")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SinServidorDeCorreoConfiguradoNoSeEnviaNiSeAnota()
         ModuloComun.EjecutaSQL("DELETE FROM ConfiguracionSincronizacionCorreo")
         Module1.TipoActualizacionPDAS = 1
