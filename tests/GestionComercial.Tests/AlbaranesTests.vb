@@ -88,4 +88,60 @@ Public Class AlbaranesTests
         Assert.True(Albaran.Guardar(Mensaje), Mensaje)
         Assert.Equal("A" & Now.ToString("yy") & (CInt(Albaran.NAlbaran.Substring(3)) + 1).ToString("00000"), clsAlbaranSalida.AsignarCodigo("A", Now))
     End Sub
+
+    ''' <summary>
+    ''' An order in boxes of 6 made into a delivery note with only the stock there is
+    ''' (ConfiguracionGeneral.CargarStockDisponibleAlbaranarPedidos): 3 boxes ordered, 12 units in stock, 2 boxes served.
+    ''' </summary>
+    <Fact>
+    Public Sub UnPedidoEnCajasSeAlbaranaEnCajasConElStockQueHay()
+        NuevoArticulo(9105)
+        Existencias(9105, 12)
+        Const NPedido As String = "A9991051"
+        ModuloComun.EjecutaSQL("DELETE FROM Pedidos WHERE NPedido='" & NPedido & "'")
+        ModuloComun.EjecutaSQL("DELETE FROM ArticulosPedidos WHERE NPedido='" & NPedido & "'")
+        ModuloComun.EjecutaSQL("INSERT INTO Pedidos (NPedido,NCliente,Cliente,FechaPedido,FechaEntrega,Estado,Valorado,TipoIva,CPago,FPago,NOperario,Archivado) " &
+                               "VALUES (@P,'C100','Cliente C100',@F,@F,'PENDIENTE',1,'01','002','1',1,0)", False,
+                               {New SqlClient.SqlParameter("@P", NPedido), New SqlClient.SqlParameter("@F", Today)})
+        ModuloComun.EjecutaSQL("INSERT INTO ArticulosPedidos (NPedido,NConcepto,NArticulo,Referencia,Concepto,Talla,Color,Cantidad,CantidadServida,CantidadPreparar,NMedida,CantidadMedida,Precio,Importe,ImporteConDto1,TipoIva) " &
+                               "VALUES (@P,1,9105,'REF9105','Artículo 9105','NINGUNA','NINGUNO',3,0,0,'Caja',6,30,90,90,'01')", False,
+                               {New SqlClient.SqlParameter("@P", NPedido)})
+        Dim Pedidos As New dsAplicacion.PedidosDataTable
+        Pedidos.AddPedidosRow(NPedido)
+        Dim Configuracion = Valor("SELECT CargarStockDisponibleAlbaranarPedidos FROM ConfiguracionGeneral")
+        Dim AplicacionAntes = ModuloComun.Aplicacion
+        ModuloComun.EjecutaSQL("UPDATE ConfiguracionGeneral SET CargarStockDisponibleAlbaranarPedidos=1")
+        Try
+            Dim Albaran As New clsAlbaranSalida(Pedidos)
+            Dim Linea = Albaran.dtDetalleAlbaran.Single(Function(f) Not f.IsNull("NArticulo") AndAlso f.NArticulo = 9105)
+            Assert.Equal(2D, Linea.Cantidad)
+            Assert.Equal(6D, Linea.CantidadMedida)
+        Finally
+            ModuloComun.EjecutaSQL("UPDATE ConfiguracionGeneral SET CargarStockDisponibleAlbaranarPedidos=@V", False,
+                                   {New SqlClient.SqlParameter("@V", If(Configuracion, DBNull.Value))})
+            ModuloComun.Aplicacion = AplicacionAntes
+            ModuloComun.EjecutaSQL("DELETE FROM ArticulosPedidos WHERE NPedido='" & NPedido & "'")
+            ModuloComun.EjecutaSQL("DELETE FROM Pedidos WHERE NPedido='" & NPedido & "'")
+        End Try
+    End Sub
+
+    ''' <summary>A line whose text has an apostrophe (as Catalan or French names have) is saved as typed.</summary>
+    <Fact>
+    Public Sub UnaLineaConApostrofoSeGuarda()
+        Dim Albaran As New clsAlbaranSalida
+        Albaran.NCliente = "C100"
+        Albaran.NombreCliente = "Cliente C100"
+        Albaran.Fecha = Now
+        Albaran.NAlbaran = clsAlbaranSalida.AsignarCodigo("A", Now)
+        Dim Linea = FilaVacia(Of dsAplicacion.DetalleAlbaranSalidaRow)(Albaran.dtDetalleAlbaran)
+        Linea.Concepto = "Samarreta d'estiu"
+        Albaran.dtDetalleAlbaran.AddDetalleAlbaranSalidaRow(Linea)
+        Dim Mensaje As String = ""
+        Assert.True(Albaran.Guardar(Mensaje), Mensaje)
+        Try
+            Assert.Equal("Samarreta d'estiu", CStr(Valor("SELECT Concepto FROM DetalleAlbaran WHERE NAlbaran='" & Albaran.NAlbaran & "'")))
+        Finally
+            clsAlbaranSalida.Eliminar(Albaran.NAlbaran)
+        End Try
+    End Sub
 End Class

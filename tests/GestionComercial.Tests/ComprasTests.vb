@@ -81,6 +81,24 @@ Public Class ComprasTests
     End Sub
 
     <Fact>
+    Public Sub ElIvaDeUnAlbaranConDescuentoVaSobreLoDescontado()
+        NuevoArticulo(8205)
+        Dim Pedidos As New dsAplicacion.PedidosDataTable
+        Pedidos.AddPedidosRow(NuevoPedido(8205, 10, 2.5D).NPedido)
+        Dim Albaran As New clsAlbaranEntrada(Pedidos)
+        Albaran.Valorado = True
+        Albaran.Descuento = True
+        For Each Fila As dsAplicacion.DetalleAlbaranEntradaRow In Albaran.dtDetalleAlbaran.Rows
+            If Fila.NArticulo = 8205 Then Fila.Dto = 10
+        Next
+        Albaran.CalcularImportes()
+        ' 10 x 2.50 less 10% = 22.50, plus 21% VAT (4.73).
+        Assert.Equal(22.5D, Albaran.BaseImponible)
+        Assert.Equal(4.73D, Albaran.ImporteIva)
+        Assert.Equal(27.23D, Albaran.Total)
+    End Sub
+
+    <Fact>
     Public Sub SinProveedorNiOperarioNoSeGuardaNada()
         Dim Pedido As New clsPedidoEntrada
         Pedido.NProveedor = "NO-EXISTE"
