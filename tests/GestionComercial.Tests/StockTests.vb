@@ -72,6 +72,19 @@ Public Class StockTests
         Assert.Equal(-3D, StockEnUbicacion(8102))
     End Sub
 
+    ''' <summary>An article moved without size and colour is kept at its NINGUNA/NINGUNO location row: a second
+    ''' entry adds to that row instead of making another.</summary>
+    <Fact>
+    Public Sub SinTallaNiColorLasEntradasSeSumanEnUnaSolaFila()
+        NuevoArticulo(8141)
+        For Each Cantidad In {4D, 3D}
+            clsDatosArticulo.OperacionStock("8141", "", "", "01", "1", "1", "1", Cantidad, clsDatosArticulo.OperacionesStock.Sumar,
+                                            clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Now, 1)
+        Next
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM StockUbicacion WHERE NArticulo='8141'")))
+        Assert.Equal(7D, StockEnUbicacion(8141))
+    End Sub
+
     <Fact>
     Public Sub ElStockEnUnaUbicacionQueNoExisteNoSeOfreceParaSalidas()
         NuevoArticulo(8103)
