@@ -47,6 +47,38 @@ Public Class IntrastatTests
         Assert.Contains("Referencia: SIN-01 Factura: Z312205", Mensaje)
     End Sub
 
+    ''' <summary>A line of a size and colour whose unit weight was never given is pointed out like an article
+    ''' without weight, instead of going into the file without its mass.</summary>
+    <Fact>
+    Public Sub UnaLineaSinPesoUnitarioSeSenala()
+        DatosFacturasPruebas.Factura("Z312241", "002201", "003", New Date(2031, 5, 6), 92201, "POL-01", "61091000", 10, 5D, "XL", "ROJO")
+        Dim Mensaje As String = Nothing
+        Dim Tabla = clsIntrastat.GenerarTablaIntrastatFacturacionEmitida("001", "28", 5, 2031, Mensaje)
+        Assert.Null(Tabla)
+        Assert.Contains("Artículos sin peso indicado: POL-01", Mensaje)
+    End Sub
+
+    ''' <summary>dlgModosTransporteIntrastat lets the code of a mode be changed: a code another mode has is refused,
+    ''' and both modes stay as they were.</summary>
+    <Fact>
+    Public Sub UnModoDeTransporteNoTomaElCodigoDeOtro()
+        Try
+            For Each Codigo In {"X", "Y"}
+                Dim Nuevo As New clsModoTransporteIntrastat With {.NModoTransporte = Codigo, .Nombre = "Prueba " & Codigo}
+                Assert.True(Nuevo.Guardar())
+            Next
+            Dim Modo As New clsModoTransporteIntrastat("Y")
+            Modo.NModoTransporte = "X"
+            Modo.Nombre = "Prueba Y cambiada"
+            Assert.False(Modo.Guardar())
+            Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM ModosTransporteIntrastat WHERE NModoTransporte='X'")))
+            Assert.Equal("Prueba Y", CStr(Valor("SELECT Nombre FROM ModosTransporteIntrastat WHERE NModoTransporte='Y'")))
+        Finally
+            clsModoTransporteIntrastat.Eliminar("X")
+            clsModoTransporteIntrastat.Eliminar("Y")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub UnMesSinFacturasDaUnArchivoVacio()
         Dim Mensaje As String = Nothing
