@@ -2,8 +2,9 @@ Imports GestionComercial
 
 ' Jobs 15-16 (production): an order with its article line and raw material (clsOrdenProduccion), units created and
 ' finished as the production terminal records them (CrearDetalleUnidades), the raw material they consume
-' (ConsumoAutomaticoMP), the units produced counted on the order, the machine's readings (clsMaquina), and the order of a
-' template's parameters (dlgAsociacionParametrosProcesosProduccion).
+' (ConsumoAutomaticoMP), the units produced counted on the order, the machine's readings (clsMaquina) and its running and
+' stopped intervals per process, the lot an order takes from the orders that consumed the same raw material lots, and the
+' order of a template's parameters (dlgAsociacionParametrosProcesosProduccion).
 Public Class ProduccionTests
 
     Public Sub New()
@@ -150,6 +151,62 @@ Public Class ProduccionTests
                 f.Close()
             End Try
         End Using
+    End Sub
+
+    Private Sub ConsumirLotes(ByVal NOrden As String)
+        clsOrdenProduccion.InsertarNuevoConsumoMateriaPrima(NOrden, 1, 1, 8354, "", "LA", 1, 1, "01", 1, 1, 1)
+        clsOrdenProduccion.InsertarNuevoConsumoMateriaPrima(NOrden, 1, 2, 8355, "", "LB", 1, 1, "01", 1, 1, 1)
+    End Sub
+
+    <Fact>
+    Public Sub ElLoteDeUnaOrdenSigueAlMayorDeLasOrdenesQueConsumieronSusMismosLotes()
+        NuevoArticulo(8304)
+        NuevaMateriaPrima(8354, 100)
+        NuevaMateriaPrima(8355, 100)
+        ' Two earlier orders, lots P/9 and P/10, made from lot LA of one raw material and lot LB of another.
+        For Each Lote As String In {"P/9", "P/10"}
+            Dim Anterior = NuevaOrden(8304, 1, 8354, 1)
+            ModuloComun.EjecutaSQL("UPDATE DetalleArticulosOrden SET NLote='" & Lote & "' WHERE NOrden='" & Anterior.NOrden & "'")
+            ConsumirLotes(Anterior.NOrden)
+        Next
+        ' A new order consumes the same two lots: its lot follows the highest of theirs.
+        Dim Orden = NuevaOrden(8304, 1, 8354, 1)
+        ConsumirLotes(Orden.NOrden)
+        clsOrdenProduccion.ActualizarNLote(Orden.NOrden, 1)
+        Assert.Equal("P/11", CStr(Valor("SELECT NLote FROM DetalleArticulosOrden WHERE NOrden='" & Orden.NOrden & "' AND Indice=1")))
+    End Sub
+
+    <Fact>
+    Public Sub LasMarchasYParosDeUnaMaquinaSonLosDelProcesoPedido()
+        ' Machine 871 works on two processes of one order line: moulding (71) from 8:00, packing (72) from 10:00.
+        Dim Borrar As String() = {"DELETE FROM RegistroEstadoMaquinas WHERE NOrden='OP-MARCHAS'", "DELETE FROM DetalleMaquinasArticulosOrden WHERE NOrden='OP-MARCHAS'",
+                                  "DELETE FROM ProcesosProduccion WHERE Codigo IN (71,72)"}
+        For Each Sql As String In Borrar
+            ModuloComun.EjecutaSQL(Sql)
+        Next
+        ModuloComun.EjecutaSQL("INSERT INTO ProcesosProduccion (Codigo,Nombre,TipoProceso) VALUES (71,'MOLDEO',0)")
+        ModuloComun.EjecutaSQL("INSERT INTO ProcesosProduccion (Codigo,Nombre,TipoProceso) VALUES (72,'EMBALAJE',0)")
+        For Each NProceso As String In {"71", "72"}
+            ModuloComun.EjecutaSQL("INSERT INTO DetalleMaquinasArticulosOrden (NOrden,IDLineaArticulo,NProceso,NMaquina,PiezasMolde) VALUES ('OP-MARCHAS',1,'" & NProceso & "','871',1)")
+        Next
+        Dim Dia As Date = Now.Date
+        For Each Registro In {New With {.Proceso = "71", .Marcha = True, .Inicio = Dia.AddHours(8), .Fin = Dia.AddHours(9)},
+                              New With {.Proceso = "71", .Marcha = False, .Inicio = Dia.AddHours(9), .Fin = Dia.AddHours(9.5)},
+                              New With {.Proceso = "72", .Marcha = True, .Inicio = Dia.AddHours(10), .Fin = Dia.AddHours(11)}}
+            ModuloComun.EjecutaSQL("INSERT INTO RegistroEstadoMaquinas (NMaquina,FechaInicio,FechaFin,NOrden,IDLineaArticulo,NProceso,EstadoMaquina,NParo) VALUES ('871',@Inicio,@Fin,'OP-MARCHAS',1,@Proceso,@Marcha,0)", False,
+                                   {New SqlClient.SqlParameter("@Inicio", Registro.Inicio), New SqlClient.SqlParameter("@Fin", Registro.Fin),
+                                    New SqlClient.SqlParameter("@Proceso", Registro.Proceso), New SqlClient.SqlParameter("@Marcha", Registro.Marcha)})
+        Next
+        Try
+            ' As dlgDetalleEstadisticasMaquinas lists it for moulding: an hour running, half an hour stopped.
+            Dim Lista = clsOrdenProduccion.ObtenerListadoMarchasParosMaquinaProceso("OP-MARCHAS", 1, 871, 71)
+            Assert.Equal({"Marcha", "Paro"}, Lista.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Estado"))).ToArray())
+            Assert.Equal(1.5D, Lista.Rows.Cast(Of DataRow)().Sum(Function(r) CDec(r("Tiempo"))))
+        Finally
+            For Each Sql As String In Borrar
+                ModuloComun.EjecutaSQL(Sql)
+            Next
+        End Try
     End Sub
 End Class
 
