@@ -117,6 +117,32 @@ Public Class ComprasTests
         End Try
     End Sub
 
+    ''' <summary>A supplier paid on day 10 whose payment method of one due date leaves its days empty: the order takes the
+    ''' supplier's payment method as dlgGenerarPedidosProveedor gives it and is saved with its due date on the 10th (the empty
+    ''' days went straight through CInt and Guardar threw).</summary>
+    <Fact>
+    Public Sub UnPedidoAUnProveedorConDiaDePagoYFormaDePagoSinDiasSeGuarda()
+        ModuloComun.EjecutaSQL("DELETE FROM FormasPago WHERE CPago='P43'")
+        ModuloComun.EjecutaSQL("INSERT INTO FormasPago (CPago,Descripcion,Clase,Tipo,Dias) VALUES ('P43','DIA FIJO DE PAGO',4,1,'')")
+        NuevoProveedor("000943")
+        ModuloComun.EjecutaSQL("UPDATE Proveedores SET CPago='P43',FPago='1',DiaPago1=10 WHERE NProveedor='000943'")
+        NuevoArticulo(8205)
+        Dim Pedido As New clsPedidoEntrada
+        Pedido.NProveedor = "000943"
+        Pedido.AsignarFormasDePagoYIVADefecto()
+        Pedido.dtDetallePedido.AddDetallePedidoEntradaRow(1, 8205, "REF8205", "Artículo 8205", "NINGUNA", "NINGUNO", 5, 0, 2, 0, 0,
+                                                          False, "01", "IVA 21%", 1, "ARTICULO", "", "", "", "", "", "", "Uni", 1, 0)
+        Dim Mensaje As String = ""
+        Try
+            Assert.True(Pedido.Guardar(Mensaje), Mensaje)
+            Assert.Equal(10, CDate(Valor("SELECT Fecha FROM VencimientosPedidosEntrada WHERE NPedido='" & Pedido.NPedido & "'")).Day)
+            ' Loaded again by its number, as dlgGenerarPedidosProveedor adds lines to it (its VAT table was left unmade).
+            Assert.Equal("000943", New clsPedidoEntrada(Pedido.NPedido).NProveedor)
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM FormasPago WHERE CPago='P43'")
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Shipments (frmEmbarques, frmDetalleEmbarque): a shipment of what is pending on two supplier orders, made as
     ''' frmEmbarques.Nuevo makes it (clsEmbarque with the shipping line and forwarder picked), saved from its window,

@@ -78,6 +78,20 @@ Public Class PedidosTests
                                Assert.Equal(Retencion, Ventana.MdiChildren.OfType(Of dlgPedido).Single().cbTipoRetencion.Text)
                            End Sub)
     End Sub
+    ''' <summary>An order from the handheld (which sends no retention) for a customer with IRPF 15%: the order takes the
+    ''' customer's retention with its name, so 15% of the 30.00 is retained (the name stayed the predefined "SIN RETENCION",
+    ''' and the order stored type '02' with nothing retained).</summary>
+    <Fact>
+    Public Sub UnPedidoDeLaPDALlevaLaRetencionDelCliente()
+        NuevoCliente("C943")
+        ModuloComun.EjecutaSQL("UPDATE Clientes SET NRetencion='02' WHERE NCliente='C943'")
+        Dim Pedido As New clsPedidoSalida(CorreoTests.PedidoDeTerminal("PDA000943", "C943"), "A")
+        Assert.Equal("02", Pedido.NTipoRetencion)
+        Assert.Equal("IRPF 15%", Pedido.NombreTipoRetencion)
+        Assert.Equal(30D, Pedido.BaseImponible)
+        Assert.Equal(4.5D, Pedido.ImporteRetencion)
+    End Sub
+
     <Fact>
     Public Sub UnPedidoDeUnClienteQueNoExisteNoSeGuarda()
         Dim Pedido As New clsPedidoSalida

@@ -155,6 +155,35 @@ Public Class PresupuestosTests
         Assert.Equal(147D + 30.87D + 5.1D - 22.05D, Presupuesto.Total)
     End Sub
 
+    ''' <summary>A quote whose second line takes back the first (3 x 20 and -3 x 20) and a third of 2 x 10: the VAT base is the
+    ''' 20 left (the second line was left out of the base once the running amount came back to 0, giving 80).</summary>
+    <Fact>
+    Public Sub UnaLineaQueAnulaOtraEntraEnLaBaseDelIva()
+        Dim Presupuesto = NuevoPresupuesto("C800")
+        LineaPresupuesto(Presupuesto, 8801, 3, 20D)
+        LineaPresupuesto(Presupuesto, 8801, -3, 20D)
+        LineaPresupuesto(Presupuesto, 8802, 2, 10D)
+        Presupuesto.CalcularImportes()
+        Assert.Equal(20D, Presupuesto.BaseImponible)
+        Assert.Equal(20D, Presupuesto.dtIva(0).BaseImponible)
+        Assert.Equal(4.2D, Presupuesto.ImporteIva)
+        Assert.Equal(24.2D, Presupuesto.Total)
+    End Sub
+
+    ''' <summary>A quote archived in frmControlPresupuestos, read and saved again as dlgPresupuesto saves it, stays archived (it
+    ''' was written back as not archived).</summary>
+    <Fact>
+    Public Sub UnPresupuestoArchivadoSigueArchivadoAlGuardarlo()
+        Dim Presupuesto = NuevoPresupuesto("C800")
+        LineaPresupuesto(Presupuesto, 8801, 1, 10D)
+        Dim Mensaje As String = ""
+        Assert.True(Presupuesto.Guardar(Mensaje), Mensaje)
+        ModuloComun.EjecutaSQL("UPDATE Presupuestos SET Archivado=1 WHERE NPresupuesto='" & Presupuesto.NPresupuesto & "'")
+        Dim Leido As New clsPresupuesto(Presupuesto.NPresupuesto)
+        Assert.True(Leido.Guardar(Mensaje), Mensaje)
+        Assert.True(CBool(Valor("SELECT Archivado FROM Presupuestos WHERE NPresupuesto='" & Presupuesto.NPresupuesto & "'")))
+    End Sub
+
     <Fact>
     Public Sub SinClienteOSinFormaDePagoNoSeGuarda()
         Dim Presupuesto = NuevoPresupuesto("C800")
