@@ -12,16 +12,18 @@ Public Class PreparacionTests
     End Sub
 
     ''' <summary>A customer's order for Cantidad units of the article, as frmControlPedidos leaves it.</summary>
-    Private Function NuevoPedidoCliente(ByVal NPedido As String, ByVal NArticulo As Integer, ByVal Cantidad As Decimal) As dsAplicacion.PedidosDataTable
+    Private Function NuevoPedidoCliente(ByVal NPedido As String, ByVal NArticulo As Integer, ByVal Cantidad As Decimal,
+                                        Optional ByVal NCliente As String = "009300", Optional ByVal NMedida As String = "Uni", Optional ByVal CantidadMedida As Decimal = 1) As dsAplicacion.PedidosDataTable
         ModuloComun.EjecutaSQL("DELETE FROM Pedidos WHERE NPedido='" & NPedido & "'")
         ModuloComun.EjecutaSQL("DELETE FROM ArticulosPedidos WHERE NPedido='" & NPedido & "'")
         ModuloComun.EjecutaSQL("INSERT INTO Pedidos (NPedido,NCliente,Cliente,FechaPedido,FechaEntrega,Estado,Valorado,TipoIva,CPago,FPago,NOperario,Archivado) " &
-                               "VALUES (@P,'009300','Cliente C900',@F,@F,'PENDIENTE',1,'01','001','0',1,0)", False,
-                               {New SqlClient.SqlParameter("@P", NPedido), New SqlClient.SqlParameter("@F", Today)})
+                               "VALUES (@P,@Cli,'Cliente C900',@F,@F,'PENDIENTE',1,'01','001','0',1,0)", False,
+                               {New SqlClient.SqlParameter("@P", NPedido), New SqlClient.SqlParameter("@Cli", NCliente), New SqlClient.SqlParameter("@F", Today)})
         ModuloComun.EjecutaSQL("INSERT INTO ArticulosPedidos (NPedido,NConcepto,NArticulo,Referencia,Concepto,Talla,Color,Cantidad,CantidadServida,CantidadPreparar,NMedida,CantidadMedida,Precio,Importe,ImporteConDto1,TipoIva) " &
-                               "VALUES (@P,1,@A,@R,'Artículo','NINGUNA','NINGUNO',@C,0,0,'Uni',1,5,@I,@I,'01')", False,
+                               "VALUES (@P,1,@A,@R,'Artículo','NINGUNA','NINGUNO',@C,0,0,@M,@CM,5,@I,@I,'01')", False,
                                {New SqlClient.SqlParameter("@P", NPedido), New SqlClient.SqlParameter("@A", NArticulo), New SqlClient.SqlParameter("@R", "REF" & NArticulo),
-                                New SqlClient.SqlParameter("@C", Cantidad), New SqlClient.SqlParameter("@I", Cantidad * 5)})
+                                New SqlClient.SqlParameter("@C", Cantidad), New SqlClient.SqlParameter("@M", NMedida), New SqlClient.SqlParameter("@CM", CantidadMedida),
+                                New SqlClient.SqlParameter("@I", Cantidad * 5)})
         Dim Pedidos As New dsAplicacion.PedidosDataTable
         Pedidos.AddPedidosRow(NPedido)
         Return Pedidos
@@ -79,5 +81,68 @@ Public Class PreparacionTests
         Finally
             ModuloComun.EjecutaSQL("UPDATE ConfiguracionGeneral SET CargarStockDisponibleAlbaranarPedidos=0")
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub UnPedidoEnCajasSeCortaAlStockEnCajas()
+        NuevoArticulo(8403)
+        ModuloComun.EjecutaSQL("INSERT INTO MedidasArticulos (NArticulo,Color,Talla,NMedida,Cantidad) VALUES ('8403','NINGUNO','NINGUNA','Caja',6)")
+        ' 30 units in stock are 5 boxes of 6.
+        clsDatosArticulo.OperacionStock("8403", "NINGUNA", "NINGUNO", "01", "1", "1", "1", 30, clsDatosArticulo.OperacionesStock.Sumar,
+                                        clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Now, 1)
+        ModuloComun.EjecutaSQL("UPDATE ConfiguracionGeneral SET CargarStockDisponibleAlbaranarPedidos=1")
+        Try
+            Dim Preparacion As New clsPreparacionPedidos(NuevoPedidoCliente("A2690003", 8403, 10, , "Caja", 6))
+            Dim Linea = LineaArticulo(Preparacion, 8403)
+            Assert.NotNull(Linea)
+            ' 10 boxes ordered, 5 boxes in stock: 5 boxes to prepare, all from 01-1-1-1.
+            Assert.Equal(5D, Linea.CantidadPreparar)
+            Assert.Equal(1, Preparacion.dtDetalleUbicacionesPreparar.Rows.Count)
+            Assert.Equal(5.0, CType(Preparacion.dtDetalleUbicacionesPreparar.Rows(0), dsAplicacion.DetalleUbicacionesRow).Cantidad)
+        Finally
+            ModuloComun.EjecutaSQL("UPDATE ConfiguracionGeneral SET CargarStockDisponibleAlbaranarPedidos=0")
+        End Try
+    End Sub
+
+    ''' <summary>The order's lines, picked whole at 01-1-1-1.</summary>
+    Private Sub PrepararPedidoEntero(ByVal Preparacion As clsPreparacionPedidos, ByVal NPedido As String)
+        For Each Fila As dsAplicacion.DetallePreparacionPedidosRow In Preparacion.dtDetallePreparacion.Rows
+            If Not Fila.IsNull("NArticulo") AndAlso Fila.NArticulo <> 0 AndAlso Fila.NPedido = NPedido Then
+                Fila.CantidadPreparada = Fila.CantidadPreparar
+                Preparacion.dtDetalleUbicacionesPreparado.AddDetalleUbicacionesPreparadoRow(Fila.NConcepto, 0, "01", "ALMACEN GENERAL", 1, 1, 1, Fila.CantidadPreparar, False, "")
+            End If
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub UnPedidoAñadidoDespuesVaAlAlbaranDeSuCliente()
+        NuevoArticulo(8404)
+        ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE NCliente='009301'")
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente,Nombre,NIF,NIVA,CPago,FPago,AlbValorado) VALUES ('009301','Cliente C901','B22222222','01','001','0',1)")
+        ' Delivery notes by customer: an order of each customer is prepared, then another order of the first is added.
+        NuevoPedidoCliente("A2690004", 8404, 2)
+        NuevoPedidoCliente("A2690005", 8404, 3, "009301")
+        ' As frmControlPedidos passes the selected orders.
+        Dim Pedidos As New dsAplicacion.Pedidos2DataTable
+        Pedidos.AddPedidos2Row("A2690004", Today, "009300")
+        Pedidos.AddPedidos2Row("A2690005", Today, "009301")
+        Dim Preparacion As New clsPreparacionPedidos(Pedidos)
+        Preparacion.TipoAlbaranado = clsPreparacionPedidos.TiposAlbaranado.Cliente
+        PrepararPedidoEntero(Preparacion, "A2690004")
+        PrepararPedidoEntero(Preparacion, "A2690005")
+        Dim Mensaje As String = ""
+        Assert.True(Preparacion.Guardar(Mensaje), Mensaje)
+        Preparacion = New clsPreparacionPedidos(Preparacion.NPreparacion)
+        Preparacion.AñadirPedidosPreparacion(NuevoPedidoCliente("A2690006", 8404, 4))
+        PrepararPedidoEntero(Preparacion, "A2690006")
+        Assert.True(Preparacion.Guardar(Mensaje), Mensaje)
+
+        Assert.True(clsPreparacionPedidos.GenerarAlbaranesPreparacion(Preparacion.NPreparacion))
+        Dim DeLaPreparacion As String = "SELECT NAlbaran FROM Albaranes WHERE NPreparacion='" & Preparacion.NPreparacion & "'"
+        ' One note per customer, every line once, and each note numbers its lines from 1.
+        Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM Albaranes WHERE NPreparacion='" & Preparacion.NPreparacion & "'")))
+        Assert.Equal(9D, CDec(Valor("SELECT SUM(Cantidad) FROM DetalleAlbaran WHERE NArticulo='8404' AND NAlbaran IN (" & DeLaPreparacion & ")")))
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(DISTINCT NAlbaran) FROM DetalleAlbaran WHERE NPedido IN ('A2690004','A2690006') AND NAlbaran IN (" & DeLaPreparacion & ")")))
+        Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM DetalleAlbaran WHERE NConcepto='1' AND NAlbaran IN (" & DeLaPreparacion & ")")))
     End Sub
 End Class
