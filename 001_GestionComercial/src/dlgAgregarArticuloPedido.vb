@@ -43,10 +43,10 @@ Public Class dlgAgregarArticuloPedido
 
     Private Sub CargarDatosArticulo(ByVal codArticulo As String)
         Dim Ds As New DataSet
-        ' This is a prefix match: "AB" finds "AB1" and "AB20". There is no ORDER BY, so when
-        ' several codes share the prefix, the row used depends on the order the database returns.
+        ' This is a prefix match: "AB" finds "AB1" and "AB20". Ordered by NArticulo, so an exact
+        ' code comes before the longer codes that start with it.
         ' The query runs even for an empty code, but its result is then ignored.
-        ConsultaSQL("SELECT Articulos.*,TiposIva.Nombre as NomIva FROM Articulos LEFT OUTER JOIN TiposIva ON TiposIva.NIva=Articulos.NIva  WHERE NArticulo LIKE '" & Replace(Trim(codArticulo), "'", "''") & "%'", Ds)
+        ConsultaSQL("SELECT Articulos.*,TiposIva.Nombre as NomIva FROM Articulos LEFT OUTER JOIN TiposIva ON TiposIva.NIva=Articulos.NIva  WHERE NArticulo LIKE '" & Replace(Trim(codArticulo), "'", "''") & "%' order by NArticulo", Ds)
         If codArticulo <> "" Then
             If Ds.Tables(0).Rows.Count > 0 Then
                 txtNArticulo.Text = ExtraeCampo(Ds.Tables(0).Rows(0).Item("NArticulo"), "", "dd/MM/yy")
@@ -110,7 +110,7 @@ Public Class dlgAgregarArticuloPedido
         Grid.Columns.Clear()
 
         'Creamos una columna
-        Dim i As Integer = 0
+        Dim i As Integer = 1
         ConsultaSQL("Select * from Colores Where NGrupoColores='" & Replace(pGrupoColores, "'", "''") & "' Order BY Color", DsColores)
         ' Column 0 holds the size label. It is read-only and frozen so it stays visible when the
         ' colours scroll.
@@ -118,6 +118,8 @@ Public Class dlgAgregarArticuloPedido
 
         Grid.Columns(0).ReadOnly = True
         Grid.Columns(0).Frozen = True
+        Grid.Columns(0).AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCellsExceptHeader
+        Grid.Columns(0).SortMode = DataGridViewColumnSortMode.NotSortable
 
         If DsColores.Tables(0).Rows.Count > 0 Then
             For Each drTmp In DsColores.Tables(0).Rows
@@ -217,12 +219,12 @@ Public Class dlgAgregarArticuloPedido
                 txtNArticulo.Text = ExtraeCampo(Ds.Tables(0).Rows(0).Item("NArticulo"), "", "dd/MM/yy")
                 txtNArticulo.Tag = ExtraeCampo(Ds.Tables(0).Rows(0).Item("NomIva"), "", "dd/MM/yy")
                 txtReferencia.Text = ExtraeCampo(Ds.Tables(0).Rows(0).Item("Referencia"), "", "dd/MM/yy")
-                txtReferencia.Tag = ExtraeCampo(Ds.Tables(0).Rows(0).Item("Referencia"), "", "dd/MM/yy")
+                txtReferencia.Tag = ExtraeCampo(Ds.Tables(0).Rows(0).Item("Referencia2"), "", "dd/MM/yy")
                 NArticulo = ExtraeCampo(Ds.Tables(0).Rows(0).Item("NArticulo"), "", "dd/MM/yy")
                 Referencia = ExtraeCampo(Ds.Tables(0).Rows(0).Item("Referencia"), "", "dd/MM/yy")
                 RefFab = ExtraeCampo(Ds.Tables(0).Rows(0).Item("Referencia2"), "", "dd/MM/yy")
                 UdsPaquete = ExtraeCampo(Ds.Tables(0).Rows(0).Item("UdsPaquete"), 0, "dd/MM/yy")
-                Dim Unidad As String = ExtraeCampo(Ds.Tables(0).Rows(0).Item("Unidad"), "", "dd/MM/yy")
+                Unidad = ExtraeCampo(Ds.Tables(0).Rows(0).Item("Unidad"), "", "dd/MM/yy")
                 lbArticulo.Text = ExtraeCampo(Ds.Tables(0).Rows(0).Item("Nombre"), "", "dd/MM/yy")
                 If ExtraeCampo(Ds.Tables(0).Rows(0).Item("Tallas"), False, "dd/MM/yy") Then
                     GeneraTablaTallasColores(NArticulo, True, ExtraeCampo(Ds.Tables(0).Rows(0).Item("NGrupoTallas"), "", "dd/MM/yy"), ExtraeCampo(Ds.Tables(0).Rows(0).Item("NGrupoColores"), "", "dd/MM/yy"))
