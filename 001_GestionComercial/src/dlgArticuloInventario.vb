@@ -55,7 +55,7 @@ Public Class dlgArticuloInventario
             lbArticulo.Tag = NArticulo
             lbArticulo.Text = Articulo
             lbReferencia.Text = Referencia
-            Dim DatosArticulo As New clsDatosArticulo
+            DatosArticulo = New clsDatosArticulo
             With DatosArticulo
                 .CargarDatosDesdeColumna(NArticulo, clsDatosArticulo.ColumnasDatos.NArticulo, clsDatosArticulo.TiposBusquedas.Identica, Talla, Color, "", "", "", "", "", False, "", "")
                 lbMedida.Text = .NMedidaArticuloDefecto
@@ -69,6 +69,7 @@ Public Class dlgArticuloInventario
                 Label2.Visible = True
             End If
         End If
+        dlg.Dispose()
     End Sub
 
     Private Sub Cancelar()
