@@ -93,7 +93,12 @@ Public Class dlgArticuloInventario
             End If
         End If
 
-        ' CDbl throws if the text is not a number.
+        ' Text that CDbl cannot read as a number is refused here, before ok is set.
+        If Not IsNumeric(txtStock.Text) Or Not IsNumeric(txtStockAnt.Text) Then
+            MsgBox("Debe indicar una cantidad valida", MsgBoxStyle.Exclamation)
+            txtStock.Focus()
+            Exit Sub
+        End If
         cantidad = CDbl(txtStock.Text)
         cantidadAnt = CDbl(txtStockAnt.Text)
         Confirmacion = chConfirmacion.Checked

@@ -43,7 +43,12 @@ Public Class dlgArticuloMover
             Exit Sub
         End If
 
-        ' Text that CDbl cannot read as a number raises an exception here, before ok is set.
+        ' Text that CDbl cannot read as a number is refused here, before ok is set.
+        If Not IsNumeric(txtStock.Text) Or Not IsNumeric(txtStockAnt.Text) Then
+            MsgBox("Debe indicar una cantidad valida", MsgBoxStyle.Exclamation)
+            txtStock.Focus()
+            Exit Sub
+        End If
         cantidad = CDbl(txtStock.Text)
         cantidadAnt = CDbl(txtStockAnt.Text)
 
