@@ -95,6 +95,7 @@ Public Class dlgAsignacionMaquinas
         If d.Texto.Text <> "" Then
             txtUnidadesMolde.Text = d.Texto.Text
         End If
+        d.Dispose()
     End Sub
 
     Private Sub txtUnidadesMolde_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtUnidadesMolde.TextChanged
