@@ -247,7 +247,7 @@ Public Class dlgAsignarCantidades
             MsgBox("La ubicación especificada no existe. Debe seleccionar una ubicación válida para poder añadirla.")
             Exit Sub
         Else
-            bloqUbicacion = ModuloComun.ExtraeCampo(dt.Rows(0).Item("BloqueoEntradas"), False, "dd/MM/yy")
+            bloqUbicacion = ModuloComun.ExtraeCampo(dt.Rows(0).Item(IIf(TipoAlbaran = TipAlbaran.Compra, "BloqueoEntradas", "BloqueoSalidas")), False, "dd/MM/yy")
         End If
 
         'Añadimos el registro
