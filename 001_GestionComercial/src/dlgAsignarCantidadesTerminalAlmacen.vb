@@ -130,7 +130,7 @@ Public Class dlgAsignarCantidadesTerminalAlmacen
                         If ExtraeCampo(dr("NAlmacen"), "", "dd/MM/yy") = fila.Cells(cNAlmacen.Name).Value _
                             And CStr(ExtraeCampo(dr("NPasillo"), 1, "dd/MM/yy")) = fila.Cells(cPasillo.Name).Value _
                             And CStr(ExtraeCampo(dr("hilera"), 1, "dd/MM/yy")) = fila.Cells(cHilera.Name).Value _
-                            And CStr(ExtraeCampo(dr("Altura"), "", "dd/MM/yy")) = fila.Cells(cAltura.Name).Value Then
+                            And CStr(ExtraeCampo(dr("Altura"), 1, "dd/MM/yy")) = fila.Cells(cAltura.Name).Value Then
                             existe = True
                             Exit For
                         End If
