@@ -73,6 +73,8 @@ Partial Public Class dlgAsociacionParametrosProcesosProduccion
         For Each Fila In dgFasesProceso.Rows
             ' The uncommitted new-row placeholder is not saved and does not advance Indice.
             If Not Fila.IsNewRow Then
+                Medio1 = False : Medio2 = False : Medio3 = False
+                ValEnvase1 = 0 : ValEnvase2 = 0 : ValEnvase3 = 0
                 ' A package that is not ticked has its labelling tag cleared. TextoSQL then turns
                 ' the Nothing into "", so EtiquetadoEnvase is stored empty for it.
                 If Fila.Cells(cEnvase1.Name).Value = False Then Fila.Cells(cModEnvase1.Name).Tag = Nothing
@@ -192,6 +194,10 @@ Partial Public Class dlgAsociacionParametrosProcesosProduccion
             dgMaquinas.EndEdit()
             Dim Indx2 As Integer
             For Each Fila In dgParametros.Rows
+                If Fila.Cells(cParametro.Name).Value = "" Then
+                    MsgBox("Alguna linea no está correctamente configurada")
+                    Exit Sub
+                End If
                 ' "<SIN DEFINIR>" is the placeholder that btnAnyadir_Click puts in new rows, so a
                 ' parameter cannot be saved until a process is chosen.
                 If Fila.Cells(cProcesoParametro.Name).Value = "<SIN DEFINIR>" Then
