@@ -84,7 +84,7 @@ Public Class dlgBarraProg
         Dim Transaccion As SqlClient.SqlTransaction
 
         IniciaTransaccion(ConexionTPV, Transaccion)
-
+        Try
         MsgError = EjecutaSQLTPVTransaccion("Delete Articulos", Transaccion)
 
         If MsgError = "" Then MsgError = EjecutaSQLTPVTransaccion("Delete CodigosBarras", Transaccion)
@@ -188,7 +188,7 @@ Public Class dlgBarraProg
 
             ConsultaSQL("Select Sum(Cantidad) As Cant, Color, Talla From StockUbicacion where  NArticulo='" & TextoSQL(ExtraeCampo(Rs.Item("NArticulo"))) & "' " & _
              " and StockUbicacion.Talla" & IIf(ExtraeCampo(Rs.Item("Talla")) = "", " is null", "='" & TextoSQL(ExtraeCampo(Rs.Item("Talla"))) & "'") & _
-             " and StockUbicacion.Color" & IIf(ExtraeCampo(Rs.Item("Color")) = "", " is null", "='" & TextoSQL(ExtraeCampo(Rs.Item("Color"))) & "'" & " Group By Talla,Color"), DSIVA)
+             " and StockUbicacion.Color" & IIf(ExtraeCampo(Rs.Item("Color")) = "", " is null", "='" & TextoSQL(ExtraeCampo(Rs.Item("Color"))) & "'") & " Group By Talla,Color", DSIVA)
 
             For Each Rp As DataRow In DSIVA.Tables(0).Rows
                 If MsgError = "" Then MsgError = EjecutaSQLTPVTransaccion("Insert into Stock (CodArticulo,CodAlmacen,Cantidad,GrupoTallas,Talla,GrupoColores,Color) values ('" & Format(CInt(Rs.Item("NArticulo")), "000000") & "','01','" & Replace(ExtraeCampo(Rp.Item("Cant"), "0"), ",", ".") & "','','','','')", Transaccion)
@@ -211,6 +211,9 @@ Public Class dlgBarraProg
 
             If MsgError <> "" Then Exit For
         Next
+        Catch ex As Exception
+            MsgError = ex.Message
+        End Try
 
         If MsgError = "" Then
             Transaccion.Commit()
@@ -400,7 +403,7 @@ Public Class dlgBarraProg
     End Sub
 
     Private Sub ActualizarClientes(ByVal ruta As String)
-        If Not moduloSinTallaColor Then Close()
+        If Not moduloSinTallaColor Then Close() : Exit Sub
 
         Dim MsgError As String = ""
         Dim XCliente As String = ""
@@ -532,7 +535,7 @@ Public Class dlgBarraProg
     End Function
 
     Private Sub ActualizaCodigosBarras(ByVal ruta As String)
-        If Not moduloSinTallaColor Then Close()
+        If Not moduloSinTallaColor Then Close() : Exit Sub
 
         Dim MsgError As String = ""
         Dim XArticulo As String = ""
@@ -568,14 +571,14 @@ Public Class dlgBarraProg
                     Dim Datos() As String = Linea.Split(";")
 
                     If Datos.Length >= 2 Then
-                        Dim Dv As DataView = New DataView(DSArticulos.Tables(0), "Referencia='" & Datos(0) & "'", "", DataViewRowState.CurrentRows)
+                        Dim Dv As DataView = New DataView(DSArticulos.Tables(0), "Referencia='" & TextoSQL(Datos(0)) & "'", "", DataViewRowState.CurrentRows)
 
 
                         If Dv.ToTable.Rows.Count > 0 Then
                             Dim NArticulo As String = Dv.ToTable.Rows(0).Item("Narticulo")
 
                             If Datos(1).Trim <> "" Then
-                                EjecutaSQLTransaccion("Update StockArticulos set CodBarras2='" & Replace(Datos(1), "'", "''") & "' Where  NArticulo='" & TextoSQL(NArticulo) & "' and Talla='NINGUNA' and Color='NINGUNO'", Transaccion)
+                                If MsgError = "" Then MsgError = EjecutaSQLTransaccion("Update StockArticulos set CodBarras2='" & Replace(Datos(1), "'", "''") & "' Where  NArticulo='" & TextoSQL(NArticulo) & "' and Talla='NINGUNA' and Color='NINGUNO'", Transaccion)
 
                             End If
                         End If
@@ -607,7 +610,7 @@ Public Class dlgBarraProg
     End Sub
 
     Private Sub ActualizaPrecios(ByVal ruta As String)
-        If Not moduloSinTallaColor Then Close()
+        If Not moduloSinTallaColor Then Close() : Exit Sub
 
         Dim MsgError As String = ""
         Dim XArticulo As String = ""
@@ -638,7 +641,7 @@ Public Class dlgBarraProg
                 Close()
             End If
 
-            If Salir Then Exit Sub
+            If Salir Then objReader.Close() : Exit Sub
 
             'Leemos el fichero para saber el número de registros
             Dim cuentareg As Integer = 0
@@ -666,7 +669,7 @@ Public Class dlgBarraProg
                     Dim Datos() As String = Linea.Split(";")
 
                     If Datos.Length >= 2 Then
-                        Dim Dv As DataView = New DataView(DSArticulos.Tables(0), "Referencia='" & Datos(0) & "'", "", DataViewRowState.CurrentRows)
+                        Dim Dv As DataView = New DataView(DSArticulos.Tables(0), "Referencia='" & TextoSQL(Datos(0)) & "'", "", DataViewRowState.CurrentRows)
 
 
                         If Dv.ToTable.Rows.Count > 0 Then
@@ -676,7 +679,7 @@ Public Class dlgBarraProg
                             If Datos(1).Trim <> "" Then
                                 Dim Precio As String = Replace(Replace(Replace(Datos(1), "€", "").Trim, ".", ""), ",", ".")
                                 If IsNumeric(Precio) Then
-                                    EjecutaSQLTransaccion("Update TarifasArticulos set Precio='" & IIf(Precio = "", "0", Precio) & "' Where NTarifa='" & TextoSQL(Tarifa) & "' and NArticulo='" & TextoSQL(NArticulo) & "' and Talla='NINGUNA' and Color='NINGUNO'", Transaccion)
+                                    If MsgError = "" Then MsgError = EjecutaSQLTransaccion("Update TarifasArticulos set Precio='" & IIf(Precio = "", "0", Precio) & "' Where NTarifa='" & TextoSQL(Tarifa) & "' and NArticulo='" & TextoSQL(NArticulo) & "' and Talla='NINGUNA' and Color='NINGUNO'", Transaccion)
 
                                 End If
                             End If
@@ -684,7 +687,7 @@ Public Class dlgBarraProg
                             If Datos.Length > 2 AndAlso Datos(2).Trim <> "" Then
                                 Dim Precio As String = Replace(Replace(Replace(Datos(2), "€", "").Trim, ".", ""), ",", ".")
                                 If IsNumeric(Precio) Then
-                                    EjecutaSQLTransaccion("Update TarifasArticulos set Precio='" & IIf(Precio = "", "0", Precio) & "' Where NTarifa='" & TextoSQL(TarifaTPV) & "' and NArticulo='" & TextoSQL(NArticulo) & "' and Talla='NINGUNA' and Color='NINGUNO'", Transaccion)
+                                    If MsgError = "" Then MsgError = EjecutaSQLTransaccion("Update TarifasArticulos set Precio='" & IIf(Precio = "", "0", Precio) & "' Where NTarifa='" & TextoSQL(TarifaTPV) & "' and NArticulo='" & TextoSQL(NArticulo) & "' and Talla='NINGUNA' and Color='NINGUNO'", Transaccion)
 
                                 End If
                             End If
@@ -717,7 +720,7 @@ Public Class dlgBarraProg
     End Sub
 
     Private Sub ImportarArticulos(ByVal ruta As String)
-        If Not moduloSinTallaColor Then Close()
+        If Not moduloSinTallaColor Then Close() : Exit Sub
 
         Dim MsgError As String = ""
         Dim XArticulo As String = ""
@@ -757,7 +760,7 @@ Public Class dlgBarraProg
                 Salir = True
                 Close()
             End If
-            If Salir Then Exit Sub
+            If Salir Then objReader.Close() : Exit Sub
 
             'Leemos el fichero para saber el número de registros
             Dim cuentareg As Integer = 0
@@ -846,17 +849,17 @@ Public Class dlgBarraProg
                         Else
                             PorcIva = "'" & TextoSQL(IVA) & "'"
                         End If
-                        EjecutaSQLTransaccion("Insert into Articulos (NArticulo,Nombre,Referencia,Unidad,UdsPaquete,NIva,NMarca,NFamilia,Referencia2,Tallas,NGrupoTallas,NGrupoColores,NModelo,Observaciones) values ('" & XArticulo & "','" & Replace(Mid(Datos(2), 1, 100), "'", "´") & "','" & Replace(Mid(Datos(1), 1, 50), "'", "´") & "','2','" & NRegistro & "'," & PorcIva & "," & Marca & "," & Familia & ",'','True','00','00','01','" & "PAGINA CATÁLOGO : " & Replace(Datos(0), "'", "''") & "')", Transaccion)
+                        If MsgError = "" Then MsgError = EjecutaSQLTransaccion("Insert into Articulos (NArticulo,Nombre,Referencia,Unidad,UdsPaquete,NIva,NMarca,NFamilia,Referencia2,Tallas,NGrupoTallas,NGrupoColores,NModelo,Observaciones) values ('" & XArticulo & "','" & Replace(Mid(Datos(2), 1, 100), "'", "´") & "','" & Replace(Mid(Datos(1), 1, 50), "'", "´") & "','2','" & NRegistro & "'," & PorcIva & "," & Marca & "," & Familia & ",'','True','00','00','01','" & "PAGINA CATÁLOGO : " & Replace(Datos(0), "'", "''") & "')", Transaccion)
 
                         For Each Rs As DataRow In DsAlmacenes.Tables(0).Rows
-                            EjecutaSQLTransaccion("Insert into StockArticulos (NArticulo,Nalmacen,Color,Talla,StockAct,CodBarras) Values ('" & XArticulo & "','" & TextoSQL(ExtraeCampo(Rs.Item("NAlmacen"))) & "','NINGUNO','NINGUNA','0','" & XArticulo & "')", Transaccion)
+                            If MsgError = "" Then MsgError = EjecutaSQLTransaccion("Insert into StockArticulos (NArticulo,Nalmacen,Color,Talla,StockAct,CodBarras) Values ('" & XArticulo & "','" & TextoSQL(ExtraeCampo(Rs.Item("NAlmacen"))) & "','NINGUNO','NINGUNA','0','" & XArticulo & "')", Transaccion)
                         Next
-                        EjecutaSQLTransaccion("Insert into MedidasArticulos (NArticulo,NMedida,Color,Talla,Cantidad) Values ('" & XArticulo & "','Uni','NINGUNO','NINGUNA','1')", Transaccion)
+                        If MsgError = "" Then MsgError = EjecutaSQLTransaccion("Insert into MedidasArticulos (NArticulo,NMedida,Color,Talla,Cantidad) Values ('" & XArticulo & "','Uni','NINGUNO','NINGUNA','1')", Transaccion)
 
                         If Datos(3).Trim <> "" Then
                             Dim Precio As String = Replace(Replace(Replace(Datos(3), "€", "").Trim, ".", ""), ",", ".")
                             If IsNumeric(Precio) Then
-                                EjecutaSQLTransaccion("Insert into TarifasArticulos (NTarifa,NArticulo,Talla,Color,Precio) values ('" & TextoSQL(Tarifa) & "','" & XArticulo & "','NINGUNA','NINGUNO','" & IIf(Precio = "", "0", Precio) & "')", Transaccion)
+                                If MsgError = "" Then MsgError = EjecutaSQLTransaccion("Insert into TarifasArticulos (NTarifa,NArticulo,Talla,Color,Precio) values ('" & TextoSQL(Tarifa) & "','" & XArticulo & "','NINGUNA','NINGUNO','" & IIf(Precio = "", "0", Precio) & "')", Transaccion)
 
                             End If
                         End If
@@ -864,7 +867,7 @@ Public Class dlgBarraProg
                         If Datos.Length > 4 AndAlso Datos(4).Trim <> "" Then
                             Dim Precio As String = Replace(Replace(Replace(Datos(4), "€", "").Trim, ".", ""), ",", ".")
                             If IsNumeric(Precio) Then
-                                EjecutaSQLTransaccion("Insert into TarifasArticulos (NTarifa,NArticulo,Talla,Color,Precio) values ('" & TextoSQL(TarifaTPV) & "','" & XArticulo & "','NINGUNA','NINGUNO','" & IIf(Precio = "", "0", Precio) & "')", Transaccion)
+                                If MsgError = "" Then MsgError = EjecutaSQLTransaccion("Insert into TarifasArticulos (NTarifa,NArticulo,Talla,Color,Precio) values ('" & TextoSQL(TarifaTPV) & "','" & XArticulo & "','NINGUNA','NINGUNO','" & IIf(Precio = "", "0", Precio) & "')", Transaccion)
 
                             End If
                         End If
