@@ -15,6 +15,7 @@ Public Class dlgBarraProgresoDatos
         Dim ds As DataSet = New DataSet()
         Dim cb As SqlCommandBuilder = New SqlCommandBuilder()
         Dim da As SqlDataAdapter
+        Dim HuboError As Boolean = False
         System.Windows.Forms.Application.DoEvents()
         If Not System.IO.File.Exists(Archivo) Then
         Else
@@ -34,10 +35,19 @@ Public Class dlgBarraProgresoDatos
                     da.Dispose()
                 Catch ex As Exception
                     MsgBox("Error" & ":" & ex.Message)
+                    HuboError = True
                     da.Dispose()
                 End Try
             Next
+            If HuboError Then Exit Sub
             Dim Fecha As String = Format(ObtenerFechaServidor(Nothing), "ddMMyyyyHHmm")
+            Dim Prefijo As String = If(LeerImagenes, "\ImportacionImagenes\Historial\Imagenes_", "\ImportacionDatos\Historial\Datos_")
+            Dim FechaBase As String = Fecha
+            Dim n As Integer = 0
+            While System.IO.File.Exists(Application.StartupPath & Prefijo & Fecha & ".xml")
+                n += 1
+                Fecha = FechaBase & "_" & n
+            End While
             If Not LeerImagenes Then
                 System.IO.Directory.CreateDirectory(Application.StartupPath & "\ImportacionDatos\Historial\")
                 System.IO.File.Move(Archivo, Application.StartupPath & "\ImportacionDatos\" & "Datos_" & Fecha & ".xml")
@@ -62,10 +72,11 @@ Public Class dlgBarraProgresoDatos
         End If
     End Sub
     Private Sub dlgBarraProgresoDatos_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If Hilo IsNot Nothing AndAlso Hilo.IsAlive Then
+            e.Cancel = True
+            Return
+        End If
         ActualizandoVersionRepresentantes = False
-        While Hilo.IsAlive
-            Hilo.Abort()
-        End While
     End Sub
     Private Sub dlgBarraProgresoDatos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Windows.Forms.Application.DoEvents()
