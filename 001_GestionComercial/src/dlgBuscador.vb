@@ -499,7 +499,7 @@ Public Class dlgBuscador
                 ' before showing the dialog.
                 ConsultaSQL("SELECT NGrupo as Código,  Nombre  " & _
                             "FROM Grupos WHERE Nombre LIKE '%" & Replace(Trim(txtNombre.Text), "'", "''") & _
-                            "%' AND NSubfamilia LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & _
+                            "%' AND NGrupo LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & _
                             "%' AND NFamilia='" & Replace(NFamilia, "'", "''") & "' AND NSubfamilia='" & Replace(NSubfamilia, "'", "''") & "' ORDER BY NGrupo", Dt, -1)
                 Tabla.DataSource = Dt
                 Tabla.Columns(0).Width = 70
@@ -1120,7 +1120,7 @@ Public Class dlgBuscador
                     Case Buscadores.Familias, Buscadores.Subfamilias, Buscadores.Marcas, Buscadores.MateriasPrimas, _
                          Buscadores.Temporadas, Buscadores.Tarifas, Buscadores.Calidades, Buscadores.Divisas, _
                          Buscadores.Categorias, Buscadores.Navieras, Buscadores.Transitarios, Buscadores.TiposBultos, _
-                         Buscadores.MotivosDevolucion, Buscadores.GruposDeTarifas
+                         Buscadores.MotivosDevolucion, Buscadores.GruposDeTarifas, Buscadores.ListadosDiseñados
                         ' Codigo comes from column 0, the internal code. Referencia and Nombre
                         ' come from columns 1 and 2, but only when the grid has more than two
                         ' columns. For Divisas, column 1 is the symbol, so Referencia receives the
