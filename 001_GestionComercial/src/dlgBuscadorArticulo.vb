@@ -156,7 +156,7 @@ Public Class dlgBuscadorArticulo
     End Sub
 
     Private Sub cbTalla_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbTalla.SelectedIndexChanged
-        If cbTalla.Text <> "" Then
+        If cbTalla.Text <> "" AndAlso Tabla.SelectedIndices.Count > 0 Then
             CargaComboColor(Tabla.Items(Me.Tabla.SelectedIndices(0)).Tag, cbTalla.Text)
         End If
     End Sub
