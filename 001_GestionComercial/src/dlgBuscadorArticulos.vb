@@ -118,11 +118,11 @@ Public Class dlgBuscadorArticulos
             ' '%%', which matches any non-NULL value. Quotes are doubled so typed text stays
             ' inside the SQL literal.
             If txtReferenciaCliente.Text <> "" Then
-                ConsultaSQL("SELECT DISTINCT Articulos.NArticulo AS Codigo, Articulos.Referencia,Articulos.Nombre,CAST(Articulos.Observaciones AS VARCHAR)  FROM Articulos LEFT OUTER JOIN ReferenciasClientes ON Articulos.NArticulo = ReferenciasClientes.NArticulo WHERE Articulos.Referencia LIKE '%" & Replace(Trim(txtReferencia.Text), "'", "''") & "%' AND ReferenciasClientes.Referencia LIKE '%" & Replace(Trim(txtReferenciaCliente.Text), "'", "''") & "%' And Articulos.Nombre LIKE '%" & Replace(Trim(txtNombre.Text), "'", "''") & "%' AND Articulos.NArticulo LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & "%'" & Condicion & Condicion3 & CondicionFiltros & " ORDER BY Articulos.NArticulo", DatasetAux)
+                ConsultaSQL("SELECT DISTINCT Articulos.NArticulo AS Codigo, Articulos.Referencia,Articulos.Nombre,CAST(Articulos.Observaciones AS VARCHAR(MAX))  FROM Articulos LEFT OUTER JOIN ReferenciasClientes ON Articulos.NArticulo = ReferenciasClientes.NArticulo WHERE Articulos.Referencia LIKE '%" & Replace(Trim(txtReferencia.Text), "'", "''") & "%' AND ReferenciasClientes.Referencia LIKE '%" & Replace(Trim(txtReferenciaCliente.Text), "'", "''") & "%' And Articulos.Nombre LIKE '%" & Replace(Trim(txtNombre.Text), "'", "''") & "%' AND Articulos.NArticulo LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & "%'" & Condicion & Condicion3 & CondicionFiltros & " ORDER BY Articulos.NArticulo", DatasetAux)
             ElseIf txtReferenciaProveedor.Text <> "" Then
-                ConsultaSQL("SELECT DISTINCT Articulos.NArticulo AS Codigo, Articulos.Referencia,Articulos.Nombre,CAST(Articulos.Observaciones AS VARCHAR)  FROM Articulos LEFT OUTER JOIN ReferenciasProveedores ON Articulos.NArticulo = ReferenciasProveedores.NArticulo WHERE Articulos.Referencia LIKE '%" & Replace(Trim(txtReferencia.Text), "'", "''") & "%' AND ReferenciasProveedores.Referencia LIKE '%" & Replace(Trim(txtReferenciaProveedor.Text), "'", "''") & "%'And Articulos.Nombre LIKE '%" & Replace(Trim(txtNombre.Text), "'", "''") & "%' AND Articulos.NArticulo LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & "%'" & Condicion & Condicion3 & CondicionFiltros & " ORDER BY Articulos.NArticulo", DatasetAux)
+                ConsultaSQL("SELECT DISTINCT Articulos.NArticulo AS Codigo, Articulos.Referencia,Articulos.Nombre,CAST(Articulos.Observaciones AS VARCHAR(MAX))  FROM Articulos LEFT OUTER JOIN ReferenciasProveedores ON Articulos.NArticulo = ReferenciasProveedores.NArticulo WHERE Articulos.Referencia LIKE '%" & Replace(Trim(txtReferencia.Text), "'", "''") & "%' AND ReferenciasProveedores.Referencia LIKE '%" & Replace(Trim(txtReferenciaProveedor.Text), "'", "''") & "%'And Articulos.Nombre LIKE '%" & Replace(Trim(txtNombre.Text), "'", "''") & "%' AND Articulos.NArticulo LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & "%'" & Condicion & Condicion3 & CondicionFiltros & " ORDER BY Articulos.NArticulo", DatasetAux)
             Else
-                ConsultaSQL("SELECT DISTINCT Articulos.NArticulo AS Codigo, Articulos.Referencia,Articulos.Nombre,CAST(Articulos.Observaciones AS VARCHAR)  FROM Articulos WHERE Articulos.Referencia LIKE '%" & Replace(Trim(txtReferencia.Text), "'", "''") & "%' And Articulos.Nombre LIKE '%" & Replace(Trim(txtNombre.Text), "'", "''") & "%' AND Articulos.NArticulo LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & "%'" & Condicion & Condicion3 & CondicionFiltros & " ORDER BY Articulos.NArticulo", DatasetAux)
+                ConsultaSQL("SELECT DISTINCT Articulos.NArticulo AS Codigo, Articulos.Referencia,Articulos.Nombre,CAST(Articulos.Observaciones AS VARCHAR(MAX))  FROM Articulos WHERE Articulos.Referencia LIKE '%" & Replace(Trim(txtReferencia.Text), "'", "''") & "%' And Articulos.Nombre LIKE '%" & Replace(Trim(txtNombre.Text), "'", "''") & "%' AND Articulos.NArticulo LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & "%'" & Condicion & Condicion3 & CondicionFiltros & " ORDER BY Articulos.NArticulo", DatasetAux)
             End If
             ' Column order must match the SELECT list. The accept handlers read SubItems(1) as
             ' Referencia and SubItems(2) as Nombre.
@@ -242,8 +242,7 @@ Public Class dlgBuscadorArticulos
 
     Private Sub Tabla_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles Tabla.ColumnClick
         ' Repeated clicks on the same column alternate between order 0 and order 1. A different
-        ' column always starts at 0. Ordenacion changes only when the same column is clicked
-        ' again.
+        ' column always starts at 0 and resets Ordenacion to 0.
         If Columna = e.Column And Ordenacion = 1 Then
             Tabla.ListViewItemSorter = New ListViewItemComparer(e.Column, 0)
             Ordenacion = 0
@@ -252,6 +251,7 @@ Public Class dlgBuscadorArticulos
             Ordenacion = 1
         Else
             Tabla.ListViewItemSorter = New ListViewItemComparer(e.Column, 0)
+            Ordenacion = 0
         End If
         Columna = e.Column
     End Sub
