@@ -168,13 +168,8 @@ Public Class dlgBuscadorArticulos
                 ' Enter accepts only when the list has focus. Elsewhere it goes to SendEnter.
                 Case Keys.Enter
                     If Me.ActiveControl.Name = "Tabla" Then
-                        If Tabla.SelectedItems.Count > 0 Then
-                            OK = True
-                            Codigo = Tabla.SelectedItems(0).Text
-                            Referencia = Tabla.SelectedItems(0).SubItems(1).Text
-                            Nombre = Tabla.SelectedItems(0).SubItems(2).Text
-                            Me.Close()
-                        End If
+                        ' As Aceptar, so a multiple selection fills Articulos and dtSeleccion too.
+                        If Tabla.SelectedItems.Count > 0 Then btnAceptar.PerformClick()
                     Else
                         SendEnter(Me)
                     End If

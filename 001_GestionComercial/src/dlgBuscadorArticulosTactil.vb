@@ -114,6 +114,12 @@ Public Class dlgBuscadorArticulosTactil
                             Codigo = Tabla.SelectedItems(0).Text
                             Referencia = Tabla.SelectedItems(0).SubItems(1).Text
                             Nombre = Tabla.SelectedItems(0).SubItems(2).Text
+                            If SeleccionMultiple Then
+                                ReDim Articulos(Tabla.SelectedItems.Count - 1)
+                                For n As Integer = 0 To Tabla.SelectedItems.Count - 1
+                                    Articulos(n) = Tabla.SelectedItems(n).Text
+                                Next
+                            End If
                             Me.Close()
                         End If
                     Else
@@ -188,6 +194,7 @@ Public Class dlgBuscadorArticulosTactil
                 Ordenacion = 1
             Else
                 Tabla.ListViewItemSorter = New ListViewItemComparer(e.Column, 0)
+                Ordenacion = 0
             End If
         End If
         Columna = e.Column
