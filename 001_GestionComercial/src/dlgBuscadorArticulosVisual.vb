@@ -380,9 +380,9 @@ Public Class dlgBuscadorArticulosVisual
             Select Case e.KeyCode
                 Case Keys.F4
                     If Tabla.SelectedItems.Count > 0 Then
-                        Codigo = Tabla.SelectedItems(0).Text
-                        Referencia = Tabla.SelectedItems(0).SubItems(1).Text
-                        Nombre = Tabla.SelectedItems(0).SubItems(2).Text
+                        Codigo = Tabla.SelectedItems(0).SubItems.Item(cNArticulo.Index).Text
+                        Referencia = lbReferencia.Text
+                        Nombre = Tabla.SelectedItems(0).Text
                         Me.Close()
                     End If
                 Case Keys.Escape
