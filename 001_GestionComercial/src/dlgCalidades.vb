@@ -159,14 +159,14 @@ Public Class dlgCalidades
 
         ' The record's own row is excluded, so saving an edit with an unchanged reference does not
         ' count as a duplicate.
-        ConsultaSQL("SELECT Referencia FROM Calidades WHERE Referencia like '" & Replace(txtReferencia.Text, "'", "''") & "' AND NCalidad<>'" & Replace(txtCodigo.Text, "'", "''") & "'", oData)
+        ConsultaSQL("SELECT Referencia FROM Calidades WHERE Referencia = '" & Replace(txtReferencia.Text, "'", "''") & "' AND NCalidad<>'" & Replace(txtCodigo.Text, "'", "''") & "'", oData)
         If oData.Tables(0).Rows.Count > 0 Then
             MsgBox("Ya existe una calidad con la misma referencia", MsgBoxStyle.Information)
             SetFocus2(txtReferencia)
             Exit Sub
         End If
 
-        ConsultaSQL("SELECT Calidad FROM Calidades WHERE Calidad like '" & Replace(txtDescripcion.Text, "'", "''") & "' AND NCalidad<>'" & Replace(txtCodigo.Text, "'", "''") & "'", oData)
+        ConsultaSQL("SELECT Calidad FROM Calidades WHERE Calidad = '" & Replace(txtDescripcion.Text, "'", "''") & "' AND NCalidad<>'" & Replace(txtCodigo.Text, "'", "''") & "'", oData)
         If oData.Tables(0).Rows.Count > 0 Then
             MsgBox("Ya existe una calidad con el mismo nombre", MsgBoxStyle.Information)
             SetFocus2(txtDescripcion)

@@ -199,7 +199,7 @@ Partial Public Class dlgTarifas
             Exit Sub
         End If
         'Comprobamos que no exista el Código del Tarifa
-        ConsultaSQL("SELECT Referencia FROM Tarifas WHERE Referencia LIKE '" & EscaparComillas(Me.txtReferencia.Text) & "' AND NTarifa<>'" & Me.txtCodigo.Text & "'", oTabla)
+        ConsultaSQL("SELECT Referencia FROM Tarifas WHERE Referencia = '" & EscaparComillas(Me.txtReferencia.Text) & "' AND NTarifa<>'" & Me.txtCodigo.Text & "'", oTabla)
         If oTabla.Tables(0).Rows.Count > 0 Then
             MsgBox("Ya existe una Tarifa con la misma referencia", MsgBoxStyle.Information)
             SetFocus2(Me.txtReferencia)

@@ -181,7 +181,7 @@ Public Class dlgTemporadas
 
             ' The current code is excluded so that saving an edited season without changing its
             ' reference does not match its own row.
-            ConsultaSQL("SELECT Referencia FROM Temporadas WHERE Referencia like '" & TextoSQL(txtReferencia.Text) & "' " & "AND NTemporada<>'" & txtCodigo.Text & "'", DS)
+            ConsultaSQL("SELECT Referencia FROM Temporadas WHERE Referencia = '" & TextoSQL(txtReferencia.Text) & "' " & "AND NTemporada<>'" & txtCodigo.Text & "'", DS)
 
             If DS.Tables(0).Rows.Count > 0 Then
 
@@ -191,7 +191,7 @@ Public Class dlgTemporadas
 
             End If
 
-            ConsultaSQL("SELECT Nombre FROM Temporadas WHERE Nombre like '" & TextoSQL(txtDescripcion.Text) & "' " & "AND NTemporada<>'" & txtCodigo.Text & "'", DS)
+            ConsultaSQL("SELECT Nombre FROM Temporadas WHERE Nombre = '" & TextoSQL(txtDescripcion.Text) & "' " & "AND NTemporada<>'" & txtCodigo.Text & "'", DS)
 
             If DS.Tables(0).Rows.Count > 0 Then
 

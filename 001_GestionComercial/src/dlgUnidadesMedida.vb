@@ -55,7 +55,7 @@ Public Class dlgUnidadesMedida
         End If
 
         'Comprobar si ya existe un nombre en otra unidad de medida
-        ConsultaSQL("SELECT * FROM UnidadesMedida WHERE Descripcion like '" & _
+        ConsultaSQL("SELECT * FROM UnidadesMedida WHERE Descripcion = '" & _
             SqlStr(txtNombre.Text) & "' AND NMedida<>'" & SqlStr(txtCodigo.Text) & "'", _
             DS)
         If DS.Tables(0).Rows.Count > 0 Then
