@@ -80,8 +80,12 @@ Public Class dlgCambiarRepresentante
     End Sub
 
     Private Sub btnAceptar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
-        ' The code saved is the last two characters of the combo text, so "Name - 07" writes "07".
-        EjecutaSQL("Update Facturas set NRepresentante='" & Replace(Microsoft.VisualBasic.Right(cbRepresentante.Text, 2), "'", "''") & "' Where NFactura='" & Replace(NFactura, "'", "''") & "'", True, Nothing, Nothing)
+        ' The code saved is the text after the last " - " of the combo text, so "Name - 07" writes "07";
+        ' the <NINGUNO> entry writes an empty code.
+        Dim Codigo As String = ""
+        Dim Pos As Integer = InStrRev(cbRepresentante.Text, " - ")
+        If Pos > 0 Then Codigo = Mid(cbRepresentante.Text, Pos + 3)
+        EjecutaSQL("Update Facturas set NRepresentante='" & Replace(Codigo, "'", "''") & "' Where NFactura='" & Replace(NFactura, "'", "''") & "'", True, Nothing, Nothing)
         ok = True
 
         Me.Close()
