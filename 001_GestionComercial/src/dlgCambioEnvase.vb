@@ -133,6 +133,7 @@ Public Class dlgCambioEnvase
                 frm.btnPunto.Visible = False
                 frm.ShowDialog()
                 dgDetalleEnvase.Item(e.ColumnIndex, e.RowIndex).Value = frm.Texto.Text
+                frm.Dispose()
             End If
         End If
     End Sub
