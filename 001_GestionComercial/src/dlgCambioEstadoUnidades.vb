@@ -285,16 +285,17 @@ Public Class dlgCambioEstadoUnidades
         'Este control lo activamos cuando ha hecho click en la celda si es la celda 2,0 (se utiliza el CellClick porque con el GotFocus no funciona las camaras
         If e.RowIndex < 0 Then Exit Sub
         If dgUnidadesOrigen.Columns(e.ColumnIndex).Name = cCantidadOrigen.Name And ValidacionOficina = False Then
-            Dim dlgTeclado As New dlgTeclado
-            dlgTeclado.Owner = Me
-            dlgTeclado.numerico = True
-            ' The decimal point is hidden because quantities are whole units.
-            dlgTeclado.btnPunto.Visible = False
-            dlgTeclado.ShowDialog()
-            'Antes de nada, debemos formatear la columna
-            If dlgTeclado.Texto.Text <> "" Then
-                dgUnidadesOrigen.Item(e.ColumnIndex, e.RowIndex).Value = dlgTeclado.Texto.Text
-            End If
+            Using dlgTeclado As New dlgTeclado
+                dlgTeclado.Owner = Me
+                dlgTeclado.numerico = True
+                ' The decimal point is hidden because quantities are whole units.
+                dlgTeclado.btnPunto.Visible = False
+                dlgTeclado.ShowDialog()
+                'Antes de nada, debemos formatear la columna
+                If dlgTeclado.Texto.Text <> "" Then
+                    dgUnidadesOrigen.Item(e.ColumnIndex, e.RowIndex).Value = dlgTeclado.Texto.Text
+                End If
+            End Using
         End If
     End Sub
 
@@ -357,15 +358,16 @@ Public Class dlgCambioEstadoUnidades
         'Este control lo activamos cuando ha hecho click en la celda si es la celda 2,0 (se utiliza el CellClick porque con el GotFocus no funciona las camaras
         If e.RowIndex < 0 Then Exit Sub
         If dgUnidadesDestino.Columns(e.ColumnIndex).Name = cCantidadDestino.Name And ValidacionOficina = False Then
-            Dim dlgTeclado As New dlgTeclado
-            dlgTeclado.Owner = Me
-            dlgTeclado.numerico = True
-            dlgTeclado.btnPunto.Visible = False
-            dlgTeclado.ShowDialog()
-            'Antes de nada, debemos formatear la columna
-            If dlgTeclado.Texto.Text <> "" Then
-                dgUnidadesDestino.Item(e.ColumnIndex, e.RowIndex).Value = dlgTeclado.Texto.Text
-            End If
+            Using dlgTeclado As New dlgTeclado
+                dlgTeclado.Owner = Me
+                dlgTeclado.numerico = True
+                dlgTeclado.btnPunto.Visible = False
+                dlgTeclado.ShowDialog()
+                'Antes de nada, debemos formatear la columna
+                If dlgTeclado.Texto.Text <> "" Then
+                    dgUnidadesDestino.Item(e.ColumnIndex, e.RowIndex).Value = dlgTeclado.Texto.Text
+                End If
+            End Using
         End If
     End Sub
     Private Sub dgUnidadesDestino_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUnidadesDestino.CellContentClick
@@ -407,6 +409,11 @@ Public Class dlgCambioEstadoUnidades
         End If
     End Sub
     Private Sub cbEnvaseOrigen_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbEnvaseOrigen.SelectedIndexChanged
+        For Each FilaSaldo As DataGridViewRow In dgUnidadesOrigen.Rows
+            If FilaSaldo.Cells(cNNivelOrigen.Name).Value = -1 Then
+                FilaSaldo.Cells(cCantidadValidadaOrigen.Name).Value = clsOrdenProduccion.ComprobarEliminacionUnidades(NOrden, IDLinea, NProceso, False, -1, TipoEnvasado, cbEnvaseOrigen.SelectedValue)
+            End If
+        Next
     End Sub
     ''' <summary>
     ''' Shared by both grids; it holds the last quantity editor that was shown.
