@@ -36,11 +36,12 @@ Public Class dlgCambioIvaPedidoSalidaPorIvaCliente
         ConsultaSQL("SELECT NIVA as NTipoIva FROM TiposIVA WHERE Predefinido='True'", dtTiposIva, -1)
         If dtTiposIva.Rows.Count > 0 Then NTipoIVAPredeterminado = ExtraeCampo(dtTiposIva.Rows(0)("NTipoIVA"), "", "dd/MM/yy")
 
+        Dim nModificados As Integer = 0
         For Each fila As DataRow In dtCambiar.Rows
             Dim spCambios As New clsPedidoSalida(ExtraeCampo(fila("NPedido"), "", "dd/MM/yy"))
 
             ' Orders where NPedido and NPedidoModificando differ are left unchanged and unsaved,
-            ' but still advance the bar and are counted in the final message.
+            ' but still advance the bar; they are not counted in the final message.
             If spCambios.NPedido = spCambios.NPedidoModificando Then
                 'Cambio el iva
                 'Caso de iva por linea cambio cada iva de cada detalle.
@@ -72,6 +73,7 @@ Public Class dlgCambioIvaPedidoSalidaPorIvaCliente
                     btnAceptar.Enabled = True : btnCancelar.Enabled = True
                     Exit Sub
                 End If
+                nModificados += 1
             End If
 
             ' Keeps Value from exceeding Maximum, which would throw.
@@ -84,7 +86,7 @@ Public Class dlgCambioIvaPedidoSalidaPorIvaCliente
         pbProgreso.Visible = False
         btnAceptar.Enabled = True : btnCancelar.Enabled = True
 
-        MsgBox("Se ha modificado el tipo de IVA correctamente en " & dtCambiar.Rows.Count.ToString & " pedidos.", MsgBoxStyle.Information)
+        MsgBox("Se ha modificado el tipo de IVA correctamente en " & nModificados.ToString & " pedidos.", MsgBoxStyle.Information)
         Me.Close()
     End Sub
 
