@@ -152,14 +152,19 @@ Public Class dlgCambioNAlbaran
 
         i = 0
         ' A gap is listed without advancing i, so only numbers below the highest stored one are
-        ' listed. For example, stored 00001 and 00004 list 00002 and 00003.
+        ' listed. For example, stored 00001 and 00004 list 00002 and 00003. A stored number below
+        ' the expected one (00000, a repeat) is passed over, and the list ends at 99999.
         Do While i <= oDatos.Tables(0).Rows.Count - 1
-            If nNumeroEsperado <> ExtraeCampo(oDatos.Tables(0).Rows(i).Item("NAlbaran"), "", "dd/MM/yy") Then
+            If ExtraeCampo(oDatos.Tables(0).Rows(i).Item("NAlbaran"), "", "dd/MM/yy") < nNumeroEsperado Then
+                i += 1
+                Continue Do
+            ElseIf nNumeroEsperado <> ExtraeCampo(oDatos.Tables(0).Rows(i).Item("NAlbaran"), "", "dd/MM/yy") Then
                 Lista.Items.Add(nNumeroEsperado)
             Else
                 i += 1
             End If
 
+            If Mid(nNumeroEsperado, 4) = "99999" Then Exit Do
             ' String comparison of numbers only holds because every number is a one-character
             ' series, a two-digit year and a five-digit zero-padded counter. For example, "00009"
             ' + 1 gives "00010".

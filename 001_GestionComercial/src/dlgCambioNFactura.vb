@@ -119,8 +119,12 @@ Public Class dlgCambioNFactura
         While i <= rs.Tables(0).Rows.Count - 1
             ' A row is consumed only when it equals the candidate or differs in length; otherwise
             ' the candidate is a gap and the same row is compared again. With 0001, 0002 and 0005
-            ' this lists 0003 and 0004, and nothing after the highest number.
-            If FacAux <> ExtraeCampo(rs.Tables(0).Rows(i)("NFactura"), "", "dd/MM/yy") And FacAux.Length = CStr(ExtraeCampo(rs.Tables(0).Rows(i)("NFactura"), "", "dd/MM/yy")).Length Then
+            ' this lists 0003 and 0004, and nothing after the highest number. A row below the
+            ' candidate (0000, a repeat) is passed over.
+            If FacAux > ExtraeCampo(rs.Tables(0).Rows(i)("NFactura"), "", "dd/MM/yy") And FacAux.Length = CStr(ExtraeCampo(rs.Tables(0).Rows(i)("NFactura"), "", "dd/MM/yy")).Length Then
+                i = i + 1
+                Continue While
+            ElseIf FacAux <> ExtraeCampo(rs.Tables(0).Rows(i)("NFactura"), "", "dd/MM/yy") And FacAux.Length = CStr(ExtraeCampo(rs.Tables(0).Rows(i)("NFactura"), "", "dd/MM/yy")).Length Then
                 Me.Lista.Items.Add(FacAux)
             Else
                 i = i + 1
