@@ -56,8 +56,8 @@ Public Class dlgCamposEscandallo
         btnEliminar.Enabled = False
 
         txtNombre.Focus()
-        ' Limpiar blanks txtCodigo and resets the base to coste general, so the new code must be
-        ' assigned after it.
+        ' Limpiar blanks txtCodigo and resets the base to the type's default, so the new code must
+        ' be assigned after it.
         Limpiar()
         txtCodigo.Text = AsignarCodigo()
 
@@ -135,7 +135,7 @@ Public Class dlgCamposEscandallo
             ConsultaSQL("SELECT Codigo FROM CaracteristicasEspecialesEscandallo WHERE Codigo='" & txtCodigo.Text & "' and TipoProducto='" & TipoProducto & "'", ds)
             If ds.Tables(0).Rows.Count > 0 Then
 
-                EjecutaSQL("UPDATE CaracteristicasEspecialesEscandallo SET Nombre='" & Replace(txtNombre.Text, "'", "''") & "',TipoDato='" & cbTipo.SelectedIndex & "',SobreMateriaPrima='" & rbCosteGeneral.Checked & "'WHERE Codigo='" & txtCodigo.Text & "'", True, Nothing, Nothing)
+                EjecutaSQL("UPDATE CaracteristicasEspecialesEscandallo SET Nombre='" & Replace(txtNombre.Text, "'", "''") & "',TipoDato='" & cbTipo.SelectedIndex & "',SobreMateriaPrima='" & rbCosteGeneral.Checked & "'WHERE Codigo='" & txtCodigo.Text & "' and TipoProducto='" & TipoProducto & "'", True, Nothing, Nothing)
             Else
                 MsgBox("No existe el campo a modificar en la base de datos", MsgBoxStyle.Critical)
                 Exit Sub
@@ -219,7 +219,11 @@ Public Class dlgCamposEscandallo
     Private Sub Limpiar()
         txtCodigo.Text = ""
         txtNombre.Text = ""
-        rbCosteGeneral.Checked = True
+        If cbTipo.SelectedIndex = 1 Then
+            rbCosteGeneral.Checked = True
+        Else
+            rbAcumulado.Checked = True
+        End If
     End Sub
 
     Private Sub GeneraTabla()
@@ -385,7 +389,7 @@ Public Class dlgCamposEscandallo
         If Tabla.SelectedItems.Count > 0 Then
             NCaracteristica = txtCodigo.Text
             Nombre = txtNombre.Text
-            TipoProducto = cbTipo.Text
+            TipoSeleccionado = cbTipo.Text
             Ok = True
             Me.Close()
         End If
