@@ -14,7 +14,7 @@ Public Class dlgCamposFT
     Public Ok As Boolean
     ''' <summary>
     ''' Holds "1" by implicit conversion. It filters the listing, lookups and deletes by product
-    ''' type, and Validar overwrites it before closing.
+    ''' type.
     ''' </summary>
     Public TipoProducto As String = 1
     Public TipoSeleccionado As String
@@ -156,7 +156,7 @@ Public Class dlgCamposFT
             Call ConsultaSQL("SELECT Codigo FROM CaracteristicasEspeciales WHERE Codigo='" & txtCodigo.Text & "' and tipoproducto='" & TipoProducto & "'", dsCaracteristicas)
 
             If dsCaracteristicas.Tables(0).Rows.Count > 0 Then
-                Call EjecutaSQL("UPDATE CaracteristicasEspeciales SET Nombre='" & txtNombre.Text.Replace("'", "''") & "',TipoDato='" & cbTipo.SelectedIndex & "'WHERE Codigo='" & txtCodigo.Text & "'")
+                Call EjecutaSQL("UPDATE CaracteristicasEspeciales SET Nombre='" & txtNombre.Text.Replace("'", "''") & "',TipoDato='" & cbTipo.SelectedIndex & "'WHERE Codigo='" & txtCodigo.Text & "' and tipoproducto='" & TipoProducto & "'")
             Else
                 MsgBox("No existe el campo a modificar en la base de datos", MsgBoxStyle.Critical)
                 Exit Sub
@@ -484,7 +484,7 @@ Public Class dlgCamposFT
         If Tabla.SelectedItems.Count > 0 Then
             NCaracteristica = txtCodigo.Text
             Nombre = txtNombre.Text
-            TipoProducto = cbTipo.Text
+            TipoSeleccionado = cbTipo.Text
             Ok = True
             Close()
         End If
