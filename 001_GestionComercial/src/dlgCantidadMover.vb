@@ -28,7 +28,7 @@ Public Class dlgCantidadMover
         txtCantidad.Focus()
 
         If BotonEliminar Then
-            If cantidad = 0 Then btnEliminar.Visible = True
+            btnEliminar.Visible = (cantidad = 0)
         Else
             btnEliminar.Visible = False
         End If
@@ -57,6 +57,7 @@ Public Class dlgCantidadMover
         dlg.Foco = Me.txtCantidad
         dlg.numerico = True
         dlg.ShowDialog()
+        dlg.Dispose()
         txtCantidad.SelectionStart = 0
         txtCantidad.SelectionLength = txtCantidad.Text.Length
 
