@@ -76,6 +76,7 @@ Public Class dlgAsignarCantidades
         End If
 
         ' Keys left in the buffer are dropped by the timer tick, which runs every 1500 ms.
+        Me.tmrBorrado.Enabled = False
         Me.tmrBorrado.Enabled = True
 
     End Sub
@@ -275,6 +276,7 @@ Public Class dlgAsignarCantidades
     Private Sub tmrBorrado_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrBorrado.Tick
         Me.tmrBorrado.Enabled = False
         buffer = ""
+        LeyendoCodigo = False
     End Sub
 
     Private Sub btnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click

@@ -126,8 +126,9 @@ Public Class dlgCantidadPreparada
         ElseIf (Not ModoPda2 And e.KeyCode = Keys.F22) Or (ModoPda2 And e.KeyCode = Keys.Enter) Then
             Me.Aceptar()
         End If
-        ' Every key press enables the timer, which empties any partial read that never reached an
+        ' Every key press restarts the timer, which empties any partial read that never reached an
         ' end key.
+        tmrBorrado.Enabled = False
         tmrBorrado.Enabled = True
     End Sub
 
@@ -214,6 +215,7 @@ Public Class dlgCantidadPreparada
     Private Sub tmrBorrado_Tick_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrBorrado.Tick
         tmrBorrado.Enabled = False
         buffer = ""
+        LeyendoCodigo = False
     End Sub
 
 
@@ -248,6 +250,7 @@ Public Class dlgCantidadPreparada
             If Frm.DialogResult = Windows.Forms.DialogResult.OK Then
                 dtLotes = Frm.dtLotes
             End If
+            Frm.Dispose()
         Else
             MsgBox("Debe especificar la cantidad preparada", MsgBoxStyle.Information)
         End If

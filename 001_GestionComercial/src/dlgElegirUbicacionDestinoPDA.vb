@@ -50,6 +50,7 @@ Public Class dlgElegirUbicacionDestinoPDA
             Aceptar()
         End If
         ' Tick disables the timer and clears the buffer after 1500 ms, dropping a partial read.
+        tmrBorrado.Enabled = False
         tmrBorrado.Enabled = True
     End Sub
 
@@ -201,6 +202,7 @@ Public Class dlgElegirUbicacionDestinoPDA
     Private Sub tmrBorrado_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrBorrado.Tick
         tmrBorrado.Enabled = False
         buffer = ""
+        LeyendoCodigo = False
     End Sub
 
     Private Sub btnCancelar_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click

@@ -85,8 +85,8 @@ Public Class dlgInventarioUbicacion
         ElseIf (Not ModoPda2 And e.KeyCode = Keys.D3) Then
             Eliminar()
         End If
-        ' Setting Enabled on a running timer does not restart it, so the buffer is cleared 1500 ms
-        ' after the timer was first started.
+        ' The timer is restarted on every key, so the buffer is cleared 1500 ms after the last one.
+        tmrBorrado.Enabled = False
         tmrBorrado.Enabled = True
     End Sub
 
@@ -361,6 +361,7 @@ Public Class dlgInventarioUbicacion
     Private Sub tmrBorrado_Tick_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrBorrado.Tick
         Me.tmrBorrado.Enabled = False
         Me.buffer = ""
+        Me.LeyendoCodigo = False
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAñadir.Click

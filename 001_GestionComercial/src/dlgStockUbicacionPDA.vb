@@ -40,6 +40,7 @@ Public Class dlgStockUbicacionPDA
                 Filtrar()
             End If
         End If
+        tmrBorrado.Enabled = False
         tmrBorrado.Enabled = True
     End Sub
 
@@ -372,6 +373,8 @@ Public Class dlgStockUbicacionPDA
     Private Sub tmrBorrado_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrBorrado.Tick
         tmrBorrado.Enabled = False
         buffer = ""
+        LeyendoCodigo = False
+        HabilitarCombos(True)
     End Sub
 
     Private Sub btnCantidad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCantidad.Click

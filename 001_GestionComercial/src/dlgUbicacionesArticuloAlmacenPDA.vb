@@ -54,6 +54,7 @@ Public Class dlgUbicacionesArticuloAlmacenPDA
             Aceptar()
         End If
         ' Each keystroke enables the timer, whose tick clears any partial buffer after 1500 ms.
+        tmrBorrado.Enabled = False
         tmrBorrado.Enabled = True
     End Sub
 
@@ -221,6 +222,7 @@ Public Class dlgUbicacionesArticuloAlmacenPDA
     Private Sub tmrBorrado_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrBorrado.Tick
         tmrBorrado.Enabled = False
         buffer = ""
+        LeyendoCodigo = False
     End Sub
 
     Private Sub btnCancelar_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click

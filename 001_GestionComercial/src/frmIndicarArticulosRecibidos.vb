@@ -294,6 +294,7 @@ Public Class frmIndicarArticulosRecibidos
         ElseIf Not ModoPda2 And e.KeyCode = Keys.Subtract Then
             RecibirPendiente()
         End If
+        tmrBorrado.Enabled = False
         tmrBorrado.Enabled = True
 
 
@@ -681,6 +682,7 @@ Public Class frmIndicarArticulosRecibidos
     Private Sub tmrBorrado_Tick_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrBorrado.Tick
         tmrBorrado.Enabled = False
         buffer = ""
+        LeyendoCodigo = False
     End Sub
 
 #End Region

@@ -48,6 +48,7 @@ Public Class frmPreparacion
         End If
         ' Each key enables the timer, so leftovers from a scan too short to look up are dropped
         ' about 1500 ms later.
+        tmrBorrado.Enabled = False
         tmrBorrado.Enabled = True
     End Sub
 
@@ -502,6 +503,7 @@ Public Class frmPreparacion
         ' Clears a partial scan so stray keys are not put in front of the next barcode.
         tmrBorrado.Enabled = False
         buffer = ""
+        LeyendoCodigo = False
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
