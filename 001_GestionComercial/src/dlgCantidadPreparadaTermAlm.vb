@@ -129,7 +129,7 @@ Public Class dlgCantidadPreparadaTermAlm
         CantidadPreparada = CDec(TextoNumerico(txtCantidad.Text, "0", -1, False))
 
 
-        If ControlLotes Then
+        If ModuloComun.ModuloControlLotes And ControlLotes Then
             Dim SumaCantLote As Decimal = 0
 
             If dgLotes.Rows.Count = 0 Then
@@ -200,6 +200,7 @@ Public Class dlgCantidadPreparadaTermAlm
         dlg.Foco = txtCantidad
         dlg.numerico = True
         dlg.ShowDialog()
+        dlg.Dispose()
 
         txtCantidad.SelectionStart = 0
         txtCantidad.SelectionLength = txtCantidad.Text.Length
@@ -243,6 +244,7 @@ Public Class dlgCantidadPreparadaTermAlm
                 CargarLotes()
             End If
         End If
+        dlg.Dispose()
     End Sub
 
     Private Sub dgLotes_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgLotes.CellClick
@@ -255,6 +257,7 @@ Public Class dlgCantidadPreparadaTermAlm
 
                 ' The lot quantity column is read-only, so this keypad is the only way to fill it.
                 dgLotes.Rows(e.RowIndex).Cells(cCantidad.Name).Value = dlg.Texto.Text
+                dlg.Dispose()
             End If
         End If
     End Sub
