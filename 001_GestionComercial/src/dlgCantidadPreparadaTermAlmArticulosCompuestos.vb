@@ -72,6 +72,7 @@ Public Class dlgCantidadPreparadaTermAlmArticulosCompuestos
             .numerico = True
             .ShowDialog()
         End With
+        oTeclado.Dispose()
         ' The selection is reapplied after the keypad closes.
         txtCantidad.SelectionStart = 0
         txtCantidad.SelectionLength = txtCantidad.Text.Length
@@ -104,5 +105,6 @@ Public Class dlgCantidadPreparadaTermAlmArticulosCompuestos
                 End If
             End If
         End With
+        oUbicaciones.Dispose()
     End Sub
 End Class
