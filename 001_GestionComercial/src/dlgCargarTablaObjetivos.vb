@@ -45,5 +45,6 @@ Public Class dlgCargarTablaObjetivos
                 lbNombre.Text = ""
             End If
         End If
+        dlg.Dispose()
     End Sub
 End Class
