@@ -164,14 +164,14 @@ Public Class dlgCategorias
 
         ' Excluding the record's own code lets an edit keep its reference without being reported
         ' as a duplicate.
-        ConsultaSQL("SELECT Referencia FROM Categorias WHERE Referencia like '" & Replace(txtReferencia.Text, "'", "''") & "' AND NCategoria<>'" & Replace(txtCodigo.Text, "'", "''") & "'", ds)
+        ConsultaSQL("SELECT Referencia FROM Categorias WHERE Referencia = '" & Replace(txtReferencia.Text, "'", "''") & "' AND NCategoria<>'" & Replace(txtCodigo.Text, "'", "''") & "'", ds)
         If ds.Tables(0).Rows.Count > 0 Then
             MsgBox("Ya existe una categoria con la misma referencia", MsgBoxStyle.Information)
             SetFocus2(txtReferencia)
             Exit Sub
         End If
 
-        ConsultaSQL("SELECT Nombre FROM Categorias WHERE Nombre like '" & Replace(txtDescripcion.Text, "'", "''") & "' AND NCategoria<>'" & Replace(txtCodigo.Text, "'", "''") & "'", ds)
+        ConsultaSQL("SELECT Nombre FROM Categorias WHERE Nombre = '" & Replace(txtDescripcion.Text, "'", "''") & "' AND NCategoria<>'" & Replace(txtCodigo.Text, "'", "''") & "'", ds)
         If ds.Tables(0).Rows.Count > 0 Then
             MsgBox("Ya existe una categoria con el mismo nombre", MsgBoxStyle.Information)
             SetFocus2(txtDescripcion)
