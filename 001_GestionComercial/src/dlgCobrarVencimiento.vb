@@ -171,12 +171,12 @@ Public Class dlgCobrarVencimiento
         ' collected. VB converts the label text for the comparison.
         If CantidadCobrada = lbImporteVto.Text Then Cobrado = True
         ' Without a collection date nothing counts as collected, whatever was typed.
-        If FechaCobro = "" Then CantidadCobrada = 0
+        If FechaCobro = "" Then CantidadCobrada = 0 : Cobrado = False
 
         Documento = txtDocumento.Text
         ' Takes the first two characters of the "Codigo - Nombre" text, so codes are assumed to be
         ' two characters long.
-        BancoEmisor = Mid(cbBancoEmisor.Text, 1, 2)
+        BancoEmisor = IIf(cbBancoEmisor.Text = "<NINGUNO>", "", Mid(cbBancoEmisor.Text, 1, 2))
 
         ' The bank account is only required while GroupBox2 is shown, which happens only when the
         ' dialog opened without a collection date.
@@ -190,7 +190,7 @@ Public Class dlgCobrarVencimiento
             ' NEntidad is only overwritten when a date is set and the method is not Contado.
             ' Otherwise it keeps the value the caller passed in.
             If (FechaCobro <> "" Or FechaRecepcionPagare <> "" Or FechaRecepcionTalon <> "") And _
-                cmbTipo.Text <> "Contado" Then NEntidad = Mid(cbEntidad.Text, 1, 2)
+                cmbTipo.Text <> "Contado" Then NEntidad = IIf(cbEntidad.Text = "<NINGUNO>", "", Mid(cbEntidad.Text, 1, 2))
             NOperarioCobro = ExtraeCampo(cbOperarioCobro.SelectedValue, 0, "dd/MM/yy")
             Observaciones = txtObservaciones.Text
 
