@@ -110,9 +110,10 @@ Public Class dlgCobrarVencimientoFacturaRecibida
         ' A partial amount equal to the shown due amount also counts as fully paid.
         If CantidadCobrada = CDbl(lbImporteVto.Text) Then Cobrado = True
 
-        ' With no payment date, the amount is zeroed, but Cobrado keeps the value set above.
+        ' With no payment date, the amount is zeroed and the due item is not marked as paid.
         If FechaCobro = "" Then
             CantidadCobrada = 0
+            Cobrado = False
         End If
 
         Documento = txtDocumento.Text
@@ -122,8 +123,16 @@ Public Class dlgCobrarVencimientoFacturaRecibida
             Exit Sub
         End If
 
-        ' Only the first two characters of the combo text are kept as the account code.
-        If (FechaCobro <> "" Or FechaRecepcionPagare <> "" Or FechaRecepcionTalon <> "") And cmbTipo.Text <> "Contado" Then NEntidad = Mid(cbEntidad.Text, 1, 2)
+        ' The account code is the combo text before " - ". No bank keeps an empty code.
+        If (FechaCobro <> "" Or FechaRecepcionPagare <> "" Or FechaRecepcionTalon <> "") And cmbTipo.Text <> "Contado" Then
+            If cbEntidad.Text = "<NINGUNO>" Then
+                NEntidad = ""
+            ElseIf InStr(cbEntidad.Text, " - ") > 0 Then
+                NEntidad = Trim(Mid(cbEntidad.Text, 1, InStr(cbEntidad.Text, " - ") - 1))
+            Else
+                NEntidad = Trim(cbEntidad.Text)
+            End If
+        End If
 
         DialogResult = Windows.Forms.DialogResult.OK
 
