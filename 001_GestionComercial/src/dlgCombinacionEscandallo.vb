@@ -201,8 +201,8 @@ Public Class dlgCombinacionEscandallo
                     ElseIf SobreMateriaPrima = False Then
                         Dim dblPrecioAcumulado As Double
 
-                        If (e.RowIndex) = 1 Then
-                            dblPrecioAcumulado = 0
+                        If (e.RowIndex) = 0 Then
+                            dblPrecioAcumulado = TextoNumerico(lbPrecioCoste.Text)
                         Else
                             ' The base for a cascading percentage is the subtotal of the row
                             ' above, which is the running total before this row.
@@ -300,7 +300,7 @@ Public Class dlgCombinacionEscandallo
         dtbCombinaciones = clsDatosArticulo.CargarTablaCombinaciones(NArticulo)
         ' This deletion runs before any combination is matched. If no combination matches, this
         ' size and colour end up with no saved rows.
-        EjecutaSQL("Delete from EscandallosArticulos where nArticulo='" & NArticulo & "' and Talla='" & ComillasSQL(Talla) & "' and Color='" & ComillasSQL(Color) & "'")
+        EjecutaSQL("Delete from EscandallosArticulos where nArticulo='" & NArticulo & "' and ISNULL(Talla,'')='" & ComillasSQL(Talla) & "' and ISNULL(Color,'')='" & ComillasSQL(Color) & "'")
 
         For Each objRowCombinaciones In dtbCombinaciones.Rows
             ' Only the combination for this size and colour writes rows. If that combination
@@ -460,7 +460,9 @@ Public Class dlgCombinacionEscandallo
     Private Sub dgEscandallo_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dgEscandallo.DragDrop
         Dim upDown As DataGridViewRow
         Dim objRow As DataGridViewRow
-        upDown = dgEscandallo.Rows(dgEscandallo.HitTest(dgEscandallo.PointToClient(New Point(e.X, e.Y)).X, dgEscandallo.PointToClient(New Point(e.X, e.Y)).Y).RowIndex)
+        Dim intFilaDestino As Integer = dgEscandallo.HitTest(dgEscandallo.PointToClient(New Point(e.X, e.Y)).X, dgEscandallo.PointToClient(New Point(e.X, e.Y)).Y).RowIndex
+        If intFilaDestino < 0 Then Exit Sub
+        upDown = dgEscandallo.Rows(intFilaDestino)
 
         If upDown.Index >= 0 And upDown.Index < dgEscandallo.Rows.Count Then
             objRow = e.Data.GetData(GetType(DataGridViewRow))

@@ -203,8 +203,8 @@ Partial Public Class frmArticulos
                         valorPorcentaje = valor * 100 / TextoNumerico(txtPrecioCosteEscandallo.Text, "0", -1, False)
                         dgEscandallo.Rows(e.RowIndex).Cells(Me.cPorcentajeEscandallo.Name).Value = Format(valorPorcentaje, Aplicacion.Decimales.DecimCompra)
                     ElseIf caracteristicas = False Then
-                        If e.RowIndex = 1 Then
-                            valorPrevio = 0
+                        If e.RowIndex = 0 Then
+                            valorPrevio = TextoNumerico(txtPrecioCosteEscandallo.Text, "0", -1, False)
                         Else
                             ' The subtotal of the row above is the running total before this row,
                             ' the same figure RecalcularEscandallo takes the percentage of.
@@ -243,8 +243,8 @@ Partial Public Class frmArticulos
                         valorPorcentaje = valor * 100 / TextoNumerico(txtPrecioCosteEscandallo.Text, "0", -1, False)
                         dgEscandalloVarios.Rows(e.RowIndex).Cells(Me.cPorcentajeEscandalloVarios.Name).Value = Format(valorPorcentaje, Aplicacion.Decimales.DecimCompra)
                     ElseIf caracteristicas = False Then
-                        If e.RowIndex = 1 Then
-                            valorPrevio = 0
+                        If e.RowIndex = 0 Then
+                            valorPrevio = TextoNumerico(txtPrecioCosteEscandallo.Text, "0", -1, False) * TextoNumerico(txtCantidadVariosEscandallo.Text, "0", -1, False)
                         Else
                             valorPrevio = CDbl(dgEscandalloVarios.Rows(e.RowIndex - 1).Cells(Me.cSubtotalEscandalloVarios.Name).Value)
                         End If
