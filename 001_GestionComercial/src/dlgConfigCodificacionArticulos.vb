@@ -78,6 +78,10 @@ Public Class dlgConfigCodificacionArticulos
     Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label1.Click
         GenerarReferenciaArticulo()
     End Sub
+    Private Sub cbCodigoArticulo6_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbCodigoArticulo6.SelectedIndexChanged
+        GenerarReferenciaArticulo()
+    End Sub
+
     Private Sub cbCodigoArticulo5_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbCodigoArticulo5.SelectedIndexChanged
         GenerarReferenciaArticulo()
     End Sub
