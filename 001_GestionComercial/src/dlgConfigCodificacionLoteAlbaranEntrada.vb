@@ -181,7 +181,7 @@ Public Class dlgConfigCodificacionLoteAlbaranEntrada
     Private Sub Tabla_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles Tabla.EditingControlShowing
         If Tabla.SelectedCells.Count > 0 Then
             ' Only the Longitud column gets the text filter. Campo cells use the combo editor.
-            If Tabla.Columns(Tabla.SelectedCells(0).ColumnIndex).Name = cLongitud.Name Then
+            If Tabla.Columns(Tabla.CurrentCell.ColumnIndex).Name = cLongitud.Name Then
                 EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlNum_TextChanged
             End If

@@ -192,7 +192,7 @@ Public Class dlgConfigCodificacionLoteOrden
         If Tabla.SelectedCells.Count > 0 Then
             ' Only the Longitud column is a text column, so only its editor gets the TextChanged
             ' hook.
-            If Tabla.Columns.Item(Tabla.SelectedCells(0).ColumnIndex).Name = Me.cLongitud.Name Then
+            If Tabla.Columns.Item(Tabla.CurrentCell.ColumnIndex).Name = Me.cLongitud.Name Then
                 EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
                 AddHandler Me.EditingControlTexto.TextChanged, AddressOf editingControlNum_TextChanged
             End If
