@@ -81,8 +81,8 @@ Public Class dlgConfigEtiqueta
                 For Each Fila In Etiqueta.Impresion.Rows
                     MTexto = ExtraeCampo(Fila("Nombre"), "")
                     ' A missing position defaults to 1 mm.
-                    PosEX = CInt(ExtraeCampo(Fila("PosX"), 1) * APulgada)
-                    PosEY = CInt(ExtraeCampo(Fila("PosY"), 1) * APulgada)
+                    PosEX = CInt((CDbl(TextoNumerico(txtMargenX.Text, "0")) + Columna * (CDbl(TextoNumerico(txtEtiquetaX.Text, "0")) + CDbl(TextoNumerico(txtSeparacionX.Text, "0"))) + CDbl(ExtraeCampo(Fila("PosX"), 1))) * APulgada)
+                    PosEY = CInt((CDbl(TextoNumerico(txtMargenY.Text, "0")) + Fila2 * (CDbl(TextoNumerico(txtEtiquetaY.Text, "0")) + CDbl(TextoNumerico(txtSeparacionY.Text, "0"))) + CDbl(ExtraeCampo(Fila("PosY"), 1))) * APulgada)
                     fuente = LeerFuente(ExtraeCampo(Fila("Fuente"), Me.lblFuente.Text))
                     If fuente Is Nothing Then
                         fuente = printFont
@@ -127,6 +127,7 @@ Public Class dlgConfigEtiqueta
                 ppdImpresion.StartPosition = FormStartPosition.CenterScreen
                 ppdImpresion.ShowDialog()
             Catch ex As Exception
+                MsgBox("No se ha podido realizar la previsualización: " & ex.Message, MsgBoxStyle.Critical)
             End Try
             Hoja = 0
         Else
@@ -420,7 +421,7 @@ Public Class dlgConfigEtiqueta
     End Sub
 
     Private Function CampoDatos(ByVal Texto As String) As String
-        Select Case UCase(Texto)
+        Select Case Texto
             Case "Fecha Vencimiento"
                 Return "FechaVencim"
             Case "Dia Vencimiento"
@@ -738,6 +739,7 @@ Public Class dlgConfigEtiqueta
             EjecutaSQL("delete from DetalleEtiquetas where Codigo='" & Replace(Me.txtCodigo.Text, "'", "''") & "'")
             EjecutaSQL("delete from Etiquetas where Codigo='" & Replace(Me.txtCodigo.Text, "'", "''") & "'")
             Limpiar()
+            Bloquear()
             btnValidar.Enabled = False
         End If
     End Sub
