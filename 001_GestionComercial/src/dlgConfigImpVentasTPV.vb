@@ -109,21 +109,23 @@ Public Class dlgConfigImpVentasTPV
         ' P.2 H.3 A.1- 5-2-3-1" the parts are 5, 2, 3, 1, stored as NAlmacen, Pasillo, Hilera,
         ' Altura. The local names are one step out of line with those columns. Fewer than four
         ' parts makes the indexing throw.
-        Almacen = RutaUbic.Replace(RutaUbic.Split("-")(0) & "- ", "")
-        Pasillo = Almacen.Split("-")(0)
-        Hilera = Almacen.Split("-")(1)
-        Altura = Almacen.Split("-")(2)
-        Almacen = Almacen.Split("-")(3)
+        If cbUbicacion.SelectedIndex > 0 Then
+            Almacen = RutaUbic.Replace(RutaUbic.Split("-")(0) & "- ", "")
+            Pasillo = Almacen.Split("-")(0)
+            Hilera = Almacen.Split("-")(1)
+            Altura = Almacen.Split("-")(2)
+            Almacen = Almacen.Split("-")(3)
+        End If
 
 
         ' Deleting first leaves a single configuration row, and CargaConfiguracion reads only the
         ' first row.
         EjecutaSQL("Delete ConfiguracionImpVentasTPV", True, Nothing, Nothing)
         Dim Parametros() As SqlParameter = {New SqlParameter("@ExtraerUnicaUbicacion", IIf(rbUbicacionUnica.Checked, "True", "False")), _
-                                            New SqlParameter("@NAlmacen", Pasillo), _
-                                            New SqlParameter("@Pasillo", Hilera), _
-                                            New SqlParameter("@Hilera", Altura), _
-                                            New SqlParameter("@Altura", Almacen)}
+                                            New SqlParameter("@NAlmacen", IIf(Pasillo Is Nothing, DBNull.Value, Pasillo)), _
+                                            New SqlParameter("@Pasillo", IIf(Hilera Is Nothing, DBNull.Value, Hilera)), _
+                                            New SqlParameter("@Hilera", IIf(Altura Is Nothing, DBNull.Value, Altura)), _
+                                            New SqlParameter("@Altura", IIf(Almacen Is Nothing, DBNull.Value, Almacen))}
         EjecutaSQL("Insert into ConfiguracionImpVentasTPV (ExtraerUnicaUbicacion,NAlmacen,Pasillo,Hilera,Altura) values (@ExtraerUnicaUbicacion,@NAlmacen,@Pasillo,@Hilera,@Altura)", True, Parametros, Nothing)
 
         ' The warehouse list is replaced whole on each save, in either mode.
@@ -148,32 +150,33 @@ Public Class dlgConfigImpVentasTPV
     End Sub
 
     Private Sub btnAñadir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAñadir.Click
-        Dim dlgBuscador As New dlgBuscador
-        Dim Anadir As Boolean = True
-        dlgBuscador.TipoBuscador = dlgBuscador.Buscadores.Almacenes
-        dlgBuscador.Owner = Me
-        dlgBuscador.ShowDialog()
-        ' An empty code leaves the grid unchanged.
-        If dlgBuscador.Codigo = "" Then
+        Using dlgBuscador As New dlgBuscador
+            Dim Anadir As Boolean = True
+            dlgBuscador.TipoBuscador = dlgBuscador.Buscadores.Almacenes
+            dlgBuscador.Owner = Me
+            dlgBuscador.ShowDialog()
+            ' An empty code leaves the grid unchanged.
+            If dlgBuscador.Codigo = "" Then
 
-        Else
-            'Miramos que no exista ese almacen ya en el grid.
-            For Each row As DataGridViewRow In dgUbicaciones.Rows
-                ' Codes are compared as strings, so the same warehouse cannot be listed twice.
-                If CStr(row.Cells(cNAlmacen.Name).Value) = dlgBuscador.Codigo Then
-                    Anadir = False
-                    Exit For
-                End If
-            Next
-
-            If Anadir = False Then
-                MsgBox("El almacén seleccionado ya está en la lista de almacenes disponibles.", vbExclamation)
-                Exit Sub
             Else
-                dgUbicaciones.Rows.Add()
-                dgUbicaciones.Rows(dgUbicaciones.Rows.Count - 1).Cells(cNAlmacen.Name).Value = dlgBuscador.Codigo
-                dgUbicaciones.Rows(dgUbicaciones.Rows.Count - 1).Cells(cNomAlmacen.Name).Value = dlgBuscador.Nombre
+                'Miramos que no exista ese almacen ya en el grid.
+                For Each row As DataGridViewRow In dgUbicaciones.Rows
+                    ' Codes are compared as strings, so the same warehouse cannot be listed twice.
+                    If CStr(row.Cells(cNAlmacen.Name).Value) = dlgBuscador.Codigo Then
+                        Anadir = False
+                        Exit For
+                    End If
+                Next
+
+                If Anadir = False Then
+                    MsgBox("El almacén seleccionado ya está en la lista de almacenes disponibles.", vbExclamation)
+                    Exit Sub
+                Else
+                    dgUbicaciones.Rows.Add()
+                    dgUbicaciones.Rows(dgUbicaciones.Rows.Count - 1).Cells(cNAlmacen.Name).Value = dlgBuscador.Codigo
+                    dgUbicaciones.Rows(dgUbicaciones.Rows.Count - 1).Cells(cNomAlmacen.Name).Value = dlgBuscador.Nombre
+                End If
             End If
-        End If
+        End Using
     End Sub
 End Class
