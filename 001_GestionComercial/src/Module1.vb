@@ -873,8 +873,8 @@ salir:
             Database = BaseDatosApli & Empresa
         End If
 
-        CadenaCon = "workstation id=" & DatosConexion.Servidor & ";packet size=4096;data source=" & _
-            DatosConexion.Servidor & ";user id=" & DatosConexion.Usuario & ";pwd=" & DatosConexion.Contraseña & ";Connect Timeout=30;initial catalog=" & Database & ";"
+        CadenaCon = "workstation id=" & ValorCadenaConexion(DatosConexion.Servidor) & ";packet size=4096;data source=" & _
+            ValorCadenaConexion(DatosConexion.Servidor) & ";user id=" & ValorCadenaConexion(DatosConexion.Usuario) & ";pwd=" & ValorCadenaConexion(DatosConexion.Contraseña) & ";Connect Timeout=30;initial catalog=" & ValorCadenaConexion(Database) & ";"
         CadenaConexion = CadenaCon
         CadenaConex = CadenaCon
         Dim hayerror As Boolean = False
@@ -940,8 +940,8 @@ salir:
 
         'Deja preparada una cadena de conexión global para las consultas a SQL
         Dim CadenaCon As String
-        CadenaCon = "workstation id=" & ConexionSQL.Servidor & ";packet size=4096;data source=" & _
-            ConexionSQL.Servidor & ";user id=" & ConexionSQL.Usuario & ";pwd=" & ConexionSQL.Contraseña & ";Connect Timeout=30;initial catalog=" & ConexionSQL.Base & ";"
+        CadenaCon = "workstation id=" & ValorCadenaConexion(ConexionSQL.Servidor) & ";packet size=4096;data source=" & _
+            ValorCadenaConexion(ConexionSQL.Servidor) & ";user id=" & ValorCadenaConexion(ConexionSQL.Usuario) & ";pwd=" & ValorCadenaConexion(ConexionSQL.Contraseña) & ";Connect Timeout=30;initial catalog=" & ValorCadenaConexion(ConexionSQL.Base) & ";"
 
         Dim hayerror As Boolean = False
         Dim Mensaje As String = ""

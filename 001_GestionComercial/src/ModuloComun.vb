@@ -552,6 +552,17 @@ Public Module ModuloComun
         If Fecha Is Nothing OrElse IsDBNull(Fecha) OrElse Not IsDate(Fecha) Then Return "0000-00-00 00:00:00"
         Return Format(CDate(Fecha), "yyyy-MM-dd HH:mm:ss")
     End Function
+
+    ''' <summary>
+    ''' Value for a connection string keyword. One with ";", "=", quotes or edge spaces goes in
+    ''' double quotes with inner ones doubled, so it stays one value; others go as they are.
+    ''' </summary>
+    Public Function ValorCadenaConexion(ByVal Valor As Object) As String
+        If Valor Is Nothing OrElse IsDBNull(Valor) Then Return ""
+        Dim Texto As String = CStr(Valor)
+        If Texto.IndexOfAny(";=""'".ToCharArray()) < 0 AndAlso Texto.Trim() = Texto Then Return Texto
+        Return """" & Texto.Replace("""", """""") & """"
+    End Function
 #End Region
 
 #Region "Texto"

@@ -46,7 +46,7 @@ Public Class clsComunicacionDispositivo
                 BaseEmpresa = BaseDatosApli & Empresa
         End Select
 
-        Dim cx As String = "workstation id=" & oConDatLoc.Servidor & ";packet size=4096;data source=" & oConDatLoc.Servidor & ";user id=" & oConDatLoc.Usuario & ";pwd=" & oConDatLoc.Contraseña & ";Connect Timeout=30;initial catalog=" & BaseEmpresa & ";"
+        Dim cx As String = "workstation id=" & ValorCadenaConexion(oConDatLoc.Servidor) & ";packet size=4096;data source=" & ValorCadenaConexion(oConDatLoc.Servidor) & ";user id=" & ValorCadenaConexion(oConDatLoc.Usuario) & ";pwd=" & ValorCadenaConexion(oConDatLoc.Contraseña) & ";Connect Timeout=30;initial catalog=" & ValorCadenaConexion(BaseEmpresa) & ";"
         ConexionHilo.ConnectionString = cx
     End Sub
   

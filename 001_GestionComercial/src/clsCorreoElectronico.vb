@@ -33,12 +33,12 @@ Public Class clsCorreoElectronico
             strConexion = BaseDatosApli & Empresa
         End If
 
-        Dim strCommand As String = "workstation id=" & ConexionSQL.Servidor & _
-                            ";packet size=4096;data source=" & ConexionSQL.Servidor & _
-                            ";user id=" & ConexionSQL.Usuario & _
-                            ";pwd=" & ConexionSQL.Contraseña & _
+        Dim strCommand As String = "workstation id=" & ValorCadenaConexion(ConexionSQL.Servidor) & _
+                            ";packet size=4096;data source=" & ValorCadenaConexion(ConexionSQL.Servidor) & _
+                            ";user id=" & ValorCadenaConexion(ConexionSQL.Usuario) & _
+                            ";pwd=" & ValorCadenaConexion(ConexionSQL.Contraseña) & _
                 ";Connect Timeout=30" & _
-                ";initial catalog=" & strConexion & ";"
+                ";initial catalog=" & ValorCadenaConexion(strConexion) & ";"
         ConexionHilo.ConnectionString = strCommand
 
         dtConfiguracion = New DataTable
@@ -99,12 +99,12 @@ Public Class clsCorreoElectronico
             strConexion = BaseDatosApli & Empresa
         End If
 
-        Dim strCommand As String = "workstation id=" & ConexionSQL.Servidor & _
-                            ";packet size=4096;data source=" & ConexionSQL.Servidor & _
-                            ";user id=" & ConexionSQL.Usuario & _
-                            ";pwd=" & ConexionSQL.Contraseña & _
+        Dim strCommand As String = "workstation id=" & ValorCadenaConexion(ConexionSQL.Servidor) & _
+                            ";packet size=4096;data source=" & ValorCadenaConexion(ConexionSQL.Servidor) & _
+                            ";user id=" & ValorCadenaConexion(ConexionSQL.Usuario) & _
+                            ";pwd=" & ValorCadenaConexion(ConexionSQL.Contraseña) & _
                 ";Connect Timeout=30" & _
-                ";initial catalog=" & strConexion & ";"
+                ";initial catalog=" & ValorCadenaConexion(strConexion) & ";"
         ConexionHilo.ConnectionString = strCommand
 
         dtConfiguracion = New DataTable

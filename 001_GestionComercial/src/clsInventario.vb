@@ -56,8 +56,8 @@ Public Class clsInventario
                 Base = BaseDatosApli & Empresa
         End Select
 
-        strCon = "workstation id=" & dtConexDatos.Servidor & ";packet size=4096;data source=" & dtConexDatos.Servidor & ";user id=" & dtConexDatos.Usuario & _
-                 ";pwd=" & dtConexDatos.Contraseña & ";Connect Timeout=30;initial catalog=" & Base & ";"
+        strCon = "workstation id=" & ValorCadenaConexion(dtConexDatos.Servidor) & ";packet size=4096;data source=" & ValorCadenaConexion(dtConexDatos.Servidor) & ";user id=" & ValorCadenaConexion(dtConexDatos.Usuario) & _
+                 ";pwd=" & ValorCadenaConexion(dtConexDatos.Contraseña) & ";Connect Timeout=30;initial catalog=" & ValorCadenaConexion(Base) & ";"
         sql.ConnectionString = strCon
         sql.Open()
         Try

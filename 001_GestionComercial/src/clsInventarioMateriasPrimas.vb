@@ -49,7 +49,7 @@ Public Class clsInventarioMateriasPrimas
             BBDD = BaseDatosApli & Empresa
         End If
 
-        strConexion = "workstation id=" & R.Servidor & ";packet size=4096" & ";data source=" & R.Servidor & ";user id=" & R.Usuario & ";pwd=" & R.Contraseña & ";Connect Timeout=30" & ";initial catalog=" & BBDD & ";"
+        strConexion = "workstation id=" & ValorCadenaConexion(R.Servidor) & ";packet size=4096" & ";data source=" & ValorCadenaConexion(R.Servidor) & ";user id=" & ValorCadenaConexion(R.Usuario) & ";pwd=" & ValorCadenaConexion(R.Contraseña) & ";Connect Timeout=30" & ";initial catalog=" & ValorCadenaConexion(BBDD) & ";"
         cnn.ConnectionString = strConexion
         cnn.Open()
 

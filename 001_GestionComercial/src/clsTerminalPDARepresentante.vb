@@ -353,7 +353,7 @@ Public Class clsTerminalPDARepresentante
             BaseGlobal = BaseDatosApli & Empresa
         End If
         Conexion = New SqlConnection
-        ConexionCadena = "workstation id=" & cnlocales.Servidor & ";packet size=4096;data source=" & cnlocales.Servidor & ";user id=" & cnlocales.Usuario & ";pwd=" & cnlocales.Contraseña & ";Connect Timeout=30" & ";initial catalog=" & BaseGlobal & ";"
+        ConexionCadena = "workstation id=" & ValorCadenaConexion(cnlocales.Servidor) & ";packet size=4096;data source=" & ValorCadenaConexion(cnlocales.Servidor) & ";user id=" & ValorCadenaConexion(cnlocales.Usuario) & ";pwd=" & ValorCadenaConexion(cnlocales.Contraseña) & ";Connect Timeout=30" & ";initial catalog=" & ValorCadenaConexion(BaseGlobal) & ";"
         Conexion.ConnectionString = ConexionCadena
 
         For Each dr In dtSeleccionDatos.Rows
@@ -609,7 +609,7 @@ Public Class clsTerminalPDARepresentante
             BaseGlobal = BaseDatosApli & Empresa
         End If
         Conexion = New SqlConnection
-        ConexionCadena = "workstation id=" & cnlocales.Servidor & ";packet size=4096;data source=" & cnlocales.Servidor & ";user id=" & cnlocales.Usuario & ";pwd=" & cnlocales.Contraseña & ";Connect Timeout=30" & ";initial catalog=" & BaseGlobal & ";"
+        ConexionCadena = "workstation id=" & ValorCadenaConexion(cnlocales.Servidor) & ";packet size=4096;data source=" & ValorCadenaConexion(cnlocales.Servidor) & ";user id=" & ValorCadenaConexion(cnlocales.Usuario) & ";pwd=" & ValorCadenaConexion(cnlocales.Contraseña) & ";Connect Timeout=30" & ";initial catalog=" & ValorCadenaConexion(BaseGlobal) & ";"
         Conexion.ConnectionString = ConexionCadena
 
         ' Here all selection types feed one combined filter. Type 0 adds nothing.
@@ -884,7 +884,7 @@ Public Class clsTerminalPDARepresentante
         End If
 
         Conexion = New SqlConnection
-        ConexionCadena = "workstation id=" & cnlocales.Servidor & ";packet size=4096;data source=" & cnlocales.Servidor & ";user id=" & cnlocales.Usuario & ";pwd=" & cnlocales.Contraseña & ";Connect Timeout=30" & ";initial catalog=" & BaseGlobal & ";"
+        ConexionCadena = "workstation id=" & ValorCadenaConexion(cnlocales.Servidor) & ";packet size=4096;data source=" & ValorCadenaConexion(cnlocales.Servidor) & ";user id=" & ValorCadenaConexion(cnlocales.Usuario) & ";pwd=" & ValorCadenaConexion(cnlocales.Contraseña) & ";Connect Timeout=30" & ";initial catalog=" & ValorCadenaConexion(BaseGlobal) & ";"
         Conexion.ConnectionString = ConexionCadena
 
         For Each dr2 In dtSeleccionDatos.Rows

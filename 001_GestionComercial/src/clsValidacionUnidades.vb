@@ -23,11 +23,11 @@ Public Class clsValidacionUnidades
                 Case Else
                     Base = BaseDatosApli & Empresa
             End Select
-            CSConexion = "workstation id=" & .Servidor & ";" & _
-               "packet size=4096;data source=" & .Servidor & ";" & _
-                 "user id=" & .Usuario & ";pwd=" & .Contraseña & _
+            CSConexion = "workstation id=" & ValorCadenaConexion(.Servidor) & ";" & _
+               "packet size=4096;data source=" & ValorCadenaConexion(.Servidor) & ";" & _
+                 "user id=" & ValorCadenaConexion(.Usuario) & ";pwd=" & ValorCadenaConexion(.Contraseña) & _
                  ";Connect Timeout=30;" & _
-                 "initial catalog=" & Base & ";"
+                 "initial catalog=" & ValorCadenaConexion(Base) & ";"
             '
             ConexionHilo.ConnectionString = CSConexion
         End With

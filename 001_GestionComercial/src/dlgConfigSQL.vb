@@ -62,7 +62,7 @@ Public Class dlgConfigSQL
 
         ' Server text serves as both workstation id and data source; Connect Timeout is in
         ' seconds, so a wrong server blocks for up to 30 seconds.
-        Dim cadena As String = "workstation id=" & txtServidor.Text & ";packet size=4096;data source=" & txtServidor.Text & ";user id=" & txtUsuario.Text & ";pwd=" & txtContraseña.Text & ";Connect Timeout=30;initial catalog=" & txtBaseDatos.Text & ";"
+        Dim cadena As String = "workstation id=" & ValorCadenaConexion(txtServidor.Text) & ";packet size=4096;data source=" & ValorCadenaConexion(txtServidor.Text) & ";user id=" & ValorCadenaConexion(txtUsuario.Text) & ";pwd=" & ValorCadenaConexion(txtContraseña.Text) & ";Connect Timeout=30;initial catalog=" & ValorCadenaConexion(txtBaseDatos.Text) & ";"
         BaseDatosApli = txtBaseDatos.Text
         ' The globals take the new values before the test, so they keep them even when the test
         ' fails.
@@ -123,7 +123,7 @@ Public Class dlgConfigSQL
     Private Sub btnCopia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopia.Click
         ' Testing against master with pooling off checks only server and login, even if the typed
         ' database is missing.
-        Dim cadena As String = "workstation id=" & txtServidor.Text & ";packet size=4096;data source=" & txtServidor.Text & ";user id=" & txtUsuario.Text & ";pwd=" & txtContraseña.Text & ";Connect Timeout=30; Pooling= false;initial catalog=Master;"
+        Dim cadena As String = "workstation id=" & ValorCadenaConexion(txtServidor.Text) & ";packet size=4096;data source=" & ValorCadenaConexion(txtServidor.Text) & ";user id=" & ValorCadenaConexion(txtUsuario.Text) & ";pwd=" & ValorCadenaConexion(txtContraseña.Text) & ";Connect Timeout=30; Pooling= false;initial catalog=Master;"
         BaseDatosApli = txtBaseDatos.Text
 
         Dim hayError As Boolean = False
@@ -134,9 +134,10 @@ Public Class dlgConfigSQL
             Conexion.Close()
             ' The backup dialog runs inside the Try, so its exceptions are also reported as a
             ' connection failure.
-            Dim f As New dlgCopiasSeguridad
-            f.Owner = Me
-            f.ShowDialog()
+            Using f As New dlgCopiasSeguridad
+                f.Owner = Me
+                f.ShowDialog()
+            End Using
         Catch ex As Exception
             hayError = True
             ErrorDesc = ex.Message
@@ -145,22 +146,24 @@ Public Class dlgConfigSQL
     End Sub
 
     Private Sub btnBuscarServidor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarServidor.Click
-        Dim dlg As New dlgListaSQLServ
-        dlg.Owner = Me
-        If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            txtServidor.Text = dlg.lstServidores.SelectedItem
-        End If
+        Using dlg As New dlgListaSQLServ
+            dlg.Owner = Me
+            If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                txtServidor.Text = dlg.lstServidores.SelectedItem
+            End If
+        End Using
     End Sub
 
     Private Sub btnBuscarBD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarBD.Click
         If txtServidor.Text <> "" Then
 
-            Dim dlg As New dlgListaBaseDatos
-            dlg.Owner = Me
-            dlg.Servidor = txtServidor.Text
-            If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                txtBaseDatos.Text = dlg.lstBases.SelectedItem
-            End If
+            Using dlg As New dlgListaBaseDatos
+                dlg.Owner = Me
+                dlg.Servidor = txtServidor.Text
+                If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    txtBaseDatos.Text = dlg.lstBases.SelectedItem
+                End If
+            End Using
         Else
             MsgBox("Introduzca un nombre de servidor para consultar las bases de datos", MsgBoxStyle.Information)
         End If

@@ -45,9 +45,9 @@ Public Class dlgEmpresas
         Dim rowConex As dsDatosLocales.ConexionSQLRow
         rowConex = data.DatosLocales.ConexionSQL(0)
 
-        strConexion = "workstation id=" & rowConex.Servidor & ";packet size=4096" & _
-            ";data source=" & rowConex.Servidor & _
-            ";user id=" & rowConex.Usuario & ";pwd=" & rowConex.Contraseña & ";Connect Timeout=30;initial catalog=" & rowConex.Base & ";"
+        strConexion = "workstation id=" & ValorCadenaConexion(rowConex.Servidor) & ";packet size=4096" & _
+            ";data source=" & ValorCadenaConexion(rowConex.Servidor) & _
+            ";user id=" & ValorCadenaConexion(rowConex.Usuario) & ";pwd=" & ValorCadenaConexion(rowConex.Contraseña) & ";Connect Timeout=30;initial catalog=" & ValorCadenaConexion(rowConex.Base) & ";"
 
 
         logError = False
@@ -354,8 +354,8 @@ Public Class dlgEmpresas
         rowConex = data.DatosLocales.ConexionSQL(0)
 
         'Creamos la base de datos
-        Dim connectionString As String = "Server=" & rowConex.Servidor & ";" & _
-            "uid=" & rowConex.Usuario & ";pwd=" & rowConex.Contraseña & ";database=master"
+        Dim connectionString As String = "Server=" & ValorCadenaConexion(rowConex.Servidor) & ";" & _
+            "uid=" & ValorCadenaConexion(rowConex.Usuario) & ";pwd=" & ValorCadenaConexion(rowConex.Contraseña) & ";database=master"
         Dim myConnection As SqlConnection = New SqlConnection(connectionString)
         Dim cadenaSQL As String
         cadenaSQL = "CREATE DATABASE " & BaseDatosApli & NEmpresa & _
@@ -390,9 +390,9 @@ Public Class dlgEmpresas
         'Se almacenan los comandos SQL
         Dim comandosSQL As String() = GetTableGenerationSQL()
 
-        strConexion = "workstation id=" & rowConex.Servidor & ";packet size=4096" & _
-        ";data source=" & rowConex.Servidor & _
-        ";user id=" & rowConex.Usuario & ";pwd=" & rowConex.Contraseña & ";Connect Timeout=30;initial catalog=" & BaseDatosApli & NEmpresa & ";"
+        strConexion = "workstation id=" & ValorCadenaConexion(rowConex.Servidor) & ";packet size=4096" & _
+        ";data source=" & ValorCadenaConexion(rowConex.Servidor) & _
+        ";user id=" & ValorCadenaConexion(rowConex.Usuario) & ";pwd=" & ValorCadenaConexion(rowConex.Contraseña) & ";Connect Timeout=30;initial catalog=" & ValorCadenaConexion(BaseDatosApli & NEmpresa) & ";"
 
         ' This open is only a probe and its errors are ignored. Each script statement below
         ' reports its own failure.
@@ -621,9 +621,9 @@ Public Class dlgEmpresas
         End Select
 
         'Hallamos la cadena de conexión
-        Dim strConexion As String = "workstation id=" & rowConex.Servidor & ";packet size=4096" & _
-            ";data source=" & rowConex.Servidor & _
-        ";user id=" & rowConex.Usuario & ";pwd=" & rowConex.Contraseña & ";Connect Timeout=30;initial catalog=" & CadenaBBDD & ";"
+        Dim strConexion As String = "workstation id=" & ValorCadenaConexion(rowConex.Servidor) & ";packet size=4096" & _
+            ";data source=" & ValorCadenaConexion(rowConex.Servidor) & _
+        ";user id=" & ValorCadenaConexion(rowConex.Usuario) & ";pwd=" & ValorCadenaConexion(rowConex.Contraseña) & ";Connect Timeout=30;initial catalog=" & ValorCadenaConexion(CadenaBBDD) & ";"
 
         'La asignamos a las variables
         CadenaConexion = strConexion

@@ -85,7 +85,7 @@ Partial Public Class dlgImportarVentasTPV
 
         ' The server name also fills workstation id. This string is stored in cadenaConexion
         ' before the test, so it is set even when the connection fails.
-        MiCadenaConexion = "workstation id=" & R.Servidor & ";packet size=4096;data source=" & R.Servidor & ";user id=" & R.Usuario & ";pwd=" & R.Contraseña & ";Connect Timeout=30;initial catalog=" & R.Base & ";"
+        MiCadenaConexion = "workstation id=" & ValorCadenaConexion(R.Servidor) & ";packet size=4096;data source=" & ValorCadenaConexion(R.Servidor) & ";user id=" & ValorCadenaConexion(R.Usuario) & ";pwd=" & ValorCadenaConexion(R.Contraseña) & ";Connect Timeout=30;initial catalog=" & ValorCadenaConexion(R.Base) & ";"
         cadenaConexion = MiCadenaConexion
         Dim Fallo As Boolean = False, Descripcion As String = ""
         ' Opens and closes at once only to test the settings. The Finally close also runs after a

@@ -36,7 +36,7 @@ Public Class dlgTipoEnvioTPV
     Private Sub ConexionSQLTPV()
         Dim DatosLocales As New clsDatosLocales
         Dim f As dsDatosLocales.ConexionSQLTPVRow = DatosLocales.DatosLocales.ConexionSQLTPV(0)
-        Dim cadena = "workstation id=" & f.Servidor & ";packet size=4096;data source=" & f.Servidor & ";user id=" & f.Usuario & ";pwd=" & f.Contraseña & ";Connect Timeout=30;initial catalog=" & f.Base & ";"
+        Dim cadena = "workstation id=" & ValorCadenaConexion(f.Servidor) & ";packet size=4096;data source=" & ValorCadenaConexion(f.Servidor) & ";user id=" & ValorCadenaConexion(f.Usuario) & ";pwd=" & ValorCadenaConexion(f.Contraseña) & ";Connect Timeout=30;initial catalog=" & ValorCadenaConexion(f.Base) & ";"
 
         cadenaConexion = cadena
         'Probamos la conexión con la base de datos del TPV
@@ -128,7 +128,7 @@ Public Class dlgTipoEnvioTPV
         NTarifaCostes = lbRefTarifa.Tag
         GuardarRegistro()
 
-        Dim cadena As String = "workstation id=" & txtServidor.Text & ";packet size=4096;data source=" & txtServidor.Text & ";user id=" & txtUsuario.Text & ";pwd=" & txtContraseña.Text & "; Pooling= false;initial catalog=" & txtBaseDatos.Text & ";"
+        Dim cadena As String = "workstation id=" & ValorCadenaConexion(txtServidor.Text) & ";packet size=4096;data source=" & ValorCadenaConexion(txtServidor.Text) & ";user id=" & ValorCadenaConexion(txtUsuario.Text) & ";pwd=" & ValorCadenaConexion(txtContraseña.Text) & "; Pooling= false;initial catalog=" & ValorCadenaConexion(txtBaseDatos.Text) & ";"
         DataBaseTPV = Me.txtBaseDatos.Text
 
         'Probamos la conexión con la base de datos del TPV

@@ -287,7 +287,7 @@ Public NotInheritable Class frmSplash
         Dim fila As dsDatosLocales.ConexionSQLTPVRow
         fila = objDL.DatosLocales.ConexionSQLTPV(0)
 
-        Dim strConexion As String = "workstation id=" & fila.Servidor & ";packet size=4096;data source=" & fila.Servidor & ";user id=" & fila.Usuario & ";pwd=" & fila.Contraseña & ";Connect Timeout=1;initial catalog=" & fila.Base & ";"
+        Dim strConexion As String = "workstation id=" & ValorCadenaConexion(fila.Servidor) & ";packet size=4096;data source=" & ValorCadenaConexion(fila.Servidor) & ";user id=" & ValorCadenaConexion(fila.Usuario) & ";pwd=" & ValorCadenaConexion(fila.Contraseña) & ";Connect Timeout=1;initial catalog=" & ValorCadenaConexion(fila.Base) & ";"
         Dim hay As Boolean = False
         Dim texto As String = ""
         Try
@@ -341,7 +341,7 @@ Public NotInheritable Class frmSplash
         BaseDatosApli = fila.Base
         BasePrincipal = BaseDatosApli
 
-        Dim strConexion As String = "workstation id=" & fila.Servidor & ";packet size=4096;data source=" & fila.Servidor & ";user id=" & fila.Usuario & ";pwd=" & fila.Contraseña & ";Connect Timeout=30;initial catalog=" & fila.Base & ";"
+        Dim strConexion As String = "workstation id=" & ValorCadenaConexion(fila.Servidor) & ";packet size=4096;data source=" & ValorCadenaConexion(fila.Servidor) & ";user id=" & ValorCadenaConexion(fila.Usuario) & ";pwd=" & ValorCadenaConexion(fila.Contraseña) & ";Connect Timeout=30;initial catalog=" & ValorCadenaConexion(fila.Base) & ";"
         Dim hay As Boolean = False
         Dim texto As String = ""
         Try
