@@ -56,17 +56,9 @@ Public Class dlgConfigSQL
     End Sub
 
     Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
-        ' Settings are stored before the connection is tested, so values that fail the test are
-        ' still kept locally.
-        Call GuardarRegistro()
-
         ' Server text serves as both workstation id and data source; Connect Timeout is in
         ' seconds, so a wrong server blocks for up to 30 seconds.
         Dim cadena As String = "workstation id=" & ValorCadenaConexion(txtServidor.Text) & ";packet size=4096;data source=" & ValorCadenaConexion(txtServidor.Text) & ";user id=" & ValorCadenaConexion(txtUsuario.Text) & ";pwd=" & ValorCadenaConexion(txtContraseña.Text) & ";Connect Timeout=30;initial catalog=" & ValorCadenaConexion(txtBaseDatos.Text) & ";"
-        BaseDatosApli = txtBaseDatos.Text
-        ' The globals take the new values before the test, so they keep them even when the test
-        ' fails.
-        CadenaConexion = cadena
 
         Dim hayError As Boolean = False
         Dim ErrorDesc As String = ""
@@ -88,7 +80,10 @@ Public Class dlgConfigSQL
                 SetFocus2(txtServidor)
             Else
                 ' The dialog closes only after a successful open; on failure it stays open with
-                ' focus on the server.
+                ' focus on the server. The settings and the globals take the new values only here.
+                Call GuardarRegistro()
+                BaseDatosApli = txtBaseDatos.Text
+                CadenaConexion = cadena
                 Me.Close()
             End If
 
@@ -106,6 +101,9 @@ Public Class dlgConfigSQL
                 MsgBox("No se ha podido acceder a la base de datos sucedió el siguiente error:" & vbCrLf & ErrorDesc & vbCrLf & "Revise que los datos introducidos sean correctos", MsgBoxStyle.Critical)
                 SetFocus2(txtServidor)
             Else
+                Call GuardarRegistro()
+                BaseDatosApli = txtBaseDatos.Text
+                CadenaConexion = cadena
                 Me.Close()
             End If
         End If
@@ -132,17 +130,18 @@ Public Class dlgConfigSQL
             Conexion = New System.Data.SqlClient.SqlConnection(cadena)
             Conexion.Open()
             Conexion.Close()
-            ' The backup dialog runs inside the Try, so its exceptions are also reported as a
-            ' connection failure.
-            Using f As New dlgCopiasSeguridad
-                f.Owner = Me
-                f.ShowDialog()
-            End Using
         Catch ex As Exception
             hayError = True
             ErrorDesc = ex.Message
             MsgBox("No se ha podido establecer una conexión con el servidor de base de datos, compruebe que los datos introducidos sean corectos" & vbCrLf & "Error: " & ErrorDesc, MsgBoxStyle.Critical)
+            Exit Sub
         End Try
+        ' The backup dialog runs after the Try, so only the connection check is reported as a
+        ' connection failure.
+        Using f As New dlgCopiasSeguridad
+            f.Owner = Me
+            f.ShowDialog()
+        End Using
     End Sub
 
     Private Sub btnBuscarServidor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarServidor.Click

@@ -58,22 +58,16 @@ Public Class dlgConfigSQLTPV
     End Sub
 
     Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
-        ' The settings are stored before the connection test, so values that fail the test stay
-        ' saved.
-        GuardarRegistro()
-
+        ' The settings are stored only after the connection test succeeds.
         Dim ConnString As String
         Dim bolError As Boolean
         Dim strError As String
 
-        ConnString = "workstation id=" & txtServidor.Text & _
-                     ";packet size=4096;data source=" & txtServidor.Text & _
-                     ";user id=" & txtUsuario.Text & _
-                     ";pwd=" & txtContraseña.Text & _
-                     "; Pooling= false;initial catalog=" & txtBaseDatos.Text & ";"
-
-        ' This is set before the test, so it keeps the typed name even when the test fails.
-        DataBaseTPV = txtBaseDatos.Text
+        ConnString = "workstation id=" & ValorCadenaConexion(txtServidor.Text) & _
+                     ";packet size=4096;data source=" & ValorCadenaConexion(txtServidor.Text) & _
+                     ";user id=" & ValorCadenaConexion(txtUsuario.Text) & _
+                     ";pwd=" & ValorCadenaConexion(txtContraseña.Text) & _
+                     "; Pooling= false;initial catalog=" & ValorCadenaConexion(txtBaseDatos.Text) & ";"
 
         bolError = False
         strError = ""
@@ -97,6 +91,10 @@ Public Class dlgConfigSQLTPV
             Exit Sub
         End If
 
+        ' This keeps the typed name only when the test succeeds.
+        DataBaseTPV = txtBaseDatos.Text
+        GuardarRegistro()
+
         Me.Close()
     End Sub
 
@@ -117,10 +115,10 @@ Public Class dlgConfigSQLTPV
 
         ' This connects to Master rather than the entered database, so the server can be checked
         ' even when that database does not exist.
-        ConnString = "workstation id=" & txtServidor.Text & _
-                     ";packet size=4096;data source=" & txtServidor.Text & _
-                     ";user id=" & txtUsuario.Text & _
-                     ";pwd=" & txtContraseña.Text & _
+        ConnString = "workstation id=" & ValorCadenaConexion(txtServidor.Text) & _
+                     ";packet size=4096;data source=" & ValorCadenaConexion(txtServidor.Text) & _
+                     ";user id=" & ValorCadenaConexion(txtUsuario.Text) & _
+                     ";pwd=" & ValorCadenaConexion(txtContraseña.Text) & _
                      "; Pooling= false;initial catalog=Master;"
 
         DataBaseTPV = txtBaseDatos.Text
@@ -132,13 +130,6 @@ Public Class dlgConfigSQLTPV
             ConexionTPV = New SqlConnection(ConnString)
             ConexionTPV.Open()
             ConexionTPV.Close()
-
-            ' The backup dialog runs inside the Try, so any error it raises is also reported as a
-            ' connection failure.
-            Dim dlgCopias As New dlgCopiasSeguridad
-
-            dlgCopias.Owner = Me
-            dlgCopias.ShowDialog()
         Catch objError As Exception
             bolError = True
             strError = objError.Message
@@ -146,6 +137,13 @@ Public Class dlgConfigSQLTPV
                    "Error: " & strError, MsgBoxStyle.Critical)
             Exit Sub
         End Try
+
+        ' The backup dialog runs after the Try, so only the connection check is reported as a
+        ' connection failure.
+        Using dlgCopias As New dlgCopiasSeguridad
+            dlgCopias.Owner = Me
+            dlgCopias.ShowDialog()
+        End Using
 
     End Sub
 
@@ -157,6 +155,7 @@ Public Class dlgConfigSQLTPV
         If dlgLista.ShowDialog = Windows.Forms.DialogResult.OK Then
             txtServidor.Text = dlgLista.lstServidores.SelectedItem
         End If
+        dlgLista.Dispose()
     End Sub
 
     Private Sub btnBuscarBD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarBD.Click
@@ -168,6 +167,7 @@ Public Class dlgConfigSQLTPV
             If dlgLista.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 txtBaseDatos.Text = dlgLista.lstBases.SelectedItem
             End If
+            dlgLista.Dispose()
         Else
             MsgBox("Introduzca un nombre de servidor para consultar las bases de datos", _
                    MsgBoxStyle.Information)

@@ -12,6 +12,7 @@ Partial Public Class dlgImportarVentasTPV
             ' The server box changes only when the list dialog returns OK.
             txtServidor.Text = CStr(dlg.lstServidores.SelectedItem)
         End If
+        dlg.Dispose()
 
     End Sub
 
@@ -28,6 +29,7 @@ Partial Public Class dlgImportarVentasTPV
             If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 txtBaseDatos.Text = CStr(dlg.lstBases.SelectedItem)
             End If
+            dlg.Dispose()
         Else
             MsgBox("Introduzca un nombre de servidor para consultar las bases de datos", MsgBoxStyle.Information)
         End If

@@ -126,10 +126,8 @@ Public Class dlgTipoEnvioTPV
 
 
         NTarifaCostes = lbRefTarifa.Tag
-        GuardarRegistro()
 
         Dim cadena As String = "workstation id=" & ValorCadenaConexion(txtServidor.Text) & ";packet size=4096;data source=" & ValorCadenaConexion(txtServidor.Text) & ";user id=" & ValorCadenaConexion(txtUsuario.Text) & ";pwd=" & ValorCadenaConexion(txtContraseña.Text) & "; Pooling= false;initial catalog=" & ValorCadenaConexion(txtBaseDatos.Text) & ";"
-        DataBaseTPV = Me.txtBaseDatos.Text
 
         'Probamos la conexión con la base de datos del TPV
         Dim bError As Boolean = False
@@ -148,6 +146,8 @@ Public Class dlgTipoEnvioTPV
             MsgBox("No se ha podido acceder a la base de datos sucedió el siguiente error:" & vbNewLine & sError & vbNewLine & "Revise que los datos introducidos sean correctos", MsgBoxStyle.Critical)
             SetFocus2(txtServidor)
         Else
+            GuardarRegistro()
+            DataBaseTPV = Me.txtBaseDatos.Text
             ok = True
             Me.Close()
         End If
@@ -166,6 +166,7 @@ Public Class dlgTipoEnvioTPV
         If dlg.ShowDialog = Windows.Forms.DialogResult.OK Then
             txtServidor.Text = dlg.lstServidores.SelectedItem
         End If
+        dlg.Dispose()
     End Sub
 
     Private Sub btnBuscarBD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarBD.Click
@@ -176,6 +177,7 @@ Public Class dlgTipoEnvioTPV
             If dlg.ShowDialog = Windows.Forms.DialogResult.OK Then
                 txtBaseDatos.Text = dlg.lstBases.SelectedItem
             End If
+            dlg.Dispose()
         Else
             MsgBox("Introduzca un nombre de servidor para consultar las bases de datos", MsgBoxStyle.Information)
         End If
