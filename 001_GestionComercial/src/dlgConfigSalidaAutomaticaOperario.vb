@@ -13,8 +13,13 @@ Public Class dlgConfigSalidaAutomaticaOperario
 
         Dim iMinutos As Short = 0
         ' Empty text saves 0 minutes. The minutes are stored even when automatic sign-out is off.
-        ' CShort raises an exception on text that does not fit in a Short.
-        If txtInactividad.Text.Trim <> "" Then iMinutos = CShort(txtInactividad.Text)
+        ' Text that does not fit in a Short is refused with a message.
+        Try
+            If txtInactividad.Text.Trim <> "" Then iMinutos = CShort(txtInactividad.Text)
+        Catch ex As OverflowException
+            MsgBox("Atención: La cantidad de minutos de inactividad es demasiado grande", MsgBoxStyle.Information)
+            Exit Sub
+        End Try
 
         Dim oDatos As New clsDatosLocales
         ' Clearing before adding keeps the table at one row, which the loader relies on by reading
