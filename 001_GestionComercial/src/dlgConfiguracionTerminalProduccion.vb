@@ -116,7 +116,8 @@ Public Class dlgConfiguracionTerminalProduccion
         ' for index 0.
         cbTipoBascula.SelectedIndex = dr.TipoBascula
         ' FindStringExact returns -1 when the saved port is not among the present serial ports.
-        ' That leaves no selection, and saving is then blocked by the port check in btnAceptar.
+        ' That leaves no selection, and saving an active serial scale is then blocked by the port
+        ' check in btnAceptar.
         cbPuertosBascula.SelectedIndex = cbPuertosBascula.FindStringExact(dr.Puerto)
         txtVelocidadBascula.Text = dr.Velocidad
         txtDatosBascula.Text = dr.Datos
@@ -330,9 +331,9 @@ Public Class dlgConfiguracionTerminalProduccion
             Next
         End If
 
-        ' The scale checks run even when the scale is not activated, so a port, speed, parity and
-        ' data bits are always required to save.
-        If cbPuertosBascula.SelectedIndex < 0 Then
+        ' The port is required only for an activated serial scale. Speed, parity and data bits are
+        ' always required to save.
+        If ckActivarBascula.Checked AndAlso cbTipoBascula.SelectedIndex = 0 AndAlso cbPuertosBascula.SelectedIndex < 0 Then
             MsgBox("Indique el puerto serie de comunicación con la bascula", MsgBoxStyle.Information)
             Exit Sub
         End If
@@ -352,13 +353,19 @@ Public Class dlgConfiguracionTerminalProduccion
             Exit Sub
         End If
 
+        Dim nTerminal As Short = 1
+        If txtNTerminal.Text <> "" AndAlso Not Short.TryParse(txtNTerminal.Text, nTerminal) Then
+            MsgBox("Indique un número de terminal válido", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+
         ' Saving goes through a separate clsDatosLocales instance. Each table is cleared and
         ' rebuilt from the controls.
         Dim databaselocales As New clsDatosLocales
         databaselocales.DatosLocales.TerminalProduccion.Rows.Clear()
 
-        ' A blank terminal number is saved as 1. Non-numeric text fails in CShort.
-        databaselocales.DatosLocales.TerminalProduccion.AddTerminalProduccionRow(CShort(IIf(txtNTerminal.Text = "", 1, txtNTerminal.Text)), chApagarEquipo.Checked, chPantallaCompleta.Checked, chControlMaquinas.Checked, chBloqueoAutomaticoProceso.Checked, TextoNumerico(txtSegundosBloqueo.Text, "0", , False), chSalidaAutomaticaProceso.Checked, TextoNumerico(txtSegundosSalida.Text, "0", , False), rbSeleccionCantidadConsumirMP.Checked, chEspecificarProcesosVisualizar.Checked)
+        ' A blank terminal number is saved as 1.
+        databaselocales.DatosLocales.TerminalProduccion.AddTerminalProduccionRow(nTerminal, chApagarEquipo.Checked, chPantallaCompleta.Checked, chControlMaquinas.Checked, chBloqueoAutomaticoProceso.Checked, TextoNumerico(txtSegundosBloqueo.Text, "0", , False), chSalidaAutomaticaProceso.Checked, TextoNumerico(txtSegundosSalida.Text, "0", , False), rbSeleccionCantidadConsumirMP.Checked, chEspecificarProcesosVisualizar.Checked)
 
         databaselocales.DatosLocales.LectorCodigoBarrasTerminalProduccion.Rows.Clear()
         databaselocales.DatosLocales.LectorCodigoBarrasTerminalProduccion.AddLectorCodigoBarrasTerminalProduccionRow(cbPuertoLector.Text, txtVelocidad.Text, cbParidad.Text, cbParada.Text, txtDatos.Text, chActivarLector.Checked)
@@ -470,7 +477,7 @@ Public Class dlgConfiguracionTerminalProduccion
     End Sub
 
     Private Sub dgEntradasDispositivos_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgEntradasDispositivos.CellClick
-        If e.ColumnIndex = cReset.Index Then
+        If e.ColumnIndex = cReset.Index AndAlso e.RowIndex >= 0 Then
             ' Only rows whose signal type name is "ValidaciónOK" have a counter to reset. A click
             ' on Reset in any other row does nothing.
             If dgEntradasDispositivos.Rows(e.RowIndex).Cells(cTipoSeñalEntrada.Index).Value = "ValidaciónOK" Then
