@@ -7,6 +7,7 @@ Public Class dlgControlMaquinas
     ''' the grid reloads.
     ''' </summary>
     Public Seleccion As String
+    Private SeleccionNOrden As String
     Public NOrden As String
     Public IDLinea As Integer
     Public NProceso As Integer
@@ -67,7 +68,7 @@ Public Class dlgControlMaquinas
 
         'Buscamos el id por el que íbamos
         For Each r As DataGridViewRow In dgLineasPedidos.Rows
-            If r.Cells(cNOrden.Name).Value & r.Cells(cIdLinea.Name).Value = Seleccion Then
+            If r.Cells(cNOrden.Name).Value & r.Cells(cIdLinea.Name).Value = Seleccion AndAlso (SeleccionNOrden Is Nothing OrElse r.Cells(cNOrden.Name).Value = SeleccionNOrden) Then
                 r.Selected = True
                 Exit For
             End If
@@ -128,6 +129,7 @@ Public Class dlgControlMaquinas
                 ' The key is taken from the row that was selected before the dialog, so the same
                 ' line is reselected after the reload.
                 Seleccion = dgLineasPedidos.Rows(dgLineasPedidos.SelectedRows(0).Index).Cells(cNOrden.Name).Value & dgLineasPedidos.Rows(dgLineasPedidos.SelectedRows(0).Index).Cells(cIdLinea.Name).Value
+                SeleccionNOrden = dgLineasPedidos.Rows(dgLineasPedidos.SelectedRows(0).Index).Cells(cNOrden.Name).Value
                 GenerarTabla()
             End If
         Else
@@ -144,6 +146,7 @@ Public Class dlgControlMaquinas
             clsOrdenProduccion.CambioPrioridadLineaPedido(cbProcesos.SelectedValue, cbMaquinas.SelectedValue, dgLineasPedidos.Rows(dgLineasPedidos.SelectedRows(0).Index).Cells(cNOrden.Name).Value, dgLineasPedidos.Rows(dgLineasPedidos.SelectedRows(0).Index).Cells(cIdLinea.Name).Value, 0)
 
             Seleccion = dgLineasPedidos.Rows(dgLineasPedidos.SelectedRows(0).Index).Cells(cNOrden.Name).Value & dgLineasPedidos.Rows(dgLineasPedidos.SelectedRows(0).Index).Cells(cIdLinea.Name).Value
+            SeleccionNOrden = dgLineasPedidos.Rows(dgLineasPedidos.SelectedRows(0).Index).Cells(cNOrden.Name).Value
             GenerarTabla()
         Else
             MsgBox("Atención: Debe seleccionar una línea de una orden", MsgBoxStyle.Information)
@@ -156,6 +159,7 @@ Public Class dlgControlMaquinas
             clsOrdenProduccion.CambioPrioridadLineaPedido(cbProcesos.SelectedValue, cbMaquinas.SelectedValue, dgLineasPedidos.Rows(dgLineasPedidos.SelectedRows(0).Index).Cells(cNOrden.Name).Value, dgLineasPedidos.Rows(dgLineasPedidos.SelectedRows(0).Index).Cells(cIdLinea.Name).Value, 1)
 
             Seleccion = dgLineasPedidos.Rows(dgLineasPedidos.SelectedRows(0).Index).Cells(cNOrden.Name).Value & dgLineasPedidos.Rows(dgLineasPedidos.SelectedRows(0).Index).Cells(cIdLinea.Name).Value
+            SeleccionNOrden = dgLineasPedidos.Rows(dgLineasPedidos.SelectedRows(0).Index).Cells(cNOrden.Name).Value
             GenerarTabla()
 
         Else
