@@ -8,7 +8,9 @@ Public Class dlgCopiasSeguridad
         If IO.Directory.Exists(txtRuta.Text) Then
             Examinar.SelectedPath = txtRuta.Text
         End If
-        Examinar.ShowDialog()
+        If Examinar.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+            Exit Sub
+        End If
         txtRuta.Text = Examinar.SelectedPath
         GuardarRuta()
     End Sub
@@ -46,11 +48,11 @@ Public Class dlgCopiasSeguridad
                     Progreso = 100
                     Barra.Value = Progreso
                     System.Windows.Forms.Application.DoEvents()
-                    lblUltima.Text = " Fecha: " & Format(Now, "dd/MM/yy") & "  Hora: " & Format(Now, "hh:mm:ss") & _
+                    lblUltima.Text = " Fecha: " & Format(Now, "dd/MM/yy") & "  Hora: " & Format(Now, "HH:mm:ss") & _
                         "  Resultado de la Copia: Correcta"
                     MsgBox("Copia de Seguridad realizada correctamente", MsgBoxStyle.Information)
                 Catch ex As Exception
-                    lblUltima.Text = " Fecha: " & Format(Now, "dd/MM/yy") & "  Hora: " & Format(Now, "hh:mm:ss") & _
+                    lblUltima.Text = " Fecha: " & Format(Now, "dd/MM/yy") & "  Hora: " & Format(Now, "HH:mm:ss") & _
                         "  Resultado de la Copia: Fallada"
                     MsgBox("La Copia de Seguridad ha Fallado." & vbNewLine & _
                             "Error: " & ex.Message, MsgBoxStyle.Critical)
@@ -126,6 +128,7 @@ Public Class dlgCopiasSeguridad
                 strSQL = "USE MASTER RESTORE DATABASE [" & Replace(BaseDatosApli & IIf(Empresa = "00", "", Empresa), "]", "]]") & "] FROM DISK = @Ruta WITH REPLACE"
                 Dim Com As New SqlClient.SqlCommand(strSQL, Conexion)
                 Com.Parameters.AddWithValue("@Ruta", txtRuta.Text & "\GestionComercial" & IIf(Empresa = "00", "", Empresa) & "_Copia.dat")
+                Com.CommandTimeout = 600000
                 Conexion.Open()
                 Com.ExecuteNonQuery()
                 Conexion.Close()
