@@ -351,6 +351,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
             lbNFPago.Text = Fpago.FPago
             lbFPago.Text = Fpago.Descripcion
         End If
+        Fpago.Dispose()
     End Sub
 
 

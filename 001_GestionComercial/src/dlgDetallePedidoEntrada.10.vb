@@ -283,6 +283,7 @@ Partial Public Class dlgDetallePedidoEntrada
             lbNFPago.Text = f.FPago
             lbFPago.Text = f.Descripcion
         End If
+        f.Dispose()
     End Sub
     Private Sub dgVencimientos_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgVencimientos.CellContentClick
 
