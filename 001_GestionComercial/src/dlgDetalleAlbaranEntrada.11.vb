@@ -124,6 +124,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
                 Me.CalcularImporte()
                 Me.CalcularTotal()
             End If
+            dlgMateriasPrimas.Dispose()
         Else
             ' Commits any cell being edited before the search dialog opens.
             dgConceptos.EndEdit()
@@ -182,6 +183,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
 
                 End If
             End If
+            dlgArticulos.Dispose()
         End If
     End Sub
 

@@ -107,6 +107,7 @@ Partial Public Class dlgDetallePedidoEntrada
         CalcularImporte()
         CalcularTotal()
       End If
+      SelectArticulos.Dispose()
     Else
       ' A pending cell edit is committed before the search dialog opens.
       dgConceptos.EndEdit()
@@ -146,6 +147,7 @@ Partial Public Class dlgDetallePedidoEntrada
           CalcularTotal()
         End If
       End If
+      SelectArticulos.Dispose()
     End If
   End Sub
 
