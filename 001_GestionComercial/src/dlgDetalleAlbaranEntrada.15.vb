@@ -181,7 +181,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
                         If NL <> "" Then
                             dgConceptos.Rows(Fila).Cells(cNLote.Index).Value = NL
                         Else
-                            dgConceptos.Rows(Fila).ErrorText = "La Materia Prima seleccionada requiere que se especifique el lote."
+                            dgConceptos.Rows(Fila).ErrorText = "El artículo seleccionado requiere que se especifique el lote."
                         End If
                     ElseIf Not ad.ControlLotes And dgConceptos.Item(cNLote.Name, Fila).Value <> "" Then
                         dgConceptos.Rows(Fila).ErrorText = "No se puede especificar un número de lote porque el artículo no tiene activado el control de lotes"
