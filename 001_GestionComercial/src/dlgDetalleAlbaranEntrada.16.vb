@@ -158,7 +158,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
                                     referencia = Linea.Split(ClaseAplicacion.SeparadorCB)(ClaseAplicacion.IndiceRefCB)
                                     Cantidad = TextoNumerico(Linea.Split(ClaseAplicacion.SeparadorCB)(ClaseAplicacion.IndiceCantCB), "0", -1, False)
                                     Dim Dato As New clsDatosArticulo
-                                    Dato.CargarDatosDesdeColumna(referencia, clsDatosArticulo.ColumnasDatos.Referencia, clsDatosArticulo.TiposBusquedas.Identica, "", "", "", "", txtNProveedor.Text, "", "", False, "", "")
+                                    Dato.CargarDatosDesdeColumna(referencia, clsDatosArticulo.ColumnasDatos.Referencia, clsDatosArticulo.TiposBusquedas.Identica, "", "", "", "", "", txtNProveedor.Text, "", False, "", "")
                                     If Dato.NArticulo <> 0 Then  'Se ha encontrado el articulo
                                         Dim Encontrado As Boolean = False
                                         For Each Fila As DataGridViewRow In dgConceptos.Rows
