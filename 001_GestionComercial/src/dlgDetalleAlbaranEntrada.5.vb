@@ -72,7 +72,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
             For Each row As DataRow In Ds.Tables(0).Rows
                 Dim i As Integer = dgVencimientos.Rows.Add()
                 dgVencimientos.Rows(i).Cells(cNumero.Name).Value = ExtraeCampo(row.Item("Numero"), , "dd/MM/yy")
-                dgVencimientos.Rows(i).Cells(cFecha.Name).Value = ExtraeCampo(row.Item("Fecha"), "dd/MM/yyyy", "dd/MM/yy")
+                dgVencimientos.Rows(i).Cells(cFecha.Name).Value = ExtraeCampo(row.Item("Fecha"), , "dd/MM/yyyy")
                 dgVencimientos.Rows(i).Cells(cTotal.Name).Value = ExtraeCampo(row.Item("Total"), , "dd/MM/yy")
                 dgVencimientos.Rows(i).Cells(cClase.Name).Value = ExtraeCampo(row.Item("Clase"), , "dd/MM/yy")
             Next
