@@ -18,12 +18,19 @@ Partial Public Class dlgDetalleAlbaranEntrada
         Dim Datos As New DataSet
         Dim FPago As New DataSet
         If txtNProveedor.Text <> "" Then
-            ' The leading wildcard matches any code ending in the typed text, so "12" can match
-            ' both "0012" and "112". Only the first returned row is used, and the box is then
-            ' overwritten with that full code. Doubling quotes keeps the typed text inside the
-            ' literal.
-            ConsultaSQL("SELECT NProveedor as Codigo,Proveedores.NRetencion, Proveedores.Nombre, TiposIVA.Nombre AS NombreIVA, FormasPago.Descripcion as FormaPago, FormasPago.CPago,Proveedores.FPago  FROM Proveedores LEFT OUTER JOIN FormasPago ON Proveedores.CPago = FormasPago.CPago LEFT OUTER JOIN TiposIVA ON Proveedores.NIVA = TiposIVA.NIVA  WHERE NProveedor LIKE '%" & Replace(Trim(txtNProveedor.Text), "'", "''") & "'", Datos)
-            If Datos.Tables(0).Rows.Count > 0 Then
+            ' An exact code is tried first, then the code padded with zeros to the six digits new
+            ' suppliers get, so "12" finds "000012". Otherwise the leading wildcard matches any code
+            ' ending in the typed text, so "12" can match both "0112" and "112". A supplier is
+            ' loaded only when a single row is returned, and the box is then overwritten with that
+            ' full code. Doubling quotes keeps the typed text inside the literal.
+            Dim SQLProveedor As String = "SELECT NProveedor as Codigo,Proveedores.NRetencion, Proveedores.Nombre, TiposIVA.Nombre AS NombreIVA, FormasPago.Descripcion as FormaPago, FormasPago.CPago,Proveedores.FPago  FROM Proveedores LEFT OUTER JOIN FormasPago ON Proveedores.CPago = FormasPago.CPago LEFT OUTER JOIN TiposIVA ON Proveedores.NIVA = TiposIVA.NIVA  WHERE NProveedor "
+            Dim CodigoBuscado As String = Replace(Trim(txtNProveedor.Text), "'", "''")
+            ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado & "'", Datos)
+            If Datos.Tables(0).Rows.Count = 0 Then ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado.PadLeft(6, "0"c) & "'", Datos)
+            If Datos.Tables(0).Rows.Count = 0 Then
+                ConsultaSQL(SQLProveedor & "LIKE '%" & CodigoBuscado & "'", Datos)
+            End If
+            If Datos.Tables(0).Rows.Count = 1 Then
                 txtNProveedor.Text = ExtraeCampo(Datos.Tables(0).Rows(0)("Codigo"))
                 lblNombre.Text = ExtraeCampo(Datos.Tables(0).Rows(0)("Nombre"))
                 cbTipoIVA.Text = ExtraeCampo(Datos.Tables(0).Rows(0)("NombreIVA"), "<NINGUNO>")
