@@ -120,6 +120,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
         Row = Nothing
         clsAlbaranEntrada.ExtraerStockAlbaran(NAlbaranAnt)
 
+        Try
         Conexion.Open()
         Error1 = ""
         IniciaTransaccion(Conexion, Tran)
@@ -242,7 +243,11 @@ Partial Public Class dlgDetalleAlbaranEntrada
         Else
             Conexion.Close()
             MsgBox("Error creando el albarán. No se ha realizado ningún cambio en la base de datos" & vbNewLine & "Detalle del error: " & Error1, MsgBoxStyle.Information)
+            Exit Sub
         End If
+        Finally
+            Conexion.Close()
+        End Try
 
         For Each RowOB In dgConceptos.Rows
             If RowOB.IsNewRow <> True Then

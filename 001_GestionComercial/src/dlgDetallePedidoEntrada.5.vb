@@ -102,6 +102,7 @@ Partial Public Class dlgDetallePedidoEntrada
         Dim clave(0) As Object
         Dim dr As DataRow = Nothing
 
+        Try
         Conexion.Open()
         Dim ConsultaSQLErrores As String = ""
         Dim trans As SqlTransaction
@@ -226,6 +227,9 @@ Partial Public Class dlgDetallePedidoEntrada
             MsgBox("Error creando el pedido. No se ha realizado ningún cambio en la base de datos" & vbNewLine & "Detalle del error: " & ConsultaSQLErrores, MsgBoxStyle.Information)
             Exit Sub
         End If
+        Finally
+            Conexion.Close()
+        End Try
 
         For Each _Row As DataGridViewRow In dgConceptos.Rows
             If Not _Row.IsNewRow Then
