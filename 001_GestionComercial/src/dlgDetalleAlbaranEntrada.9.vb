@@ -196,5 +196,6 @@ Partial Public Class dlgDetalleAlbaranEntrada
             lbNFPago.Text = Buscador.Codigo
             lbFPago.Text = Buscador.Nombre
         End If
+        Buscador.Dispose()
     End Sub
 End Class

@@ -182,6 +182,7 @@ Partial Public Class dlgDetallePedidoEntrada
             lbNFPago.Text = dlg.Codigo
             lbFPago.Text = dlg.Nombre
         End If
+        dlg.Dispose()
     End Sub
 
 
