@@ -111,6 +111,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                 CalcularImporte()
                 CalcularTotal()
             End If
+            Buscador.Dispose()
         Else
             ' Any cell still being edited is committed before the search dialog opens, so its
             ' value is not lost.
@@ -152,6 +153,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                     CalcularTotal()
                 End If
             End If
+            BuscadorArticulos.Dispose()
         End If
     End Sub
     Private Function NuevaFilaConceptos() As Integer

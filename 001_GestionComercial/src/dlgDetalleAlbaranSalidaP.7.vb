@@ -244,6 +244,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
             Me.lblNombre.Text = f.Nombre
             Call CargarDatosProveedor()
         End If
+        f.Dispose()
     End Sub
 
     Private Sub btnClientes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProveedores.Click
