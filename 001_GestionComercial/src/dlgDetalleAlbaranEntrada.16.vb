@@ -112,10 +112,10 @@ Partial Public Class dlgDetalleAlbaranEntrada
                             If Linea.Length >= ClaseAplicacion.CantFinCB Then CantidadString = Mid(Linea, ClaseAplicacion.CantIniCB, ClaseAplicacion.CantFinCB - ClaseAplicacion.CantIniCB + 1)
                             If Linea.Length >= ClaseAplicacion.ConcFinCB Then Concepto = Mid(Linea, ClaseAplicacion.ConcIniCB, ClaseAplicacion.ConcFinCB - ClaseAplicacion.ConcIniCB + 1)
                             ' The last CantDecCB digits are the decimals. A comma is inserted
-                            ' before them and CDbl reads the result with the current culture, e.g.
+                            ' before them and TryParse reads the result with the current culture, e.g.
                             ' "001250" with CantDecCB=2 becomes "0012,50". If the quantity field
-                            ' is no longer than CantDecCB, Cantidad stays 0.
-                            If ClaseAplicacion.CantDecCB < CantidadString.Length Then Cantidad = CDbl(Mid(CantidadString, 1, CantidadString.Length - ClaseAplicacion.CantDecCB) & "," & Microsoft.VisualBasic.Right(CantidadString, ClaseAplicacion.CantDecCB)) 'Convertimos la cantidad recuperado a double
+                            ' is no longer than CantDecCB, or is not a number, Cantidad stays 0.
+                            If ClaseAplicacion.CantDecCB < CantidadString.Length Then Double.TryParse(Mid(CantidadString, 1, CantidadString.Length - ClaseAplicacion.CantDecCB) & "," & Microsoft.VisualBasic.Right(CantidadString, ClaseAplicacion.CantDecCB), Cantidad) 'Convertimos la cantidad recuperado a double
 
                             Dim Dato As New clsDatosArticulo
                             Dato.CargarDatosDesdeColumna(referencia, clsDatosArticulo.ColumnasDatos.Referencia, clsDatosArticulo.TiposBusquedas.Identica, "", "", "", "", "", txtNProveedor.Text, "", False, "", "")

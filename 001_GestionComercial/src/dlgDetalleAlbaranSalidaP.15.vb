@@ -132,7 +132,8 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                             ' uses a comma as the decimal separator. If CantDecCB is not smaller
                             ' than the field length, the quantity stays 0.
                             If clsApp.CantDecCB < Cantidad.Length Then
-                                CantidadConvertida = Mid(Cantidad, 1, Cantidad.Length - clsApp.CantDecCB) + "," + Microsoft.VisualBasic.Right(Cantidad, clsApp.CantDecCB)
+                                Dim TextoCantidad As String = Mid(Cantidad, 1, Cantidad.Length - clsApp.CantDecCB) + "," + Microsoft.VisualBasic.Right(Cantidad, clsApp.CantDecCB)
+                                If IsNumeric(TextoCantidad) Then CantidadConvertida = TextoCantidad
                             End If
 
                             Dim DatosArticulo As New clsDatosArticulo

@@ -404,8 +404,8 @@ Partial Public Class dlgPresupuesto
                         ' The last CantDecCB digits are the decimals. For example, "00125" with
                         ' CantDecCB 2 becomes "001,25", which gives 1.25 only where the current
                         ' culture uses a comma as the decimal separator. If the quantity field is
-                        ' no longer than CantDecCB, NumC stays 0.
-                        If Apl.CantDecCB < Cantidad.Length Then NumC = CDbl(Mid(Cantidad, 1, Cantidad.Length - Apl.CantDecCB) & "," & Strings.Right(Cantidad, Apl.CantDecCB))
+                        ' no longer than CantDecCB, or is not a number, NumC stays 0.
+                        If Apl.CantDecCB < Cantidad.Length Then Double.TryParse(Mid(Cantidad, 1, Cantidad.Length - Apl.CantDecCB) & "," & Strings.Right(Cantidad, Apl.CantDecCB), NumC)
                         If DL.Length >= Apl.ConcFinCB Then Concepto = Mid(DL, Apl.ConcIniCB, Apl.ConcFinCB - Apl.ConcIniCB + 1)
                         Dim Dt As New clsDatosArticulo
                         Dt.CargarDatosDesdeColumna(Referencia, clsDatosArticulo.ColumnasDatos.Referencia, clsDatosArticulo.TiposBusquedas.Identica, "", "", "", "", txtNCliente.Text, "", "", False, "", "")

@@ -233,8 +233,8 @@ Partial Public Class frmDetalleFactura
                                 ' Double. The conversion uses the current culture, so it relies on
                                 ' the comma being the decimal separator. When the field is no
                                 ' longer than CantDecCB, including the empty field from a short
-                                ' code, nCantidad stays 0.
-                                nCantidad = Mid(cantidad, 1, cantidad.Length - config.CantDecCB) & "," & Microsoft.VisualBasic.Right(cantidad, config.CantDecCB)
+                                ' code, or is not a number, nCantidad stays 0.
+                                Double.TryParse(Mid(cantidad, 1, cantidad.Length - config.CantDecCB) & "," & Microsoft.VisualBasic.Right(cantidad, config.CantDecCB), nCantidad)
                             End If
 
                             If cbArticulo.Length >= config.ConcFinCB Then

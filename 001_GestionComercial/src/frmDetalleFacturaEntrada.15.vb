@@ -99,11 +99,11 @@ Partial Public Class frmDetalleFacturaEntrada
 
                             If mApp.CantDecCB < vCantidad.Length Then
                                 ' The last CantDecCB characters become the decimals and the rest
-                                ' the integer part, joined with a comma for CDbl. For example,
+                                ' the integer part, joined with a comma for TryParse. For example,
                                 ' "00125" with CantDecCB 2 becomes "001,25", which is 1.25 where
                                 ' the comma is the decimal separator. If the text has no more
-                                ' characters than CantDecCB, the quantity stays 0.
-                                vImpCantidad = CDbl(Mid(vCantidad, 1, vCantidad.Length - mApp.CantDecCB) + "," + Strings.Right(vCantidad, mApp.CantDecCB))
+                                ' characters than CantDecCB, or is not a number, the quantity stays 0.
+                                Double.TryParse(Mid(vCantidad, 1, vCantidad.Length - mApp.CantDecCB) + "," + Strings.Right(vCantidad, mApp.CantDecCB), vImpCantidad)
                             End If
 
 
