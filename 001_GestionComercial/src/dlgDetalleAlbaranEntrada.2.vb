@@ -313,7 +313,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
             ' The quantity is the sum over every order row with the same article, size and colour.
             ' For example, rows of 3 and 2 for one article in one size and colour give a single
             ' line with 5.
-            dCantidad = ExtraeCampo(dtArticulosOrden.Compute("Sum(Cantidad)", "NArticulo='" & ExtraeCampo(rwArticulos("NArticulo"), "", "dd/MM/yy") & "' and Talla='" & ExtraeCampo(rwArticulos("Talla"), "", "dd/MM/yy") & "' and Color='" & ExtraeCampo(rwArticulos("Color"), "", "dd/MM/yy") & "'"), "", "dd/MM/yy")
+            dCantidad = ExtraeCampo(dtArticulosOrden.Compute("Sum(Cantidad)", "NArticulo='" & Replace(ExtraeCampo(rwArticulos("NArticulo"), "", "dd/MM/yy"), "'", "''") & "' and Talla='" & Replace(ExtraeCampo(rwArticulos("Talla"), "", "dd/MM/yy"), "'", "''") & "' and Color='" & Replace(ExtraeCampo(rwArticulos("Color"), "", "dd/MM/yy"), "'", "''") & "'"), "", "dd/MM/yy")
             dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value = "Semielab."
             dgConceptos.Rows(Fila).Cells(cCantidad.Name).Value = CStr(dCantidad)
             dgConceptos.Rows(Fila).Cells(cNPedido.Name).Value = ""

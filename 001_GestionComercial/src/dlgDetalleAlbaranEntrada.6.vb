@@ -6,7 +6,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
         If Not dtArticulosOrden Is Nothing Then
             ' This totals every order line with the same article (held in the row Tag), size and
             ' colour.
-            Dim Cantidad As Integer = ExtraeCampo(dtArticulosOrden.Compute("Sum(Cantidad)", "NArticulo='" & dgConceptos.Rows(Fila).Tag & "' and Talla='" & dgConceptos.Rows(Fila).Cells(cTalla.Name).Value & "' and Color='" & dgConceptos.Rows(Fila).Cells(cColor.Name).Value & "'"))
+            Dim Cantidad As Integer = ExtraeCampo(dtArticulosOrden.Compute("Sum(Cantidad)", "NArticulo='" & Replace(dgConceptos.Rows(Fila).Tag, "'", "''") & "' and Talla='" & Replace(dgConceptos.Rows(Fila).Cells(cTalla.Name).Value, "'", "''") & "' and Color='" & Replace(dgConceptos.Rows(Fila).Cells(cColor.Name).Value, "'", "''") & "'"))
             ' ErrorText is only set here, never cleared, so an earlier warning stays on the row.
             If Cantidad < CInt(TextoNumerico(ExtraeCampo(dgConceptos.Rows(Fila).Cells(cCantidad.Name).Value))) Then
                 dgConceptos.Rows(Fila).ErrorText = "La cantidad indicada es superior a la que podemos validar (" & Cantidad & ")."

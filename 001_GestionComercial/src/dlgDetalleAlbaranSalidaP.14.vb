@@ -227,7 +227,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
     Private Sub ValidarCantidadSaldoFila(ByVal Fila As Integer)
         If dtArticulosOrden IsNot Nothing Then
             'Control de stock
-            Dim IntValidado As Integer = ExtraeCampo(dtArticulosOrden.Compute("Sum(Cantidad)", "NArticulo='" & CStr(dgConceptos.Rows(Fila).Tag) & "' and Talla='" & dgConceptos.Rows(Fila).Cells(cTalla.Name).Value & "' and Color='" & dgConceptos.Rows(Fila).Cells(cColor.Name).Value & "'"), "0", "dd/MM/yy")
+            Dim IntValidado As Integer = ExtraeCampo(dtArticulosOrden.Compute("Sum(Cantidad)", "NArticulo='" & Replace(CStr(dgConceptos.Rows(Fila).Tag), "'", "''") & "' and Talla='" & Replace(dgConceptos.Rows(Fila).Cells(cTalla.Name).Value, "'", "''") & "' and Color='" & Replace(dgConceptos.Rows(Fila).Cells(cColor.Name).Value, "'", "''") & "'"), "0", "dd/MM/yy")
             ' CInt rounds a decimal quantity before it is compared with the summed balance.
             If IntValidado < CInt(TextoNumerico(ExtraeCampo(dgConceptos.Rows(Fila).Cells(cCantidad.Name).Value, "", "dd/MM/yy"), "0", -1, False)) Then
                 dgConceptos.Rows(Fila).ErrorText = "La cantidad indicada es superior a la que podemos validar (" & IntValidado & ")."

@@ -66,7 +66,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
       Datos.CargarDatosDesdeColumna(ModuloComun.ExtraeCampo(FilaNueva("NArticulo"), "", "dd/MM/yy"), clsDatosArticulo.ColumnasDatos.NArticulo, clsDatosArticulo.TiposBusquedas.Identica, ModuloComun.ExtraeCampo(FilaNueva("Talla"), "", "dd/MM/yy"), ModuloComun.ExtraeCampo(FilaNueva("Color"), "", "dd/MM/yy"), "", "", "", NProveedor, "", False, "", "")
 
       ' Cargamos en cantidades, lo que figure en el detalle de la orden de producción
-      CantidadArticulo = ExtraeCampo(dtArticulosOrden.Compute("Sum(Cantidad)", "NArticulo='" & ExtraeCampo(FilaNueva("NArticulo"), "", "dd/MM/yy") & "' and Talla='" & ExtraeCampo(FilaNueva("Talla"), "", "dd/MM/yy") & "' and Color='" & ExtraeCampo(FilaNueva("Color"), "", "dd/MM/yy") & "'"), "", "dd/MM/yy")
+      CantidadArticulo = ExtraeCampo(dtArticulosOrden.Compute("Sum(Cantidad)", "NArticulo='" & Replace(ExtraeCampo(FilaNueva("NArticulo"), "", "dd/MM/yy"), "'", "''") & "' and Talla='" & Replace(ExtraeCampo(FilaNueva("Talla"), "", "dd/MM/yy"), "'", "''") & "' and Color='" & Replace(ExtraeCampo(FilaNueva("Color"), "", "dd/MM/yy"), "'", "''") & "'"), "", "dd/MM/yy")
 
       ' Añadimos los datos a la tabla
       dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value = "Semielab."
