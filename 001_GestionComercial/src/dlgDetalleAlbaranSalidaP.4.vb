@@ -120,7 +120,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
             For Each linea In DatosCabecera.Tables(0).Rows
                 filaNueva = dgVencimientos.Rows.Add()
                 dgVencimientos.Rows(filaNueva).Cells(cNumero.Name).Value = ExtraeCampo(linea("Numero"))
-                dgVencimientos.Rows(filaNueva).Cells(cFecha.Name).Value = ExtraeCampo(linea("Fecha"), "dd/MM/yyyy")
+                dgVencimientos.Rows(filaNueva).Cells(cFecha.Name).Value = IIf(IsDBNull(linea("Fecha")), "", Format(ExtraeCampo(linea("Fecha")), "dd/MM/yyyy"))
                 dgVencimientos.Rows(filaNueva).Cells(cTotal.Name).Value = ExtraeCampo(linea("Total"))
                 dgVencimientos.Rows(filaNueva).Cells(cClase.Name).Value = ExtraeCampo(linea("Clase"))
             Next
