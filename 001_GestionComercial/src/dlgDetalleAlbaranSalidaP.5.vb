@@ -9,14 +9,21 @@ Partial Public Class dlgDetalleAlbaranSalidaP
         Dim DatosForma As New DataSet
 
         If txtNProveedor.Text <> "" Then
-            ' The leading wildcard matches any supplier code ending in the typed text. Only the
-            ' first returned row is used, and its code then replaces what was typed. Single quotes
-            ' are doubled to keep the literal intact.
-            ConsultaSQL("SELECT NProveedor as Codigo,Proveedores.NRetencion, Proveedores.Nombre, TiposIVA.Nombre AS NombreIVA, FormasPago.Descripcion as FormaPago, FormasPago.CPago,Proveedores.FPago " & _
+            ' An exact code is tried first, then the code padded with zeros to six digits. Otherwise
+            ' the leading wildcard matches any supplier code ending in the typed text, and a supplier
+            ' is loaded only when a single one matches; its code then replaces what was typed. Single
+            ' quotes are doubled to keep the literal intact.
+            Dim SQLProveedor As String = "SELECT NProveedor as Codigo,Proveedores.NRetencion, Proveedores.Nombre, TiposIVA.Nombre AS NombreIVA, FormasPago.Descripcion as FormaPago, FormasPago.CPago,Proveedores.FPago " & _
                   " FROM Proveedores LEFT OUTER JOIN FormasPago ON Proveedores.CPago = FormasPago.CPago LEFT OUTER JOIN " & _
                   "TiposIVA ON Proveedores.NIVA = TiposIVA.NIVA " & _
-                  " WHERE NProveedor LIKE '%" & Replace(Trim(txtNProveedor.Text), "'", "''") & "'", DatosCliente)
-            If DatosCliente.Tables(0).Rows.Count > 0 Then
+                  " WHERE NProveedor "
+            Dim CodigoBuscado As String = Replace(Trim(txtNProveedor.Text), "'", "''")
+            ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado & "'", DatosCliente)
+            If DatosCliente.Tables(0).Rows.Count = 0 Then ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado.PadLeft(6, "0"c) & "'", DatosCliente)
+            If DatosCliente.Tables(0).Rows.Count = 0 Then
+                ConsultaSQL(SQLProveedor & "LIKE '%" & CodigoBuscado & "'", DatosCliente)
+            End If
+            If DatosCliente.Tables(0).Rows.Count = 1 Then
                 'recupera los datos del cliente
                 txtNProveedor.Text = ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Codigo"), "", "dd/MM/yy")
                 lblNombre.Text = ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Nombre"), "", "dd/MM/yy")
@@ -76,7 +83,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                 End If
 
             Else
-                ' With no matching supplier, only the name is cleared. The other fields keep their
+                ' With no single matching supplier, only the name is cleared. The other fields keep their
                 ' earlier values and focus returns to the code box.
                 lblNombre.Text = ""
                 txtNProveedor.Focus()

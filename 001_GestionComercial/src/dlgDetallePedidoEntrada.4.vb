@@ -6,21 +6,25 @@ Partial Public Class dlgDetallePedidoEntrada
 #Region "Declaraciones"
 
     ''' <summary>
-    ''' Nothing happens when the supplier box is empty. The entered text is matched against the end
-    ''' of NProveedor, the first row wins, and the box is then overwritten with that row's full
-    ''' code.
+    ''' Nothing happens when the supplier box is empty. The entered text is matched against the
+    ''' whole NProveedor, then padded with zeros to six digits, then against the end of NProveedor,
+    ''' where only a single match counts; the box is then overwritten with that row's full code.
     ''' </summary>
     Private Sub CargarDatosProveedor()
         Dim Fichero As New DataSet 'Cremoe un nuevo objeto DataSet
         Dim ds As New DataSet
 
         If txtNProveedor.Text <> "" Then
-            ConsultaSQL("SELECT NProveedor as Codigo,Proveedores.NRetencion, Proveedores.Nombre, TiposIVA.Nombre AS NombreIVA, FormasPago.Descripcion as FormaPago, FormasPago.CPago,Proveedores.FPago " & _
+            Dim SQLProveedor As String = "SELECT NProveedor as Codigo,Proveedores.NRetencion, Proveedores.Nombre, TiposIVA.Nombre AS NombreIVA, FormasPago.Descripcion as FormaPago, FormasPago.CPago,Proveedores.FPago " & _
                         " FROM Proveedores LEFT OUTER JOIN FormasPago ON Proveedores.CPago = FormasPago.CPago" & _
                         " LEFT OUTER JOIN TiposIVA ON Proveedores.NIVA = TiposIVA.NIVA " & _
-                        " WHERE NProveedor LIKE '%" & Replace(Trim(txtNProveedor.Text), "'", "''") & "'", Fichero)
+                        " WHERE NProveedor "
+            Dim CodigoBuscado As String = Replace(Trim(txtNProveedor.Text), "'", "''")
+            ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado & "'", Fichero)
+            If Fichero.Tables(0).Rows.Count = 0 Then ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado.PadLeft(6, "0"c) & "'", Fichero)
+            If Fichero.Tables(0).Rows.Count = 0 Then ConsultaSQL(SQLProveedor & "LIKE '%" & CodigoBuscado & "'", Fichero)
 
-            If Fichero.Tables(0).Rows.Count > 0 Then
+            If Fichero.Tables(0).Rows.Count = 1 Then
                 'Obtiene datos del proveedor
                 txtNProveedor.Text = ExtraeCampo(Fichero.Tables(0).Rows(0)("Codigo"), "", "dd/MM/yy")
                 lblNombre.Text = ExtraeCampo(Fichero.Tables(0).Rows(0)("Nombre"), "", "dd/MM/yy")

@@ -129,11 +129,15 @@ Public Class dlgMaterialProveedor
     Private Sub CargarDatosProveedor()
         Dim dTabla As DataSet
         If txtNProveedor.Text <> "" Then
-            ' The leading % matches any supplier code that ends with the typed text, so a short
-            ' entry can match more than one supplier. The first row returned is used, and the box
-            ' is overwritten with that full code.
-            ConsultaSQL(" SELECT Proveedores.NProveedor AS Codigo, Proveedores.Nombre FROM Proveedores WHERE NProveedor LIKE '%" & Replace(Trim(txtNProveedor.Text), "'", "''") & "'", dTabla)
-            If dTabla.Tables(0).Rows.Count > 0 Then
+            ' An exact code is tried first, then the code padded with zeros to six digits. Otherwise
+            ' the leading % matches any supplier code that ends with the typed text, and a supplier
+            ' is taken only when a single one matches; the box is then overwritten with that full code.
+            Dim SQLProveedor As String = " SELECT Proveedores.NProveedor AS Codigo, Proveedores.Nombre FROM Proveedores WHERE NProveedor "
+            Dim CodigoBuscado As String = Replace(Trim(txtNProveedor.Text), "'", "''")
+            ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado & "'", dTabla)
+            If dTabla.Tables(0).Rows.Count = 0 Then ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado.PadLeft(6, "0"c) & "'", dTabla)
+            If dTabla.Tables(0).Rows.Count = 0 Then ConsultaSQL(SQLProveedor & "LIKE '%" & CodigoBuscado & "'", dTabla)
+            If dTabla.Tables(0).Rows.Count = 1 Then
                 txtNProveedor.Text = ExtraeCampo(dTabla.Tables(0).Rows(0).Item("Codigo"), "", "dd/MM/yy")
                 lblNombre.Text = ExtraeCampo(dTabla.Tables(0).Rows(0).Item("Nombre"), "", "dd/MM/yy")
                 NProveedor = ExtraeCampo(dTabla.Tables(0).Rows(0).Item("Codigo"), "", "dd/MM/yy")

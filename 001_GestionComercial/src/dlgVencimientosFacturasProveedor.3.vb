@@ -229,8 +229,12 @@ Partial Public Class dlgVencimientosFacturasProveedor
     Private Sub txtNCliente_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNCliente.KeyDown
         Dim ds As New DataSet
         If e.KeyCode = Keys.Enter And txtNCliente.Text <> "" Then
-            ConsultaSQL("SELECT * FROM Proveedores WHERE NProveedor LIKE '%" & Replace(Trim(txtNCliente.Text), "'", "''") & "'", ds)
-            If ds.Tables(0).Rows.Count > 0 Then
+            Dim SQLProveedor As String = "SELECT * FROM Proveedores WHERE NProveedor "
+            Dim CodigoBuscado As String = Replace(Trim(txtNCliente.Text), "'", "''")
+            ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado & "'", ds)
+            If ds.Tables(0).Rows.Count = 0 Then ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado.PadLeft(6, "0"c) & "'", ds)
+            If ds.Tables(0).Rows.Count = 0 Then ConsultaSQL(SQLProveedor & "LIKE '%" & CodigoBuscado & "'", ds)
+            If ds.Tables(0).Rows.Count = 1 Then
                 txtNCliente.Text = ExtraeCampo(ds.Tables(0).Rows(0)("NProveedor"))
                 lblNombre.Text = ExtraeCampo(ds.Tables(0).Rows(0)("Nombre"))
                 Filtrar()

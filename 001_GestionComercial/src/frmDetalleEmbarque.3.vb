@@ -188,10 +188,15 @@ Partial Public Class frmDetalleEmbarque
         Dim rs2 As New DataSet
 
         If txtNProveedor.Text <> "" Then
-            ' LIKE '%text' matches any code ending with the typed text, so "12" finds "0012" or
-            ' "112". Only the first row returned is used.
-            ConsultaSQL("SELECT NProveedor as Codigo, Proveedores.Nombre, TiposIVA.Nombre AS NombreIVA, FormasPago.Descripcion as FormaPago, FormasPago.CPago,Proveedores.FPago  FROM Proveedores LEFT OUTER JOIN FormasPago ON Proveedores.CPago = FormasPago.CPago LEFT OUTER JOIN TiposIVA ON Proveedores.NIVA = TiposIVA.NIVA  WHERE NProveedor LIKE '%" + Replace(Trim(txtNProveedor.Text), "'", "''") + "'", rs)
-            If rs.Tables(0).Rows.Count > 0 Then
+            ' An exact code is tried first, then the code padded with zeros to six digits ("12" is
+            ' "000012"). Otherwise LIKE '%text' matches any code ending with the typed text, so "12"
+            ' finds "0112" or "112", and a supplier is taken only when a single one matches.
+            Dim SQLProveedor As String = "SELECT NProveedor as Codigo, Proveedores.Nombre, TiposIVA.Nombre AS NombreIVA, FormasPago.Descripcion as FormaPago, FormasPago.CPago,Proveedores.FPago  FROM Proveedores LEFT OUTER JOIN FormasPago ON Proveedores.CPago = FormasPago.CPago LEFT OUTER JOIN TiposIVA ON Proveedores.NIVA = TiposIVA.NIVA  WHERE NProveedor "
+            Dim CodigoBuscado As String = Replace(Trim(txtNProveedor.Text), "'", "''")
+            ConsultaSQL(SQLProveedor + "= '" + CodigoBuscado + "'", rs)
+            If rs.Tables(0).Rows.Count = 0 Then ConsultaSQL(SQLProveedor + "= '" + CodigoBuscado.PadLeft(6, "0"c) + "'", rs)
+            If rs.Tables(0).Rows.Count = 0 Then ConsultaSQL(SQLProveedor + "LIKE '%" + CodigoBuscado + "'", rs)
+            If rs.Tables(0).Rows.Count = 1 Then
                 txtNProveedor.Text = ExtraeCampo(rs.Tables(0).Rows(0).Item("Codigo"))
                 lblNombre.Text = ExtraeCampo(rs.Tables(0).Rows(0).Item("Nombre"))
                 cbTipoIVA.Text = ExtraeCampo(rs.Tables(0).Rows(0).Item("NombreIVA"), "<NINGUNO>")

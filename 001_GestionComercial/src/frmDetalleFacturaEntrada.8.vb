@@ -238,7 +238,7 @@ Partial Public Class frmDetalleFacturaEntrada
         If txtNProveedor.Text <> "" Then
 
 
-            ConsultaSQL("SELECT NGasto," & _
+            Dim SQLProveedor As String = "SELECT NGasto," & _
                         "NProveedor as Codigo," & _
                         "Proveedores.NTipoOperacion," & _
                         "Proveedores.NRetencion," & _
@@ -252,10 +252,14 @@ Partial Public Class frmDetalleFacturaEntrada
                         " LEFT OUTER JOIN FormasPago ON Proveedores.CPago = FormasPago.CPago" & _
                         " LEFT OUTER JOIN Entidades ON Proveedores.CuentaBancaria=Entidades.Codigo" & _
                         " LEFT OUTER JOIN TiposIVA ON Proveedores.NIVA = TiposIVA.NIVA" & _
-                        " WHERE NProveedor LIKE '%" & Replace(Trim(txtNProveedor.Text), "'", "''") & "'", ds)
+                        " WHERE NProveedor "
+            Dim CodigoBuscado As String = Replace(Trim(txtNProveedor.Text), "'", "''")
+            ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado & "'", ds)
+            If ds.Tables(0).Rows.Count = 0 Then ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado.PadLeft(6, "0"c) & "'", ds)
+            If ds.Tables(0).Rows.Count = 0 Then ConsultaSQL(SQLProveedor & "LIKE '%" & CodigoBuscado & "'", ds)
 
 
-            If ds.Tables(0).Rows.Count > 0 Then
+            If ds.Tables(0).Rows.Count = 1 Then
 
                 ' The typed text is replaced with the full code that was found.
                 txtNProveedor.Text = ExtraeCampo(ds.Tables(0).Rows(0).Item("Codigo"))

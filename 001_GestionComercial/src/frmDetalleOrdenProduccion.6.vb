@@ -77,8 +77,12 @@ Partial Public Class frmDetalleOrdenProduccion
     Private Sub CargarDatosProveedor()
         Dim dts As New DataSet
         If txtNProveedor.Text <> "" Then
-            ConsultaSQL("SELECT * FROM Proveedores WHERE NProveedor LIKE '%" & Replace(Trim(txtNProveedor.Text), "'", "''") & "'", dts)
-            If dts.Tables(0).Rows.Count > 0 Then
+            Dim SQLProveedor As String = "SELECT * FROM Proveedores WHERE NProveedor "
+            Dim CodigoBuscado As String = Replace(Trim(txtNProveedor.Text), "'", "''")
+            ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado & "'", dts)
+            If dts.Tables(0).Rows.Count = 0 Then ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado.PadLeft(6, "0"c) & "'", dts)
+            If dts.Tables(0).Rows.Count = 0 Then ConsultaSQL(SQLProveedor & "LIKE '%" & CodigoBuscado & "'", dts)
+            If dts.Tables(0).Rows.Count = 1 Then
                 txtNProveedor.Text = ExtraeCampo(dts.Tables(0).Rows(0).Item("NProveedor"), "", "dd/MM/yy")
                 lbProveedor.Text = ExtraeCampo(dts.Tables(0).Rows(0).Item("Nombre"), "", "dd/MM/yy")
             End If
