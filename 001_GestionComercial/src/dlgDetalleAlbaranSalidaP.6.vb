@@ -9,7 +9,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
   Private Sub Guardar()
     Dim ds As New DataSet
     Dim ds2 As New DataSet
-    ConsultaSQL("SELECT * FROM Proveedores WHERE NProveedor='" & txtNProveedor.Text & "'", ds)
+    ConsultaSQL("SELECT * FROM Proveedores WHERE NProveedor='" & Replace(txtNProveedor.Text, "'", "''") & "'", ds)
 
     If ds.Tables(0).Rows.Count = 0 Then
       MsgBox("Debe elegir un proveedor para este pedido", MsgBoxStyle.Exclamation)
@@ -131,8 +131,9 @@ Partial Public Class dlgDetalleAlbaranSalidaP
     Conexion.Open()
     Dim Sql As String = ""
     Dim Trans As SqlTransaction
+    Dim Linea As DataGridViewRow = New DataGridViewRow
 
-
+    Try
     IniciaTransaccion(Conexion, Trans)
     'Borrar el AlbaranSalidaP actual, para crear uno nuevo
     Sql = EjecutaSQLTransaccion("DELETE FROM AlbaranesSalidaP WHERE NAlbaran='" & NAlbaranAnt & "'", Trans)
@@ -146,13 +147,13 @@ Partial Public Class dlgDetalleAlbaranSalidaP
         "Archivado,BaseImponible,TipoIva,ImporteIva,Total,CPago,FPago,Importe,Descuento,DtoPPago,TipoRetencion," +
         "ImporteRetencion,ImporteRecargo,Estado) VALUES ('" & _
                                                                            cbSerie.Text & lbCodigo.Text & "','" & _
-                                                                           txtNPedidoCliente.Text & "','" & _
-                                                                           txtNProveedor.Text & "','" & _
+                                                                           Replace(txtNPedidoCliente.Text, "'", "''") & "','" & _
+                                                                           Replace(txtNProveedor.Text, "'", "''") & "','" & _
                                                                            Operario & "','" & _
                                                                             dtFecha.Text & "','" & _
                                                                            lbOrden.Tag & "','" & _
                                                                            lbProceso.Tag & "','" & _
-                                                                           txtObservaciones.Text & "','" & _
+                                                                           Replace(txtObservaciones.Text, "'", "''") & "','" & _
                                                                            IIf(chValorado.Checked, "True", "False") & "','" & _
                                                                             IIf(chIvaXLinea.Checked, 1, 0) & "','" & _
                                                                               "False','" & _
@@ -214,7 +215,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
         If Concepto.Cells(cNPedido.Name).Value Is Nothing Then
           NPedido = ""
         Else
-          NPedido = Concepto.Cells(cNPedido.Name).Value
+          NPedido = Replace(Concepto.Cells(cNPedido.Name).Value, "'", "''")
         End If
         If Concepto.Tag Is Nothing Then
           NArticulo = "0"
@@ -225,12 +226,12 @@ Partial Public Class dlgDetalleAlbaranSalidaP
         If Concepto.Cells(cColor.Name).Value = "" Then
           Color = "NULL"
         Else
-          Color = "'" + Concepto.Cells(cColor.Name).Value + "'"
+          Color = "'" + Replace(Concepto.Cells(cColor.Name).Value, "'", "''") + "'"
         End If
         If Concepto.Cells(cTalla.Name).Value = "" Then
           Talla = "NULL"
         Else
-          Talla = "'" + Concepto.Cells(cTalla.Name).Value + "'"
+          Talla = "'" + Replace(Concepto.Cells(cTalla.Name).Value, "'", "''") + "'"
         End If
         If CStr(Concepto.Cells(cPrecio.Name).Value) = "" Then
           Precio = "NULL"
@@ -268,12 +269,12 @@ Partial Public Class dlgDetalleAlbaranSalidaP
           End If
           Sql = EjecutaSQLTransaccion("INSERT INTO DetalleAlbaranSalidaP " +
             "(NAlbaran,NConcepto,NPedido,Origen,Referencia,CodBarras,CodBarras2,ReferenciaCliente,CodBarrasCliente,ReferenciaProveedor,CodBarrasProveedor,NArticulo,Concepto,Color,Talla,Cantidad,NMedida,CantidadMedida,NLote,Precio,Dto,TipoIva,Importe,CompraVenta,CantidadServida) " +
-            "VALUES ('" & cbSerie.Text + lbCodigo.Text & "','" & Concepto.Index & "','" & NPedido & "','" & TipoOrigen & "','" & Concepto.Cells(cReferencia.Name).Value & "','" & Concepto.Cells(cCodBarras.Name).Value & "','" & Concepto.Cells(cCodBarras2.Name).Value & "','" & Concepto.Cells(cReferenciaCliente.Name).Value & "','" & Concepto.Cells(cCodBarrasCliente.Name).Value & "','" & Concepto.Cells(cReferenciaProveedor.Name).Value & "','" & Concepto.Cells(cCodBarrasProveedor.Name).Value & "','" & NArticulo & "','" & Concepto.Cells(cArticulo.Name).Value & "'," & Color & "," & _
+            "VALUES ('" & cbSerie.Text + lbCodigo.Text & "','" & Concepto.Index & "','" & NPedido & "','" & TipoOrigen & "','" & Replace(Concepto.Cells(cReferencia.Name).Value, "'", "''") & "','" & Replace(Concepto.Cells(cCodBarras.Name).Value, "'", "''") & "','" & Replace(Concepto.Cells(cCodBarras2.Name).Value, "'", "''") & "','" & Replace(Concepto.Cells(cReferenciaCliente.Name).Value, "'", "''") & "','" & Replace(Concepto.Cells(cCodBarrasCliente.Name).Value, "'", "''") & "','" & Replace(Concepto.Cells(cReferenciaProveedor.Name).Value, "'", "''") & "','" & Replace(Concepto.Cells(cCodBarrasProveedor.Name).Value, "'", "''") & "','" & NArticulo & "','" & Replace(Concepto.Cells(cArticulo.Name).Value, "'", "''") & "'," & Color & "," & _
                                                    "" & Talla & "," & _
                                                     "" & Cantidad & ",'" & _
                                                     Concepto.Cells(CMedida.Name).Value & "','" & _
                                                     Replace(ExtraeCampo(Concepto.Cells(cCantidadMedida.Name).Value, "1", "dd/MM/yy"), ",", ".") & "','" & _
-                                                    ExtraeCampo(Concepto.Cells(cNLote.Name).Value, "", "dd/MM/yy") & "'," & _
+                                                    Replace(ExtraeCampo(Concepto.Cells(cNLote.Name).Value, "", "dd/MM/yy"), "'", "''") & "'," & _
                                                     "" & Precio & "," & _
                                                     "" & Dto & ",'" & _
                                                     NIvaConcepto & "'," & _
@@ -288,14 +289,15 @@ Partial Public Class dlgDetalleAlbaranSalidaP
     Next
 
 
-    Dim Linea As DataGridViewRow = New DataGridViewRow
-
     For Each Linea In lstIva.Rows
       If Sql = "" Then Sql = EjecutaSQLTransaccion("INSERT INTO IvaAlbaranSalidaP (NAlbaran,TipoIva,BaseImponible,CuotaIva,CuotaRecargo,Total) " +
           "VALUES ('" & cbSerie.Text & lbCodigo.Text & "','" & Linea.Cells(0).Value & "','" & Replace(Linea.Cells(1).Value, ",", ".") & "','" & _
           Replace(Linea.Cells(3).Value, ",", ".") & "','" & Replace(Linea.Cells(4).Value, ",", ".") & "','" & _
           Replace(Linea.Cells(5).Value, ",", ".") & "')", Trans)
     Next
+    Catch ex As Exception
+      Sql = ex.Message
+    End Try
 
     If Sql = "" Then
       Trans.Commit()
@@ -303,6 +305,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
     Else
       Conexion.Close()
       MsgBox("Error creando el albarán. No se ha realizado ningún cambio en la base de datos" & vbCrLf + "Detalle del error: " + Sql, MsgBoxStyle.Information)
+      Exit Sub
     End If
 
 
