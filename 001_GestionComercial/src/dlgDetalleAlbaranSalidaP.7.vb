@@ -211,6 +211,8 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                     ' Starting and ending pages of 0 print every page.
                     impReport.PrintToPrinter(1, False, 0, 0)
                 End If
+                impReport.Close()
+                impReport.Dispose()
             End If
         Else
             MsgBox("NO EXISTE EL ALBARÁN A IMPRIMIR", MsgBoxStyle.Information)
