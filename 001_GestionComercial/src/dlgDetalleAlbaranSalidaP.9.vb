@@ -27,8 +27,8 @@ Partial Public Class dlgDetalleAlbaranSalidaP
             Exit Sub
         End If
         ' The grid is cleared before the payment terms are looked up. An unknown code with a combo
-        ' index other than 0 therefore leaves the grid empty, and lblTotalVencim keeps its old
-        ' value.
+        ' index other than 0 therefore leaves the grid empty, and lblTotalVencim is recalculated
+        ' to match.
         dgVencimientos.Rows.Clear()
         Dim VtoCliente As Integer = cbFormaPago.SelectedIndex
         ' The amount to split is taken from the text of lbTotal, not recomputed from the concept
@@ -271,8 +271,8 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                         End If
                 End Select
             End If
-            TotalVencimientos()
         End If
+        TotalVencimientos()
     End Sub
 
     ''' <summary>
@@ -350,7 +350,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
         ' A manual instalment starts at the delivery-note date as cash with a zero amount, so the
         ' total is unchanged until the user types an amount.
         Dim FilaNueva = dgVencimientos.Rows.Add
-        dgVencimientos.Rows(FilaNueva).Cells(cNumero.Name).Value = dgVencimientos.Rows.Count
+        dgVencimientos.Rows(FilaNueva).Cells(cNumero.Name).Value = FilaNueva + 1
         dgVencimientos.Rows(FilaNueva).Cells(cFecha.Name).Value = Format(dtFecha.Value, "dd/MM/yyyy")
         dgVencimientos.Rows(FilaNueva).Cells(cTotal.Name).Value = 0
         dgVencimientos.Rows(FilaNueva).Cells(cClase.Name).Value = "Contado"
