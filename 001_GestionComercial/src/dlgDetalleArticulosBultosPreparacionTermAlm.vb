@@ -831,6 +831,7 @@ Public Class dlgDetalleArticulosBultosPreparacionTermAlm
         TimerPanel.Stop()
         TimerPanel.Enabled = False
         PanelTabla.Visible = False
+        PanelError.Visible = False
         PanelArticulo.Visible = True
         TimerPanel.Enabled = True
         TimerPanel.Start()
