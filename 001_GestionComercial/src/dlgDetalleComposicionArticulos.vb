@@ -355,9 +355,9 @@ Public Class dlgDetalleComposicionArticulos
                     CantidadTotalDisponible += FilaC.Cells(cPreparadoAB.Name).Value - FilaC.Cells(cCantidadConfirmadaAB.Name).Value
                 End If
             Next
-            ' The \ operator rounds both operands to whole numbers and drops the remainder, so 7
+            ' Dividing and rounding down drops the remainder, so 7
             ' prepared of a component used 2 per unit gives 3 complete units.
-            CantidadDisponible = CantidadTotalDisponible \ Dr("Cantidad")
+            CantidadDisponible = Math.Floor(CantidadTotalDisponible / CDbl(Dr("Cantidad")))
             If CantidadDisponible < CantidadMenor Then CantidadMenor = CantidadDisponible
         Next
 

@@ -124,10 +124,10 @@ Partial Public Class frmIndicarArticulosPreparacionArticulosCompuestosSalidaTerm
                     CantidadDisponible += (FilaPedido.Cells(cPreparadoAB.Name).Value - FilaPedido.Cells(cCantidadConfirmadaAB.Name).Value)
                 End If
             Next
-            ' Integer division drops any remainder that cannot make a whole unit: 7 free at 2 per
-            ' unit gives 3. A component quantity of zero raises DivideByZeroException. A component
+            ' Dividing and rounding down drops any remainder that cannot make a whole unit: 7 free
+            ' at 2 per unit gives 3. A component quantity of zero raises an exception. A component
             ' with no matching base row gives 0 and so caps the result at 0.
-            CantidadPosible = CantidadDisponible \ RowCA.Item("Cantidad")
+            CantidadPosible = Math.Floor(CantidadDisponible / CDbl(RowCA.Item("Cantidad")))
             ' The scarcest component sets the limit. For example, components allowing 3 and 5
             ' units, with 4 to prepare, give 3.
             If CantidadPosible < CantidadPreparar Then CantidadPreparar = CantidadPosible
