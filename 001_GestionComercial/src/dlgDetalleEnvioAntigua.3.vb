@@ -266,6 +266,7 @@ Partial Public Class dlgDetalleEnvioAntigua
             lblNombre.Text = oBuscador.Nombre
             CargarDatosCliente()
         End If
+        oBuscador.Dispose()
     End Sub
     Private Sub btnClientes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClientes.Click
         Dim oDatosEmpresa As New frmClientes
@@ -279,6 +280,7 @@ Partial Public Class dlgDetalleEnvioAntigua
             lblNombre.Text = oDatosEmpresa.nombre
             CargarDatosCliente()
         End If
+        oDatosEmpresa.Dispose()
     End Sub
     Private Sub txtNTransportista_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNTransportista.KeyDown
         Dim oDS As New DataSet
@@ -312,6 +314,7 @@ Partial Public Class dlgDetalleEnvioAntigua
             txtNTransportista.Text = oBuscador.Codigo
             lbTransportista.Text = oBuscador.Nombre
         End If
+        oBuscador.Dispose()
     End Sub
     Private Sub btnTransportistas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTransportistas.Click
         Dim f As New dlgTransportistas
@@ -324,6 +327,7 @@ Partial Public Class dlgDetalleEnvioAntigua
             txtNTransportista.Text = f.Codigo
             lbTransportista.Text = f.Descripcion
         End If
+        f.Dispose()
     End Sub
     Private Sub Tabla_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Tabla.CellClick
         ' Entering edit mode on a single click saves the user a second click or a keypress.

@@ -39,7 +39,7 @@ Partial Public Class dlgDetalleEnvioAntigua
             cbPais.Text = frm.Nombre & " - " & frm.Codigo
             CargarComboProvincias()
         End If
-
+        frm.Dispose()
     End Sub
 
     Private Sub btnPaises_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPaises.Click
@@ -54,6 +54,7 @@ Partial Public Class dlgDetalleEnvioAntigua
             cbPais.Text = dlgPaises.Nombre & " - " & dlgPaises.NPais
             CargarComboProvincias()
         End If
+        dlgPaises.Dispose()
     End Sub
 
     Private Sub cbProvincia_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cbProvincia.KeyPress
@@ -91,7 +92,7 @@ Partial Public Class dlgDetalleEnvioAntigua
 
             End If
         End If
-
+        frm.Dispose()
     End Sub
 
     Private Sub btnProvincias_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProvincias.Click
@@ -111,7 +112,7 @@ Partial Public Class dlgDetalleEnvioAntigua
                 CargarComboPoblaciones()
             End If
         End If
-
+        dlgProvincias.Dispose()
 
     End Sub
 
@@ -166,6 +167,7 @@ Partial Public Class dlgDetalleEnvioAntigua
 
             End If
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub btnPoblaciones_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPoblaciones.Click
@@ -197,7 +199,7 @@ Partial Public Class dlgDetalleEnvioAntigua
             End If
 
         End If
-
+        dlgPoblaciones.Dispose()
     End Sub
     Private Sub txtCodPostal_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCodPostal.TextChanged
         FormatoTextBox(sender, 55)
