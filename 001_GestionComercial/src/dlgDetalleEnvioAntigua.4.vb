@@ -156,17 +156,17 @@ Partial Public Class dlgDetalleEnvioAntigua
         If Me.cbPoblacion.Text.Length > 5 Then
             poblacion = "'" & TextoSQL(Microsoft.VisualBasic.Right(Me.cbPoblacion.Text, 5)) & "'"
         Else
-            poblacion = ""
+            poblacion = "null"
         End If
         If Me.cbProvincia.Text.Length > 2 Then
             provincia = "'" & TextoSQL(Microsoft.VisualBasic.Right(Me.cbProvincia.Text, 2)) & "'"
         Else
-            provincia = ""
+            provincia = "null"
         End If
         If Me.cbPais.Text.Length > 3 Then
             pais = "'" & TextoSQL(Microsoft.VisualBasic.Right(Me.cbPais.Text, 3)) & "'"
         Else
-            pais = ""
+            pais = "null"
         End If
 
         dtr0 = New DataSet
@@ -217,7 +217,7 @@ Partial Public Class dlgDetalleEnvioAntigua
             ' descripcion, 8 TipoBulto. Commas become dots so decimal values typed with a comma
             ' are stored as numbers.
             EjecutaSQL("INSERT INTO DetalleBultos (NEnvio,NBulto,Cantidad,TipoBulto,descripcion,Ancho,Hondo,Largo,metrosCub,kilos) VALUES ('" & _
-                 TextoSQL(Me.lbCodigo.Text) & "','" & lin & "','" & TextoSQL(ExtraeCampo(Tabla.Rows(lin).Cells(1).Value, 0, "dd/MM/yy")) & "','" & TextoSQL(Replace(Tabla.Rows(lin).Cells(8).Value, ",", ".")) & "','" & TextoSQL(Replace(Tabla.Rows(lin).Cells(7).Value, ",", ".")) & "','" & TextoSQL(ExtraeCampo(Tabla.Rows(lin).Cells(2).Value, 0, "dd/MM/yy")) & "','" & TextoSQL(ExtraeCampo(Tabla.Rows(lin).Cells(3).Value, 0, "dd/MM/yy")) & "','" & TextoSQL(ExtraeCampo(Tabla.Rows(lin).Cells(4).Value, 0, "dd/MM/yy")) & "','" & TextoSQL(ExtraeCampo(Tabla.Rows(lin).Cells(5).Value, 0, "dd/MM/yy")) & "','" & TextoSQL(ExtraeCampo(Tabla.Rows(lin).Cells(6).Value, 0, "dd/MM/yy")) & "')", True, Nothing, Nothing)
+                 TextoSQL(Me.lbCodigo.Text) & "','" & lin & "','" & TextoSQL(Replace(ExtraeCampo(Tabla.Rows(lin).Cells(1).Value, 0, "dd/MM/yy"), ",", ".")) & "','" & TextoSQL(Replace(Tabla.Rows(lin).Cells(8).Value, ",", ".")) & "','" & TextoSQL(Tabla.Rows(lin).Cells(7).Value) & "','" & TextoSQL(Replace(ExtraeCampo(Tabla.Rows(lin).Cells(2).Value, 0, "dd/MM/yy"), ",", ".")) & "','" & TextoSQL(Replace(ExtraeCampo(Tabla.Rows(lin).Cells(3).Value, 0, "dd/MM/yy"), ",", ".")) & "','" & TextoSQL(Replace(ExtraeCampo(Tabla.Rows(lin).Cells(4).Value, 0, "dd/MM/yy"), ",", ".")) & "','" & TextoSQL(Replace(ExtraeCampo(Tabla.Rows(lin).Cells(5).Value, 0, "dd/MM/yy"), ",", ".")) & "','" & TextoSQL(Replace(ExtraeCampo(Tabla.Rows(lin).Cells(6).Value, 0, "dd/MM/yy"), ",", ".")) & "')", True, Nothing, Nothing)
 
         Next
 
@@ -370,8 +370,8 @@ Partial Public Class dlgDetalleEnvioAntigua
                     Me.txtDestinatario.Text = ""
                     Me.txtCodPostal.Text = ""
                     Me.cbPais.SelectedIndex = 0
-                    Me.cbProvincia.SelectedItem = 0
-                    Me.cbPoblacion.SelectedItem = 0
+                    Me.cbProvincia.SelectedIndex = 0
+                    Me.cbPoblacion.SelectedIndex = 0
                 End If
 
             End If
@@ -379,8 +379,8 @@ Partial Public Class dlgDetalleEnvioAntigua
             Me.txtDestinatario.Text = ""
             Me.txtCodPostal.Text = ""
             Me.cbPais.SelectedIndex = 0
-            Me.cbProvincia.SelectedItem = 0
-            Me.cbPoblacion.SelectedItem = 0
+            Me.cbProvincia.SelectedIndex = 0
+            Me.cbPoblacion.SelectedIndex = 0
         End If
     End Sub
 
