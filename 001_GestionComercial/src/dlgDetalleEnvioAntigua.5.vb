@@ -31,7 +31,7 @@ Partial Public Class dlgDetalleEnvioAntigua
 
         Dim frm As New dlgBuscador
         frm.Owner = Me
-        frm.TipoBuscador = dlgBuscador.Buscadores.TiposClientes
+        frm.TipoBuscador = dlgBuscador.Buscadores.Paises
         frm.Cargar = True
         frm.ShowDialog()
         ' An empty Codigo means nothing was picked, and the country is left unchanged.
@@ -79,7 +79,7 @@ Partial Public Class dlgDetalleEnvioAntigua
             MsgBox("Debe seleccionar un país antes de elegir una provincia", MsgBoxStyle.Exclamation)
         Else
             frm.Owner = Me
-            frm.TipoBuscador = dlgBuscador.Buscadores.FormasPago
+            frm.TipoBuscador = dlgBuscador.Buscadores.Provincias
             ' Combo texts end in " - " plus the code, so the last three characters are the country
             ' code. Provinces use two characters and towns five.
             frm.NPais = Strings.Right(cbPais.Text, 3)
@@ -145,7 +145,7 @@ Partial Public Class dlgDetalleEnvioAntigua
             MsgBox("Debe seleccionar un país y una provincia antes de elegir una población", MsgBoxStyle.Exclamation)
         Else
             frm.Owner = Me
-            frm.TipoBuscador = dlgBuscador.Buscadores.Operarios
+            frm.TipoBuscador = dlgBuscador.Buscadores.Poblaciones
             frm.NPais = Strings.Right(cbPais.Text, 3)
             frm.NProvincia = Strings.Right(cbProvincia.Text, 2)
 
