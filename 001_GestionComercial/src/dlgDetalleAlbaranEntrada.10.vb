@@ -322,8 +322,8 @@ Partial Public Class dlgDetalleAlbaranEntrada
                         End If
                 End Select
             End If
-            TotalVencimientos()
         End If
+        TotalVencimientos()
     End Sub
 
 

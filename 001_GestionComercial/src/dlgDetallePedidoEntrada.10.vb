@@ -259,8 +259,8 @@ Partial Public Class dlgDetallePedidoEntrada
 
                 End Select
             End If
-            Call TotalVencimientos()
         End If
+        Call TotalVencimientos()
     End Sub
 
     Private Sub TotalVencimientos()
