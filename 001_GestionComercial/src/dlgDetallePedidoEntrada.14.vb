@@ -83,9 +83,10 @@ Partial Public Class dlgDetallePedidoEntrada
                             ' Puts a comma before the last CantDecCB digits, e.g. "00125" with 2
                             ' decimals becomes "001,25", which is 1.25 under a culture that uses a
                             ' comma as the decimal separator. If the quantity is no longer than
-                            ' CantDecCB, including when it is empty, nCantidad stays 0.
+                            ' CantDecCB, including when it is empty, or is no number, nCantidad
+                            ' stays 0.
                             If apl.CantDecCB < cantidad.Length Then
-                                nCantidad = Mid(cantidad, 1, cantidad.Length - apl.CantDecCB) + "," + Strings.Right(cantidad, apl.CantDecCB)
+                                Double.TryParse(Mid(cantidad, 1, cantidad.Length - apl.CantDecCB) + "," + Strings.Right(cantidad, apl.CantDecCB), nCantidad)
                             End If
                             If cadenaLeida.Length >= apl.ConcFinCB Then
                                 concepto = Mid(cadenaLeida, apl.ConcIniCB, apl.ConcFinCB - apl.ConcIniCB + 1)

@@ -104,11 +104,11 @@ Partial Public Class frmDetalleAlbaran
                                 ' The last CantDecCB digits are decimals. For example, "000250"
                                 ' with CantDecCB=2 becomes "0002,50", which is 2.5. The comma is
                                 ' read as the decimal separator only under a culture that uses it.
-                                ' If there are no more digits than CantDecCB, the quantity stays
-                                ' 0.
+                                ' If there are no more digits than CantDecCB, or they are no
+                                ' number, the quantity stays 0.
                                 If .CantDecCB < Referencia.Length Then
-                                    Cant = Mid(Referencia, 1, Referencia.Length - .CantDecCB) + _
-                                                    "," + Microsoft.VisualBasic.Right(Referencia, .CantDecCB)
+                                    Double.TryParse(Mid(Referencia, 1, Referencia.Length - .CantDecCB) + _
+                                                    "," + Microsoft.VisualBasic.Right(Referencia, .CantDecCB), Cant)
                                 End If
 
                                 Dim datosArticulo As New clsDatosArticulo
