@@ -85,7 +85,7 @@ Partial Public Class dlgDetallePedidoEntrada
                 Dim IndiceVencimiento As Integer = dgVencimientos.Rows.Add()
 
                 dgVencimientos.Rows(IndiceVencimiento).Cells(cNumero.Name).Value = ExtraeCampo(Dr.Item("Numero"), "", "dd/MM/yy")
-                dgVencimientos.Rows(IndiceVencimiento).Cells(cFecha.Name).Value = ExtraeCampo(Dr.Item("Fecha"), "dd/MM/yyyy", "dd/MM/yy")
+                dgVencimientos.Rows(IndiceVencimiento).Cells(cFecha.Name).Value = ExtraeCampo(Dr.Item("Fecha"), "", "dd/MM/yyyy")
                 dgVencimientos.Rows(IndiceVencimiento).Cells(cTotal.Name).Value = ExtraeCampo(Dr.Item("Total"), "", "dd/MM/yy")
                 dgVencimientos.Rows(IndiceVencimiento).Cells(cClase.Name).Value = ExtraeCampo(Dr.Item("Clase"), "", "dd/MM/yy")
 

@@ -94,7 +94,7 @@ Partial Public Class frmDetalleFacturaEntrada
         For Each MiFila As DataRow In Datos.Tables(0).Rows
             Dim row As Integer = dgVencimientos.Rows.Add
             dgVencimientos.Rows(row).Cells(cNumero.Name).Value = ExtraeCampo(MiFila.Item("Numero"), "", "dd/MM/yy")
-            dgVencimientos.Rows(row).Cells(cFecha.Name).Value = ExtraeCampo(MiFila.Item("Fecha"), "dd/MM/yyyy", "dd/MM/yy")
+            dgVencimientos.Rows(row).Cells(cFecha.Name).Value = ExtraeCampo(MiFila.Item("Fecha"), "", "dd/MM/yyyy")
             dgVencimientos.Rows(row).Cells(cTotal.Name).Value = ExtraeCampo(MiFila.Item("Total"), "", "dd/MM/yy")
             dgVencimientos.Rows(row).Cells(cClase.Name).Value = ExtraeCampo(MiFila.Item("Clase"), "", "dd/MM/yy")
         Next
