@@ -26,8 +26,12 @@ Partial Public Class dlgDetallePedidoEntrada
         Dim IVas2 As New DataSet
         CargarDatosEmpresa(Dsinformes)
         ConsultaSQL("SELECT PedidosEntrada.*, Proveedores.Nombre As Proveedor,Proveedores.CIF,Proveedores.Direccion,Proveedores.CPostal,Proveedores.Poblacion,Proveedores.Provincia,Proveedores.Pais,Proveedores.Telefono,Proveedores.Fax,Proveedores.web FROM Proveedores INNER JOIN PedidosEntrada ON Proveedores.NProveedor = PedidosEntrada.NProveedor WHERE PedidosEntrada.NPedido='" & Replace(NPedidoImprimir, "'", "''") & "'", IVas)
-        ' Rows(0) assumes the query returned a row. Because of the INNER JOIN, an order whose
-        ' supplier is missing returns no rows and this read throws.
+        ' Rows(0) needs the query to return a row. Because of the INNER JOIN, an order whose
+        ' supplier is missing returns no rows, so nothing is printed.
+        If IVas.Tables(0).Rows.Count = 0 Then
+            MsgBox("No se han encontrado los datos del pedido o de su proveedor", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
         Poblacion = ExtraeCampo(IVas.Tables(0).Rows(0).Item("Poblacion"))
         Dim Provincia As String = ExtraeCampo(IVas.Tables(0).Rows(0).Item("Provincia"))
         Pais = ExtraeCampo(IVas.Tables(0).Rows(0).Item("Pais"))
