@@ -29,7 +29,7 @@ Public Class dlgDetalleReservas
                              " From ArticulosPedidos  LEFT OUTER JOIN Pedidos ON Pedidos.NPedido=ArticulosPedidos.NPedido LEFT OUTER JOIN Clientes ON Pedidos.NCliente=Clientes.NCliente " & _
                              " Where NArticulo='" & Replace(NArticulo, "'", "''") & "' and Talla='" & Replace(Talla, "'", "''") & "' and Color='" & Replace(Color, "'", "''") & "'" & _
                              " and (ISNULL(dbo.Pedidos.Archivado, '0') = '0')" & _
-                             " GROUP BY Pedidos.NPedido,Clientes.Nombre,CantidadReservada ) As T1" & _
+                             " GROUP BY Pedidos.NPedido,Clientes.Nombre ) As T1" & _
                              " Where T1.CantidadReservada<>0  order by T1.NPedido", DS)
         Tabla.Items.Clear()
         ' Subitems go on the last added item, in the same order as the cNPedido, cCantidad and
