@@ -111,6 +111,9 @@ Public Class dlgDevolucion
                 lbContabilizado.ImageIndex = 20
             End If
             chSumarGasto.Checked = ExtraeCampo(data.Tables(0).Rows(0).Item("SumarGasto"), False)
+        Else
+            lbContabilizado.Text = "No Contabilizada"
+            lbContabilizado.ImageIndex = 20
         End If
     End Sub
 
