@@ -278,14 +278,13 @@ Public Class dlgDiseñosEtiquetas
             If e.ColumnIndex = cBuscar.Index Then
                 If Abrir.ShowDialog = Windows.Forms.DialogResult.OK Then
                     If Abrir.FileName <> "" Then
+                        Dim archivo As FileStream = Nothing
                         Try
 
                             Dim index As Integer = e.RowIndex
                             If dgDiseños.Rows.Item(e.RowIndex).IsNewRow Then
                                 index = dgDiseños.Rows.Add
                             End If
-
-                            Dim archivo As FileStream
 
                             archivo = File.Open(Abrir.FileName, FileMode.Open)
                             ' Mid is 1-based and LastIndexOf is 0-based, so adding 2 starts just
@@ -306,13 +305,15 @@ Public Class dlgDiseñosEtiquetas
                             archivo.Close()
                         Catch
                             MsgBox("No se ha podido abrir el documento", MsgBoxStyle.Information)
+                        Finally
+                            If archivo IsNot Nothing Then archivo.Close()
                         End Try
                     End If
                 End If
             End If
 
             If e.ColumnIndex = cModificarInforme.Index Then
-                If Not dgDiseños.Rows.Item(e.RowIndex).IsNewRow Then
+                If e.RowIndex >= 0 AndAlso Not dgDiseños.Rows.Item(e.RowIndex).IsNewRow AndAlso dgDiseños.Item(cDocumento.Name, e.RowIndex).Tag IsNot Nothing Then
                     Dim indice As Integer = e.RowIndex
                     Dim bytes() As Byte = CType(dgDiseños.Item(cDocumento.Name, indice).Tag, Byte())
 
@@ -348,7 +349,7 @@ Public Class dlgDiseñosEtiquetas
             End If
 
             If e.ColumnIndex = cPlantillaImpresora.Index Then
-                If Not dgDiseños.Rows.Item(e.RowIndex).IsNewRow Then
+                If e.RowIndex >= 0 AndAlso Not dgDiseños.Rows.Item(e.RowIndex).IsNewRow Then
                     Dim ptf As New dlgListaPresets
                     ptf.Owner = Me
                     If ptf.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -398,6 +399,8 @@ Public Class dlgDiseñosEtiquetas
             ' The base report is exported to a temp .rpt named after the answer, then read back as
             ' the row's document bytes.
             informe.ExportToDisk(ExportFormatType.CrystalReport, System.IO.Path.GetTempPath & respuesta & ".rpt")
+            informe.Close()
+            informe.Dispose()
 
             Dim archivo As FileStream
 
