@@ -286,7 +286,7 @@ Public Class dlgDiseñosEtiquetas
                                 index = dgDiseños.Rows.Add
                             End If
 
-                            archivo = File.Open(Abrir.FileName, FileMode.Open)
+                            archivo = File.Open(Abrir.FileName, FileMode.Open, FileAccess.Read)
                             ' Mid is 1-based and LastIndexOf is 0-based, so adding 2 starts just
                             ' past the last backslash. For "C:\a\label.rpt", LastIndexOf gives 4
                             ' and Mid starts at 6, which yields "label.rpt". Mid stops at the end

@@ -260,6 +260,7 @@ Public Class dlgDiseñosImpresiones
 
     Private Sub dgDiseños_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgDiseños.CellClick
         Dim col As Integer = e.ColumnIndex
+        If e.RowIndex < 0 Then Exit Sub
 
         If col = cBuscar.Index Then
             If Abrir.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -269,7 +270,7 @@ Public Class dlgDiseñosImpresiones
                     Dim Documento As String
                     Dim binario() As Byte
                     Try
-                        fichero = System.IO.File.Open(Abrir.FileName, System.IO.FileMode.Open)
+                        fichero = System.IO.File.Open(Abrir.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
                         ' LastIndexOf is 0-based and Mid is 1-based, so +2 starts just after the
                         ' last backslash. For "C:\a\b.rpt" the index is 4, so Mid starts at 6 and
                         ' returns "b.rpt"; the length of 6 runs past the end, and Mid stops at the
@@ -286,7 +287,7 @@ Public Class dlgDiseñosImpresiones
                         fichero.Read(binario, 0, fichero.Length)
                         fichero.Close()
                     Catch ex As Exception
-
+                        MsgBox("Error al cargar el informe." & ex.Message, MsgBoxStyle.Information)
                     End Try
                 End If
             End If
