@@ -169,6 +169,7 @@ Public movimiento As Boolean
             cmbHileras.Text = dlg.dgUbicaciones.SelectedRows(0).Cells(dlg.cHilera.Name).Value
             cmbAlturas.Text = dlg.dgUbicaciones.SelectedRows(0).Cells(dlg.cAltura.Name).Value
         End If
+        dlg.Dispose()
     End Sub
 
 End Class
