@@ -429,6 +429,10 @@ Public Class dlgEmpresas
                     Catch ex As Exception
                         'Se indica el error
                         MsgBox("Se ha producido un error al ejecutar el siguiente comando:" & vbNewLine & comandoSQL & vbNewLine & "Error: " & Err.Description, vbCritical)
+                    Finally
+                        If Conexion.State = ConnectionState.Open Then
+                            Conexion.Close()
+                        End If
                     End Try
                 End If
 
@@ -565,9 +569,20 @@ Public Class dlgEmpresas
     ''' </summary>
     Private Sub btnSeleccionar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSeleccionar.Click
         If Tabla.SelectedItems.Count > 0 Then
+            Dim empresaAnterior As String = Empresa
+            Dim cadenaConexionAnterior As String = CadenaConexion
+            Dim cadenaConexAnterior As String = CadenaConex
+            Dim conexionAnterior As SqlConnection = Conexion
+
             Empresa = Tabla.SelectedItems(0).Text
 
             If ConexionSQL() = False Then
+                'Se restaura la empresa anterior
+                Empresa = empresaAnterior
+                CadenaConexion = cadenaConexionAnterior
+                CadenaConex = cadenaConexAnterior
+                Conexion = conexionAnterior
+
                 'Indicamos el error
                 MsgBox("No se encuentra la base de datos de la empresa seleccionada, seleccione otra")
 
