@@ -52,6 +52,7 @@ Public Class dlgEntidadesBancarias
                 End If
             Next
         End If
+        f.Dispose()
 
     End Sub
 
