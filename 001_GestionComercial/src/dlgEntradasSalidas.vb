@@ -195,7 +195,7 @@ Public Class dlgEntradasSalidas
                         " AlbaranesEntrada ON DetalleAlbaranEntrada.NAlbaran = AlbaranesEntrada.NAlbaran INNER JOIN " & _
                         " Articulos ON DetalleAlbaranEntrada.NArticulo = Articulos.NArticulo LEFT OUTER JOIN  " & _
                         " Proveedores ON AlbaranesEntrada.NProveedor = Proveedores.NProveedor " & _
-                        " WHERE 1=1 " & strFecha & strFiltro & _
+                        " WHERE DetalleAlbaranEntrada.CompraVenta='True' " & strFecha & strFiltro & _
                         " GROUP BY  Proveedores.Nombre,AlbaranesEntrada.NAlbaran,AlbaranesEntrada.Fecha,DetalleAlbaranEntrada.Precio Order By AlbaranesEntrada.NAlbaran", BS)
             If BS.Tables(0).Rows.Count > 0 Then
                 Dim D As New DataSetImp
