@@ -405,6 +405,7 @@ Public Class dlgEntregaRecepcionConsumoMP
                     End If
                 End If
             Catch ex As Exception
+                MsgBox("Error al procesar la lectura: " & ex.Message, MsgBoxStyle.Exclamation)
             End Try
         End If
 
