@@ -72,7 +72,7 @@ Partial Public Class dlgEstadisticas
             Case 1
                 whereFTC = " and (LEFT(Facturas.NFactura, 1) = 'P')"
             Case 2
-                whereF = ""
+                whereFTC = ""
         End Select
 
         ' The sorter is removed first so the rows keep the NArticulo order from the query instead
@@ -113,7 +113,7 @@ Partial Public Class dlgEstadisticas
                 For Each itemTablaBen In ds.Tables(0).Rows
                     ' Purchase figures are matched on article, size and colour, and only the first
                     ' matching row is used. An article with sales but no purchases gets zero cost.
-                    Dim datav As New DataView(dsH.Tables(0), "Narticulo='" & ExtraeCampo(itemTablaBen("NArticulo"), "", "dd/MM/yy") & "' and Talla='" & ExtraeCampo(itemTablaBen("Talla"), "", "dd/MM/yy") & "' and Color='" & ExtraeCampo(itemTablaBen("Color"), "", "dd/MM/yy") & "'", "", DataViewRowState.CurrentRows)
+                    Dim datav As New DataView(dsH.Tables(0), "Narticulo='" & ExtraeCampo(itemTablaBen("NArticulo"), "", "dd/MM/yy") & "' and Talla='" & CStr(ExtraeCampo(itemTablaBen("Talla"), "", "dd/MM/yy")).Replace("'", "''") & "' and Color='" & CStr(ExtraeCampo(itemTablaBen("Color"), "", "dd/MM/yy")).Replace("'", "''") & "'", "", DataViewRowState.CurrentRows)
 
                     If datav.ToTable.Rows.Count > 0 Then
                         nCantidadCompra = ExtraeCampo(datav.ToTable.Rows(0).Item("CantCompra"), 0, "dd/MM/yy")
