@@ -84,13 +84,13 @@ Partial Public Class dlgEstadisticas
         If chTallasColoresBen.Checked = True Then
             ' Sales and purchases are summed in separate queries because joining both detail
             ' tables in one query would repeat each sale once per purchase line before summing.
-            ConsultaSQL(" SELECT     Articulos.Nombre, Articulos.Referencia, Articulos.Referencia2,DetalleFactura.Talla,DetalleFactura.Color, Articulos.NArticulo, ISNULL(SUM(DetalleFactura.Importe), 0) AS ImpVenta, ISNULL(SUM(DetalleFactura.Cantidad), 0)  AS CantVenta " & _
+            ConsultaSQL(" SELECT     Articulos.Nombre, Articulos.Referencia, Articulos.Referencia2,StockArticulos.Talla,StockArticulos.Color, Articulos.NArticulo, ISNULL(SUM(DetalleFactura.Importe), 0) AS ImpVenta, ISNULL(SUM(DetalleFactura.Cantidad), 0)  AS CantVenta " & _
                                " FROM Articulos Inner Join StockArticulos ON StockArticulos.NArticulo=Articulos.NArticulo " & _
                                " LEFT OUTER JOIN DetalleFactura ON DetalleFactura.NArticulo=StockArticulos.NArticulo and DetalleFactura.Talla=StockArticulos.Talla and DetalleFactura.Color=StockArticulos.Color " & _
                                " LEFT OUTER JOIN Facturas ON Facturas.NFactura=DetalleFactura.NFactura " & _
                                " LEFT OUTER JOIN SeriesFacturas ON LEFT(Facturas.NFactura, 1) = SeriesFacturas.Serie " & _
                                " WHERE  1=1 " & whereFTC & "  AND (isNull(SeriesFacturas.proforma,'false') = 'False') " & where & whereC & whereT & whereF & _
-                               " GROUP BY Articulos.NArticulo, Articulos.Nombre, Articulos.Referencia, Articulos.Referencia2,DetalleFactura.Talla,DetalleFactura.Color Order By NArticulo", ds)
+                               " GROUP BY Articulos.NArticulo, Articulos.Nombre, Articulos.Referencia, Articulos.Referencia2,StockArticulos.Talla,StockArticulos.Color Order By NArticulo", ds)
 
             ' Purchases are not filtered by series or proforma, so only the name, size, colour and
             ' date filters apply to them.

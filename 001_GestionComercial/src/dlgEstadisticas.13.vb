@@ -42,21 +42,20 @@ Partial Public Class dlgEstadisticas
             ' text, so the server must read them day first.
             Desde = " AND Facturas.Fecha BETWEEN '" & Format(dtDesdeBen.Value, "dd/MM/yyyy") & "' AND '" & Format(dtHastaBen.Value, "dd/MM/yyyy") & "'"
             Hasta = " AND FacturasEntrada.Fecha BETWEEN '" & Format(dtDesdeBen.Value, "dd/MM/yyyy") & "' AND '" & Format(dtHastaBen.Value, "dd/MM/yyyy") & "'"
-            TituloLis = "Facturación de artículos entre " & Format(dtDesde.Value, "dd/MM/yyyy") & " y " & Format(dtHasta.Value, "dd/MM/yyyy")
+            TituloLis = "Facturación de artículos entre " & Format(dtDesdeBen.Value, "dd/MM/yyyy") & " y " & Format(dtHastaBen.Value, "dd/MM/yyyy")
         Else
             Desde = ""
             Hasta = ""
         End If
         ' tipo picks the sales series. 0 excludes invoice numbers starting with P and 1 keeps only
-        ' those. 2 drops the date filter on sales but keeps it on purchases. The purchase queries
-        ' never use SerieAbono.
+        ' those. 2 applies no series filter. The purchase queries never use SerieAbono.
         Select Case tipo
             Case 0
                 SerieAbono = " and (LEFT(Facturas.NFactura, 1) <> 'P')"
             Case 1
                 SerieAbono = " and (LEFT(Facturas.NFactura, 1) = 'P')"
             Case 2
-                Desde = ""
+                SerieAbono = ""
         End Select
 
         If chTallasColoresBen.Checked Then
@@ -64,7 +63,7 @@ Partial Public Class dlgEstadisticas
             ' even with no sales, and ISNULL turns those sums into 0. A null proforma flag, for a
             ' missing invoice or series, counts as not proforma, so only proforma series are left
             ' out.
-            ConsultaSQL(" SELECT     Articulos.Nombre, Articulos.Referencia, Articulos.Referencia2,DetalleFactura.Talla,DetalleFactura.Color, " _
+            ConsultaSQL(" SELECT     Articulos.Nombre, Articulos.Referencia, Articulos.Referencia2,StockArticulos.Talla,StockArticulos.Color, " _
                                    & "Articulos.NArticulo, ISNULL(SUM(DetalleFactura.Importe), 0) AS ImpVenta, " _
                                    & "ISNULL(SUM(DetalleFactura.Cantidad), 0)  AS CantVenta  " _
                                    & "FROM Articulos Inner Join StockArticulos ON StockArticulos.NArticulo=Articulos.NArticulo  " _
@@ -75,7 +74,7 @@ Partial Public Class dlgEstadisticas
                                    & " WHERE  1=1 " & SerieAbono _
                                    & "  AND (isNull(SeriesFacturas.proforma,'false') = 'False') " _
                                    & Consulta & Colores & Tallas & Desde _
-                                   & " GROUP BY Articulos.NArticulo, Articulos.Nombre, Articulos.Referencia, Articulos.Referencia2,DetalleFactura.Talla,DetalleFactura.Color " _
+                                   & " GROUP BY Articulos.NArticulo, Articulos.Nombre, Articulos.Referencia, Articulos.Referencia2,StockArticulos.Talla,StockArticulos.Color " _
                                    & "Order By NArticulo", DatosListados)
 
             ' The purchase totals use the same grouping as the sales query so that each sales row
@@ -105,8 +104,8 @@ Partial Public Class dlgEstadisticas
                     ' queries group by. A sales row with no matching purchase row gets zero
                     ' quantity and zero cost.
                     Dim ds2 As DataView = New DataView(d2.Tables(0), "Narticulo='" & ExtraeCampo(rw("NArticulo"), "", "dd/MM/yy") _
-                                                                          & "' and Talla='" & ExtraeCampo(rw("Talla"), "", "dd/MM/yy") _
-                                                                          & "' and Color='" & ExtraeCampo(rw("Color"), "", "dd/MM/yy") & "'", "", DataViewRowState.CurrentRows)
+                                                                          & "' and Talla='" & CStr(ExtraeCampo(rw("Talla"), "", "dd/MM/yy")).Replace("'", "''") _
+                                                                          & "' and Color='" & CStr(ExtraeCampo(rw("Color"), "", "dd/MM/yy")).Replace("'", "''") & "'", "", DataViewRowState.CurrentRows)
                     If ds2.ToTable.Rows.Count > 0 Then
                         totalcompralineas = ExtraeCampo(ds2.ToTable.Rows(0).Item("CantCompra"), 0, "dd/MM/yy")
                         TotalCompra = ExtraeCampo(ds2.ToTable.Rows(0).Item("ImpCompra"), 0, "dd/MM/yy")
@@ -146,6 +145,8 @@ Partial Public Class dlgEstadisticas
                 ImprimirLis.Impresora.Refresh()
                 ' The dialog is modal, so the method returns only after the preview is closed.
                 ImprimirLis.ShowDialog()
+                ImprimirLis.Dispose()
+                ListadoConjunto.Dispose()
             End If
         Else
             ' Without size and colour, both queries group by article only, giving one row per
@@ -223,6 +224,8 @@ Partial Public Class dlgEstadisticas
                 ImprimirLis.Impresora.ReportSource = ListadoConjunto
                 ImprimirLis.Impresora.Refresh()
                 ImprimirLis.ShowDialog()
+                ImprimirLis.Dispose()
+                ListadoConjunto.Dispose()
             End If
         End If
 
