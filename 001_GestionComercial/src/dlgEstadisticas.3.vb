@@ -166,6 +166,8 @@ Partial Public Class dlgEstadisticas
                 formImprimir.Impresora.ReportSource = miListado
                 formImprimir.Impresora.Refresh()
                 formImprimir.ShowDialog()
+                formImprimir.Dispose()
+                miListado.Dispose()
             End If
         Else
 
@@ -198,6 +200,8 @@ Partial Public Class dlgEstadisticas
                 formImprimir.Impresora.ReportSource = miListado
                 formImprimir.Impresora.Refresh()
                 formImprimir.ShowDialog()
+                formImprimir.Dispose()
+                miListado.Dispose()
             End If
         End If
 
