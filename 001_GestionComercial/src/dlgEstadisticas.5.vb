@@ -170,7 +170,7 @@ Partial Public Class dlgEstadisticas
         End If
         If chRepresentante.Checked Then cadena = cadena & "Representante :" & txtRepresentante.Text & vbCrLf
         If chNombreArt.Checked And txtNombreArt.Text <> "" Then
-            cadena = cadena & "Articulo " & txtArticulo2.Text & vbCrLf
+            cadena = cadena & "Articulo " & txtNombreArt.Text & vbCrLf
         End If
 
         If chFechaInicio.Checked Then
