@@ -43,7 +43,7 @@ Partial Public Class dlgEstadisticas
         If cbColores6.SelectedIndex > 0 Then
             ' The combo text must have the form "x - value", since the part after the first "-" is
             ' the colour compared. Index 0 is the no-filter entry, so it adds no condition.
-            BuscaCA = " AND ArticulosPedidos.Color='" & Replace(cbColores6.Text.Split("-")(1).Trim, "'", "''") & "' "
+            BuscaCA = " AND ArticulosPedidos.Color='" & Replace(cbColores6.Text.Split(New Char() {"-"c}, 2)(1).Trim, "'", "''") & "' "
         Else
             BuscaCA = ""
         End If
@@ -51,7 +51,7 @@ Partial Public Class dlgEstadisticas
         If cbTallas6.SelectedIndex > 0 Then
             ' The size combo follows the same "x - value" rule as the colour combo, with index 0
             ' meaning no filter.
-            BuscaEstados = " AND ArticulosPedidos.Talla='" & Replace(cbTallas6.Text.Split("-")(1).Trim, "'", "''") & "' "
+            BuscaEstados = " AND ArticulosPedidos.Talla='" & Replace(cbTallas6.Text.Split(New Char() {"-"c}, 2)(1).Trim, "'", "''") & "' "
         Else
             BuscaEstados = ""
         End If

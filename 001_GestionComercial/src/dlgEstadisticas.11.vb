@@ -40,7 +40,7 @@ Partial Public Class dlgEstadisticas
             ' The index 0 entry means no colour filter. Other entries are read as "code - value",
             ' and the trimmed segment after the first hyphen is compared; for example, "03 - Rojo"
             ' gives Rojo. Quotes are doubled to stay inside the SQL literal.
-            FiltrColor = " AND DetalleArticulosOrden.Color='" & cbColoresFab.Text.Split("-")(1).Trim.Replace("'", "''") & "' "
+            FiltrColor = " AND DetalleArticulosOrden.Color='" & cbColoresFab.Text.Split(New Char() {"-"c}, 2)(1).Trim.Replace("'", "''") & "' "
         Else
             FiltrColor = ""
         End If
@@ -48,7 +48,7 @@ Partial Public Class dlgEstadisticas
         If cbTallasFab.SelectedIndex > 0 Then
             ' Same rule as the colour filter: index 0 applies no filter, and the trimmed segment
             ' after the first hyphen is the size compared.
-            FiltrTalla = " AND DetalleArticulosOrden.Talla='" & cbTallasFab.Text.Split("-")(1).Trim.Replace("'", "''") & "' "
+            FiltrTalla = " AND DetalleArticulosOrden.Talla='" & cbTallasFab.Text.Split(New Char() {"-"c}, 2)(1).Trim.Replace("'", "''") & "' "
         Else
             FiltrTalla = ""
         End If

@@ -37,8 +37,8 @@ Partial Public Class dlgEstadisticas
         If cbColoresBen.SelectedIndex > 0 Then
             ' The combo text is read as "code - value", and the part after the dash is what the
             ' detail rows store. Index 0 means no filter.
-            whereC = " AND DetalleFactura.Color='" & cbColoresBen.Text.Split("-")(1).Trim.Replace("'", "''") & "'"
-            whereCC = " AND DetalleFacturaEntrada.Color='" & cbColoresBen.Text.Split("-")(1).Trim.Replace("'", "''") & "' "
+            whereC = " AND DetalleFactura.Color='" & cbColoresBen.Text.Split(New Char() {"-"c}, 2)(1).Trim.Replace("'", "''") & "'"
+            whereCC = " AND DetalleFacturaEntrada.Color='" & cbColoresBen.Text.Split(New Char() {"-"c}, 2)(1).Trim.Replace("'", "''") & "' "
         Else
             whereC = ""
             whereCC = ""
@@ -46,8 +46,8 @@ Partial Public Class dlgEstadisticas
 
         'Buscamos tallas
         If cbTallasBen.SelectedIndex > 0 Then
-            whereT = " AND DetalleFactura.Talla='" & cbTallasBen.Text.Split("-")(1).Trim.Replace("'", "''") & "'"
-            whereFT = " AND DetalleFacturaEntrada.Talla='" & cbTallasBen.Text.Split("-")(1).Trim.Replace("'", "''") & "' "
+            whereT = " AND DetalleFactura.Talla='" & cbTallasBen.Text.Split(New Char() {"-"c}, 2)(1).Trim.Replace("'", "''") & "'"
+            whereFT = " AND DetalleFacturaEntrada.Talla='" & cbTallasBen.Text.Split(New Char() {"-"c}, 2)(1).Trim.Replace("'", "''") & "' "
         Else
             whereT = ""
             whereFT = ""

@@ -24,15 +24,15 @@ Partial Public Class dlgEstadisticas
         If cbColoresBen.SelectedIndex > 0 Then
             ' Sales and purchases read different detail tables, so each filter is built twice with
             ' the matching table name.
-            Colores = " AND DetalleFactura.Color='" & cbColoresBen.Text.Split("-")(1).Trim.Replace("'", "''") & "'"
-            colorart = " AND DetalleFacturaEntrada.Color='" & cbColoresBen.Text.Split("-")(1).Trim.Replace("'", "''") & "' "
+            Colores = " AND DetalleFactura.Color='" & cbColoresBen.Text.Split(New Char() {"-"c}, 2)(1).Trim.Replace("'", "''") & "'"
+            colorart = " AND DetalleFacturaEntrada.Color='" & cbColoresBen.Text.Split(New Char() {"-"c}, 2)(1).Trim.Replace("'", "''") & "' "
         Else
             Colores = ""
             colorart = ""
         End If
         If cbTallasBen.SelectedIndex > 0 Then
-            Tallas = " AND DetalleFactura.Talla='" & cbTallasBen.Text.Split("-")(1).Trim.Replace("'", "''") & "'"
-            tallaart = " AND DetalleFacturaEntrada.Talla='" & cbTallasBen.Text.Split("-")(1).Trim.Replace("'", "''") & "' "
+            Tallas = " AND DetalleFactura.Talla='" & cbTallasBen.Text.Split(New Char() {"-"c}, 2)(1).Trim.Replace("'", "''") & "'"
+            tallaart = " AND DetalleFacturaEntrada.Talla='" & cbTallasBen.Text.Split(New Char() {"-"c}, 2)(1).Trim.Replace("'", "''") & "' "
         Else
             Tallas = ""
             tallaart = ""

@@ -34,16 +34,16 @@ Partial Public Class dlgEstadisticas
         End If
 
         If cbColores.SelectedIndex > 0 Then
-            ' This takes the text between the first and second hyphen of the "Group - Size" items
-            ' built in CargaComboTallas. It matches only while the group name holds no hyphen.
+            ' This takes the text after the first hyphen of the "Group - Size" items built in
+            ' CargaComboTallas. It matches only while the group name holds no hyphen.
             ' Index 0 is the "< NINGUNA >" placeholder and means no filter.
-            filtroColor = " AND DetalleFactura.Color='" & Replace(cbColores.Text.Split("-")(1).Trim, "'", "''") & "' "
+            filtroColor = " AND DetalleFactura.Color='" & Replace(cbColores.Text.Split(New Char() {"-"c}, 2)(1).Trim, "'", "''") & "' "
         Else
             filtroColor = ""
         End If
 
         If cbTallas.SelectedIndex > 0 Then
-            filtroTalla = " AND DetalleFactura.Talla='" & Replace(cbTallas.Text.Split("-")(1).Trim, "'", "''") & "' "
+            filtroTalla = " AND DetalleFactura.Talla='" & Replace(cbTallas.Text.Split(New Char() {"-"c}, 2)(1).Trim, "'", "''") & "' "
         Else
             filtroTalla = ""
         End If

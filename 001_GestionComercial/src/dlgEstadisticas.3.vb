@@ -87,15 +87,15 @@ Partial Public Class dlgEstadisticas
         End If
 
         If cbColores6.SelectedIndex > 0 Then
-            ' The colour is taken from the text between the first and second hyphen, so the "group
-            ' - colour" item format built in CargaComboColores must be kept.
-            condColor = " AND ArticulosPedidos.Color='" & cbColores6.Text.Split("-")(1).Trim.Replace("'", "''") & "' "
+            ' The colour is taken from the text after the first hyphen, so the "group - colour"
+            ' item format built in CargaComboColores must be kept.
+            condColor = " AND ArticulosPedidos.Color='" & cbColores6.Text.Split(New Char() {"-"c}, 2)(1).Trim.Replace("'", "''") & "' "
         Else
             condColor = ""
         End If
 
         If cbTallas6.SelectedIndex > 0 Then
-            condTalla = " AND ArticulosPedidos.Talla='" & cbTallas6.Text.Split("-")(1).Trim.Replace("'", "''") & "' "
+            condTalla = " AND ArticulosPedidos.Talla='" & cbTallas6.Text.Split(New Char() {"-"c}, 2)(1).Trim.Replace("'", "''") & "' "
         Else
             condTalla = ""
         End If

@@ -34,12 +34,12 @@ Partial Public Class dlgEstadisticas
         ' Index 0 means no colour filter. Other entries must contain a "-", and the code after the
         ' first "-" is the value compared.
         If cbColores.SelectedIndex > 0 Then
-            condColor = " AND DetalleFactura.Color='" & Replace(cbColores.Text.Split("-")(1).Trim, "'", "''") & "' "
+            condColor = " AND DetalleFactura.Color='" & Replace(cbColores.Text.Split(New Char() {"-"c}, 2)(1).Trim, "'", "''") & "' "
         Else
             condColor = ""
         End If
         If cbTallas.SelectedIndex > 0 Then
-            condTalla = " AND DetalleFactura.Talla='" & Replace(cbTallas.Text.Split("-")(1).Trim, "'", "''") & "' "
+            condTalla = " AND DetalleFactura.Talla='" & Replace(cbTallas.Text.Split(New Char() {"-"c}, 2)(1).Trim, "'", "''") & "' "
         Else
             condTalla = ""
         End If

@@ -26,14 +26,14 @@ Partial Public Class dlgEstadisticas
         End If
 
         If cbColoresFab.SelectedIndex > 0 Then
-            ' Index 0 means no filter. Each entry must contain a hyphen, and only the text between
-            ' the first and second hyphen, trimmed, is compared. An entry without a hyphen makes
+            ' Index 0 means no filter. Each entry must contain a hyphen, and the text after the
+            ' first hyphen, trimmed, is compared. An entry without a hyphen makes
             ' Split(...)(1) throw.
-            CondicionColorFab = " AND ArticulosOrdenes.Color='" & cbColoresFab.Text.Split("-")(1).Trim.Replace("'", "''") & "' "
+            CondicionColorFab = " AND ArticulosOrdenes.Color='" & cbColoresFab.Text.Split(New Char() {"-"c}, 2)(1).Trim.Replace("'", "''") & "' "
         Else : CondicionColorFab = ""
         End If
         If cbTallasFab.SelectedIndex > 0 Then
-            CondicionTallaFab = " AND ArticulosOrdenes.Talla='" & cbTallasFab.Text.Split("-")(1).Trim.Replace("'", "''") & "' "
+            CondicionTallaFab = " AND ArticulosOrdenes.Talla='" & cbTallasFab.Text.Split(New Char() {"-"c}, 2)(1).Trim.Replace("'", "''") & "' "
         Else : CondicionTallaFab = ""
         End If
         ' When unchecked, CondicionFechaFab stays Nothing. VB concatenates Nothing as an empty

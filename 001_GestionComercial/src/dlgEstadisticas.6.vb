@@ -28,14 +28,14 @@ Partial Public Class dlgEstadisticas
             ' Only the text after the first "-" of the combo entry is compared, so "03 - ROJO"
             ' filters on "ROJO". Every entry past index 0 must contain a "-", and index 0 means no
             ' colour filter.
-            CadColor = " AND DetalleFactura.Color='" & cbColores2.Text.Split("-")(1).Trim.Replace("'", "''") & "' "
+            CadColor = " AND DetalleFactura.Color='" & cbColores2.Text.Split(New Char() {"-"c}, 2)(1).Trim.Replace("'", "''") & "' "
         Else
             CadColor = ""
         End If
         If cbTallas2.SelectedIndex > 0 Then
             ' This follows the same rule as the colour filter: the text after the first "-" is
             ' used, and index 0 means no size filter.
-            CadTalla = " AND DetalleFactura.Talla='" & cbTallas2.Text.Split("-")(1).Trim.Replace("'", "''") & "' "
+            CadTalla = " AND DetalleFactura.Talla='" & cbTallas2.Text.Split(New Char() {"-"c}, 2)(1).Trim.Replace("'", "''") & "' "
         Else
             CadTalla = ""
         End If
@@ -107,6 +107,9 @@ Partial Public Class dlgEstadisticas
                 dlgImp.Impresora.ReportSource = Listado
                 dlgImp.Impresora.Refresh()
                 dlgImp.ShowDialog()
+                dlgImp.Dispose()
+                Listado.Close()
+                Listado.Dispose()
             End If
         Else
             ConsultaSQL(" SELECT Articulos.Nombre, Articulos.Referencia,DetalleFactura.Talla,DetalleFactura.Color, Articulos.NArticulo, ISNULL(SUM(DetalleFactura.Importe), 0) AS Imp, ISNULL(SUM(DetalleFactura.Cantidad), 0)  AS Cant " & _
@@ -131,6 +134,9 @@ Partial Public Class dlgEstadisticas
                 dlgImp.Impresora.ReportSource = Listado2
                 dlgImp.Impresora.Refresh()
                 dlgImp.ShowDialog()
+                dlgImp.Dispose()
+                Listado2.Close()
+                Listado2.Dispose()
             End If
         End If
 
@@ -294,12 +300,12 @@ Partial Public Class dlgEstadisticas
             CadArticulo = ""
         End If
         If cbColores2.SelectedIndex > 0 Then
-            CadColor = " AND DetalleFactura.Color='" & cbColores2.Text.Split("-")(1).Trim.Replace("'", "''") & "' "
+            CadColor = " AND DetalleFactura.Color='" & cbColores2.Text.Split(New Char() {"-"c}, 2)(1).Trim.Replace("'", "''") & "' "
         Else
             CadColor = ""
         End If
         If cbTallas2.SelectedIndex > 0 Then
-            CadTalla = " AND DetalleFactura.Talla='" & cbTallas2.Text.Split("-")(1).Trim.Replace("'", "''") & "' "
+            CadTalla = " AND DetalleFactura.Talla='" & cbTallas2.Text.Split(New Char() {"-"c}, 2)(1).Trim.Replace("'", "''") & "' "
         Else
             CadTalla = ""
         End If

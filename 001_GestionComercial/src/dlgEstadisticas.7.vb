@@ -39,13 +39,13 @@ Partial Public Class dlgEstadisticas
         ' "name - code"; the text after the first hyphen is used, e.g. "Red - R" gives "R". Text
         ' with no hyphen throws here.
         If cbColores2.SelectedIndex > 0 Then
-            condicion3 = " AND DetalleFactura.Color='" & Replace(cbColores2.Text.Split("-")(1).Trim, "'", "''") & "' "
+            condicion3 = " AND DetalleFactura.Color='" & Replace(cbColores2.Text.Split(New Char() {"-"c}, 2)(1).Trim, "'", "''") & "' "
         Else
             condicion3 = ""
         End If
 
         If cbTallas2.SelectedIndex > 0 Then
-            condicion5 = " AND DetalleFactura.Talla='" & Replace(cbTallas2.Text.Split("-")(1).Trim, "'", "''") & "' "
+            condicion5 = " AND DetalleFactura.Talla='" & Replace(cbTallas2.Text.Split(New Char() {"-"c}, 2)(1).Trim, "'", "''") & "' "
         Else
             condicion5 = ""
         End If

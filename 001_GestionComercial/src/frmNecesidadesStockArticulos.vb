@@ -95,14 +95,14 @@ Public Class frmNecesidadesStockArticulos
                 ' Items are built as "Nombre - Color" in CargaComboColores; the value is the
                 ' trimmed piece after the first hyphen. Index 0 is "< NINGUNO >" and adds no
                 ' filter.
-                condicionesEx2 &= " AND T1.Color='" & cbColores.Text.Split("-")(1).Trim.Replace("'", "''") & "' "
+                condicionesEx2 &= " AND T1.Color='" & cbColores.Text.Split(New Char() {"-"c}, 2)(1).Trim.Replace("'", "''") & "' "
             Else
                 condicionesEx2 &= ""
             End If
 
             If cbTallas.SelectedIndex > 0 Then
                 ' Same "Nombre - Talla" layout as CargaComboTallas; index 0 means no size filter.
-                condicionesEx2 &= " AND T1.Talla='" & cbTallas.Text.Split("-")(1).Trim.Replace("'", "''") & "' "
+                condicionesEx2 &= " AND T1.Talla='" & cbTallas.Text.Split(New Char() {"-"c}, 2)(1).Trim.Replace("'", "''") & "' "
             Else
                 condicionesEx2 &= ""
             End If
