@@ -275,6 +275,9 @@ Partial Public Class dlgEstadisticas
         impresora.Impresora.Refresh()
 
         impresora.ShowDialog()
+        informe.Close()
+        informe.Dispose()
+        impresora.Dispose()
         '---------------------------------------------------------
     End Sub
 
