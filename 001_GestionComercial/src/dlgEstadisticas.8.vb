@@ -146,7 +146,7 @@ Partial Public Class dlgEstadisticas
             ' Filtrar.
             lstConsumos.Columns(1).Text = "Articulo/Cliente"
         Else
-            lstConsumos.Columns(1).Text = "Cliente"
+            lstConsumos.Columns(1).Text = "Articulo"
         End If
     End Sub
 
