@@ -98,7 +98,7 @@ Partial Public Class dlgEstadisticas
           " Where " & _
           " (isNull(SeriesFacturas.proforma,'false') = 'False') " & _
           " " & TipoTxt & Stm & " GROUP BY  " & _
-          " Month(Facturas.Fecha)", TConsulta)
+          " Month(Facturas.Fecha) ORDER BY Month(Facturas.Fecha)", TConsulta)
 
         ' Months with no invoices produce no row. With no rows at all, the labels show 0,00.
         If TConsulta.Tables(0).Rows.Count > 0 Then
@@ -107,8 +107,7 @@ Partial Public Class dlgEstadisticas
             Dim Consulta As DataRow
 
 
-            ' The query has no ORDER BY, so the server does not guarantee that months come back in
-            ' calendar order.
+            ' The query orders by month, so months come back in calendar order.
             For Each Consulta In TConsulta.Tables(0).Rows
 
                 Me.TablaResumen2.Items.Add(MesALetras(CInt(ExtraeCampo(Consulta("mes"), 0, "dd/MM/yy"))))
