@@ -346,7 +346,7 @@ Public Class dlgEtiquetasManuales
     Private Sub btnBuscarPais_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBuscarPais.Click
         Dim dlgPais As New dlgBuscador
         dlgPais.Owner = Me
-        dlgPais.TipoBuscador = dlgBuscador.Buscadores.TiposClientes
+        dlgPais.TipoBuscador = dlgBuscador.Buscadores.Paises
         dlgPais.Cargar = True
         dlgPais.ShowDialog()
 
@@ -380,7 +380,7 @@ Public Class dlgEtiquetasManuales
             MsgBox("Debe seleccionar un país antes de elegir una provincia", MsgBoxStyle.Exclamation)
         Else
             dlgProvincia.Owner = Me
-            dlgProvincia.TipoBuscador = dlgBuscador.Buscadores.FormasPago
+            dlgProvincia.TipoBuscador = dlgBuscador.Buscadores.Provincias
             dlgProvincia.NPais = Microsoft.VisualBasic.Right(cbPais.Text, 3)
             dlgProvincia.Cargar = True
             dlgProvincia.ShowDialog()
@@ -423,7 +423,7 @@ Public Class dlgEtiquetasManuales
                     "una población.", MsgBoxStyle.Exclamation)
         Else
             dlgPoblacion.Owner = Me
-            dlgPoblacion.TipoBuscador = dlgBuscador.Buscadores.Operarios
+            dlgPoblacion.TipoBuscador = dlgBuscador.Buscadores.Poblaciones
             dlgPoblacion.NPais = Microsoft.VisualBasic.Right(cbPais.Text, 3)
             dlgPoblacion.NProvincia = Microsoft.VisualBasic.Right(cbProvincia.Text, 2)
             dlgPoblacion.Cargar = True
