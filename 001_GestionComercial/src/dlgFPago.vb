@@ -77,6 +77,7 @@ Public Class dlgFpago
                 End If
             Next
         End If
+        dlg.Dispose()
     End Sub
 
     Private Sub dlfFPago_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -449,8 +450,19 @@ Public Class dlgFpago
                     End If
                 Case Is = Keys.F6
                     objeto = btnBuscar
+                    If Not objeto Is Nothing Then
+                        If objeto.Enabled = True And objeto.Visible = True Then
+                            Buscar()
+                        End If
+                    End If
                 Case Is = Keys.F7
                     objeto = btnValidar
+                    If Not objeto Is Nothing Then
+                        If objeto.Enabled = True And objeto.Visible = True Then
+                            Ok = True
+                            Me.Close()
+                        End If
+                    End If
                 Case Is = Keys.Enter
                     SendEnter(Me)
             End Select
@@ -656,8 +668,8 @@ Public Class dlgFpago
     Private Sub Validar()
         'Botón Validar
         If Tabla.SelectedItems.Count > 0 And Origen = True Then
-            FPago = txtCodigo.Text
-            Descripcion = txtDescripcion.Text
+            FPago = Tabla.SelectedItems(0).Text
+            Descripcion = Tabla.SelectedItems(0).SubItems(1).Text
             Ok = True
             Me.Close()
         End If
