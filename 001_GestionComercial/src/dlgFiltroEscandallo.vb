@@ -238,6 +238,7 @@ Public Class dlgFiltroEscandallo
             Ordenacion = 1
         Else
             Tabla.ListViewItemSorter = New ListViewItemComparer(e.Column, 0)
+            Ordenacion = 0
         End If
         Columna = e.Column
     End Sub
