@@ -240,6 +240,7 @@ Public Class dlgFiltroPlantilla
             Ordenacion = 1
         Else
             Tabla.ListViewItemSorter = New ListViewItemComparer(e.Column, 0)
+            Ordenacion = 0
         End If
 
         Columna = e.Column
@@ -429,7 +430,7 @@ Public Class dlgFiltroPlantilla
                     ' Besides clearing the template, the article's rows in
                     ' CaracteristicasArticulosCompraVenta are deleted. Each checked article is
                     ' handled with its own statements.
-                    EjecutaSQL("Update articulos set FichaUnica=0,nplantilla=NULL where narticulo='" & Replace(item.Text, "'", "''") & "'", True, Nothing, Nothing)
+                    EjecutaSQL("Update articulos set FichaUnica=1,nplantilla=NULL where narticulo='" & Replace(item.Text, "'", "''") & "'", True, Nothing, Nothing)
                     EjecutaSQL("delete from CaracteristicasArticulosCompraVenta where narticulo='" & Replace(item.Text, "'", "''") & "'", True, Nothing, Nothing)
                     item.SubItems(3).Text = "SIN PLANTILLA"
                     item.SubItems(4).Text = "NO"
@@ -453,9 +454,9 @@ Public Class dlgFiltroPlantilla
                     ' Code 0 (NINGUNA) stores NULL in nplantilla. FichaUnica is 0 when
                     ' combinations are ticked, matching the SI display in RedibujaTabla.
                     EjecutaSQL("Update articulos set FichaUnica='" & IIf(ckCombinacion.Checked, 0, 1) & "',nplantilla=" & IIf(cbPlantillas.SelectedValue = 0, "NULL", "'" & cbPlantillas.SelectedValue & "'") & "  where narticulo='" & Replace(item.Text, "'", "''") & "'", True, Nothing, Nothing)
-                    ' The grid takes the combo's display text directly, so the row shows the new
-                    ' template without another query.
-                    item.SubItems(3).Text = cbPlantillas.Text
+                    ' The grid takes the combo's display text, or SIN PLANTILLA for NINGUNA, so the
+                    ' row shows the new template without another query.
+                    item.SubItems(3).Text = IIf(cbPlantillas.SelectedValue = 0, "SIN PLANTILLA", cbPlantillas.Text)
                     item.SubItems(4).Text = IIf(ckCombinacion.Checked, "SI", "NO")
                 End If
             Next
