@@ -58,17 +58,16 @@ Public Class dlgFiltroProveedores
         Else
             condNombre = ""
         End If
-        ' Applied whenever the box holds text, even if chPoblacion is unchecked and the box is
-        ' hidden.
-        If txtPais.Text <> "" Then
+        ' Applied only when chPoblacion is checked and the box holds text.
+        If chPoblacion.Checked AndAlso txtPais.Text <> "" Then
             condPais = " AND Proveedores.Pais like '%" & Replace(txtPais.Text, "'", "''") & "%' "
             condText = condText + "País : " & txtPais.Text & " "
         End If
-        If txtProvincia.Text <> "" Then
+        If chPoblacion.Checked AndAlso txtProvincia.Text <> "" Then
             condProvincia = condProvincia + " AND Proveedores.Provincia  like '%" & Replace(txtProvincia.Text, "'", "''") & "%' "
             condText = condText + "Provincia : " & txtProvincia.Text & " "
         End If
-        If txtPoblacion.Text <> "" Then
+        If chPoblacion.Checked AndAlso txtPoblacion.Text <> "" Then
             condPoblacion = condPoblacion + " AND Proveedores.Poblacion  like '%" & Replace(txtPoblacion.Text, "'", "''") & "%' "
             condText = condText + "Población : " & txtPoblacion.Text & " "
         End If
