@@ -115,6 +115,7 @@ Public Class dlgGenerarPedidosOrdenesArticulos
                             dgConceptos.Rows(e.RowIndex).DataBoundItem.Row("CantidadMedida") = DatosArticulo.CantidadMedidaProduccionDefecto
                         End If
                     End If
+                    dlgSeleccionarPedidoOrden.Dispose()
             End Select
         End If
 
@@ -154,7 +155,7 @@ Public Class dlgGenerarPedidosOrdenesArticulos
 
     Private Sub dgConceptos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgConceptos.EditingControlShowing
         If Me.dgConceptos.SelectedCells.Count > 0 Then
-            Select Case Me.dgConceptos.Columns(Me.dgConceptos.SelectedCells(0).ColumnIndex).Name
+            Select Case Me.dgConceptos.Columns(Me.dgConceptos.CurrentCell.ColumnIndex).Name
                 Case Me.cArticulo.Name
                     EditingControlTexto = e.Control
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
@@ -366,6 +367,7 @@ Public Class dlgGenerarPedidosOrdenesArticulos
             dlgPedidos.dtPedidos = dtPedidos
             dlgPedidos.dtOrdenes = dtOrdenes
             dlgPedidos.ShowDialog()
+            dlgPedidos.Dispose()
             ' OK is returned only after at least the purchase orders saved without error and the
             ' list of generated documents was shown.
             Me.DialogResult = Windows.Forms.DialogResult.OK
