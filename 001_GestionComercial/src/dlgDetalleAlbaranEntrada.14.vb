@@ -14,11 +14,11 @@ Partial Public Class dlgDetalleAlbaranEntrada
     ''' </summary>
     Private Sub dgConceptos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgConceptos.EditingControlShowing
 
-        ' The cell being edited is taken from SelectedCells(0). With no selection, no source is
-        ' set and no handler is attached.
+        ' The row is taken from SelectedCells(0) and the column from the cell being edited. With
+        ' no selection, no source is set and no handler is attached.
         If dgConceptos.SelectedCells.Count > 0 Then
             Dim nFila As Integer = dgConceptos.SelectedCells(0).RowIndex
-            Select Case dgConceptos.Columns(dgConceptos.SelectedCells(0).ColumnIndex).Name
+            Select Case dgConceptos.Columns(dgConceptos.CurrentCell.ColumnIndex).Name
 
 
                 Case cReferencia.Name 'Referencia Fam

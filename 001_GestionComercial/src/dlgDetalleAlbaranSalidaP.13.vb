@@ -6,7 +6,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
 
 
     ''' <summary>
-    ''' Runs each time a cell enters edit mode. The column of the first selected cell decides which
+    ''' Runs each time a cell enters edit mode. The column of the cell being edited decides which
     ''' suggestion list is loaded and which TextChanged handler is attached to the shared editing
     ''' control.
     ''' </summary>
@@ -14,10 +14,10 @@ Partial Public Class dlgDetalleAlbaranSalidaP
         ' With no selected cell there is no row or column to resolve, so nothing is configured.
         If dgConceptos.SelectedCells.Count > 0 Then
             Dim Fila As Integer
-            ' Row and column come from the first selected cell, not from the event arguments. This
-            ' assumes the selected cell is the one being edited.
+            ' The row comes from the first selected cell, which is assumed to be the one being
+            ' edited, and the column from the current cell.
             Fila = dgConceptos.SelectedCells(0).RowIndex
-            Dim NombreColumna As String = dgConceptos.Columns(dgConceptos.SelectedCells(0).ColumnIndex).Name
+            Dim NombreColumna As String = dgConceptos.Columns(dgConceptos.CurrentCell.ColumnIndex).Name
             If NombreColumna = cReferencia.Name Then
                 EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
                 ' Only the exact text "Mat. Prima" selects raw-material lists. Any other result,

@@ -11,7 +11,7 @@ Partial Public Class dlgDetallePedidoEntrada
         ' keeps whatever settings it had.
         If dgConceptos.SelectedCells.Count > 0 Then
             Dim Fila As Integer = dgConceptos.SelectedCells.Item(0).RowIndex
-            Dim Columna As String = dgConceptos.Columns.Item(dgConceptos.SelectedCells(0).ColumnIndex).Name
+            Dim Columna As String = dgConceptos.Columns.Item(dgConceptos.CurrentCell.ColumnIndex).Name
             If Columna = cReferencia.Name Then
                 'Autocomplete de la referencia.
                 EditingControlTexto = e.Control

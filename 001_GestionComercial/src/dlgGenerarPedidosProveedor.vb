@@ -15,8 +15,13 @@ Public Class dlgGenerarPedidosProveedor
 
         ' Every item in FilasConceptos must be a DetallePedidoSalidaRow; any other type fails the
         ' cast here.
+        Dim Procesados As New ArrayList
         For Each FilaPedido As dsAplicacion.DetallePedidoSalidaRow In FilasConceptos
-            ComprobarStockDisponibleFila(FilaPedido)
+            Dim Clave As String = FilaPedido("NArticulo").ToString & vbTab & FilaPedido("Talla").ToString & vbTab & FilaPedido("Color").ToString
+            If Not Procesados.Contains(Clave) Then
+                Procesados.Add(Clave)
+                ComprobarStockDisponibleFila(FilaPedido)
+            End If
         Next
     End Sub
     ''' <summary>
@@ -155,10 +160,12 @@ Public Class dlgGenerarPedidosProveedor
 
                 If Cantidades.Count > 0 Then
                     For Each Cantidad As DataRowView In Cantidades
-                        CantidadPedidaTotal += Cantidad("Cantidad") * Cantidad("CantidadMedida")
-                        CantidadServidaTotal += Cantidad("CantidadServida") * Cantidad("CantidadMedida")
-                        CantidadPreparadaTotal += Cantidad("CantidadPreparar") * Cantidad("CantidadMedida")
-                        CantidadReservadaTotal += Cantidad("CantidadReservada") * Cantidad("CantidadMedida")
+                        Dim Medida As Decimal = CDec(Cantidad("CantidadMedida"))
+                        If Medida = 0 Then Medida = 1
+                        CantidadPedidaTotal += Cantidad("Cantidad") * Medida
+                        CantidadServidaTotal += Cantidad("CantidadServida") * Medida
+                        CantidadPreparadaTotal += Cantidad("CantidadPreparar") * Medida
+                        CantidadReservadaTotal += Cantidad("CantidadReservada") * Medida
                     Next
                 End If
 
@@ -332,7 +339,7 @@ Public Class dlgGenerarPedidosProveedor
         For Each Row In dgConceptos.Rows
             ' All rows are checked before anything is saved, so a missing supplier aborts with no
             ' order written.
-            If IsNothing(Row.Cells(Me.cProveedor.Name).Value) And Row.Cells(Me.cCantidad.Name).Value > 0 Then
+            If IsNothing(Row.Cells(Me.cProveedor.Name).Value) AndAlso Not IsDBNull(Row.Cells(Me.cCantidad.Name).Value) AndAlso Row.Cells(Me.cCantidad.Name).Value > 0 Then
                 MsgBox("Alguna fila no tiene proveedor asignado", MsgBoxStyle.Information)
                 Exit Sub
             End If
@@ -343,7 +350,7 @@ Public Class dlgGenerarPedidosProveedor
         dgConceptos.Sort(cProveedor, System.ComponentModel.ListSortDirection.Ascending)
 
         For Each Row In dgConceptos.Rows
-            If Row.Cells(cCantidad.Name).Value > 0 Then
+            If Not IsDBNull(Row.Cells(cCantidad.Name).Value) AndAlso Row.Cells(cCantidad.Name).Value > 0 Then
                 ' A new supplier always closes the current order and starts the next one.
                 If RowProveedorAnt <> Row.Cells(Me.cProveedor.Name).Value Then
                     RowProveedorAnt = Row.Cells(Me.cProveedor.Name).Value
@@ -472,8 +479,12 @@ Public Class dlgGenerarPedidosProveedor
     ''' </summary>
     Private Sub dgConceptos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgConceptos.EditingControlShowing
         Dim columna As String
+        If Me.EditingControlTexto IsNot Nothing Then
+            RemoveHandler Me.EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
+            RemoveHandler Me.EditingControlTexto.TextChanged, AddressOf editingControlNum_TextChanged
+        End If
         If dgConceptos.SelectedCells.Count > 0 Then
-            columna = Me.dgConceptos.Columns(Me.dgConceptos.SelectedCells(0).ColumnIndex).Name
+            columna = Me.dgConceptos.Columns(Me.dgConceptos.CurrentCell.ColumnIndex).Name
             If columna = Me.cReferencia.Name Then
                 Me.EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
                 AddHandler Me.EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged

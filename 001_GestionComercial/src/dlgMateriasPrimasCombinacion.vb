@@ -184,9 +184,9 @@ Public Class dlgMateriasPrimasCombinacion
     Private Sub dgMateriasPrimas_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgMateriasPrimas.EditingControlShowing
         If dgMateriasPrimas.SelectedCells.Count > 0 Then
 
-            ' The column of the first selected cell decides which autocomplete list the editor
+            ' The column of the cell being edited decides which autocomplete list the editor
             ' gets.
-            Select Case (dgMateriasPrimas.Columns(dgMateriasPrimas.SelectedCells(0).ColumnIndex).Name)
+            Select Case (dgMateriasPrimas.Columns(dgMateriasPrimas.CurrentCell.ColumnIndex).Name)
                 Case cNMateriaPrima.Name
                     textoDgReferencias = CType(e.Control, DataGridViewTextBoxEditingControl)
                     ' Guardo una tabla, preferiblemente en un DataType (CoincidenciasOCX)' 

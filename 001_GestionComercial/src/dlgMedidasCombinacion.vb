@@ -49,7 +49,7 @@ Public Class dlgMedidasCombinacion
     Private Sub dgMedidas_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgMedidas.EditingControlShowing
 
         If dgMedidas.SelectedCells.Count > 0 Then
-            Select Case dgMedidas.Columns(dgMedidas.SelectedCells(0).ColumnIndex).Name
+            Select Case dgMedidas.Columns(dgMedidas.CurrentCell.ColumnIndex).Name
                 Case cNMedida.Name
                 ' The code column edits through a combo box, not a text box, so it must not be
                 ' assigned to EditingControlNum.

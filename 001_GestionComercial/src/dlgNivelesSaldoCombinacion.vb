@@ -172,13 +172,14 @@ Public Class dlgNivelesSaldoCombinacion
     End Sub
 
     Private Sub dgNivelesSaldo_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgNivelesSaldo.EditingControlShowing
-        ' The first selected cell is taken as the cell being edited. The level column has no
-        ' branch here, so its combo box control is never cast to a text box.
+        ' The row is taken from the first selected cell, the column from the cell being edited.
+        ' The level column has no branch here, so its combo box control is never cast to a text
+        ' box.
         If dgNivelesSaldo.SelectedCells.Count > 0 Then
             Dim Columna As String
 
             ' Verificar qué columna es
-            Columna = dgNivelesSaldo.Columns(dgNivelesSaldo.SelectedCells(0).ColumnIndex).Name
+            Columna = dgNivelesSaldo.Columns(dgNivelesSaldo.CurrentCell.ColumnIndex).Name
             If Columna = cReferenciaNivelesSaldo.Name Then
                 EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
                 ' Obtener los datos para generar el autocomplete

@@ -430,6 +430,7 @@ Public Class dlgParametrosProduccion
             If NombreColumna = cValor.Name Then
                 textoDgFichaTecnica = CType(e.Control, DataGridViewTextBoxEditingControl)
                 textoDgFichaTecnica.AutoCompleteMode = AutoCompleteMode.None
+                RemoveHandler textoDgFichaTecnica.TextChanged, AddressOf editingControlCar_TextChanged
                 AddHandler textoDgFichaTecnica.TextChanged, AddressOf editingControlCar_TextChanged
             End If
         End If

@@ -18,15 +18,15 @@ Partial Public Class dlgPedido
 
 
     ''' <summary>
-    ''' Picks the autocomplete source and the TextChanged handler from the column of the first
-    ''' selected cell.
+    ''' Picks the autocomplete source and the TextChanged handler from the column of the cell
+    ''' being edited.
     ''' </summary>
     Private Sub dgConceptos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgConceptos.EditingControlShowing
 
 
         If dgConceptos.SelectedCells.Count > 0 Then
 
-            Select Case dgConceptos.Columns(dgConceptos.SelectedCells(0).ColumnIndex).Name
+            Select Case dgConceptos.Columns(dgConceptos.CurrentCell.ColumnIndex).Name
 
                 Case cReferencia.Name
                     EditingControlTexto = DirectCast(e.Control, DataGridViewTextBoxEditingControl)

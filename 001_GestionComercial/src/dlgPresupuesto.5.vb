@@ -503,10 +503,10 @@ Partial Public Class dlgPresupuesto
     End Sub
     Private Sub dgVencimientos_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles dgVencimientos.EditingControlShowing
         Dim vlocNombreColumna As String
-        ' The column is taken from the first selected cell. With no selection, no handler is
+        ' The column is taken from the cell being edited. With no selection, no handler is
         ' attached.
         If dgVencimientos.SelectedCells.Count > 0 Then
-            vlocNombreColumna = dgVencimientos.Columns(dgVencimientos.SelectedCells(0).ColumnIndex).Name
+            vlocNombreColumna = dgVencimientos.Columns(dgVencimientos.CurrentCell.ColumnIndex).Name
             Select Case vlocNombreColumna
                 Case cTotal.Name, cTotalDivisa.Name
 

@@ -153,11 +153,11 @@ Partial Public Class dlgPresupuesto
     Private Sub dgConceptos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgConceptos.EditingControlShowing
         Dim columnName As String
 
-        ' The first selected cell stands in for the cell being edited. The count check avoids
+        ' The first selected cell stands in for the row being edited. The count check avoids
         ' indexing an empty selection.
         If dgConceptos.SelectedCells.Count > 0 Then
 
-            columnName = dgConceptos.Columns(dgConceptos.SelectedCells(0).ColumnIndex).Name
+            columnName = dgConceptos.Columns(dgConceptos.CurrentCell.ColumnIndex).Name
 
             Select Case columnName
                 Case Me.cReferencia.Name

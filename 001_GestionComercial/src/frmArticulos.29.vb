@@ -296,7 +296,7 @@ Partial Public Class frmArticulos
     Private Sub dgNivelesSaldo_EditingControlShowing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgNivelesSaldo.EditingControlShowing
         If dgNivelesSaldo.SelectedCells.Count > 0 Then
             Dim NombreColumna As String
-            NombreColumna = dgNivelesSaldo.Columns(dgNivelesSaldo.SelectedCells(0).ColumnIndex).Name
+            NombreColumna = dgNivelesSaldo.Columns(dgNivelesSaldo.CurrentCell.ColumnIndex).Name
             ' The level column is a combo box and has no branch here. Its editing control is not a
             ' DataGridViewTextBoxEditingControl and would not convert to EditingControlTexto.
             If NombreColumna = cReferenciaNivelesSaldo.Name Then
@@ -363,7 +363,7 @@ Partial Public Class frmArticulos
 
     Private Sub dgUnidades_EditingControlShowing(sender As System.Object, e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgUnidades.EditingControlShowing
         If dgUnidades.SelectedCells.Count > 0 Then
-            Dim NombreColumna As String = dgUnidades.Columns(dgUnidades.SelectedCells(0).ColumnIndex).Name
+            Dim NombreColumna As String = dgUnidades.Columns(dgUnidades.CurrentCell.ColumnIndex).Name
             If NombreColumna = cNCopiasUnidad.Name Then
                 ' Only the copies column gets the integer filter. Other columns of this grid keep
                 ' a plain editor.

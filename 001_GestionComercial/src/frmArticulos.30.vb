@@ -47,7 +47,7 @@ Partial Public Class frmArticulos
         ' numeric handler, so the label-design combo's editing control is never stored in
         ' EditingControlTexto.
         If dgEnvasado1.SelectedCells.Count > 0 Then
-            ColumnName = dgEnvasado1.Columns(dgEnvasado1.SelectedCells(0).ColumnIndex).Name
+            ColumnName = dgEnvasado1.Columns(dgEnvasado1.CurrentCell.ColumnIndex).Name
             If ColumnName = Me.cNCopiasEnvasado1.Name Then
                 EditingControlTexto = e.Control
                 ' This handler is attached again on each edit of the copies column. It relies on
@@ -74,7 +74,7 @@ Partial Public Class frmArticulos
         Dim ColumnName As String
 
         If dgEnvasado2.SelectedCells.Count > 0 Then
-            ColumnName = dgEnvasado2.Columns(dgEnvasado2.SelectedCells(0).ColumnIndex).Name
+            ColumnName = dgEnvasado2.Columns(dgEnvasado2.CurrentCell.ColumnIndex).Name
             If ColumnName = Me.cNCopiasEnvasado2.Name Then
                 EditingControlTexto = e.Control
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlNumInteger_TextChanged
@@ -98,7 +98,7 @@ Partial Public Class frmArticulos
         Dim ColumnName As String
 
         If dgEnvasado3.SelectedCells.Count > 0 Then
-            ColumnName = dgEnvasado3.Columns(dgEnvasado3.SelectedCells(0).ColumnIndex).Name
+            ColumnName = dgEnvasado3.Columns(dgEnvasado3.CurrentCell.ColumnIndex).Name
             If ColumnName = Me.cNCopiasEnvasado3.Name Then
                 EditingControlTexto = e.Control
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlNumInteger_TextChanged

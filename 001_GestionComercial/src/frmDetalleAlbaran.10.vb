@@ -214,8 +214,8 @@ Partial Public Class frmDetalleAlbaran
 
     Private Sub dgConceptos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgConceptos.EditingControlShowing
         If dgConceptos.SelectedCells.Count > 0 Then
-            ' The column is taken from the first selected cell.
-            Select Case dgConceptos.Columns(dgConceptos.SelectedCells(0).ColumnIndex).Name
+            ' The column is taken from the cell being edited.
+            Select Case dgConceptos.Columns(dgConceptos.CurrentCell.ColumnIndex).Name
                 Case cReferencia.Name
                     EditingControlTexto = e.Control
                     ' The suggestion list is rebuilt from the database every time editing starts

@@ -166,7 +166,7 @@ Partial Public Class frmDetalleAlbaran
         If dgVencimientos.SelectedCells.Count > 0 Then
             ' The formatting handler is attached only when the cell being edited is in the cTotal
             ' column.
-            If dgVencimientos.Columns(dgVencimientos.SelectedCells(0).ColumnIndex).Name = cTotal.Name Then
+            If dgVencimientos.Columns(dgVencimientos.CurrentCell.ColumnIndex).Name = cTotal.Name Then
                 TextodgVencimientos = e.Control
                 AddHandler TextodgVencimientos.TextChanged, AddressOf TextodgTextoVencimientos_TextChanged
             End If

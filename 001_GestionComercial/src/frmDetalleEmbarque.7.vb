@@ -355,7 +355,7 @@ Partial Public Class frmDetalleEmbarque
 
         If dgVencimientos.SelectedCells.Count > 0 Then
 
-            If dgVencimientos.Columns(dgVencimientos.SelectedCells(0).ColumnIndex).Name = cTotal.Name Then
+            If dgVencimientos.Columns(dgVencimientos.CurrentCell.ColumnIndex).Name = cTotal.Name Then
                 TextodgVencimientos = CType(e.Control, DataGridViewTextBoxEditingControl)
                 AddHandler TextodgVencimientos.TextChanged, AddressOf TextodgTextoVencimientos_TextChanged
             End If

@@ -75,7 +75,7 @@ Partial Public Class frmDetalleFactura
     Private Sub dgVencimientos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgVencimientos.EditingControlShowing
         If dgVencimientos.SelectedCells.Count > 0 Then
             ' Only the total column of a due date gets numeric formatting while typing.
-            If dgVencimientos.Columns(dgVencimientos.SelectedCells(0).ColumnIndex).Name = cTotal.Name Then
+            If dgVencimientos.Columns(dgVencimientos.CurrentCell.ColumnIndex).Name = cTotal.Name Then
                 TextodgVencimientos = e.Control
                 AddHandler TextodgVencimientos.TextChanged, AddressOf TextodgTextoVencimientos_TextChanged
             End If

@@ -216,12 +216,12 @@ Partial Public Class frmDetalleFactura
     End Sub
 
     ''' <summary>
-    ''' Decides which lookup list and TextChanged handler to attach, based on the first selected
-    ''' cell's column. Each case reloads its list from scratch every time a cell enters edit mode.
+    ''' Decides which lookup list and TextChanged handler to attach, based on the column of the
+    ''' cell being edited. Each case reloads its list from scratch every time a cell enters edit mode.
     ''' </summary>
     Private Sub dgConceptos_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles dgConceptos.EditingControlShowing
         If dgConceptos.SelectedCells.Count > 0 Then
-            Select Case dgConceptos.Columns(dgConceptos.SelectedCells(0).ColumnIndex).Name
+            Select Case dgConceptos.Columns(dgConceptos.CurrentCell.ColumnIndex).Name
                 Case cReferencia.Name
                     EditingControlTexto = e.Control
                     Dim tablaArticulos As DataTable = clsDatosArticulo.CargarTablaReferenciasArticulos(False)

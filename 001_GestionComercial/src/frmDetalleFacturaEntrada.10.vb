@@ -360,7 +360,7 @@ Partial Public Class frmDetalleFacturaEntrada
 
     Private Sub dgVencimientos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgVencimientos.EditingControlShowing
         If dgVencimientos.SelectedCells.Count > 0 Then
-            If dgVencimientos.Columns(dgVencimientos.SelectedCells(0).ColumnIndex).Name = cTotal.Name Then
+            If dgVencimientos.Columns(dgVencimientos.CurrentCell.ColumnIndex).Name = cTotal.Name Then
                 Me.TextodgVencimientos = CType(e.Control, DataGridViewTextBoxEditingControl)
                 AddHandler TextodgVencimientos.TextChanged, AddressOf TextodgTextoVencimientos_TextChanged
             End If

@@ -17,7 +17,7 @@ Partial Public Class frmDetalleFacturaEntrada
     Private Sub dgConceptos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgConceptos.EditingControlShowing
         If Me.dgConceptos.SelectedCells.Count > 0 Then
             Dim Fila As Integer = Me.dgConceptos.SelectedCells(0).RowIndex
-            Dim NombreColumna As String = Me.dgConceptos.Columns(Me.dgConceptos.SelectedCells(0).ColumnIndex).Name
+            Dim NombreColumna As String = Me.dgConceptos.Columns(Me.dgConceptos.CurrentCell.ColumnIndex).Name
             If NombreColumna = Me.cReferencia.Name Then
                 EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
                 ' The origin cell, read together with the default-origin combo text, decides the

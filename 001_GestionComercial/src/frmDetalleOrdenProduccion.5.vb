@@ -265,7 +265,7 @@ Partial Public Class frmDetalleOrdenProduccion
     Private Sub dgMateriasPrimasArticulos_EditingControlShowing(sender As System.Object, e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgMateriasPrimasArticulos.EditingControlShowing
 
         If dgMateriasPrimasArticulos.SelectedCells.Count > 0 Then
-            Select Case dgMateriasPrimasArticulos.Columns(dgMateriasPrimasArticulos.SelectedCells(0).ColumnIndex).Name
+            Select Case dgMateriasPrimasArticulos.Columns(dgMateriasPrimasArticulos.CurrentCell.ColumnIndex).Name
                 Case cCantidadNecesarioaMPA.Name
 
                     textoDgReferencias = CType(e.Control, DataGridViewTextBoxEditingControl)

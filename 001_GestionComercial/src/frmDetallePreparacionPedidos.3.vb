@@ -350,7 +350,7 @@ Partial Public Class frmDetallePreparacionPedidos
     End Sub
     Private Sub dgConceptos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgConceptos.EditingControlShowing
         If Me.dgConceptos.SelectedCells.Count > 0 Then
-            Select Case Me.dgConceptos.Columns(Me.dgConceptos.SelectedCells(0).ColumnIndex).Name
+            Select Case Me.dgConceptos.Columns(Me.dgConceptos.CurrentCell.ColumnIndex).Name
                 Case Me.cCantidadPreparar.Name, Me.cCantidadPreparada.Name
                     EditingControlTexto = e.Control
                     EditingControlTexto.AutoCompleteMode = AutoCompleteMode.None

@@ -289,7 +289,7 @@ Partial Public Class frmMateriasPrimas
 
     Private Sub dgListaColumnas_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgListaColumnas.EditingControlShowing
         If dgListaColumnas.SelectedCells.Count > 0 Then
-            Select Case dgListaColumnas.Columns(dgListaColumnas.SelectedCells(0).ColumnIndex).Name
+            Select Case dgListaColumnas.Columns(dgListaColumnas.CurrentCell.ColumnIndex).Name
                 Case cValor.Name
                     ' These strings must match the cTipo texts written in
                     ' ActualizarDatosControlesFT. Boolean and list cells get no text formatting.

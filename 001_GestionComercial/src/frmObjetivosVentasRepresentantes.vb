@@ -378,6 +378,7 @@ Public Class frmObjetivosVentasRepresentantes
                     ' autocomplete is turned off.
                     EditingControlTexto = e.Control
                     EditingControlTexto.AutoCompleteMode = AutoCompleteMode.None
+                    RemoveHandler EditingControlTexto.TextChanged, AddressOf editingControlNum_TextChanged
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlNum_TextChanged
             End Select
         End If
