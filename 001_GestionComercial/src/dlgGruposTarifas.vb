@@ -143,6 +143,7 @@ Public Class dlgGruposTarifas
         Modificado = False
         DesBloquear()
         txtCodigo.Enabled = True
+        cbDivisa.Enabled = True
         btnEliminar.Enabled = False
         Limpiar()
         txtReferencia.Focus()
@@ -204,7 +205,7 @@ Public Class dlgGruposTarifas
         End If
 
         'Comprobaciones
-        ConsultaSQL("SELECT Referencia FROM GruposTarifas WHERE Referencia LIKE '" & Replace(txtReferencia.Text, "'", "''") & "' AND NGrupo<>'" & Replace(txtCodigo.Text, "'", "''") & "'", Datos)
+        ConsultaSQL("SELECT Referencia FROM GruposTarifas WHERE Referencia='" & Replace(txtReferencia.Text, "'", "''") & "' AND NGrupo<>'" & Replace(txtCodigo.Text, "'", "''") & "'", Datos)
         If Datos.Tables(0).Rows.Count > 0 Then
             MsgBox("Ya existe un grupo con la misma referencia", vbInformation)
             SetFocus2(txtReferencia)
