@@ -192,7 +192,7 @@ Public Class dlgHistorialPedidosPDA
                         dlgVerPedido.dsXMLPedidoPDACargar = dsPedidos
                         dlgVerPedido.ShowDialog()
                     Catch ex As Exception
-                        Continue For
+                        MsgBox("No se pudo abrir el pedido: " & ex.Message, MsgBoxStyle.Exclamation)
                     End Try
                     Exit For
                 End If
@@ -204,15 +204,15 @@ Public Class dlgHistorialPedidosPDA
 
     ''' <summary>
     ''' Moves the order file from Origen to Destino with the Eliminado flag set for NuevoEstado,
-    ''' then updates the bound row's Estado. The file is found by a substring match on "Pedido_"
-    ''' plus the number, and only the first file listed that matches is moved.
+    ''' then updates the bound row's Estado. The file is found by the exact file name stored in the
+    ''' row, and only the first file listed that matches is moved.
     ''' </summary>
     Private Sub MoverPedidoPDA(ByVal Row As DataRow, ByVal Origen As String, ByVal Destino As String, ByVal NuevoEstado As EstadoPedidoXML)
 
         Dim ArchivosSincronizacion() As String = IO.Directory.GetFiles(Origen)
         For indice As Integer = 0 To ArchivosSincronizacion.Length - 1
             Dim Fichero As New IO.FileInfo(ArchivosSincronizacion(indice))
-            If Fichero.Name.Contains("Pedido_" & ModuloComun.ExtraeCampo(Row.Item("NPedido"), "", "dd/MM/yy")) Then
+            If Fichero.Name = ModuloComun.ExtraeCampo(Row.Item("NombreArchivo"), "", "dd/MM/yy") Then
                 Dim dsPedidos As New DataSet()
                 Try
                     dsPedidos.ReadXml(ArchivosSincronizacion(indice))
@@ -240,8 +240,9 @@ Public Class dlgHistorialPedidosPDA
                     ' throws, the original stays and the row keeps its old Estado.
                     IO.File.Delete(ArchivosSincronizacion(indice))
                     Row.Item("Estado") = NuevoEstado.ToString
+                    Row.Item("NombreArchivo") = IO.Path.GetFileName(RutaDestino)
                 Catch ex As Exception
-                    Exit For
+                    MsgBox("No se pudo mover el pedido: " & ex.Message, MsgBoxStyle.Exclamation)
                 End Try
                 Exit For
             End If
@@ -412,11 +413,11 @@ Public Class dlgHistorialPedidosPDA
 
         If Me.ckFechaRecepcion.Checked Then
             ' The pickers' dates are written as dd/MM/yyyy, so their time of day is dropped from
-            ' the bounds.
-            Filtro = Filtro & " AND FechaRecepcion >= '" & Me.dtFechaInicioRecepcion.Value.ToString("dd/MM/yyyy") & "' AND FechaRecepcion <= '" & Me.dtFechaFinRecepcion.Value.ToString("dd/MM/yyyy") & "'"
+            ' the bounds, and the end bound is the start of the day after the end date.
+            Filtro = Filtro & " AND FechaRecepcion >= '" & Me.dtFechaInicioRecepcion.Value.ToString("dd/MM/yyyy") & "' AND FechaRecepcion < '" & Me.dtFechaFinRecepcion.Value.Date.AddDays(1).ToString("dd/MM/yyyy") & "'"
         End If
         If Me.chFechaPedido.Checked Then
-            Filtro = Filtro & " AND FechaPedido >= '" & Me.dtFechaInicioPedidos.Value.ToString("dd/MM/yyyy") & "' AND FechaPedido <= '" & Me.dtFechaFinPedidos.Value.ToString("dd/MM/yyyy") & "'"
+            Filtro = Filtro & " AND FechaPedido >= '" & Me.dtFechaInicioPedidos.Value.ToString("dd/MM/yyyy") & "' AND FechaPedido < '" & Me.dtFechaFinPedidos.Value.Date.AddDays(1).ToString("dd/MM/yyyy") & "'"
         End If
 
 
