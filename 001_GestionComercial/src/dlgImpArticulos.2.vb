@@ -251,21 +251,22 @@ Partial Public Class dlgImpArticulos
 
                     ' The first pass only counts data lines to size the progress bar. It skips the
                     ' header the same way as the second pass, so the count matches the loop below.
-                    Do
+                    Do While Not sr.EndOfStream
                         linea = sr.ReadLine()
                         lineas += 1
-                    Loop While Not sr.EndOfStream
+                    Loop
 
                     sr.Close()
 
                     ' The file is opened again to read it from the start for the real load.
                     sr = New StreamReader(txtRuta.Text, System.Text.Encoding.Default)
+                    Try
 
                     Barra.Maximum = lineas
                     Barra.Value = 0
                     If chEncabezados.Checked Then linea = sr.ReadLine()
 
-                    Do
+                    Do While Not sr.EndOfStream
                         linea = sr.ReadLine()
                         ' A separator of "T" stands for a tab character. Split does not honour
                         ' quotes, so a field must not contain the separator itself.
@@ -395,9 +396,11 @@ Partial Public Class dlgImpArticulos
                         ' DoEvents keeps the form and the progress bar repainting during long
                         ' loads.
                         Application.DoEvents()
-                    Loop While Not sr.EndOfStream
+                    Loop
 
-                    sr.Close()
+                    Finally
+                        sr.Close()
+                    End Try
 
                 Case 1
 
@@ -433,6 +436,7 @@ Partial Public Class dlgImpArticulos
                     Else
                         sNomTabla = ""
                     End If
+                    miConn.Close()
 
                     If sNomTabla <> "" Then
                         ' The adapter opens this connection for Fill and closes it again, since it
