@@ -68,7 +68,7 @@ Partial Public Class dlgImpArticulos
                     ' Asignar menu, and is kept. Only empty Tags are looked up by name, so running
                     ' the check again never overwrites a code the user chose.
                     If CStr(fila.Cells(cGrupoTallas.Name).Tag) = "" Then
-                        Dim dv As New DataView(dtGrupoTallas, "Nombre='" & CStr(fila.Cells(cGrupoTallas.Name).Value) & "'", "", DataViewRowState.CurrentRows)
+                        Dim dv As New DataView(dtGrupoTallas, "Nombre='" & SqlStr(CStr(fila.Cells(cGrupoTallas.Name).Value)) & "'", "", DataViewRowState.CurrentRows)
                         If dv.ToTable.Rows.Count > 0 Then
                             fila.Cells(cGrupoTallas.Name).Tag = CStr(ExtraeCampo(dv.ToTable.Rows(0).Item("NGrupoTallas"), "00", "dd/MM/yy"))
                         Else
@@ -76,7 +76,7 @@ Partial Public Class dlgImpArticulos
                         End If
                     End If
                     If CStr(fila.Cells(cGrupoColores.Name).Tag) = "" Then
-                        Dim dv As New DataView(dtGrupoColores, "Nombre='" & CStr(fila.Cells(cGrupoColores.Name).Value) & "'", "", DataViewRowState.CurrentRows)
+                        Dim dv As New DataView(dtGrupoColores, "Nombre='" & SqlStr(CStr(fila.Cells(cGrupoColores.Name).Value)) & "'", "", DataViewRowState.CurrentRows)
                         If dv.ToTable.Rows.Count > 0 Then
                             fila.Cells(cGrupoColores.Name).Tag = CStr(ExtraeCampo(dv.ToTable.Rows(0).Item("NGrupoColores"), 0, "dd/MM/yy"))
                         Else
@@ -89,14 +89,14 @@ Partial Public Class dlgImpArticulos
                 ' and other codes must be resolved here and a family is required. An existing
                 ' reference skips all of that and is only checked for its size and colour
                 ' combination.
-                Dim dv1 As New DataView(dsTiposIva.Tables(0), "Referencia='" & CStr(fila.Cells(cReferencia.Name).Value) & "'", "", DataViewRowState.CurrentRows)
+                Dim dv1 As New DataView(dsTiposIva.Tables(0), "Referencia='" & SqlStr(CStr(fila.Cells(cReferencia.Name).Value)) & "'", "", DataViewRowState.CurrentRows)
                 If dv1.ToTable.Rows.Count <= 0 Then
                     OKTallaColor = False
                     If CStr(fila.Cells(cFamilia.Name).Tag) = "" Then
                         If CStr(fila.Cells(cFamilia.Name).Value) <> "" Then
                             ' Only the first 50 characters of the imported name are compared, so a
                             ' longer name matches a stored family equal to that prefix.
-                            Dim dv As New DataView(dsFamilias.Tables(0), "Nombre='" & Mid(fila.Cells(cFamilia.Name).Value, 1, 50) & "'", "", DataViewRowState.CurrentRows)
+                            Dim dv As New DataView(dsFamilias.Tables(0), "Nombre='" & SqlStr(Mid(fila.Cells(cFamilia.Name).Value, 1, 50)) & "'", "", DataViewRowState.CurrentRows)
                             If dv.ToTable.Rows.Count > 0 Then
                                 fila.Cells(cFamilia.Name).Tag = CStr(ExtraeCampo(dv.ToTable.Rows(0).Item("NFamilia"), "", "dd/MM/yy"))
                             End If
@@ -107,14 +107,14 @@ Partial Public Class dlgImpArticulos
                     ' unresolved.
                     If CStr(fila.Cells(cSubfamilia.Name).Tag) = "" And CStr(fila.Cells(cFamilia.Name).Tag) <> "" Then
                         If CStr(fila.Cells(cSubfamilia.Name).Value) <> "" Then
-                            Dim dv As New DataView(dsSubfamilias.Tables(0), "NFamilia='" & CInt(TextoNumerico(fila.Cells(cFamilia.Name).Tag, "0", -1, False)) & "' and Nombre='" & Mid(fila.Cells(cSubfamilia.Name).Value, 1, 50) & "'", "", DataViewRowState.CurrentRows)
+                            Dim dv As New DataView(dsSubfamilias.Tables(0), "NFamilia='" & CInt(TextoNumerico(fila.Cells(cFamilia.Name).Tag, "0", -1, False)) & "' and Nombre='" & SqlStr(Mid(fila.Cells(cSubfamilia.Name).Value, 1, 50)) & "'", "", DataViewRowState.CurrentRows)
                             If dv.ToTable.Rows.Count > 0 Then
                                 fila.Cells(cSubfamilia.Name).Tag = CStr(ExtraeCampo(dv.ToTable.Rows(0).Item("NSubFamilia"), "", "dd/MM/yy"))
                             End If
                         End If
                     End If
                     If CStr(fila.Cells(cMarca.Name).Tag) = "" Then
-                        Dim dv As New DataView(dsMarcas.Tables(0), "Nombre='" & CStr(fila.Cells(cMarca.Name).Value) & "'", "", DataViewRowState.CurrentRows)
+                        Dim dv As New DataView(dsMarcas.Tables(0), "Nombre='" & SqlStr(CStr(fila.Cells(cMarca.Name).Value)) & "'", "", DataViewRowState.CurrentRows)
                         If dv.ToTable.Rows.Count > 0 Then
                             fila.Cells(cMarca.Name).Tag = CStr(ExtraeCampo(dv.ToTable.Rows(0).Item("NMarca"), "", "dd/MM/yy"))
                         End If
@@ -123,20 +123,20 @@ Partial Public Class dlgImpArticulos
                     ' Tags stay as they are.
                     If Not VersionArticulosWeb Then
                         If CStr(fila.Cells(cTemporada.Name).Tag) = "" Then
-                            Dim dv As New DataView(dtTemporadas, "Nombre='" & CStr(fila.Cells(cTemporada.Name).Value) & "'", "", DataViewRowState.CurrentRows)
+                            Dim dv As New DataView(dtTemporadas, "Nombre='" & SqlStr(CStr(fila.Cells(cTemporada.Name).Value)) & "'", "", DataViewRowState.CurrentRows)
                             If dv.ToTable.Rows.Count > 0 Then
                                 fila.Cells(cTemporada.Name).Tag = CStr(ExtraeCampo(dv.ToTable.Rows(0).Item("NTemporada"), "", "dd/MM/yy"))
                             End If
                         End If
                         If CStr(fila.Cells(cCategoria.Name).Tag) = "" Then
-                            Dim dv As New DataView(dtCategorias, "Nombre='" & CStr(fila.Cells(cCategoria.Name).Value) & "'", "", DataViewRowState.CurrentRows)
+                            Dim dv As New DataView(dtCategorias, "Nombre='" & SqlStr(CStr(fila.Cells(cCategoria.Name).Value)) & "'", "", DataViewRowState.CurrentRows)
                             If dv.ToTable.Rows.Count > 0 Then
                                 fila.Cells(cCategoria.Name).Tag = CStr(ExtraeCampo(dv.ToTable.Rows(0).Item("NCategoria"), "", "dd/MM/yy"))
                             End If
                         End If
                     End If
                     If CStr(fila.Cells(cTipoIVA.Name).Tag) = "" Then
-                        Dim dv As New DataView(dtIvas, "Nombre='" & CStr(fila.Cells(cTipoIVA.Name).Value) & "'", "", DataViewRowState.CurrentRows)
+                        Dim dv As New DataView(dtIvas, "Nombre='" & SqlStr(CStr(fila.Cells(cTipoIVA.Name).Value)) & "'", "", DataViewRowState.CurrentRows)
                         If dv.ToTable.Rows.Count > 0 Then
                             fila.Cells(cTipoIVA.Name).Tag = CStr(ExtraeCampo(dv.ToTable.Rows(0).Item("NIVA"), "", "dd/MM/yy"))
                         Else
@@ -148,7 +148,7 @@ Partial Public Class dlgImpArticulos
                     End If
                     If CStr(fila.Cells(cPlantilla.Name).Tag) = "" Then
                         If CStr(fila.Cells(cPlantilla.Name).Value) <> "" Then
-                            Dim dv As New DataView(dtPlantillas, "Nombre='" & CStr(fila.Cells(cPlantilla.Name).Value) & "'", "", DataViewRowState.CurrentRows)
+                            Dim dv As New DataView(dtPlantillas, "Nombre='" & SqlStr(CStr(fila.Cells(cPlantilla.Name).Value)) & "'", "", DataViewRowState.CurrentRows)
                             If dv.ToTable.Rows.Count > 0 Then
                                 fila.Cells(cPlantilla.Name).Tag = CStr(ExtraeCampo(dv.ToTable.Rows(0).Item("Codigo"), "", "dd/MM/yy"))
                             End If
@@ -235,6 +235,7 @@ Partial Public Class dlgImpArticulos
                 End If
             Next
         End If
+        DlgB.Dispose()
     End Sub
 
     Private Sub AsignarSubfamiliaToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AsignarSubfamiliaToolStripMenuItem.Click
@@ -244,6 +245,7 @@ Partial Public Class dlgImpArticulos
         ' receives the chosen subfamily.
         If CStr(dgArticulos.SelectedRows(0).Cells(cFamilia.Name).Tag) = "" Then
             MsgBox("Antes de elegir una subfamilia debe elegir una familia", MsgBoxStyle.Exclamation)
+            DlgB.Dispose()
             Exit Sub
         End If
         DlgB.Owner = Me
@@ -269,6 +271,7 @@ Partial Public Class dlgImpArticulos
                 End If
             Next
         End If
+        DlgB.Dispose()
     End Sub
 
     Private Sub txtMarca_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMarca.TextChanged
@@ -299,6 +302,7 @@ Partial Public Class dlgImpArticulos
                 End If
             Next
         End If
+        DlgB.Dispose()
     End Sub
 
     Private Sub AsignarTemporadaToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AsignarTemporadaToolStripMenuItem.Click
@@ -325,5 +329,6 @@ Partial Public Class dlgImpArticulos
                 End If
             Next
         End If
+        DlgB.Dispose()
     End Sub
 End Class
