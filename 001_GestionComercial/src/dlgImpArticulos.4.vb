@@ -54,6 +54,7 @@ Partial Public Class dlgImpArticulos
                 End If
             Next
         End If
+        d.Dispose()
     End Sub
 
     ''' <summary>
@@ -95,6 +96,7 @@ Partial Public Class dlgImpArticulos
                 End If
             Next
         End If
+        d.Dispose()
     End Sub
 
     ''' <summary>
@@ -137,6 +139,7 @@ Partial Public Class dlgImpArticulos
                 End If
             Next
         End If
+        d.Dispose()
     End Sub
 
     ''' <summary>
@@ -179,6 +182,7 @@ Partial Public Class dlgImpArticulos
                 End If
             Next
         End If
+        d.Dispose()
 
     End Sub
 
@@ -222,6 +226,7 @@ Partial Public Class dlgImpArticulos
                 End If
             Next
         End If
+        d.Dispose()
 
     End Sub
 #End Region
