@@ -103,8 +103,15 @@ Partial Public Class dlgImpArticulos
 
         ' ----------------------
         ' Start a local transaction.
-        cnx.Open()
-        Dim sqlTran As SqlTransaction = cnx.BeginTransaction(IsolationLevel.ReadCommitted, "Transaccion")
+        Dim sqlTran As SqlTransaction = Nothing
+        Try
+            cnx.Open()
+            sqlTran = cnx.BeginTransaction(IsolationLevel.ReadCommitted, "Transaccion")
+        Catch
+            wrfic.Close()
+            cnx.Close()
+            Throw
+        End Try
 
         ' Enlist the command in the current transaction.
         cmd.Connection = cnx
@@ -157,7 +164,7 @@ Partial Public Class dlgImpArticulos
                         End If
                         If CStr(row.Cells(cSubfamilia.Name).Tag) <> "" And CodFam <> "" Then
                             CodSub = CStr(row.Cells(cSubfamilia.Name).Tag)
-                        ElseIf CStr(row.Cells(cSubfamilia.Name).Value) <> "" Then
+                        ElseIf CStr(row.Cells(cSubfamilia.Name).Value) <> "" And CodFam <> "" Then
                             Dim dtSubFamSearch As DataTable = dsSubfamilias.Tables(0)
                             Dim dvSubFam As New DataView(dtSubFamSearch, "NFamilia='" & CInt(TextoNumerico(CodFam)) & "' and Nombre='" & SqlStr(Mid(row.Cells(cSubfamilia.Name).Value, 1, 50)) & "'", "", DataViewRowState.CurrentRows)
                             If dvSubFam.ToTable.Rows.Count > 0 Then
@@ -181,7 +188,7 @@ Partial Public Class dlgImpArticulos
 
                         If CStr(row.Cells(cMarca.Name).Tag) <> "" Then
                             CodMarca2 = CStr(row.Cells(cMarca.Name).Tag)
-                        Else
+                        ElseIf CStr(row.Cells(cMarca.Name).Value) <> "" Then
                             Dim dvMarcas As New DataView(dsMarcas.Tables(0), "Nombre='" & SqlStr(CStr(row.Cells(cMarca.Name).Value)) & "'", "", DataViewRowState.CurrentRows)
                             If dvMarcas.ToTable.Rows.Count > 0 Then
                                 CodMarca2 = CStr(ExtraeCampo(dvMarcas.ToTable.Rows(0).Item("NMarca"), ""))
