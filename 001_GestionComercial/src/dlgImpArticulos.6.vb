@@ -40,11 +40,12 @@ Partial Public Class dlgImpArticulos
             ' overwrites the same file.
             ArchivoErrores = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\Log_Imp_Imagenes_" & Format(Now, "ddMMyyyy_HHmmss") & ".txt"
             sw = New StreamWriter(ArchivoErrores)
+            Try
             ConErrores = False
             For Each FilaArt As DataGridViewRow In dgArticulos.Rows
                 If ExtraeCampo(FilaArt.Cells(cMarcar.Index).Value, True, "dd/MM/yy") = True Then
                     'Buscamos que exista el articulo y obtenemos su NArticulo
-                    Dim dvArt As New DataView(dtArts, "Referencia='" & FilaArt.Cells(cReferencia.Name).Value & "'", "", DataViewRowState.CurrentRows)
+                    Dim dvArt As New DataView(dtArts, "Referencia='" & Replace(FilaArt.Cells(cReferencia.Name).Value & "", "'", "''") & "'", "", DataViewRowState.CurrentRows)
                     ' When several articles share a reference, only the first match receives the
                     ' images.
                     If dvArt.ToTable.Rows.Count > 0 Then
@@ -73,10 +74,11 @@ Partial Public Class dlgImpArticulos
                                     ' list takes the whole cell value.
                                     sw.WriteLine("Error importando la imagen de la referencia '" & FilaArt.Cells(cReferencia.Name).Value & "', URL '" & ArrayUrlImagenes(i) & "'. Error: " & ErrorImport)
                                     ConErrores = True
-                                    If InStr(lErrores, vbCrLf) < 16 Then
+                                    Dim NumLineas As Integer = (Len(lErrores) - Len(Replace(lErrores, vbCrLf, ""))) \ 2
+                                    If NumLineas < 16 Then
                                         lErrores &= FilaArt.Cells(cUrlImagen.Name).Value & vbCrLf
-                                    ElseIf InStr(lErrores, vbCrLf) = 16 Then
-                                        lErrores &= "..."
+                                    ElseIf NumLineas = 16 Then
+                                        lErrores &= "..." & vbCrLf
                                     End If
                                 End If
                                 If ImagenDescargada IsNot Nothing Then
@@ -95,6 +97,7 @@ Partial Public Class dlgImpArticulos
                                     ' Every source is re-encoded as JPEG whatever its original
                                     ' format, so transparency is lost.
                                     ImagenDescargada.Save(ImgEnVBB, Drawing.Imaging.ImageFormat.Jpeg)
+                                    ImagenDescargada.Dispose()
                                     ' ReDim takes the upper bound, so Length - 1 gives exactly
                                     ' Length bytes: 1000 bytes give Datos(0 To 999).
                                     ReDim Datos(ImgEnVBB.Length - 1)
@@ -159,6 +162,9 @@ Partial Public Class dlgImpArticulos
                     System.Diagnostics.Process.Start(ArchivoErrores)
                 End If
             End If
+            Finally
+                sw.Dispose()
+            End Try
         End If
         Barra.Value = 0
     End Sub
@@ -185,16 +191,23 @@ Partial Public Class dlgImpArticulos
                     ' handler reports it as an error.
                     r = HttpWebRequest.Create(UrlImagen)
                     s = r.GetResponse()
-                    If r.HaveResponse Then
-                        ' A status other than OK returns Nothing without setting Errores, so that
-                        ' entry is neither imported nor logged.
-                        If s.StatusCode = HttpStatusCode.OK Then
-                            ' GDI+ needs the source stream open for the image's lifetime; the
-                            ' response stream is still open when the caller saves the image.
-                            DescargaImagen = Image.FromStream(s.GetResponseStream)
+                    Try
+                        If r.HaveResponse Then
+                            ' A status other than OK returns Nothing without setting Errores, so that
+                            ' entry is neither imported nor logged.
+                            If s.StatusCode = HttpStatusCode.OK Then
+                                ' GDI+ needs the source stream open for the image's lifetime, so the
+                                ' pixels are copied into a new bitmap before the response is closed.
+                                Using ImagenRespuesta As Image = Image.FromStream(s.GetResponseStream)
+                                    DescargaImagen = New Bitmap(ImagenRespuesta)
+                                End Using
+                            End If
                         End If
-                    End If
+                    Finally
+                        s.Close()
+                    End Try
                 Catch wex As System.Net.WebException
+                    If wex.Response IsNot Nothing Then wex.Response.Close()
                     Errores = wex.Message
                     DescargaImagen = Nothing
                 Catch pex As System.Net.ProtocolViolationException
@@ -218,9 +231,9 @@ Partial Public Class dlgImpArticulos
     End Function
     'Llamada a api windows para descargar imagen
     Private Declare Function URLDownloadToFile Lib "urlmon" _
-   Alias "URLDownloadToFileA" (ByVal pCaller As Long, _
+   Alias "URLDownloadToFileA" (ByVal pCaller As IntPtr, _
    ByVal szURL As String, ByVal szFileName As String, _
-   ByVal dwReserved As Long, ByVal lpfnCB As Long) As Long
+   ByVal dwReserved As Integer, ByVal lpfnCB As IntPtr) As Integer
 
     ''' <summary>
     ''' Returns True only when URLDownloadToFile returns 0; any other result leaves the default
@@ -230,7 +243,7 @@ Partial Public Class dlgImpArticulos
    ByVal LocalFilename As String) As Boolean
         Dim lngRetVal As Long
 
-        lngRetVal = URLDownloadToFile(0, URL, LocalFilename, 0, 0)
+        lngRetVal = URLDownloadToFile(IntPtr.Zero, URL, LocalFilename, 0, IntPtr.Zero)
 
         If lngRetVal = 0 Then DownloadFile = True
     End Function
