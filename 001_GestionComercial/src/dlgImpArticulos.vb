@@ -235,8 +235,8 @@ Partial Public Class dlgImpArticulos
             txtReferencia.Text = dr.Referencia
             txtRefProv.Text = dr.RefProveedor
             lbProveedor.Text = dr.NomProveedor
-            ' When CodProveedor is null, Tag keeps the value it already had.
-            If Not dr.IsCodProveedorNull Then lbProveedor.Tag = dr.CodProveedor
+            ' When CodProveedor is null, Tag is cleared.
+            If Not dr.IsCodProveedorNull Then lbProveedor.Tag = dr.CodProveedor Else lbProveedor.Tag = Nothing
             txtNombre.Text = dr.Nombre
             txtFamilia.Text = dr.Familia
             txtSubfamilia.Text = dr.Subfamilia
