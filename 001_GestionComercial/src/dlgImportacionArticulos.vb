@@ -20,6 +20,7 @@ Public Class dlgImportacionArticulos
             Exit Sub
         End If
         TablaOrigen.BeginUpdate()
+        TablaOrigen.Items.Clear()
         Dim DatosArticulos As New DataSet
         barra.Minimum = 0
         ConsultaAccess("SELECT Articulos.Codigo AS NArticulo , Articulos.Nombre As Articulo  FROM (Articulos) ORDER BY Codigo", DatosArticulos, Ruta)
@@ -59,7 +60,14 @@ Public Class dlgImportacionArticulos
             Exit Sub
         End Try
         ' Abrimos la conexion con los datos
-        MiConex.Open()
+        Try
+            MiConex.Open()
+        Catch expr As Exception
+            'Mostramos el error si no se ha podido abrir la conexión
+            MessageBox.Show("Error al abrir la conexión:" & vbCrLf & expr.Message)
+            MiConex.Dispose()
+            Exit Sub
+        End Try
 
         ' Creamos el adaptador de datos y el generador de ordenes SQL
         Dim MiAdaptador As New OleDb.OleDbDataAdapter(Consulta, MiConex)
@@ -74,6 +82,8 @@ Public Class dlgImportacionArticulos
             ' por ejemplo por que la tabla no exista
             MessageBox.Show("Error en Fill:" & vbCrLf & expr.Message)
             Exit Sub
+        Finally
+            MiConex.Dispose()
         End Try
 
     End Sub

@@ -96,7 +96,12 @@ Public Class dlgImportarAgentes
             MessageBox.Show("Error al crear la conexión:" & vbCrLf & ex.Message)
             Return
         End Try
-        oleCnx.Open()
+        Try
+            oleCnx.Open()
+        Catch ex As Exception
+            MessageBox.Show("Error al abrir la conexión:" & vbCrLf & ex.Message)
+            Return
+        End Try
 
         sqlDa = New OleDb.OleDbDataAdapter(Consulta, oleCnx)
 
