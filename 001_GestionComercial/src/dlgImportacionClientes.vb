@@ -115,6 +115,7 @@ Public Class dlgImportacionClientes
         Catch ex As Exception
             MessageBox.Show("Error en Fill:" & vbCrLf & ex.Message)
         End Try
+        Conexion.Close()
     End Sub
 
     Private Sub CargaClientesDestino()
@@ -281,7 +282,7 @@ Public Class dlgImportacionClientes
 
         For Each Cliente In TablaOrigen.CheckedItems
             CodCliente = Cliente.SubItems(0).Text
-            ConsultaSQL("Select Codigo,NPais from Provincias Where Codigo='" & Format(CInt(Cliente.SubItems(5).Text), "00") & "' And NPais='001'", Datos)
+            ConsultaSQL("Select Codigo,NPais from Provincias Where Codigo='" & Format(CInt(Val(Cliente.SubItems(5).Text)), "00") & "' And NPais='001'", Datos)
             If Datos.Tables(0).Rows.Count > 0 Then
                 ' Lookup results are kept as ready SQL fragments, either a quoted value or the
                 ' bare word null, so they can be spliced unquoted into the INSERT.
@@ -393,6 +394,7 @@ Public Class dlgImportacionClientes
                 ' The Dircli rows are read once at 751 and filtered here per customer. Doubling
                 ' quotes with ComillasSQL is also the escape that DataView filter expressions
                 ' expect.
+                If Datos3 IsNot Nothing Then
                 vista = New DataView(Datos3.Tables(0), "CCODCLI='" & ComillasSQL(CodCliente) & "'", "", DataViewRowState.CurrentRows)
 
                 ' Each Dircli row becomes one delivery address. NDireccion is CIDENDIR plus one as
@@ -401,7 +403,7 @@ Public Class dlgImportacionClientes
                     wCodPob = ""
                     wCodProv = ""
                     wCodPais = ""
-                    ConsultaSQL("Select Codigo,NPais from Provincias Where Codigo='" & Format(CInt(ExtraeCampo(Fila.Item("CCODPROV"), 0, "dd/MM/yy")), "00") & "' And NPais='001'", Datos)
+                    ConsultaSQL("Select Codigo,NPais from Provincias Where Codigo='" & Format(CInt(Val(ExtraeCampo(Fila.Item("CCODPROV"), 0, "dd/MM/yy"))), "00") & "' And NPais='001'", Datos)
                     If Datos.Tables(0).Rows.Count > 0 Then
                         wCodPais = "'" & ExtraeCampo(Datos.Tables(0).Rows(0)("NPais"), "", "dd/MM/yy") & "'"
                         wCodProv = "'" & ExtraeCampo(Datos.Tables(0).Rows(0)("Codigo"), "", "dd/MM/yy") & "'"
@@ -445,6 +447,7 @@ Public Class dlgImportacionClientes
                                    wCodPais & "," & _
                                    wCodProv & ")", True)
                 Next
+                End If
 
             End If
 
