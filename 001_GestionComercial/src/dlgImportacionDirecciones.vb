@@ -111,6 +111,8 @@ Public Class dlgImportacionDirecciones
             Datos = dsX
         Catch ex As Exception
             MessageBox.Show("Error en Fill:" + vbCrLf + ex.Message)
+        Finally
+            conn.Close()
         End Try
 
     End Sub
@@ -170,7 +172,7 @@ Public Class dlgImportacionDirecciones
             CodigoCliente = ProvinciaOrigen.SubItems.Item(0).Text
 
 
-            ConsultaSQL("Select Codigo,NPais from Provincias Where Codigo='" & Format(CInt(ProvinciaOrigen.SubItems.Item(4).Text), "00") & "' And NPais='001'", ObjClientes)
+            ConsultaSQL("Select Codigo,NPais from Provincias Where Codigo='" & Format(Val(ProvinciaOrigen.SubItems.Item(4).Text), "00") & "' And NPais='001'", ObjClientes)
             If ObjClientes.Tables(0).Rows.Count > 0 Then
                 NumCali = "'" & Replace(ExtraeCampo(ObjClientes.Tables(0).Rows(0).Item("NPais"), "", "dd/MM/yy"), "'", "''") & "'"
                 NumCali2 = "'" & Replace(ExtraeCampo(ObjClientes.Tables(0).Rows(0).Item("Codigo"), "", "dd/MM/yy"), "'", "''") & "'"
