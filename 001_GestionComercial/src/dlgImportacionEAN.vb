@@ -12,8 +12,8 @@ Public Class dlgImportacionEAN
     
     Private Sub dlgImportacionClientes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
          If moduloSinTallaColor = True Then
-            Lista.Columns(2).Visible = False
             Lista.Columns(3).Visible = False
+            Lista.Columns(4).Visible = False
         End If
     End Sub
 
@@ -258,6 +258,7 @@ Public Class dlgImportacionEAN
         Catch e As Exception
             MessageBox.Show("Error en Fill:" & Chr(13) & Chr(10) & e.Message)
         End Try
+        cn.Close()
     End Sub
 
     Private Sub btnAbrir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbrir.Click
@@ -345,10 +346,9 @@ Public Class dlgImportacionEAN
 
                         'Si no existen los crea
                         If row.Cells(6).Value <> " - Seleccione - " Then
-                            ' This relies on combo items having the form "Nombre - N". Only the
-                            ' last two characters are taken as the group number, so it matches
-                            ' only when that number is exactly two characters long.
-                            TCodigoTalla = Microsoft.VisualBasic.Right(row.Cells(6).Value, 2)
+                            ' This relies on combo items having the form "Nombre - N". The text
+                            ' after the last " - " is taken as the group number.
+                            TCodigoTalla = Mid(CStr(row.Cells(6).Value), InStrRev(CStr(row.Cells(6).Value), " - ") + 3)
                         Else
                             TCodigoTalla = ""
                         End If
@@ -363,7 +363,7 @@ Public Class dlgImportacionEAN
                         End If
 
                         If row.Cells(7).Value <> " - Seleccione - " Then
-                            TCodigoColor = Microsoft.VisualBasic.Right(row.Cells(7).Value, 2)
+                            TCodigoColor = Mid(CStr(row.Cells(7).Value), InStrRev(CStr(row.Cells(7).Value), " - ") + 3)
                         Else
                             TCodigoColor = ""
                         End If
@@ -436,9 +436,9 @@ Public Class dlgImportacionEAN
 
     End Sub
     ''' <summary>
-    ''' Adds the EAN-13 check digit to a 7- or 12-digit code, weighting digits alternately 1 and 3
-    ''' from the left. For "123456789012" the sum is 92, the last digit is 2, and 10 - 2 gives the
-    ''' check digit 8. Any other length returns a single space.
+    ''' Adds the EAN-8 or EAN-13 check digit to a 7- or 12-digit code, weighting digits alternately
+    ''' 3 and 1 from the right. For "123456789012" the sum is 92, the last digit is 2, and 10 - 2 gives the
+    ''' check digit 8. Any other length returns an empty string.
     ''' </summary>
     Private Function CalculaEAN13(ByVal codigo As String) As String
         'Calculo de EAN
@@ -449,10 +449,10 @@ Public Class dlgImportacionEAN
         Dim C As String
         Dim cad As String
         Dim i As Integer
-        cad = " "
+        cad = ""
         codigo = Trim(codigo)
         If Len(codigo) <> 7 And Len(codigo) <> 12 Then Return cad
-        Ean = "131313131313"
+        Ean = IIf(Len(codigo) = 7, "3131313", "131313131313")
         D = 0
         For i = 1 To Len(codigo)
             ' Val turns any non-digit character into 0, so letters add nothing to the sum.
