@@ -101,13 +101,13 @@ Public Class dlgImportacionEAN
         'Se leen todas las lineas del fichero de origen
         For arti = 0 To lineas.Length - 1
 
-            If lineas(arti) IsNot Nothing Then
+            If lineas(arti) IsNot Nothing AndAlso lineas(arti).Split(";").Length >= 4 Then
                 Lista.Rows.Add()
 
                 'Se cargan los datos del articulo actual en la lista
                 Lista.Rows(Lista.Rows.Count - 1).Cells(1).Value = CStr(arti + 1)
-                ' Each kept line must have at least four ';'-separated fields: reference, size,
-                ' colour, barcode. A shorter line throws here.
+                ' Each kept line has at least four ';'-separated fields: reference, size,
+                ' colour, barcode. Shorter lines are skipped.
                 Lista.Rows(Lista.Rows.Count - 1).Cells(2).Value = lineas(arti).Split(";")(0)
                 Lista.Rows(Lista.Rows.Count - 1).Cells(3).Value = lineas(arti).Split(";")(1)
                 Lista.Rows(Lista.Rows.Count - 1).Cells(4).Value = lineas(arti).Split(";")(2)

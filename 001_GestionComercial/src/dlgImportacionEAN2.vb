@@ -66,9 +66,9 @@ Public Class dlgImportacionEAN2
 
         For j = 0 To lineas.Length - 1
 
-            If Not lineas(j) Is Nothing Then
+            If Not lineas(j) Is Nothing AndAlso lineas(j).Split(";").Length >= 4 Then
                 Lista.Items.Add(j + 1)
-                ' Every kept line needs at least four ';' fields, or Split(...)(3) throws.
+                ' Lines with fewer than four ';' fields are skipped.
                 Lista.Items(Lista.Items.Count - 1).SubItems.Add(lineas(j).Split(";")(0))
                 Lista.Items(Lista.Items.Count - 1).SubItems.Add(lineas(j).Split(";")(1))
                 Lista.Items(Lista.Items.Count - 1).SubItems.Add(lineas(j).Split(";")(2))
@@ -177,6 +177,8 @@ Public Class dlgImportacionEAN2
             Datos = DatosAux
         Catch ex As Exception
             MessageBox.Show("Error en Fill:" & vbCrLf & ex.Message)
+        Finally
+            conexion.Close()
         End Try
     End Sub
 
@@ -301,10 +303,10 @@ Public Class dlgImportacionEAN2
                             EjecutaSQL("Update StockArticulos set CodBarras='" & EscapaComillas(Articulo.SubItems(4).Text) & "' Where NArticulo='" & NArticulo & "' and Talla" & IIf(Articulo.SubItems(2).Text = "", " is null ", "='" & EscapaComillas(Articulo.SubItems(2).Text) & "'") & " and Color" & IIf(Articulo.SubItems(3).Text = "", " is null ", "='" & EscapaComillas(Articulo.SubItems(3).Text) & "'") & "", True, Nothing, Nothing)
                         Else
                             ' A new stock row stores the code with the check digit appended, so 12
-                            ' digits become 13. A code of any other length gets the single space
-                            ' from CalculaEAN13 appended. The update branch above stores the code
+                            ' digits become 13. A code of any other length is stored as read.
+                            ' The update branch above stores the code
                             ' exactly as read.
-                            EjecutaSQL("Insert into StockArticulos (NArticulo,Talla,Color,StockAct,StockMin,CodBarras) values ('" & NArticulo & "'," & IIf(Articulo.SubItems(2).Text = "", "null", "'" & EscapaComillas(Articulo.SubItems(2).Text) & "'") & "," & IIf(Articulo.SubItems(3).Text = "", "null", "'" & EscapaComillas(Articulo.SubItems(3).Text) & "'") & ",'0','0','" & EscapaComillas(Articulo.SubItems(4).Text) & CalculaEAN13(Articulo.SubItems(4).Text) & "')", True, Nothing, Nothing)
+                            EjecutaSQL("Insert into StockArticulos (NArticulo,Talla,Color,StockAct,StockMin,CodBarras) values ('" & NArticulo & "'," & IIf(Articulo.SubItems(2).Text = "", "null", "'" & EscapaComillas(Articulo.SubItems(2).Text) & "'") & "," & IIf(Articulo.SubItems(3).Text = "", "null", "'" & EscapaComillas(Articulo.SubItems(3).Text) & "'") & ",'0','0','" & EscapaComillas(Articulo.SubItems(4).Text) & Trim(CalculaEAN13(Articulo.SubItems(4).Text)) & "')", True, Nothing, Nothing)
 
                         End If
 
@@ -322,7 +324,8 @@ Public Class dlgImportacionEAN2
     End Sub
 
     ''' <summary>
-    ''' Computes one check digit by weighting the characters 1,3,1,3… from the left. Any code that
+    ''' Computes one check digit by weighting the characters 1,3,1,3… from the left for 12 digits
+    ''' and 3,1,3,1… from the left for 7 digits. Any code that
     ''' is not 7 or 12 characters long after trimming returns " ". Example: "400638133393" gives a
     ''' weighted sum of 89, last digit 9, so the check digit is 10-9 = 1.
     ''' </summary>
@@ -334,7 +337,7 @@ Public Class dlgImportacionEAN2
         CalculaEAN13 = " "
         codigo = Trim(codigo)
         If Len(codigo) <> 7 And Len(codigo) <> 12 Then Exit Function
-        mult = "131313131313"
+        mult = If(Len(codigo) = 7, "3131313", "131313131313")
         Ctrl = 0
         For a = 1 To Len(codigo)
             Ctrl = Ctrl + Val(Mid(codigo, a, 1)) * Val(Mid(mult, a, 1))
