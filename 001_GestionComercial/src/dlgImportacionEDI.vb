@@ -285,7 +285,8 @@ Public Class dlgImportacionEDI
                             Loop
                             If Directory.Exists(directorio) Then
                                 Dim NombreFichero As String = TRow.Cells("cNombreFichero").Value
-                                If File.Exists(NombreFichero) Then
+                                ' The file is archived only once no order read from it remains.
+                                If File.Exists(NombreFichero) AndAlso New DataView(dtPedidos, "NombreFichero='" & Replace(NombreFichero, "'", "''") & "'", "", DataViewRowState.CurrentRows).Count = 0 Then
                                     ' The archived name is Import_, then the current
                                     ' dd-MM-yyyy-HH-mm, then the file name after the last "\". For
                                     ' example, ...\ped1.txt becomes
@@ -387,12 +388,13 @@ Public Class dlgImportacionEDI
             Loop
             If Directory.Exists(directorio) Then
                 Dim NombreFichero As String = row.Cells("cNombreFichero").Value
-                If File.Exists(NombreFichero) Then
+                ' As on import, the file is moved only once no order read from it remains.
+                If File.Exists(NombreFichero) AndAlso New DataView(dtPedidos, "NombreFichero='" & Replace(NombreFichero, "'", "''") & "'", "", DataViewRowState.CurrentRows).Count = 0 Then
                     File.Move(NombreFichero, directorio & "\Eliminados\Elim_" & Format(Now, "dd-MM-yyyy-HH-mm") & "_" & NombreFichero.Split("\"c)(NombreFichero.Split("\"c).Length - 1))
-                    ' The grid row is removed only after its file has been moved to Eliminados.
-                    TablaPedidos.Rows.Remove(row)
                 End If
             End If
+            ' The grid row is removed along with its data, whether or not its file was moved.
+            TablaPedidos.Rows.Remove(row)
         End If
     End Sub
 

@@ -481,12 +481,11 @@ Public Class dlgImportacionFacturasEntradaEDI
 
                                     If System.IO.Directory.Exists(directorio) Then
                                         Dim NombreFichero As String = fila.Cells("cNombreFichero").Value
-                                        ' Several invoices can come from one file. The first
-                                        ' successful import moves the file, and later ones find it
-                                        ' gone and skip the move. The archived name is "Import_",
+                                        ' Several invoices can come from one file. It is moved
+                                        ' only once no invoice read from it remains. The archived name is "Import_",
                                         ' then a dd-MM-yyyy-HH-mm timestamp, then the original
                                         ' file name.
-                                        If System.IO.File.Exists(NombreFichero) Then
+                                        If System.IO.File.Exists(NombreFichero) AndAlso New DataView(dtFacturas, "NombreFichero='" & Replace(NombreFichero, "'", "''") & "'", "", DataViewRowState.CurrentRows).Count = 0 Then
                                             System.IO.File.Move(NombreFichero, directorio & "\Importados\Import_" & Format(Now, "dd-MM-yyyy-HH-mm") & "_" & NombreFichero.Split("\"c)(NombreFichero.Split("\"c).Length - 1))
                                         End If
                                     End If
@@ -575,14 +574,13 @@ Public Class dlgImportacionFacturasEntradaEDI
 
             If System.IO.Directory.Exists(directorio) Then
                 Dim NombreFichero As String = fila.Cells("cNombreFichero").Value
-                ' The grid row is removed only when the file existed and was moved; the in-memory
-                ' rows above are removed either way. Other invoices from the same file stay listed
-                ' after the file has moved.
-                If System.IO.File.Exists(NombreFichero) Then
+                ' The file is moved only once no invoice read from it remains.
+                If System.IO.File.Exists(NombreFichero) AndAlso New DataView(dtFacturas, "NombreFichero='" & Replace(NombreFichero, "'", "''") & "'", "", DataViewRowState.CurrentRows).Count = 0 Then
                     System.IO.File.Move(NombreFichero, directorio & "\Eliminados\Elim_" & Format(Now, "dd-MM-yyyy-HH-mm") & "_" & NombreFichero.Split("\"c)(NombreFichero.Split("\"c).Length - 1))
-                    TablaFacturas.Rows.Remove(fila)
                 End If
             End If
+            ' The grid row is removed along with its data, whether or not its file was moved.
+            TablaFacturas.Rows.Remove(fila)
 
         End If
     End Sub
