@@ -110,6 +110,8 @@ Public Class dlgImportacionProveedores
         Catch ex As Exception
             MessageBox.Show("Error en Fill:" & vbCrLf & ex.Message)
             Exit Sub
+        Finally
+            cn.Dispose()
         End Try
     End Sub
 
