@@ -58,6 +58,7 @@ Public Class dlgImportarAgentes
 
         Dim i As Integer = 0
         For Each Elem As ListViewItem In Lista.Items
+            Datos = New DataSet
             ' Customers are matched on tax number (NIF here, CIF in the Access file); doubling
             ' quotes keeps a value with an apostrophe a valid SQL literal.
             ConsultaAccess("SELECT [Cabecera Tarifas].descripcion As Tarifa, Agentes.Nombre As Agente " & _
@@ -65,7 +66,7 @@ Public Class dlgImportarAgentes
                 " Where Clientes.CIF='" & Replace(Elem.SubItems(2).Text, "'", "''") & "'", Datos, Ruta)
             ' Only the first row found for a tax number is used; no match blanks the agent and
             ' tariff columns.
-            If Datos.Tables(0).Rows.Count > 0 Then
+            If Datos.Tables.Count > 0 AndAlso Datos.Tables(0).Rows.Count > 0 Then
                 Elem.SubItems(3).Text = ExtraeCampo(Datos.Tables(0).Rows(0)("Agente"), "", "dd/MM/yy")
                 Elem.SubItems(4).Text = ExtraeCampo(Datos.Tables(0).Rows(0)("Tarifa"), "", "dd/MM/yy")
             Else
@@ -114,6 +115,8 @@ Public Class dlgImportarAgentes
             Datos = Tabla
         Catch ex As Exception
             MessageBox.Show("Error en Fill:" & vbCrLf & ex.Message)
+        Finally
+            oleCnx.Close()
         End Try
     End Sub
     Private Sub dlgImportarAgentes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -163,6 +166,7 @@ Public Class dlgImportarAgentes
             ConsultaSQL("Select NTarifa from Tarifas Where Nombre='" & Replace(Elem.SubItems(4).Text, "'", "''") & "'", Datos)
             If Datos.Tables(0).Rows.Count > 0 Then
                 EjecutaSQL("Update Clientes Set NTarifa='" & ExtraeCampo(Datos.Tables(0).Rows(0)("NTarifa"), "", "dd/MM/yy") & "' Where NCLiente='" & Replace(Elem.SubItems(0).Text, "'", "''") & "'", True, Nothing, Nothing)
+                Elem.SubItems(5).Text = ""
                 ' Lets the list and progress bar repaint inside the loop.
                 Application.DoEvents()
             Else
