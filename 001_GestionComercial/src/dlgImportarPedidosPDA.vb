@@ -120,12 +120,15 @@ Public Class dlgImportarPedidosPDA
                         If oArchivo.Name.Contains("Pedido_" & xfila.Cells(cNPedido.Index).Value) Then
                             Dim ds As New DataSet
                             ds.ReadXml(archivos(i))
+                            ' Names are matched by prefix, so the order number inside the file is checked.
+                            If ModuloComun.ExtraeCampo(ds.Tables("Pedidos").Rows(0).Item("NPedido")) <> CStr(xfila.Cells(cNPedido.Index).Value) Then Continue For
 
                             ' A file order with no client ends the whole import here. Orders
                             ' handled earlier in the loop are already imported, archived and added
                             ' to dtPedidos, but ok stays False and the dialog stays open.
                             If ModuloComun.ExtraeCampo(ds.Tables("Pedidos").Rows(0).Item("NCliente")) = "" Then
                                 MsgBox("Atención: No se ha especificado el cliente", MsgBoxStyle.Information)
+                                Timer1.Enabled = True
                                 Exit Sub
                             End If
 
@@ -134,7 +137,7 @@ Public Class dlgImportarPedidosPDA
                             If sRetorno <> "" Then
                                 MsgBox("Se ha producido un error al guardar el pedido '" & CStr(xfila.Cells(cNPedido.Index).Value) & "'." & vbCrLf & sRetorno)
                             Else
-                                ' Any error while archiving is swallowed. The order still counts
+                                ' Any error while archiving is reported. The order still counts
                                 ' as imported and is added to dtPedidos below.
                                 Try
                                     ' The columns are added when the XML lacks them, so imported
@@ -156,7 +159,8 @@ Public Class dlgImportarPedidosPDA
                                     ' been written. If WriteXml throws, the file stays and the
                                     ' order is listed again on the next reload.
                                     IO.File.Delete(archivos(i))
-                                Catch
+                                Catch ex As Exception
+                                    MsgBox("El pedido '" & CStr(xfila.Cells(cNPedido.Index).Value) & "' se ha importado, pero no se ha podido pasar al historial. No lo vuelva a importar." & vbCrLf & ex.Message, MsgBoxStyle.Critical)
                                 End Try
 
                                 dtPedidos.AddPedidosRow(sNumeroPedido)
@@ -209,11 +213,15 @@ Public Class dlgImportarPedidosPDA
                         Dim oArchivo As New System.IO.FileInfo(archivos(i))
                         If oArchivo.Name.Contains("Pedido") Then
                             Dim ds As New DataSet
-                            ds.ReadXml(archivos(i), XmlReadMode.Auto)
-                            ' Files whose first table has no rows are skipped.
-                            If ds.Tables(0).Rows.Count > 0 Then
-                                dtPedidos.AddPedidosPDASRow(oPDA.Codigo, ExtraeCampo(ds.Tables("Pedidos").Rows(0).Item("NPedido")), ExtraeCampo(ds.Tables("Pedidos").Rows(0).Item("Cliente")), ExtraeCampo(ds.Tables("Pedidos").Rows(0).Item("FechaPedido")), ExtraeCampo(ds.Tables("Pedidos").Rows(0).Item("NCliente")), False)
-                            End If
+                            Try
+                                ds.ReadXml(archivos(i), XmlReadMode.Auto)
+                                ' Files whose first table has no rows are skipped.
+                                If ds.Tables(0).Rows.Count > 0 Then
+                                    dtPedidos.AddPedidosPDASRow(oPDA.Codigo, ExtraeCampo(ds.Tables("Pedidos").Rows(0).Item("NPedido")), ExtraeCampo(ds.Tables("Pedidos").Rows(0).Item("Cliente")), ExtraeCampo(ds.Tables("Pedidos").Rows(0).Item("FechaPedido")), ExtraeCampo(ds.Tables("Pedidos").Rows(0).Item("NCliente")), False)
+                                End If
+                            Catch
+                                ' Files that cannot be read yet are skipped until a later reload.
+                            End Try
                         End If
                     Next
                 End If
@@ -358,6 +366,7 @@ Public Class dlgImportarPedidosPDA
                     Dim dsXMLPedido As New DataSet
                     Try
                         dsXMLPedido.ReadXml(archivos(i))
+                        If ExtraeCampo(dsXMLPedido.Tables("Pedidos").Rows(0).Item("NPedido")) <> CStr(oFila.Cells(cNPedido.Index).Value) Then Continue For
                         Dim oPedido As New dlgPedido
                         oPedido.Owner = Me
                         oPedido.dsXMLPedidoPDACargar = dsXMLPedido
@@ -382,6 +391,7 @@ Public Class dlgImportarPedidosPDA
 
     Private Sub EliminarPedidoPDA(ByVal IndiceFila As Integer)
 
+        Me.Timer1.Enabled = False
         If MsgBox("¿Está seguro de eliminar el pedido y pasarlo al historial como eliminado?", vbYesNo) = vbYes Then
             Dim oFila As DataGridViewRow = TablaPedidos.Rows(IndiceFila)
             Dim oPDA As New clsTerminalPDARepresentante(CInt(oFila.Cells(cNPDAPedidos.Index).Value))
@@ -394,6 +404,7 @@ Public Class dlgImportarPedidosPDA
                         Dim ds As New DataSet
                         Try
                             ds.ReadXml(archivos(i))
+                            If ExtraeCampo(ds.Tables("Pedidos").Rows(0).Item("NPedido")) <> CStr(oFila.Cells(cNPedido.Index).Value) Then Continue For
                             If Not ds.Tables("Pedidos").Columns.Contains("Eliminado") Then ds.Tables("Pedidos").Columns.Add("Eliminado", False.GetType)
                             ds.Tables("Pedidos").Rows(0).Item("Eliminado") = True
                             If Not ds.Tables("Pedidos").Columns.Contains("FechaImportacion") Then ds.Tables("Pedidos").Columns.Add("FechaImportacion", GetType(Date))
@@ -417,6 +428,7 @@ Public Class dlgImportarPedidosPDA
                 TablaPedidos.Rows.Remove(oFila)
             End If
         End If
+        Me.Timer1.Enabled = True
     End Sub
 
     Private Sub TablaPedidos_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles TablaPedidos.CellContentClick

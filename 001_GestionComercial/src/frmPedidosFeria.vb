@@ -100,7 +100,16 @@ Public Class frmPedidosFeria
 
         For Each Fichero As String In Directory.GetFiles(RutaPDA)
             Dim Info As FileInfo = New FileInfo(Fichero)
-            If Info.Name.Contains("Pedido_" & NPedido) Then File.Delete(Fichero)
+            If Info.Name.Contains("Pedido_" & NPedido) Then
+                ' Names are matched by prefix, so the order number inside the file is checked.
+                Dim Temp As New DataSet
+                Try
+                    Temp.ReadXml(Fichero)
+                    If ExtraeCampo(Temp.Tables("Pedidos").Rows(0)("NPedido"), "", "dd/MM/yy") = NPedido Then File.Delete(Fichero)
+                Catch ex As Exception
+                    MsgBox("Error eliminando el pedido. " & ex.Message, MsgBoxStyle.Critical)
+                End Try
+            End If
         Next
 
         RecargarPedidos()
@@ -125,6 +134,7 @@ Public Class frmPedidosFeria
                 Dim dsPedido As New DataSet
                 Try
                     dsPedido.ReadXml(Fichero)
+                    If ExtraeCampo(dsPedido.Tables("Pedidos").Rows(0)("NPedido"), "", "dd/MM/yy") <> NPedido Then Continue For
                     Dim oPedido As New clsPedidoSalida(dsPedido, "A", True)
                     If drTemp("NCliente") = "" Then oPedido.NuevoClienteRepresentante = True
                     oPedido.Guardar("", False, True)
@@ -192,10 +202,14 @@ Public Class frmPedidosFeria
                 Dim Info As FileInfo = New FileInfo(Fichero)
                 If Info.Name.Contains("Pedido") Then
                     Dim Temp As New DataSet
-                    Temp.ReadXml(Fichero, XmlReadMode.Auto)
-                    If Temp.Tables(0).Rows.Count > 0 Then
-                        dtPedidos.AddPedidosPDASRow(TablaPDAs.SelectedRows(0).Cells(cNPDATerminales.Index).Value, ExtraeCampo(Temp.Tables("Pedidos").Rows(0)("NPedido"), "", "dd/MM/yy"), ExtraeCampo(Temp.Tables("Pedidos").Rows(0)("Cliente"), "", "dd/MM/yy"), ExtraeCampo(Temp.Tables("Pedidos").Rows(0)("FechaPedido"), "", "dd/MM/yy"), ExtraeCampo(Temp.Tables("Pedidos").Rows(0)("NCliente"), "", "dd/MM/yy"), False)
-                    End If
+                    Try
+                        Temp.ReadXml(Fichero, XmlReadMode.Auto)
+                        If Temp.Tables(0).Rows.Count > 0 Then
+                            dtPedidos.AddPedidosPDASRow(TablaPDAs.SelectedRows(0).Cells(cNPDATerminales.Index).Value, ExtraeCampo(Temp.Tables("Pedidos").Rows(0)("NPedido"), "", "dd/MM/yy"), ExtraeCampo(Temp.Tables("Pedidos").Rows(0)("Cliente"), "", "dd/MM/yy"), ExtraeCampo(Temp.Tables("Pedidos").Rows(0)("FechaPedido"), "", "dd/MM/yy"), ExtraeCampo(Temp.Tables("Pedidos").Rows(0)("NCliente"), "", "dd/MM/yy"), False)
+                        End If
+                    Catch
+                        ' Files that cannot be read yet are skipped until a later reload.
+                    End Try
                 End If
             Next
         End If
