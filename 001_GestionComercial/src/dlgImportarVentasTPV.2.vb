@@ -113,6 +113,7 @@ Partial Public Class dlgImportarVentasTPV
             ' Loading goes on after this dialog closes, and the connection is not tested again
             ' here.
             dlgConfig.ShowDialog()
+            dlgConfig.Dispose()
 
 
         End If
@@ -189,7 +190,7 @@ Partial Public Class dlgImportarVentasTPV
             Return Mid(Year(Date.Now), 3, 4) & "0001"
         Else
 
-            Return Mid(Year(Date.Now), 3, 4) & Format(Mid(ExtraeCampo(Aux.Tables(0).Rows(0).Item(0), "", "dd/MM/yy"), 4, 4) + 1, "0000")
+            Return Mid(Year(Date.Now), 3, 4) & Format(Mid(ExtraeCampo(Aux.Tables(0).Rows(0).Item(0), "", "dd/MM/yy"), Len(cbSerieFacturas.Text) + 3, 4) + 1, "0000")
         End If
     End Function
 

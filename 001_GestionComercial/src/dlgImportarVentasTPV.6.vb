@@ -256,11 +256,11 @@ Partial Public Class dlgImportarVentasTPV
                     cmd.Parameters.AddWithValue("@NFactura", NumFacturaFinal)
                     cmd.ExecuteNonQuery()
 
-                    ' The number is read as a one-character prefix, two characters, then a
+                    ' The number is read as the series, two characters, then a
                     ' four-digit counter, e.g. "A230041" becomes "A230042". This must run after
                     ' the header, VAT rows and due date above, which use the old number. A counter
                     ' above 9999 no longer fits the four positions read back here.
-                    NumFacturaFinal = cbSerieFacturas.Text & Mid(NumFacturaFinal, 2, 2) & Format(CDbl(Mid(NumFacturaFinal, 4, 4)) + 1, "0000")
+                    NumFacturaFinal = cbSerieFacturas.Text & Mid(NumFacturaFinal, Len(cbSerieFacturas.Text) + 1, 2) & Format(CDbl(Mid(NumFacturaFinal, Len(cbSerieFacturas.Text) + 3, 4)) + 1, "0000")
 
                     NumFacturaActual = NumFacturaFinal
                     NIva1 = ""

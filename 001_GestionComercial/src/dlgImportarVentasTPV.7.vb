@@ -227,7 +227,7 @@ Partial Public Class dlgImportarVentasTPV
                     oComando.ExecuteNonQuery()
 
                     'Cada vez que generamos una factura incrementamos automáticamente la serie de facturación
-                    Define = cbSerieFacturas.Text & Mid(Define, 2, 2) & Format(CDbl(Mid(Define, 4, 4)) + 1, "0000")
+                    Define = cbSerieFacturas.Text & Mid(Define, Len(cbSerieFacturas.Text) + 1, 2) & Format(CDbl(Mid(Define, Len(cbSerieFacturas.Text) + 3, 4)) + 1, "0000")
 
 
                     'Reinicializamos los imports de las facturas
