@@ -200,6 +200,7 @@ Partial Public Class dlgImportarVentasTPV
         ' without it while the connection has a pending local transaction.
         IniciaTransaccion(cnn, sqltransa) '::Creamos la transacción:::
         cmd.Transaction = sqltransa '::Establecemos la asociación del comando con la transacción efectuada:::
+        Try
 
 
         Me.barra.Value = 0
@@ -273,6 +274,17 @@ Partial Public Class dlgImportarVentasTPV
                 Telefono = ExtraeCampo(dvDatosCliente.ToTable.Rows(0).Item("Telefono"), "", "dd/MM/yy")
                 CIF = ExtraeCampo(dvDatosCliente.ToTable.Rows(0).Item("Nif"), "", "dd/MM/yy")
             Else
+                RazonSocial = ExtraeCampo(dr.Item("Nombre"), "", "dd/MM/yy")
+                NombreFiscal = ""
+                DireccionEnvio = ExtraeCampo(dr.Item("Direccion"), "", "dd/MM/yy")
+                CPostal = ExtraeCampo(dr.Item("CPostal"), "", "dd/MM/yy")
+                Poblacion = ExtraeCampo(dr.Item("Poblacion"), "", "dd/MM/yy")
+                Provincia = ExtraeCampo(dr.Item("Provincia"), "", "dd/MM/yy")
+                Pais = ExtraeCampo(dr.Item("Pais"), "", "dd/MM/yy")
+                EMail = ""
+                Fax = ""
+                Telefono = ""
+                CIF = ExtraeCampo(dr.Item("CIF"), "", "dd/MM/yy")
             End If
 
             FechaHora = ExtraeCampo(dr.Item("Fecha_Hora"), "", "dd/MM/yy")
@@ -458,7 +470,7 @@ Partial Public Class dlgImportarVentasTPV
                                                 CantidadTotal = CantidadTotal + (tcantidad - CantidadTotal)
                                             Else
                                                 clsDatosArticulo.OperacionStock(Format(CInt(ExtraeCampo(dr1.Item("CodigoBarras"), 0, "dd/MM/yy")), "0000"), Texto, Color, NAlmacenImp, PasilloImp, HileraImp, AlturaImp, CDec(ExtraeCampo(dr3.Item("Cantidad"), 0, "dd/MM/yy")), clsDatosArticulo.OperacionesStock.Restar, clsDatosArticulo.TiposDocumentos.ImportarVentasTPV, NAlbaran, LineasDetalleAlbaran, Now, NOperarioActual, True, Nothing, "")
-                                                cSQL = "INSERT INTO DetalleAlbaranUbicaciones(NAlbaran,NConcepto,Indice,NAlmacen,NPasillo,Hilera,Altura,Cantidad) VALUES('" & Replace(NAlbaran, "'", "''") & "','" & LineasDetalleAlbaran & "','" & Conta & "','" & Replace(NAlmacenImp, "'", "''") & "','" & Replace(PasilloImp, "'", "''") & "','" & Replace(HileraImp, "'", "''") & "','" & Replace(AlturaImp, "'", "''") & "','" & ExtraeCampo(dr3.Item("Cantidad"), 0, "dd/MM/yy") & "')"
+                                                cSQL = "INSERT INTO DetalleAlbaranUbicaciones(NAlbaran,NConcepto,Indice,NAlmacen,NPasillo,Hilera,Altura,Cantidad) VALUES('" & Replace(NAlbaran, "'", "''") & "','" & LineasDetalleAlbaran & "','" & Conta & "','" & Replace(NAlmacenImp, "'", "''") & "','" & Replace(PasilloImp, "'", "''") & "','" & Replace(HileraImp, "'", "''") & "','" & Replace(AlturaImp, "'", "''") & "','" & Replace(CStr(ExtraeCampo(dr3.Item("Cantidad"), 0, "dd/MM/yy")), ",", ".") & "')"
                                                 cmd.CommandText = cSQL
                                                 cmd.ExecuteNonQuery()
                                                 Conta = Conta + 1
@@ -466,6 +478,7 @@ Partial Public Class dlgImportarVentasTPV
                                             End If
                                         End If
                                         indice = indice + 1
+                                        If CantidadTotal = tcantidad Then Exit For
                                     End If
                                 Next
                                 ' Stop scanning warehouses once the line quantity is fully placed.
@@ -565,6 +578,13 @@ Partial Public Class dlgImportarVentasTPV
         Next
         ' Nothing written through cmd is committed until every ticket has been processed.
         sqltransa.Commit()
+        Catch
+            sqltransa.Rollback()
+            Throw
+        Finally
+            cmd.Dispose()
+            cnn.Close()
+        End Try
 
         lblProgreso.Text = ""
 
