@@ -389,11 +389,11 @@ Partial Public Class dlgImportarVentasTPV
 
                     ''''Otros Campos del Ticket
                     If ExtraeCampo(dr1.Item("Observaciones"), "", "dd/MM/yy") <> "" Then
-                        ' Observaciones is split on "~" into two parts, so a non-empty value must
-                        ' contain "~". The first part is written to the Talla column and the
+                        ' Observaciones is split on "~" into two parts; without "~" the second
+                        ' part is empty. The first part is written to the Talla column and the
                         ' second to Color.
                         Texto = CStr(ExtraeCampo(dr1.Item("Observaciones"), "", "dd/MM/yy")).Split("~")(0).Trim
-                        Color = CStr(ExtraeCampo(dr1.Item("Observaciones"), "", "dd/MM/yy")).Split("~")(1).Trim
+                        Color = (CStr(ExtraeCampo(dr1.Item("Observaciones"), "", "dd/MM/yy")) & "~").Split("~")(1).Trim
                     Else
                         Texto = ""
                         Color = ""
@@ -420,7 +420,7 @@ Partial Public Class dlgImportarVentasTPV
                     cmd.ExecuteNonQuery()
                     ' Stock moves only for lines with a barcode; other lines are written without a
                     ' location row.
-                    If Not IsDBNull(dr1.Item("CodigoBarras")) Then
+                    If CStr(ExtraeCampo(dr1.Item("CodigoBarras"), "", "dd/MM/yy")).Trim <> "" Then
                         '''En funcion del almacen de venta activamos las ubicaciones o no. 
                         Dim DatosUbicacion As DataTable
                         ' Here stock is drawn from several warehouses. They are walked in
@@ -524,12 +524,12 @@ Partial Public Class dlgImportarVentasTPV
                 Replace(CIF, "'", "''") & "','" & Replace(Ubicacion, "'", "''") & "','','" & FechaHora & "','True',null,'False','','" & Str(TotalBI) & "','" & Replace(TipoIVA, "'", "''") & "','" & _
                 Str(tbi) & "','" & Str(total) & _
                 "',null,'0','" & _
-                Str(total) & "','0','0','" & _
+                Str(total) & "','" & _
                 Str(cdescuento) & _
-                "',null,'0','0','')"
+                "','0','0',null,'0','0','')"
 
-            ' The header is written only after its lines. The ticket discount goes into DtoPPago
-            ' while Descuento stays 0, and both Importe and Total hold the VAT-inclusive total.
+            ' The header is written only after its lines. The ticket discount goes into Descuento
+            ' while Descuento2 and DtoPPago stay 0, and both Importe and Total hold the VAT-inclusive total.
             cmd.CommandText = cSQL
             cmd.ExecuteNonQuery()
 

@@ -60,6 +60,7 @@ Partial Public Class dlgImportarVentasTPV
         Dim NumerodeLinea As Integer
 
         Dim DtoTicket As Double
+        Dim PorcIvaTipo As Double
 
         Dim descripcion, observ, color As String
         Dim FactCompraAlb As String
@@ -114,7 +115,7 @@ Partial Public Class dlgImportarVentasTPV
         ' comparison matches numeric order (42 becomes '000042').
         sConsulta = "SELECT Cabticket.*,Clientes.CIF,Clientes.Nombre,Clientes.Direccion,Clientes.CPostal, " & _
                  " Clientes.Poblacion,Clientes.Provincia,Clientes.Pais FROM CabTicket LEFT OUTER JOIN Clientes ON CabTicket.Cliente= " & _
-                 " Clientes.NCliente WHERE RIGHT(NTicket,6) > '" & CType(nTicketEntero, String).PadLeft(6, "0") & "' AND (SUBSTRING(NTicket, 1, 1)  ='T') and (SUBSTRING(NTicket, 2, 2) = '" & Format(Now(), "yy") & "') AND (SUBSTRING(NTicket, 4, 2) = '" & EscaparSQL(codigoSerie) & "') " & _
+                 " Clientes.NCliente WHERE RIGHT(NTicket,6) > '" & CType(nTicketEntero, String).PadLeft(6, "0") & "' AND (SUBSTRING(NTicket, 1, 1)  ='T') and (SUBSTRING(NTicket, 2, 2) = '" & Format(dtFecha.Value, "yy") & "') AND (SUBSTRING(NTicket, 4, 2) = '" & EscaparSQL(codigoSerie) & "') " & _
                 " AND Fecha_Hora between '" & dtFecha.Value.ToShortDateString & " 00:00:00' and '" & dtFecha.Value.ToShortDateString & "  23:59:59' ORDER BY NTicket"
 
         ModuloComun.ConsultaSQLTPV(sConsulta, dsDocumentoTPV)
@@ -127,6 +128,7 @@ Partial Public Class dlgImportarVentasTPV
             IvaCliente = ExtraeCampo(dsTicketDetalle.Tables(0).Rows(0)("NIva"), "", "dd/MM/yy")
             PorcIva = ExtraeCampo(dsTicketDetalle.Tables(0).Rows(0)("Valor"), 0, "dd/MM/yy")
             PorcIvaRecargo = ExtraeCampo(dsTicketDetalle.Tables(0).Rows(0)("ValorRecargo"), 0, "dd/MM/yy")
+            PorcIvaTipo = PorcIva
         Else
             MsgBox("Seleccione un tipo de iva para poder continuar", MsgBoxStyle.Information)
             Exit Sub
@@ -184,6 +186,7 @@ Partial Public Class dlgImportarVentasTPV
         MiConexion = New SqlConnection(CadenaConex)
 
         MiConexion.Open()
+        Try
         MiComando.Connection = MiConexion
         ' Every insert below runs on this transaction, which is committed only after the last
         ' ticket. An exception before the commit leaves none of the rows committed.
@@ -229,6 +232,7 @@ Partial Public Class dlgImportarVentasTPV
             CPais = IIf(Pais.ToUpper = "ESPAÑA", "34", "")
 
             'reseteamos valores
+            PorcIva = PorcIvaTipo
             totalicket = 0
             totRecargo = 0
             BaseImponible = 0
@@ -293,8 +297,8 @@ Partial Public Class dlgImportarVentasTPV
                     fila(1) = 0
                     TipoIva = dsImpuestos.Tables(0).Rows.Find(fila)
 
-                    ' PorcIva is overwritten by each line's rate. The next ticket's base therefore
-                    ' uses the rate of the previous ticket's last line, not the selected one.
+                    ' PorcIva is overwritten by each line's rate. It is set back to the selected
+                    ' rate at the start of the next ticket.
                     PorcIva = BaseImp
 
                     totalicket += SubtotalPieFactura
@@ -308,9 +312,11 @@ Partial Public Class dlgImportarVentasTPV
                     totRecargo += SubTotal
 
                     '------ Nueva forma de meter Colores y Tallas
+                    color = ""
+                    observ = ""
                     If ExtraeCampo(rt("Observaciones"), "", "dd/MM/yy") <> "" Then
                         color = CStr(ExtraeCampo(rt("Observaciones"), "", "dd/MM/yy")).Split("~")(0).Trim
-                        observ = CStr(ExtraeCampo(rt("Observaciones"), "", "dd/MM/yy")).Split("~")(1).Trim
+                        observ = (CStr(ExtraeCampo(rt("Observaciones"), "", "dd/MM/yy")) & "~").Split("~")(1).Trim
 
                     End If
 
@@ -326,7 +332,7 @@ Partial Public Class dlgImportarVentasTPV
                     MiComando.ExecuteNonQuery()
 
                     'Operación  con el Stock 
-                    clsDatosArticulo.OperacionStock(Format(CInt(ExtraeCampo(rt("CodigoBarras"), 0, "dd/MM/yy")), "0000"),
+                    clsDatosArticulo.OperacionStock(Format(CInt(IIf(CStr(ExtraeCampo(rt("CodigoBarras"), 0, "dd/MM/yy")).Trim = "", "0", ExtraeCampo(rt("CodigoBarras"), 0, "dd/MM/yy"))), "0000"),
                                                  IIf(color = "", "NINGUNA", color),
                                                  IIf(observ = "", "NINGUNO", observ),
                                                  Alm,
@@ -359,8 +365,8 @@ Partial Public Class dlgImportarVentasTPV
             ' The header's base is the sum of line subtotals rounded to two decimals. Its VAT
             ' amount and total come from the ticket header, so the two can differ by rounding.
             sSQL = "INSERT INTO Albaranes (NAlbaran,NCliente,Cliente,Ubicacion,NOperario,Fecha,Valorado,NTransportista,Archivado,DireccionEntrega,BaseImponible,TipoIva,ImporteIva,IvaXLinea,Total,CPago,FPago,Importe," & _
-                   "Descuento,Descuento2,DtoPPago,TipoRetencion,ImporteRetencion,ImporteRecargo,NRepresentante) VALUES ('" & EscaparSQL(nAlbaran) & "','" & CodigoCliente & "','" & EscaparSQL(NCliente) & "','" & EscaparSQL(Ubicacion) & "','','" & EscaparSQL(fecha) & "','True',null,'False','','" & Str(BaseImponible) & "','" & EscaparSQL(IvaCliente) & "','" & Str(DtoTicket) & "','True','" & Str(TotalSiva) & "',null,'0','" & Str(TotalSiva) & "','0','0'," & _
-                   "'" & Str(DescuentoTotal) & "',null,'0','0','')"
+                   "Descuento,Descuento2,DtoPPago,TipoRetencion,ImporteRetencion,ImporteRecargo,NRepresentante) VALUES ('" & EscaparSQL(nAlbaran) & "','" & CodigoCliente & "','" & EscaparSQL(NCliente) & "','" & EscaparSQL(Ubicacion) & "','','" & EscaparSQL(fecha) & "','True',null,'False','','" & Str(BaseImponible) & "','" & EscaparSQL(IvaCliente) & "','" & Str(DtoTicket) & "','True','" & Str(TotalSiva) & "',null,'0','" & Str(TotalSiva) & "','" & Str(DescuentoTotal) & "','0'," & _
+                   "'0',null,'0','0','')"
 
 
 
@@ -395,6 +401,12 @@ Partial Public Class dlgImportarVentasTPV
         Next
 
         sqlTrans.Commit()
+        Catch
+            If Not sqlTrans Is Nothing Then sqlTrans.Rollback()
+            Throw
+        Finally
+            MiConexion.Close()
+        End Try
         lblProgreso.Text = ""
         MsgBox("Los Tickets han sido exportados correctamente", MsgBoxStyle.Information)
         barra.Value = 0

@@ -99,7 +99,7 @@ Partial Public Class dlgImportarVentasTPV
         ' what makes the grouping work: an invoice is closed whenever the customer differs from
         ' the previous row's.
         Call ConsultaSQLTPV("SELECT Cabticket.*,Clientes.CIF,Clientes.Nombre,Clientes.Direccion,Clientes.CPostal,Clientes.Poblacion,Clientes.Provincia,Clientes.Pais FROM CabTicket LEFT OUTER JOIN Clientes ON CabTicket.Cliente=Clientes.NCliente WHERE RIGHT(NTicket,6) > '" & CStr(ContCont).PadLeft(6, "0"c) & "' AND (SUBSTRING(NTicket, 1, 1)='T') " & _
-                "and (SUBSTRING(NTicket, 2, 2) = '" & Format(Now, "yy") & "') AND (SUBSTRING(NTicket, 4, 2) = '" & CodigoTPV & "') AND FechaCobro between '" & dtFecha.Value.ToShortDateString & " 00:00:00' and '" & dtFecha.Value.ToShortDateString & " 23:59:59' ORDER BY ncLIENTE, NTicket", rs)
+                "and (SUBSTRING(NTicket, 2, 2) = '" & Format(dtFecha.Value, "yy") & "') AND (SUBSTRING(NTicket, 4, 2) = '" & CodigoTPV & "') AND FechaCobro between '" & dtFecha.Value.ToShortDateString & " 00:00:00' and '" & dtFecha.Value.ToShortDateString & " 23:59:59' ORDER BY ncLIENTE, NTicket", rs)
 
         rsIVAPredefinido = New DataSet
         Call ConsultaSQL("Select * from TiposIva Where Predefinido='True'", rsIVAPredefinido)

@@ -99,7 +99,7 @@ Partial Public Class dlgImportarVentasTPV
                        "FROM CabTicket " & _
                        "LEFT OUTER JOIN Clientes ON CabTicket.Cliente=Clientes.NCliente " & _
                        "WHERE RIGHT(NTicket,6) > '" & CStr(UltimoTicket).PadLeft(6, "0") & "' " & _
-                       "AND (SUBSTRING(NTicket, 1, 1)='T') and (SUBSTRING(NTicket, 2, 2) = '" & Format(Now, "yy") & "') " & _
+                       "AND (SUBSTRING(NTicket, 1, 1)='T') and (SUBSTRING(NTicket, 2, 2) = '" & Format(dtFecha.Value, "yy") & "') " & _
                        "AND (SUBSTRING(NTicket, 4, 2) = '" & TextoSQL(Comercial) & "') AND FechaCobro between '" & dtFecha.Value.ToShortDateString & " 00:00:00' and '" & dtFecha.Value.ToShortDateString & " 23:59:59' " & _
                        "ORDER BY ncLIENTE, NTicket", db)
         ds = New DataSet()
