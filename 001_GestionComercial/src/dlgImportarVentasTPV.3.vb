@@ -568,10 +568,10 @@ Partial Public Class dlgImportarVentasTPV
             cont = cont + 1
             Me.barra.Value = cont
             ' Only the first number comes from AsignarCodigoAlbaran. Each next one is derived here
-            ' by keeping characters 2–3 and adding 1 to the five digits at 4–8, so the invoice
-            ' series must be a single character. Example: "A2400041" becomes "A2400042". Past
+            ' by keeping the two year characters after the series and adding 1 to the five digits
+            ' after them. Example: "A2400041" becomes "A2400042". Past
             ' 99999 the format pads but does not cap the width.
-            NAlbaran = cbSerieFacturas.Text & Mid(NAlbaran, 2, 2) & Format((CDbl(Mid(NAlbaran, 4, 5)) + 1), "00000")
+            NAlbaran = cbSerieFacturas.Text & Mid(NAlbaran, Len(cbSerieFacturas.Text) + 1, 2) & Format((CDbl(Mid(NAlbaran, Len(cbSerieFacturas.Text) + 3, 5)) + 1), "00000")
 
             lblProgreso.Text = "Exportando Tickets: ticket " & cont & " de " & ds.Tables(0).Rows.Count
             Application.DoEvents()

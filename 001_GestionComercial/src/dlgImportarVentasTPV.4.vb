@@ -392,7 +392,7 @@ Partial Public Class dlgImportarVentasTPV
             barra.Value = nTicketEnterador
             '-------------------- FIN CARGAMOS TICKET DETALLE -----------------------------
 
-            nAlbaran = cbSerieFacturas.Text & Mid(nAlbaran, 2, 2) & Format(CDbl(Mid(nAlbaran, 4, 5)) + 1, "00000")
+            nAlbaran = cbSerieFacturas.Text & Mid(nAlbaran, Len(cbSerieFacturas.Text) + 1, 2) & Format(CDbl(Mid(nAlbaran, Len(cbSerieFacturas.Text) + 3, 5)) + 1, "00000")
             lblProgreso.Text = "Exportando Tickets: ticket " & CType(nTicketEnterador, String) & " de " & dsDocumentoTPV.Tables(0).Rows.Count
             ' DoEvents repaints the progress bar and label, but it also lets the form handle input
             ' while the transaction is still open.

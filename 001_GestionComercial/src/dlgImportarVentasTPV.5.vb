@@ -21,9 +21,9 @@ Partial Public Class dlgImportarVentasTPV
         If ExtraeCampo(Datos.Tables(0).Rows(0).Item(0), "", "dd/MM/yy") = "" Then
             AsignarCodigoAlbaran = Mid(Year(Date.Now), 3, 4) & "00001"
         Else
-            ' Characters 4 to 8 hold the counter: "A2400017" gives 17, so the new number is
+            ' The five characters after the series and the year hold the counter: "A2400017" gives 17, so the new number is
             ' "2400018".
-            AsignarCodigoAlbaran = Mid(Year(Date.Now), 3, 4) & Format(Mid(ExtraeCampo(Datos.Tables(0).Rows(0).Item(0), "", "dd/MM/yy"), 4, 5) + 1, "00000")
+            AsignarCodigoAlbaran = Mid(Year(Date.Now), 3, 4) & Format(Mid(ExtraeCampo(Datos.Tables(0).Rows(0).Item(0), "", "dd/MM/yy"), Len(cbSerieFacturas.Text) + 3, 5) + 1, "00000")
         End If
 
     End Function
