@@ -153,6 +153,41 @@ Public Class ProduccionTests
         End Using
     End Sub
 
+    ''' <summary>A phase without the first package, saved after a phase that creates that package automatically, keeps
+    ''' no automatic creation of its own (dlgAsociacionParametrosProcesosProduccion > Guardar).</summary>
+    <Fact>
+    Public Sub UnaFaseSinEnvaseNoTomaLaCreacionAutomaticaDeLaFaseAnterior()
+        Dim Borrar As String() = {"DELETE FROM GruposProduccion WHERE Codigo=93", "DELETE FROM ProcesosProduccion WHERE Codigo IN (93,94)",
+                                  "DELETE FROM ProduccionProcesosGrupos WHERE NGrupo='93'"}
+        For Each Sql As String In Borrar
+            ModuloComun.EjecutaSQL(Sql)
+        Next
+        ModuloComun.EjecutaSQL("INSERT INTO GruposProduccion (Codigo,Nombre) VALUES (93,'ENVASADO')")
+        ModuloComun.EjecutaSQL("INSERT INTO ProcesosProduccion (Codigo,Nombre,TipoProceso) VALUES (93,'LLENADO',0)")
+        ModuloComun.EjecutaSQL("INSERT INTO ProcesosProduccion (Codigo,Nombre,TipoProceso) VALUES (94,'REVISION',0)")
+        ModuloComun.EjecutaSQL("INSERT INTO ProduccionProcesosGrupos (NProceso,NGrupo,Indice,Envase1,CreacionAutomaticaEnvase1,CantidadAutomaticaEnvase1) VALUES ('93','93',0,1,1,5)")
+        ModuloComun.EjecutaSQL("INSERT INTO ProduccionProcesosGrupos (NProceso,NGrupo,Indice,Envase1) VALUES ('94','93',1,0)")
+        Dim f = FormulariosPrueba.Abrir(New dlgAsociacionParametrosProcesosProduccion)
+        Using Aviso As New Avisos(Windows.Forms.DialogResult.OK)
+            Try
+                For Each Fila As Windows.Forms.DataGridViewRow In f.Tabla.Rows
+                    If CStr(Fila.Cells(f.cNPlantilla.Index).Value) = "93" Then f.Tabla.CurrentCell = Fila.Cells(f.cNPlantilla.Index)
+                Next
+                f.btnModificar.PerformClick()
+                f.btnGuardar.PerformClick()
+                Assert.Empty(Aviso.Textos)
+                Assert.True(CBool(Valor("SELECT CreacionAutomaticaEnvase1 FROM ProduccionProcesosGrupos WHERE NGrupo='93' AND Indice=0")))
+                Assert.False(CBool(Valor("SELECT CreacionAutomaticaEnvase1 FROM ProduccionProcesosGrupos WHERE NGrupo='93' AND Indice=1")))
+                Assert.Equal(0D, CDec(Valor("SELECT CantidadAutomaticaEnvase1 FROM ProduccionProcesosGrupos WHERE NGrupo='93' AND Indice=1")))
+            Finally
+                f.Close()
+                For Each Sql As String In Borrar
+                    ModuloComun.EjecutaSQL(Sql)
+                Next
+            End Try
+        End Using
+    End Sub
+
     Private Sub ConsumirLotes(ByVal NOrden As String)
         clsOrdenProduccion.InsertarNuevoConsumoMateriaPrima(NOrden, 1, 1, 8354, "", "LA", 1, 1, "01", 1, 1, 1)
         clsOrdenProduccion.InsertarNuevoConsumoMateriaPrima(NOrden, 1, 2, 8355, "", "LB", 1, 1, "01", 1, 1, 1)

@@ -180,6 +180,26 @@ Public Class StockTests
         End Try
     End Sub
 
+    ''' <summary>An emptied quantity in the PDA's move and count dialogs (dlgStockUbicacionPDA, dlgInventarioUbicacion) is
+    ''' refused with a message, and the dialog stays open.</summary>
+    <Fact>
+    Public Sub UnaCantidadVaciaSeRechazaAlMoverOContarUnArticulo()
+        For Each Dialogo As Form In {New dlgArticuloMover With {.NArticulo = "8190", .Talla = "NINGUNA", .Color = "NINGUNO"},
+                                     New dlgArticuloInventario With {.NArticulo = "8190", .Talla = "NINGUNA", .Color = "NINGUNO"}}
+            Try
+                Using Aviso As New Avisos(DialogResult.OK)
+                    Abrir(Dialogo)
+                    Escribir(Dialogo, "txtStock", "")
+                    Miembro(Of Button)(Dialogo, "btnAceptar").PerformClick()
+                    Assert.Equal({"Debe indicar una cantidad valida"}, Aviso.Textos)
+                End Using
+                Assert.False(Miembro(Of Boolean)(Dialogo, "ok"))
+            Finally
+                Dialogo.Dispose()
+            End Try
+        Next
+    End Sub
+
     ''' <summary>A new warehouse saved in frmAlmacenes gets a zero-stock row for each article size and colour the others
     ''' hold. The demo allows one warehouse: the test begins behind that check, where Nuevo goes on.</summary>
     <Fact>
