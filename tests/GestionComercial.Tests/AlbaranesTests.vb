@@ -144,4 +144,42 @@ Public Class AlbaranesTests
             clsAlbaranSalida.Eliminar(Albaran.NAlbaran)
         End Try
     End Sub
+
+    ''' <summary>The free numbers that dlgCambioNAlbaran or dlgCambioNFactura lists (CargarListaHuecos), run on a thread of
+    ''' its own so that a list that never ends fails the test instead of holding it.</summary>
+    Public Shared Function Huecos(ByVal Dialogo As Windows.Forms.Form) As String()
+        Dim Fallo As Exception = Nothing
+        Dim Hilo As New Threading.Thread(Sub()
+                                             Try
+                                                 Llamar(Dialogo, "CargarListaHuecos")
+                                             Catch ex As Exception
+                                                 Fallo = ex
+                                             End Try
+                                         End Sub)
+        Hilo.Start()
+        If Not Hilo.Join(30000) Then
+            Hilo.Abort()
+            Hilo.Join(5000)
+            Assert.True(False, "La lista de huecos no acaba")
+        End If
+        If Fallo IsNot Nothing Then Throw Fallo
+        Return Miembro(Of Windows.Forms.ListView)(Dialogo, "Lista").Items.Cast(Of Windows.Forms.ListViewItem)().Select(Function(x) x.Text).ToArray()
+    End Function
+
+    ''' <summary>A stored number of the series and year that the counting never gives (a zero counter) is passed over: the
+    ''' list of free numbers ends and holds the real gap.</summary>
+    <Fact>
+    Public Sub LaListaDeHuecosPasaPorAltoUnNumeroCero()
+        Try
+            For Each NAlbaran In {"Q9000000", "Q9000002"}
+                ModuloComun.EjecutaSQL("INSERT INTO Albaranes (NAlbaran, Fecha) VALUES ('" & NAlbaran & "', '14/12/2026')")
+            Next
+            Using Dialogo As New dlgCambioNAlbaran With {.NAlbaran = "Q9000002"}
+                Dialogo.lbSerie.Text = "Q"
+                Assert.Equal({"Q9000001"}, Huecos(Dialogo))
+            End Using
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM Albaranes WHERE NAlbaran IN ('Q9000000','Q9000002')")
+        End Try
+    End Sub
 End Class

@@ -237,4 +237,49 @@ Public Class ArticulosTests
             f.Close()
         End Using
     End Sub
+
+    ''' <summary>dlgCalidades saves a quality whose reference and name hold an underscore beside one that the underscore
+    ''' would match as a pattern: references and names are compared as they are.</summary>
+    <Fact>
+    Public Sub UnaCalidadConGuionBajoSeGuardaJuntoAOtraParecida()
+        BaseDatosPruebas.Preparar()
+        Try
+            ModuloComun.EjecutaSQL("INSERT INTO Calidades (NCalidad, Referencia, Calidad) VALUES (9301, 'T9X1', 'ALGODON 9X1')")
+            Using Aviso As New Avisos(DialogResult.OK), Dueño As New Form, d As New dlgCalidades
+                d.Owner = Dueño
+                Abrir(d)
+                Llamar(d, "Nuevo")
+                Escribir(d, "txtReferencia", "T9_1")
+                Escribir(d, "txtDescripcion", "ALGODON 9_1")
+                Llamar(d, "Guardar")
+                Assert.Empty(Aviso.Textos)
+            End Using
+            Assert.Equal("ALGODON 9_1", Valor("SELECT Calidad FROM Calidades WHERE Referencia='T9_1'"))
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM Calidades WHERE Referencia IN ('T9X1','T9_1')")
+        End Try
+    End Sub
+
+    ''' <summary>A cost field modified in dlgCamposEscandallo leaves the field of the same code of another product type as
+    ''' it was.</summary>
+    <Fact>
+    Public Sub UnCampoDeEscandalloModificadoNoCambiaElDeOtroTipoDeProducto()
+        BaseDatosPruebas.Preparar()
+        Try
+            For Each Fila In {"'9301','MERMA',1", "'9301','EMBALAJE',2"}
+                ModuloComun.EjecutaSQL("INSERT INTO CaracteristicasEspecialesEscandallo (Codigo,Nombre,TipoProducto,TipoDato,SobreMateriaPrima) VALUES (" & Fila & ",0,0)")
+            Next
+            Using d = Abrir(New dlgCamposEscandallo)
+                d.Tabla.Items.Cast(Of ListViewItem).First(Function(x) x.Text = "9301").Selected = True
+                Application.DoEvents()
+                Llamar(d, "Modificar")
+                d.txtNombre.Text = "MERMA FIJA"
+                Llamar(d, "Guardar")
+            End Using
+            Assert.Equal("MERMA FIJA", Valor("SELECT Nombre FROM CaracteristicasEspecialesEscandallo WHERE Codigo='9301' AND TipoProducto=1"))
+            Assert.Equal("EMBALAJE", Valor("SELECT Nombre FROM CaracteristicasEspecialesEscandallo WHERE Codigo='9301' AND TipoProducto=2"))
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM CaracteristicasEspecialesEscandallo WHERE Codigo='9301'")
+        End Try
+    End Sub
 End Class

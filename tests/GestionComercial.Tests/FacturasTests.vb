@@ -187,4 +187,39 @@ Public Class FacturasTests
             Dialogo.Close()
         End Try
     End Sub
+
+    ''' <summary>dlgCambiarRepresentante accepted on the &lt;NINGUNO&gt; entry leaves the invoice without a representative.</summary>
+    <Fact>
+    Public Sub ElRepresentanteNingunoDejaLaFacturaSinRepresentante()
+        Try
+            ModuloComun.EjecutaSQL("INSERT INTO Representantes (NRepresentante, Nombre) VALUES ('93', 'REPRESENTANTE 93')")
+            ModuloComun.EjecutaSQL("INSERT INTO Facturas (NFactura, NCliente, NRepresentante) VALUES ('Q900001', 'C110', '93')")
+            Using Dialogo = Abrir(New dlgCambiarRepresentante With {.NFactura = "Q900001"})
+                Assert.Equal("REPRESENTANTE 93 - 93", Dialogo.cbRepresentante.Text)
+                Dialogo.cbRepresentante.SelectedIndex = 0
+                Dialogo.btnAceptar.PerformClick()
+            End Using
+            Assert.Equal("", CStr(Valor("SELECT NRepresentante FROM Facturas WHERE NFactura='Q900001'")))
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM Facturas WHERE NFactura='Q900001'")
+            ModuloComun.EjecutaSQL("DELETE FROM Representantes WHERE NRepresentante='93'")
+        End Try
+    End Sub
+
+    ''' <summary>The free invoice numbers of dlgCambioNFactura end past a stored zero counter of the series and year.</summary>
+    <Fact>
+    Public Sub LaListaDeHuecosDeFacturasPasaPorAltoUnNumeroCero()
+        Dim Numero = Function(n As Integer) "Q90" & CStr(n).PadLeft(ModuloComun.Aplicacion.DigitosNFactura, "0"c)
+        Try
+            For Each NFactura In {Numero(0), Numero(2)}
+                ModuloComun.EjecutaSQL("INSERT INTO Facturas (NFactura, NCliente) VALUES ('" & NFactura & "', 'C110')")
+            Next
+            Using Dialogo As New dlgCambioNFactura With {.NFactura = Numero(2)}
+                Dialogo.lbSerie.Text = "Q"
+                Assert.Equal({Numero(1)}, AlbaranesTests.Huecos(Dialogo))
+            End Using
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM Facturas WHERE NFactura IN ('" & Numero(0) & "','" & Numero(2) & "')")
+        End Try
+    End Sub
 End Class

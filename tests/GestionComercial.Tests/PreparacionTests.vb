@@ -145,4 +145,24 @@ Public Class PreparacionTests
         Assert.Equal(1, CInt(Valor("SELECT COUNT(DISTINCT NAlbaran) FROM DetalleAlbaran WHERE NPedido IN ('A2690004','A2690006') AND NAlbaran IN (" & DeLaPreparacion & ")")))
         Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM DetalleAlbaran WHERE NConcepto='1' AND NAlbaran IN (" & DeLaPreparacion & ")")))
     End Sub
+
+    ''' <summary>With the lot module switched off, dlgCantidadPreparadaTermAlm confirms the picked quantity of an article
+    ''' with lot control without asking for its lots, which it does not show.</summary>
+    <Fact>
+    Public Sub SinModuloDeLotesSeConfirmaLaCantidadDeUnArticuloConLotes()
+        Dim ModuloAntes = ModuloComun.ModuloControlLotes
+        ModuloComun.ModuloControlLotes = False
+        Try
+            Using Aviso As New Avisos(Windows.Forms.DialogResult.OK),
+                  Dialogo = Abrir(New dlgCantidadPreparadaTermAlm With {.NArticulo = "9391", .Talla = "NINGUNA", .Color = "NINGUNO", .NAlmacen = "01",
+                                                                       .Pasillo = 1, .Hilera = 1, .Altura = 1, .ControlLotes = True})
+                Dialogo.lbUbicacion.Text = "01-1-1-1"
+                Dialogo.btnAceptar.PerformClick()
+                Assert.Empty(Aviso.Textos)
+                Assert.Equal(Windows.Forms.DialogResult.OK, Dialogo.DialogResult)
+            End Using
+        Finally
+            ModuloComun.ModuloControlLotes = ModuloAntes
+        End Try
+    End Sub
 End Class
