@@ -105,7 +105,6 @@ Public Class dlgDatosEmpresa
         ' DatosEmpresa holds a single row: every save deletes all rows and inserts a fresh one.
         ' Any column left out of the INSERT below is absent from the new row, so a cleared logo is
         ' gone after saving rather than kept from the old row.
-        EjecutaSQL("Delete from DatosEmpresa")
 
         ' There are four INSERT variants because the image parameters exist only for images that
         ' are set. Each column list must name exactly the @Imagen/@Imagen2 parameters that are
@@ -206,13 +205,24 @@ Public Class dlgDatosEmpresa
         cmd.Parameters.Add(param17)
         cmd.Parameters.Add(param18)
         cmd.Parameters.Add(param13)
-        ' The shared connection is opened only around this command and closed right after it.
+        ' The shared connection is opened only around these commands and closed right after them.
+        ' The delete and the insert run in one transaction, so a failed insert keeps the old row.
         Conexion.Open()
-        cmd.CommandText = sql
-        cmd.ExecuteNonQuery()
-        cmd.Parameters.Clear()
-
-        Conexion.Close()
+        Dim tr As SqlTransaction = Conexion.BeginTransaction()
+        Try
+            cmd.Transaction = tr
+            cmd.CommandText = "Delete from DatosEmpresa"
+            cmd.ExecuteNonQuery()
+            cmd.CommandText = sql
+            cmd.ExecuteNonQuery()
+            tr.Commit()
+        Catch
+            tr.Rollback()
+            Throw
+        Finally
+            cmd.Parameters.Clear()
+            Conexion.Close()
+        End Try
 
     End Sub
 
@@ -259,6 +269,8 @@ Public Class dlgDatosEmpresa
             ' The drawing target is one pixel larger than the bitmap so the scaled image reaches
             ' the last row and column without a blank edge.
             gr.DrawImage(bm, 0, 0, new_bm.Width + 1, new_bm.Height + 1)
+            gr.Dispose()
+            bm.Dispose()
             vista.Image = new_bm
             vista.Show()
 
@@ -308,6 +320,8 @@ Public Class dlgDatosEmpresa
 
             Dim gr As Graphics = Graphics.FromImage(new_bm)
             gr.DrawImage(bm, 0, 0, new_bm.Width + 1, new_bm.Height + 1)
+            gr.Dispose()
+            bm.Dispose()
 
             vista.Image = new_bm
             vista.Show()
@@ -332,7 +346,7 @@ Public Class dlgDatosEmpresa
             h = bm.Height
             If w > 0 And h > 0 Then
                 If vista2.Width / w < vista2.Height / h Then
-                    If vista.Width / w < 1 Then
+                    If vista2.Width / w < 1 Then
                         Dim porcentaje As Double = vista2.Width / w
                         w = vista2.Width
                         h = h * porcentaje
@@ -357,6 +371,8 @@ Public Class dlgDatosEmpresa
 
             Dim gr As Graphics = Graphics.FromImage(new_bm)
             gr.DrawImage(bm, 0, 0, new_bm.Width + 1, new_bm.Height + 1)
+            gr.Dispose()
+            bm.Dispose()
 
             vista2.Image = new_bm
             vista2.Show()
@@ -383,7 +399,7 @@ Public Class dlgDatosEmpresa
                 If vista2.Width / w < vista2.Height / h Then
                     If vista2.Width / w < 1 Then
                         Dim porcentaje As Double = vista2.Width / w
-                        w = vista.Width
+                        w = vista2.Width
                         h = h * porcentaje
                     End If
                 Else
@@ -406,6 +422,8 @@ Public Class dlgDatosEmpresa
 
             Dim gr As Graphics = Graphics.FromImage(new_bm)
             gr.DrawImage(bm, 0, 0, new_bm.Width + 1, new_bm.Height + 1)
+            gr.Dispose()
+            bm.Dispose()
             vista2.Image = new_bm
             vista2.Show()
         Catch ex As Exception
