@@ -282,4 +282,25 @@ Public Class ArticulosTests
             ModuloComun.EjecutaSQL("DELETE FROM CaracteristicasEspecialesEscandallo WHERE Codigo='9301'")
         End Try
     End Sub
+
+    <Fact>
+    Public Sub UnPorcentajeEnCascadaEnLaPrimeraFilaDelEscandalloSeTomaDelCosteBase()
+        BaseDatosPruebas.Preparar()
+        If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
+        ModuloComun.EjecutaSQL("INSERT INTO CaracteristicasEspecialesEscandallo (Codigo,Nombre,tipoproducto,TipoDato,SobreMateriaPrima) VALUES ('PRU45','MARGEN',1,1,0)")
+        Try
+            Using d = Abrir(New dlgCombinacionEscandallo)
+                Dim Rejilla = Miembro(Of DataGridView)(d, "dgEscandallo")
+                Miembro(Of TextBox)(d, "lbPrecioCoste").Text = "20"
+                Rejilla.Rows.Add("PRU45", "Valor Porcentual", "MARGEN", 0, "2", 1, "20")
+                ' The amount typed in the first row's value cell, as its end of edit hands it on.
+                Llamar(d, "dgEscandallo_CellEndEdit", Rejilla, New DataGridViewCellEventArgs(Miembro(Of DataGridViewColumn)(d, "cValorEscandallo").Index, 0))
+                ' 2 on a base cost of 20 is 10 %, and the total is 22.
+                Assert.Equal(10D, CDec(Rejilla.Rows(0).Cells(Miembro(Of DataGridViewColumn)(d, "cPorcentajeEscandallo").Index).Value))
+                Assert.Equal(22D, CDec(Miembro(Of Label)(d, "lbTotalPrecioCoste").Text))
+            End Using
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM CaracteristicasEspecialesEscandallo WHERE Codigo='PRU45'")
+        End Try
+    End Sub
 End Class

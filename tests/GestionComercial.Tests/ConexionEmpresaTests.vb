@@ -36,6 +36,32 @@ Public Class ConexionEmpresaTests
     End Sub
 
     <Fact>
+    Public Sub UnaContraseñaConPuntoYComaConectaYSirveAlArrancar()
+        BaseDatosPruebas.Preparar()
+        Try
+            Using d = Abrir(New dlgConfigSQL), Respuestas As New Avisos(DialogResult.OK)
+                Escribir(d, "txtServidor", Servidor)
+                Escribir(d, "txtBaseDatos", BaseDatosPruebas.Base)
+                Escribir(d, "txtUsuario", "operador")
+                Escribir(d, "txtContraseña", "sec;reta=1")
+                Miembro(Of Button)(d, "btnAceptar").PerformClick()
+                Application.DoEvents()
+                Assert.Empty(Respuestas.Textos)
+                Assert.False(d.Visible)
+                ' The start reads the stored settings back into its own connection string.
+                Module1.CargaConexionPrincipal()
+                Assert.Empty(Respuestas.Textos)
+            End Using
+            Assert.Equal("sec;reta=1", New clsDatosLocales().DatosLocales.ConexionSQL(0).Contraseña)
+        Finally
+            Dim Locales As New clsDatosLocales
+            Locales.DatosLocales.ConexionSQL(0).Usuario = "sa"
+            Locales.DatosLocales.ConexionSQL(0).Contraseña = "x"
+            Locales.Guardar()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LaConfiguracionGeneralSeGuardaYSeVuelveALeer()
         BaseDatosPruebas.Preparar()
         Using d = Abrir(New dlgConfiguracionGeneral)

@@ -292,6 +292,29 @@ Public Class BasculaProduccionTests
             End Try
         End Using
     End Sub
+
+    <Fact>
+    Public Sub LaConfiguracionDelTerminalSeGuardaSinPuertoParaLaBasculaApagada()
+        BaseDatosPruebas.Preparar()
+        Dim Fichero As String = Windows.Forms.Application.StartupPath & "\DatosLocales.xml"
+        Dim Antes As Byte() = IO.File.ReadAllBytes(Fichero)
+        Try
+            ' A scale that is not used, on a port this computer doesn't have.
+            Dim Locales As New clsDatosLocales
+            Locales.DatosLocales.BasculaProduccion(0).Activado = False
+            Locales.DatosLocales.BasculaProduccion(0).Puerto = "COM9"
+            Locales.Guardar()
+            Using Respuestas As New Avisos(Windows.Forms.DialogResult.OK), d = Abrir(New dlgConfiguracionTerminalProduccion)
+                Escribir(d, "txtNTerminal", "3")
+                Miembro(Of Windows.Forms.Button)(d, "btnAceptar").PerformClick()
+                ' Saved: the only message is the one that follows a save.
+                Assert.StartsWith("Atención: Deberá reiniciar", Assert.Single(Respuestas.Textos))
+            End Using
+            Assert.Equal(3, CInt(New clsDatosLocales().DatosLocales.TerminalProduccion(0).NTerminal))
+        Finally
+            IO.File.WriteAllBytes(Fichero, Antes)
+        End Try
+    End Sub
 End Class
 
 ' Job 16 (MAQ mode): a machine's I/O module (the Advantech ADAM stand-in on 127.0.0.1, at the port the local settings
