@@ -139,4 +139,25 @@ Public Class ConexionEmpresaTests
             d.Close()
         End Using
     End Sub
+
+    ''' <summary>dlgEmpresas: a listed company whose database is missing is refused, and the program stays on the
+    ''' company it was on.</summary>
+    <Fact>
+    Public Sub UnaEmpresaSinBaseDeDatosNoSustituyeALaActiva()
+        BaseDatosPruebas.Preparar()
+        Dim Cadena = ModuloComun.CadenaConexion
+        Try
+            ModuloComun.EjecutaSQL("INSERT INTO Empresas (NEmpresa,Empresa) VALUES ('97','SIN BASE')")
+            Using Aviso As New Avisos(DialogResult.OK), d = Abrir(New dlgEmpresas)
+                Miembro(Of ListView)(d, "Tabla").Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "97").Selected = True
+                Miembro(Of ToolStripButton)(d, "btnSeleccionar").PerformClick()
+                Assert.Single(Aviso.Textos)
+                Assert.Equal("00", ModuloComun.Empresa)
+                Assert.Equal(Cadena, ModuloComun.CadenaConexion)
+            End Using
+        Finally
+            BaseDatosPruebas.Preparar()
+            ModuloComun.EjecutaSQL("DELETE FROM Empresas WHERE NEmpresa='97'")
+        End Try
+    End Sub
 End Class

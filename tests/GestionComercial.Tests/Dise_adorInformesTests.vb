@@ -32,4 +32,16 @@ Public Class DiseñadorInformesTests
         Assert.True(File.Exists(Guardado))
         Assert.Contains("Etiqueta de camisa", File.ReadAllText(Guardado))
     End Sub
+
+    ''' <summary>dlgDiseñosImpresiones: a click on the header of its new-report column (row -1) opens nothing and
+    ''' raises no error.</summary>
+    <Fact>
+    Public Sub UnClicEnLaCabeceraDeNuevoInformeNoHaceNada()
+        BaseDatosPruebas.Preparar()
+        Using Aviso As New Avisos(DialogResult.OK), d = FormulariosPrueba.Abrir(New dlgDiseñosImpresiones)
+            Dim Columna = FormulariosPrueba.Miembro(Of DataGridViewColumn)(d, "cNuevo")
+            FormulariosPrueba.Llamar(d, "dgDiseños_CellClick", FormulariosPrueba.Miembro(Of DataGridView)(d, "dgDiseños"), New DataGridViewCellEventArgs(Columna.Index, -1))
+            Assert.Empty(Aviso.Textos)
+        End Using
+    End Sub
 End Class

@@ -251,4 +251,34 @@ Public Class ListadosTests
             End Try
         End Using
     End Sub
+
+    ''' <summary>dlgEstadisticas, monthly sales of articles: a colour whose name has a hyphen is filtered on whole.</summary>
+    <Fact>
+    Public Sub LasVentasMensualesDeUnColorConGuionSeFiltranPorElColorEntero()
+        Dim Dialogo As New dlgEstadisticas
+        Using Aviso As New Avisos(DialogResult.OK)
+            Try
+                ModuloComun.EjecutaSQL("INSERT INTO Colores (NGrupoColores,Color,ColorIngles) VALUES (0,'AZUL-MARINO','NAVY')")
+                DatosFacturasPruebas.Articulo(91804, "LST-04", "Camisa listado", "62034235", 0.3D)
+                DatosFacturasPruebas.Factura("Z261804", "001801", "001", New Date(2026, 11, 12), 91804, "LST-04", "62034235", 2, 15D, "", "AZUL-MARINO")
+                Dialogo.Show()
+                Control(Of TabControl)(Dialogo, "chNombreBen").SelectedTab = Control(Of TabPage)(Dialogo, "tVentasArt")
+                Control(Of NumericUpDown)(Dialogo, "udAño").Value = 2026
+                Control(Of NumericUpDown)(Dialogo, "udMes").Value = 11
+                FormulariosPrueba.Elegir(Dialogo, "cbColores2", "SIN COLOR - AZUL-MARINO")
+                Control(Of Button)(Dialogo, "btnFiltrar2").PerformClick()
+                Assert.Equal(1, Control(Of ListView)(Dialogo, "Tabla2").Items.Count)
+                Assert.Equal((2D).ToString("#,##0.00"), Control(Of Label)(Dialogo, "lbCant3").Text)
+                Assert.Empty(Aviso.Textos)
+            Finally
+                Dialogo.Close()
+                ModuloComun.EjecutaSQL("DELETE FROM Colores WHERE Color='AZUL-MARINO'")
+                For Each Tabla In {"Facturas", "DetalleFactura", "IvaFactura", "VencimientosFacturas"}
+                    ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NFactura='Z261804'")
+                Next
+                ModuloComun.EjecutaSQL("DELETE FROM Articulos WHERE NArticulo=91804")
+                ModuloComun.EjecutaSQL("DELETE FROM MedidasArticulos WHERE NArticulo='91804'")
+            End Try
+        End Using
+    End Sub
 End Class

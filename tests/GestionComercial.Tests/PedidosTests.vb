@@ -202,4 +202,19 @@ Public Class PedidosTests
             Assert.False(ModuloComun.RepetirFinEdicionFilaNueva(Rejilla, Rejilla, e, Fin))
         End Using
     End Sub
+
+    ''' <summary>dlgFpago opened to choose a payment method (dlgPedido's button): a row modified and undone, then chosen,
+    ''' gives back its code and description.</summary>
+    <Fact>
+    Public Sub LaFormaDePagoElegidaTrasDeshacerDevuelveSuCodigo()
+        Using d = Abrir(New dlgFpago With {.Origen = True})
+            Miembro(Of ListView)(d, "Tabla").Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "002").Selected = True
+            Llamar(d, "Modificar")
+            Llamar(d, "Cancelar")
+            Llamar(d, "Validar")
+            Assert.True(d.Ok)
+            Assert.Equal("002", d.FPago)
+            Assert.Equal("TRANSFERENCIA 30 DIAS", d.Descripcion)
+        End Using
+    End Sub
 End Class
