@@ -105,6 +105,33 @@ Public Class EDITests
         Assert.Single(Directory.GetFiles(Path.Combine(Pedidos, "Importados")))
     End Sub
     <Fact>
+    Public Sub UnFicheroConDosPedidosSeQuedaHastaImportarElSegundo()
+        ' One ORDERS file with two messages: importing the first order leaves the file, and the second order, in the folder.
+        Dim Pedidos = Path.Combine(Carpeta, "pedidos")
+        Directory.CreateDirectory(Pedidos)
+        Assert.Equal(1, ModuloComun.EjecutaSQL("UPDATE ConfiguracionEDI SET RutaPedidosSalida=@Ruta", False, {New SqlClient.SqlParameter("@Ruta", Pedidos)}))
+        Dim Mensaje = Function(N As String) "UNH+" & N & "+ORDERS:D:96A:UN:EAN008'BGM+220+PED452" & N & "+9'DTM+137:20261120:102'DTM+63:20261127:102'NAD+BY+8400000000024::9'" &
+                                            "NAD+SU+8400000000017::9'LIN+1++8412345921013:EN'QTY+21:12'UNS+S'UNT+10+" & N & "'"
+        File.WriteAllText(Path.Combine(Pedidos, "ORDERS_4520.edi"), "UNA:+.? 'UNB+UNOA:2+8400000000024:14+8400000000017:14+261120:1200+ORD4520'" & Mensaje("1") & Mensaje("2") & "UNZ+2+ORD4520'")
+        Dim Dialogo As New dlgImportacionEDI
+        Dim Aviso As New Avisos(DialogResult.OK)
+        Try
+            Dialogo.Show()
+            Dim Tabla = CType(Dialogo.Controls.Find("TablaPedidos", True)(0), DataGridView)
+            Assert.Equal(2, Tabla.Rows.Count)
+            Tabla.Rows(0).Cells("cSeleccion2").Value = True
+            CType(Dialogo.Controls.Find("btnAceptar", True)(0), Button).PerformClick()
+            Assert.True(Aviso.Textos.Count = 0, String.Join(" | ", Aviso.Textos))
+            Assert.Equal("IMPORTADO", CStr(Tabla.Rows(0).Tag))
+            Assert.Single(Directory.GetFiles(Pedidos, "*.edi"))
+            Assert.Empty(Directory.GetFiles(Path.Combine(Pedidos, "Importados")))
+        Finally
+            Dialogo.Close()
+            Aviso.Dispose()
+            EliminarPedidos("NCliente='002101' AND NPedidoCliente='PED4521'")
+        End Try
+    End Sub
+    <Fact>
     Public Sub UnaNotaQueAcabaEnInterrogacionNoSeComeElSegmentoSiguiente()
         ' An ORDERS whose free text ends in "?" (released as "??" right before the terminator): the NAD+BY after it is
         ' still read on its own, so the order is the customer's.

@@ -76,6 +76,43 @@ Public Class PDATests
     End Sub
 
     <Fact>
+    Public Sub ImportarElPedidoP1DejaElPedidoP10EnLaCarpeta()
+        ' Two orders of the terminal whose file names begin alike (Pedido_P1, Pedido_P10): only the ticked one is imported.
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NIVA, NTarifa) VALUES ('009102', 'Cliente de la PDA 2', '01', 1)")
+        Dim Historico = Path.Combine(Carpeta, "historico")
+        Directory.CreateDirectory(Historico)
+        ModuloComun.EjecutaSQL("UPDATE TerminalesPDARepresentantes SET RutaHistorico='" & Historico & "' WHERE Codigo=1")
+        CorreoTests.PedidoDeTerminal("P1", "009102").WriteXml(Path.Combine(Carpeta, "Pedido_P1.xml"), XmlWriteMode.WriteSchema)
+        CorreoTests.PedidoDeTerminal("P10", "009102").WriteXml(Path.Combine(Carpeta, "Pedido_P10.xml"), XmlWriteMode.WriteSchema)
+        ' The orders are saved by the operator logged in at the office (admin).
+        Dim Operario = {Module1.NOperarioActual, Module1.OperarioActual}
+        Module1.NOperarioActual = "1"
+        Module1.OperarioActual = "admin"
+        Dim Dialogo As New dlgImportarPedidosPDA
+        Try
+            Using Respuestas As New Avisos()
+                Abrir(Dialogo)
+                Miembro(Of DataGridView)(Dialogo, "TablaPDAs").Rows(0).Cells(Miembro(Of DataGridViewColumn)(Dialogo, "cSeleccion").Index).Value = True
+                Dim Pedidos = Miembro(Of DataGridView)(Dialogo, "TablaPedidos")
+                Dim Columna = Miembro(Of DataGridViewColumn)(Dialogo, "cNPedido").Index
+                Assert.Equal({"P1", "P10"}, Pedidos.Rows.Cast(Of DataGridViewRow).Select(Function(f) CStr(f.Cells(Columna).Value)).OrderBy(Function(s) s).ToArray())
+                Pedidos.Rows.Cast(Of DataGridViewRow).Single(Function(f) CStr(f.Cells(Columna).Value) = "P1").Cells(Miembro(Of DataGridViewColumn)(Dialogo, "cSeleccion2").Index).Value = True
+                Miembro(Of Button)(Dialogo, "btnAceptar").PerformClick()
+                Assert.True(Respuestas.Textos.Count = 0, String.Join(" | ", Respuestas.Textos))
+            End Using
+            Assert.False(File.Exists(Path.Combine(Carpeta, "Pedido_P1.xml")))
+            Assert.True(File.Exists(Path.Combine(Carpeta, "Pedido_P10.xml")))
+            Assert.Equal(1, CInt(FormulariosPrueba.Valor("SELECT COUNT(*) FROM Pedidos WHERE NCliente='009102'")))
+        Finally
+            Dialogo.Dispose()
+            Module1.NOperarioActual = Operario(0)
+            Module1.OperarioActual = Operario(1)
+            EliminarPedidos("NCliente='009102'")
+            ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE NCliente='009102'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub UnPortatilSinLimiteDeUnidadesSeGuardaEnTerminalesMoviles()
         ModuloComun.EjecutaSQL("DELETE FROM TerminalesPDARepresentantes")
         Dim Ventana = Abrir(New frmPDARepresentantes)

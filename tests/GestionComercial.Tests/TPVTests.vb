@@ -101,6 +101,30 @@ Public Class TPVTests
     End Sub
 
     <Fact>
+    Public Sub UnaSerieDeDosLetrasSigueSuNumeracionDeAlbaranes()
+        ' Series AB already has its delivery note 7 of this year: the day's two tickets become notes 8 and 9.
+        Dim Prefijo As String = "AB" & Format(Now, "yy")
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('009001', 'VENTAS CONTADO', 'VENTAS CONTADO', '01', 1, 1, 0)")
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('009002', 'VENTAS TARJETA', 'VENTAS TARJETA', '01', 1, 0, 1)")
+        ModuloComun.EjecutaSQL("INSERT INTO SeriesFacturas (Serie) VALUES ('AB')")
+        ModuloComun.EjecutaSQL("INSERT INTO Albaranes (NAlbaran, NCliente) VALUES ('" & Prefijo & "00007', '009001')")
+        Try
+            Assert.Contains("Los Tickets han sido exportados correctamente", Importar(Sub(Ventana) Miembro(Of ComboBox)(Ventana, "cbSerieFacturas").SelectedItem = "AB"))
+            Dim Albaranes As New DataTable
+            ModuloComun.ConsultaSQL("SELECT NAlbaran FROM Albaranes WHERE NAlbaran LIKE 'AB%' ORDER BY NAlbaran", Albaranes)
+            Assert.Equal({Prefijo & "00007", Prefijo & "00008", Prefijo & "00009"}, Albaranes.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("NAlbaran"))).ToArray())
+        Finally
+            For Each Tabla In {"DetalleAlbaranUbicaciones", "DetalleAlbaran", "IvaAlbaran", "VencimientosAlbaranes", "Albaranes"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NAlbaran LIKE 'AB%'")
+            Next
+            ModuloComun.EjecutaSQL("DELETE FROM MovimientosArticulos WHERE NDocumento LIKE 'AB%'")
+            ModuloComun.EjecutaSQL("DELETE FROM TICKETS WHERE Albaran LIKE 'AB%'")
+            ModuloComun.EjecutaSQL("DELETE FROM SeriesFacturas WHERE Serie='AB'")
+            ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE NCliente IN ('009001','009002')")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub UnAlbaranImportadoDelTPVSeFacturaConSuIva()
         DatosAlmacenPruebas.Preparar()      ' the operator who invoices
         ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('009001', 'VENTAS CONTADO', 'VENTAS CONTADO', '01', 1, 1, 1)")
