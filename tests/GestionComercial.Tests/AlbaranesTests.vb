@@ -182,4 +182,55 @@ Public Class AlbaranesTests
             ModuloComun.EjecutaSQL("DELETE FROM Albaranes WHERE NAlbaran IN ('Q9000000','Q9000002')")
         End Try
     End Sub
+
+    ''' <summary>A supplier code typed on a delivery note to a supplier (dlgDetalleAlbaranSalidaP) loads that supplier, not
+    ''' another whose code ends with it; a short code that ends only one supplier's code still finds it.</summary>
+    <Fact>
+    Public Sub ElCodigoTecleadoEnUnAlbaranAProveedorCargaEseProveedor()
+        Try
+            For Each Codigo In {"89951", "9951", "009952"}
+                NuevoProveedor(Codigo)
+            Next
+            EnVentanaPrincipal(
+                Sub(p)
+                    Using d = Abrir(New dlgDetalleAlbaranSalidaP)
+                        Escribir(d, "txtNProveedor", "9951")
+                        Llamar(d, "CargarDatosProveedor")
+                        Assert.Equal("Proveedor 9951", Miembro(Of Windows.Forms.Control)(d, "lblNombre").Text)
+                        Escribir(d, "txtNProveedor", "9952")
+                        Llamar(d, "CargarDatosProveedor")
+                        Assert.Equal("009952", Miembro(Of Windows.Forms.Control)(d, "txtNProveedor").Text)
+                    End Using
+                End Sub)
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM Proveedores WHERE NProveedor IN ('89951','9951','009952')")
+        End Try
+    End Sub
+
+    ''' <summary>A delivery note to a supplier whose remarks have an apostrophe is saved as typed.</summary>
+    <Fact>
+    Public Sub UnAlbaranAProveedorConApostrofoEnLasObservacionesSeGuarda()
+        Dim NAlbaran As String = ""
+        Try
+            NuevoProveedor("9953")
+            EnVentanaPrincipal(
+                Sub(p)
+                    Using d = Abrir(New dlgDetalleAlbaranSalidaP)
+                        Escribir(d, "txtNProveedor", "9953")
+                        Llamar(d, "CargarDatosProveedor")
+                        Escribir(d, "txtObservaciones", "Entrega d'estiu")
+                        Using New Avisos(Windows.Forms.DialogResult.OK)
+                            Llamar(d, "Guardar")
+                        End Using
+                        NAlbaran = Miembro(Of String)(d, "NAlbaran")
+                    End Using
+                End Sub)
+            Assert.Equal("Entrega d'estiu", CStr(Valor("SELECT Observaciones FROM AlbaranesSalidaP WHERE NAlbaran='" & NAlbaran & "'")))
+        Finally
+            For Each Tabla In {"AlbaranesSalidaP", "DetalleAlbaranSalidaP", "VencimientosAlbaranesSalidaP", "IvaAlbaranSalidaP"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NAlbaran='" & NAlbaran & "'")
+            Next
+            ModuloComun.EjecutaSQL("DELETE FROM Proveedores WHERE NProveedor='9953'")
+        End Try
+    End Sub
 End Class

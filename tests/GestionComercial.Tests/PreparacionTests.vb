@@ -165,4 +165,30 @@ Public Class PreparacionTests
             ModuloComun.ModuloControlLotes = ModuloAntes
         End Try
     End Sub
+
+    ''' <summary>A composite article whose component goes a quarter to a unit, on the terminal's composite preparation
+    ''' (frmIndicarArticulosPreparacionArticulosCompuestosSalidaTermAlm): a quarter prepared makes one whole unit.</summary>
+    <Fact>
+    Public Sub UnCompuestoConUnCuartoDeComponentePorUnidadCuentaLasUnidadesPreparadas()
+        ModuloComun.EjecutaSQL("INSERT INTO compArticulo (NArticulo,Orden,NArticuloC,Color,Talla,Cantidad,NMedida) VALUES ('8402',1,'8403','NINGUNO','NINGUNA',0.25,'Uni')")
+        Try
+            Using f As New frmIndicarArticulosPreparacionArticulosCompuestosSalidaTermAlm
+                Dim Conceptos = FormulariosPrueba.Miembro(Of Windows.Forms.DataGridView)(f, "dgConceptos")
+                Dim Fila = Conceptos.Rows(Conceptos.Rows.Add())
+                Fila.Cells("cNArticulo").Value = "8402"
+                Fila.Cells("cCantidadPreparar").Value = 2
+                Dim Base = FormulariosPrueba.Miembro(Of Windows.Forms.DataGridView)(f, "dgArticulosBase")
+                Dim Componente = Base.Rows(Base.Rows.Add())
+                Componente.Cells("cNArticuloAB").Value = "8403"
+                Componente.Cells("cTallaAB").Value = "NINGUNA"
+                Componente.Cells("cColorAB").Value = "NINGUNO"
+                Componente.Cells("cMedidaAB").Value = "Uni"
+                Componente.Cells("cPreparadoAB").Value = 0.25D
+                Componente.Cells("cCantidadConfirmadaAB").Value = 0D
+                Assert.Equal(1.0, FormulariosPrueba.Llamar(f, "ObtenerCantidadPosible", Fila, -1.0))
+            End Using
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM compArticulo WHERE NArticulo='8402'")
+        End Try
+    End Sub
 End Class

@@ -245,4 +245,27 @@ Public Class StockTests
             f.Close()
         End Try
     End Sub
+
+    ''' <summary>An order with two lines of the article reserved in different quantities shows once in the reserves of the
+    ''' stock listing (dlgDetalleReservas), with its whole open reserve.</summary>
+    <Fact>
+    Public Sub LasReservasDeLasLineasDeUnPedidoSeSumanEnUnaFila()
+        Const NPedido As String = "A9998131"
+        Dim Pedido = New SqlClient.SqlParameter("@P", NPedido)
+        ModuloComun.EjecutaSQL("INSERT INTO Pedidos (NPedido,NCliente,Archivado) VALUES (@P,'C100',0)", False, {Pedido})
+        Try
+            For Each Linea In {({1, 3}), ({2, 5})}
+                ModuloComun.EjecutaSQL("INSERT INTO ArticulosPedidos (NPedido,NConcepto,NArticulo,Talla,Color,Cantidad,CantidadReservada) VALUES (@P,@C,'8131','NINGUNA','NINGUNO',@R,@R)", False,
+                                       {New SqlClient.SqlParameter("@P", NPedido), New SqlClient.SqlParameter("@C", Linea(0)), New SqlClient.SqlParameter("@R", Linea(1))})
+            Next
+            Using d = FormulariosPrueba.Abrir(New dlgDetalleReservas With {.NArticulo = "8131", .Talla = "NINGUNA", .Color = "NINGUNO"})
+                Dim Tabla = FormulariosPrueba.Miembro(Of ListView)(d, "Tabla")
+                Assert.Equal(1, Tabla.Items.Count)
+                Assert.Equal(8D, CDec(Tabla.Items(0).SubItems(1).Text))
+            End Using
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM ArticulosPedidos WHERE NPedido='" & NPedido & "'")
+            ModuloComun.EjecutaSQL("DELETE FROM Pedidos WHERE NPedido='" & NPedido & "'")
+        End Try
+    End Sub
 End Class
