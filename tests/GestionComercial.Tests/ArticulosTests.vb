@@ -303,4 +303,49 @@ Public Class ArticulosTests
             ModuloComun.EjecutaSQL("DELETE FROM CaracteristicasEspecialesEscandallo WHERE Codigo='PRU45'")
         End Try
     End Sub
+
+    ''' <summary>The template taken off a ticked article in dlgFiltroPlantilla leaves it with one sheet for all its
+    ''' combinations (FichaUnica 1), as the list shows it, then and when read again: NO.</summary>
+    <Fact>
+    Public Sub QuitarLaPlantillaDejaElArticuloSinCombinaciones()
+        BaseDatosPruebas.Preparar()
+        ModuloComun.EjecutaSQL("INSERT INTO Articulos (NArticulo,Nombre,Referencia,FichaUnica) VALUES (945,'FALDA','PLT945',0)")
+        Dim d = Abrir(New dlgFiltroPlantilla)
+        Try
+            Escribir(d, "txtReferencia", "PLT945")
+            Llamar(d, "RedibujaTabla")
+            Dim Tabla = Miembro(Of ListView)(d, "Tabla")
+            Tabla.Items(0).Checked = True
+            Using New Avisos(DialogResult.Yes)
+                Llamar(d, "btnEliminar_Click", Nothing, EventArgs.Empty)
+            End Using
+            Assert.Equal("NO", Tabla.Items(0).SubItems(4).Text)
+            Llamar(d, "RedibujaTabla")
+            Assert.Equal("NO", Tabla.Items(0).SubItems(4).Text)
+        Finally
+            d.Dispose()
+            ModuloComun.EjecutaSQL("DELETE FROM Articulos WHERE NArticulo=945")
+        End Try
+    End Sub
+
+    ''' <summary>An article to import whose reference and family hold an apostrophe is checked like any other in
+    ''' dlgImpArticulos: its family is found by name.</summary>
+    <Fact>
+    Public Sub LaComprobacionDeUnaImportacionAceptaApostrofos()
+        BaseDatosPruebas.Preparar()
+        ModuloComun.EjecutaSQL("INSERT INTO Familias (NFamilia,Referencia,Nombre) VALUES ('946','F946','D''ORO')")
+        Dim d = Abrir(New dlgImpArticulos)
+        Try
+            Dim Rejilla = Miembro(Of DataGridView)(d, "dgArticulos")
+            Dim Fila = Rejilla.Rows(Rejilla.Rows.Add())
+            Fila.Cells("cMarcar").Value = True
+            Fila.Cells("cReferencia").Value = "O'NEILL"
+            Fila.Cells("cFamilia").Value = "D'ORO"
+            Llamar(d, "ComprobarDatos")
+            Assert.Equal("946", CStr(Fila.Cells("cFamilia").Tag))
+        Finally
+            d.Dispose()
+            ModuloComun.EjecutaSQL("DELETE FROM Familias WHERE NFamilia='946'")
+        End Try
+    End Sub
 End Class

@@ -333,4 +333,31 @@ Public Class ComprasTests
                                Assert.Equal(2, Miembro(Of DataGridView)(Reabierto, "dgConceptos").Rows.Cast(Of DataGridViewRow).Count(Function(r) CStr(r.Cells("cArticulo").Value) Like "Artículo 850?"))
                            End Sub)
     End Sub
+
+    ''' <summary>An order with two lines of an article that has no stock gets one line in the proposal of
+    ''' dlgGenerarPedidosProveedor, for what both lines lack together (5 + 5), not one such line for each.</summary>
+    <Fact>
+    Public Sub DosLineasDelMismoArticuloSeProponenUnaVez()
+        ModuloComun.EjecutaSQL("INSERT INTO Articulos (NArticulo,Nombre,Referencia) VALUES (8206,'Artículo 8206','REF8206')")
+        If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
+        Dim Prioridad = ModuloComun.Aplicacion.ControlarPrioridadPedidos
+        ModuloComun.Aplicacion.ControlarPrioridadPedidos = True
+        Dim d As New dlgGenerarPedidosProveedor
+        Try
+            For i = 1 To 2
+                Dim Linea = d.Pedido.dtDetallePedido.NewDetallePedidoSalidaRow()
+                Linea.NConcepto = i : Linea.NArticulo = 8206 : Linea.Talla = "NINGUNA" : Linea.Color = "NINGUNO"
+                Linea.Cantidad = 5 : Linea.CantidadMedida = 1
+                d.Pedido.dtDetallePedido.AddDetallePedidoSalidaRow(Linea)
+                d.FilasConceptos.Add(Linea)
+            Next
+            Abrir(d)
+            Dim Filas = Miembro(Of DataGridView)(d, "dgConceptos").Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow)
+            Assert.Equal({10D}, Filas.Select(Function(r) CDec(r.Cells("cCantidad").Value)).ToArray())
+        Finally
+            d.Dispose()
+            ModuloComun.Aplicacion.ControlarPrioridadPedidos = Prioridad
+            ModuloComun.EjecutaSQL("DELETE FROM Articulos WHERE NArticulo=8206")
+        End Try
+    End Sub
 End Class

@@ -103,4 +103,27 @@ Public Class TarifasTests
         ModuloComun.EjecutaSQL("DELETE FROM TarifasArticulos WHERE NArticulo='931'")
         ModuloComun.EjecutaSQL("DELETE FROM Articulos WHERE NArticulo=931")
     End Sub
+
+    ''' <summary>A group whose reference holds an underscore is saved beside one whose reference differs just there (N_C and
+    ''' N1C are two references, not one).</summary>
+    <Fact>
+    Public Sub UnaReferenciaConGuionBajoNoSeTomaPorOtra()
+        BaseDatosPruebas.Preparar()
+        Dim Codigo = CInt(ModuloComun.ExtraeCampo(Valor("SELECT MAX(NGrupo) FROM GruposTarifas"), 0)) + 1
+        ModuloComun.EjecutaSQL("INSERT INTO GruposTarifas (NGrupo,Referencia,NDivisa,Nombre) VALUES ('" & Codigo & "','N1C','0','NORTE')")
+        Try
+            Using d = Abrir(New dlgGruposTarifas), Mensajes As New Avisos(DialogResult.OK)
+                Llamar(d, "Nuevo")
+                Escribir(d, "txtReferencia", "N_C")
+                Escribir(d, "txtDescripcion", "NORTE Y CENTRO")
+                Elegir(d, "cbDivisa", "EURO")
+                Llamar(d, "Guardar")
+                Assert.Empty(Mensajes.Textos)
+                d.Close()
+            End Using
+            Assert.Equal("NORTE Y CENTRO", Valor("SELECT Nombre FROM GruposTarifas WHERE Referencia='N_C'"))
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM GruposTarifas WHERE NGrupo IN ('" & Codigo & "','" & (Codigo + 1) & "')")
+        End Try
+    End Sub
 End Class
