@@ -243,6 +243,75 @@ Public Class ComprasTests
         End Using
     End Sub
 
+    ''' <summary>Compras > Albaranes de Entrada > Nuevo: a supplier typed by its short code, "937", is the one of that code,
+    ''' "000937", not one made before whose code only ends the same, "004937" (the first code ending in it was taken).</summary>
+    <Fact>
+    Public Sub UnProveedorTecleadoPorSuCodigoCortoEsElDeEseCodigo()
+        NuevoProveedor("004937")
+        NuevoProveedor("000937")
+        Try
+            EnVentanaPrincipal(Sub(Ventana)
+                                   Dim Albaran As New dlgDetalleAlbaranEntrada
+                                   Ventana.AbrirForm(Albaran, "Nuevo Alb. Ent.")
+                                   Application.DoEvents()
+                                   Escribir(Albaran, "txtNProveedor", "937")
+                                   Llamar(Albaran, "txtNCliente_KeyDown", Albaran, New KeyEventArgs(Keys.Enter))
+                                   Assert.Equal("000937", Miembro(Of Control)(Albaran, "txtNProveedor").Text)
+                                   Assert.Equal("Proveedor 000937", Miembro(Of Control)(Albaran, "lblNombre").Text)
+                               End Sub)
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM Proveedores WHERE NProveedor IN ('004937','000937')")
+        End Try
+    End Sub
+
+    ''' <summary>Compras > Pedidos de Entrada > Nuevo: a due date added by hand for 50, then the payment kind set to "Forma de
+    ''' Pago" before one is picked: the due dates go and so does their total (it kept showing 50).</summary>
+    <Fact>
+    Public Sub SinFormaDePagoElegidaElTotalDeVencimientosQuedaACero()
+        EnVentanaPrincipal(Sub(Ventana)
+                               Dim Pedido As New dlgDetallePedidoEntrada With {.NuevoPedido = True}
+                               Ventana.AbrirForm(Pedido, "Nuevo Pedido Ent.")
+                               Application.DoEvents()
+                               Escribir(Pedido, "txtNProveedor", "000900")
+                               Llamar(Pedido, "txtNProveedor_KeyDown", Pedido, New KeyEventArgs(Keys.Enter))
+                               Llamar(Pedido, "btnAñadirVto_Click", Nothing, EventArgs.Empty)
+                               Dim Vencimientos = Miembro(Of DataGridView)(Pedido, "dgVencimientos")
+                               Dim Fila As Integer = Vencimientos.Rows.Count - 1
+                               Vencimientos.Rows(Fila).Cells("cTotal").Value = "50"
+                               Llamar(Pedido, "dgVencimientos_CellEndEdit", Vencimientos, New DataGridViewCellEventArgs(Vencimientos.Columns("cTotal").Index, Fila))
+                               Assert.Equal(50D, CDec(Miembro(Of Label)(Pedido, "lblTotalVencim").Text))
+                               Elegir(Pedido, "cbFormaPago", "Forma de Pago")
+                               Assert.Equal(0, Vencimientos.Rows.Count)
+                               Assert.Equal(0D, CDec(Miembro(Of Label)(Pedido, "lblTotalVencim").Text))
+                           End Sub)
+    End Sub
+
+    ''' <summary>Compras > Pedidos de Entrada with the reader set to fields at fixed places (reference 1-7, quantity 8-10, one
+    ''' decimal): a read whose quantity holds a letter is taken and the reader goes on (the quantity's conversion threw out
+    ''' of the timer, which stayed stopped with the read still pending).</summary>
+    <Fact>
+    Public Sub UnaLecturaConUnaLetraEnLaCantidadNoDetieneElLector()
+        NuevoArticulo(8611)
+        Dim Antes As New DataTable
+        ModuloComun.ConsultaSQL("SELECT TipoLecturaCodigoBarras,RefIni,RefFin,CantIni,CantFin,CantDec,ConcIni,ConcFin FROM ConfiguracionGeneral", Antes, -1)
+        ModuloComun.EjecutaSQL("UPDATE ConfiguracionGeneral SET TipoLecturaCodigoBarras=1,RefIni=1,RefFin=7,CantIni=8,CantFin=10,CantDec=1,ConcIni=0,ConcFin=99")
+        Try
+            EnVentanaPrincipal(Sub(Ventana)
+                                   Dim Pedido As New dlgDetallePedidoEntrada With {.NuevoPedido = True}
+                                   Ventana.AbrirForm(Pedido, "Nuevo Pedido Ent.")
+                                   Application.DoEvents()
+                                   Module1.LectorPuertoSerie.DatosLeidos = "REF86110A5"
+                                   Llamar(Pedido, "TimerLectorPuertoSerie_Tick", Nothing, EventArgs.Empty)
+                                   Assert.Equal("", Module1.LectorPuertoSerie.DatosLeidos)
+                                   Assert.True(Miembro(Of Timer)(Pedido, "TimerLectorPuertoSerie").Enabled)
+                               End Sub)
+        Finally
+            For Each Columna As DataColumn In Antes.Columns
+                ModuloComun.EjecutaSQL("UPDATE ConfiguracionGeneral SET " & Columna.ColumnName & "=@V", False, {New SqlClient.SqlParameter("@V", Antes.Rows(0)(Columna))})
+            Next
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Compras > Facturas de Entrada > Nuevo (frmFacturasEntrada.Nuevo): a reference typed in a line of the new invoice
     ''' fills the line with the article, and the line takes the first expense type, COMPRAS, which a new company has
