@@ -251,6 +251,8 @@ Partial Public Class frmIndicarArticulosPreparacionArticulosCompuestosSalidaTerm
                             ConfirmarArticulosBase(dgConceptos.Rows(e.RowIndex))
                         End If
                     End If
+                    ' Disposing the dialog stops its scanner timer, which would otherwise go on taking the reads.
+                    dlg.Dispose()
                 Case Else 'No se ha pulsado en ninguna zona especial, por lo que no se tiene en cuenta el evento'
             End Select
         End If

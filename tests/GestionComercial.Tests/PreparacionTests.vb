@@ -191,4 +191,34 @@ Public Class PreparacionTests
             ModuloComun.EjecutaSQL("DELETE FROM compArticulo WHERE NArticulo='8402'")
         End Try
     End Sub
+    ''' <summary>The Componer button of a line on the terminal's composite preparation opens dlgDetalleComposicionArticulos
+    ''' with what is left to prepare: 10 to prepare, 4 prepared, 6 left.</summary>
+    <Fact>
+    Public Sub ComponerUnaLineaMuestraLoQueQuedaPorPreparar()
+        Dim Quedan As String = Nothing
+        Dim Reloj As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler Reloj.Tick, Sub()
+                                   For Each d In Windows.Forms.Application.OpenForms.OfType(Of dlgDetalleComposicionArticulos)().Where(Function(x) x.Visible).ToArray()
+                                       Quedan = d.lbCantPreparar.Text
+                                       d.btnCancelar.PerformClick()
+                                   Next
+                               End Sub
+        Using f As New frmIndicarArticulosPreparacionArticulosCompuestosSalidaTermAlm
+            Asignar(f, "PreparacionArticulosCompuestos", New clsPreparacionArticulosCompuestos With {.NPreparacion = "PRU45", .Fecha = Today})
+            Dim Conceptos = Miembro(Of Windows.Forms.DataGridView)(f, "dgConceptos")
+            Conceptos.Rows.Add()
+            For Each Celda In {"cNArticulo", "cArticulo", "cUbicacion"}
+                Conceptos.Rows(0).Cells(Celda).Value = "8402"
+            Next
+            Conceptos.Rows(0).Cells("cCantidadPreparar").Value = 10
+            Conceptos.Rows(0).Cells("cCantidadPreparada").Value = 4
+            Reloj.Start()
+            Try
+                Llamar(f, "dgConceptos_CellClick", Conceptos, New Windows.Forms.DataGridViewCellEventArgs(Miembro(Of Windows.Forms.DataGridViewColumn)(f, "cComponer").Index, 0))
+            Finally
+                Reloj.Dispose()
+            End Try
+        End Using
+        Assert.Equal("6", Quedan)
+    End Sub
 End Class
