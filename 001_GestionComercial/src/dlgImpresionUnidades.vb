@@ -76,6 +76,7 @@ Public Class dlgImpresionUnidades
                 dlgNumero.btnPunto.Visible = False
                 dlgNumero.ShowDialog()
                 dgUnidades.Item(e.ColumnIndex, e.RowIndex).Value = dlgNumero.Texto.Text
+                dlgNumero.Dispose()
             End If
         End If
     End Sub
