@@ -120,8 +120,14 @@ Public Class dlgImprimir
     End Sub
 
     Private Sub btnIrA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIrA.Click
-        ' CInt throws if the box is empty or holds text that is not a number.
-        Impresora.ShowNthPage(CInt(txtIrA.Text))
+        ' An empty box or text that is not a number is ignored.
+        Dim Pagina As Integer
+        Try
+            Pagina = CInt(txtIrA.Text)
+        Catch ex As InvalidCastException
+            Exit Sub
+        End Try
+        Impresora.ShowNthPage(Pagina)
     End Sub
 
     Private Sub EnviarPDF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnviarPDF.Click
