@@ -224,10 +224,14 @@ Public Class dlgImprimirEtiquetasHoja
         If Tabla.SelectedItems.Count <= 0 Then Exit Sub
         If MsgBox("¿Desea quitar de la lista las etiquetas seleccionadas?", MsgBoxStyle.Information Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             While Tabla.SelectedItems.Count > 0
-                ' The item text is the 1-based position in BufferEtiq. Entries are first marked
-                ' and then compacted, so removing several rows never shifts an index that is still
-                ' to be read.
-                BufferEtiq(CInt(Tabla.SelectedItems(0).Text) - 1).CodCliente = "#ELIMINADO#"
+                ' Entries are found by client code, since printing may have rebuilt BufferEtiq
+                ' with only the ticked rows. Entries are first marked and then compacted.
+                For k As Integer = 0 To BufferEtiq.GetLength(0) - 2
+                    If BufferEtiq(k).CodCliente = Tabla.SelectedItems(0).SubItems(1).Text Then
+                        BufferEtiq(k).CodCliente = "#ELIMINADO#"
+                        Exit For
+                    End If
+                Next
                 Tabla.Items.Remove(Tabla.SelectedItems(0))
             End While
             Dim Buffer(0) As Etiq
@@ -243,7 +247,7 @@ Public Class dlgImprimirEtiquetasHoja
             For i As Integer = 0 To Buffer.GetLength(0) - 2
                 BufferEtiq(i) = Buffer(i)
             Next
-            ' Renumbering keeps each item's text equal to its new position in BufferEtiq.
+            ' Renumbering keeps the item texts consecutive.
             For i As Integer = 0 To Tabla.Items.Count - 1
                 Tabla.Items(i).Text = i + 1
             Next
@@ -360,6 +364,7 @@ Public Class dlgImprimirEtiquetasHoja
                 ' Every layout value (margin, field offset, label size and gap) is multiplied by
                 ' APulgada only here, at draw time.
                 e.Graphics.DrawString(CadenaImpr, FuenteEtiq, Brushes.Black, (MargenX + PosX + (X * SeparacionX) + (X * EtiquetaX)) * APulgada, (MargenY + PosY + (Y * EtiquetaY) + (Y * SeparacionY)) * APulgada, New StringFormat())
+                If Not FuenteEtiq Is Nothing Then FuenteEtiq.Dispose()
             Next
 
             ' HasMorePages is overwritten for every label, so only the value after the last label
@@ -430,7 +435,7 @@ Public Class dlgImprimirEtiquetasHoja
             ppdImpresion.StartPosition = FormStartPosition.CenterScreen
             ppdImpresion.ShowDialog()
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
 
