@@ -220,6 +220,7 @@ Public Class dlgIncotermIntrastat
                 End If
             Next
         End If
+        dlg.Dispose()
 
     End Sub
 
