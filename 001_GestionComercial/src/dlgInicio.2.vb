@@ -44,10 +44,11 @@ Partial Public Class dlgInicio
                 IdPedidoAtributo = ExtraeCampo(dmResultadoConsultas.Tables(0).Rows(0).Item(0), 0, "dd/MM/yy") + 1
             End If
             MSConexion.Open()
+            Try
             Me.lbEstado.Text = "Borrando datos de la web."
             System.Windows.Forms.Application.DoEvents()
             Dim DRArticulos As DataRow
-            ConsultaSQL("Select Articulos.NArticulo From Articulos Where isNUll(ExportarAWeb,'0')='0' and Articulos.FechaModificacion>='" & SqlFecha(FechaUltimaExp, True) & "'", dmConsultas)
+            ConsultaSQL("Select Articulos.NArticulo From Articulos Where (isNUll(ExportarAWeb,'0')='0' or isNull(Articulos.Descatalogado,'False')<>'False') and Articulos.FechaModificacion>='" & SqlFecha(FechaUltimaExp, True) & "'", dmConsultas)
             For Each DRArticulos In dmConsultas.Tables(0).Rows
                 EjecutaMySQL("Delete from " & PrefijoTablas & "_product Where id_product='" & ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy") & "'", False)
                 EjecutaMySQL("Delete from " & PrefijoTablas & "_product_lang Where id_product='" & ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy") & "'", False)
@@ -120,7 +121,7 @@ Partial Public Class dlgInicio
             System.Windows.Forms.Application.DoEvents()
             For Each DrTiposIva In dmTiposIva.Tables(0).Rows
                 EjecutaMySQL("Insert into " & PrefijoTablas & "_tax_rules_group (id_tax_rules_group, name, active) values ('" & CInt(ExtraeCampo(DrTiposIva.Item("NIva"), "", "dd/MM/yy")) & "','" & TextoMySQL(ExtraeCampo(DrTiposIva.Item("Nombre"), "", "dd/MM/yy")) & "','" & "1" & "')", False)
-                EjecutaMySQL("Insert into " & PrefijoTablas & "_tax (id_tax, rate, active) values ('" & CInt(ExtraeCampo(DrTiposIva.Item("NIva"), "", "dd/MM/yy")) & "','" & ExtraeCampo(DrTiposIva.Item("Valor"), "", "dd/MM/yy") & "','" & "1" & "')", False)
+                EjecutaMySQL("Insert into " & PrefijoTablas & "_tax (id_tax, rate, active) values ('" & CInt(ExtraeCampo(DrTiposIva.Item("NIva"), "", "dd/MM/yy")) & "','" & CStr(ExtraeCampo(DrTiposIva.Item("Valor"), "", "dd/MM/yy")).Replace(",", ".") & "','" & "1" & "')", False)
                 EjecutaMySQL("Insert into " & PrefijoTablas & "_tax_lang (id_tax, id_lang, name) values ('" & CInt(ExtraeCampo(DrTiposIva.Item("NIva"), "", "dd/MM/yy")) & "','" & "3" & "','" & TextoMySQL(ExtraeCampo(DrTiposIva.Item("Nombre"), "", "dd/MM/yy")) & "')", False)
                 EjecutaMySQL("Insert into " & PrefijoTablas & "_tax_rule (id_tax_rule, id_tax_rules_group, id_country, id_state, id_county, id_tax, state_behavior, county_behavior) " & _
                              "values ('" & IdAtributoIva & "','" & CInt(ExtraeCampo(DrTiposIva.Item("NIva"), "", "dd/MM/yy")) & "','" & "6" & "','" & "0" & "','" & "0" & "','" & CInt(ExtraeCampo(DrTiposIva.Item("NIva"), "", "dd/MM/yy")) & "','" & "0" & "','" & "0" & "')", False)
@@ -140,13 +141,13 @@ Partial Public Class dlgInicio
             EjecutaMySQL("Insert into " & PrefijoTablas & "_category_lang (id_category, id_lang, name, description, link_rewrite, meta_title, meta_keywords, meta_description) values ('" & "1" & "','" & "3" & "','" & "Inicio" & "','" & "Inicio" & "','" & "Home" & "','" & "" & "','" & "" & "','" & "" & "')", False)
             EjecutaMySQL("Insert into " & PrefijoTablas & "_category_group (id_category, id_group) values ('" & "1" & "','" & "1" & "')", False)
             Dim ValorPosicion As Integer = 0
-            Dim idCategoria As Integer = 1
+            Dim idCategoria As Integer = 2
             Dim DrCategorias As DataRow
             For Each DrCategorias In mFamilias.Tables(0).Rows
                 EjecutaMySQL("Insert into " & PrefijoTablas & "_category (id_category, id_parent, level_depth, nleft, nright, active, date_add, date_upd, position) values ('" & ExtraeCampo(DrCategorias.Item("NFamilia"), "", "dd/MM/yy") & "','" & "1" & "','" & "1" & "','" & idCategoria & "','" & idCategoria + 1 & "','" & "1" & "','" & FechaHoraMySQL(Now) & "','" & FechaHoraMySQL(Now) & "','" & ValorPosicion & "')", False)
                 EjecutaMySQL("Insert into " & PrefijoTablas & "_category_lang (id_category, id_lang, name, description, link_rewrite, meta_title, meta_keywords, meta_description) values ('" & ExtraeCampo(DrCategorias.Item("NFamilia"), "", "dd/MM/yy") & "','" & "3" & "','" & ExtraeCampo(DrCategorias.Item("Nombre"), "", "dd/MM/yy").Replace("'", "''") & "','" & ExtraeCampo(DrCategorias.Item("Nombre"), "", "dd/MM/yy").Replace("'", "''") & "','" & CadenaFormatoUrl(CStr(ExtraeCampo(DrCategorias.Item("Nombre"), "", "dd/MM/yy")).Replace(" ", "-").Replace("'", "''").Replace(".", "")) & "','" & ExtraeCampo(DrCategorias.Item("MetaTitulo"), "", "dd/MM/yy").Replace("'", "''") & "','" & ExtraeCampo(DrCategorias.Item("MetaKeywords"), "", "dd/MM/yy").Replace("'", "''") & "','" & ExtraeCampo(DrCategorias.Item("MetaDescripcion"), "", "dd/MM/yy").Replace("'", "''") & "')", False)
                 EjecutaMySQL("Insert into " & PrefijoTablas & "_category_group (id_category, id_group) values ('" & ExtraeCampo(DrCategorias.Item("NFamilia"), "", "dd/MM/yy") & "','" & "1" & "')", False)
-                idCategoria += 2
+                idCategoria += 1
                 Dim VistaSubFamilias As New DataView(mSubFamilias.Tables(0), "NFamilia='" & ExtraeCampo(DrCategorias.Item("NFamilia"), "", "dd/MM/yy") & "'", "", DataViewRowState.CurrentRows)
                 Dim ValorPosicionSf As Integer = 0
                 Dim DrSubCategorias As DataRow
@@ -154,7 +155,7 @@ Partial Public Class dlgInicio
                     EjecutaMySQL("Insert into " & PrefijoTablas & "_category (id_category, id_parent, level_depth, nleft, nright, active, date_add, date_upd, position) values ('" & ExtraeCampo(DrCategorias.Item("NFamilia"), "", "dd/MM/yy") & ExtraeCampo(DrSubCategorias.Item("NSubFamilia"), "", "dd/MM/yy") & "','" & ExtraeCampo(DrCategorias.Item("NFamilia"), "", "dd/MM/yy") & "','" & "2" & "','" & idCategoria & "','" & idCategoria + 1 & "','" & "1" & "','" & FechaHoraMySQL(Now) & "','" & FechaHoraMySQL(Now) & "','" & ValorPosicionSf & "')", False)
                     EjecutaMySQL("Insert into " & PrefijoTablas & "_category_lang (id_category, id_lang, name, description, link_rewrite, meta_title, meta_keywords, meta_description) values ('" & ExtraeCampo(DrCategorias.Item("NFamilia"), "", "dd/MM/yy") & ExtraeCampo(DrSubCategorias.Item("NSubFamilia"), "", "dd/MM/yy") & "','" & "3" & "','" & ExtraeCampo(DrSubCategorias.Item("Nombre"), "", "dd/MM/yy").Replace("'", "''") & "','" & ExtraeCampo(DrSubCategorias.Item("Nombre"), "", "dd/MM/yy").Replace("'", "''") & "','" & CadenaFormatoUrl(CStr(ExtraeCampo(DrSubCategorias.Item("Nombre"), "", "dd/MM/yy")).Replace(" ", "-").Replace("'", "''").Replace(".", "")) & "','" & ExtraeCampo(DrCategorias.Item("MetaTitulo"), "", "dd/MM/yy").Replace("'", "''") & "','" & ExtraeCampo(DrCategorias.Item("MetaKeywords"), "", "dd/MM/yy").Replace("'", "''") & "','" & ExtraeCampo(DrCategorias.Item("MetaDescripcion"), "", "dd/MM/yy").Replace("'", "''") & "')", False)
 
-                    idCategoria += 2
+                    idCategoria += 1
                     ValorPosicionSf += 1
                     EjecutaMySQL("Insert into " & PrefijoTablas & "_category_group (id_category, id_group) values ('" & ExtraeCampo(DrCategorias.Item("NFamilia"), "", "dd/MM/yy") & ExtraeCampo(DrSubCategorias.Item("NSubFamilia"), "", "dd/MM/yy") & "','" & "1" & "')", False)
                     If CategoriaComoNivel3 Then
@@ -171,12 +172,17 @@ Partial Public Class dlgInicio
 
                         Next
                     End If
+                    EjecutaMySQL("Update " & PrefijoTablas & "_category set nright='" & idCategoria & "' Where id_category='" & ExtraeCampo(DrCategorias.Item("NFamilia"), "", "dd/MM/yy") & ExtraeCampo(DrSubCategorias.Item("NSubFamilia"), "", "dd/MM/yy") & "'", False)
+                    idCategoria += 1
                 Next
+                EjecutaMySQL("Update " & PrefijoTablas & "_category set nright='" & idCategoria & "' Where id_category='" & ExtraeCampo(DrCategorias.Item("NFamilia"), "", "dd/MM/yy") & "'", False)
+                idCategoria += 1
                 ValorPosicion += 1
                 BarraProg.Value += 1
                 Me.lbEstado.Text = "Insertando tabla de categorias " & CStr(BarraProg.Value) & " de " & CStr(mFamilias.Tables(0).Rows.Count)
                 System.Windows.Forms.Application.DoEvents()
             Next
+            EjecutaMySQL("Update " & PrefijoTablas & "_category set nright='" & idCategoria & "' Where id_category='1'", False)
             BarraProg.Value = 0
             BarraProg.Maximum = dmMarcas.Tables(0).Rows.Count
             Me.lbEstado.Text = "Insertando tablas de marcas"
@@ -275,16 +281,16 @@ Partial Public Class dlgInicio
                     For Each DrCombinaciones In VistaCombinaciones.ToTable.Rows
                         Dim VistaTallas As New DataView(DrTallasColores.tALLAS, "NGrupoTallas='" & ExtraeCampo(DRArticulos.Item("NGrupoTallas"), "", "dd/MM/yy") & "' and Talla='" & SqlStr(ExtraeCampo(DrCombinaciones.Item("Talla"), "", "dd/MM/yy")) & "'", "", DataViewRowState.CurrentRows)
                         If VistaTallas.ToTable.Rows.Count > 0 Then EjecutaMySQL("Insert into " & PrefijoTablas & "_product_attribute_combination (ID_Attribute,ID_Product_Attribute) values ( '" & ExtraeCampo(VistaTallas.ToTable.Rows(0).Item("IDAtributo"), "", "dd/MM/yy") & "','" & IdPedidoAtributo & "')", False)
-                        Dim VistaAtributos As New DataView(DrTallasColores.Colores, "NGrupoColores='" & ExtraeCampo(DRArticulos.Item("NGrupoColores"), "", "dd/MM/yy") & "' and Color='" & ExtraeCampo(DrCombinaciones.Item("Color"), "", "dd/MM/yy") & "'", "", DataViewRowState.CurrentRows)
+                        Dim VistaAtributos As New DataView(DrTallasColores.Colores, "NGrupoColores='" & ExtraeCampo(DRArticulos.Item("NGrupoColores"), "", "dd/MM/yy") & "' and Color='" & SqlStr(ExtraeCampo(DrCombinaciones.Item("Color"), "", "dd/MM/yy")) & "'", "", DataViewRowState.CurrentRows)
                         If VistaAtributos.ToTable.Rows.Count > 0 Then EjecutaMySQL("Insert into " & PrefijoTablas & "_product_attribute_combination (ID_Attribute,ID_Product_Attribute) values ( '" & ExtraeCampo(VistaAtributos.ToTable.Rows(0).Item("IDAtributo"), "", "dd/MM/yy") & "','" & IdPedidoAtributo & "')", False)
                         PriAcc = 0
                         SalAcc = 0
-                        Dim vista As New DataView(dat, "NArticulo='" & ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy") & "' and Talla='" + SqlStr(ExtraeCampo(DrCombinaciones.Item("Talla"), "", "dd/MM/yy")) + "' and Color='" + ExtraeCampo(DrCombinaciones.Item("Color"), "", "dd/MM/yy") + "'", "", DataViewRowState.CurrentRows)
+                        Dim vista As New DataView(dat, "NArticulo='" & ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy") & "' and Talla='" + SqlStr(ExtraeCampo(DrCombinaciones.Item("Talla"), "", "dd/MM/yy")) + "' and Color='" + SqlStr(ExtraeCampo(DrCombinaciones.Item("Color"), "", "dd/MM/yy")) + "'", "", DataViewRowState.CurrentRows)
                         If vista.ToTable.Rows.Count > 0 Then
                             PriAcc = ExtraeCampo(vista.ToTable.Rows(0).Item("Precio"), 0, "dd/MM/yy")
                             If ExtraeCampo(vista.ToTable.Rows(0).Item("OfertaActiva"), 0, "dd/MM/yy") Then SalAccTarifa = PriAcc * (1 + (PorcIva / 100)) - (ExtraeCampo(vista.ToTable.Rows(0).Item("PrecioOferta"), 0, "dd/MM/yy") * (1 + (PorcIva / 100)))
                         End If
-                        Dim vistaS As New DataView(dpl, "NArticulo='" & ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy") & "' and Talla='" + SqlStr(ExtraeCampo(DrCombinaciones.Item("Talla"), "", "dd/MM/yy")) + "' and Color='" + ExtraeCampo(DrCombinaciones.Item("Color"), "", "dd/MM/yy") + "'", "", DataViewRowState.CurrentRows)
+                        Dim vistaS As New DataView(dpl, "NArticulo='" & ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy") & "' and Talla='" + SqlStr(ExtraeCampo(DrCombinaciones.Item("Talla"), "", "dd/MM/yy")) + "' and Color='" + SqlStr(ExtraeCampo(DrCombinaciones.Item("Color"), "", "dd/MM/yy")) + "'", "", DataViewRowState.CurrentRows)
                         If vistaS.ToTable.Rows.Count > 0 Then SalAcc = ExtraeCampo(vistaS.ToTable.Rows(0).Item("Cantidad"), 0, "dd/MM/yy")
                         EjecutaMySQL( _
                                       "Insert into " & PrefijoTablas & "_product_attribute (ID_Product_Attribute,ID_Product,Reference,Price,Quantity) values ( '" & _
@@ -322,7 +328,7 @@ Partial Public Class dlgInicio
 
                 Dim DescripcionWeb As String = Descripcion & "<BR><BR>"
                 DescripcionWeb = DescripcionWeb & CargaCampoFichaTecnica(dpc, ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy"))
-                If DescripcionWeb = "" Then
+                If DescripcionWeb = "<BR><BR>" Then
                     DescripcionWeb = CStr(ExtraeCampo(DRArticulos.Item("Nombre"), "", "dd/MM/yy")).Replace(" ", "-")
                 End If
 
@@ -406,7 +412,9 @@ Partial Public Class dlgInicio
                 Me.lbEstado.Text = "Insertando tabla de articulos " & CStr(BarraProg.Value) & " de " & CStr(mArticulos.Tables(0).Rows.Count)
                 System.Windows.Forms.Application.DoEvents()
             Next
+            Finally
             MSConexion.Close()
+            End Try
             CargaFechaUltimoTraspaso()
             ExportarImagenesArticulos()
 
