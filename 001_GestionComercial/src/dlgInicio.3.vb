@@ -68,6 +68,7 @@ Partial Public Class dlgInicio
             base = regkey.GetValue("base", MyBaseDatosApli)
             usu = regkey.GetValue("Usuario", "root")
             passw = regkey.GetValue("Contraseña", "")
+            regkey.Close()
         End If
 
         Dim dlg As New dlgConfigMySQL
@@ -99,6 +100,7 @@ Partial Public Class dlgInicio
             base = regkey.GetValue("base", BaseDatosApli)
             usu = regkey.GetValue("Usuario", "sa")
             passw = regkey.GetValue("Contraseña", "1234")
+            regkey.Close()
         End If
 
         Dim dlg As New dlgConfigSQL
@@ -179,7 +181,8 @@ Partial Public Class dlgInicio
                 Directory.CreateDirectory(carpeta & "\p")
 
             Catch ex As Exception
-
+                MsgBox("No se pudo crear la carpeta " & carpeta & "\p: " & ex.Message)
+                Exit Sub
             End Try
 
         End If
@@ -229,23 +232,24 @@ Partial Public Class dlgInicio
                 ExportaImagen = False
             End If
             If ExportaImagen Then
-                Imagen = CargarImagenDesdeArray(rw.Item("Imagen"))
+                Dim ImagenOriginal As Image = CargarImagenDesdeArray(rw.Item("Imagen"))
                 ' The 129x129 version is made from the 600x600 result, not from the stored image.
                 ' Large and thickbox are copies of the 600 file, and medium and small are copies
                 ' of home.
-                Imagen = AdaptarTamañoImagenFijo(Imagen, 600, 600)
+                Imagen = AdaptarTamañoImagenFijo(ImagenOriginal, 600, 600)
 
                 IN1 = AdaptarTamañoImagenFijo(Imagen, 129, 129)   ' Pequeña
                 GuardarImagenArchivo(Imagen, carpeta & "\p\" & NArticulo & "-" & NArticulo & ".jpg", Imaging.ImageFormat.Jpeg)
 
-                ' File.Copy does not overwrite, so these targets must already be gone. The cleanup
-                ' above removes them only when NArticulo starts with a digit, and a second row for
-                ' the same article finds them still present.
-                File.Copy(carpeta & "\p\" & NArticulo & "-" & NArticulo & ".jpg", carpeta & "\p\" & NArticulo & "-" & NArticulo & "-large.jpg")
-                File.Copy(carpeta & "\p\" & NArticulo & "-" & NArticulo & ".jpg", carpeta & "\p\" & NArticulo & "-" & NArticulo & "-thickbox.jpg")
+                ' File.Copy overwrites here, so targets left by an earlier row or run are replaced.
+                File.Copy(carpeta & "\p\" & NArticulo & "-" & NArticulo & ".jpg", carpeta & "\p\" & NArticulo & "-" & NArticulo & "-large.jpg", True)
+                File.Copy(carpeta & "\p\" & NArticulo & "-" & NArticulo & ".jpg", carpeta & "\p\" & NArticulo & "-" & NArticulo & "-thickbox.jpg", True)
                 GuardarImagenArchivo(IN1, carpeta & "\p\" & NArticulo & "-" & NArticulo & "-home.jpg", Imaging.ImageFormat.Jpeg)
-                File.Copy(carpeta & "\p\" & NArticulo & "-" & NArticulo & "-home.jpg", carpeta & "\p\" & NArticulo & "-" & NArticulo & "-medium.jpg")
-                File.Copy(carpeta & "\p\" & NArticulo & "-" & NArticulo & "-home.jpg", carpeta & "\p\" & NArticulo & "-" & NArticulo & "-small.jpg")
+                File.Copy(carpeta & "\p\" & NArticulo & "-" & NArticulo & "-home.jpg", carpeta & "\p\" & NArticulo & "-" & NArticulo & "-medium.jpg", True)
+                File.Copy(carpeta & "\p\" & NArticulo & "-" & NArticulo & "-home.jpg", carpeta & "\p\" & NArticulo & "-" & NArticulo & "-small.jpg", True)
+                IN1.Dispose()
+                Imagen.Dispose()
+                ImagenOriginal.Dispose()
 
             End If
 
@@ -313,6 +317,12 @@ Partial Public Class dlgInicio
             GuardarImagenArchivo(PB2, carpeta & "\c\" & NFamilia & "-large.jpg", Imaging.ImageFormat.Jpeg)
             GuardarImagenArchivo(TP1, carpeta & "\c\" & NFamilia & "-medium.jpg", Imaging.ImageFormat.Jpeg)
             GuardarImagenArchivo(TBM, carpeta & "\c\" & NFamilia & "-small.jpg", Imaging.ImageFormat.Jpeg)
+            AC1.Dispose()
+            IN1.Dispose()
+            PB2.Dispose()
+            TP1.Dispose()
+            TBM.Dispose()
+            Imagen.Dispose()
 
             t1 = t1 + 1
             BarraProg.Value = t1
@@ -356,6 +366,12 @@ Partial Public Class dlgInicio
             GuardarImagenArchivo(PBF, carpeta & "\c\" & NFamilia & NSubFamilia & "-large.jpg", Imaging.ImageFormat.Jpeg)
             GuardarImagenArchivo(TP1S, carpeta & "\c\" & NFamilia & NSubFamilia & "-medium.jpg", Imaging.ImageFormat.Jpeg)
             GuardarImagenArchivo(TBMS, carpeta & "\c\" & NFamilia & NSubFamilia & "-small.jpg", Imaging.ImageFormat.Jpeg)
+            ACF.Dispose()
+            INF.Dispose()
+            PBF.Dispose()
+            TP1S.Dispose()
+            TBMS.Dispose()
+            Imagen.Dispose()
 
             t1 = t1 + 1
             BarraProg.Value = t1
@@ -405,6 +421,12 @@ Partial Public Class dlgInicio
             GuardarImagenArchivo(PBM, carpeta & "\m\" & NMarca & "-large.jpg", Imaging.ImageFormat.Jpeg)
             GuardarImagenArchivo(TP1M, carpeta & "\m\" & NMarca & "-medium.jpg", Imaging.ImageFormat.Jpeg)
             GuardarImagenArchivo(TBMM, carpeta & "\m\" & NMarca & "-small.jpg", Imaging.ImageFormat.Jpeg)
+            ACM.Dispose()
+            INM.Dispose()
+            PBM.Dispose()
+            TP1M.Dispose()
+            TBMM.Dispose()
+            Imagen.Dispose()
 
             t1 = t1 + 1
             BarraProg.Value = t1
