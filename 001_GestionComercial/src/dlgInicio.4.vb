@@ -61,7 +61,7 @@ Partial Public Class dlgInicio
         Dim DsImagenesArt As DataSet
         Dim WhereFecha As String
         Dim Imagen As System.Drawing.Image = Nothing
-        Dim Imagen50, Imagen80, Imagen250, Imagen250ImagenAviso, Imagen400 As System.Drawing.Image
+        Dim Imagen50, Imagen80, Imagen250, Imagen250ImagenAviso, Imagen400, ImagenOriginal As System.Drawing.Image
 
         ' Stops before any file is deleted when the folder is missing.
         If Not Directory.Exists(lblRuta.Text) Then
@@ -113,13 +113,12 @@ Partial Public Class dlgInicio
                 End If
             Next
         Next
-        ' A failure to create the folder is caught and ignored here. The later saves into p then
-        ' fail.
+        ' A failure to create the folder is passed on to the caller, so the export stops here.
         If Not Directory.Exists(PathImagenesPrincipales & "\p") Then
             Try
                 Directory.CreateDirectory(PathImagenesPrincipales & "\p")
             Catch ex As Exception
-
+                Throw
             End Try
         End If
         BarraProg.Maximum = DsImagenesArt.Tables(0).Rows.Count
@@ -129,23 +128,22 @@ Partial Public Class dlgInicio
         System.Windows.Forms.Application.DoEvents()
         For Each FilaImagen In DsImagenesArt.Tables(0).Rows
             FileImagenActual = ExtraeCampo(FilaImagen("Narticulo"), "", "dd/MM/yy")
-            Imagen = CargarImagenDesdeArray(FilaImagen("Imagen"))
+            ImagenOriginal = CargarImagenDesdeArray(FilaImagen("Imagen"))
             ' Every product image is first fitted to 600x600. The 129x129 version is made from
             ' that fitted image, not from the original.
-            Imagen = AdaptarTamañoImagenFijo(Imagen, 600, 600)
+            Imagen = AdaptarTamañoImagenFijo(ImagenOriginal, 600, 600)
             Imagen80 = AdaptarTamañoImagenFijo(Imagen, 129, 129)
             ' Files are named "<NArticulo>-<NArticulo>". Product 57 gives p\57-57.jpg,
             ' 57-57-large.jpg and 57-57-thickbox.jpg at 600x600, plus 57-57-home.jpg, -medium and
             ' -small at 129x129.
             GuardarImagenArchivo(Imagen, PathImagenesPrincipales & "\p\" & FileImagenActual & "-" & FileImagenActual & ".jpg", Imaging.ImageFormat.Jpeg)
-            ' File.Copy is called without overwrite, so it throws if the target already exists.
-            ' The cleanup above removes earlier files whose names start with a digit, which clears
-            ' these targets.
-            File.Copy(PathImagenesPrincipales & "\p\" & FileImagenActual & "-" & FileImagenActual & ".jpg", PathImagenesPrincipales & "\p\" & FileImagenActual & "-" & FileImagenActual & "-large.jpg")
-            File.Copy(PathImagenesPrincipales & "\p\" & FileImagenActual & "-" & FileImagenActual & ".jpg", PathImagenesPrincipales & "\p\" & FileImagenActual & "-" & FileImagenActual & "-thickbox.jpg")
+            ' File.Copy overwrites here, so targets left by an earlier row are replaced.
+            File.Copy(PathImagenesPrincipales & "\p\" & FileImagenActual & "-" & FileImagenActual & ".jpg", PathImagenesPrincipales & "\p\" & FileImagenActual & "-" & FileImagenActual & "-large.jpg", True)
+            File.Copy(PathImagenesPrincipales & "\p\" & FileImagenActual & "-" & FileImagenActual & ".jpg", PathImagenesPrincipales & "\p\" & FileImagenActual & "-" & FileImagenActual & "-thickbox.jpg", True)
             GuardarImagenArchivo(Imagen80, PathImagenesPrincipales & "\p\" & FileImagenActual & "-" & FileImagenActual & "-home.jpg", Imaging.ImageFormat.Jpeg)
-            File.Copy(PathImagenesPrincipales & "\p\" & FileImagenActual & "-" & FileImagenActual & "-home.jpg", PathImagenesPrincipales & "\p\" & FileImagenActual & "-" & FileImagenActual & "-medium.jpg")
-            File.Copy(PathImagenesPrincipales & "\p\" & FileImagenActual & "-" & FileImagenActual & "-home.jpg", PathImagenesPrincipales & "\p\" & FileImagenActual & "-" & FileImagenActual & "-small.jpg")
+            File.Copy(PathImagenesPrincipales & "\p\" & FileImagenActual & "-" & FileImagenActual & "-home.jpg", PathImagenesPrincipales & "\p\" & FileImagenActual & "-" & FileImagenActual & "-medium.jpg", True)
+            File.Copy(PathImagenesPrincipales & "\p\" & FileImagenActual & "-" & FileImagenActual & "-home.jpg", PathImagenesPrincipales & "\p\" & FileImagenActual & "-" & FileImagenActual & "-small.jpg", True)
+            LiberarImagenes(ImagenOriginal, Imagen, Imagen80)
             NContadorItems += 1
             BarraProg.Value = NContadorItems
             lbEstado.Text = "Exportando imagen de  articulo " & BarraProg.Value & " de " & DsImagenesArt.Tables(0).Rows.Count
@@ -192,6 +190,7 @@ Partial Public Class dlgInicio
             GuardarImagenArchivo(Imagen400, PathImagenesPrincipales & "\c\" & NFamilia & "-large.jpg", Imaging.ImageFormat.Jpeg)
             GuardarImagenArchivo(Imagen80, PathImagenesPrincipales & "\c\" & NFamilia & "-medium.jpg", Imaging.ImageFormat.Jpeg)
             GuardarImagenArchivo(Imagen50, PathImagenesPrincipales & "\c\" & NFamilia & "-small.jpg", Imaging.ImageFormat.Jpeg)
+            LiberarImagenes(Imagen, Imagen250, Imagen250ImagenAviso, Imagen400, Imagen80, Imagen50)
             NContadorItems += 1
             BarraProg.Value = NContadorItems
             lbEstado.Text = "Exportando imagen de familia " & BarraProg.Value & " de " & DtImagenesFam.Rows.Count
@@ -221,6 +220,7 @@ Partial Public Class dlgInicio
             GuardarImagenArchivo(Imagen400, PathImagenesPrincipales & "\c\" & NFamilia & NSubFamilia & "-large.jpg", Imaging.ImageFormat.Jpeg)
             GuardarImagenArchivo(Imagen80, PathImagenesPrincipales & "\c\" & NFamilia & NSubFamilia & "-medium.jpg", Imaging.ImageFormat.Jpeg)
             GuardarImagenArchivo(Imagen50, PathImagenesPrincipales & "\c\" & NFamilia & NSubFamilia & "-small.jpg", Imaging.ImageFormat.Jpeg)
+            LiberarImagenes(Imagen, Imagen250, Imagen250ImagenAviso, Imagen400, Imagen80, Imagen50)
             NContadorItems += 1
             BarraProg.Value = NContadorItems
             lbEstado.Text = "Exportando imagen de subfamilia " & BarraProg.Value & " de " & DtImagenesSub.Rows.Count
@@ -255,6 +255,7 @@ Partial Public Class dlgInicio
             GuardarImagenArchivo(Imagen400, PathImagenesPrincipales & "\m\" & NMarca & "-large.jpg", Imaging.ImageFormat.Jpeg)
             GuardarImagenArchivo(Imagen80, PathImagenesPrincipales & "\m\" & NMarca & "-medium.jpg", Imaging.ImageFormat.Jpeg)
             GuardarImagenArchivo(Imagen50, PathImagenesPrincipales & "\m\" & NMarca & "-small.jpg", Imaging.ImageFormat.Jpeg)
+            LiberarImagenes(Imagen, Imagen250, Imagen250ImagenAviso, Imagen400, Imagen80, Imagen50)
             NContadorItems += 1
             BarraProg.Value = NContadorItems
             lbEstado.Text = "Exportando imagen de marca " & BarraProg.Value & " de " & DtImagenesMarca.Rows.Count
@@ -286,6 +287,12 @@ Partial Public Class dlgInicio
         DatLocales.DatosLocales.RutaImagenes.Rows.Clear()
         DatLocales.DatosLocales.RutaImagenes.AddRutaImagenesRow(lblRuta.Text)
         DatLocales.Guardar()
+    End Sub
+
+    Private Sub LiberarImagenes(ByVal ParamArray Imagenes() As System.Drawing.Image)
+        For Each Img As System.Drawing.Image In Imagenes
+            If Img IsNot Nothing Then Img.Dispose()
+        Next
     End Sub
 
 End Class
