@@ -18,6 +18,7 @@ Partial Public Class dlgInicio
             ' The file is overwritten, not appended, and is written in the machine's ANSI code
             ' page rather than UTF-8. The database must read it with a matching character set.
             Dim sw As New System.IO.StreamWriter(Guardar.FileName, False, System.Text.Encoding.Default, 10000)
+            Try
             Dim DtRow As DataRow
 
             '--Carga de Familias
@@ -420,7 +421,7 @@ Partial Public Class dlgInicio
                     Dim DescripcionLarga As String = DescripcionHTML.Replace("'", "''") & "<BR><BR>"
                     DescripcionLarga &= CargaCampoFichaTecnica(_DtCaracteristicas, ExtraeCampo(DtRow("Narticulo"), "", "dd/MM/yy"))
 
-                    If DescripcionLarga = "" Then '-- si no tiene FIchatecnica la descrip larga
+                    If DescripcionLarga = "<BR><BR>" Then '-- si no tiene FIchatecnica la descrip larga
                         DescripcionLarga = CStr(ExtraeCampo(DtRow("Nombre"), "", "dd/MM/yy")).Replace(" ", "-").Replace("'", "''")
                     Else
                         Tabla = 0
@@ -535,12 +536,12 @@ Partial Public Class dlgInicio
                             Dim _Precio As Double = 0
                             Dim _Stock As Double = 0
 
-                            Dim DV3 As New DataView(dtPrecios, "NArticulo='" & ExtraeCampo(DtRow("Narticulo"), "", "dd/MM/yy") & "' and Talla='" + SqlStr(ExtraeCampo(DtRowVT("Talla"), "", "dd/MM/yy")) + "' and Color='" + ExtraeCampo(DtRowVT("Color"), "", "dd/MM/yy") + "'", "", DataViewRowState.CurrentRows)
+                            Dim DV3 As New DataView(dtPrecios, "NArticulo='" & ExtraeCampo(DtRow("Narticulo"), "", "dd/MM/yy") & "' and Talla='" + SqlStr(ExtraeCampo(DtRowVT("Talla"), "", "dd/MM/yy")) + "' and Color='" + SqlStr(ExtraeCampo(DtRowVT("Color"), "", "dd/MM/yy")) + "'", "", DataViewRowState.CurrentRows)
                             If DV3.ToTable.Rows.Count > 0 Then
 
                                 _Precio = ExtraeCampo(DV3.ToTable.Rows(0).Item("Precio"), 0, "dd/MM/yy")
                             End If
-                            Dim DV4 As New DataView(dtstock, "NArticulo='" & ExtraeCampo(DtRow("Narticulo"), "", "dd/MM/yy") & "' and Talla='" + SqlStr(ExtraeCampo(DtRowVT("Talla"), "", "dd/MM/yy")) + "' and Color='" + ExtraeCampo(DtRowVT("Color"), "", "dd/MM/yy") + "'", "", DataViewRowState.CurrentRows)
+                            Dim DV4 As New DataView(dtstock, "NArticulo='" & ExtraeCampo(DtRow("Narticulo"), "", "dd/MM/yy") & "' and Talla='" + SqlStr(ExtraeCampo(DtRowVT("Talla"), "", "dd/MM/yy")) + "' and Color='" + SqlStr(ExtraeCampo(DtRowVT("Color"), "", "dd/MM/yy")) + "'", "", DataViewRowState.CurrentRows)
                             If DV4.ToTable.Rows.Count > 0 Then
                                 _Stock = ExtraeCampo(DV4.ToTable.Rows(0).Item("Cantidad"), 0, "dd/MM/yy")
                             End If
@@ -631,7 +632,7 @@ Partial Public Class dlgInicio
                             Precio = 0
                             PrecioTallaColor = 0
 
-                            Dim DV3 As New DataView(dtPrecios, "NArticulo='" & ExtraeCampo(DtRow("Narticulo"), "", "dd/MM/yy") & "' and Talla='" + SqlStr(ExtraeCampo(DtRowVT("Talla"), "", "dd/MM/yy")) + "' and Color='" + ExtraeCampo(DtRowVT("Color"), "", "dd/MM/yy") + "'", "", DataViewRowState.CurrentRows)
+                            Dim DV3 As New DataView(dtPrecios, "NArticulo='" & ExtraeCampo(DtRow("Narticulo"), "", "dd/MM/yy") & "' and Talla='" + SqlStr(ExtraeCampo(DtRowVT("Talla"), "", "dd/MM/yy")) + "' and Color='" + SqlStr(ExtraeCampo(DtRowVT("Color"), "", "dd/MM/yy")) + "'", "", DataViewRowState.CurrentRows)
                             If DV3.ToTable.Rows.Count > 0 Then
                                 Precio = ExtraeCampo(DV3.ToTable.Rows(0).Item("Precio"), 0, "dd/MM/yy")
                                 If ExtraeCampo(DV3.ToTable.Rows(0).Item("OfertaActiva"), 0, "dd/MM/yy") Then
@@ -671,7 +672,7 @@ Partial Public Class dlgInicio
             sw.WriteLine("DELETE FROM " & PrefijoTablas & "_category;")
             sw.WriteLine("")
             Dim NumTall As Integer = 0
-            Dim Tab As Integer = 1
+            Dim Tab As Integer = 2
             BarraProg.Maximum = DtFamilias.Tables(0).Rows.Count
             '--Familias/subfamilias
             lbEstado.Text = "Exportando Familias..."
@@ -679,25 +680,25 @@ Partial Public Class dlgInicio
                 sw.WriteLine("/*!40000 ALTER TABLE `" & PrefijoTablas & "_category` DISABLE KEYS */;")
 
                 sw.WriteLine("INSERT INTO `" & PrefijoTablas & "_category` (id_category, id_parent, level_depth, nleft, nright, active, date_add, date_upd, position) VALUES ")
-                ' The root category is written first with fixed values: id 1, nleft 1, nright 10.
-                sw.WriteLine("('1','0','0','1','10','1','" & FechaHoraMySQL(Now) & "','" & FechaHoraMySQL(Now) & "','0'),")
+                ' The root category (id 1, nleft 1) is written after the families, once its
+                ' nright is known.
                 For Each DtRow In DtFamilias.Tables(0).Rows
-                    ' Every family hangs from the root. nleft and nright come from Tab, which
-                    ' grows by 2 per category, subfamilies included. Example: the first family
-                    ' gets 1 and 2, and its first subfamily gets 3 and 4.
+                    ' Every family hangs from the root. nleft and nright come from Tab, and each
+                    ' family's range encloses its subfamilies. Example: a first family with one
+                    ' subfamily gets 2 and 5, and that subfamily gets 3 and 4.
                     sw.WriteLine("(" & _
                         "'" & ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy") & "','" & _
                         "1" & "','" & _
                         "1" & "','" & _
                         Tab & "','" & _
-                         Tab + 1 & "','" & _
+                         Tab + 1 + 2 * (New DataView(DtSubfamilias.Tables(0), "NFamilia='" & ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy") & "'", "", DataViewRowState.CurrentRows)).Count & "','" & _
                         "1" & "','" & _
                         FechaHoraMySQL(Now) & "','" & _
                         FechaHoraMySQL(Now) & "','" & _
                          NumTall & "'" & _
                     ")" & ",")
 
-                    Tab += 2
+                    Tab += 1
 
                     ' The filter compares shifted family numbers on both sides, because both
                     ' queries add 1 to NFamilia.
@@ -720,11 +721,13 @@ Partial Public Class dlgInicio
                         Tab += 2
                         NumTÁ += 1
                     Next
+                    Tab += 1
                     Conta += 1
                     BarraProg.Value = Conta
                     Application.DoEvents()
                 Next
 
+                sw.WriteLine("('1','0','0','1','" & Tab & "','1','" & FechaHoraMySQL(Now) & "','" & FechaHoraMySQL(Now) & "','0'),")
                 sw.WriteLine("('0','0','1','0','0','1','" & FechaHoraMySQL(Now) & "','" & FechaHoraMySQL(Now) & "','0');")
 
                 sw.WriteLine("/*!40000 ALTER TABLE `" & PrefijoTablas & "_category` ENABLE KEYS */;")
@@ -1019,7 +1022,7 @@ Partial Public Class dlgInicio
                 For Each DtRow In dtTiposIva.Tables(0).Rows
                     sw.WriteLine("(" & _
                     "'" & CInt(ExtraeCampo(DtRow("NIva"), "", "dd/MM/yy")) & "'," & _
-                    "'" & ExtraeCampo(DtRow("Valor"), "", "dd/MM/yy") & "'," & _
+                    "'" & CStr(ExtraeCampo(DtRow("Valor"), "", "dd/MM/yy")).Replace(",", ".") & "'," & _
                     "'" & "1" & "'" & _
                   ")" & IIf(Conta < dtTiposIva.Tables(0).Rows.Count - 1, ",", ";"))
 
@@ -1165,11 +1168,11 @@ Partial Public Class dlgInicio
 
                     NumTallaColorOrden = 0
                     For Each DtRowTC As DataRow In dvCaracVinculadas.ToTable.Rows
-                        sw.WriteLine("(" & _
+                        sw.Write(CStr(IIf(NumTallaColor1 = 1, "", "," & vbCrLf)) & "(" & _
                         "'" & NumTallaColor1 & "'," & _
                         "'" & "1" & CInt(ExtraeCampo(DtRow("NGrupoTallas"), "", "dd/MM/yy")).ToString("000") & "'," & _
                         "'" & "null" & "'" & _
-                    ")" & IIf(Conta = dtGruposTallas.Tables(0).Rows.Count - 1 And NumTallaColorOrden = dvCaracVinculadas.ToTable.Rows.Count - 1, ";", ","))
+                    ")")
                         ' Each size is recorded with its attribute id and group, so the
                         ' combinations section can find the id from an article's size group and
                         ' size text.
@@ -1182,10 +1185,12 @@ Partial Public Class dlgInicio
                     BarraProg.Value = Conta
                     Application.DoEvents()
                 Next
+                sw.WriteLine(";")
                 sw.WriteLine("/*!40000 ALTER TABLE `" & PrefijoTablas & "_attribute` ENABLE KEYS */;")
             End If
             sw.WriteLine("")
             NumTallaColorOrden = 0
+            Dim PrimerColor As Integer = NumTallaColor1
             BarraProg.Maximum = dtGruposColores.Tables(0).Rows.Count
             Conta = 0
             BarraProg.Value = 0
@@ -1200,11 +1205,11 @@ Partial Public Class dlgInicio
 
                     NumTallaColorOrden = 0
                     For Each DtRowTC As DataRow In dvCaracVinculadas.ToTable.Rows
-                        sw.WriteLine("(" & _
+                        sw.Write(CStr(IIf(NumTallaColor1 = PrimerColor, "", "," & vbCrLf)) & "(" & _
                         "'" & NumTallaColor1 & "'," & _
                         "'" & "2" & CInt(ExtraeCampo(DtRow("NGrupoColores"), "", "dd/MM/yy")).ToString("000") & "'," & _
                         "'" & "null" & "'" & _
-                    ")" & IIf(Conta = dtGruposColores.Tables(0).Rows.Count - 1 And NumTallaColorOrden = dvCaracVinculadas.ToTable.Rows.Count - 1, ";", ","))
+                    ")")
 
                         ' Colours are recorded the same way as sizes, keyed by colour group and
                         ' colour text.
@@ -1217,6 +1222,7 @@ Partial Public Class dlgInicio
                     BarraProg.Value = Conta
                     Application.DoEvents()
                 Next
+                sw.WriteLine(";")
                 sw.WriteLine("/*!40000 ALTER TABLE `" & PrefijoTablas & "_attribute` ENABLE KEYS */;")
             End If
             sw.WriteLine("")
@@ -1334,7 +1340,7 @@ Partial Public Class dlgInicio
                             ' The colour is searched within the article's colour group. Its row,
                             ' if found, shares the same product-attribute id as the size row
                             ' above.
-                            Dim DV2C As New DataView(DTTallasColores.Colores, "NGrupoColores='" & ExtraeCampo(DtRow("NGrupoColores"), "", "dd/MM/yy") & "' and Color='" & ExtraeCampo(DtRowVT("Color"), "", "dd/MM/yy") & "'", "", DataViewRowState.CurrentRows)
+                            Dim DV2C As New DataView(DTTallasColores.Colores, "NGrupoColores='" & ExtraeCampo(DtRow("NGrupoColores"), "", "dd/MM/yy") & "' and Color='" & SqlStr(ExtraeCampo(DtRowVT("Color"), "", "dd/MM/yy")) & "'", "", DataViewRowState.CurrentRows)
 
                             If DV2C.ToTable.Rows.Count > 0 Then
 
@@ -1360,7 +1366,9 @@ Partial Public Class dlgInicio
             sw.WriteLine("")
             '--fin de los inserts
             sw.Flush()
-            sw.Close()
+            Finally
+                sw.Close()
+            End Try
 
             '-------------------------
 
