@@ -136,6 +136,7 @@ Public Class dlgInventarioUbicacion
                 Me.Inventario.ActualizarCantidadRecuento(f.NArticulo, f.NAlmacen & "-" & f.NPasillo & "-" & f.Hilera & "-" & f.Altura, f.Talla, f.Color, f.NLote, f.Medida, f.cantidad, f.Confirmacion)
             End If
         End If
+        f.Dispose()
     End Sub
 
     Private Sub Modificar()
@@ -165,6 +166,7 @@ Public Class dlgInventarioUbicacion
                 Me.Tabla.Items(Me.Tabla.SelectedIndices(0)).BackColor = IIf(f.Confirmacion, Me.ColorConfirmacion, Color.White)
                 Me.Inventario.ActualizarCantidadRecuento(f.NArticulo, f.NAlmacen & "-" & f.NPasillo & "-" & f.Hilera & "-" & f.Altura, f.Talla, f.Color, f.NLote, f.Medida, f.cantidad, f.Confirmacion)
             End If
+            f.Dispose()
         End If
     End Sub
 
@@ -176,7 +178,7 @@ Public Class dlgInventarioUbicacion
             Dim idx As Integer = Me.Tabla.SelectedIndices(0)
             Me.Tabla.Items.RemoveAt(idx)
             ' After RemoveAt, the following row takes index idx and is selected.
-            If idx < Me.Tabla.Items.Count - 1 Then
+            If idx < Me.Tabla.Items.Count Then
                 Me.Tabla.Items(idx).Selected = True
             End If
         End If
@@ -194,7 +196,7 @@ Public Class dlgInventarioUbicacion
         'Comprueba si existe el articulo por CodBarras o CodBarras2
         Dim ds As DataSet
         ' Either barcode column may match. Only the first returned row is used.
-        ConsultaSQL("Select StockArticulos.NArticulo,StockArticulos.Talla,StockArticulos.Color,Articulos.Referencia,Articulos.Nombre As Articulo from StockArticulos LEFT OUTER JOIN Articulos ON Articulos.NArticulo=StockArticulos.NArticulo Where CodBarras='" & cod & "' or CodBarras2='" & cod & "'", ds)
+        ConsultaSQL("Select StockArticulos.NArticulo,StockArticulos.Talla,StockArticulos.Color,'' As NLote,Articulos.Referencia,Articulos.Nombre As Articulo from StockArticulos LEFT OUTER JOIN Articulos ON Articulos.NArticulo=StockArticulos.NArticulo Where CodBarras='" & cod & "' or CodBarras2='" & cod & "'", ds)
         If ds.Tables(0).Rows.Count > 0 Then
             'Comprueba si esta en la tabla esta talla y color
             Dim iTabla As Integer = CompruebaArticulo(ExtraeCampo(ds.Tables(0).Rows(0)("NArticulo")), ExtraeCampo(ds.Tables(0).Rows(0)("Talla")), ExtraeCampo(ds.Tables(0).Rows(0)("Color")), ExtraeCampo(ds.Tables(0).Rows(0)("NLote")))
@@ -209,6 +211,12 @@ Public Class dlgInventarioUbicacion
                 f.cantidadAnt = Me.Tabla.Items(iTabla).SubItems(6).Text
                 f.Medida = Me.Tabla.Items(iTabla).SubItems(7).Text
                 f.NLote = Me.Tabla.Items(iTabla).SubItems(8).Text
+                f.NInventario = Me.Inventario.NInventario
+                f.NAlmacen = Me.NAlmacen
+                f.NPasillo = Me.NPasillo
+                f.Hilera = Me.Hilera
+                f.Altura = Me.Altura
+                f.Confirmacion = IIf(Me.Tabla.Items(iTabla).BackColor = Me.ColorConfirmacion, True, False)
                 f.ShowDialog()
                 If f.ok Then
                     Me.Tabla.Items(iTabla).SubItems(5).Text = f.cantidad
@@ -216,6 +224,7 @@ Public Class dlgInventarioUbicacion
                     Me.Tabla.Items(iTabla).BackColor = IIf(f.Confirmacion, Me.ColorConfirmacion, Color.White)
                     Me.Inventario.ActualizarCantidadRecuento(f.NArticulo, f.NAlmacen & "-" & f.NPasillo & "-" & f.Hilera & "-" & f.Altura, f.Talla, f.Color, f.NLote, f.Medida, f.cantidad, f.Confirmacion)
                 End If
+                f.Dispose()
             Else
                 'No se encuentra en el Inventario
                 Dim f2 As New dlgArticuloInventario
@@ -233,6 +242,11 @@ Public Class dlgInventarioUbicacion
                 ' article's default measure.
                 f2.cantidad = 0
                 f2.cantidadAnt = 0
+                f2.NInventario = Me.Inventario.NInventario
+                f2.NAlmacen = Me.NAlmacen
+                f2.NPasillo = Me.NPasillo
+                f2.Hilera = Me.Hilera
+                f2.Altura = Me.Altura
                 f2.ShowDialog()
                 If f2.ok Then
                     Dim ListItem As New ListViewItem
@@ -247,8 +261,10 @@ Public Class dlgInventarioUbicacion
                     ListItem.SubItems.Add(f2.NLote)
 
                     Me.Tabla.Items.Add(ListItem)
+                    Me.Inventario.AgregarRegistroArticuloUbicacion(f2.NArticulo, f2.Talla, f2.Color, f2.NLote, f2.NAlmacen, f2.NPasillo, f2.Hilera, f2.Altura)
                     Me.Inventario.ActualizarCantidadRecuento(f2.NArticulo, f2.NAlmacen & "-" & f2.NPasillo & "-" & f2.Hilera & "-" & f2.Altura, f2.Talla, f2.Color, f2.NLote, f2.Medida, f2.cantidad, f2.Confirmacion)
                 End If
+                f2.Dispose()
             End If
         Else
             ' An unknown barcode beeps and changes nothing.
