@@ -46,6 +46,7 @@ Public Class dlgListaBaseDatos
         If Servidor = "" Then
             'cierro
             Close()
+            Exit Sub
         End If
 
         With oServDMO
@@ -72,6 +73,9 @@ Public Class dlgListaBaseDatos
                 'libero el objeto
                 oDBDMO = Nothing
             Next
+
+            'desconecto del servidor
+            .DisConnect()
 
         End With
 

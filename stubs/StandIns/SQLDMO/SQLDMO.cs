@@ -82,6 +82,9 @@ namespace SQLDMO
         }
 
         public Databases Databases { get { return _databases; } }
+
+        /// <summary>Ends the session; Connect here keeps no connection open.</summary>
+        public void DisConnect() { }
     }
 
     /// <summary>The server's databases, 1-based.</summary>
