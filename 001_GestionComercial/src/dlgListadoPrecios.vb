@@ -237,7 +237,7 @@ Public Class dlgListadoPrecios
                             End If
                         Case "TIPOSBULTOS"
                             Dim CantTmp As Double
-                            Dim Baremo As Integer
+                            Dim Baremo As Integer = 0
                             Dim TipoBultoInicial As String
                             ' The tier is chosen once for the whole load, from the total quantity
                             ' and the first row's package type.
@@ -257,8 +257,8 @@ Public Class dlgListadoPrecios
                             Dim Contador As Integer = 0
                             Dim cantTipo As Double = 0
                             For Contador = 0 To tablaAux.Rows.Count - 1
-                                Dim Valor As Double
-                                Dim TipoBulto As String
+                                Dim Valor As Double = 0
+                                Dim TipoBulto As String = ""
                                 Try
                                     Valor = tablaAux.Rows(Contador).Cells(1).Value
                                 Catch ex As Exception
@@ -276,8 +276,6 @@ Public Class dlgListadoPrecios
                                 ConsultaSQL("Select baremo,precio from TarifasTrans Where NTransportista='" & TextoSQL(ExtraeCampo(Dr("NTransportista"), "", "dd/MM/yy")) & "' and NZona='" & TextoSQL(ExtraeCampo(Dr("NZona"), "", "dd/MM/yy")) & "' and Baremo='" & Replace(Baremo, ",", ".") & "' and TipoBulto='" & TextoSQL(TipoBulto) & "' order by Baremo Asc", Rs)
                                 If Rs.Tables(0).Rows.Count > 0 Then
                                     cantTipo += (Valor * ExtraeCampo(Rs.Tables(0).Rows(0)("precio"), 0, "dd/MM/yy"))
-                                Else
-                                    cantTipo = 0
                                 End If
                             Next
                             Precio = cantTipo
