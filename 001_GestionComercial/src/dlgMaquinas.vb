@@ -121,7 +121,7 @@ Public Class dlgMaquinas
 
         Maquina.Nombre = txtNombre.Text
         Maquina.ControlarParos = chParos.Checked
-        Maquina.MinutosParo = CInt(txtMinutosParo.Text)
+        Maquina.MinutosParo = CInt(Val(txtMinutosParo.Text))
         Maquina.Observaciones = txtObservaciones.Text
 
         Maquina.Guardar(Modificado)
@@ -161,6 +161,7 @@ Public Class dlgMaquinas
             CargarDatosRegistro(Tabla.Rows(Tabla.SelectedRows(0).Index).Cells(cCodigo.Index).Value)
         Else
             Limpiar()
+            Tabla.ClearSelection()
             btnModificar.Enabled = False
             btnEliminar.Enabled = False
         End If
