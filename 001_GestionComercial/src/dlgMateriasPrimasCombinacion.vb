@@ -33,6 +33,7 @@ Public Class dlgMateriasPrimasCombinacion
             ' CELDA REFERENCIA '
             ''''''''''''''''''''
             If row.IsNewRow = False Then
+                row.ErrorText = ""
                 If clsMateriasPrimas.ExisteMateriaPrima(row.Cells(cNMateriaPrima.Name).Value) = False Then
                     row.ErrorText = "No existe la materia prima especificada."
 
@@ -284,6 +285,7 @@ Public Class dlgMateriasPrimasCombinacion
 
             End If
         End If
+        dlgBuscar.Dispose()
 
 
     End Sub
@@ -383,8 +385,10 @@ Public Class dlgMateriasPrimasCombinacion
             If (row.IsNewRow = False) Then
                 If (row.Cells(cUdMateriaPrima.Name).Value = cbMedida.Text) Then
                     If ckFijarCantidad.Checked Then
-                        Dim Totalcantidad As Double = CDbl(TextoNumerico(row.Cells(cCantidadMatPrima.Name).Value, "0", -1, False)) * 100 / CDbl(TextoNumerico(txtBaseMedida.Text, "0", -1, False))
-                        row.Cells(cPorcentajeMatPrima.Index).Value = Format(Totalcantidad, "0.00")
+                        If CDbl(TextoNumerico(txtBaseMedida.Text, "0", -1, False)) > 0 Then
+                            Dim Totalcantidad As Double = CDbl(TextoNumerico(row.Cells(cCantidadMatPrima.Name).Value, "0", -1, False)) * 100 / CDbl(TextoNumerico(txtBaseMedida.Text, "0", -1, False))
+                            row.Cells(cPorcentajeMatPrima.Index).Value = Format(Totalcantidad, "0.00")
+                        End If
 
                     Else
                         Dim Totalcantidad As Double = (CDbl(TextoNumerico(txtBaseMedida.Text, "0", -1, False))) * (CDbl(TextoNumerico(row.Cells(cPorcentajeMatPrima.Name).Value, "0", -1, False))) / 100
@@ -396,6 +400,7 @@ Public Class dlgMateriasPrimasCombinacion
                 End If
             End If
         Next
+        Call SumarCostesMatPrimas()
     End Sub
 
     Private Sub dgMateriasPrimas_CellContentClick_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgMateriasPrimas.CellContentClick
