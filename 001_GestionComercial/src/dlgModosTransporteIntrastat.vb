@@ -172,7 +172,7 @@ Public Class dlgModosTransporteIntrastat
     End Sub
 
     Private Sub btnEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
-        If MsgBox("¿Desea eliminar el modo de transporte '" & ModoTransporte.NModoTransporteModificando & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
+        If MsgBox("¿Desea eliminar el modo de transporte '" & ModoTransporte.NModoTransporteModificando & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
             ' Deletion is refused while any invoice uses this mode.
             If clsModoTransporteIntrastat.ExisteModoTransporteEnFacturas(ModoTransporte.NModoTransporteModificando) Then
                 MsgBox("No se puede eliminar el modo de transporte porque se está utilizando en facturas", MsgBoxStyle.Exclamation)

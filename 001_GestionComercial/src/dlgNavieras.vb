@@ -179,7 +179,7 @@ Public Class dlgNavieras
     End Sub
 
     Private Sub btnEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
-        If MsgBox("¿Desea eliminar la naviera '" & Naviera.Referencia & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
+        If MsgBox("¿Desea eliminar la naviera '" & Naviera.Referencia & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             ' Checked after confirmation; deletion is refused while any shipment still uses this
             ' line.
             If clsNaviera.ExisteNavieraEnEmbarques(Naviera.NNavieraModificando) Then

@@ -181,7 +181,7 @@ Public Class dlgParametrosProduccion
 
     Private Sub Eliminar()
         Dim Rs As New DataSet
-        Dim Resp = MsgBox("¿Desea eliminar el parámetro '" & txtCodigo.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical)
+        Dim Resp = MsgBox("¿Desea eliminar el parámetro '" & txtCodigo.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
 
         If Resp = MsgBoxResult.Yes Then
             EjecutaSQL("DELETE CaracteristicasEspecialesProduccion WHERE Codigo='" & txtCodigo.Text & "'", True, Nothing, Nothing)

@@ -195,7 +195,7 @@ Public Class dlgPoblaciones
 
     Private Sub Eliminar()
         Dim TmpTabla As New DataSet
-        Dim Resp As Object = MsgBox("¿Desea eliminar la población '" & lbCodigo.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical)
+        Dim Resp As Object = MsgBox("¿Desea eliminar la población '" & lbCodigo.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
         If Resp = MsgBoxResult.Yes Then
             ' A town is deleted only when no customer and no delivery address refers to its code.
             ConsultaSQL("SELECT * FROM Clientes WHERE NPoblacion='" & TextoSQL(lbCodigo.Text) & "'", TmpTabla)
