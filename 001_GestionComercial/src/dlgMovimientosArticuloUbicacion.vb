@@ -1,3 +1,5 @@
+Imports System.Data.SqlClient
+
 Public Class dlgMovimientosArticuloUbicacion
     ''' <summary>
     ''' Set these fields before showing the dialog, because Load starts the query.
@@ -25,6 +27,16 @@ Public Class dlgMovimientosArticuloUbicacion
         Tabla.Rows.Clear()
         'Obtenemos el stock actual para la ubicacion elegida
         Stock = clsDatosArticulo.StockArticulo(NArticulo, Talla, Color, NAlmacen, NPasillo, Hilera, Altura, NLote)
+        'Descontamos los movimientos posteriores al rango de fechas seleccionado
+        Dim tTablaPost As DataTable = ConsultaSQLParametros("SELECT SUM(Cantidad) AS Cantidad FROM MovimientosArticulos " & _
+                    "WHERE Fecha > @Hasta AND NArticulo=@NArticulo AND Talla=@Talla AND Color=@Color AND NLote=@NLote AND NAlmacen=@NAlmacen AND " & _
+                    "NPasillo=@NPasillo AND Hilera=@Hilera AND Altura=@Altura", New SqlParameter("@Hasta", dtHasta.Value.Date.AddDays(1)), _
+                    New SqlParameter("@NArticulo", NArticulo), New SqlParameter("@Talla", If(Talla, "")), New SqlParameter("@Color", If(Color, "")), _
+                    New SqlParameter("@NLote", If(NLote, "")), New SqlParameter("@NAlmacen", If(NAlmacen, "")), New SqlParameter("@NPasillo", CStr(NPasillo)), _
+                    New SqlParameter("@Hilera", Hilera), New SqlParameter("@Altura", Altura))
+        If tTablaPost.Rows.Count > 0 AndAlso Not IsDBNull(tTablaPost.Rows(0).Item("Cantidad")) Then
+            Stock -= tTablaPost.Rows(0).Item("Cantidad")
+        End If
         'Obtenemos los movimientos realizados en el rango de fechas seleccionado en dicha ubicacion
         ConsultaSQL("SELECT Operarios.Nombre AS Operario, MovimientosArticulos.Fecha, SUM(MovimientosArticulos.Cantidad) AS Cantidad, MovimientosArticulos.TipoDocumento, MovimientosArticulos.NDocumento " & _
                     "FROM MovimientosArticulos LEFT OUTER JOIN  Operarios ON MovimientosArticulos.NOperario=Operarios.NOperario " & _
@@ -37,8 +49,8 @@ Public Class dlgMovimientosArticuloUbicacion
         For Each drDatos In tTablaMov.Rows
             ' TipoDocumento is cast to the enum so the grid shows its name, not its number.
             tTipoMovimiento = drDatos.Item("TipoDocumento")
-            ' Stock shows the level right after this movement; the first row gets the current
-            ' stock.
+            ' Stock shows the level right after this movement; the first row gets the stock at
+            ' the end of the selected range.
             Tabla.Rows.Add(drDatos.Item("Fecha"), tTipoMovimiento.ToString, drDatos.Item("NDocumento"), drDatos.Item("Operario"), drDatos.Item("Cantidad"), Stock)
             ' Rows come newest first, so subtracting each quantity gives the stock before that
             ' movement, e.g. 50 now after +10 leaves 40 for the older row.

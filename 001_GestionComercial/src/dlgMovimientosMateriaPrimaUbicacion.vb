@@ -23,8 +23,8 @@ Public Class dlgMovimientosMateriaPrimaUbicacion
     Private Sub GeneraTabla()
         Tabla.Rows.Clear()
         Dim Ubicacion As String = "m.NMateriaPrima=@NMateriaPrima AND m.Color=@Color AND m.NLote=@NLote AND m.NAlmacen=@NAlmacen AND m.NPasillo=@NPasillo AND m.Hilera=@Hilera AND m.Altura=@Altura"
-        ' The stock now is the sum of every movement in the location.
-        Dim dtStock As DataTable = ConsultaSQLParametros("SELECT SUM(m.Cantidad) AS Stock FROM MovimientosMateriasPrimas m WHERE " & Ubicacion, Parametros())
+        ' The stock at the end of the range is the sum of the location's movements up to then.
+        Dim dtStock As DataTable = ConsultaSQLParametros("SELECT SUM(m.Cantidad) AS Stock FROM MovimientosMateriasPrimas m WHERE m.Fecha <= @Hasta AND " & Ubicacion, Parametros())
         Dim dtMov As DataTable = ConsultaSQLParametros("SELECT Operarios.Nombre AS Operario, m.Fecha, SUM(m.Cantidad) AS Cantidad, m.TipoDocumento, m.NDocumento " &
             "FROM MovimientosMateriasPrimas m LEFT OUTER JOIN Operarios ON m.NOperario=Operarios.NOperario " &
             "WHERE m.Fecha BETWEEN @Desde AND @Hasta AND " & Ubicacion & " " &
