@@ -204,6 +204,7 @@ Public Class dlgModosTransporteIntrastat
                 End If
             Next
         End If
+        dlg.Dispose()
     End Sub
 
 End Class

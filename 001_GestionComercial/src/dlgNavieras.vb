@@ -211,5 +211,6 @@ Public Class dlgNavieras
                 End If
             Next
         End If
+        BuscadorColores.Dispose()
     End Sub
 End Class

@@ -50,6 +50,7 @@ Public Class dlgPoblaciones
                 End If
             Next
         End If
+        dlg.Dispose()
 
     End Sub
 
