@@ -295,9 +295,9 @@ Public Class dlgNivelesSaldoCombinacion
 
                 ' Comprobar que no está duplicado el nivel de saldo
                 For Each Fila2 In dgNivelesSaldo.Rows
-                    ' Compares this row's level with every other row, including the new-row
+                    ' Compares this row's level with every other row, except the new-row
                     ' placeholder, and stops at the first match.
-                    If Fila <> Fila2.Index And CStr(ExtraeCampo(dgNivelesSaldo.Rows(Fila).Cells(cNivelSaldo.Name).Value, "", "dd/MM/yy")) = CStr(ExtraeCampo(Fila2.Cells(cNivelSaldo.Name).Value, "", "dd/MM/yy")) Then
+                    If Fila <> Fila2.Index And Not Fila2.IsNewRow And CStr(ExtraeCampo(dgNivelesSaldo.Rows(Fila).Cells(cNivelSaldo.Name).Value, "", "dd/MM/yy")) = CStr(ExtraeCampo(Fila2.Cells(cNivelSaldo.Name).Value, "", "dd/MM/yy")) Then
                         Duplicado = True
                         Exit For
                     End If
