@@ -34,7 +34,11 @@ Public Class dlgOrdenesArticulo
             ' Subitems follow the column header order.
             Tabla.Items(Tabla.Items.Count - 1).SubItems.Add(ExtraeCampo(mrow("Nombre"), "", "dd/MM/yy"))
             Tabla.Items(Tabla.Items.Count - 1).SubItems.Add(CDate(ExtraeCampo(mrow("FechaCreacion"), Now, "dd/MM/yy")).ToShortDateString)
-            Tabla.Items(Tabla.Items.Count - 1).SubItems.Add(CDate(ExtraeCampo(mrow("FechaFinalizacion"), Now, "dd/MM/yy")).ToShortDateString)
+            If IsDBNull(mrow("FechaFinalizacion")) Then
+                Tabla.Items(Tabla.Items.Count - 1).SubItems.Add("")
+            Else
+                Tabla.Items(Tabla.Items.Count - 1).SubItems.Add(CDate(ExtraeCampo(mrow("FechaFinalizacion"), Now, "dd/MM/yy")).ToShortDateString)
+            End If
 
             ' Any other status keeps the default row colour.
             Select Case ExtraeCampo(mrow("Estado"), "PENDIENTE", "dd/MM/yy")
