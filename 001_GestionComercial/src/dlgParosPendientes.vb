@@ -66,7 +66,7 @@ Public Class dlgParosPendientes
 
         ' For example, 5400 seconds gives "01:30".
         HORAS = Int(Segundos / 3600)
-        MINUTOS = ((Segundos Mod 3600) / 60)
+        MINUTOS = ((Segundos Mod 3600) \ 60)
 
         Return Format(HORAS, "00") & ":" & Format(MINUTOS, "00")
 
