@@ -237,7 +237,7 @@ Partial Public Class dlgPedido
                 Dim dgRow As DataGridViewRow
                 For Each dgRow In dgConceptos.Rows
                     ' A picked combination counts as already in the order when the row Tag equals
-                    ' the article number and both size and colour match. Then only its quantity
+                    ' the article number and both size and colour match. Then its quantity
                     ' grows, and no second row is added.
                     If dgRow.Tag = dtMemoria.Item("NArticulo") And dgRow.Cells(cTalla.Name).Value = dtMemoria.Item("talla") And dgRow.Cells(cColor.Name).Value = dtMemoria.Item("Color") Then
                         bEncontrado = True
@@ -252,6 +252,7 @@ Partial Public Class dlgPedido
                     ' outside the loop. Without a match it is not used here, and a new row is
                     ' added instead.
                     Index = dgRow.Index
+                    CalcularImporteFila(Index, Pedido.VisualizarDivisaEmpresa)
                 Else
                     Index = NuevaFilaConceptos()
 
