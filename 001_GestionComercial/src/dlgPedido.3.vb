@@ -89,6 +89,8 @@ Partial Public Class dlgPedido
                     If clsCliente.ExisteRiesgoCliente(txtNCliente.Text, clsPedidoSalida.PermitirRiesgo, clsCliente.TiposDocumentosCliente.Pedido, 0D, True) = True Then
                         txtNCliente.Text = ""
                         txtCliente.Text = ""
+                        Me.Pedido.NCliente = ""
+                        Exit Sub
                     End If
 
                     chValorado.Checked = ExtraeCampo(ds.Tables(0).Rows(0)("PedValorado"), False)
