@@ -334,6 +334,7 @@ Partial Public Class dlgPedido
         Me.Pedido.dtDetallePedido = New dsAplicacion.DetallePedidoSalidaDataTable
 
         Me.Pedido.dtTasas = New dsAplicacion.TasasDocumentosDataTable
+        Me.Pedido.dtTasasDivisa = New dsAplicacion.TasasDocumentosDataTable
 
         For Each drConceptos In dgConceptos.Rows
             If Not drConceptos.IsNewRow Then
