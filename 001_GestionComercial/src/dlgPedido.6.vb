@@ -111,8 +111,9 @@ Partial Public Class dlgPedido
             dgConceptos.Rows(Fila).Cells(cNMotivoDevolucion.Name).Value = cbMotivoDevolucionDefecto.SelectedValue
         End If
 
-        ' The total starts at 0 so the += in the loop accumulates only this article's charges.
+        ' The totals start at 0 so the += in the loop accumulates only this article's charges.
         dgConceptos.Rows(Fila).Cells(cTotalTasas.Index).Value = 0
+        dgConceptos.Rows(Fila).Cells(cTotalTasasDivisa.Index).Value = 0
         If DatosArticulo.Tasas.Rows.Count > 0 Then
             Dim Dt As New dsAplicacion.TasasDocumentosDataTable
             For Each row As dsAplicacion.TasasRow In DatosArticulo.Tasas.Rows
