@@ -212,7 +212,7 @@ Partial Public Class dlgPedido
                 ' is turned into a VAT type number.
                 dgConceptos.Rows(e.RowIndex).Cells(cNTipoIva.Name).Value = clsAlbaranSalida.NumeroTipoIva(IIf(dgConceptos.Item(cTipoIva.Name, e.RowIndex).Value Is Nothing, cTipoIva.DefaultCellStyle.NullValue, dgConceptos.Item(cTipoIva.Name, e.RowIndex).Value))
             Case cMotivoDevolucion.Name
-                dgConceptos.Rows(e.RowIndex).Cells(cNMotivoDevolucion.Name).Value = New clsMotivoDevolucion(IIf(dgConceptos.Item(cMotivoDevolucion.Name, e.RowIndex).Value Is Nothing, cTipoIva.DefaultCellStyle.NullValue, dgConceptos.Item(cMotivoDevolucion.Name, e.RowIndex).Value), clsMotivoDevolucion.ColumnasDatos.Nombre).NMotivo
+                dgConceptos.Rows(e.RowIndex).Cells(cNMotivoDevolucion.Name).Value = New clsMotivoDevolucion(IIf(dgConceptos.Item(cMotivoDevolucion.Name, e.RowIndex).Value Is Nothing, cMotivoDevolucion.DefaultCellStyle.NullValue, dgConceptos.Item(cMotivoDevolucion.Name, e.RowIndex).Value), clsMotivoDevolucion.ColumnasDatos.Nombre).NMotivo
             ' Discount changes recalculate the row amount and then its commission.
             Case cDto.Name, cDto2.Name
                 CalcularImporteFila(e.RowIndex, Pedido.VisualizarDivisaEmpresa)
