@@ -243,6 +243,7 @@ Partial Public Class dlgPedido
         Next
 
         dlgGenerarPedidos.ShowDialog()
+        dlgGenerarPedidos.Dispose()
     End Sub
 
     Private Sub txtCliente_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtCliente.TextChanged
@@ -292,6 +293,7 @@ Partial Public Class dlgPedido
         If dlgBuscar.Codigo <> "" Then
             cbRepresentante.SelectedValue = dlgBuscar.Codigo
         End If
+        dlgBuscar.Dispose()
 
 
     End Sub
