@@ -136,7 +136,7 @@ Public Class dlgPesajeMP
         Dim Materia As clsDatosMateriaPrima
         ' The reader timer is off while a scan is handled, because the message boxes below pump
         ' messages and would let further ticks run this code again. It is switched back on at the
-        ' end, also after an exception, since the Catch swallows errors.
+        ' end, also after an exception, since the Catch reports errors without rethrowing.
         tmrLectorCodigosBarras.Enabled = False
         Lote = TerminalProduccion.LectorPuertoSerie.DatosLeidos
         If Lote <> "" Then
@@ -193,36 +193,38 @@ Public Class dlgPesajeMP
                     End If
                 End If
             Catch ex As Exception
+                MsgBox(ex.Message, vbCritical)
             End Try
         End If
         tmrLectorCodigosBarras.Enabled = True
     End Sub
 
     Private Sub lbLote_Click(sender As Object, e As EventArgs) Handles lbLote.Click
-        Dim Form As New dlgTeclado
-        Form.Owner = Me
-        If Form.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Dim Errores As String = ""
-            If Form.Texto.Text <> "" Then
-                If NLote = "" Then
-                    If Not ValidarLoteFila(Form.Texto.Text, Errores) Then
-                        MsgBox(Errores, vbExclamation)
-                        Return
+        Using Form As New dlgTeclado
+            Form.Owner = Me
+            If Form.ShowDialog = Windows.Forms.DialogResult.OK Then
+                Dim Errores As String = ""
+                If Form.Texto.Text <> "" Then
+                    If NLote = "" Then
+                        If Not ValidarLoteFila(Form.Texto.Text, Errores) Then
+                            MsgBox(Errores, vbExclamation)
+                            Return
+                        Else
+                            NLote = Form.Texto.Text
+                            lbLote.Text = Form.Texto.Text
+                            btnValidarPeso.Enabled = True
+                        End If
                     Else
-                        NLote = Form.Texto.Text
-                        lbLote.Text = Form.Texto.Text
-                        btnValidarPeso.Enabled = True
-                    End If
-                Else
-                    ' Once a lot is set, keyboard entry can only re-confirm it.
-                    If NLote <> Form.Texto.Text Then
-                        MsgBox("El lote especificado no puede ser distinto.", vbExclamation)
-                    Else
-                        btnValidarPeso.Enabled = True
+                        ' Once a lot is set, keyboard entry can only re-confirm it.
+                        If NLote <> Form.Texto.Text Then
+                            MsgBox("El lote especificado no puede ser distinto.", vbExclamation)
+                        Else
+                            btnValidarPeso.Enabled = True
+                        End If
                     End If
                 End If
             End If
-        End If
+        End Using
     End Sub
 
     ''' <summary>
