@@ -139,7 +139,7 @@ Public Class dlgPlantillasFT
     Private Sub Eliminar()
         Dim dtsEliminar As New DataSet
         Dim Resp
-        Resp = MsgBox("¿Desea eliminar la plantilla '" & txtCodigo.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical)
+        Resp = MsgBox("¿Desea eliminar la plantilla '" & txtCodigo.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
         If Resp = MsgBoxResult.Yes Then
             ' The delete is refused while any article still points to this template code.
             ConsultaSQL("SELECT * FROM Articulos WHERE nPlantilla='" + txtCodigo.Text + "'", dtsEliminar)
