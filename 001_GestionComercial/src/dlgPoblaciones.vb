@@ -134,7 +134,7 @@ Public Class dlgPoblaciones
                 ' updates.
                 If Not Modificado Then
                     'Comprobamos que el código no esté usado.
-                    ConsultaSQL("SELECT Codigo FROM Poblaciones WHERE NPais='" & TextoSQL(NPais) & "' AND NProvincia='" & TextoSQL(NProvincia) & "' AND Codigo='" & TextoSQL(lbCodigo.Text) & "'", TmpTabla)
+                    ConsultaSQL("SELECT Codigo FROM Poblaciones WHERE Codigo='" & TextoSQL(lbCodigo.Text) & "'", TmpTabla)
                     If TmpTabla.Tables(0).Rows.Count <= 0 Then
                         EjecutaSQL("INSERT INTO Poblaciones (Codigo,CPostal,NPais,NProvincia,Nombre) VALUES ('" & TextoSQL(lbCodigo.Text) & "','" & TextoSQL(txtCodigo.Text) & "','" & TextoSQL(NPais) & "','" & TextoSQL(NProvincia) & "','" & TextoSQL(txtNombre.Text) & "')", True, Nothing, Nothing)
                     Else 'Caso de que sea un Nuevo Registro y exista OTRO Registro con el mismo código, Actualizamos el Puntero
