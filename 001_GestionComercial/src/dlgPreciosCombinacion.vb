@@ -317,7 +317,7 @@ Public Class dlgPreciosCombinacion
         If TipoTarifa = 0 Then
 
             ' Empty cost text counts as zero.
-            Coste = IIf(txtPrecioCoste.Text = "", 0, txtPrecioCoste.Text)
+            Coste = TextoNumerico(txtPrecioCoste.Text, "0", -1, False)
             ' With cost 10 and ValorOperacion 25: case 0 gives 12.5, case 1 gives 7.5, case 2
             ' gives 250. Any other TipoOperacion returns 0.
             Select Case TipoOperacion

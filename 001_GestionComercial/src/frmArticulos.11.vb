@@ -424,7 +424,7 @@ Partial Public Class frmArticulos
         TipoLinea = ExtraeCampo(fila.Item("TipoOperacion"), "", "dd/MM/yy")
         Tarifa = ExtraeCampo(fila.Item("ValorOperacion"), "", "dd/MM/yy")
         If ExtraeCampo(fila.Item("TipoTarifa"), "", "dd/MM/yy") = 0 Then
-            CosteBase = IIf(txtPrecioCoste.Text = "", 0, txtPrecioCoste.Text)
+            CosteBase = TextoNumerico(txtPrecioCoste.Text, "0", -1, False)
             ' TipoOperacion 0 adds a percentage, 1 subtracts one and 2 multiplies. For example,
             ' with a base of 20 and ValorOperacion 25, the results are 25, 15 and 500. Any other
             ' type returns 0.
