@@ -269,7 +269,9 @@ Partial Public Class dlgPresupuesto
         arlConColumnas.Add(cCodBarras)
         arlConColumnas.Add(cArticulo)
         arlConColumnas.Add(cCantidad)
-        arlConColumnas.Add(CMedida)
+        If Not VersionAutonomos Then
+            arlConColumnas.Add(CMedida)
+        End If
 
         For Each dcColumnas As DataGridViewColumn In dgConceptos.Columns
             dcColumnas.HeaderCell.ContextMenuStrip = dgmenu
