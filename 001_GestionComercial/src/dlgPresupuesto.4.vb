@@ -308,7 +308,7 @@ Partial Public Class dlgPresupuesto
             ' the first three characters of the current number. This assumes a one-character
             ' series.
             If (Me.cbSerie.Text & Me.dtFechaPresupuesto.Value.ToString("yy") <> Mid(Presupuesto.NPresupuestoModificando, 1, 3)) Then
-                Me.lbCodigo.Text = Mid(clsPresupuesto.AsignarCodigo(Me.cbSerie.Text, Me.dtFechaRespuesta.Value), 2)
+                Me.lbCodigo.Text = Mid(clsPresupuesto.AsignarCodigo(Me.cbSerie.Text, Me.dtFechaPresupuesto.Value), 2)
             ElseIf Me.cbSerie.Text & Me.dtFechaPresupuesto.Value.ToString("yy") = Mid(Presupuesto.NPresupuestoModificando, 1, 3) Then
                 ' Same series and year keeps the existing number; both branches drop its first
                 ' character for display.
