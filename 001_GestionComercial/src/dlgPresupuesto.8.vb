@@ -279,6 +279,8 @@ Partial Public Class dlgPresupuesto
             cbRepresentante.SelectedValue = dlgBuscadorTemporal.Codigo
         End If
 
+        dlgBuscadorTemporal.Dispose()
+
     End Sub
 
     Private Sub cbVisualizacionDivisa_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbVisualizacionDivisa.SelectedIndexChanged
