@@ -356,6 +356,7 @@ Partial Public Class dlgPresupuesto
         If Principal.ActiveMdiChild.Name = Name Then
             TimerLectorPuertoSerie.Stop()
             TimerLectorPuertoSerie.Enabled = False
+            Try
             ' An empty buffer means no pending read. The buffer is cleared only after the read has
             ' been handled, so each scan adds at most one line.
             If Not LectorPuertoSerie.DatosLeidos = "" Then
@@ -421,10 +422,12 @@ Partial Public Class dlgPresupuesto
                             CalcularTotal()
                         End If
                 End Select
-                LectorPuertoSerie.DatosLeidos = ""
             End If
-            TimerLectorPuertoSerie.Enabled = True
-            TimerLectorPuertoSerie.Start()
+            Finally
+                LectorPuertoSerie.DatosLeidos = ""
+                TimerLectorPuertoSerie.Enabled = True
+                TimerLectorPuertoSerie.Start()
+            End Try
         End If
     End Sub
 End Class
