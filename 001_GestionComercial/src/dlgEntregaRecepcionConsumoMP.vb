@@ -288,6 +288,7 @@ Public Class dlgEntregaRecepcionConsumoMP
                         dgMateriasPrimas(cUbicacion.Index, e.RowIndex).Style.BackColor = Color.Salmon
                     End If 'Reseteamos las ubicaciones porque puede implicar que seleccione otra diferente por la cantidad
                 End If
+                dlgTeclado.Dispose()
             ElseIf dgMateriasPrimas.Columns(e.ColumnIndex).Name = cNLoteMP.Name And ValidacionOficina = False Then
                 Dim dlgTeclado As New dlgTeclado
                 dlgTeclado.Owner = Me

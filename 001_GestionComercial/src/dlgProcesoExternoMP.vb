@@ -70,6 +70,7 @@ Public Class dlgProcesoExternoMP
                 f.btnPunto.Visible = True
                 f.ShowDialog()
                 dgMateriasPrimas(e.ColumnIndex, e.RowIndex).Value = f.Texto.Text
+                f.Dispose()
                 ' The green colour marks every row visited through the keypad, even when the value
                 ' entered is zero.
                 dgMateriasPrimas.Rows(e.RowIndex).DefaultCellStyle.BackColor = Color.LightGreen
