@@ -225,7 +225,7 @@ Public Class dlgCalidades
 
         ' Confirmation comes before the usage check, so a refusal is only reported after the user
         ' says Yes.
-        i = MsgBox("¿Desea eliminar la calidad '" & txtReferencia.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical)
+        i = MsgBox("¿Desea eliminar la calidad '" & txtReferencia.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
         If i = MsgBoxResult.Yes Then
             ' Products point to a quality through Articulos.NCalidad. A quality still in use
             ' cannot be deleted.

@@ -159,7 +159,7 @@ Public Class dlgCamposEscandallo
     Private Sub Eliminar()
         Dim ds As New DataSet
         Dim Resp As Object
-        Resp = MsgBox("¿Desea eliminar el escandallo '" & txtCodigo.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical)
+        Resp = MsgBox("¿Desea eliminar el escandallo '" & txtCodigo.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
         If Resp = MsgBoxResult.Yes Then
             ' Deletion is refused while any EscandallosGrupos row still references this code
             ' through NCaracteristica.

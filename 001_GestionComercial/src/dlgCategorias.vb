@@ -224,7 +224,7 @@ Public Class dlgCategorias
 
     Private Sub Eliminar()
         Dim ds As New DataSet
-        If MsgBox("¿Desea eliminar la categoria '" & txtReferencia.Text & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
+        If MsgBox("¿Desea eliminar la categoria '" & txtReferencia.Text & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
             ' A category still referenced by any article is never deleted.
             ConsultaSQL("SELECT * FROM Articulos WHERE NCategoria='" & Replace(txtCodigo.Text, "'", "''") & "'", ds)
             If ds.Tables(0).Rows.Count > 0 Then

@@ -206,7 +206,7 @@ Public Class dlgColores
         If txtCodigo.Text = "00" Then
             MsgBox("No puede eliminar este grupo de Colores. Este grupo es necesario para que la aplicación funcione correctamente", MsgBoxStyle.OkOnly)
         Else
-            If MsgBox("¿Desea eliminar el grupo de colores '" & txtCodigo.Text & "'?", MsgBoxStyle.Critical Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+            If MsgBox("¿Desea eliminar el grupo de colores '" & txtCodigo.Text & "'?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                 ' A group used by any article is never deleted.
                 ConsultaSQL("SELECT * FROM Articulos WHERE NGrupoColores='" & EscaparSQL(txtCodigo.Text) & "'", Resul)
                 If Resul.Tables(0).Rows.Count > 0 Then

@@ -243,7 +243,7 @@ Public Class dlgDiseñosEtiquetas
     End Sub
 
     Private Sub btnEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If MsgBox("¿Está seguro de eliminar el diseño '" & diseño.Referencia & "'?", MsgBoxStyle.Critical Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+        If MsgBox("¿Está seguro de eliminar el diseño '" & diseño.Referencia & "'?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
             clsDiseñosEtiquetas.Eliminar(CStr(diseño.NDiseñoModificando))
             diseño = New clsDiseñosEtiquetas
             Habilitar(False)

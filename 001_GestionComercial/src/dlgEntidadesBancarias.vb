@@ -256,7 +256,7 @@ Public Class dlgEntidadesBancarias
 
         Dim rsManto As New DataSet, Res As Object
 
-        Res = MsgBox("¿Desea eliminar la cuenta '" + txtCodigo.Text + "'?", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.YesNo)
+        Res = MsgBox("¿Desea eliminar la cuenta '" + txtCodigo.Text + "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
 
         If Res = MsgBoxResult.Yes Then
             EjecutaSQL("DELETE Entidades WHERE Codigo='" + Comillas(txtCodigo.Text) + "'", True, Nothing, Nothing)

@@ -284,7 +284,7 @@ Public Class dlgFpago
         'Botón Eliminar
         Dim Resp
         ' txtCodigo holds the code of the row selected in Tabla.
-        Resp = MsgBox("¿Desea eliminar la Forma de pago '" & Me.txtCodigo.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical)
+        Resp = MsgBox("¿Desea eliminar la Forma de pago '" & Me.txtCodigo.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
         If Resp = vbYes Then
             Call EjecutaSQL("DELETE FormasPago WHERE CPago='" & Replace(Me.txtCodigo.Text, "'", "''") & "'", True, Nothing, Nothing)
             Bloquear()

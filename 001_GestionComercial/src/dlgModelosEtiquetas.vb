@@ -263,7 +263,7 @@ Public Class dlgModelosEtiquetas
         Dim Res As Object
         Dim Datos As DataSet
 
-        Res = MsgBox("¿Desea eliminar el modelo '" & txtCodigo.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical)
+        Res = MsgBox("¿Desea eliminar el modelo '" & txtCodigo.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
 
         If Res = MsgBoxResult.Yes Then
             ' A model cannot be deleted while any article still refers to it by NModelo.

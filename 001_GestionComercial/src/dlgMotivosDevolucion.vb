@@ -173,7 +173,7 @@ Public Class dlgMotivosDevolucion
     End Sub
 
     Private Sub btnEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
-        If MsgBox("¿Está seguro de eliminar el motivo de devolución '" & Me.MotivoDevolucion.Referencia & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+        If MsgBox("¿Está seguro de eliminar el motivo de devolución '" & Me.MotivoDevolucion.Referencia & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
             clsMotivoDevolucion.Eliminar(CStr(Me.MotivoDevolucion.NMotivoModificando))
             Me.MotivoDevolucion = New clsMotivoDevolucion
             Me.Habilitar(False)

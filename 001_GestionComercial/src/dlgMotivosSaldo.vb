@@ -102,7 +102,7 @@ Public Class dlgMotivosSaldo
     Private Sub Eliminar()
         Dim ds As DataSet
         Dim Respuesta As Object
-        Respuesta = MsgBox("¿Desea eliminar el motivo de saldo '" & txtCodigo.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical)
+        Respuesta = MsgBox("¿Desea eliminar el motivo de saldo '" & txtCodigo.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
         If Respuesta = MsgBoxResult.Yes Then
             EjecutaSQL("DELETE MotivosSaldo WHERE Codigo='" & Replace(txtCodigo.Text, "'", "''") & "'")
             Call Bloquear()

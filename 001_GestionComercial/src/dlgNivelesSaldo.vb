@@ -155,7 +155,7 @@ Public Class dlgNivelesSaldo
         Dim RsAux As New DataSet
         Dim Opcion
 
-        Opcion = MsgBox("¿Desea eliminar el nivel de saldo '" + txtCodigo.Text + "'?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question)
+        Opcion = MsgBox("¿Desea eliminar el nivel de saldo '" + txtCodigo.Text + "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
 
         ' Only a Yes answer deletes; after it the form returns to browse mode with the list
         ' reloaded.

@@ -170,7 +170,7 @@ Partial Public Class dlgOperariosPermisos
         Rs.Clear()
 
         '// Eliminar grupo
-        If MsgBox("¿Desea eliminar el grupo '" & txtNombre.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical) <> MsgBoxResult.Yes Then
+        If MsgBox("¿Desea eliminar el grupo '" & txtNombre.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then
             Exit Sub
         End If
 

@@ -197,7 +197,7 @@ Public Class dlgPlantillasEscandallo
         Dim respuesta As Object
         Dim Data As DataSet = New DataSet
 
-        respuesta = MsgBox("¿Desea eliminar el escandallo '" & txtCodigo.Text & "'?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question)
+        respuesta = MsgBox("¿Desea eliminar el escandallo '" & txtCodigo.Text & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
         If respuesta = MsgBoxResult.Yes Then
 
             ' A template cannot be deleted while any article still refers to its code in

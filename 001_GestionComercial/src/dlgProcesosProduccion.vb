@@ -115,7 +115,7 @@ Public Class dlgProcesosProduccion
         Dim res As Object
         Dim sql As String
 
-        res = MsgBox("¿Desea eliminar el tipo de cliente '" & txtCodigo.Text & "'?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question)
+        res = MsgBox("¿Desea eliminar el tipo de cliente '" & txtCodigo.Text & "'?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
         If res = MsgBoxResult.Yes Then
             sql = "DELETE ProcesosProduccion WHERE Codigo='" & Replace(txtCodigo.Text, "'", "''") & "'"
             EjecutaSQL(sql, True, Nothing, Nothing)

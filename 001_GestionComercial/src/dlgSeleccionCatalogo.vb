@@ -252,7 +252,7 @@ Public Class dlgSeleccionCatalogo
     End Sub
 
     Private Sub Eliminar()
-        If MsgBox("¿Desea eliminar la " & Elemento() & " '" & txtReferencia.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
+        If MsgBox("¿Desea eliminar la " & Elemento() & " '" & txtReferencia.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             Dim Motivo As String = EnUso()
             If Motivo <> "" Then
                 MsgBox(Motivo, MsgBoxStyle.Exclamation)

@@ -55,7 +55,7 @@ Public Class dlgSeriesAlbaranSalidaP
         Dim SQL As String
         Dim ds As DataSet
         Dim Resp
-        Resp = MsgBox("Ha decidido eliminar la serie de pedidos '" & Tabla.SelectedItems.Item(0).Text & "', ¿Desea continuar?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical)
+        Resp = MsgBox("Ha decidido eliminar la serie de pedidos '" & Tabla.SelectedItems.Item(0).Text & "', ¿Desea continuar?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
         If Resp = MsgBoxResult.Yes Then
             ds = New DataSet
             ' Notes are matched to a series by the first character of NAlbaran. Any match blocks

@@ -83,7 +83,7 @@ Public Class dlgSeriesFacturas
             Exit Sub
         Else
             Dim Titulo As Object
-            Titulo = MsgBox("Ha decidido eliminar la serie de facturas '" & Tabla.SelectedItems(0).Text & "', ¿Desea continuar?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question)
+            Titulo = MsgBox("Ha decidido eliminar la serie de facturas '" & Tabla.SelectedItems(0).Text & "', ¿Desea continuar?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
             If Titulo = MsgBoxResult.Yes Then
                 Dim DATOS As DataSet
                 DATOS = New DataSet

@@ -61,7 +61,7 @@ Public Class dlgSeriesFacturasRecibidas
         Dim DsDatos As DataSet
         If Tabla.SelectedItems.Count <= 0 Then Exit Sub
 
-        Respuesta = MsgBox("Ha decidido eliminar la serie de facturas '" & Tabla.SelectedItems.Item(0).Text & "', ¿Desea continuar?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question)
+        Respuesta = MsgBox("Ha decidido eliminar la serie de facturas '" & Tabla.SelectedItems.Item(0).Text & "', ¿Desea continuar?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
         If Respuesta = MsgBoxResult.Yes Then
             DsDatos = New DataSet
             ' A series counts as in use when any received invoice number starts with its letter,

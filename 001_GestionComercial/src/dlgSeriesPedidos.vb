@@ -73,7 +73,7 @@ Public Class dlgSeriesPedidos
         Dim resp
 
         If Tabla.SelectedItems.Count > 0 Then
-            resp = MsgBox("Ha decidido eliminar la serie de pedidos '" & Tabla.SelectedItems(0).Text & "', ¿Desea continuar?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical)
+            resp = MsgBox("Ha decidido eliminar la serie de pedidos '" & Tabla.SelectedItems(0).Text & "', ¿Desea continuar?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
             If resp = MsgBoxResult.Yes Then
                 Dim DS As New DataSet
                 Dim Fila As DataRow

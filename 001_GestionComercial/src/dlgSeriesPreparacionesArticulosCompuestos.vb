@@ -56,7 +56,7 @@ Public Class dlgSeriesPreparacionesArticulosCompuestos
         If Tabla.SelectedItems.Count <= 0 Then Exit Sub
 
         Dim Res
-        Res = MsgBox("Ha decidido eliminar la serie de preparaciones de pedidos '" & Tabla.SelectedItems(0).Text & "', ¿Desea continuar?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical)
+        Res = MsgBox("Ha decidido eliminar la serie de preparaciones de pedidos '" & Tabla.SelectedItems(0).Text & "', ¿Desea continuar?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
         If Res <> MsgBoxResult.Yes Then Exit Sub
 
         Dim RsLocal As New DataSet

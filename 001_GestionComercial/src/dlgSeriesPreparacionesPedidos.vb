@@ -63,7 +63,7 @@ Public Class dlgSeriesPreparacionesPedidos
         If Tabla.SelectedItems.Count <= 0 Then
             Exit Sub
         End If
-        ret = MsgBox("Ha decidido eliminar la serie de preparaciones de pedidos '" & Tabla.SelectedItems(0).Text & "', ¿Desea continuar?", MsgBoxStyle.Critical Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
+        ret = MsgBox("Ha decidido eliminar la serie de preparaciones de pedidos '" & Tabla.SelectedItems(0).Text & "', ¿Desea continuar?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
         If ret = MsgBoxResult.Yes Then
             Dim ds As New DataSet
             ' A series counts as in use when any preparation number starts with its letter. The

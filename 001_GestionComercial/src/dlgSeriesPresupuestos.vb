@@ -74,7 +74,7 @@ Public Class dlgSeriesPresupuestos
             Exit Sub
         End If
 
-        s = MsgBox("Ha decidido eliminar la serie de presupuestos '" & Tabla.SelectedItems(0).Text & "', ¿Desea continuar?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical)
+        s = MsgBox("Ha decidido eliminar la serie de presupuestos '" & Tabla.SelectedItems(0).Text & "', ¿Desea continuar?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
 
         If s = MsgBoxResult.Yes Then
             ds = New DataSet

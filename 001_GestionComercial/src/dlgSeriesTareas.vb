@@ -64,7 +64,7 @@ Public Class dlgSeriesTareas
     Private Sub btnEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
         If Me.Tabla.SelectedItems.Count <= 0 Then Exit Sub
         Dim res
-        res = MsgBox("Ha decidido eliminar la serie de tareas '" & Tabla.SelectedItems(0).Text & "', ¿Desea continuar?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical)
+        res = MsgBox("Ha decidido eliminar la serie de tareas '" & Tabla.SelectedItems(0).Text & "', ¿Desea continuar?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
         If res = MsgBoxResult.Yes Then
             Dim rss As New DataSet
             ' A series counts as in use when any task number starts with its letter; such a series

@@ -240,7 +240,7 @@ Public Class dlgTallas
             Exit Sub
         End If
 
-        Res = MsgBox("¿Desea eliminar el grupo de tallas '" & txtCodigo.Text & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical)
+        Res = MsgBox("¿Desea eliminar el grupo de tallas '" & txtCodigo.Text & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
         If Res = MsgBoxResult.Yes Then
             ' A group still referenced by any article cannot be deleted.
             ConsultaSQL("SELECT * FROM Articulos WHERE NGrupoTallas='" & EscaparSQL(txtCodigo.Text) & "'", Ds)
@@ -481,7 +481,7 @@ Public Class dlgTallas
             Next
 
             Ds = New DataSet
-            Res = MsgBox("¿Desea eliminar las tallas seleccionadas?", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.YesNo)
+            Res = MsgBox("¿Desea eliminar las tallas seleccionadas?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
 
             If Res = MsgBoxResult.Yes Then
                 For i As Integer = 0 To Tabla2.SelectedItems.Count - 1

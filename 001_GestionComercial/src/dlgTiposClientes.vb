@@ -138,7 +138,7 @@ Public Class dlgTiposClientes
         Dim Rta As Object
 
         'Comprobar que CLIENTE a eliminar
-        Rta = MsgBox("¿Desea eliminar el tipo de cliente '" + txtCodigo.Text + "'?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question)
+        Rta = MsgBox("¿Desea eliminar el tipo de cliente '" + txtCodigo.Text + "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
 
         If Rta = MsgBoxResult.Yes Then
             EjecutaSQL("DELETE TiposClientes WHERE Codigo='" + EscaparSQL(txtCodigo.Text) + "'", True)

@@ -200,7 +200,7 @@ Public Class dlgTiposIVA
     End Sub
     Private Sub Eliminar()
         Dim Tabla As New DataSet
-        If MsgBox("¿Desea eliminar el tipo de IVA '" & Me.txtCodigo.Text & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+        If MsgBox("¿Desea eliminar el tipo de IVA '" & Me.txtCodigo.Text & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
 
             ' Deletion is refused while any client or invoice still refers to this code.
             ConsultaSQL("SELECT * FROM Clientes WHERE NIVA='" & SQLTexto(Me.txtCodigo.Text) & "'", Tabla)

@@ -192,7 +192,7 @@ Public Class dlgTiposOperacion
 
     Private Sub Eliminar()
         Dim Datos As DataSet
-        If MsgBox("¿Desea eliminar el tipo de operación '" & txtCodigo.Text & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+        If MsgBox("¿Desea eliminar el tipo de operación '" & txtCodigo.Text & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
             ConsultaSQL("SELECT * FROM TiposOperacion WHERE NTipoOperacion='" & Replace(txtCodigo.Text, "'", "''") & "'", Datos)
             If Datos.Tables(0).Rows.Count > 0 Then
                 MsgBox("No se puede eliminar el tipo de operación porque existen clientes con este tipo.", MsgBoxStyle.Exclamation)

@@ -187,7 +187,7 @@ Public Class dlgTiposRetencion
     Private Sub Eliminar()
         Dim dat As New DataSet
 
-        If MsgBox("¿Desea eliminar el tipo de retención '" & txtCodigo.Text & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
+        If MsgBox("¿Desea eliminar el tipo de retención '" & txtCodigo.Text & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
             ' A type referenced by any invoice cannot be deleted.
             ModuloComun.ConsultaSQL("SELECT * FROM Facturas WHERE TipoRetencion='" & SqlTexto(txtCodigo.Text) & "'", dat)
             If dat.Tables(0).Rows.Count > 0 Then

@@ -170,7 +170,7 @@ Public Class frmAlbaranes
     Private Sub Eliminar()
         Dim dt As New DataTable
         If dgAlbaranes.SelectedRows.Count > 0 Then
-            If MsgBox("¿Desea eliminar los albaranes seleccionados?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
+            If MsgBox("¿Desea eliminar los albaranes seleccionados?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 ' Each selected note is deleted on its own; the grid is reloaded once after the
                 ' loop.
                 For Each d As DataGridViewRow In dgAlbaranes.SelectedRows

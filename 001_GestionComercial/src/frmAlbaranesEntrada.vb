@@ -163,7 +163,7 @@ Public Class frmAlbaranesEntrada
         If Tabla.SelectedItems.Count > 0 Then
             ' Each selected note is deleted in turn, and the list is reloaded once after the last
             ' one.
-            If MsgBox("¿Desea eliminar los albaranes seleccionados?", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If MsgBox("¿Desea eliminar los albaranes seleccionados?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 For i = 0 To Tabla.SelectedItems.Count - 1
                     clsAlbaranEntrada.Eliminar(Tabla.SelectedItems(i).Text)
                 Next

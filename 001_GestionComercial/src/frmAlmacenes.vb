@@ -334,7 +334,7 @@ Partial Public Class frmAlmacenes
             MsgBox("Debe existir como mínimo un almacén. No se puede eliminar el almacén seleccionado.", MsgBoxStyle.Information)
         Else
             Dim r As Object
-            r = MsgBox("¿Desea eliminar el almacén '" & txtCodigo.Text & "' y todo el stock asociado?", MsgBoxStyle.Question Or MsgBoxStyle.Critical Or MsgBoxStyle.YesNo)
+            r = MsgBox("¿Desea eliminar el almacén '" & txtCodigo.Text & "' y todo el stock asociado?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo)
 
             If r = MsgBoxResult.Yes Then
                 ' Removes the warehouse and every row keyed by its code in the location and stock

@@ -8,7 +8,7 @@ Partial Public Class frmArticulos
         ' Only the first selected document is asked about and removed, even if several are
         ' selected.
         If TablaDocumentacion.SelectedItems.Count > 0 Then
-            Resp = MsgBox("¿Desea eliminar el documento " & TablaDocumentacion.SelectedItems(0).SubItems(0).Text & " ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question)
+            Resp = MsgBox("¿Desea eliminar el documento " & TablaDocumentacion.SelectedItems(0).SubItems(0).Text & " ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
 
             If Resp = MsgBoxResult.Yes Then
                 ' This only removes the list entry. Nothing in this method touches the stored

@@ -145,7 +145,7 @@ Public Class frmEnviosAntigua
         Dim DsTp As New DataSet
 
         If Me.Tabla.SelectedItems.Count > 0 Then
-            If MsgBox("¿Desea eliminar los envios seleccionados?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+            If MsgBox("¿Desea eliminar los envios seleccionados?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                 For i As Integer = 0 To Me.Tabla.SelectedItems.Count - 1
                     ' Each shipment is deleted by the number in its first column. Quotes are
                     ' doubled so a number containing an apostrophe stays inside the literal.

@@ -676,8 +676,8 @@ Public Class frmFacturasEntrada
 
         If Tabla.SelectedItems.Count <= 0 Then Exit Sub
 
-        If MsgBox("¿Desea eliminar las facturas seleccionadas?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
-            If MsgBox("La eliminación de facturas puede dejar huecos en la facturación" & vbCrLf & "¿Desea eliminar definitivamente las facturas seleccionadas?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
+        If MsgBox("¿Desea eliminar las facturas seleccionadas?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If MsgBox("La eliminación de facturas puede dejar huecos en la facturación" & vbCrLf & "¿Desea eliminar definitivamente las facturas seleccionadas?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 dts = New DataSet
                 For i = 0 To Tabla.SelectedItems.Count - 1
                     ' AlbaranMaterial is read before the deletes because the invoice row is gone

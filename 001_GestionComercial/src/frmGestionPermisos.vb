@@ -239,7 +239,7 @@ Public Class frmGestionPermisos
         Dim tablaux As New DataSet
         tablaux.Clear()
 
-        If MsgBox("¿Desea eliminar el permiso '" & txtNombre.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
+        If MsgBox("¿Desea eliminar el permiso '" & txtNombre.Text & "'?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
         ' After confirmation, the permission, its menu links and its sub-permissions are all
         ' removed.
         Call EjecutaSQLPrincipal("DELETE PermisosAplicacion WHERE ID='" & Codigo & "'")

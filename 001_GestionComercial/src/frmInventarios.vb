@@ -255,7 +255,7 @@ Public Class frmInventarios
         Dim tbl1 As New DataSet
         Dim Elegido As Object
 
-        Elegido = MsgBox("¿Desea eliminar el inventario '" & txtNombre.Text & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question)
+        Elegido = MsgBox("¿Desea eliminar el inventario '" & txtNombre.Text & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
         If Elegido = vbYes Then
             Bloquear()
             Limpiar()

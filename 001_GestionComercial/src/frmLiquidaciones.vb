@@ -658,7 +658,7 @@ Public Class frmLiquidaciones
 
         ds = New DataSet
 
-        Rst = MsgBox("¿Desea eliminar la liquidación " & lbNLiquidacion.Text & ", se marcaran como no liquidadas las facturas correspondientes a esta liquidación?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.Critical)
+        Rst = MsgBox("¿Desea eliminar la liquidación " & lbNLiquidacion.Text & ", se marcaran como no liquidadas las facturas correspondientes a esta liquidación?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo)
 
         If Rst = MsgBoxResult.Yes Then
             EjecutaSQL("DELETE Liquidaciones WHERE NLiquidacion='" & TextoSQL(lbNLiquidacion.Text) & "'", True, Nothing, Nothing)

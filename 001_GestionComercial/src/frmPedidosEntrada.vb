@@ -311,7 +311,7 @@ Public Class frmPedidosEntrada
     ''' </summary>
     Private Sub Eliminar()
         If Tabla.SelectedItems.Count > 0 Then
-            If MsgBox("¿Desea eliminar los pedidos seleccionados?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+            If MsgBox("¿Desea eliminar los pedidos seleccionados?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                 For i As Integer = 0 To Tabla.SelectedItems.Count - 1
                     clsPedidoEntrada.Eliminar(Tabla.SelectedItems(i).SubItems(0).Text)
                 Next

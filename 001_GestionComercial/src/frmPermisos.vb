@@ -146,7 +146,7 @@ Public Class frmPermisos
             Exit Sub
         End If
         Con.Clear()
-        If MsgBox("¿Desea eliminar el grupo '" & txtNombre.Text & "'?", MsgBoxStyle.Question Or MsgBoxStyle.Critical Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+        If MsgBox("¿Desea eliminar el grupo '" & txtNombre.Text & "'?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             EjecutaSQLPrincipal("DELETE GruposPermisos WHERE NGrupoPermisos='" & Codigo & "'")
             ' The group's membership rows are removed together with the group.
             EjecutaSQLPrincipal("DELETE UsuariosPermisos WHERE NGrupo='" & Codigo & "'")

@@ -143,7 +143,7 @@ Public Class frmTareasProduccion
 
         Dim DsTareas As New DataTable
 
-        If dgTareas.SelectedRows.Count > 0 AndAlso MsgBox("¿Desea eliminar las Tareas seleccionadas?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
+        If dgTareas.SelectedRows.Count > 0 AndAlso MsgBox("¿Desea eliminar las Tareas seleccionadas?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
             ' Every selected row is deleted, and the grid is reloaded once at the end rather than
             ' per row.
