@@ -178,7 +178,7 @@ Partial Public Class dlgProvincias
                 Exit Sub
             End If
         Else
-            ModuloComun.ConsultaSQL("SELECT Codigo FROM Provincias WHERE Codigo='" & TextoSQL(Me.txtCodigo.Text) & "'", ods)
+            ModuloComun.ConsultaSQL("SELECT Codigo FROM Provincias WHERE NPais='" & TextoSQL(Me.NPais) & "' AND Codigo='" & TextoSQL(Me.txtCodigo.Text) & "'", ods)
             If ods.Tables(0).Rows.Count > 0 Then
                 ModuloComun.EjecutaSQL("UPDATE Provincias" & _
                                 " SET Nombre='" & TextoSQL(Me.txtNombre.Text) & "'" & _
@@ -221,8 +221,8 @@ Partial Public Class dlgProvincias
             If ods.Tables(0).Rows.Count <= 0 Then
                 ModuloComun.ConsultaSQL("SELECT * FROM DireccionesEntregaCliente WHERE NProvincia='" & TextoSQL(Me.txtCodigo.Text) & "'", ods)
                 If ods.Tables(0).Rows.Count <= 0 Then
-                    ModuloComun.EjecutaSQL("DELETE Provincias WHERE Codigo='" & TextoSQL(Me.txtCodigo.Text) & "'", True, Nothing, Nothing)
-                    ModuloComun.EjecutaSQL("DELETE Poblaciones WHERE NProvincia='" & TextoSQL(Me.txtCodigo.Text) & "'", True, Nothing, Nothing)
+                    ModuloComun.EjecutaSQL("DELETE Provincias WHERE NPais='" & TextoSQL(Me.NPais) & "' AND Codigo='" & TextoSQL(Me.txtCodigo.Text) & "'", True, Nothing, Nothing)
+                    ModuloComun.EjecutaSQL("DELETE Poblaciones WHERE NPais='" & TextoSQL(Me.NPais) & "' AND NProvincia='" & TextoSQL(Me.txtCodigo.Text) & "'", True, Nothing, Nothing)
                     Bloquear()
                     Limpiar()
                     GeneraTabla()
