@@ -173,7 +173,7 @@ Public Class dlgPuertosIntrastat
     End Sub
 
     Private Sub btnEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
-        If MsgBox("¿Desea eliminar el puerto/aeropuerto '" & Puerto.NPuertoModificando & "'?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
+        If MsgBox("¿Desea eliminar el puerto/aeropuerto '" & Puerto.NPuertoModificando & "'?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
             ' This check runs after the user confirms. The entry is not removed while any invoice
             ' still uses it.
             If clsPuertoIntrastat.ExistePuertoEnFacturas(Puerto.NPuertoModificando) Then
