@@ -376,7 +376,7 @@ Public Class dlgRecorridosAlmacen
     Private Sub dgRecorrido_RowValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgRecorrido.RowValidating
         Dim Existe As Boolean
 
-        ' Each row is compared only with the row being left. Rows that match it get the error, and
+        ' Each row is compared with every other row. Rows that match another get the error, and
         ' all others have their error cleared, including errors set by earlier checks.
         If dgRecorrido.Rows(e.RowIndex).IsNewRow Then Exit Sub
 
@@ -384,11 +384,15 @@ Public Class dlgRecorridosAlmacen
         For Each dGrFila As DataGridViewRow In dgRecorrido.Rows
             ' Reset for every row so a match on one row does not keep the error on the next.
             Existe = False
-            If dGrFila.IsNewRow = False And dGrFila.Index <> e.RowIndex Then
-                If dGrFila.Cells(cPasillo.Name).Value = dgRecorrido.Rows(e.RowIndex).Cells(cPasillo.Name).Value Then
-                    dGrFila.ErrorText = "Este pasillo ya esta insertado en el recorrido actual."
-                    Existe = True
-                End If
+            If dGrFila.IsNewRow = False Then
+                For Each dGrOtra As DataGridViewRow In dgRecorrido.Rows
+                    If dGrOtra.IsNewRow = False And dGrOtra.Index <> dGrFila.Index Then
+                        If dGrFila.Cells(cPasillo.Name).Value = dGrOtra.Cells(cPasillo.Name).Value Then
+                            dGrFila.ErrorText = "Este pasillo ya esta insertado en el recorrido actual."
+                            Existe = True
+                        End If
+                    End If
+                Next
             End If
             If Not Existe Then dGrFila.ErrorText = ""
         Next
