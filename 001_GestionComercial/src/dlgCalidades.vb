@@ -28,6 +28,7 @@ Public Class dlgCalidades
                 End If
             Next
         End If
+        oBuscador.Dispose()
     End Sub
 
     ''' <summary>

@@ -30,6 +30,7 @@ Public Class dlgCategorias
                 End If
             Next
         End If
+        dlg.Dispose()
     End Sub
 
     Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown

@@ -34,6 +34,7 @@ Public Class dlgColores
                 End If
             Next
         End If
+        dlgNew.Dispose()
     End Sub
     ''' <summary>
     ''' KeyPreview is on, so the form gets these keys first. Each shortcut runs only while its

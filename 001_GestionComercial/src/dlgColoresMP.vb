@@ -33,6 +33,7 @@ Public Class dlgColoresMP
                 End If
             Next
         End If
+        dlgBuscador.Dispose()
     End Sub
 
     ''' <summary>

@@ -47,6 +47,7 @@ Public Class dlgEntidadesEmisoras
                 End If
             Next i
         End If
+        dlg.Dispose()
     End Sub
 
     Private Sub dlgEntidadesBancarias_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress

@@ -32,6 +32,7 @@ Public Class dlgGruposTarifas
                 End If
             Next
         End If
+        dlg.Dispose()
 
     End Sub
 

@@ -23,6 +23,7 @@ Public Class dlgModelosEtiquetas
                 End If
             Next
         End If
+        Busc.Dispose()
     End Sub
 
     Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown

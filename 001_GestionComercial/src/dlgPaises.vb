@@ -81,6 +81,7 @@ Public Class dlgPaises
                 End If
             Next
         End If
+        DatosBuscados.Dispose()
     End Sub
 
     Private Sub dlgContactosCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

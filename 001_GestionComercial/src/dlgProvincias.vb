@@ -83,6 +83,7 @@ Partial Public Class dlgProvincias
                 End If
             Next
         End If
+        dialogo.Dispose()
 
     End Sub
 

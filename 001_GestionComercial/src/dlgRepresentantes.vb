@@ -19,6 +19,7 @@ Public Class dlgRepresentantes
         End If
       Next
     End If
+    d.Dispose()
   End Sub
 
   Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown

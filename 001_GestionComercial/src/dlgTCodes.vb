@@ -37,6 +37,7 @@ Public Class dlgTCodes
                 End If
             Next
         End If
+        Frm.Dispose()
     End Sub
 
     ''' <summary>

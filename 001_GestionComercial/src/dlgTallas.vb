@@ -27,6 +27,7 @@ Public Class dlgTallas
                 End If
             Next
         End If
+        dlg.Dispose()
     End Sub
 
     ''' <summary>

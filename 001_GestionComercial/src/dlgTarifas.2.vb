@@ -23,6 +23,7 @@ Partial Public Class dlgTarifas
                 Next
             End With
         End If
+        tablaBuscar.Dispose()
 
     End Sub
 

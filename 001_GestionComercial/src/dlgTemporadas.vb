@@ -36,6 +36,7 @@ Public Class dlgTemporadas
                 End If
             Next
         End If
+        f.Dispose()
 
     End Sub
 

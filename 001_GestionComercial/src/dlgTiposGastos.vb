@@ -54,6 +54,7 @@ Public Class dlgTiposGastos
                 End If
             Next
         End If
+        dlg.Dispose()
     End Sub
 
     Private Sub dlgContactosCliente_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

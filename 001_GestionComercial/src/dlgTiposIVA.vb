@@ -50,6 +50,7 @@ Public Class dlgTiposIVA
                 End If
             Next
         End If
+        Dialogo.Dispose()
 
     End Sub
     Private Sub dlgContactosCliente_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load

@@ -30,6 +30,7 @@ Public Class dlgTiposOperacion
                 End If
             Next
         End If
+        Buscador.Dispose()
     End Sub
 
     Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown

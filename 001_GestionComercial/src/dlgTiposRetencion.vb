@@ -53,6 +53,7 @@ Public Class dlgTiposRetencion
                 If Tabla.Items(n).Text = d.Codigo Then Tabla.Items(n).Selected = True : Tabla.EnsureVisible(n)
             Next
         End If
+        d.Dispose()
     End Sub
 
     Private Sub dlgContactosCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -19,6 +19,7 @@ Public Class dlgTransportistas
                 End If
             Next
         End If
+        f.Dispose()
     End Sub
 
     Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
