@@ -362,6 +362,11 @@ Public Class dlgRevisionUnidades
         If Not texto Is Nothing Then
             RemoveHandler texto.TextChanged, AddressOf editingControlNum_TextChanged
 
+            If dgUnidades.Columns(e.ColumnIndex).Name = cCantidad.Name AndAlso Not IsNothing(dgUnidades.Item(cUbicacion.Name, e.RowIndex).Tag) Then
+                dgUnidades.Item(cUbicacion.Name, e.RowIndex).Value = "Pte. Especificar"
+                dgUnidades.Item(cUbicacion.Name, e.RowIndex).Style.BackColor = System.Drawing.Color.Salmon
+            End If
+
             ActualizarCantidadOrigen()
         End If
     End Sub
@@ -425,6 +430,7 @@ Public Class dlgRevisionUnidades
                     End If
                     dgUnidades.Item(cUbicacion.Name, e.RowIndex).Style.BackColor = System.Drawing.Color.LightGreen
                 End If
+                dlgCU.Dispose()
             ElseIf dgUnidades.Columns(e.ColumnIndex).Name = cMotivoSaldo.Name Then
                 Dim dlgMS As New dlgSeleccionMotivoSaldo
                 dlgMS.Owner = Me
@@ -460,6 +466,7 @@ Public Class dlgRevisionUnidades
             End If
             lbUbicacion.BackColor = System.Drawing.Color.LightGreen
         End If
+        dlgCU.Dispose()
     End Sub
 
     ''' <summary>

@@ -625,6 +625,7 @@ Public Class dlgValidacionUnidades
                     End If
                     dgUnidades.Item(cUbicacion.Name, e.RowIndex).Style.BackColor = Color.LightGreen
                 End If
+                dlg.Dispose()
             ElseIf dgUnidades.Columns(e.ColumnIndex).Name = cUbicacionArticulosBase.Name Then
                 If dgUnidades.Item(cCantidad.Name, e.RowIndex).Value = "" Then
                     MsgBox("Atención: Debe especificar la cantidad de unidades", MsgBoxStyle.Information)
@@ -648,6 +649,7 @@ Public Class dlgValidacionUnidades
                     End If
                     dgUnidades.Item(cUbicacionArticulosBase.Name, e.RowIndex).Style.BackColor = Color.LightGreen
                 End If
+                dlg.Dispose()
             ElseIf dgUnidades.Columns(e.ColumnIndex).Name = cMotivoSaldo.Name Then
                 ' The chosen reason code goes to the Tag and its name to the cell text.
                 Dim dlg As New dlgSeleccionMotivoSaldo
@@ -728,6 +730,10 @@ Public Class dlgValidacionUnidades
             Dim NombreColumna As String
             NombreColumna = dgUnidades.Columns(dgUnidades.SelectedCells(0).ColumnIndex).Name
             If NombreColumna = cCantidad.Name Then
+                If IsNothing(dgUnidades.Item(cUbicacion.Index, e.RowIndex).Tag) = False Then
+                    dgUnidades.Item(cUbicacion.Name, e.RowIndex).Value = "Pte. Especificar"
+                    dgUnidades.Item(cUbicacion.Name, e.RowIndex).Style.BackColor = Color.Salmon
+                End If
                 If IsNothing(dgUnidades.Item(cUbicacionArticulosBase.Index, dgUnidades.SelectedCells(0).RowIndex).Tag) = False Then
                     Dim dt As DataTable
                     dt = dgUnidades.Item(cUbicacionArticulosBase.Index, dgUnidades.SelectedCells(0).RowIndex).Tag
