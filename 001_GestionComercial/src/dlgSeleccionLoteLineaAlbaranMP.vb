@@ -18,9 +18,9 @@ Public Class dlgSeleccionLoteLineaAlbaranMP
             Exit Sub
         End If
 
-        ' Only outgoing batches are checked, and a stock equal to Cantidad also asks for
+        ' Only outgoing batches are checked, and only a stock below Cantidad asks for
         ' confirmation. With And, not AndAlso, the stock cell is read even when Salida is False.
-        If Salida And dgLotes.SelectedRows.Item(0).Cells(cStock.Name).Value <= Cantidad Then
+        If Salida And dgLotes.SelectedRows.Item(0).Cells(cStock.Name).Value < Cantidad Then
             If MsgBox("Atención: No existe stock del lote seleccionado, ¿desea continuar de todos modos?", vbYesNo + vbInformation) = vbNo Then
                 Exit Sub
             End If
