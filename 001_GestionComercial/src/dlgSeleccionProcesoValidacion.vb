@@ -70,7 +70,10 @@ Public Class dlgSeleccionProcesoValidacion
 
                         If NOrden <> "" Then
                             ' When an order is given, a scan for another order or line is ignored.
-                            If NOrden <> sSeparador(0) Or IDLinea <> CDbl(sSeparador(1)) Then Exit Sub
+                            If NOrden <> sSeparador(0) Or IDLinea <> CDbl(sSeparador(1)) Then
+                                tmrLectorCodigosBarras.Enabled = True
+                                Exit Sub
+                            End If
                         End If
 
                         Dim oOrden As New clsOrdenProduccion(sSeparador(0))
