@@ -62,7 +62,7 @@ Public Class dlgSeleccionTipoFacturacionAutomatica
                     Exit Sub
                 End If
             End If
-            If clsFacturaSalida.MismaNumeracionAlbaranFactura(Me.cbSeries.Text) Then
+            If Me.rbSerieFija.Checked AndAlso clsFacturaSalida.MismaNumeracionAlbaranFactura(Me.cbSeries.Text) Then
                 MsgBox("No se pueden agrupar los albaranes por cliente al tener activada la misma numeración en albaranes y facturas para la serie seleccionada.", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
