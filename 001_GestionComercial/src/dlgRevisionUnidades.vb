@@ -396,6 +396,7 @@ Public Class dlgRevisionUnidades
 
                     ActualizarCantidadOrigen()
                 End If
+                dlgTecladoC.Dispose()
 
             ElseIf dgUnidades.Columns(e.ColumnIndex).Name = cUbicacion.Name Then
                 ' Row 1 is the discard state and never gets a destination.

@@ -91,6 +91,7 @@ Public Class dlgSeleccionUbicacion
                 dtfila.Cells(cHilera.Name).Value = dlgAñadirUbicacion.Hilera And _
                 dtfila.Cells(cAltura.Name).Value = dlgAñadirUbicacion.Altura Then
           MsgBox("Atención: Ya se ha introducido esta ubicación en la tabla", MsgBoxStyle.Information)
+          dlgAñadirUbicacion.Dispose()
           Exit Sub
         End If
       Next
@@ -102,6 +103,7 @@ Public Class dlgSeleccionUbicacion
       dtfila1("Altura") = dlgAñadirUbicacion.Altura
       dtUbicaciones.Rows.Add(dtfila1)
     End If
+    dlgAñadirUbicacion.Dispose()
   End Sub
 
   Private Sub dgUbicaciones_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUbicaciones.CellClick
@@ -115,6 +117,7 @@ Public Class dlgSeleccionUbicacion
       dlgTeclado.btnPunto.Visible = True
       dlgTeclado.ShowDialog()
       dgUbicaciones.Item(e.ColumnIndex, e.RowIndex).Value = dlgTeclado.Texto.Text
+      dlgTeclado.Dispose()
     ElseIf dgUbicaciones.Columns(e.ColumnIndex).Name = cAsignarCantidad.Name Then
       ' Copies the whole total into this row, so assigning on two rows doubles the sum and Aceptar
       ' refuses it.

@@ -594,6 +594,7 @@ Public Class dlgValidacionUnidades
                         dgUnidades.Item(cUbicacionArticulosBase.Index, e.RowIndex).Tag = dt
                     End If
                 End If
+                fr.Dispose()
             ElseIf dgUnidades.Columns(e.ColumnIndex).Name = cUbicacion.Name Then
                 ' Discarded units have no destination location. Load greys out this cell.
                 If e.RowIndex = 1 Then
