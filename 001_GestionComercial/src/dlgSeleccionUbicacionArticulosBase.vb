@@ -38,6 +38,7 @@ Public Class dlgSeleccionUbicacionArticulosBase
         Dim FilaUbicacionDt As DataRow
         Dim ArrayUbicacionTexto() As String
         For Each row As DataGridViewRow In dgUbicaciones.Rows
+            If IsNothing(row.Cells(cUbicacion.Name).Tag) = True AndAlso CStr(row.Cells(cUbicacion.Name).Value) = "Pte. Especificar" Then Continue For
             If IsNothing(row.Cells(cUbicacion.Name).Tag) = True Then
                 ' This split expects the four-part "NAlmacen-NPasillo-Hilera-Altura" text built in
                 ' GenerarTabla; a part that itself holds "-" would shift every later field.
@@ -142,6 +143,7 @@ Public Class dlgSeleccionUbicacionArticulosBase
 
     Private Sub dgUbicaciones_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUbicaciones.CellClick
 
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
         ' In office mode the keypad is skipped because cCantidad was made editable on load.
         If dgUbicaciones.Columns(e.ColumnIndex).Name = cCantidad.Name And ValidacionOficina = False Then
             Dim teclado As New dlgTeclado
@@ -150,6 +152,7 @@ Public Class dlgSeleccionUbicacionArticulosBase
             teclado.btnPunto.Visible = False
             teclado.ShowDialog()
             dgUbicaciones.Item(e.ColumnIndex, e.RowIndex).Value = teclado.Texto.Text
+            teclado.Dispose()
 
         ElseIf dgUbicaciones.Columns(e.ColumnIndex).Name = cUbicacion.Name Then
             Dim BuscarUbicacion As New dlgSeleccionUbicacion
@@ -174,6 +177,7 @@ Public Class dlgSeleccionUbicacionArticulosBase
                 End If
                 dgUbicaciones.Item(cUbicacion.Name, e.RowIndex).Style.BackColor = System.Drawing.Color.LightGreen
             End If
+            BuscarUbicacion.Dispose()
         End If
 
     End Sub
