@@ -60,7 +60,7 @@ Public Class dlgSeriesAlbaranSalidaP
             ds = New DataSet
             ' Notes are matched to a series by the first character of NAlbaran. Any match blocks
             ' the delete.
-            ConsultaSQL("SELECT NAlbaran FROM AlbaranesEntrada WHERE left(NAlbaran,1)='" & Replace(Tabla.SelectedItems.Item(0).Text, "'", "''") & "'", ds)
+            ConsultaSQL("SELECT NAlbaran FROM AlbaranesSalidaP WHERE left(NAlbaran,1)='" & Replace(Tabla.SelectedItems.Item(0).Text, "'", "''") & "'", ds)
             If ds.Tables(0).Rows.Count > 0 Then
                 MsgBox("No se puede eliminar la serie '" & Tabla.SelectedItems.Item(0).Text & "' porque existe en algun pedido de esta serie.", MsgBoxStyle.Information)
                 Exit Sub
