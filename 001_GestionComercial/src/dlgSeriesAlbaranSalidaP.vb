@@ -115,6 +115,11 @@ Public Class dlgSeriesAlbaranSalidaP
 
     End Sub
 
+    Private Sub chOcultarSerie_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles chOcultarSerie.KeyUp
+        ' The space key toggles the box without a mouse click, so the same save runs here.
+        If e.KeyCode = Keys.Space Then chOcultarSerie_MouseClick(sender, Nothing)
+    End Sub
+
     ''' <summary>
     ''' Checked already holds the new state when this runs, and it is written to the selected
     ''' series. Handling MouseClick rather than CheckedChanged keeps the Checked values set in

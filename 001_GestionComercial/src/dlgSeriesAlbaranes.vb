@@ -157,6 +157,21 @@ Public Class dlgSeriesAlbaranes
         End If
     End Sub
 
+    ''' <summary>
+    ''' The space bar toggles a checkbox without raising MouseClick. The toggle happens before
+    ''' KeyUp is raised, so Checked already holds the new state here.
+    ''' </summary>
+    Private Sub Casillas_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles chOcultarSerie.KeyUp, ckIVA.KeyUp, ckDiseño.KeyUp
+        If e.KeyCode <> Keys.Space Then Exit Sub
+        If sender Is chOcultarSerie Then
+            chOcultarSerie_MouseClick(sender, Nothing)
+        ElseIf sender Is ckIVA Then
+            ckIVA_MouseClick(sender, Nothing)
+        ElseIf sender Is ckDiseño Then
+            ckDiseño_MouseClick(sender, Nothing)
+        End If
+    End Sub
+
     Private Sub ckIVA_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckIVA.CheckedChanged
         cbIVA.Visible = ckIVA.Checked
     End Sub

@@ -159,6 +159,11 @@ Public Class dlgSeriesAlbaranesEntrada
         End If
     End Sub
 
+    Private Sub chOcultarSerie_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles chOcultarSerie.KeyUp
+        ' The space key toggles the box without a mouse click, so the same save runs here.
+        If e.KeyCode = Keys.Space Then chOcultarSerie_MouseClick(sender, Nothing)
+    End Sub
+
     ''' <summary>
     ''' MouseClick rather than CheckedChanged, so the Checked changes made in
     ''' Tabla_SelectedIndexChanged never write to the database. Checked already holds the new state

@@ -186,6 +186,15 @@ Public Class dlgSeriesFacturas
 
     End Sub
 
+    Private Sub Casillas_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles chProforma.KeyUp, chOcultarSerie.KeyUp, ckIVA.KeyUp, ckDiseño.KeyUp
+        ' The space key toggles a box without a mouse click, so the same save runs here.
+        If e.KeyCode <> Keys.Space Then Exit Sub
+        If sender Is chProforma Then chProforma_MouseClick(sender, Nothing)
+        If sender Is chOcultarSerie Then chOcultarSerie_MouseClick1(sender, Nothing)
+        If sender Is ckIVA Then ckIVA_MouseClick(sender, Nothing)
+        If sender Is ckDiseño Then ckDiseño_MouseClick(sender, Nothing)
+    End Sub
+
     ''' <summary>
     ''' Saving is done on MouseClick rather than CheckedChanged, so setting Checked from code while
     ''' loading a row writes nothing. By the time MouseClick fires, Checked already holds the new

@@ -103,6 +103,11 @@ Public Class dlgSeriesFacturasRecibidas
         Me.Close()
     End Sub
 
+    Private Sub chOcultarSerie_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles chOcultarSerie.KeyUp
+        ' The space key toggles the box without a mouse click, so the same save runs here.
+        If e.KeyCode = Keys.Space Then chOcultarSerie_MouseClick(sender, Nothing)
+    End Sub
+
     Private Sub chOcultarSerie_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chOcultarSerie.MouseClick
         If Tabla.SelectedItems.Count > 0 Then
             ' MouseClick comes after the click has toggled the box, so Checked already holds the

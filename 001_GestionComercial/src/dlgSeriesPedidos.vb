@@ -117,6 +117,15 @@ Public Class dlgSeriesPedidos
         Me.Close()
     End Sub
 
+    Private Sub Casillas_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles chOcultarSerie.KeyUp, chPredefinidaTerminalesMoviles.KeyUp, ckIVA.KeyUp, ckDiseño.KeyUp
+        ' The space key toggles a box without a mouse click, so the same save runs here.
+        If e.KeyCode <> Keys.Space Then Exit Sub
+        If sender Is chOcultarSerie Then chOcultarSerie_MouseClick(sender, Nothing)
+        If sender Is chPredefinidaTerminalesMoviles Then chPredefinidaTerminalesMoviles_MouseClick(sender, Nothing)
+        If sender Is ckIVA Then ckIVA_MouseClick(sender, Nothing)
+        If sender Is ckDiseño Then ckDiseño_MouseClick(sender, Nothing)
+    End Sub
+
     ''' <summary>
     ''' Handled on MouseClick rather than CheckedChanged so that only a user click writes to
     ''' SeriesPedidos. Tabla_SelectedIndexChanged sets Checked from the database and must not write

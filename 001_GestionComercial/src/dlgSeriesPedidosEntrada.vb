@@ -107,9 +107,14 @@ Public Class dlgSeriesPedidosEntrada
         Me.Close()
     End Sub
 
+    Private Sub chOcultarSerie_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles chOcultarSerie.KeyUp
+        ' The space key toggles the box without a mouse click, so the same save runs here.
+        If e.KeyCode = Keys.Space Then chOcultarSerie_MouseClick(sender, Nothing)
+    End Sub
+
     ''' <summary>
     ''' By the time MouseClick fires, the box has already toggled, so Checked holds the state to
-    ''' save. Toggling it from the keyboard does not raise this event and saves nothing.
+    ''' save. A toggle from the keyboard is saved through chOcultarSerie_KeyUp.
     ''' </summary>
     Private Sub chOcultarSerie_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles chOcultarSerie.MouseClick
 

@@ -102,6 +102,11 @@ Public Class dlgSeriesPreparacionesArticulosCompuestos
         Me.Close()
     End Sub
 
+    Private Sub chOcultarSerie_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles chOcultarSerie.KeyUp
+        ' The space key toggles the box without a mouse click, so the same save runs here.
+        If e.KeyCode = Keys.Space Then chOcultarSerie_MouseClick(sender, Nothing)
+    End Sub
+
     ''' <summary>
     ''' MouseClick fires after Checked has toggled, so Checked is the new state; keyboard toggling
     ''' does not save.

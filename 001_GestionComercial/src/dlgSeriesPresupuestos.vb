@@ -121,6 +121,11 @@ Public Class dlgSeriesPresupuestos
         Me.Close()
     End Sub
 
+    Private Sub chOcultarSerie_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles chOcultarSerie.KeyUp
+        ' The space key toggles the box without a mouse click, so the same save runs here.
+        If e.KeyCode = Keys.Space Then chOcultarSerie_MouseClick(sender, Nothing)
+    End Sub
+
     ''' <summary>
     ''' MouseClick is raised after the check state toggles, so Checked already holds the value to
     ''' store. With no series selected, the click is undone and nothing is saved.

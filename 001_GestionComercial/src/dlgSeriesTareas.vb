@@ -114,6 +114,11 @@ Public Class dlgSeriesTareas
         Me.Close()
     End Sub
 
+    Private Sub chOcultarSerie_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles chOcultarSerie.KeyUp
+        ' The space key toggles the box without a mouse click, so the same save runs here.
+        If e.KeyCode = Keys.Space Then chOcultarSerie_MouseClick(sender, Nothing)
+    End Sub
+
     ''' <summary>
     ''' The click has already toggled the box, so Checked holds the value to save. With no series
     ''' selected the tick is undone, so the box never shows a state that was not written.
