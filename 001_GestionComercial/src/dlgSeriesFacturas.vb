@@ -171,6 +171,11 @@ Public Class dlgSeriesFacturas
                 Else
                     ckDiseño.Checked = False
                 End If
+                If ModuloComun.ExtraeCampo(DATOS.Tables(0).Rows(0).Item("MismaNumeracion"), False) = True Then
+                    ckMismaNumeracion.Checked = True
+                Else
+                    ckMismaNumeracion.Checked = False
+                End If
                 ' Setting SelectedValue raises SelectedIndexChanged. Because ckIVA and ckDiseño
                 ' are set just above, that handler writes back exactly the value being loaded.
                 cbDiseño.SelectedValue = ModuloComun.ExtraeCampo(DATOS.Tables(0).Rows(0).Item("NDiseño"), 0)
