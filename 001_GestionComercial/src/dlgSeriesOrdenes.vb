@@ -76,7 +76,7 @@ Public Class dlgSeriesOrdenes
         Dim Respuesta
         Dim Tabla As DataSet
 
-        Respuesta = MsgBox("Ha decidido eliminar la serie de órdenes '" & Me.Tabla.SelectedItems(0).Text & "', ¿Desea continuar?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question)
+        Respuesta = MsgBox("Ha decidido eliminar la serie de órdenes '" & Me.Tabla.SelectedItems(0).Text & "', ¿Desea continuar?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
 
         ' 6 is the Yes answer of MsgBox.
         If Respuesta = 6 Then
@@ -120,6 +120,11 @@ Public Class dlgSeriesOrdenes
 
     Private Sub btnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
         Me.Close()
+    End Sub
+
+    Private Sub chOcultarSerie_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles chOcultarSerie.KeyUp
+        ' The space key toggles the box without a mouse click, so the same save runs here.
+        If e.KeyCode = Keys.Space Then chOcultarSerie_MouseClick(sender, Nothing)
     End Sub
 
     Private Sub chOcultarSerie_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chOcultarSerie.MouseClick

@@ -57,7 +57,7 @@ Public Class dlgSeriesPedidosEntrada
         If Tabla.SelectedItems.Count <= 0 Then
             Exit Sub
         End If
-        Dim Respuesta = MsgBox("Ha decidido eliminar la serie de pedidos '" & Tabla.SelectedItems(0).Text & "', ¿Desea continuar?", vbCritical + vbQuestion + vbYesNo)
+        Dim Respuesta = MsgBox("Ha decidido eliminar la serie de pedidos '" & Tabla.SelectedItems(0).Text & "', ¿Desea continuar?", vbQuestion + vbYesNo)
         If Respuesta = vbYes Then
             Tablas = New DataSet
             ' A series counts as in use when any order number starts with its letter, and only

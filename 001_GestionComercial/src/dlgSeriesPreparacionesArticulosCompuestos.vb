@@ -108,8 +108,8 @@ Public Class dlgSeriesPreparacionesArticulosCompuestos
     End Sub
 
     ''' <summary>
-    ''' MouseClick fires after Checked has toggled, so Checked is the new state; keyboard toggling
-    ''' does not save.
+    ''' MouseClick fires after Checked has toggled, so Checked is the new state; a keyboard toggle
+    ''' comes here from chOcultarSerie_KeyUp.
     ''' </summary>
     Private Sub chOcultarSerie_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chOcultarSerie.MouseClick
         If Tabla.SelectedItems.Count > 0 Then
