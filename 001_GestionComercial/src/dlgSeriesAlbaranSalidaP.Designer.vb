@@ -128,7 +128,7 @@ Partial Class dlgSeriesAlbaranSalidaP
         '
         Me.cmbSerie.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbSerie.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cmbSerie.Items.AddRange(New Object() {"A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z"})
+        Me.cmbSerie.Items.AddRange(New Object() {"A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z"})
         Me.cmbSerie.Location = New System.Drawing.Point(141, 21)
         Me.cmbSerie.Name = "cmbSerie"
         Me.cmbSerie.Size = New System.Drawing.Size(66, 21)
