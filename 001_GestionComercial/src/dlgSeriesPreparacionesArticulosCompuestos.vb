@@ -62,7 +62,7 @@ Public Class dlgSeriesPreparacionesArticulosCompuestos
         Dim RsLocal As New DataSet
         ' A preparation belongs to a series when its number starts with that letter, so any match
         ' blocks the delete.
-        ConsultaSQL("SELECT NPreparacion FROM PreparacionesPedidos WHERE left(NPreparacion,1)='" & Tabla.SelectedItems(0).Text & "'", RsLocal)
+        ConsultaSQL("SELECT NPreparacion FROM PreparacionesArticulosCompuestos WHERE left(NPreparacion,1)='" & Tabla.SelectedItems(0).Text & "'", RsLocal)
         If RsLocal.Tables(0).Rows.Count > 0 Then
             MsgBox("No se puede eliminar la serie '" & Tabla.SelectedItems(0).Text & "' porque existe en alguna preparacion de pedidos de esta serie.", MsgBoxStyle.Information)
             Exit Sub
