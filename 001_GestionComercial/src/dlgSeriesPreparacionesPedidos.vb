@@ -130,6 +130,12 @@ Public Class dlgSeriesPreparacionesPedidos
         End If
     End Sub
 
+    Private Sub chOcultarSerie_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles chOcultarSerie.KeyUp
+        If e.KeyCode = Keys.Space Then
+            chOcultarSerie_MouseClick(sender, Nothing)
+        End If
+    End Sub
+
     Private Sub Tabla_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tabla.SelectedIndexChanged
         If Tabla.SelectedItems.Count > 0 Then
             Dim ds As New DataSet
