@@ -37,7 +37,7 @@ Public Class dlgStockColorMP
         ConsultaSQL("Select Almacenes.NAlmacen,Almacenes.Nombre as NomAlmacen,T1.StockMin,ISNULL(T1.CodBarras,'') as CodBarras,SUM(StockUbicacionMP.Cantidad) AS StockActual" _
                          & " From Almacenes LEFT OUTER JOIN (SELECT NMateriaPrima,NAlmacen,Color,StockMin,CodBarras FROM StockMateriasPrimas WHERE StockMateriasPrimas.NMateriaPrima='" & Replace(NMateriaPrima, "'", "''") & "'" _
                          & " and isnull(StockMateriasPrimas.Color,'')='" & Replace(Color, "'", "''") & "') as T1" _
-                         & " LEFT OUTER JOIN StockUbicacionMP ON T1.NMateriaPrima=StockUbicacionMP.NMateriaPrima AND T1.Color=StockUbicacionMP.Color AND T1.NAlmacen=StockUbicacionMP.NAlmacen" _
+                         & " LEFT OUTER JOIN StockUbicacionMP ON T1.NMateriaPrima=StockUbicacionMP.NMateriaPrima AND isnull(T1.Color,'')=isnull(StockUbicacionMP.Color,'') AND T1.NAlmacen=StockUbicacionMP.NAlmacen" _
                          & " ON Almacenes.NAlmacen=T1.NAlmacen" _
                          & " GROUP BY Almacenes.NAlmacen,Almacenes.Nombre,T1.StockMin,ISNULL(T1.CodBarras,'')" _
                          & " ORDER BY Almacenes.NAlmacen", tbAux, -1)
