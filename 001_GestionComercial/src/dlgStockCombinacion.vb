@@ -90,7 +90,7 @@ Public Class dlgStockCombinacion
                     dgReferenciasClientes(cClienteRefCli.Name, e.RowIndex).Value = ExtraeCampo(Ds.Tables(0).Rows(0).Item("Nombre"), "", "dd/MM/yy")
                 End If
             End If
-        Else
+        ElseIf dgReferenciasClientes.Columns(e.ColumnIndex).Name = cClienteRefCli.Name Then
             'Nombre cliente
             If dgReferenciasClientes(e.ColumnIndex, e.RowIndex).Value <> "" Then
                 ConsultaSQL("SELECT * FROM Clientes WHERE Nombre='" & Replace(CStr(dgReferenciasClientes(e.ColumnIndex, e.RowIndex).Value), "'", "''") & "'", Ds)
@@ -375,8 +375,8 @@ Public Class dlgStockCombinacion
                     "From Almacenes LEFT OUTER JOIN " & _
                     "(SELECT NArticulo,NAlmacen,Talla,Color,StockMin FROM StockArticulos " & _
                     "WHERE StockArticulos.NArticulo='" & Replace(NArticulo, "'", "''") & "' and isnull(StockArticulos.Color,'')='" & Replace(Color, "'", "''") & "' and ISNULL(StockArticulos.Talla,'')='" & Replace(Talla, "'", "''") & "') as T1 LEFT OUTER JOIN " & _
-                    "StockUbicacion ON T1.NArticulo=StockUbicacion.NArticulo AND T1.Color=StockUbicacion.Color " & _
-                    "AND T1.Talla=StockUbicacion.Talla AND T1.NAlmacen=StockUbicacion.NAlmacen ON Almacenes.NAlmacen=T1.NAlmacen " & _
+                    "StockUbicacion ON T1.NArticulo=StockUbicacion.NArticulo AND ISNULL(T1.Color,'')=ISNULL(StockUbicacion.Color,'') " & _
+                    "AND ISNULL(T1.Talla,'')=ISNULL(StockUbicacion.Talla,'') AND T1.NAlmacen=StockUbicacion.NAlmacen ON Almacenes.NAlmacen=T1.NAlmacen " & _
                     "GROUP BY Almacenes.NAlmacen,Almacenes.Nombre,T1.StockMin " & _
                     "ORDER BY Almacenes.NAlmacen", Dt, -1)
 

@@ -212,8 +212,8 @@ Partial Public Class frmArticulos
                     "LEFT OUTER JOIN (SELECT NArticulo,NAlmacen,Talla,Color,StockMin FROM StockArticulos " & _
                                      "WHERE StockArticulos.NArticulo='" & Replace(txtCodigo.Text, "'", "''") & "') as T1 " & _
                     "LEFT OUTER JOIN StockUbicacion ON T1.NArticulo=StockUbicacion.NArticulo " & _
-                                                     "AND T1.Color=StockUbicacion.Color " & _
-                                                     "AND T1.Talla=StockUbicacion.Talla " & _
+                                                     "AND ISNULL(T1.Color,'')=ISNULL(StockUbicacion.Color,'') " & _
+                                                     "AND ISNULL(T1.Talla,'')=ISNULL(StockUbicacion.Talla,'') " & _
                                                      "AND T1.NAlmacen=StockUbicacion.NAlmacen " & _
                     "ON Almacenes.NAlmacen=T1.NAlmacen " & _
                     "GROUP BY Almacenes.NAlmacen,Almacenes.Nombre,T1.StockMin " & _
