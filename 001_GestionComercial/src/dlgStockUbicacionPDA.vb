@@ -196,7 +196,7 @@ Public Class dlgStockUbicacionPDA
                 objdlgArticuloMover.Referencia = ExtraeCampo(DS_Articulo.Tables(0).Rows(0).Item("Referencia"))
                 objdlgArticuloMover.Talla = ExtraeCampo(DS_Articulo.Tables(0).Rows(0).Item("Talla"))
                 objdlgArticuloMover.Color = ExtraeCampo(DS_Articulo.Tables(0).Rows(0).Item("Color"))
-                objdlgArticuloMover.NLote = ExtraeCampo(DS_Articulo.Tables(0).Rows(0).Item("NLote"))
+                objdlgArticuloMover.NLote = ""
                 objdlgArticuloMover.cantidad = 0
                 objdlgArticuloMover.cantidadAnt = 0
                 objdlgArticuloMover.ShowDialog()
