@@ -91,7 +91,6 @@ Public Class dlgSubCuentas
 
     Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
         Dim drwClientes As DataRow
-        Aceptar = True
         cSubIVA.ColumnTexto.Hide()
         ' A code passes if it is empty or exactly DigitosSubCuenta characters long. With 7 digits,
         ' "4300000" and "" pass, but "43" fails. The first failing field shows a message and
@@ -159,6 +158,7 @@ Public Class dlgSubCuentas
         End If
 
         ' Reached only when every code passes.
+        Aceptar = True
         Me.Close()
     End Sub
 
