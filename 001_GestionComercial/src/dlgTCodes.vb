@@ -221,7 +221,7 @@ Public Class dlgTCodes
 
         Encontrados = New DataSet
 
-        Res = MsgBox("¿Desea eliminar el T-Code '" & txtCodigo.Text & "'?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question)
+        Res = MsgBox("¿Desea eliminar el T-Code '" & txtCodigo.Text & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
         If Res = MsgBoxResult.Yes Then
             ConsultaSQL("SELECT * FROM Articulos WHERE TCode='" & Replace(txtCodigo.Text, "'", "''") & "'", Encontrados)
 
