@@ -220,16 +220,6 @@ Partial Public Class dlgTarifas
             Exit Sub
         End If
 
-        If Me.chDefecto.Checked Then
-            EjecutaSQL("Update Tarifas set Defecto='False'", True, Nothing, Nothing)
-        End If
-        If Me.chTPV.Checked Then
-            EjecutaSQL("Update Tarifas set TPV='False'", True, Nothing, Nothing)
-        End If
-        If Me.chTarifaWeb.Checked Then
-            EjecutaSQL("Update Tarifas set TarifaWeb='False'", True, Nothing, Nothing)
-        End If
-
         dComision = CDbl(TextoNumerico(Me.txtComision.Text, "0", -1, False))
         dComisionOferta = CDbl(TextoNumerico(Me.txtComisionFijaOferta.Text, "0", -1, False))
 
@@ -275,6 +265,16 @@ Partial Public Class dlgTarifas
                 MsgBox("No existe la Tarifa a modificar en la base de datos", MsgBoxStyle.Critical)
                 Exit Sub
             End If
+        End If
+
+        If Me.chDefecto.Checked Then
+            EjecutaSQL("Update Tarifas set Defecto='False' WHERE NTarifa<>@NTarifa", True, {New System.Data.SqlClient.SqlParameter("@NTarifa", Me.txtCodigo.Text)}, Nothing)
+        End If
+        If Me.chTPV.Checked Then
+            EjecutaSQL("Update Tarifas set TPV='False' WHERE NTarifa<>@NTarifa", True, {New System.Data.SqlClient.SqlParameter("@NTarifa", Me.txtCodigo.Text)}, Nothing)
+        End If
+        If Me.chTarifaWeb.Checked Then
+            EjecutaSQL("Update Tarifas set TarifaWeb='False' WHERE NTarifa<>@NTarifa", True, {New System.Data.SqlClient.SqlParameter("@NTarifa", Me.txtCodigo.Text)}, Nothing)
         End If
 
         'Actualizamos las Operaciones de venta
@@ -413,6 +413,8 @@ Partial Public Class dlgTarifas
         Me.txtComisionFijaOferta.Text = "0"
         Me.chDefecto.Checked = False
         Me.chTPV.Checked = False
+        Me.chTarifaWeb.Checked = False
+        Me.ckMinimos.Checked = False
         Me.ckDesactivada.Checked = False
         Me.TablaOperaciones.Items.Clear()
         Me.TablaBaremos.Items.Clear()
