@@ -112,6 +112,8 @@ Partial Public Class dlgTarifas
                 ConsultaSQL("SELECT * FROM DetalleTarifas WHERE NTarifa='" & Replace(txtCodigo.Text, "'", "''") & "' ORDER BY Indice", Data2)
                 TablaOperaciones.Items.Clear()
                 For Each row As DataRow In Data2.Tables(0).Rows
+                    stringSubfamilia = ""
+                    stringTarifa = ""
                     ' Construye el elemento que ha sido seleccionado
                     Select Case ExtraeCampo(row("TipoEleccion"), "", "dd/MM/yy")
                         Case 0
