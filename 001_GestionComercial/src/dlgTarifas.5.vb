@@ -41,6 +41,9 @@ Partial Public Class dlgTarifas
         frmLst.Impresora.ReportSource = (impTarifas)
         frmLst.Impresora.Refresh()
         frmLst.ShowDialog()
+        frmLst.Dispose()
+        impTarifas.Close()
+        impTarifas.Dispose()
 
 
     End Sub
