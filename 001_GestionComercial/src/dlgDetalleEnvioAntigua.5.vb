@@ -284,8 +284,8 @@ Partial Public Class dlgDetalleEnvioAntigua
             txtPrecioCoste.Text = Format(dlg.Precio, "0.00")
 
             ' The LIKE matches any carrier code ending in the returned value. If several match,
-            ' the first row returned is used.
-            ConsultaSQL("SELECT * FROM Transportistas WHERE NTransportista LIKE '%" & Replace(dlg.NTransportista, "'", "''") & "'", Ds)
+            ' the shortest, the returned code itself when it exists, is used.
+            ConsultaSQL("SELECT * FROM Transportistas WHERE NTransportista LIKE '%" & Replace(dlg.NTransportista, "'", "''") & "' ORDER BY LEN(NTransportista)", Ds)
             If Ds.Tables(0).Rows.Count > 0 Then
                 txtNTransportista.Text = ExtraeCampo(Ds.Tables(0).Rows(0).Item("NTransportista"), "", "dd/MM/yy")
                 lbTransportista.Text = ExtraeCampo(Ds.Tables(0).Rows(0).Item("Nombre"), "", "dd/MM/yy")

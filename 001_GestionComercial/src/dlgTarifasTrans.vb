@@ -26,9 +26,9 @@ Public Class dlgTarifasTrans
     Private Sub txtNTransportista_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNTransportista.KeyDown
         Dim rs As New DataSet
         If e.KeyCode = Keys.Enter And txtNTransportista.Text <> "" Then
-            ' The leading % matches any code that ends with the typed text, and only the first
-            ' returned row is used.
-            ModuloComun.ConsultaSQL("SELECT * FROM Transportistas WHERE NTransportista LIKE '%" & Replace(Trim(txtNTransportista.Text), "'", "''") & "'", rs)
+            ' The leading % matches any code that ends with the typed text; the shortest comes first,
+            ' so the typed code itself is used when it exists, else the first returned row.
+            ModuloComun.ConsultaSQL("SELECT * FROM Transportistas WHERE NTransportista LIKE '%" & Replace(Trim(txtNTransportista.Text), "'", "''") & "' ORDER BY LEN(NTransportista)", rs)
             If rs.Tables(0).Rows.Count > 0 Then
                 ' The code is written back before CargaComboTiposBultos runs, because its index
                 ' change reloads the grid from this text box.
@@ -345,12 +345,12 @@ Public Class dlgTarifasTrans
                     Precio = Grid.Rows(X).Cells(y).Value
 
                     NZona = Grid.Rows(X).Cells(0).Tag
-                    Baremo = Grid.Columns(y).Name
+                    If Grid.Columns(y).HeaderText <> "" Then Baremo = Grid.Columns(y).Name
 
                     ' Double-to-string follows the current culture, so commas are turned into dots
                     ' for SQL, e.g. 12,75 is written as '12.75'. TipoBulto is null when the
                     ' carrier has no package types.
-                    Call ModuloComun.EjecutaSQL("Insert into TarifasTrans (NTransportista,NZona,Baremo,Precio,TipoBulto) values ('" & Replace(txtNTransportista.Text, "'", "''") & "','" & Replace(NZona, "'", "''") & "','" & Replace(Baremo, ",", ".") & "','" & Replace(Precio, ",", ".") & "'," & IIf(cbTipo.Visible = True, "'" & Replace(cbTipo.Text, "'", "''") & "'", "null") & ")", True, Nothing, Nothing)
+                    Call ModuloComun.EjecutaSQL("Insert into TarifasTrans (NTransportista,NZona,Baremo,Precio,TipoBulto) values ('" & Replace(txtNTransportista.Text, "'", "''") & "','" & Replace(NZona, "'", "''") & "'," & IIf(Grid.Columns(y).HeaderText = "", "null", "'" & Replace(Baremo, ",", ".") & "'") & ",'" & Replace(Precio, ",", ".") & "'," & IIf(cbTipo.Visible = True, "'" & Replace(cbTipo.Text, "'", "''") & "'", "null") & ")", True, Nothing, Nothing)
                 End If
             Next y
         Next X

@@ -583,14 +583,14 @@ Siguiente:
 
     ''' <summary>
     ''' The lookup uses LIKE '%text', so it matches any code ending in the typed text: "5" also
-    ''' matches "15". The first row returned is taken. When nothing matches the field is cleared.
-    ''' Enter on an empty field opens the search dialog instead.
+    ''' matches "15". The shortest code, "5" itself when it exists, is taken. When nothing
+    ''' matches the field is cleared. Enter on an empty field opens the search dialog instead.
     ''' </summary>
     Private Sub txtNTransportista_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNTransportista.KeyDown
         Dim tabla As New DataSet
 
         If e.KeyCode = Keys.Enter And txtNTransportista.Text <> "" Then
-            Call ConsultaSQL("SELECT * FROM Transportistas WHERE NTransportista LIKE '%" & Replace(Trim(txtNTransportista.Text), "'", "''") & "'", tabla)
+            Call ConsultaSQL("SELECT * FROM Transportistas WHERE NTransportista LIKE '%" & Replace(Trim(txtNTransportista.Text), "'", "''") & "' ORDER BY LEN(NTransportista)", tabla)
             If tabla.Tables(0).Rows.Count > 0 Then
                 txtNTransportista.Text = ExtraeCampo(tabla.Tables(0).Rows(0)("NTransportista"), "", "dd/MM/yy")
                 lbTransportista.Text = ExtraeCampo(tabla.Tables(0).Rows(0)("Nombre"), "", "dd/MM/yy")
