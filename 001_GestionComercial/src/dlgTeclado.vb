@@ -284,7 +284,7 @@ Public Class dlgTeclado
     End Sub
 
     Private Sub btnLimpiar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLimpiar.Click
-        Texto.Text = ""
+        Foco.Text = ""
     End Sub
 
     Private Sub btnSigno_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSigno.Click
