@@ -14,6 +14,7 @@ Public Class dlgTestLector
             If chLong.Checked And LeyendoCodigo And buffer.Length = numCar.Value Then
                 LeyendoCodigo = False
                 MsgBox(buffer)
+                buffer = ""
             End If
 
             If ModoPda2 And LeyendoCodigo And e.KeyCode = Keys.Oemplus Then
