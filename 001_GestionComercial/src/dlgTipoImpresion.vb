@@ -31,15 +31,15 @@ Public Class dlgTipoImpresion
     ' Index 0 is the "<NINGUNO>" placeholder, so only higher indexes are real designs.
     ' NombreDiseño keeps its old value otherwise.
     If cbDiseño.SelectedIndex > 0 Then
-      ' Items are built as "Nombre - NDiseño", so part 1 is the number and part 0 the name.
-      Me.NDiseño = cbDiseño.Text.Split("-"c)(1).Trim
-      Me.NombreDiseño = cbDiseño.Text.Split("-"c)(0).Trim
+      ' Items are built as "Nombre - NDiseño", so the text after the last hyphen is the number and the text before it the name.
+      Me.NDiseño = cbDiseño.Text.Substring(cbDiseño.Text.LastIndexOf("-"c) + 1).Trim
+      Me.NombreDiseño = cbDiseño.Text.Substring(0, cbDiseño.Text.LastIndexOf("-"c)).Trim
     Else
       Me.NDiseño = ""
     End If
     ok = True
     Me.ImpresionResumen = Me.ckResumen.Checked
-    Me.SinValorar = Not Me.ckValorado.Checked
+    Me.SinValorar = Me.ckValorado.Checked
     Me.Close()
 
   End Sub

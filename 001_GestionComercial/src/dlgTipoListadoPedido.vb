@@ -87,7 +87,7 @@ Public Class dlgTipoListadoPedido
                 listadoPedido = False
             End If
 
-            SinValorar = Not ckValorado.Checked
+            SinValorar = ckValorado.Checked
 
         End If
 
