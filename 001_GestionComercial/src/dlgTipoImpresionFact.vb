@@ -20,9 +20,9 @@ Public Class dlgTipoImpresionFact
 
         ' Index 0 is the <NINGUNO> entry, which gives an empty design number.
         If cbDiseño.SelectedIndex > 0 Then
-            ' Items read "Nombre - NDiseño"; the part after the first hyphen is kept, e.g.
+            ' Items read "Nombre - NDiseño"; the part after the last " - " is kept, e.g.
             ' "Albaran - 7" gives "7".
-            NDiseño = cbDiseño.Text.Split("-")(1).Trim
+            NDiseño = cbDiseño.Text.Substring(cbDiseño.Text.LastIndexOf(" - ") + 3).Trim
         Else
             NDiseño = ""
         End If
