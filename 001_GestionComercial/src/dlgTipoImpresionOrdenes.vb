@@ -16,7 +16,7 @@ Public Class dlgTipoImpresionOrdenes
         ' Index 0 is always <NINGUNO> and returns an empty NDiseño; other items are built as
         ' "Nombre - NDiseño".
         If cbDiseño.SelectedIndex > 0 Then
-            Me.NDiseño = cbDiseño.Text.Split("-"c)(1).Trim()
+            Me.NDiseño = cbDiseño.Text.Substring(cbDiseño.Text.LastIndexOf(" - ") + 3).Trim()
         Else
             Me.NDiseño = ""
         End If
