@@ -92,9 +92,9 @@ Public Class dlgTipoListadoPedido
         End If
 
         If cbDiseño.SelectedIndex > 0 Then
-            ' Items are built as "Nombre - NDiseño", so the text after the first hyphen is the
+            ' Items are built as "Nombre - NDiseño", so the text after the last " - " is the
             ' design number. Index 0 is "<NINGUNO>" and gives an empty string.
-            NDiseño = cbDiseño.Text.Split("-")(1).Trim
+            NDiseño = cbDiseño.Text.Substring(cbDiseño.Text.LastIndexOf(" - ") + 3).Trim
         Else
             NDiseño = ""
         End If
