@@ -185,7 +185,7 @@ Public Class dlgTiposIVA
                     End If
                 End If
                 ' Clears any error marks set by the checks above before returning to browse state.
-                Me.ErrorProvider1.Dispose()
+                Me.ErrorProvider1.Clear()
                 Bloquear()
                 GeneraTabla()
             End If

@@ -173,7 +173,7 @@ Public Class dlgTiposRetencion
             End If
         End If
 
-        ErrorProvider1.Dispose()
+        ErrorProvider1.Clear()
         Bloquear()
         GeneraTabla()
     End Sub
