@@ -194,9 +194,9 @@ Public Class dlgTiposOperacion
     Private Sub Eliminar()
         Dim Datos As DataSet
         If MsgBox("¿Desea eliminar el tipo de operación '" & txtCodigo.Text & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
-            ConsultaSQL("SELECT * FROM TiposOperacion WHERE NTipoOperacion='" & Replace(txtCodigo.Text, "'", "''") & "'", Datos)
+            ConsultaSQL("SELECT * FROM Proveedores WHERE NTipoOperacion='" & Replace(txtCodigo.Text, "'", "''") & "'", Datos)
             If Datos.Tables(0).Rows.Count > 0 Then
-                MsgBox("No se puede eliminar el tipo de operación porque existen clientes con este tipo.", MsgBoxStyle.Exclamation)
+                MsgBox("No se puede eliminar el tipo de operación porque existen proveedores con este tipo.", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
 
