@@ -216,7 +216,7 @@ Public Class dlgTransportistas
     Private Sub Eliminar()
         Dim DT As New DataSet
         Dim R As Object
-        R = MsgBox("¿Desea eliminar el Transportista '" & txtCodigo.Text & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical)
+        R = MsgBox("¿Desea eliminar el Transportista '" & txtCodigo.Text & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
         If R = MsgBoxResult.Yes Then
 
             EjecutaSQL("DELETE Transportistas WHERE NTransportista='" & txtCodigo.Text & "'", True, Nothing, Nothing)
