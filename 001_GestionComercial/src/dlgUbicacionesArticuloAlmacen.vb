@@ -85,7 +85,7 @@ Public Class dlgUbicacionesArticuloAlmacen
         ' counts as 'False'. Only places with non-zero quantity are listed.
         ModuloComun.ConsultaSQL("Select DISTINCT Almacenes.Nombre AS " & _
                  "Almacen,StockUbicacion.NAlmacen,StockUbicacion.NPAsillo," & _
-                 "StockUBicacion.Hilera,StockUbicacion.Altura,StockUbicacion.Cantidad As Cant from StockUbicacion " & _
+                 "StockUBicacion.Hilera,StockUbicacion.Altura,StockUbicacion.Cantidad As Cant,StockUbicacion.NArticulo from StockUbicacion " & _
                  " LEFT OUTER JOIN Alturas ON Alturas.NAlmacen=StockUbicacion.NAlmacen and Alturas.NPasillo=StockUbicacion.NPasillo" & _
                  " and Alturas.Hilera=StockUbicacion.Hilera and Alturas.Altura=StockUbicacion.Altura " & _
                  " LEFT OUTER JOIN Almacenes ON Almacenes.NAlmacen=StockUbicacion.NAlmacen " & _
@@ -104,10 +104,11 @@ Public Class dlgUbicacionesArticuloAlmacen
             dgUbicaciones.Rows(dgUbicaciones.Rows.Count - 1).Cells(cHilera.Name).Value = ExtraeCampo(ODRow.Item("Hilera"))
             dgUbicaciones.Rows(dgUbicaciones.Rows.Count - 1).Cells(cAltura.Name).Value = ExtraeCampo(ODRow.Item("Altura"))
             dgUbicaciones.Rows(dgUbicaciones.Rows.Count - 1).Cells(cCantidad.Name).Value = ExtraeCampo(ODRow.Item("Cant"), 0)
+            dgUbicaciones.Rows(dgUbicaciones.Rows.Count - 1).Tag = CInt(ExtraeCampo(ODRow.Item("NArticulo"), 0))
             cantTotal = cantTotal + ExtraeCampo(ODRow.Item("Cant"), 0)
         Next
         ' The total shows at most two decimals, e.g. 12.5 shows as "12.5".
-        Me.lbCantTotal.Text = Format(cantTotal, "##.##")
+        Me.lbCantTotal.Text = Format(cantTotal, "0.##")
 
     End Sub
     Private Sub CargaComboTallas(ByVal NArt As String)
@@ -145,7 +146,7 @@ Public Class dlgUbicacionesArticuloAlmacen
         ' With no selected row the dialog stays open and ok keeps its value.
         If dgUbicaciones.SelectedRows.Count <= 0 Then
         Else
-            NArticulo = lblNombre.Tag
+            NArticulo = CInt(dgUbicaciones.SelectedRows(0).Tag)
             ' With no size or colour picked, the placeholder text is returned.
             Talla = cbTallas.Text
             Color = cbColores.Text
