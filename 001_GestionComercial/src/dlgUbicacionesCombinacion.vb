@@ -104,6 +104,7 @@ Public Class dlgUbicacionesCombinacion
         Dim HileraSeleccionada As Integer = 0
         Dim PasilloSeleccionado As Integer = 0
         Dim filaDestino As DataGridViewRow = Nothing
+        Dim FilaElegida As DataGridViewRow = Nothing
         Dim OperarioAutorizado As Boolean = False
 
         If dgUbicaciones.SelectedRows.Count > 0 Then
@@ -131,12 +132,14 @@ Public Class dlgUbicacionesCombinacion
                                         dlgIndicarUbicacionARecibirStock.dgUbicaciones.Rows.Item(Posicion).Cells(cHilera.Index).Value = fila2.Cells(cHilera.Index).Value
                                         dlgIndicarUbicacionARecibirStock.dgUbicaciones.Rows.Item(Posicion).Cells(cAltura.Index).Value = fila2.Cells(cAltura.Index).Value
                                         dlgIndicarUbicacionARecibirStock.dgUbicaciones.Rows.Item(Posicion).Cells(cCantidad.Index).Value = fila2.Cells(cCantidad.Index).Value
+                                        dlgIndicarUbicacionARecibirStock.dgUbicaciones.Rows.Item(Posicion).Tag = fila2
                                     End If
                                 Next
                                 If dlgIndicarUbicacionARecibirStock.ShowDialog = DialogResult.OK Then
                                     PasilloSeleccionado = dlgIndicarUbicacionARecibirStock.dgUbicaciones.SelectedRows(0).Cells(dlgIndicarUbicacionARecibirStock.cPasillo.Index).Value
                                     HileraSeleccionada = dlgIndicarUbicacionARecibirStock.dgUbicaciones.SelectedRows(0).Cells(dlgIndicarUbicacionARecibirStock.cHilera.Index).Value
                                     AlturaSeleccionada = dlgIndicarUbicacionARecibirStock.dgUbicaciones.SelectedRows(0).Cells(dlgIndicarUbicacionARecibirStock.cAltura.Index).Value
+                                    FilaElegida = CType(dlgIndicarUbicacionARecibirStock.dgUbicaciones.SelectedRows(0).Tag, DataGridViewRow)
                                     OperarioAutorizado = True
                                     Exit For
                                 Else
@@ -172,9 +175,9 @@ Public Class dlgUbicacionesCombinacion
 
             If OperarioAutorizado Then
                 For Each filaDestino In dgUbicaciones.Rows
-                    ' The lot is not compared, so the first unselected row at that pasillo, hilera
-                    ' and altura receives the stock.
-                    If filaDestino.Selected = False And PasilloSeleccionado = filaDestino.Cells(cPasillo.Index).Value And HileraSeleccionada = filaDestino.Cells(cHilera.Index).Value And AlturaSeleccionada = filaDestino.Cells(cAltura.Index).Value Then
+                    ' The row picked by the user receives the stock; otherwise the first unselected
+                    ' row at that pasillo, hilera and altura does.
+                    If filaDestino.Selected = False And (FilaElegida Is Nothing OrElse filaDestino Is FilaElegida) And PasilloSeleccionado = filaDestino.Cells(cPasillo.Index).Value And HileraSeleccionada = filaDestino.Cells(cHilera.Index).Value And AlturaSeleccionada = filaDestino.Cells(cAltura.Index).Value Then
                         Exit For
                     End If
                 Next

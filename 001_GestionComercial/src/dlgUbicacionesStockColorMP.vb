@@ -100,6 +100,7 @@ Public Class dlgUbicacionesStockColorMP
             Dim HileraAAlmacenar As Integer
             Dim AlturaAAlmacenar As Integer
             Dim filaDestino As DataGridViewRow = Nothing
+            Dim FilaElegida As DataGridViewRow = Nothing
             For Each rows As DataGridViewRow In dgUbicaciones.SelectedRows
                 'Si hay stock en la ubicación preguntamos si quiere moverlo a otra ubicación
                 If (CDec(TextoNumerico(rows.Cells(cCantidad.Name).Value, "0", -1, False)) <> Decimal.Zero) And dgUbicaciones.SelectedRows.Count < dgUbicaciones.Rows.Count Then
@@ -120,12 +121,14 @@ Public Class dlgUbicacionesStockColorMP
                                         ventanaRecibirStock.dgUbicaciones.Rows(rowUbicacion).Cells(cHilera.Index).Value = fila.Cells(cHilera.Index).Value
                                         ventanaRecibirStock.dgUbicaciones.Rows(rowUbicacion).Cells(cAltura.Index).Value = fila.Cells(cAltura.Index).Value
                                         ventanaRecibirStock.dgUbicaciones.Rows(rowUbicacion).Cells(cCantidad.Index).Value = fila.Cells(cCantidad.Index).Value
+                                        ventanaRecibirStock.dgUbicaciones.Rows(rowUbicacion).Tag = fila
                                     End If
                                 Next
                                 If ventanaRecibirStock.ShowDialog = Windows.Forms.DialogResult.OK Then
                                     PasilloAAlmacenar = ventanaRecibirStock.dgUbicaciones.SelectedRows(0).Cells(ventanaRecibirStock.cPasillo.Index).Value
                                     HileraAAlmacenar = ventanaRecibirStock.dgUbicaciones.SelectedRows(0).Cells(ventanaRecibirStock.cHilera.Index).Value
                                     AlturaAAlmacenar = ventanaRecibirStock.dgUbicaciones.SelectedRows(0).Cells(ventanaRecibirStock.cAltura.Index).Value
+                                    FilaElegida = CType(ventanaRecibirStock.dgUbicaciones.SelectedRows(0).Tag, DataGridViewRow)
                                     stockCero = True
                                     ' One answer covers the whole selection, so the loop stops
                                     ' after the first row with stock.
@@ -163,11 +166,10 @@ Public Class dlgUbicacionesStockColorMP
                 End If
             Next
             If stockCero Then
-                ' The destination is found again by aisle, row and height among the unselected
-                ' rows. Lot is not compared, so the first unselected row at that place receives
-                ' the stock.
+                ' The row picked by the user receives the stock; otherwise the first unselected
+                ' row at that aisle, row and height does.
                 For Each filaDestino In dgUbicaciones.Rows
-                    If Not filaDestino.Selected And PasilloAAlmacenar = filaDestino.Cells(cPasillo.Index).Value And HileraAAlmacenar = filaDestino.Cells(cHilera.Index).Value And AlturaAAlmacenar = filaDestino.Cells(cAltura.Index).Value Then
+                    If Not filaDestino.Selected And (FilaElegida Is Nothing OrElse filaDestino Is FilaElegida) And PasilloAAlmacenar = filaDestino.Cells(cPasillo.Index).Value And HileraAAlmacenar = filaDestino.Cells(cHilera.Index).Value And AlturaAAlmacenar = filaDestino.Cells(cAltura.Index).Value Then
                         Exit For
                     End If
                 Next
