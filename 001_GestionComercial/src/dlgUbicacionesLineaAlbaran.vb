@@ -164,7 +164,7 @@ Public Class dlgUbicacionesLineaAlbaran
                         ' A location already in the grid is skipped, so pressing the load button
                         ' again adds no duplicate rows. The key is warehouse, aisle, row and
                         ' level, compared as text.
-                        If ExtraeCampo(fila("NAlmacen"), "", "dd/MM/yy") = fila2.Cells(cNAlmacen.Name).Value And CStr(ExtraeCampo(fila("NPasillo"), 1, "dd/MM/yy")) = fila2.Cells(cPasillo.Name).Value And CStr(ExtraeCampo(fila("hilera"), 1, "dd/MM/yy")) = fila2.Cells(cHilera.Name).Value And CStr(ExtraeCampo(fila("Altura"), "", "dd/MM/yy")) = fila2.Cells(cAltura.Name).Value Then
+                        If ExtraeCampo(fila("NAlmacen"), "", "dd/MM/yy") = fila2.Cells(cNAlmacen.Name).Value And CStr(ExtraeCampo(fila("NPasillo"), 1, "dd/MM/yy")) = fila2.Cells(cPasillo.Name).Value And CStr(ExtraeCampo(fila("hilera"), 1, "dd/MM/yy")) = fila2.Cells(cHilera.Name).Value And CStr(ExtraeCampo(fila("Altura"), 1, "dd/MM/yy")) = fila2.Cells(cAltura.Name).Value Then
                             existe = True
                             Exit For
                         End If
@@ -194,7 +194,7 @@ Public Class dlgUbicacionesLineaAlbaran
                     ' recorded at this location, so the note's own quantities are not treated as
                     ' used up. A Nothing NAlbaranAnt equals "" in Visual Basic and skips this
                     ' step.
-                    If NAlbaranAnt <> "" Then stockMedida += StockAnteriorAlbaran(ExtraeCampo(fila("NAlmacen"), "", "dd/MM/yy"), ExtraeCampo(fila("NPasillo"), 1, "dd/MM/yy"), ExtraeCampo(fila("Hilera"), 1, "dd/MM/yy"), ExtraeCampo(fila("Altura"), 1, "dd/MM/yy"))
+                    If NAlbaranAnt <> "" AndAlso CantidadMedida <> 0 Then stockMedida += (StockAnteriorAlbaran(ExtraeCampo(fila("NAlmacen"), "", "dd/MM/yy"), ExtraeCampo(fila("NPasillo"), 1, "dd/MM/yy"), ExtraeCampo(fila("Hilera"), 1, "dd/MM/yy"), ExtraeCampo(fila("Altura"), 1, "dd/MM/yy")) / CantidadMedida)
 
                     fila2.Cells(cStock.Index).Value = stockMedida
                     ' The quantity starts blank and is left for the user to fill in.
