@@ -203,7 +203,7 @@ Public Class dlgUbicacionesLineaPreparacion
                         If ExtraeCampo(Fila("NAlmacen"), "", "dd/MM/yy") = FilaUbicacion.Cells(cNAlmacen.Name).Value And _
                           CStr(ExtraeCampo(Fila("NPasillo"), 1, "dd/MM/yy")) = FilaUbicacion.Cells(cPasillo.Name).Value And _
                           CStr(ExtraeCampo(Fila("hilera"), 1, "dd/MM/yy")) = FilaUbicacion.Cells(cHilera.Name).Value And _
-                          CStr(ExtraeCampo(Fila("Altura"), "", "dd/MM/yy")) = FilaUbicacion.Cells(cAltura.Name).Value Then
+                          CStr(ExtraeCampo(Fila("Altura"), 1, "dd/MM/yy")) = FilaUbicacion.Cells(cAltura.Name).Value Then
 
                             Existe = True
                             Exit For
@@ -238,8 +238,8 @@ Public Class dlgUbicacionesLineaPreparacion
                         'De este modo el stock coincidirá al guardar el albarán cuando se actualice el almacén.
                         '-NOTA: Esto sólo podría tener problemas si en las partes de trabajo "olvidan" de devolver el material
                         'o si el stock no tiene relación porque se ha modificado manualmente el stock en las fichas de artículo.
-                        If NAlbaranAnt <> "" Then
-                            StockMedida += StockAnteriorAlbaran(ExtraeCampo(Fila("NAlmacen"), "", "dd/MM/yy"), ExtraeCampo(Fila("NPasillo"), 1, "dd/MM/yy"), ExtraeCampo(Fila("Hilera"), 1, "dd/MM/yy"), ExtraeCampo(Fila("Altura"), 1, "dd/MM/yy"))
+                        If NAlbaranAnt <> "" AndAlso CantidadMedida <> 0 Then
+                            StockMedida += StockAnteriorAlbaran(ExtraeCampo(Fila("NAlmacen"), "", "dd/MM/yy"), ExtraeCampo(Fila("NPasillo"), 1, "dd/MM/yy"), ExtraeCampo(Fila("Hilera"), 1, "dd/MM/yy"), ExtraeCampo(Fila("Altura"), 1, "dd/MM/yy")) / CantidadMedida
                         End If
 
                         .Cells(cStock.Index).Value = StockMedida
