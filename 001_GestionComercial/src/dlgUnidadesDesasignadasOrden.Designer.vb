@@ -151,7 +151,7 @@ Partial Class dlgUnidadesDesasignadasOrden
         '
         Me.cCantidad.DataPropertyName = "Cantidad"
         DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        DataGridViewCellStyle6.Format = "dd/MM/yyyy HH:mm"
+        DataGridViewCellStyle6.Format = ""
         Me.cCantidad.DefaultCellStyle = DataGridViewCellStyle6
         Me.cCantidad.HeaderText = "Cantidad"
         Me.cCantidad.Name = "cCantidad"
