@@ -18,14 +18,16 @@ Public Class dlgUnidadesDesasignadasOrden
         cFecha.Tag = "Fecha"
         cCantidad.Tag = "Cantidad"
         cEstado.Tag = "Est"
+        cID.Tag = cID.DataPropertyName
 
         MostrarUnidadesDesasignadas()
     End Sub
 
     Private Sub MostrarUnidadesDesasignadas()
         Dim Seleccionados As DataTable = clsOrdenProduccion.ObtenerUnidadesDesasignadas
+        Seleccionados.DefaultView.Sort = OrdenUnidades
 
-        ActualizarDatosTabla(Seleccionados, dgUnidades)
+        ActualizarDatosTabla(Seleccionados.DefaultView, dgUnidades)
 
         Dim dgr As DataGridViewRow
         Dim valor As Object
