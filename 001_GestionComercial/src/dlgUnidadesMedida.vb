@@ -65,10 +65,10 @@ Public Class dlgUnidadesMedida
         End If
 
         'Sólo hay que poner una unidad de medida por defecto, las demás las ponemos a False
-        If ckMedidaDefecto.Checked = True Then
-            EjecutaSQL("UPDATE UnidadesMedida SET Defecto='0' ")
-        End If
         If txtCodigo.Tag <> "" Then
+            If ckMedidaDefecto.Checked = True Then
+                EjecutaSQL("UPDATE UnidadesMedida SET Defecto='0' ")
+            End If
             'Actualizar Registro
             EjecutaSQL("UPDATE UnidadesMedida SET Descripcion='" & SqlStr(txtNombre.Text) & "'," & _
                         "Defecto='" & IIf(ckMedidaDefecto.Checked, "1", "0") & "' " & _
@@ -81,6 +81,9 @@ Public Class dlgUnidadesMedida
                 MsgBox("Ya existe esta unidad de medida.", MsgBoxStyle.Exclamation)
                 txtCodigo.Focus()
                 Exit Sub
+            End If
+            If ckMedidaDefecto.Checked = True Then
+                EjecutaSQL("UPDATE UnidadesMedida SET Defecto='0' ")
             End If
             'Insertar nuevo registro
             EjecutaSQL("INSERT INTO UnidadesMedida (NMedida,Descripcion,Defecto) " & _
