@@ -96,7 +96,8 @@ Public Class dlgSeleccionProcesoValidacion
                         End If
                     End If
                 End If
-            Catch
+            Catch ex As Exception
+                MsgBox("Atención: No se ha podido procesar la lectura" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation)
             End Try
         End If
 

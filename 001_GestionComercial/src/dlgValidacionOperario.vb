@@ -219,6 +219,7 @@ Public Class dlgValidacionOperario
                     End If
                 End If
             Catch ex As Exception
+                MsgBox("Atención: No se ha podido procesar la lectura" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation)
             End Try
         End If
 
@@ -242,6 +243,11 @@ Public Class dlgValidacionOperario
                     dgProcesos.Item(cSeleccion.Index, e.RowIndex).Value = False
                     dgProcesos.Rows(e.RowIndex).Selected = False
                 Else
+                    If Not PermitirVariosProcesos Then
+                        For Each rwProceso As DataGridViewRow In dgProcesos.Rows
+                            rwProceso.Cells(cSeleccion.Index).Value = False
+                        Next
+                    End If
                     dgProcesos.Item(cSeleccion.Index, e.RowIndex).Value = True
                     dgProcesos.Rows(e.RowIndex).Selected = True
                 End If

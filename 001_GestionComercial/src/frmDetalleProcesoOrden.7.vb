@@ -212,7 +212,7 @@ Partial Public Class frmDetalleProcesoOrden
                         ' the other two get 0. For example, the fields ".../2/15" give (0, 15, 0).
                         ' A result of 0 means nothing is pending for that container, so the scan
                         ' is reported as already validated. A label with fewer than four fields
-                        ' ends in the Catch and the read is dropped.
+                        ' ends in the Catch, which reports it, and the read is dropped.
                         If clsOrdenProduccion.ObtenerUnidadesPendientesValidar(vcEtiqueta(0), vcEtiqueta(1), NProceso, False, -1, IIf(vcEtiqueta(2) = 1, vcEtiqueta(3), 0), IIf(vcEtiqueta(2) = 2, vcEtiqueta(3), 0), IIf(vcEtiqueta(2) = 3, vcEtiqueta(3), 0), Nothing, Nothing) > 0 Then
                             ' Timers are stopped before the login dialog, so auto-lock, auto-close
                             ' and the reader cannot fire while it is open. They are restarted at
@@ -253,7 +253,7 @@ Partial Public Class frmDetalleProcesoOrden
                     End If
                 End If
             Catch ex As Exception
-
+                MsgBox("Atención: No se ha podido procesar la lectura" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation)
             End Try
 
         End If

@@ -124,8 +124,8 @@ Partial Public Class frmTerminalProduccion
             ' same scan again. A scan that throws below is dropped, not retried.
             Module1.TerminalProduccion.LectorPuertoSerie.DatosLeidos = ""
 
-            ' Any exception is swallowed with no message. Examples are a code with too few "/"
-            ' parts or a non-numeric line or process number. The scan simply has no effect.
+            ' Any exception is reported in a message. Examples are a code with too few "/"
+            ' parts or a non-numeric line or process number. The scan then has no effect.
             Try
                 'Leemos las 2 Primeras letras para saber el tipo de codigo que nos han pasado
                 If Len(DatosLeidos) > 2 Then
@@ -388,8 +388,8 @@ Partial Public Class frmTerminalProduccion
 
                 End If
 
-            Catch
-
+            Catch ex As Exception
+                MsgBox("Atención: No se ha podido procesar la lectura" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation)
             End Try
 
 
