@@ -81,7 +81,8 @@ Public Class dlgValidacionOperariosProcesos
                         End If
                     End If
                 End If
-            Catch
+            Catch ex As Exception
+                MsgBox("Atención: " & ex.Message, MsgBoxStyle.Exclamation)
             End Try
 
         End If
@@ -149,7 +150,7 @@ Public Class dlgValidacionOperariosProcesos
             Next
             dlg.Close()
         End If
-        tmrLectorCodigosBarras.Enabled = True
+        tmrLectorCodigosBarras.Enabled = TerminalProduccion.ActivarLector
     End Sub
 
     Private Sub ActivarTimers(ByVal activo As Boolean)
@@ -162,7 +163,7 @@ Public Class dlgValidacionOperariosProcesos
         Dim frm As New frmLogin
         frm.Owner = Me
         frm.ShowDialog()
-        ActivarTimers(True)
+        ActivarTimers(TerminalProduccion.ActivarLector)
         If frm.Ok Then
             Dim encontrada As Boolean = False
             For Each r As DataGridViewRow In dgOperarios.Rows

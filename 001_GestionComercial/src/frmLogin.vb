@@ -139,11 +139,12 @@ Public Class frmLogin
                         End If
                     End If
                 End If
-            Catch
+            Catch ex As Exception
+                MsgBox("Atención: " & ex.Message, MsgBoxStyle.Exclamation)
             End Try
         End If
         ' Polling resumes after every tick except a successful sign-in, including when an
-        ' exception was discarded.
+        ' exception was reported.
         tmrLectorCodigosBarras.Enabled = True
     End Sub
 
