@@ -14,13 +14,11 @@ Partial Public Class dlgVencimientos2
 
         Dim row As DataRow = dgVencimientos.SelectedRows(0).DataBoundItem.Row
 
-        ' The dialog opens when the due date has a collection date or is marked "Sí" as posted; it
-        ' stops only when both are missing.
-        If ExtraeCampo(row("FechaCobro"), "", "dd/MM/yy") = "" Then
-            If Not (row("Contabilizado") = "Sí") Then
-                MsgBox("El vencimiento debe de estar pagado y contabilizado para poder incluir la devolución.", MsgBoxStyle.Exclamation)
-                Exit Sub
-            End If
+        ' The dialog opens only when the due date has a collection date and is marked "Sí" as posted; it
+        ' stops when either is missing.
+        If ExtraeCampo(row("FechaCobro"), "", "dd/MM/yy") = "" OrElse Not (row("Contabilizado") = "Sí") Then
+            MsgBox("El vencimiento debe de estar pagado y contabilizado para poder incluir la devolución.", MsgBoxStyle.Exclamation)
+            Exit Sub
         End If
 
         Dim f As New dlgDevolucion
