@@ -150,7 +150,7 @@ Partial Public Class dlgVencimientos2
                     Exit Sub
                 End If
 
-                If NombreRC59 = "" Then
+                If NombreRC59.Trim() = "" Then
                     MsgBox("Debe introducir el Nombre en los Datos de Empresa", MsgBoxStyle.Exclamation)
                     sw.Close()
                     Exit Sub
@@ -181,6 +181,11 @@ Partial Public Class dlgVencimientos2
 
                 If Sufijo = "" Then
                     MsgBox("Debe introducir el sufijo para la entidad bancaria", MsgBoxStyle.Exclamation)
+                    sw.Close()
+                    Exit Sub
+                End If
+                If ExtraeCampo(dsRemesas5180.Tables(0).Rows(0).Item("DC")) = "" OrElse ExtraeCampo(dsRemesas5180.Tables(0).Rows(0).Item("Cuenta")) = "" Then
+                    MsgBox("Debe introducir el DC y la cuenta para la entidad bancaria", MsgBoxStyle.Exclamation)
                     sw.Close()
                     Exit Sub
                 End If
@@ -261,9 +266,9 @@ Partial Public Class dlgVencimientos2
                     If ExtraeCampo(FilaMayusculas.Item("CantidadVencimientos"), 0) = 1 Then
                         If Agrupar Then
                             ' The grouped query has no NFactura column, so the invoice number for
-                            ' a single-item group is looked up again by customer, due date and the
-                            ' selected keys.
-                            ConsultaSQL("SELECT VencimientosFacturas.* FROM VencimientosFacturas INNER JOIN Facturas ON VencimientosFacturas.NFactura = Facturas.NFactura WHERE Facturas.NCliente='" & Replace(ExtraeCampo(FilaMayusculas.Item("NCliente")), "'", "''") & "' AND VencimientosFacturas.Fecha='" & ExtraeCampo(FilaMayusculas.Item("Fecha")) & "' AND VencimientosFacturas.NFactura+'/'+cast(VencimientosFacturas.Numero as varchar) IN (" & Concepto & ")", dsClientes5580)
+                            ' a single-item group is looked up again by customer, due date, bank
+                            ' account and the selected keys.
+                            ConsultaSQL("SELECT VencimientosFacturas.* FROM VencimientosFacturas INNER JOIN Facturas ON VencimientosFacturas.NFactura = Facturas.NFactura WHERE Facturas.NCliente='" & Replace(ExtraeCampo(FilaMayusculas.Item("NCliente")), "'", "''") & "' AND VencimientosFacturas.Fecha='" & ExtraeCampo(FilaMayusculas.Item("Fecha")) & "' AND ISNULL(Facturas.EntidadCuenta,'')='" & Replace(ExtraeCampo(FilaMayusculas.Item("EntidadCuenta")), "'", "''") & "' AND ISNULL(Facturas.OficinaCuenta,'')='" & Replace(ExtraeCampo(FilaMayusculas.Item("OficinaCuenta")), "'", "''") & "' AND ISNULL(Facturas.DCCuenta,'')='" & Replace(ExtraeCampo(FilaMayusculas.Item("DCCuenta")), "'", "''") & "' AND ISNULL(Facturas.CuentaCuenta,'')='" & Replace(ExtraeCampo(FilaMayusculas.Item("CuentaCuenta")), "'", "''") & "' AND VencimientosFacturas.NFactura+'/'+cast(VencimientosFacturas.Numero as varchar) IN (" & Concepto & ")", dsClientes5580)
                             If dsClientes5580.Tables(0).Rows.Count > 0 Then
                                 MiConcepto = RellenaCaracter("FRA. " + ExtraeCampo(dsClientes5580.Tables(0).Rows(0).Item("NFactura")) + "  VTO. FECHA " + ExtraeCampo(FilaMayusculas.Item("Fecha")), 40, " ").ToUpper
                             End If
@@ -342,7 +347,7 @@ Partial Public Class dlgVencimientos2
                     Exit Sub
                 End If
 
-                If NombreRC59 = "" Then
+                If NombreRC59.Trim() = "" Then
                     MsgBox("Debe introducir el Nombre en el apartado Datos de Empresa", MsgBoxStyle.Exclamation)
                     sw.Close()
                     Exit Sub
@@ -381,6 +386,11 @@ Partial Public Class dlgVencimientos2
                     Exit Sub
                 End If
 
+                If ExtraeCampo(dsRemesas5180.Tables(0).Rows(0).Item("DC")) = "" OrElse ExtraeCampo(dsRemesas5180.Tables(0).Rows(0).Item("Cuenta")) = "" Then
+                    MsgBox("Debe introducir el DC y la cuenta para la entidad bancaria", MsgBoxStyle.Exclamation)
+                    sw.Close()
+                    Exit Sub
+                End If
                 FechaRemesa = Format(Date.Today, "ddMMyy")
                 sw.Write(Codigo5180 & CIFRCCRemesa5180 & Sufijo & FechaRemesa & Libre(6) & NombreRC59 & Libre(20) & EntidadRemesa & OficinaRC & Libre(12) & Libre(40) & Libre(14) & vbNewLine)
 
@@ -446,7 +456,7 @@ Partial Public Class dlgVencimientos2
 
                     If ExtraeCampo(FilaMayusculas.Item("CantidadVencimientos"), 0) = 1 Then
                         If Agrupar Then
-                            ConsultaSQL("SELECT VencimientosFacturas.* FROM VencimientosFacturas INNER JOIN Facturas ON VencimientosFacturas.NFactura = Facturas.NFactura WHERE Facturas.NCliente='" & Replace(ExtraeCampo(FilaMayusculas.Item("NCliente")), "'", "''") & "' AND VencimientosFacturas.Fecha='" & ExtraeCampo(FilaMayusculas.Item("Fecha")) & "' AND VencimientosFacturas.NFactura+'/'+cast(VencimientosFacturas.Numero as varchar) IN (" & Concepto & ")", dsClientes5580)
+                            ConsultaSQL("SELECT VencimientosFacturas.* FROM VencimientosFacturas INNER JOIN Facturas ON VencimientosFacturas.NFactura = Facturas.NFactura WHERE Facturas.NCliente='" & Replace(ExtraeCampo(FilaMayusculas.Item("NCliente")), "'", "''") & "' AND VencimientosFacturas.Fecha='" & ExtraeCampo(FilaMayusculas.Item("Fecha")) & "' AND ISNULL(Facturas.EntidadCuenta,'')='" & Replace(ExtraeCampo(FilaMayusculas.Item("EntidadCuenta")), "'", "''") & "' AND ISNULL(Facturas.OficinaCuenta,'')='" & Replace(ExtraeCampo(FilaMayusculas.Item("OficinaCuenta")), "'", "''") & "' AND ISNULL(Facturas.DCCuenta,'')='" & Replace(ExtraeCampo(FilaMayusculas.Item("DCCuenta")), "'", "''") & "' AND ISNULL(Facturas.CuentaCuenta,'')='" & Replace(ExtraeCampo(FilaMayusculas.Item("CuentaCuenta")), "'", "''") & "' AND VencimientosFacturas.NFactura+'/'+cast(VencimientosFacturas.Numero as varchar) IN (" & Concepto & ")", dsClientes5580)
                             If dsClientes5580.Tables(0).Rows.Count > 0 Then
                                 MiConcepto = RellenaCaracter("FRA. " + ExtraeCampo(dsClientes5580.Tables(0).Rows(0).Item("NFactura")) + "  VTO. FECHA " + ExtraeCampo(FilaMayusculas.Item("Fecha")), 40, " ").ToUpper
                             End If
