@@ -22,6 +22,9 @@ Partial Public Class dlgVencimientos2
         dlgImpresion.Impresora.ReportSource = rptRemesa
         dlgImpresion.Impresora.Refresh()
         dlgImpresion.ShowDialog()
+        dlgImpresion.Dispose()
+        rptRemesa.Close()
+        rptRemesa.Dispose()
     End Sub
     Private Sub Contabilidad()
         Dim Contabilizado As Boolean
