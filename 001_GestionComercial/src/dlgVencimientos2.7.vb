@@ -170,7 +170,7 @@ Partial Public Class dlgVencimientos2
             ' A first collection spawns a new due date for the unpaid rest. For example,
             ' ImporteVto 1000 with CantidadCobrada 600 inserts a row with Total 400 and
             ' CantidadCobrada 0. It inherits ProcedeDev and VtoDev read before the dialog opened.
-            If Not dlgFPago.Cobrado And Not dlgFPago.FechaCobro = "" Then 'Si no estaba cobrado
+            If Not dlgFPago.Cobrado And Not dlgFPago.FechaCobro = "" And dlgFPago.ImporteVto - dlgFPago.CantidadCobrada <> 0 Then 'Si no estaba cobrado
                 ' The next Numero is MAX+1 for this invoice, or 1 when it has no due dates yet,
                 ' through ISNULL.
                 ConsultaSQL("SELECT ISNULL(MAX(Numero),0)+1 as Num FROM VencimientosFacturas WHERE NFactura='" & SqlStr(ExtraeCampo(R("NFactura"), "", "dd/MM/yy")) & "'", dtVencimientoComparar)

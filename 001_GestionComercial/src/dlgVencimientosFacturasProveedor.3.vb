@@ -92,7 +92,7 @@ Partial Public Class dlgVencimientosFacturasProveedor
                        "PagareAlaOrden='" & IIf(dlg.ckPagareAlaOrden.Checked, "1", "0") & "'" & _
                        "WHERE NFactura='" & Replace(ExtraeCampo(dr("NFactura")), "'", "''") & "' AND Numero='" & Replace(ExtraeCampo(dr("NVencimiento"), 0), "'", "''") & "'")
 
-            If dlg.Cobrado = False And dlg.FechaCobro <> "" Then
+            If dlg.Cobrado = False And dlg.FechaCobro <> "" And dlg.ImporteVto - dlg.CantidadCobrada <> 0 Then
                 ConsultaSQL("SELECT ISNULL(MAX(Numero),0)+1 as Num FROM VencimientosFacturasEntrada WHERE NFactura='" & Replace(ExtraeCampo(dr("NFactura")), "'", "''") & "'", ds)
                 If ds.Tables(0).Rows.Count > 0 Then NVto = ds.Tables(0).Rows(0)("Num")
                 EjecutaSQL("INSERT INTO VencimientosFacturasEntrada (NFactura,Numero,Fecha,Total,CantidadCobrada,Clase,Documento,NEntidad) VALUES ('" & Replace(ExtraeCampo(dr("NFactura")), "'", "''") & "','" & NVto & "','" & Replace(dlg.FechaVto, "'", "''") & "','" & Replace(dlg.ImporteVto - dlg.CantidadCobrada, ",", ".") & "','0','" & dlg.Tipo & "','" & Replace(dlg.Documento, "'", "''") & "','" & Replace(dlg.NEntidad, "'", "''") & "')")
