@@ -125,10 +125,10 @@ Partial Public Class dlgVencimientos2
                 IIf(NEntidad <> dl.NEntidad, " NEntidad='" & SqlStr(dl.NEntidad) & "',", "") &
                 IIf(FechaRecepcionPagare <> dl.FechaRecepcionPagare, " RecibidoPagare='" & IIf(dl.FechaRecepcionPagare = "", "0", "1") & "',", "") &
                 IIf(FechaRecepcionPagare <> dl.FechaRecepcionPagare, " FechaRecepcionPagare=" & pag & ",", "") &
-                 IIf(FechaVtoPagare <> dl.FechaVtoPagare Or FechaRecepcionTalon <> dl.FechaRecepcionTalon, " FechaVtoPagare='" & SqlStr(dl.FechaVtoPagare) & "',", "") &
+                 IIf(FechaVtoPagare <> dl.FechaVtoPagare Or FechaRecepcionPagare <> dl.FechaRecepcionPagare, " FechaVtoPagare='" & SqlStr(dl.FechaVtoPagare) & "',", "") &
                 IIf(FechaRecepcionTalon <> dl.FechaRecepcionTalon, " RecibidoTalon='" & IIf(dl.FechaRecepcionTalon = "", "0", "1") & "',", "") &
                 IIf(FechaRecepcionTalon <> dl.FechaRecepcionTalon, " FechaRecepcionTalon=" & ta & ",", "") &
-                IIf(FechaVtoPagare <> dl.FechaVtoPagare Or FechaRecepcionPagare <> dl.FechaRecepcionPagare, " FechaVtoTalon='" & SqlStr(dl.FechaVtoTalon) & "',", "") &
+                IIf(FechaVtoTalon <> dl.FechaVtoTalon Or FechaRecepcionTalon <> dl.FechaRecepcionTalon, " FechaVtoTalon='" & SqlStr(dl.FechaVtoTalon) & "',", "") &
                  IIf(TipoOrigen <> dl.Tipo, " Clase='" & dl.Tipo & "',", "") &
                 IIf(Documento <> dl.Documento, " Documento='" & SqlStr(dl.Documento) & "',", "") &
                 IIf(EsPagareAlaOrden <> dl.ckPagareAlaOrden.Checked, " PagareAlaOrden='" & IIf(dl.ckPagareAlaOrden.Checked, "1", "0") & "',", "") &
@@ -259,7 +259,7 @@ Partial Public Class dlgVencimientos2
     Private Sub ckOperarioCobro_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckOperarioCobro.CheckedChanged
         If ckOperarioCobro.Checked Then
             PanelOperarioCobro.Visible = True
-            txtNCliente.Focus()
+            txtNOperarioCobro.Focus()
         Else
             PanelOperarioCobro.Visible = False
         End If
