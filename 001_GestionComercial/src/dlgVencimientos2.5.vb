@@ -115,7 +115,7 @@ Partial Public Class dlgVencimientos2
         dgVencimientos.ClearSelection()
         If tabla.Rows.Count > 0 Then
             For Each rowGrid As DataGridViewRow In dgVencimientos.Rows
-                Vista.RowFilter = "NFactura='" & rowGrid.DataBoundItem("NFactura") & "' AND NVencimiento='" & rowGrid.DataBoundItem("NVencimiento") & "'"
+                Vista.RowFilter = "NFactura='" & Replace(rowGrid.DataBoundItem("NFactura"), "'", "''") & "' AND NVencimiento='" & rowGrid.DataBoundItem("NVencimiento") & "'"
                 If Vista.Count > 0 Then rowGrid.Selected = True
             Next
         End If

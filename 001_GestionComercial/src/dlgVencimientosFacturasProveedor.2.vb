@@ -105,7 +105,7 @@ Partial Public Class dlgVencimientosFacturasProveedor
         dgVencimientos.ClearSelection()
         If Seleccion.Rows.Count > 0 Then
             For Each r As DataGridViewRow In dgVencimientos.Rows
-                dv.RowFilter = "NFactura='" & CStr(r.DataBoundItem("NFactura")) & "' AND NVencimiento='" & CStr(r.DataBoundItem("NVencimiento")) & "'"
+                dv.RowFilter = "NFactura='" & Replace(CStr(r.DataBoundItem("NFactura")), "'", "''") & "' AND NVencimiento='" & CStr(r.DataBoundItem("NVencimiento")) & "'"
                 If dv.Count > 0 Then
                     r.Selected = True
                 End If
@@ -281,5 +281,8 @@ Partial Public Class dlgVencimientosFacturasProveedor
         dlg.Impresora.ReportSource = lista
         dlg.Impresora.Refresh()
         dlg.ShowDialog()
+        dlg.Dispose()
+        lista.Close()
+        lista.Dispose()
     End Sub
 End Class
