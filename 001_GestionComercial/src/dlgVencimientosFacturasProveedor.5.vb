@@ -105,6 +105,7 @@ Partial Public Class dlgVencimientosFacturasProveedor
                 ' checks, so every early exit below closes it. Encoding.ASCII writes any non-ASCII
                 ' character as "?".
                 Dim Archivo_creado As New StreamWriter(sdGuardarFichero.FileName, False, System.Text.Encoding.ASCII, 10000)
+                Try
 
                 ConsultaSQL("Select * from DatosEmpresa", DsDatos)
 
@@ -153,7 +154,7 @@ Partial Public Class dlgVencimientosFacturasProveedor
                         Exit Sub
                     End If
 
-                    If NOMBREACREEDOR = "" Then
+                    If Trim(NOMBREACREEDOR) = "" Then
                         MsgBox("Debe introducir el Nombre en el apartado Datos de Empresa", MsgBoxStyle.Exclamation)
                         Archivo_creado.Close()
                         Exit Sub
@@ -221,8 +222,8 @@ Partial Public Class dlgVencimientosFacturasProveedor
                     ' then the domestic account parts.
                     Archivo_creado.Write(CodigoRegistro & NIFACREEDOR & Sufijo & Libre(12) & TIPOPAGO & FORMATO & Libre(9) & IBAN & Entidad & Oficina & DC & NCuenta & Libre(30) & vbNewLine)
 
-                    ' Each selected row emits six 0659 records, types 010 to 015, and is then
-                    ' updated in the database before the next row is processed.
+                    ' Each selected row emits six 0659 records, types 010 to 015. The rows are
+                    ' updated in the database after the trailer.
                     For Each Registro As DataGridViewRow In dgVencimientos.SelectedRows
 
                         DrPaso = Registro.DataBoundItem.Row
@@ -232,7 +233,7 @@ Partial Public Class dlgVencimientosFacturasProveedor
 
                         ConsultaSQL("Select Proveedores.*,FacturasEntrada.Fecha as FechaFactura from Proveedores left outer join FacturasEntrada on FacturasEntrada.NProveedor= Proveedores.NProveedor where FacturasEntrada.nFactura='" & Replace(ExtraeCampo(DrPaso("NFactura"), "", "dd/MM/yy"), "'", "''") & "'", DsPaso)
 
-                        If DsDatos.Tables(0).Rows.Count > 0 Then
+                        If DsPaso.Tables(0).Rows.Count > 0 Then
 
                             NIFPROVEEDOR = ExtraeCampo(DsPaso.Tables(0).Rows(0)("CIF"), "", "dd/MM/yy")
                             NOMBREACREEDOR = RellenaCaracter(QuitaAcentos(Mid(ExtraeCampo(DsPaso.Tables(0).Rows(0)("Nombre"), "", "dd/MM/yy"), 1, 40)), 40, " "c)
@@ -245,6 +246,10 @@ Partial Public Class dlgVencimientosFacturasProveedor
                             ' A null invoice date falls back to 01/01/1900, written as "01011900".
                             FECHAFACTURA = Format(CDate(ExtraeCampo(DsPaso.Tables(0).Rows(0)("FechaFactura"), "01/01/1900", "dd/MM/yy")), "ddMMyyyy")
 
+                        Else
+                            ' No supplier row: the record would carry the previous row's supplier.
+                            MsgBox("Debe introducir los datos del proveedor de la factura " & ExtraeCampo(DrPaso("NFactura"), "", "dd/MM/yy"), MsgBoxStyle.Exclamation)
+                            Exit Sub
                         End If
 
                         ConsultaSQL("Select * from VencimientosFacturasEntrada WHere ID='" & ExtraeCampo(DrPaso("ID"), 0, "dd/MM/yy") & "'", DsPaso)
@@ -311,11 +316,6 @@ Partial Public Class dlgVencimientosFacturasProveedor
 
                         Total = Total + Importe
 
-                        ' Marks the row with the remittance code and entity and sets Clase to '1'.
-                        ' This runs per row inside the loop, so rows already processed stay marked
-                        ' if a later row throws.
-                        EjecutaSQL("UPDATE VencimientosFacturasEntrada SET NRemesa='" & Replace(fGenerarRemesa.NRemesa, "'", "''") & "', NEntidad='" & Replace(fGenerarRemesa.NEntidad, "'", "''") & "',Clase='1' WHERE ID='" & ExtraeCampo(DrPaso("ID"), 0, "dd/MM/yy") & "'", True, Nothing, Nothing)
-
                     Next
 
                     ' Trailer 0859. ContArchivo is incremented first, so the count includes the
@@ -331,10 +331,19 @@ Partial Public Class dlgVencimientosFacturasProveedor
                     ' Total is the signed sum of every row's Importe.
                     Archivo_creado.Write(CodigoRegistro & NIFACREEDOR & Sufijo & Libre(15) & Replace(Format(Total, "0000000000.00"), ",", "") & RellenaCar(CStr(ContArchivo), 10, "0") & Libre(47) & vbNewLine)
 
+                    ' Marks each row with the remittance code and entity and sets Clase to '1', only
+                    ' once every record is written, so a row that throws leaves no row marked.
+                    For Each Registro As DataGridViewRow In dgVencimientos.SelectedRows
+                        DrPaso = Registro.DataBoundItem.Row
+                        EjecutaSQL("UPDATE VencimientosFacturasEntrada SET NRemesa='" & Replace(fGenerarRemesa.NRemesa, "'", "''") & "', NEntidad='" & Replace(fGenerarRemesa.NEntidad, "'", "''") & "',Clase='1' WHERE ID='" & ExtraeCampo(DrPaso("ID"), 0, "dd/MM/yy") & "'", True, Nothing, Nothing)
+                    Next
+
                 End If
 
                 Archivo_creado.Flush()
+                Finally
                 Archivo_creado.Close()
+                End Try
 
                 MsgBox("Remesa generada correctamente.", MsgBoxStyle.Information)
 
