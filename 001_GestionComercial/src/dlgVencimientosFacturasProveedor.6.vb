@@ -34,6 +34,9 @@ Partial Public Class dlgVencimientosFacturasProveedor
         Fi.Impresora.ReportSource = reportDocument
         Fi.Impresora.Refresh()
         Fi.ShowDialog()
+        Fi.Dispose()
+        reportDocument.Close()
+        reportDocument.Dispose()
 
     End Sub
 
