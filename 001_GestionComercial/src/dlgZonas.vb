@@ -292,6 +292,7 @@ Public Class dlgZonas
 Siguiente:
                 If cont <> True Then
                     MsgBox("Debe seleccionar al menos una población para poder guardar la zona", MsgBoxStyle.Information)
+                    If Modificado = False Then Call EjecutaSQL("Delete from Zonas Where NTransportista='" & EscapaComillas(txtNTransportista.Text) & "' and NZona='" & EscapaComillas(txtCodigo.Text) & "'", True, Nothing, Nothing)
                     Call HabilitarGuardado(True)
                     Exit Sub
                 End If
@@ -863,6 +864,18 @@ Siguiente:
         'Se copia la zona de origen con el nuevo codigo en el transportista seleccionado
         Call ConsultaSQL("Select * from Zonas Where NZona='" & EscapaComillas(NZonaCopiar) & "' and NTransportista='" & EscapaComillas(NTransportistaCopiar) & "'", TB)
         If TB.Tables(0).Rows.Count > 0 Then
+            If CStr(ExtraeCampo(TB.Tables(0).Rows(0)("Resto"), "", "dd/MM/yy")) = "True" Then
+                Dim TBResto As New DataSet
+                Call ConsultaSQL("Select * from Zonas Where NTransportista='" & EscapaComillas(txtNTransportista.Text) & "' and Resto='True'", TBResto)
+                If TBResto.Tables(0).Rows.Count > 0 Then
+                    MsgBox("Ya existe una zona marcada como resto, desmarquela primero para poder marcar esta.", MsgBoxStyle.Information)
+                    gbTransportista.Enabled = True
+                    pZonas.Enabled = True
+                    pPoblaciones.Enabled = True
+                    Windows.Forms.Application.DoEvents()
+                    Exit Sub
+                End If
+            End If
             Call EjecutaSQL("Insert into Zonas (NTransportista,NZona,Nombre,Resto) values ('" & EscapaComillas(txtNTransportista.Text) & "','" & EscapaComillas(NuevaZona) & "','" & Replace(CStr(ExtraeCampo(TB.Tables(0).Rows(0)("Nombre"), "", "dd/MM/yy")), "'", "''") & "','" & EscapaComillas(CStr(ExtraeCampo(TB.Tables(0).Rows(0)("Resto"), "", "dd/MM/yy"))) & "')", True, Nothing, Nothing)
         End If
 
