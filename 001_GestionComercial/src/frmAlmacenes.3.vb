@@ -104,9 +104,10 @@ Partial Public Class frmAlmacenes
         Dim ubicacion As String() = cod.Split("-")
         ' The tag is the location code Almacen-Pasillo-Hilera-Altura, so it splits into exactly 4
         ' parts only if no name contains "-". Disabled cells carry an empty tag and land here. The
-        ' stock list is then not cleared and still shows the previous location.
+        ' stock list is then cleared so no previous location is shown.
         If ubicacion.GetLength(0) <> 4 Then
             'No se ha seleccionado una celda de la "Altura"
+            Me.Tabla.Items.Clear()
         Else
             Dim NAlmacen As String = ubicacion(0)
             Dim NPasillo As String = ubicacion(1)
