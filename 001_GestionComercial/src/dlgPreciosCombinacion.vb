@@ -147,7 +147,7 @@ Public Class dlgPreciosCombinacion
             End If
         End If
 
-        dgTarifas.Item(cBeneficioPorcTarifa.Name, Fila).Value = BPorc.ToString(Aplicacion.Decimales.DecimVenta)
+        dgTarifas.Item(cBeneficioPorcTarifa.Name, Fila).Value = BPorc.ToString("0.00")
     End Sub
     Private Sub CalcularPrecioFilaTarifasCoste2(ByVal Fila As Integer)
         Dim Tablas As New DataTable

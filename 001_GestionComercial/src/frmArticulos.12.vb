@@ -172,7 +172,7 @@ Partial Public Class frmArticulos
 
         End If
 
-        dgTarifas(cBeneficioPorcTarifa.Name, Fila).Value = BeneficioPorc.ToString(Aplicacion.Decimales.DecimVenta)
+        dgTarifas(cBeneficioPorcTarifa.Name, Fila).Value = BeneficioPorc.ToString("0.00")
     End Sub
 
     Private Sub CalcularPrecioFilaTarifasCoste2(ByVal Fila As Integer)
