@@ -275,6 +275,7 @@ Partial Public Class frmArticulos
 
     Private Sub CargarDatosCombinacionFT(ByVal Columna As Integer, ByVal Fila As Integer)
         '********************CARGAR DATOS DE COMBINACION****************************
+        If Fila < 0 Then Exit Sub
         Dim Fr As New dlgCombinacionFT
 
         ' Size and colour come from the raw-materials grid, whatever grid was clicked. The column

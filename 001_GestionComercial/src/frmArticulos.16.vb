@@ -6,6 +6,7 @@ Partial Public Class frmArticulos
 
 
     Private Sub CargarDatosCombinacionPrecios(ByVal Columna As Integer, ByVal Fila As Integer)
+        If Fila < 0 Then Exit Sub
         Dim TmpTableA As New DataTable
         Dim dlgCombinacion As New dlgPreciosCombinacion
 

@@ -20,6 +20,7 @@ Partial Public Class frmArticulos
     ''' marks a colour and size pair that does not exist, so it cannot be edited.
     ''' </summary>
     Private Sub CargarDatosCombinacionMedidas(ByVal Columna As Integer, ByVal Fila As Integer)
+        If Fila < 0 Then Exit Sub
         Dim DatosCombinacion As New DataTable
         Dim dlg As New dlgMedidasCombinacion
         dlg.Owner = Me
