@@ -13,6 +13,7 @@ Partial Public Class frmArticulos
     ''' the first cell of the row is the size.
     ''' </summary>
     Private Sub CargarDatosCombinacionNivelesSaldo(ByVal Columna As Integer, ByVal Fila As Integer)
+        If Fila < 0 Then Exit Sub
         Dim dtNiveles As New DataTable
 
         Dim Dialogo As New dlgNivelesSaldoCombinacion
@@ -83,6 +84,7 @@ Partial Public Class frmArticulos
     ''' references for every warehouse.
     ''' </summary>
     Private Sub CargarDatosCombinacionStock(ByVal Columna As Integer, ByVal Fila As Integer)
+        If Fila < 0 Then Exit Sub
         Dim dtStock As New DataTable
         Dim dsStock As DataSet
 
@@ -119,13 +121,13 @@ Partial Public Class frmArticulos
             Dialogo.dgReferenciasClientes.Rows.Clear()
             Dialogo.dgReferenciasProveedores.Rows.Clear()
 
-            For Each s As DataGridViewRow In dgStockAlmacenes.Rows
-                s.Cells(cStockActual.Name).Value = "0"
-                s.Cells(cStockMinimo.Name).Value = "0"
+            For Each s As DataGridViewRow In Dialogo.dgStockAlmacenes.Rows
+                s.Cells(Dialogo.cStockActual.Name).Value = "0"
+                s.Cells(Dialogo.cStockMinimo.Name).Value = "0"
             Next
 
-            txtCodBarras.Text = ""
-            txtCodBarras2.Text = ""
+            Dialogo.txtCodBarras.Text = ""
+            Dialogo.txtCodBarras2.Text = ""
 
         Else 'Si ya existe la combinación entonces se cargaran los datos que ya tenía.
             ' An existing combination loads its current client references, supplier references and
