@@ -141,7 +141,9 @@ Partial Public Class frmArticulos
             If Not dr.IsNewRow Then
                 If dr.Cells(cUdMateriaPrima.Name).Value = cbMedida.Text Then
                     If ckFijarCantidad.Checked Then
-                        dr.Cells(cPorcentajeMatPrima.Index).Value = Format(TextoNumerico(CStr(dr.Cells(cCantidadMatPrima.Name).Value), "0", -1, False) * 100 / TextoNumerico(txtBaseMedida.Text, "0", -1, False), "0.00")
+                        If TextoNumerico(txtBaseMedida.Text, "0", -1, False) > 0 Then
+                            dr.Cells(cPorcentajeMatPrima.Index).Value = Format(TextoNumerico(CStr(dr.Cells(cCantidadMatPrima.Name).Value), "0", -1, False) * 100 / TextoNumerico(txtBaseMedida.Text, "0", -1, False), "0.00")
+                        End If
                     Else
                         dr.Cells(cCantidadMatPrima.Index).Value = Format(TextoNumerico(txtBaseMedida.Text, "0", -1, False) * TextoNumerico(CStr(dr.Cells(cPorcentajeMatPrima.Name).Value), "0", -1, False) / 100, "0.000000")
                     End If
@@ -335,14 +337,15 @@ Partial Public Class frmArticulos
                         dgMedidas.Rows(e.RowIndex).ErrorText = "Indique una cantidad válida para el lector de códigos de barras"
                     End If
 
-                    ' The dataset must be rebuilt before the combos, because
-                    ' ActualizarCombosMedidasDefecto reads its items from dtMedidasArticulo.
-                    ActualizarDatasetMedidas()
-
-                    ActualizarCombosMedidasDefecto()
                 End If
 
             End If
+
+            ' The dataset must be rebuilt before the combos, because
+            ' ActualizarCombosMedidasDefecto reads its items from dtMedidasArticulo.
+            ActualizarDatasetMedidas()
+
+            ActualizarCombosMedidasDefecto()
 
         End If
     End Sub
