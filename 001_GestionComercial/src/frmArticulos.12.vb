@@ -529,6 +529,7 @@ Partial Public Class frmArticulos
                 End If
             End If
         End If
+        Dialogo.Dispose()
     End Sub
 
 

@@ -176,6 +176,7 @@ Partial Public Class frmArticulos
                 SumarCostesMatPrimas()
             End If
         End If
+        frmBuscador.Dispose()
     End Sub
 
     Private Function ValidarFilasMateriasPrimas() As Boolean

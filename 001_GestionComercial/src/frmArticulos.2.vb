@@ -91,6 +91,7 @@ Partial Public Class frmArticulos
 
 
         End If
+        frmBuscador.Dispose()
     End Sub
     ''' <summary>
     ''' Blocks run in this order and later ones override earlier ones. The representatives block

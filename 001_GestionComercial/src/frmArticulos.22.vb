@@ -312,6 +312,7 @@ Partial Public Class frmArticulos
                 End If
             End If
         End If
+        Buscador.Dispose()
     End Sub
 
     Private Sub btnBuscarCategoria_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBuscarCategoria.Click
@@ -347,6 +348,7 @@ Partial Public Class frmArticulos
             End If
 
         End If
+        Buscador.Dispose()
     End Sub
 
     Private Sub btnCategorias_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCategorias.Click
@@ -406,6 +408,7 @@ Partial Public Class frmArticulos
                 End If
             End If
         End If
+        Buscador.Dispose()
     End Sub
 
     Private Sub btnBuscarTemporada_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBuscarTemporada.Click
@@ -431,6 +434,7 @@ Partial Public Class frmArticulos
                 End If
             End If
         End If
+        Buscador.Dispose()
     End Sub
 
     Private Sub dgTallas_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgTallas.CellContentClick

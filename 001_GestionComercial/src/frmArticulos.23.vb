@@ -299,6 +299,7 @@ Partial Public Class frmArticulos
             End If
 
         End If
+        dlg.Dispose()
     End Sub
     Private Sub btnSubFamilias_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubFamilias.Click
         If CStr(lbRefFamilia.Tag) = "" Then MsgBox("Atención: Debe elegir una familia para el artículo", MsgBoxStyle.Information) : Exit Sub

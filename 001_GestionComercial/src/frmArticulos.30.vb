@@ -434,6 +434,7 @@ Partial Public Class frmArticulos
         ' An empty Codigo means nothing was chosen, and the field keeps its previous text. The
         ' field shows the chosen name, not the code.
         If dl.Codigo <> "" Then txtCliente.Text = dl.Nombre
+        dl.Dispose()
     End Sub
 
 #End Region
@@ -463,6 +464,7 @@ Partial Public Class frmArticulos
         dl.ShowDialog()
         ' An empty Codigo means no supplier was chosen, and the field keeps its previous text.
         If dl.Codigo <> "" Then txtProveedor.Text = dl.Nombre
+        dl.Dispose()
     End Sub
 
 #End Region
