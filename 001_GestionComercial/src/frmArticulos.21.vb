@@ -71,7 +71,7 @@ Partial Public Class frmArticulos
 	Private Sub mnuCopiarMedidasCombinacion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCopiarMedidasCombinacion.Click
 		' Only the first selected cell is taken as the source. Its size comes from column 0 of its
 		' row and its colour from the column name.
-		If dgCombinacionesMedidas.SelectedCells.Count > 0 And IsNumeric(txtCodigo.Tag) And btnGuardar.Enabled Then
+		If dgCombinacionesMedidas.SelectedCells.Count > 0 AndAlso dgCombinacionesMedidas.SelectedCells(0).ColumnIndex > 0 And IsNumeric(txtCodigo.Tag) And btnGuardar.Enabled Then
 			CombinacionMedidasNArticuloCopia = txtCodigo.Text
 			CombinacionMedidasTallaCopia = CStr(dgCombinacionesMedidas.Rows(dgCombinacionesMedidas.SelectedCells(0).RowIndex).Cells(0).Value)
 			CombinacionMedidasColorCopia = dgCombinacionesMedidas.Columns(dgCombinacionesMedidas.SelectedCells(0).ColumnIndex).Name
@@ -136,7 +136,7 @@ Partial Public Class frmArticulos
 	End Sub
 
 	Private Sub mnuCopiarMateriasPrimasCombinacion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCopiarMateriasPrimasCombinacion.Click
-		If dgCombinacionesMatPrimas.SelectedCells.Count > 0 And IsNumeric(txtCodigo.Tag) And btnGuardar.Enabled Then
+		If dgCombinacionesMatPrimas.SelectedCells.Count > 0 AndAlso dgCombinacionesMatPrimas.SelectedCells(0).ColumnIndex > 0 And IsNumeric(txtCodigo.Tag) And btnGuardar.Enabled Then
 			CombinacionMateriasPrimasNArticuloCopia = txtCodigo.Text
 			CombinacionMateriasPrimasTallaCopia = CStr(dgCombinacionesMatPrimas.Rows(dgCombinacionesMatPrimas.SelectedCells(0).RowIndex).Cells(0).Value)
 			CombinacionMateriasPrimasColorCopia = dgCombinacionesMatPrimas.Columns(dgCombinacionesMatPrimas.SelectedCells(0).ColumnIndex).Name

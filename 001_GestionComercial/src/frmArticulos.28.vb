@@ -216,7 +216,7 @@ Partial Public Class frmArticulos
     ''' edited (save button enabled) and txtCodigo.Tag is numeric.
     ''' </summary>
     Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
-        If dgCombinacionesEscandallo.SelectedCells.Count > 0 And IsNumeric(txtCodigo.Tag) And btnGuardar.Enabled Then
+        If dgCombinacionesEscandallo.SelectedCells.Count > 0 AndAlso dgCombinacionesEscandallo.SelectedCells(0).ColumnIndex > 0 And IsNumeric(txtCodigo.Tag) And btnGuardar.Enabled Then
             CombinacionEscandalloNArticuloCopia = txtCodigo.Text
             CombinacionEscandalloTallaCopia = dgCombinacionesEscandallo.Rows.Item(dgCombinacionesEscandallo.SelectedCells.Item(0).RowIndex).Cells(0).Value
             CombinacionEscandalloColorCopia = dgCombinacionesEscandallo.Columns.Item(dgCombinacionesEscandallo.SelectedCells.Item(0).ColumnIndex).Name
@@ -391,7 +391,7 @@ Partial Public Class frmArticulos
     ''' Name) and enables the FT paste menu.
     ''' </summary>
     Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
-        If dgCombinacionesFT.SelectedCells.Count > 0 And IsNumeric(txtCodigo.Tag) And btnGuardar.Enabled Then
+        If dgCombinacionesFT.SelectedCells.Count > 0 AndAlso dgCombinacionesFT.SelectedCells(0).ColumnIndex > 0 And IsNumeric(txtCodigo.Tag) And btnGuardar.Enabled Then
             CombinacionFTNArticuloCopia = txtCodigo.Text
             CombinacionFTTallaCopia = dgCombinacionesFT.Rows.Item(dgCombinacionesFT.SelectedCells.Item(0).RowIndex).Cells(0).Value
             CombinacionFTColorCopia = dgCombinacionesFT.Columns.Item(dgCombinacionesFT.SelectedCells.Item(0).ColumnIndex).Name
