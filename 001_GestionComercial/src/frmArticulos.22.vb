@@ -100,6 +100,7 @@ Partial Public Class frmArticulos
     Private Sub dgComposicion_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgComposicion.CellEndEdit
         If textoDgReferencias IsNot Nothing Then
             RemoveHandler textoDgReferencias.TextChanged, AddressOf editingControlNum_TextChanged
+            RemoveHandler textoDgReferencias.TextChanged, AddressOf textoDgTextoReferencias_TextChanged
         End If
         Dim ArticuloCompuesto As New clsDatosArticulo
         Select Case dgComposicion.Columns(e.ColumnIndex).Name
