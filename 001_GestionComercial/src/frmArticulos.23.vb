@@ -20,7 +20,7 @@ Partial Public Class frmArticulos
     Private Sub dgTallas_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTallas.CellEndEdit
         ' The grid reuses one editing TextBox for every cell. The handler attached in
         ' EditingControlShowing is detached here so handlers do not pile up on the next edit.
-        If Not textoDgReferencias Is Nothing Then RemoveHandler textoDgReferencias.TextChanged, AddressOf editingControlNum_TextChanged
+        If Not textoDgReferencias Is Nothing Then RemoveHandler textoDgReferencias.TextChanged, AddressOf editingControlNum_TextChanged : RemoveHandler textoDgReferencias.TextChanged, AddressOf textoDgTextoReferencias_TextChanged
         Dim nombreCol As String = dgTallas.Columns(e.ColumnIndex).Name
         If nombreCol = cTallaTallas.Name Then
             If dgTallas.Item(e.ColumnIndex, e.RowIndex).Value <> "" Then
@@ -140,7 +140,7 @@ Partial Public Class frmArticulos
     Private Sub dgColores_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgColores.CellEndEdit
         ' Detaches the handler attached in EditingControlShowing, because the editing TextBox is
         ' reused for the next cell.
-        If Not textoDgReferencias Is Nothing Then RemoveHandler textoDgReferencias.TextChanged, AddressOf editingControlNum_TextChanged
+        If Not textoDgReferencias Is Nothing Then RemoveHandler textoDgReferencias.TextChanged, AddressOf editingControlNum_TextChanged : RemoveHandler textoDgReferencias.TextChanged, AddressOf textoDgTextoReferencias_TextChanged
         Dim nombreCol As String = dgColores.Columns(e.ColumnIndex).Name
         If nombreCol = cColorColores.Name Then
             If dgColores.Item(e.ColumnIndex, e.RowIndex).Value <> "" Then
