@@ -283,12 +283,13 @@ Partial Public Class frmArticulos
                     Me.listaImagenes.SelectedItems(0).SubItems(3).Text = TextoNumerico(Mid(dlg.cbImpresion.Text, 1, 2), "0", -1, False)
                     Me.listaImagenes.SelectedItems(0).Tag = dlg.Imagen1
                 Else
+                    Me.listaImagenes.SelectedItems(0).Remove()
                     Dim Cod As String
                     Cod = codigoSeccion(dlg.Seccion)
 
 
                     For i = 0 To Me.listaImagenes.Groups.Count - 1
-                        If Me.listaImagenes.Groups(i).Name.ToUpper.Trim = Seccion.ToUpper.Trim Then
+                        If Me.listaImagenes.Groups(i).Name.ToUpper.Trim = dlg.Seccion.ToUpper.Trim Then
                             Dim lstItem As ListViewItem
                             lstItem = listaImagenes.Items.Add(Cod)
                             lstItem.SubItems.Add(Pie)
@@ -304,13 +305,13 @@ Partial Public Class frmArticulos
 
 
                     If pasado = False Then
-                        Me.listaImagenes.Groups.Add(Seccion, Seccion)
+                        Me.listaImagenes.Groups.Add(dlg.Seccion, dlg.Seccion)
                         Dim lstItem As ListViewItem
                         lstItem = listaImagenes.Items.Add(Cod)
                         lstItem.SubItems.Add(Pie)
                         lstItem.SubItems.Add(IIf(dlg.imgPrincipal = True, "SI", "NO"))
                         lstItem.SubItems.Add(TextoNumerico(Mid(dlg.cbImpresion.Text, 1, 2), "0", -1, False))
-                        lstItem.Group = Me.listaImagenes.Groups(Seccion)
+                        lstItem.Group = Me.listaImagenes.Groups(dlg.Seccion)
                         lstItem.Tag = Me.Imagen
                         lstItem = Nothing
                     End If
