@@ -93,8 +93,10 @@ Partial Public Class frmArticulos
                     dgEscandallo.Rows(dgEscandallo.Rows.Count - 1).Cells(cPorcentajeEscandallo.Name).Style.BackColor = Color.LightGreen
                     dgEscandallo.Rows(dgEscandallo.Rows.Count - 1).Cells(cValorEscandallo.Name).Style.BackColor = Color.LightGreen
                 End If
-                dgEscandallo.Rows(dgEscandallo.Rows.Count - 1).Cells(cDescripcionEscandallo.Name).Style.BackColor = Color.LightGoldenrodYellow
-                dgEscandallo.Rows(dgEscandallo.Rows.Count - 1).Cells(cSubtotal.Name).Style.BackColor = Color.LightGoldenrodYellow
+                If Tipo = 0 OrElse Tipo = 1 Then
+                    dgEscandallo.Rows(dgEscandallo.Rows.Count - 1).Cells(cDescripcionEscandallo.Name).Style.BackColor = Color.LightGoldenrodYellow
+                    dgEscandallo.Rows(dgEscandallo.Rows.Count - 1).Cells(cSubtotal.Name).Style.BackColor = Color.LightGoldenrodYellow
+                End If
             End If
 
         Next
@@ -172,8 +174,10 @@ Partial Public Class frmArticulos
                     dgEscandalloVarios.Rows(dgEscandalloVarios.Rows.Count - 1).Cells(cPorcentajeEscandalloVarios.Name).Style.BackColor = Color.LightGreen
                     dgEscandalloVarios.Rows(dgEscandalloVarios.Rows.Count - 1).Cells(cValorEscandalloVarios.Name).Style.BackColor = Color.LightGreen
                 End If
-                dgEscandalloVarios.Rows(dgEscandalloVarios.Rows.Count - 1).Cells(cDescripcionEscandalloVarios.Name).Style.BackColor = Color.LightGoldenrodYellow
-                dgEscandalloVarios.Rows(dgEscandalloVarios.Rows.Count - 1).Cells(cSubtotalEscandalloVarios.Name).Style.BackColor = Color.LightGoldenrodYellow
+                If Tipo = 0 OrElse Tipo = 1 Then
+                    dgEscandalloVarios.Rows(dgEscandalloVarios.Rows.Count - 1).Cells(cDescripcionEscandalloVarios.Name).Style.BackColor = Color.LightGoldenrodYellow
+                    dgEscandalloVarios.Rows(dgEscandalloVarios.Rows.Count - 1).Cells(cSubtotalEscandalloVarios.Name).Style.BackColor = Color.LightGoldenrodYellow
+                End If
             End If
 
         Next
