@@ -107,6 +107,7 @@ Partial Public Class frmArticulos
                 ValidarDatosFilaNivelesSaldo(fila)
             End If
         End If
+        dlgBusqueda.Dispose()
     End Sub
 
     Private Function NuevaFilaNivelesSaldo() As Integer
