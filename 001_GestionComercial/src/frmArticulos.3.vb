@@ -384,7 +384,7 @@ Partial Public Class frmArticulos
         dgComposicion.Rows.Clear()
         txtCosteTotalMateriasPrimas.Text = ""
 
-        If cbTipoIVA.Items.Count > 0 Then cbTipoIVA.SelectedIndex = 1 Else cbTipoIVA.SelectedIndex = 0
+        cbTipoIVA.SelectedIndex = Math.Min(1, cbTipoIVA.Items.Count - 1)
 
         CombinacionPreciosNArticuloCopia = ""
         CombinacionPreciosColorCopia = ""
