@@ -305,7 +305,11 @@ Partial Public Class frmArticulos
 
     Private Sub btnEliminarEtiqueta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarEtiqueta.Click
         Do While dgUnidades.SelectedRows.Count > 0
-            dgUnidades.Rows.Remove(dgUnidades.SelectedRows(0))
+            If Not dgUnidades.SelectedRows(0).IsNewRow Then
+                dgUnidades.Rows.Remove(dgUnidades.SelectedRows(0))
+            Else
+                dgUnidades.SelectedRows(0).Selected = False
+            End If
         Loop
     End Sub
 
