@@ -188,6 +188,8 @@ Partial Public Class frmArticulos
                 Else
                     lbGrupoTallas.Text = ""
                 End If
+            Else
+                lbGrupoTallas.Text = ""
             End If
 
             If ExtraeCampo(Resultado.Rows(0).Item("NGrupoColores"), 0, "dd/MM/yy") <> 0 Then
