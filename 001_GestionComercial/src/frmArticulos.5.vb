@@ -99,7 +99,10 @@ Partial Public Class frmArticulos
     ''' </summary>
     Private Sub dgConceptos_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles dgConceptos.CellValidating
         If e.ColumnIndex = cPrecioTasa.Index Then
-            If Not IsNumeric(CStr(dgConceptos.Rows(e.RowIndex).Cells(cPrecioTasa.Name).Value)) Then dgConceptos.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = 0
+            If Not IsNumeric(CStr(e.FormattedValue)) Then
+                dgConceptos.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = 0
+                If dgConceptos.EditingControl IsNot Nothing Then dgConceptos.EditingControl.Text = "0"
+            End If
         End If
     End Sub
 
