@@ -294,6 +294,7 @@ Partial Public Class frmArticulos
                 CalcularCosteTotalComposicion()
             End If
         End If
+        Dialogo.Dispose()
     End Sub
 
     Private Function NuevaFilaComposicion() As Integer

@@ -375,6 +375,7 @@ Partial Public Class frmArticulos
                 Next
             End If
         End If
+        dlg.Dispose()
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click

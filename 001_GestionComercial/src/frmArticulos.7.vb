@@ -298,6 +298,7 @@ Partial Public Class frmArticulos
             btnImprimir.Enabled = True
             CargarArticulo(buscador.Codigo)
         End If
+        buscador.Dispose()
 
 
     End Sub
