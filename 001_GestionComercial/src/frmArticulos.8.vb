@@ -687,7 +687,6 @@ Partial Public Class frmArticulos
                     End If
                 Next
 
-                tbColores = clsDatosArticulo.CargarTablaColores(txtCodigo.Text)
                 dv2 = New DataView(tbColores)
 
 
@@ -701,12 +700,13 @@ Partial Public Class frmArticulos
 
 
                             For Each FilaTallas As DataGridViewRow In dgTallas.Rows
-                                If Not FilaTallas.IsNewRow Then
+                                dv1.RowFilter = "Talla='" & EscaparComillas(FilaTallas.Cells(cTallaTallas.Name).Value) & "'"
+                                If Not FilaTallas.IsNewRow AndAlso dv1.Count > 0 Then
                                     Dim Talla As String = FilaTallas.Cells(cTallaTallas.Name).Value
                                     For Each Fila As DataRow In tbAlmacen.Rows
                                         Dim NAlmacen As String = ExtraeCampo(Fila("NAlmacen"), "", "dd/MM/yy")
 
-                                        EjecutaSQL("Insert into StockArticulos (NArticulo,Color,Talla,NAlmacen,CodBarras,StockAct,StockMin) values ('" & txtCodigo.Text & "','" & EscaparComillas(Col) & "','" & EscaparComillas(Talla) & "','" & EscaparComillas(NAlmacen) & "','" & txtCodigo.Text & "','0','0')", True, Nothing, Nothing)
+                                        EjecutaSQL("Insert into StockArticulos (NArticulo,Color,Talla,NAlmacen,CodBarras,StockAct,StockMin) values ('" & txtCodigo.Text & "','" & EscaparComillas(Col) & "','" & EscaparComillas(Talla) & "','" & EscaparComillas(NAlmacen) & "','" & Codigo2 & "','0','0')", True, Nothing, Nothing)
 
                                     Next
 
@@ -971,10 +971,13 @@ Partial Public Class frmArticulos
                     Comando.Parameters.Add(p4)
                     Comando.Parameters.Add(p7)
                     Conexion.Open()
-                    Comando.CommandText = Cadena
-                    Comando.ExecuteNonQuery()
-                    Comando.Parameters.Clear()
-                    Conexion.Close()
+                    Try
+                        Comando.CommandText = Cadena
+                        Comando.ExecuteNonQuery()
+                    Finally
+                        Comando.Parameters.Clear()
+                        Conexion.Close()
+                    End Try
                 Next
             Next
 
@@ -1073,10 +1076,13 @@ Partial Public Class frmArticulos
 
 
             Conexion.Open()
-            Comando.CommandText = Cadena
-            Comando.ExecuteNonQuery()
-            Comando.Parameters.Clear()
-            Conexion.Close()
+            Try
+                Comando.CommandText = Cadena
+                Comando.ExecuteNonQuery()
+            Finally
+                Comando.Parameters.Clear()
+                Conexion.Close()
+            End Try
 
         Next
 
