@@ -9,8 +9,9 @@ Public Class frmBuscadorPedidosEntrada
             Cancelar()
         ElseIf (Not ModoPda2 And e.KeyCode = Keys.F22) Or (ModoPda2 And e.KeyCode = Keys.Enter) Then
             ' Accept only when the list has focus, so Enter in the filter fields does not
-            ' continue.
-            If Tabla.Focused = True Then
+            ' continue. In the second terminal mode Enter on the list ticks orders instead,
+            ' and the accept button continues.
+            If Tabla.Focused = True And Not (ModoPda2 And e.KeyCode = Keys.Enter) Then
                 Aceptar()
             End If
         End If
