@@ -206,10 +206,9 @@ Partial Public Class frmClientes
                     strDisenio = "null"
                 End If
                 If dtFechaBaja.Checked Then
-                    ' Concatenating the date turns it into text in the current culture's format,
-                    ' so the database must accept that format. The same applies to FechaAlta
-                    ' below.
-                    strFechaBaja = "'" & dtFechaBaja.Value & "'"
+                    ' The date is formatted by the shared date helper. The same applies to
+                    ' FechaAlta below.
+                    strFechaBaja = "'" & SqlFecha(dtFechaBaja.Value, True) & "'"
                 Else
                     ' An unchecked picker means the customer has no leaving date.
                     strFechaBaja = "NULL"
@@ -247,7 +246,7 @@ Partial Public Class frmClientes
                                "PorcB='" & IIf(txtPorcB.Text <> "", Replace(Replace(txtPorcB.Text, ",", "."), "'", "''"), "0") & "'," & _
                                ("Web='" & Replace(txtWeb.Text, "'", "''") & "',NIVA='") + Replace(ExtraeCampo(cbTipoIVA.SelectedValue, "", "dd/MM/yy"), "'", "''") + "'," & _
                                "NRetencion='" + Replace(ExtraeCampo(cbRetencion.SelectedValue, "", "dd/MM/yy"), "'", "''") + "'," & _
-                               "FechaAlta='" & dtFechaAlta.Value & "',FechaBaja=" & strFechaBaja & "," & _
+                               "FechaAlta='" & SqlFecha(dtFechaAlta.Value, True) & "',FechaBaja=" & strFechaBaja & "," & _
                                "FPago='" & cbFormaPago.SelectedIndex & "'," & _
                                "CPago='" & Replace(lbNFPago.Text, "'", "''") & "'," & _
                                "DiaPago1='" & Replace(Replace(txtDiaPago1.Text, ",", "."), "'", "''") & "'," & _
@@ -294,7 +293,7 @@ Partial Public Class frmClientes
                                Replace(txtCodigo.Text, "'", "''") & "','" & Replace(txtNombre.Text, "'", "''") & "','" & Replace(txtNombreComercial.Text, "'", "''") & "','" & CodTipoCliente & "','" & _
                                Replace(txtNIF.Text, "'", "''") & "','" & Replace(txtGLN.Text, "'", "''") & "'," & tarifa & "," & grupotarifa & "," & strDisenio & "," & representante & "," & representante2 & ",'" & _
                                Replace(txtCodContable.Text, "'", "''") & "','" & Replace(txtCuentaDev.Text, "'", "''") & "','" & _
-                               Replace(txtCodNorma.Text, "'", "''") & "','" & Replace(txtCodAdelanto.Text, "'", "''") & "','" & dtFechaAlta.Value & "'," & strFechaBaja & ",'" & Replace(txtDireccion.Text, "'", "''") & "','" & _
+                               Replace(txtCodNorma.Text, "'", "''") & "','" & Replace(txtCodAdelanto.Text, "'", "''") & "','" & SqlFecha(dtFechaAlta.Value, True) & "'," & strFechaBaja & ",'" & Replace(txtDireccion.Text, "'", "''") & "','" & _
                                Replace(txtCodPostal.Text, "'", "''") & "'," & localidad & "," & provincia & "," & pais & ",'" & _
                                Replace(txtTelefono.Text, "'", "''") & "','" & Replace(txtTelefono2.Text, "'", "''") & "','" & Replace(txtFax.Text, "'", "''") & "','" & _
                                Replace(TextoNumerico(txtDtoProntoPago.Text, "0", -1, False), ",", ".") & "','" & _

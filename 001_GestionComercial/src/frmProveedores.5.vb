@@ -71,7 +71,7 @@ Partial Public Class frmProveedores
                         ",NGasto='" & ExtraeCodigoGasto(cbTipoGasto.Text) & "', Nombre='" & TextoSQL(txtNombre.Text) & "',NTipoOperacion='" & ExtraeCampo(cbTipoOperacion.SelectedValue, , "dd/MM/yy") & "'" & _
                         ", CodContable='" & TextoSQL(txtCodContable.Text) & "',Direccion='" & TextoSQL(txtDireccion.Text) & "',CPostal='" & TextoSQL(txtCPostal.Text) & "',Poblacion='" & TextoSQL(txtPoblacion.Text) & "'" & _
                         ", Provincia='" & TextoSQL(txtProvincia.Text) & "', Pais='" & TextoSQL(txtPais.Text) & "', Telefono='" & TextoSQL(txtTelefono.Text) & "',Telefono2='" & TextoSQL(txtTelefono2.Text) & "',Fax='" & TextoSQL(txtFax.Text) & "', EMail='" & TextoSQL(txtEMail.Text) & "'" & _
-                        ", Observaciones='" & TextoSQL(txtObservaciones.Text) & "',ObservacionesAlb='" & TextoSQL(txtObservacionesAlbaranes.Text) & "',ObservacionesFact='" & TextoSQL(txtObservacionesFacturas.Text) & "',Web='" & TextoSQL(txtWeb.Text) & "',MostrarObservacionesAlb='" & IIf(chMostrarObservacionesAlbaranes.Checked, 1, 0) & "',MostrarObservacionesFact='" & IIf(chMostrarObservacionesFacturas.Checked, 1, 0) & "',NIVA='" & ExtraeCodigoIVA(cbTipoIVA.Text) & "',FechaAlta='" & dtFechaAlta.Value & "',FPago='" & cbFormaPago.SelectedIndex & "', CPago='" & TextoSQL(lbNFPago.Text) & "',DiaPago1='" & TextoSQL(Replace(txtDiaPago1.Text, ",", ".")) & "',DiaPago2='" & TextoSQL(Replace(txtDiaPago2.Text, ",", ".")) & "',DiaPago3='" & TextoSQL(Replace(txtDiaPago3.Text, ",", ".")) & "',MesNoPago='" & cbMesNoPago.SelectedIndex & "',CuentaBancaria='" & TextoSQL(BenefCuent) & "'" & _
+                        ", Observaciones='" & TextoSQL(txtObservaciones.Text) & "',ObservacionesAlb='" & TextoSQL(txtObservacionesAlbaranes.Text) & "',ObservacionesFact='" & TextoSQL(txtObservacionesFacturas.Text) & "',Web='" & TextoSQL(txtWeb.Text) & "',MostrarObservacionesAlb='" & IIf(chMostrarObservacionesAlbaranes.Checked, 1, 0) & "',MostrarObservacionesFact='" & IIf(chMostrarObservacionesFacturas.Checked, 1, 0) & "',NIVA='" & ExtraeCodigoIVA(cbTipoIVA.Text) & "',FechaAlta='" & SqlFecha(dtFechaAlta.Value, True) & "',FPago='" & cbFormaPago.SelectedIndex & "', CPago='" & TextoSQL(lbNFPago.Text) & "',DiaPago1='" & TextoSQL(Replace(txtDiaPago1.Text, ",", ".")) & "',DiaPago2='" & TextoSQL(Replace(txtDiaPago2.Text, ",", ".")) & "',DiaPago3='" & TextoSQL(Replace(txtDiaPago3.Text, ",", ".")) & "',MesNoPago='" & cbMesNoPago.SelectedIndex & "',CuentaBancaria='" & TextoSQL(BenefCuent) & "'" & _
                         " WHERE NProveedor='" & TextoSQL(txtCodigo.Text) & "'")
         Else
             'SI TRATAMOS DE CREAR UN PROVEEDOR NUEVO, VERIFICAMOS SI EXISTE
@@ -89,7 +89,7 @@ Partial Public Class frmProveedores
                        "'" & TextoSQL(txtGLN.Text) & "'," & _
                        "'" & TextoSQL(txtCodContable.Text) & "'," & _
                        "'" & ExtraeCodigoGasto(cbTipoGasto.Text) & "'," & _
-                       "'" & dtFechaAlta.Value & "'," & _
+                       "'" & SqlFecha(dtFechaAlta.Value, True) & "'," & _
                        "'" & TextoSQL(txtDireccion.Text) & "'," & _
                        "'" & TextoSQL(txtCPostal.Text) & "'," & _
                        "'" & TextoSQL(txtPoblacion.Text) & "'," & _
