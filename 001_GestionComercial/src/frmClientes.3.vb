@@ -132,7 +132,10 @@ Partial Public Class frmClientes
         btnSiguiente.Enabled = False
         Limpiar()
         CargarContactos("")
+        CargarCuentasBancarias("")
+        CargarPrecios("")
         CargarDirecciones("")
+        CargarListaEntregas()
     End Sub
 
     Private Sub btnBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscar.Click
