@@ -138,10 +138,10 @@ Partial Public Class frmClientes
         TablaCuentas.Items.Clear()
         ConsultaSQL("SELECT * FROM CuentasBancarias WHERE NCliente='" & Replace(NCliente, "'", "''") & "' ORDER BY NCuenta", rs)
         For Each miReg As DataRow In rs.Tables(0).Rows
-            TablaCuentas.Items.Add(miReg!NCuenta)
-            TablaCuentas.Items(TablaCuentas.Items.Count - 1).SubItems.Add(miReg!Nombre)
-            TablaCuentas.Items(TablaCuentas.Items.Count - 1).SubItems.Add(miReg!IBAN)
-            TablaCuentas.Items(TablaCuentas.Items.Count - 1).SubItems.Add(miReg!Entidad + "-" + miReg!Oficina + "-" + miReg!DC + "-" + miReg!Cuenta)
+            TablaCuentas.Items.Add(ExtraeCampo(miReg!NCuenta, "", "dd/MM/yy"))
+            TablaCuentas.Items(TablaCuentas.Items.Count - 1).SubItems.Add(ExtraeCampo(miReg!Nombre, "", "dd/MM/yy"))
+            TablaCuentas.Items(TablaCuentas.Items.Count - 1).SubItems.Add(ExtraeCampo(miReg!IBAN, "", "dd/MM/yy"))
+            TablaCuentas.Items(TablaCuentas.Items.Count - 1).SubItems.Add(ExtraeCampo(miReg!Entidad, "", "dd/MM/yy") & "-" & ExtraeCampo(miReg!Oficina, "", "dd/MM/yy") & "-" & ExtraeCampo(miReg!DC, "", "dd/MM/yy") & "-" & ExtraeCampo(miReg!Cuenta, "", "dd/MM/yy"))
         Next
     End Sub
 
