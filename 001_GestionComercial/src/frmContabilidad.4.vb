@@ -194,9 +194,9 @@ Partial Public Class frmContabilidad
         ' culture. With no rows checked the label shows 0.00.
         lbTotalFacturasSeleccionadas.Text = Format(Total, "#,##0.00")
 
-        ' The flag stays raised after each recalculation, so later ItemChecked events leave the
-        ' label unchanged until a Click on the list lowers the flag.
-        BloquearCalculoSeleccion1 = True
+        ' The flag stays lowered after each recalculation, so later ItemChecked events update the
+        ' label.
+        BloquearCalculoSeleccion1 = False
 
     End Sub
 
@@ -242,7 +242,7 @@ Partial Public Class frmContabilidad
             Total = Total + elemento.SubItems(6).Text
         Next
         lbTotalCobrosSeleccionados.Text = Format(Total, "#,##0.00")
-        BloquearCalculoSeleccion2 = True
+        BloquearCalculoSeleccion2 = False
 
     End Sub
     Private Sub Tabla3_ItemChecked(sender As Object, e As ItemCheckedEventArgs) Handles Tabla3.ItemChecked
@@ -262,7 +262,7 @@ Partial Public Class frmContabilidad
             Total = Total + elemento.SubItems(5).Text
         Next
         lbTotalFacturasProveedorSeleccionadas.Text = Format(Total, "#,##0.00")
-        BloquearCalculoSeleccion3 = True
+        BloquearCalculoSeleccion3 = False
 
     End Sub
 
@@ -283,7 +283,7 @@ Partial Public Class frmContabilidad
             Total = Total + elemento.SubItems(6).Text
         Next
         lbTotalPagosSeleccionados.Text = Format(Total, "#,##0.00")
-        BloquearCalculoSeleccion4 = True
+        BloquearCalculoSeleccion4 = False
 
     End Sub
 
@@ -303,7 +303,7 @@ Partial Public Class frmContabilidad
             Total = Total + elemento.SubItems(6).Text
         Next
         lbTotalDevolucionesSeleccionadas.Text = Format(Total, "#,##0.00")
-        BloquearCalculoSeleccion5 = True
+        BloquearCalculoSeleccion5 = False
 
     End Sub
 
