@@ -407,7 +407,7 @@ Public Class frmAlbaranes
 
     Private Sub Archivar()
         If dgAlbaranes.SelectedRows.Count > 0 Then
-            If MsgBox("¿Desea archivar los albaranes seleccionados?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
+            If MsgBox("¿Desea archivar los albaranes seleccionados?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 For Each d As DataGridViewRow In dgAlbaranes.SelectedRows
                     EjecutaSQL("UPDATE Albaranes SET Archivado='1' WHERE NAlbaran='" & SqlStr(d.Cells(cNAlbaran.Name).Value) & "'")
                 Next
@@ -418,7 +418,7 @@ Public Class frmAlbaranes
 
     Private Sub Desarchivar()
         If dgAlbaranes.SelectedRows.Count > 0 Then
-            If MsgBox("¿Desea desarchivar los albaranes seleccionados?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
+            If MsgBox("¿Desea desarchivar los albaranes seleccionados?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 For Each d As DataGridViewRow In dgAlbaranes.SelectedRows
                     EjecutaSQL("UPDATE Albaranes SET Archivado='0' WHERE NAlbaran='" & SqlStr(d.Cells(cNAlbaran.Name).Value) & "'")
                 Next

@@ -220,7 +220,7 @@ Public Class frmAlbaranesEntrada
         Dim i As Integer
 
         If Tabla.SelectedItems.Count > 0 Then
-            If MsgBox("¿Desea archivar los albaranes seleccionados?", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If MsgBox("¿Desea archivar los albaranes seleccionados?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 For i = 0 To Tabla.SelectedItems.Count - 1
                     SQL = "UPDATE AlbaranesEntrada SET Archivado='1' WHERE NAlbaran='" & Tabla.SelectedItems(i).Text.Replace("'", "''") & "'"
                     EjecutaSQL(SQL, True, Nothing, Nothing)
@@ -364,7 +364,7 @@ Public Class frmAlbaranesEntrada
         Dim i As Integer
 
         If Tabla.SelectedItems.Count > 0 Then
-            If MsgBox("¿Desea desarchivar los albaranes seleccionados?", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If MsgBox("¿Desea desarchivar los albaranes seleccionados?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 For i = 0 To Tabla.SelectedItems.Count - 1
                     SQL = "UPDATE AlbaranesEntrada SET Archivado='0' WHERE NAlbaran='" & Tabla.SelectedItems(i).Text.Replace("'", "''") & "'"
                     EjecutaSQL(SQL, True, Nothing, Nothing)

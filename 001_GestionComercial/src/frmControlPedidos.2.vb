@@ -529,7 +529,7 @@ Partial Public Class frmControlPedidos
 
     Private Sub Eliminar()
         If Tabla.SelectedRows.Count > 0 Then
-            If MsgBox("¿Desea eliminar los pedidos seleccionados?", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If MsgBox("¿Desea eliminar los pedidos seleccionados?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
                 ' Orders are deleted one by one, and the grid is rebuilt once after all of them.
                 For Each Fila As DataGridViewRow In Tabla.SelectedRows
@@ -626,7 +626,7 @@ Partial Public Class frmControlPedidos
     End Sub
     Private Sub Archivar()
         If Tabla.SelectedRows.Count > 0 Then
-            If MsgBox("¿Desea archivar los pedidos seleccionados?", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If MsgBox("¿Desea archivar los pedidos seleccionados?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
                 For Each Fila As DataGridViewRow In Tabla.SelectedRows
                     ' Each selected order is updated by its own statement, with the NPedido quotes
@@ -643,7 +643,7 @@ Partial Public Class frmControlPedidos
 #Region "Desarchivar Pedidos"
     Private Sub Desarchivar()
         If Tabla.SelectedRows.Count > 0 Then
-            If MsgBox("¿Desea desarchivar los albaranes seleccionados?", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            If MsgBox("¿Desea desarchivar los albaranes seleccionados?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
                 For Each Fila As DataGridViewRow In Tabla.SelectedRows
                     EjecutaSQL("UPDATE PEDIDOS SET Archivado=0 WHERE NPedido='" & Convert.ToString(Fila.Cells(cNPedido.Name).Value).Replace("'", "''") & "'", True, Nothing, Nothing)

@@ -621,7 +621,7 @@ Public Class frmFacturasEntrada
     Private Sub Archivar()
         '¿Archivamos el documento?
         If Tabla.SelectedItems.Count > 0 Then
-            If MsgBox("¿Desea archivar las facturas seleccionadas?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
+            If MsgBox("¿Desea archivar las facturas seleccionadas?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 Dim i As Integer
                 '¿Recorremos todas las selecciones para archivarlas
                 For i = 0 To Tabla.SelectedItems.Count - 1
@@ -636,7 +636,7 @@ Public Class frmFacturasEntrada
 
     Private Sub Desarchivar()
         If Tabla.SelectedItems.Count > 0 Then
-            If MsgBox("¿Desea desarchivar las facturas seleccionadas?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
+            If MsgBox("¿Desea desarchivar las facturas seleccionadas?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 Dim i As Integer
                 ' Only the invoice is unarchived. Delivery notes archived together with it keep
                 ' Archivado = 1.

@@ -397,7 +397,7 @@ Public Class frmPedidosEntrada
     ''' </summary>
     Private Sub Archivar()
         If Tabla.SelectedItems.Count > 0 Then
-            If MsgBox("¿Desea archivar los pedidos seleccionados?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+            If MsgBox("¿Desea archivar los pedidos seleccionados?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                 For i As Integer = 0 To Tabla.SelectedItems.Count - 1
                     EjecutaSQL("UPDATE PEDIDOSEntrada SET Archivado=1 WHERE NPedido='" & Replace(Tabla.SelectedItems(i).Text, "'", "''") & "'", True, Nothing, Nothing)
                 Next
@@ -408,7 +408,7 @@ Public Class frmPedidosEntrada
 
     Private Sub Desarchivar()
         If Tabla.SelectedItems.Count > 0 Then
-            If MsgBox("¿Desea desarchivar los albaranes seleccionados?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+            If MsgBox("¿Desea desarchivar los albaranes seleccionados?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                 For i As Integer = 0 To Tabla.SelectedItems.Count - 1
                     EjecutaSQL("UPDATE PEDIDOSEntrada SET Archivado=0 WHERE NPedido='" & Replace(Tabla.SelectedItems(i).Text, "'", "''") & "'", True, Nothing, Nothing)
                 Next

@@ -337,7 +337,7 @@ Public Class frmTareasProduccion
 
     Private Sub Archivar()
 
-        If dgTareas.SelectedRows.Count > 0 AndAlso MsgBox("¿Desea archivar las tareas seleccionadas?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
+        If dgTareas.SelectedRows.Count > 0 AndAlso MsgBox("¿Desea archivar las tareas seleccionadas?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             For Each oDataGridViewRow As DataGridViewRow In dgTareas.SelectedRows
                 ' Quotes in the number are doubled to keep the SQL literal intact. Appending ""
                 ' turns a null cell value into an empty string.
@@ -350,7 +350,7 @@ Public Class frmTareasProduccion
 
     Private Sub Desarchivar()
 
-        If dgTareas.SelectedRows.Count > 0 AndAlso MsgBox("¿Desea desarchivar las tareas seleccionadas?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.Critical) = MsgBoxResult.Yes Then
+        If dgTareas.SelectedRows.Count > 0 AndAlso MsgBox("¿Desea desarchivar las tareas seleccionadas?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             For Each oDataGridViewRow As DataGridViewRow In dgTareas.SelectedRows
                 EjecutaSQL("UPDATE Tareas SET Archivada='0' WHERE NTarea='" & Replace(oDataGridViewRow.Cells(cNTarea.Name).Value & "", "'", "''") & "'", True, Nothing, Nothing)
             Next
