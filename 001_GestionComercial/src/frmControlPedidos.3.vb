@@ -167,6 +167,8 @@ Partial Public Class frmControlPedidos
         f.Impresora.ReportSource = rpt
         f.Impresora.Refresh()
         f.ShowDialog()
+        rpt.Close()
+        rpt.Dispose()
 
     End Sub
 
@@ -230,6 +232,9 @@ Partial Public Class frmControlPedidos
         f = New dlgSeleccionPreparacion
         f.Owner = Me
         f.ShowDialog()
+        If Not f.OK Then
+            Exit Sub
+        End If
 
         For Each fila In Tabla.SelectedRows
             dtPedidos.AddPedidos2Row(fila.Cells(cNPedido.Name).Value, fila.Cells(cFecha.Name).Value, fila.Cells(cNCliente.Name).Value)
