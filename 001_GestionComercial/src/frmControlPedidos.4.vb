@@ -108,7 +108,7 @@ Partial Public Class frmControlPedidos
         If Tabla.SelectedRows.Count > 0 Then
             ' Only the first selected row is offered for duplication, even when several rows are
             ' selected.
-            Dim resp As Object = MsgBox("¿Desea duplicar el pedido '" & Me.Tabla.SelectedRows(0).Cells(cNPedido.Name).Value & "'?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question)
+            Dim resp As Object = MsgBox("¿Desea duplicar el pedido '" & Me.Tabla.SelectedRows(0).Cells(cNPedido.Name).Value & "'?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
 
             If resp = MsgBoxResult.Yes Then
                 Dim nvecesAux As New dlgNumCopias
