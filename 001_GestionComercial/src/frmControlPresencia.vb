@@ -317,6 +317,7 @@ Public Class frmControlPresencia
                 RowAux("FechaEntrada") = UltimaSalida
                 RowAux("FechaSalida") = CDate(Fila("FechaEntrada"))
                 Tabla.Rows.InsertAt(RowAux, Indice)
+                Indice += 1
             End If
             If Not IsDBNull(Fila("FechaSalida")) Then
                 ' Keep the latest exit rather than the most recent one, so overlapping entries do
