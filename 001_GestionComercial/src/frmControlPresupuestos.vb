@@ -502,6 +502,9 @@ Public Class frmControlPresupuestos
         dlgVerImpresion.Impresora.ReportSource = InformeACargar
         dlgVerImpresion.Impresora.Refresh()
         dlgVerImpresion.ShowDialog()
+        dlgVerImpresion.Dispose()
+        InformeACargar.Close()
+        InformeACargar.Dispose()
 
     End Sub
 
