@@ -191,6 +191,7 @@ Partial Public Class frmDatosOrdenProduccion
             ''Actualizar los consumos de Materia Prima en la ventana principal
             CargarConsumosMP()
         End If
+        DlgConsumoMP.Dispose()
     End Sub
 
     Private Function ObtenerDatosProceso(ByVal IDLinea As Integer, ByVal NProceso As Integer) As Boolean
