@@ -339,6 +339,8 @@ Partial Public Class frmDatosOrdenProduccion
             ActualizarEnvases()
 
         End If
+
+        frmValidacion.Dispose()
     End Sub
 
 
