@@ -16,7 +16,7 @@ Partial Public Class frmDatosOrdenProduccion
     ''' <remarks></remarks>
     Private Sub dgResumen_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgResumen.CellDoubleClick
         ' Si se ha hecho click en una columna de unidades producidas
-        If e.ColumnIndex = cCantidad.Index Then
+        If e.ColumnIndex = cCantidad.Index AndAlso e.RowIndex >= 0 Then
 
             ' Si el artículo no tiene referencia no hace nada
             If CStr(dgResumen.Rows(e.RowIndex).Cells(cReferencia.Name).Value) = "" Then Exit Sub
