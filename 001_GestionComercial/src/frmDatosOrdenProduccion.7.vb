@@ -184,6 +184,7 @@ Partial Public Class frmDatosOrdenProduccion
                     Pro.FinalizarProcesosOrden(NOperarioActual, TerminalProduccion.NTerminal)
                     clsOrdenProduccion.SalidaTodosOperariosOrden(NOrden)
                     clsOrdenProduccion.RegistrarCambioEstadoOrden(NOperarioActual, TerminalProduccion.NTerminal, NOrden, 2)
+                    CargarEstadoOrden()
                 End If
             End If
             CargarEstadoProceso(NLinea, IDProceso)
