@@ -46,7 +46,7 @@ Partial Public Class frmDetalleAlbaran
                             If clsApli.IndiceRefCB <> 0 Then ReferenciaArt = ReferenciaCB.Split(clsApli.SeparadorCB)(clsApli.IndiceRefCB - 1)
                             If clsApli.IndiceCantCB <> 0 Then Cantidad = TextoNumerico(ReferenciaCB.Split(clsApli.SeparadorCB)(clsApli.IndiceCantCB - 1), "0", -1, False)
 
-                            Cantidad = ObtenerCantidadApliExterna()
+                            If clsApli.IndiceCantCB = 0 Then Cantidad = ObtenerCantidadApliExterna()
 
                             ' The reference part takes priority. The code part is only used, as an
                             ' exact match on NArticulo, when the reference part is empty or not
