@@ -111,7 +111,7 @@ Partial Public Class frmDetalleAlbaran
         ObtenerCantidadArticuloAlbaran = 0
 
         ' CurrentRows leaves deleted lines out of the sum.
-        Dim dv As DataView = New DataView(Albaran.dtDetalleAlbaran, "NConcepto<>'" & NConcepto & "' AND NArticulo='" & NArticulo & "' AND Talla='" & Talla & "' AND Color='" & Color & "' AND NLote='" & NLote & "'", "", DataViewRowState.CurrentRows)
+        Dim dv As DataView = New DataView(Albaran.dtDetalleAlbaran, "NConcepto<>'" & NConcepto & "' AND NArticulo='" & NArticulo & "' AND Talla='" & Replace(Talla, "'", "''") & "' AND Color='" & Replace(Color, "'", "''") & "' AND NLote='" & Replace(NLote, "'", "''") & "'", "", DataViewRowState.CurrentRows)
 
         For Each Row In dv.ToTable.Rows
             ' A null quantity counts as 0.

@@ -154,13 +154,13 @@ Partial Public Class frmDetalleAlbaran
                                     Dim fila As Integer
                                     For u As Integer = 0 To Ubicaciones.GetLength(0) - 1
                                         Stock1UnidadMedida = 0
-                                        dvStock.RowFilter = "NLote='" & NLote & "' AND NAlmacen='" & Ubicaciones(u).NAlmacen & "' AND NPasillo='" & Ubicaciones(u).Pasillo & "' AND Hilera='" & Ubicaciones(u).Hilera & "' AND Altura='" & Ubicaciones(u).Altura & "'"
+                                        dvStock.RowFilter = "NLote='" & Replace(NLote, "'", "''") & "' AND NAlmacen='" & Ubicaciones(u).NAlmacen & "' AND NPasillo='" & Ubicaciones(u).Pasillo & "' AND Hilera='" & Ubicaciones(u).Hilera & "' AND Altura='" & Ubicaciones(u).Altura & "'"
                                         If Albaran.NAlbaranModificando <> "" Then
                                             ' This filter is only set when an existing note is
                                             ' being edited. For a new note StockDeshAlbaran was
                                             ' never filled, so its count is 0 and nothing is added
                                             ' back.
-                                            dvStockDeshAlbaran.RowFilter = "NArticulo='" & nArticulo & "' AND Talla='" & Talla & "' AND Color='" & Color & "' AND NLote='" & NLote & "' AND NAlmacen='" & Ubicaciones(u).NAlmacen & "' AND NPasillo='" & Ubicaciones(u).Pasillo & "' AND Hilera='" & Ubicaciones(u).Hilera & "' AND Altura='" & Ubicaciones(u).Altura & "'"
+                                            dvStockDeshAlbaran.RowFilter = "NArticulo='" & nArticulo & "' AND Talla='" & Replace(Talla, "'", "''") & "' AND Color='" & Replace(Color, "'", "''") & "' AND NLote='" & Replace(NLote, "'", "''") & "' AND NAlmacen='" & Ubicaciones(u).NAlmacen & "' AND NPasillo='" & Ubicaciones(u).Pasillo & "' AND Hilera='" & Ubicaciones(u).Hilera & "' AND Altura='" & Ubicaciones(u).Altura & "'"
                                         End If
 
                                         fila = DialogoUbicacionesAlbaran.dgUbicaciones.Rows.Add()
