@@ -172,7 +172,7 @@ Partial Public Class frmDetalleAlbaran
                                         If .IndiceRefCB <> 0 Then carg = arg.Split(.SeparadorCB)(.IndiceRefCB - 1)
                                         If .IndiceCantCB <> 0 Then Cant = TextoNumerico(arg.Split(.SeparadorCB)(.IndiceCantCB - 1), "0", -1, False)
 
-                                        Cant = ObtenerCantidadApliExterna()
+                                        If .IndiceCantCB = 0 Then Cant = ObtenerCantidadApliExterna()
 
                                         Dim datosArticulo As New clsDatosArticulo
 
