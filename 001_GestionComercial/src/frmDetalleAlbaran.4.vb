@@ -3,6 +3,8 @@ Imports GestionComercial.clsAlbaranSalida
 Partial Public Class frmDetalleAlbaran
 	Inherits System.Windows.Forms.Form
 
+	Private ErrorAplicacionExternaBascula As Boolean
+
 	Private Sub AbrirAplicacionExterna()
 		Try
 
@@ -20,7 +22,7 @@ Partial Public Class frmDetalleAlbaran
 												 ds.Cabecera(0).Provincia, ds.Cabecera(0).Poblacion, ds.Cabecera(0).Pais, Albaran.NombreTransportista, 1, 1)
 			ds.EtiquetaBulto.WriteXml(Application.StartupPath & "\AplicacionesExternas\dtDatosEtiqueta.xml", XmlWriteMode.WriteSchema, True)
 
-			Dim entrada As New Process
+			Dim entrada As Process
 			' The form waits for the weighing program to exit before it reads back the file that
 			' program may have changed.
 			entrada = Process.Start(Application.StartupPath & "\AplicacionesExternas\LectorBasculas.exe")
@@ -29,6 +31,7 @@ Partial Public Class frmDetalleAlbaran
 				System.Windows.Forms.Application.DoEvents()
 				entrada.WaitForExit()
 			Loop
+			entrada.Dispose()
 			' If the external program removed the file, the lines already on screen are kept
 			' unchanged.
 			If IO.File.Exists(Application.StartupPath & "\AplicacionesExternas\dtDetalleAlbaran.xml") Then
@@ -71,6 +74,7 @@ Partial Public Class frmDetalleAlbaran
 				Next
 			End If
 		Catch ex As Exception
+			ErrorAplicacionExternaBascula = True
 			MsgBox(ex.Message)
 		End Try
 	End Sub
@@ -271,9 +275,11 @@ Partial Public Class frmDetalleAlbaran
 				If IO.File.Exists(Application.StartupPath & "\AplicacionesExternas\LectorBasculas.exe") Then
 					btnModificar.PerformClick()
 					AbrirAplicacionExterna()
-					btnGuardar.PerformClick()
-					Me.Close()
-					Exit Sub
+					If Not ErrorAplicacionExternaBascula Then
+						btnGuardar.PerformClick()
+						Me.Close()
+						Exit Sub
+					End If
 				End If
 			Else
 				If NAlbaranCargar <> "" Then
@@ -447,7 +453,7 @@ Partial Public Class frmDetalleAlbaran
 			' The group collected so far is flushed only when the line number changes. The last
 			' group is flushed after the loop.
 			If Linea <> row("NLinea") Then
-				If Linea <> -1 Then
+				If Linea <> -1 AndAlso Linea < dgConceptos.Rows.Count Then
 					dgConceptos.Rows(Linea).Cells(cTasas.Index).Tag = dtSel
 					dgConceptos.Rows(Linea).Cells(cTotalTasas.Index).Value = Total_Tasas
 					dtSel = New dsAplicacion.TasasDocumentosDataTable
