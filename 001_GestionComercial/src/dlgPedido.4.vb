@@ -101,7 +101,7 @@ Partial Public Class dlgPedido
                     txtEmailEnvioCliente.Focus()
                     Exit Sub
                 End If
-            Else
+            ElseIf rbEnvioFax.Checked Then
                 If txtFaxEnvioCliente.Text = "" Then
                     MsgBox("Atención: Debe especificar el fax para el envío del pedido al cliente", MsgBoxStyle.Exclamation)
                     txtFaxEnvioCliente.Focus()

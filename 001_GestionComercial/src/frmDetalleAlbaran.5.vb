@@ -395,14 +395,14 @@ Partial Public Class frmDetalleAlbaran
             End If
         End If
         If chEnviarCopiaCliente.Checked Then
-            ' Any choice other than e-mail, postal mail included, requires a fax number.
+            ' E-mail requires an address and fax requires a fax number; postal mail needs neither.
             If rbEnvioEMail.Checked Then
                 If txtEmailEnvioCliente.Text = "" Then
                     MsgBox("Atención: Debe especificar el correo electrónico para el envío del albaran al cliente", MsgBoxStyle.Exclamation)
                     Me.txtEmailEnvioCliente.Focus()
                     Exit Sub
                 End If
-            Else
+            ElseIf rbEnvioFax.Checked Then
                 If txtFaxEnvioCliente.Text = "" Then
                     MsgBox("Atención: Debe especificar el fax para el envío del albaran al cliente", MsgBoxStyle.Exclamation)
                     Me.txtFaxEnvioCliente.Focus()
