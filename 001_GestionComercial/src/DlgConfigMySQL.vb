@@ -83,7 +83,7 @@ Public Class dlgConfigMySQL
             Exit Sub
         End If
 
-        SQLConex = "server=" & txtServidor.Text & ";user id=" & txtUsuario.Text & ";password=" & txtContraseña.Text & ";database=" & txtBaseDatos.Text & ""
+        SQLConex = "server=" & txtServidor.Text & ";user id=" & txtUsuario.Text & ";password=" & ValorCadenaConexion(txtContraseña.Text) & ";database=" & txtBaseDatos.Text & ""
 
         ' This is assigned before the test and stays changed even when the connection fails.
         BaseDatosApli = txtBaseDatos.Text

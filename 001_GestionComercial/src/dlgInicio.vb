@@ -84,7 +84,7 @@ Partial Public Class dlgInicio
         ' In file-export mode no connection is tested, so an unreachable server raises no error
         ' here.
         If ExportacionFichero = False Then
-            sConex = "server=" & sServ & ";user id=" & sUsuario & ";password=" & sPass & ";database=" & sBase & ""
+            sConex = "server=" & sServ & ";user id=" & sUsuario & ";password=" & ValorCadenaConexion(sPass) & ";database=" & sBase & ""
 
             Dim mError As Boolean = False
             Dim MensError As String = ""
@@ -98,7 +98,7 @@ Partial Public Class dlgInicio
                 mError = True
                 MensError = ex.Message
             Finally
-                MSConexion.Close()
+                If MSConexion IsNot Nothing Then MSConexion.Close()
             End Try
 
             ' On failure, the configuration dialog opens pre-filled with the values just read, so
