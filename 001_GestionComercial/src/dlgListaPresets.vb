@@ -29,6 +29,7 @@ Public Class dlgListaPresets
                 ' than three values the loop never runs.
                 Dim NumerodeDescriptores As Integer = RegistroPlantilla.ValueCount - 2
                 For I As Integer = 1 To NumerodeDescriptores
+                    datNombreImpresora = Nothing
                     For Each n As String In RegistroPlantilla.GetValueNames
                         Select Case n
                             ' Description is matched but ignored, so it is not read as a DEVMODE
