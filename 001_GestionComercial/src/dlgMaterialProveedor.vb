@@ -290,6 +290,9 @@ Public Class dlgMaterialProveedor
         rImp.Impresora.ReportSource = r
         rImp.Impresora.Refresh()
         rImp.ShowDialog()
+        rImp.Dispose()
+        r.Close()
+        r.Dispose()
     End Sub
 
 End Class
