@@ -125,6 +125,41 @@ Public Class StockTests
         Assert.Equal(4D, CDec(Valor("SELECT Cantidad FROM DetalleInventario WHERE NInventario='" & Inventario.NInventario & "' AND NArticulo='8105'")))
     End Sub
 
+    ''' <summary>A barcode read in a location's count (dlgInventarioUbicacion) opens the count of its article, which is
+    ''' stored at that location.</summary>
+    <Fact>
+    Public Sub UnCodigoDeBarrasLeidoCuentaSuArticuloEnLaUbicacion()
+        NuevoArticulo(8108)
+        Dim Inventario As New clsInventario
+        Dim Ubicacion As New dlgInventarioUbicacion With {.Inventario = Inventario, .NAlmacen = "01", .NPasillo = "1", .Hilera = "1", .Altura = "1"}
+        ' The article's count dialog is answered with 6 units, confirmed; one that stays open is closed.
+        Dim Atendidos As New HashSet(Of Form)
+        Dim Reloj As New Timer With {.Interval = 100}
+        AddHandler Reloj.Tick, Sub()
+                                   For Each d In Application.OpenForms.OfType(Of dlgArticuloInventario)().Where(Function(f) f.Visible).ToArray()
+                                       If Not Atendidos.Add(d) Then d.Close() : Continue For
+                                       Escribir(d, "txtStock", "6")
+                                       Miembro(Of CheckBox)(d, "chConfirmacion").Checked = True
+                                       Miembro(Of Button)(d, "btnAceptar").PerformClick()
+                                   Next
+                               End Sub
+        Try
+            Using New Avisos(DialogResult.OK)
+                Abrir(Ubicacion)
+                Reloj.Start()
+                Llamar(Ubicacion, "CompruebaCodigo", "8108")
+            End Using
+            Assert.Equal(6D, StockEnUbicacion(8108))
+        Finally
+            Reloj.Dispose()
+            Ubicacion.Dispose()
+            Inventario.FinalizarInventario()
+            For Each Tabla In {"Articulos", "StockArticulos", "MedidasArticulos", "MedidasArticulosPorDefecto", "StockUbicacion", "MovimientosArticulos", "DetalleInventario"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo='8108'")
+            Next
+        End Try
+    End Sub
+
     <Fact>
     Public Sub ElInventarioDeLaPDACuentaDosUbicacionesSeguidas()
         ' Warehouse 98 has two levels in aisle 1, row 1, each holding some of the article when the PDA opens the

@@ -133,6 +133,27 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub UnArticuloDescatalogadoSeQuitaDeLaTienda()
+        ' An article for the web, already in the shop from an earlier export, is now discontinued.
+        ModuloComun.EjecutaSQL("INSERT INTO Articulos (NArticulo, Nombre, Referencia, NFamilia, NIVA, ExportarAWEB, Descatalogado, FechaCreacion, FechaModificacion) VALUES (9903, 'Bufanda', 'W-3', '1', '01', 1, 1, GETDATE(), GETDATE())")
+        Try
+            Using Respuestas As New Avisos(DialogResult.Yes)
+                Dim Inicio = Abrir(New dlgInicio)
+                ModuloComun.EjecutaMySQL("INSERT INTO ps_product (id_product, price) VALUES (9903, 9)")
+                Miembro(Of Button)(Inicio, "btnArticulos").PerformClick()
+                Inicio.Dispose()
+            End Using
+            Dim Tienda As DataSet = Nothing
+            ModuloComun.ConsultaMySQL("SELECT id_product FROM ps_product WHERE id_product=9903", Tienda)
+            Assert.Empty(Tienda.Tables(0).Rows)
+        Finally
+            ModuloComun.EjecutaMySQL("DELETE FROM ps_product WHERE id_product=9903")
+            ModuloComun.EjecutaSQL("DELETE FROM Articulos WHERE NArticulo=9903")
+            ModuloComun.EjecutaSQL("DELETE FROM ActualizacionWeb")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LaConexionConLaTiendaSeCompruebaAlAceptarSuConfiguracion()
         Dim Dialogo = Abrir(New dlgConfigMySQL)
         Using Respuestas As New Avisos()
