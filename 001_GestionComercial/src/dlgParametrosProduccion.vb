@@ -417,6 +417,7 @@ Public Class dlgParametrosProduccion
             pIntervaloValores.Visible = False
         ElseIf cbTipo.SelectedIndex = 1 Then
             pIntervaloValores.Visible = True
+            gbTablaValores.Visible = False
         Else
             pIntervaloValores.Visible = False
             gbTablaValores.Visible = False
