@@ -303,4 +303,31 @@ Public Class StockTests
             ModuloComun.EjecutaSQL("DELETE FROM Pedidos WHERE NPedido='" & NPedido & "'")
         End Try
     End Sub
+
+    ''' <summary>The movements of a location up to a past date (dlgMovimientosArticuloUbicacion) start from the stock of that
+    ''' date: an entry made after it is not in the first row's stock.</summary>
+    <Fact>
+    Public Sub LosMovimientosHastaUnDiaPasadoEmpiezanEnElStockDeEseDia()
+        NuevoArticulo(8151)
+        Try
+            ' An entry of 10 ten days ago (the movement takes the server's date), and one of 5 today.
+            For Each Cantidad In {10, 5}
+                ModuloComun.EjecutaSQL("UPDATE MovimientosArticulos SET Fecha=@F WHERE NArticulo='8151'", False, {New SqlClient.SqlParameter("@F", Now.AddDays(-10))})
+                clsDatosArticulo.OperacionStock("8151", "NINGUNA", "NINGUNO", "01", "1", "1", "1", Cantidad, clsDatosArticulo.OperacionesStock.Sumar,
+                                                clsDatosArticulo.TiposDocumentos.AjusteStock, "E" & Cantidad, 1, Now, 1)
+            Next
+            Using d = FormulariosPrueba.Abrir(New dlgMovimientosArticuloUbicacion With {.NArticulo = 8151, .Talla = "NINGUNA", .Color = "NINGUNO",
+                                                  .NLote = "", .NAlmacen = "01", .NPasillo = 1, .Hilera = 1, .Altura = 1})
+                FormulariosPrueba.Miembro(Of DateTimePicker)(d, "dtHasta").Value = Now.Date.AddDays(-5)
+                FormulariosPrueba.Llamar(d, "GeneraTabla")
+                Dim Tabla = FormulariosPrueba.Miembro(Of DataGridView)(d, "Tabla")
+                Assert.Equal(1, Tabla.Rows.Count)
+                Assert.Equal(10D, CDec(Tabla.Rows(0).Cells("cStock").Value))
+            End Using
+        Finally
+            For Each Tabla In {"MovimientosArticulos", "StockUbicacion", "StockArticulos", "MedidasArticulos", "MedidasArticulosPorDefecto", "Articulos"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo='8151'")
+            Next
+        End Try
+    End Sub
 End Class

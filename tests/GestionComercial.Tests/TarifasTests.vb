@@ -126,4 +126,24 @@ Public Class TarifasTests
             ModuloComun.EjecutaSQL("DELETE FROM GruposTarifas WHERE NGrupo IN ('" & Codigo & "','" & (Codigo + 1) & "')")
         End Try
     End Sub
+
+    ''' <summary>A tariff priced from the cost (25% more) follows the cost box of a combination's prices (dlgPreciosCombinacion)
+    ''' as it is typed: a lone minus sign counts as cost 0, then 10 gives 12.50.</summary>
+    <Fact>
+    Public Sub UnCosteAMedioEscribirCuentaComoCero()
+        DatosAlmacenPruebas.Preparar()
+        ModuloComun.EjecutaSQL("INSERT INTO DetalleTarifas (NTarifa,TipoEleccion,CodigoEleccion,TipoOperacion,ValorOperacion,TipoTarifa) VALUES ('T9471',6,'94701',0,25,0)")
+        Try
+            Using d As New dlgPreciosCombinacion With {.NArticulo = "94701"}
+                Dim Fila = d.dgTarifas.Rows.Add()
+                d.dgTarifas.Rows(Fila).Cells(d.cNTarifa.Name).Value = "T9471"
+                d.txtPrecioCoste.Text = "-"
+                Assert.Equal(Format(0D, "0.00"), CStr(d.dgTarifas.Rows(Fila).Cells(d.cPrecioTarifa.Name).Value))
+                d.txtPrecioCoste.Text = "10"
+                Assert.Equal(Format(12.5D, "0.00"), CStr(d.dgTarifas.Rows(Fila).Cells(d.cPrecioTarifa.Name).Value))
+            End Using
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM DetalleTarifas WHERE NTarifa='T9471'")
+        End Try
+    End Sub
 End Class
