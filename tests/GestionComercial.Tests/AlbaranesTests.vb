@@ -233,4 +233,21 @@ Public Class AlbaranesTests
             ModuloComun.EjecutaSQL("DELETE FROM Proveedores WHERE NProveedor='9953'")
         End Try
     End Sub
+
+    ''' <summary>A series of delivery notes to suppliers (dlgSeriesAlbaranSalidaP) that such a note uses is not deleted.</summary>
+    <Fact>
+    Public Sub UnaSerieDeAlbaranesAProveedorEnUsoNoSeElimina()
+        Try
+            ModuloComun.EjecutaSQL("INSERT INTO SeriesAlbaranesSalidaP (Serie) VALUES ('Y')")
+            ModuloComun.EjecutaSQL("INSERT INTO AlbaranesSalidaP (NAlbaran) VALUES ('Y9900001')")
+            Using d = Abrir(New dlgSeriesAlbaranSalidaP), Mensajes As New Avisos
+                Miembro(Of Windows.Forms.ListView)(d, "Tabla").FindItemWithText("Y").Selected = True
+                Llamar(d, "btnEliminar_Click", Nothing, EventArgs.Empty)
+            End Using
+            Assert.Equal("Y", Valor("SELECT Serie FROM SeriesAlbaranesSalidaP WHERE Serie='Y'"))
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM AlbaranesSalidaP WHERE NAlbaran='Y9900001'")
+            ModuloComun.EjecutaSQL("DELETE FROM SeriesAlbaranesSalidaP WHERE Serie='Y'")
+        End Try
+    End Sub
 End Class

@@ -197,4 +197,28 @@ Public Class ClientesTests
             w.Write(CByte(26))
         End Using
     End Sub
+
+    ''' <summary>Provinces are numbered per country: deleting one in dlgProvincias leaves the province of another country
+    ''' with the same code, and that province's towns.</summary>
+    <Fact>
+    Public Sub UnaProvinciaEliminadaDejaLaDeOtroPaisConElMismoCodigo()
+        BaseDatosPruebas.Preparar()
+        Try
+            For Each Pais In {"901", "902"}
+                ModuloComun.EjecutaSQL("INSERT INTO Provincias (Codigo, NPais, Nombre) VALUES ('97', '" & Pais & "', 'PROVINCIA " & Pais & "')")
+                ModuloComun.EjecutaSQL("INSERT INTO Poblaciones (Codigo, NPais, NProvincia, Nombre) VALUES (97, '" & Pais & "', '97', 'PUEBLO " & Pais & "')")
+            Next
+            Using d = Abrir(New dlgProvincias With {.NPais = "901"}), Mensajes As New Avisos
+                Escribir(d, "txtCodigo", "97")
+                Llamar(d, "Eliminar")
+            End Using
+            Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM Provincias WHERE Codigo='97' AND NPais='901'")))
+            Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM Poblaciones WHERE NProvincia='97' AND NPais='901'")))
+            Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM Provincias WHERE Codigo='97' AND NPais='902'")))
+            Assert.Equal(1L, CLng(Valor("SELECT COUNT(*) FROM Poblaciones WHERE NProvincia='97' AND NPais='902'")))
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM Provincias WHERE Codigo='97' AND NPais IN ('901','902')")
+            ModuloComun.EjecutaSQL("DELETE FROM Poblaciones WHERE NProvincia='97' AND NPais IN ('901','902')")
+        End Try
+    End Sub
 End Class
