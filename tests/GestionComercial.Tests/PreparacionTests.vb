@@ -221,4 +221,23 @@ Public Class PreparacionTests
         End Using
         Assert.Equal("6", Quedan)
     End Sub
+
+    ''' <summary>dlgSeriesPreparacionesArticulosCompuestos: a series that a composite-article preparation uses is not
+    ''' deleted (the check looked at the order preparations).</summary>
+    <Fact>
+    Public Sub UnaSerieUsadaPorUnaPreparacionDeCompuestosNoSeElimina()
+        Try
+            ModuloComun.EjecutaSQL("INSERT INTO SeriesPreparacionesArticulosCompuestos (Serie) VALUES ('W')")
+            ModuloComun.EjecutaSQL("INSERT INTO PreparacionesArticulosCompuestos (NPreparacion,Estado) VALUES ('W9300001','PENDIENTE')")
+            Using d = Abrir(New dlgSeriesPreparacionesArticulosCompuestos), Mensajes As New Avisos(Windows.Forms.DialogResult.Yes)
+                Miembro(Of Windows.Forms.ListView)(d, "Tabla").Items.Cast(Of Windows.Forms.ListViewItem).First(Function(x) x.Text = "W").Selected = True
+                Miembro(Of Windows.Forms.Button)(d, "btnEliminar").PerformClick()
+                d.Close()
+            End Using
+            Assert.Equal("W", Valor("SELECT Serie FROM SeriesPreparacionesArticulosCompuestos WHERE Serie='W'"))
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM PreparacionesArticulosCompuestos WHERE NPreparacion='W9300001'")
+            ModuloComun.EjecutaSQL("DELETE FROM SeriesPreparacionesArticulosCompuestos WHERE Serie='W'")
+        End Try
+    End Sub
 End Class

@@ -78,4 +78,27 @@ Public Class ProveedoresTests
             d.Close()
         End Using
     End Sub
+
+    ''' <summary>dlgTarifasTrans: a carrier with a zone and no weight bands (one blank column, its price kept with no
+    ''' band) saves its rates again: the blank column read as a band stopped the save after the old rates were gone.</summary>
+    <Fact>
+    Public Sub LasTarifasDeUnTransportistaSinBaremosSeGuardan()
+        BaseDatosPruebas.Preparar()
+        Try
+            ModuloComun.EjecutaSQL("INSERT INTO Transportistas (NTransportista,Nombre,TiposBultos,Minimo,Maximo) VALUES ('934','PORTES 934',0,0,0)")
+            ModuloComun.EjecutaSQL("INSERT INTO Zonas (NTransportista,NZona,Nombre,Resto) VALUES ('934','1','PENINSULA','False')")
+            ModuloComun.EjecutaSQL("INSERT INTO TarifasTrans (NTransportista,NZona,Baremo,Precio) VALUES ('934','1',NULL,12.5)")
+            Using d = Abrir(New dlgTarifasTrans), Mensajes As New Avisos(DialogResult.Yes)
+                Escribir(d, "txtNTransportista", "934")
+                Llamar(d, "txtNTransportista_KeyDown", d, New KeyEventArgs(Keys.Enter))
+                Llamar(d, "Guardar")
+                d.Close()
+            End Using
+            Assert.Equal(12.5D, CDec(Valor("SELECT Precio FROM TarifasTrans WHERE NTransportista='934' AND NZona='1' AND Baremo IS NULL")))
+        Finally
+            For Each Tabla In {"TarifasTrans", "Zonas", "Transportistas"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NTransportista='934'")
+            Next
+        End Try
+    End Sub
 End Class

@@ -146,4 +146,27 @@ Public Class TarifasTests
             ModuloComun.EjecutaSQL("DELETE FROM DetalleTarifas WHERE NTarifa='T9471'")
         End Try
     End Sub
+
+    ''' <summary>A new tariff marked default, given the code of the general tariff (1): the save stops with "Ya existe
+    ''' este código" and the general tariff stays the default (every tariff's default mark was cleared first).</summary>
+    <Fact>
+    Public Sub UnCodigoRepetidoNoQuitaLaTarifaPorDefecto()
+        BaseDatosPruebas.Preparar()
+        Dim Antes = Valor("SELECT Defecto FROM Tarifas WHERE NTarifa=1")
+        Try
+            Using d = Abrir(New dlgTarifas), Mensajes As New Avisos(DialogResult.OK)
+                Llamar(d, "Nuevo")
+                Escribir(d, "txtCodigo", "1")
+                Escribir(d, "txtReferencia", "T934")
+                Escribir(d, "txtDescripcion", "TARIFA 934")
+                Miembro(Of CheckBox)(d, "chDefecto").Checked = True
+                Llamar(d, "Guardar")
+                Assert.Contains("Ya existe este código", String.Join("|", Mensajes.Textos))
+                d.Close()
+            End Using
+            Assert.Equal(Antes, Valor("SELECT Defecto FROM Tarifas WHERE NTarifa=1"))
+        Finally
+            ModuloComun.EjecutaSQL("UPDATE Tarifas SET Defecto=@D WHERE NTarifa=1", False, {New SqlClient.SqlParameter("@D", Antes)})
+        End Try
+    End Sub
 End Class
