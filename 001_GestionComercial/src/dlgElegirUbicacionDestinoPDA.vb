@@ -14,7 +14,7 @@ Public Class dlgElegirUbicacionDestinoPDA
     Public movimiento As Boolean ' saber si es un movimiento o no
     Private cargando As Boolean
     Public LeyendoCodigo As Boolean
-    Private buffer As String
+    Private buffer As String = ""
 
     Private Sub dlgAgregarUbicacionStock_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' And binds tighter than Or, so this reads (not PDA2 and F20) or (PDA2, not already

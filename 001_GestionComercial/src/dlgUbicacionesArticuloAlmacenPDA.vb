@@ -1,7 +1,7 @@
 Public Class dlgUbicacionesArticuloAlmacenPDA
     Public ok As Boolean
     Public LeyendoCodigo As Boolean
-    Dim buffer As String
+    Dim buffer As String = ""
 
     Private Sub btnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Cancelar()
