@@ -250,4 +250,21 @@ Public Class AlbaranesTests
             ModuloComun.EjecutaSQL("DELETE FROM SeriesAlbaranesSalidaP WHERE Serie='Y'")
         End Try
     End Sub
+
+    <Fact>
+    Public Sub ElDiseñoConGuionYLaImpresionValoradaLleganAlImprimirElAlbaran()
+        ' Imprimir albarán: a design whose name has a hyphen, the summary and "Sin Valorar" boxes left unticked, Aceptar.
+        Try
+            ModuloComun.EjecutaSQL("INSERT INTO DiseñosImpresiones (NDiseño,Nombre,Referencia) VALUES ('947','ALBARAN-CLIENTE','G47')")
+            Using d = Abrir(New dlgTipoImpresion)
+                d.cbDiseño.Text = "ALBARAN-CLIENTE - 947"
+                d.btnAceptar.PerformClick()
+                Assert.Equal("947", d.NDiseño)
+                Assert.Equal("ALBARAN-CLIENTE", d.NombreDiseño)
+                Assert.False(d.SinValorar)
+            End Using
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM DiseñosImpresiones WHERE NDiseño='947'")
+        End Try
+    End Sub
 End Class

@@ -101,4 +101,22 @@ Public Class ProveedoresTests
             Next
         End Try
     End Sub
+
+    <Fact>
+    Public Sub UnTipoDeOperacionQueNingunProveedorTieneSeElimina()
+        ' Tipos de Operacion: a type no supplier has, Eliminar, Sí.
+        BaseDatosPruebas.Preparar()
+        Try
+            ModuloComun.EjecutaSQL("INSERT INTO TiposOperacion (NTipoOperacion,TipoOperacion) VALUES (947,'OPERACION 947')")
+            Using Dueño As New Form, d As New dlgTiposOperacion, Aviso As New Avisos()
+                d.Owner = Dueño
+                Abrir(d)
+                Escribir(d, "txtCodigo", "947")
+                Llamar(d, "Eliminar")
+                Assert.Null(Valor("SELECT NTipoOperacion FROM TiposOperacion WHERE NTipoOperacion=947"))
+            End Using
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM TiposOperacion WHERE NTipoOperacion=947")
+        End Try
+    End Sub
 End Class

@@ -330,4 +330,24 @@ Public Class StockTests
             Next
         End Try
     End Sub
+
+    <Fact>
+    Public Sub LaUbicacionBuscadaPorReferenciaDevuelveSuArticuloYSuTotal()
+        ' Ubicaciones de un artículo: the reference typed (no article picked), Ver Ubicaciones, the row, Aceptar.
+        Try
+            ModuloComun.EjecutaSQL("INSERT INTO Articulos (NArticulo,Referencia,Nombre) VALUES (8147,'REF8147X','Artículo 8147')")
+            ModuloComun.EjecutaSQL("INSERT INTO StockUbicacion (NArticulo,Color,Talla,Cantidad,NAlmacen,NPasillo,Hilera,Altura) VALUES (8147,'NINGUNO','NINGUNA',0.5,'01','1',1,1)")
+            Using d = Abrir(New dlgUbicacionesArticuloAlmacen)
+                d.txtRef.Text = "REF8147X"
+                d.btnFiltrar.PerformClick()
+                Assert.Equal("0,5", d.lbCantTotal.Text)
+                d.dgUbicaciones.Rows(0).Selected = True
+                d.btnAceptar.PerformClick()
+                Assert.Equal(8147, d.NArticulo)
+            End Using
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM StockUbicacion WHERE NArticulo=8147")
+            ModuloComun.EjecutaSQL("DELETE FROM Articulos WHERE NArticulo=8147")
+        End Try
+    End Sub
 End Class
