@@ -149,6 +149,7 @@ Partial Public Class frmAlmacenes
             Dim sr As System.IO.StreamReader = New System.IO.StreamReader(ImpresoraEtiquetas.RutaUbicaciones, System.Text.Encoding.Default)
             Dim UltVrP As Integer
 
+            Try
             Do
                 ' ReadLine returns Nothing at end of file. VB treats Nothing as "" in Left and in
                 ' the <> "" test, so the last pass sends nothing.
@@ -188,8 +189,11 @@ Partial Public Class frmAlmacenes
                     ImpresionEtiquetas.sendcommand(QuitarAcentos(sLinea) & Chr(13))
                 End If
             Loop While Not sLinea Is Nothing
-            sr.Close()
-            ImpresionEtiquetas.closeport()
+            Finally
+                sr.Close()
+                ImpresionEtiquetas.closeport()
+            End Try
+            Return True
         End If
     End Function
 
