@@ -119,4 +119,31 @@ Public Class ProveedoresTests
             ModuloComun.EjecutaSQL("DELETE FROM TiposOperacion WHERE NTipoOperacion=947")
         End Try
     End Sub
+
+    ''' <summary>A new zone of dlgZonas whose towns were all unchecked again is refused and leaves no zone behind, so the
+    ''' next try with a town does not find its code taken.</summary>
+    <Fact>
+    Public Sub UnaZonaNuevaSinPoblacionesNoSeQuedaGuardada()
+        BaseDatosPruebas.Preparar()
+        ModuloComun.EjecutaSQL("INSERT INTO Transportistas (NTransportista,Nombre) VALUES ('47','TRANSPORTES ZONAS')")
+        Try
+            Using Dueño As New Form, d As New dlgZonas
+                d.Owner = Dueño
+                Abrir(d)
+                Escribir(d, "txtNTransportista", "47")
+                Llamar(d, "Nuevo")
+                Escribir(d, "txtDescripcion", "NORTE")
+                ' A town checked and unchecked again.
+                d.modif = True
+                Using a As New Avisos
+                    Llamar(d, "Guardar")
+                    Assert.Contains(a.Textos, Function(t) t.Contains("al menos una población"))
+                End Using
+                Assert.Equal(0L, CLng(Valor("SELECT COUNT(*) FROM Zonas WHERE NTransportista='47'")))
+            End Using
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM Zonas WHERE NTransportista='47'")
+            ModuloComun.EjecutaSQL("DELETE FROM Transportistas WHERE NTransportista='47'")
+        End Try
+    End Sub
 End Class
