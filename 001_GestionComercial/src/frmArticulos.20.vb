@@ -308,8 +308,8 @@ Partial Public Class frmArticulos
             dgNivelesSaldo.Rows(NumLineaNivelesSaldo).Tag = ExtraeCampo(drNivelesSaldo("NArticuloNivelSaldo"), "", "dd/MM/yy")
             dgNivelesSaldo.Rows(NumLineaNivelesSaldo).Cells(cNivelSaldo.Name).Value = ExtraeCampo(drNivelesSaldo("NivelSaldo"), "", "dd/MM/yy")
             dgNivelesSaldo.Rows(NumLineaNivelesSaldo).Cells(cNivelSaldo.Name).Tag = ExtraeCampo(drNivelesSaldo("NNivelSaldo"), "", "dd/MM/yy")
-            dgNivelesSaldo.Rows(NumLineaNivelesSaldo).Cells(cArticuloNivelesSaldo.Name).Value = ExtraeCampo(drNivelesSaldo("Articulo"), 0, "dd/MM/yy")
-            dgNivelesSaldo.Rows(NumLineaNivelesSaldo).Cells(cReferenciaNivelesSaldo.Name).Value = ExtraeCampo(drNivelesSaldo("Referencia"), 1, "dd/MM/yy")
+            dgNivelesSaldo.Rows(NumLineaNivelesSaldo).Cells(cArticuloNivelesSaldo.Name).Value = ExtraeCampo(drNivelesSaldo("Articulo"), "", "dd/MM/yy")
+            dgNivelesSaldo.Rows(NumLineaNivelesSaldo).Cells(cReferenciaNivelesSaldo.Name).Value = ExtraeCampo(drNivelesSaldo("Referencia"), "", "dd/MM/yy")
             dgNivelesSaldo.Rows(NumLineaNivelesSaldo).Cells(cTallaNivelesSaldo.Name).Value = ExtraeCampo(drNivelesSaldo("TallaNivelSaldo"), 0, "dd/MM/yy")
             dgNivelesSaldo.Rows(NumLineaNivelesSaldo).Cells(cColorNivelesSaldo.Name).Value = ExtraeCampo(drNivelesSaldo("ColorNivelSaldo"), "", "dd/MM/yy")
         Next
