@@ -348,4 +348,67 @@ Public Class ArticulosTests
             ModuloComun.EjecutaSQL("DELETE FROM Familias WHERE NFamilia='946'")
         End Try
     End Sub
+
+    ''' <summary>An article of sizes and colours, opened with Modificar, saved with a new size and a new colour added
+    ''' together: the new colour gets its stock rows with the sizes it already had too.</summary>
+    <Fact>
+    Public Sub UnaTallaYUnColorNuevosGuardadosJuntosTienenTodasSusCombinaciones()
+        DatosAlmacenPruebas.Preparar()
+        Assert.True(ModuloComun.Validar("admin", "admin"))
+        DatosAlmacenPruebas.NuevoArticulo(91047)
+        Dim f As frmArticulos = Nothing
+        Try
+            ModuloComun.EjecutaSQL("INSERT INTO Familias (NFamilia,Referencia,Nombre) VALUES ('9147','F9147','FAMILIA 9147')")
+            ModuloComun.EjecutaSQL("INSERT INTO Tallas (NGrupoTallas,Talla,TallaIngles,Orden) VALUES (0,'T47','T47',1)")
+            ModuloComun.EjecutaSQL("INSERT INTO Colores (NGrupoColores,Color,ColorIngles) VALUES (0,'C47','C47')")
+            ModuloComun.EjecutaSQL("UPDATE Articulos SET NFamilia='9147', NGrupoTallas='00', NGrupoColores='00' WHERE NArticulo=91047")
+            f = Abrir(New frmArticulos With {.NArticuloInicial = 91047})
+            Using Aviso As New Avisos(DialogResult.OK)
+                f.btnModificar.PerformClick()
+                For Each Rejilla In {"dgTallas|cTallaTallas|T47", "dgColores|cColorColores|C47"}.Select(Function(x) x.Split("|"c))
+                    Dim g = Miembro(Of DataGridView)(f, Rejilla(0))
+                    g.Rows(g.Rows.Add()).Cells(Miembro(Of DataGridViewColumn)(f, Rejilla(1)).Index).Value = Rejilla(2)
+                Next
+                f.btnGuardar.PerformClick()
+                Assert.Empty(Aviso.Textos)
+            End Using
+            Assert.True(CInt(Valor("SELECT COUNT(*) FROM StockArticulos WHERE NArticulo='91047' AND Talla='NINGUNA' AND Color='C47'")) > 0)
+        Finally
+            If f IsNot Nothing Then f.Close()
+            For Each Tabla As String In {"MedidasArticulos", "MedidasArticulosPorDefecto", "PreciosCosteArticulos", "StockArticulos", "StockUbicacion", "MovimientosArticulos", "TarifasArticulos", "Articulos"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo='91047'")
+            Next
+            ModuloComun.EjecutaSQL("DELETE FROM Tallas WHERE Talla='T47'")
+            ModuloComun.EjecutaSQL("DELETE FROM Colores WHERE Color='C47'")
+            ModuloComun.EjecutaSQL("DELETE FROM Familias WHERE NFamilia='9147'")
+        End Try
+    End Sub
+
+    ''' <summary>Copiar on the size column of the measures' combinations copies nothing, so Pegar on a combination
+    ''' keeps its measures (the column's name was taken as a colour that has none, and the paste deleted them).</summary>
+    <Fact>
+    Public Sub CopiarLaColumnaDeTallasNoBorraLasMedidasAlPegar()
+        DatosAlmacenPruebas.Preparar()
+        Assert.True(ModuloComun.Validar("admin", "admin"))
+        DatosAlmacenPruebas.NuevoArticulo(91048)
+        Dim f As frmArticulos = Nothing
+        Try
+            ModuloComun.EjecutaSQL("UPDATE Articulos SET Tallas=1, NGrupoTallas='00', NGrupoColores='00' WHERE NArticulo=91048")
+            f = Abrir(New frmArticulos With {.NArticuloInicial = 91048})
+            f.btnModificar.PerformClick()
+            Dim g = Miembro(Of DataGridView)(f, "dgCombinacionesMedidas")
+            Using New Avisos(DialogResult.Yes)
+                g.CurrentCell = g(0, 0)
+                Llamar(f, "mnuCopiarMedidasCombinacion_Click", Nothing, EventArgs.Empty)
+                g.CurrentCell = g(1, 0)
+                Llamar(f, "mnuPegarMedidasCombinacion_Click", Nothing, EventArgs.Empty)
+            End Using
+            Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM MedidasArticulos WHERE NArticulo='91048'")))
+        Finally
+            If f IsNot Nothing Then f.Close()
+            For Each Tabla As String In {"MedidasArticulos", "MedidasArticulosPorDefecto", "StockArticulos", "Articulos"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo='91048'")
+            Next
+        End Try
+    End Sub
 End Class
