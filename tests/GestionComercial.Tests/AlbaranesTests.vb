@@ -267,4 +267,48 @@ Public Class AlbaranesTests
             ModuloComun.EjecutaSQL("DELETE FROM DiseñosImpresiones WHERE NDiseño='947'")
         End Try
     End Sub
+
+    ''' <summary>Ventas > Albaranes > Nuevo with the reader set to fields split by '#' (reference first, quantity second): a
+    ''' read entered in a line's reference fills the line with the article and the quantity the read holds.</summary>
+    <Fact>
+    Public Sub UnaLecturaConSeparadorTomaLaCantidadLeida()
+        Dim Antes As New DataTable
+        ModuloComun.ConsultaSQL("SELECT TipoLecturaCodigoBarras,SeparadorLectCB,IndiceRef,IndiceCant,IndiceLote,IndiceCodigo FROM ConfiguracionGeneral", Antes, -1)
+        ModuloComun.EjecutaSQL("UPDATE ConfiguracionGeneral SET TipoLecturaCodigoBarras=2,SeparadorLectCB='#',IndiceRef=1,IndiceCant=2,IndiceLote=0,IndiceCodigo=0")
+        Try
+            EnVentanaPrincipal(Sub(Ventana)
+                                   Dim Albaran As New frmDetalleAlbaran With {.NAlbaranCargar = ""}
+                                   Try
+                                       Ventana.AbrirForm(Albaran, "Nuevo Albarán")
+                                       Windows.Forms.Application.DoEvents()
+                                       Dim Fila As Integer = Albaran.dgConceptos.Rows.Add()
+                                       Albaran.dgConceptos.Rows(Fila).Cells(Albaran.cReferencia.Name).Value = "REF9101#5"
+                                       Llamar(Albaran, "dgConceptos_CellEndEdit", Albaran.dgConceptos, New Windows.Forms.DataGridViewCellEventArgs(Albaran.cReferencia.Index, Fila))
+                                       Assert.Equal("Artículo 9101", CStr(Albaran.dgConceptos.Rows(Fila).Cells(Albaran.cArticulo.Name).Value))
+                                       Assert.Equal(5D, CDec(Albaran.dgConceptos.Rows(Fila).Cells(Albaran.cCantidad.Name).Value))
+                                   Finally
+                                       Albaran.Close()
+                                   End Try
+                               End Sub)
+        Finally
+            For Each Columna As DataColumn In Antes.Columns
+                ModuloComun.EjecutaSQL("UPDATE ConfiguracionGeneral SET " & Columna.ColumnName & "=@V", False, {New SqlClient.SqlParameter("@V", Antes.Rows(0)(Columna))})
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>A colour with an apostrophe (BEIG D'OR) is looked up among the note's lines as any other.</summary>
+    <Fact>
+    Public Sub UnColorConApostrofoSeBuscaEnLasLineasDelAlbaran()
+        EnVentanaPrincipal(Sub(Ventana)
+                               Dim Albaran As New frmDetalleAlbaran With {.NAlbaranCargar = ""}
+                               Try
+                                   Ventana.AbrirForm(Albaran, "Nuevo Albarán")
+                                   Windows.Forms.Application.DoEvents()
+                                   Assert.Equal(0.0, CDbl(Llamar(Albaran, "ObtenerCantidadArticuloAlbaran", 1, 9101, "NINGUNA", "BEIG D'OR", "")))
+                               Finally
+                                   Albaran.Close()
+                               End Try
+                           End Sub)
+    End Sub
 End Class

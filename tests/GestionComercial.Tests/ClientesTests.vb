@@ -144,6 +144,22 @@ Public Class ClientesTests
         Assert.True(ModuloComun.CalcularCuentaCorrecta(Cuenta.Entidad, Cuenta.Oficina, Cuenta.DC, Cuenta.Cuenta))
     End Sub
 
+    ''' <summary>A bank account stored with its code alone (no name, IBAN or account number) is listed with the customer.</summary>
+    <Fact>
+    Public Sub UnaCuentaGuardadaSinSusDatosSeListaConElCliente()
+        BaseDatosPruebas.Preparar()
+        ModuloComun.EjecutaSQL("INSERT INTO CuentasBancarias (NCliente,NCuenta) VALUES ('000098','1')")
+        Try
+            Using f = Abrir(New frmClientes)
+                Llamar(f, "CargarCuentasBancarias", "000098")
+                Assert.Equal("1", Miembro(Of ListView)(f, "TablaCuentas").Items.Cast(Of ListViewItem)().Single().Text)
+                f.Close()
+            End Using
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM CuentasBancarias WHERE NCliente='000098'")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub LaImportacionLeeLosClientesDeLaTablaDBaseDeLaContabilidad()
         BaseDatosPruebas.Preparar()

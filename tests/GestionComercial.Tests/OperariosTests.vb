@@ -107,4 +107,28 @@ Public Class OperariosTests
         clsTareaProduccion.Eliminar(Tarea.NTarea)
         ModuloComun.EjecutaSQL("DELETE FROM ValidacionOperariosProduccion WHERE NOperario=1")
     End Sub
+
+    ''' <summary>A day of three tasks with a pause before the second and the third: the summary shows each pause (TIEMPO
+    ''' MUERTO) between the tasks it parts, in time order.</summary>
+    <Fact>
+    Public Sub LasPausasDeLaJornadaSeResumenEntreSusTareas()
+        BaseDatosPruebas.Preparar()
+        Dim Dia As New Date(2026, 3, 2)
+        Try
+            For Each h In {8, 10, 12}
+                ModuloComun.EjecutaSQL("INSERT INTO Tareas (NTarea,Descripcion) VALUES (@T,@T)", False, {New SqlClient.SqlParameter("@T", "PAUSAS " & h)})
+                ModuloComun.EjecutaSQL("INSERT INTO ValidacionOperariosProduccion (NOperario,NTarea,FechaEntrada,FechaSalida) VALUES (9801,@T,@E,@S)", False,
+                                       {New SqlClient.SqlParameter("@T", "PAUSAS " & h), New SqlClient.SqlParameter("@E", Dia.AddHours(h)), New SqlClient.SqlParameter("@S", Dia.AddHours(h + 1))})
+            Next
+            Using f = Abrir(New frmControlPresencia)
+                Llamar(f, "CargarResumenJornada", 9801, "02/03/2026", Dia.AddHours(7), Dia.AddHours(14))
+                Assert.Equal({"PAUSAS 8", "TIEMPO MUERTO", "PAUSAS 10", "TIEMPO MUERTO", "PAUSAS 12"},
+                             Miembro(Of DataGridView)(f, "dgResumenJornada").Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("cDescripcionResumen").Value)))
+                f.Close()
+            End Using
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM ValidacionOperariosProduccion WHERE NOperario=9801")
+            ModuloComun.EjecutaSQL("DELETE FROM Tareas WHERE NTarea LIKE 'PAUSAS %'")
+        End Try
+    End Sub
 End Class
