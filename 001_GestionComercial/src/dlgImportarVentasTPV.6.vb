@@ -94,7 +94,7 @@ Partial Public Class dlgImportarVentasTPV
 
         NumFacturaFinal = cbSerieFacturas.Text & AsignarCodigoFactura()
 
-        ' Fetches only tickets whose number starts with T, has the current year in characters 2-3
+        ' Fetches only tickets whose number starts with T, has the chosen date's year in characters 2-3
         ' and the terminal code in 4-5, and was charged on the chosen day. Sorting by customer is
         ' what makes the grouping work: an invoice is closed whenever the customer differs from
         ' the previous row's.
@@ -121,6 +121,8 @@ Partial Public Class dlgImportarVentasTPV
         rsTipoIVA.Tables(0).PrimaryKey = TiposArray
 
         Conexion.Open()
+
+        Try
 
         cmd = New SqlCommand
 
@@ -262,7 +264,7 @@ Partial Public Class dlgImportarVentasTPV
                     ' above 9999 no longer fits the four positions read back here.
                     NumFacturaFinal = cbSerieFacturas.Text & Mid(NumFacturaFinal, Len(cbSerieFacturas.Text) + 1, 2) & Format(CDbl(Mid(NumFacturaFinal, Len(cbSerieFacturas.Text) + 3, 4)) + 1, "0000")
 
-                    NumFacturaActual = NumFacturaFinal
+                    NumFacturaActual = ""
                     NIva1 = ""
                     NIva2 = ""
                     NIva3 = ""
@@ -701,6 +703,13 @@ Partial Public Class dlgImportarVentasTPV
 
         ' All invoices, lines and ticket records become visible together here.
         Tran.Commit()
+
+        Catch
+            If Not Tran Is Nothing Then Tran.Rollback()
+            Throw
+        Finally
+            Conexion.Close()
+        End Try
 
         lblProgreso.Text = ""
 
