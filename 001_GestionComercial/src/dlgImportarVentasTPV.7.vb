@@ -34,10 +34,10 @@ Partial Public Class dlgImportarVentasTPV
         Dim c As Integer 'Contador 
         Dim i2 As Integer
 
-        Dim TipoIva10, TipoIva16, TipoIva19 As String
-        Dim TIVA10, TIVA16, TIVA19 As String
-        Dim BasG10, BasG16, BasG19 As Double
-        Dim ImporteIvaG10, ImporteIvaG16, ImporteIvaG19 As Double
+        Dim TipoIva10, TipoIva16, TipoIva19, TipoIvaOtro As String
+        Dim TIVA10, TIVA16, TIVA19, TIVAOtro As String
+        Dim BasG10, BasG16, BasG19, BasGOtro As Double
+        Dim ImporteIvaG10, ImporteIvaG16, ImporteIvaG19, ImporteIvaGOtro As Double
         Dim ImporteIvaG, TotalFacturaG, TotalIvaG As Double
         Dim ImporteIva, TotalFactura, TotalIva As Double
         Dim TotalUnidades As Double
@@ -99,7 +99,7 @@ Partial Public Class dlgImportarVentasTPV
                        "FROM CabTicket " & _
                        "LEFT OUTER JOIN Clientes ON CabTicket.Cliente=Clientes.NCliente " & _
                        "WHERE RIGHT(NTicket,6) > '" & CStr(UltimoTicket).PadLeft(6, "0") & "' " & _
-                       "AND (SUBSTRING(NTicket, 1, 1)='T') and (SUBSTRING(NTicket, 2, 2) = '" & Format(dtFecha.Value, "yy") & "') " & _
+                       "AND (SUBSTRING(NTicket, 1, 1) IN ('T','D')) and (SUBSTRING(NTicket, 2, 2) = '" & Format(dtFecha.Value, "yy") & "') " & _
                        "AND (SUBSTRING(NTicket, 4, 2) = '" & TextoSQL(Comercial) & "') AND FechaCobro between '" & dtFecha.Value.ToShortDateString & " 00:00:00' and '" & dtFecha.Value.ToShortDateString & " 23:59:59' " & _
                        "ORDER BY ncLIENTE, NTicket", db)
         ds = New DataSet()
@@ -123,6 +123,7 @@ Partial Public Class dlgImportarVentasTPV
 
         'Establecemos la conexión
         Conexion.Open()
+        Try
         FacturaAnterior = ""
         oComando = New SqlClient.SqlCommand
         oComando.Connection = Conexion
@@ -148,6 +149,10 @@ Partial Public Class dlgImportarVentasTPV
         TIVA10 = ""
         TIVA16 = ""
         TIVA19 = ""
+        TipoIvaOtro = ""
+        TIVAOtro = ""
+        ImporteIvaGOtro = 0
+        BasGOtro = 0
 
         ImporteIvaG10 = 0
         ImporteIvaG16 = 0
@@ -180,7 +185,7 @@ Partial Public Class dlgImportarVentasTPV
                 'NFactura tiene guardado el nº de factura anterior
                 If NFactura <> "" Then
                     'Si hay alguna linea en la factura anterior
-                    ImporteIvaG = Math.Round(ImporteIvaG10, 2) + Math.Round(ImporteIvaG16, 2) + Math.Round(ImporteIvaG19, 2)
+                    ImporteIvaG = Math.Round(ImporteIvaG10, 2) + Math.Round(ImporteIvaG16, 2) + Math.Round(ImporteIvaG19, 2) + Math.Round(ImporteIvaGOtro, 2)
                     TotalFacturaG = Math.Round(BaseImponible, 2) + Math.Round(ImporteIvaG, 2)
 
                     ' Converting a Double to text uses the current culture. The nested Replace
@@ -220,6 +225,14 @@ Partial Public Class dlgImportarVentasTPV
                         oComando.CommandText = Consulta
                         oComando.ExecuteNonQuery()
                     End If
+                    If BasGOtro <> 0 Then
+                        TotalIvaG = Math.Round(BasGOtro, 2) + Math.Round(ImporteIvaGOtro, 2)
+                        Consulta = "INSERT INTO IvaFactura (NFactura,TipoIva,BaseImponible,CuotaIva,CuotaRecargo,Total) " & "VALUES (@NFactura,@TipoIva,'" & Replace(Math.Round(BasGOtro, 2), ",", ".") & "','" & Replace(Math.Round(ImporteIvaGOtro, 2), ",", ".") & "','0','" & Replace(Math.Round(TotalIvaG, 2), ",", ".") & "')"
+                        AsignarParametro(oComando, "@NFactura", Define)
+                        AsignarParametro(oComando, "@TipoIva", TipoIvaOtro)
+                        oComando.CommandText = Consulta
+                        oComando.ExecuteNonQuery()
+                    End If
                     'Añadimos la forma de pago
                     Consulta = "INSERT INTO VencimientosFacturas (NFactura,Numero,Fecha,Clase,Total,Cobrado,CantidadCobrada) " & "VALUES (@NFactura,'0','" & dtFecha.Text & "','3','" & Replace(TotalFacturaG, ",", ".") & "','1','" & Replace(TotalFacturaG, ",", ".") & "')"
                     AsignarParametro(oComando, "@NFactura", Define)
@@ -244,6 +257,10 @@ Partial Public Class dlgImportarVentasTPV
                     BasG10 = 0
                     BasG16 = 0
                     BasG19 = 0
+                    TipoIvaOtro = ""
+                    TIVAOtro = ""
+                    ImporteIvaGOtro = 0
+                    BasGOtro = 0
                     TotalUnidades = 0
                     BaseImponible = 0
                     i2 = 0
@@ -341,6 +358,11 @@ Partial Public Class dlgImportarVentasTPV
                                     BasG19 = Math.Round(BasG19, 2) + Math.Round(ImporteDcto10NC, 2)
                                     ImporteIvaG19 = Math.Round(ImporteIvaG19, 2) + Math.Round(ImporteDctoG10NC, 2)
                                     TipoIva19 = PorcIva
+                                ElseIf TIVAOtro = "" Or TIVAOtro = Cadena Then
+                                    TIVAOtro = Cadena
+                                    BasGOtro = Math.Round(BasGOtro, 2) + Math.Round(ImporteDcto10NC, 2)
+                                    ImporteIvaGOtro = Math.Round(ImporteIvaGOtro, 2) + Math.Round(ImporteDctoG10NC, 2)
+                                    TipoIvaOtro = PorcIva
                                 End If
                             End If
                         End If
@@ -400,6 +422,7 @@ Partial Public Class dlgImportarVentasTPV
                 End If
                 'Total del ticket acumuladimos
                 ImporteFactura = ExtraeCampo(fila("Total"), 0, "dd/MM/yy")
+                Dc2_NC = ExtraeCampo(fila("Descuento"), 0, "dd/MM/yy")
 
                 AsignarParametro(oComando, "@NFactura", Define)
                 AsignarParametro(oComando, "@Concepto", " Ticket Nº " & NTiket & " Fecha: " & dtFecha.Text & IIf(Dc2_NC <> 0, " Descuento " & Dc2_NC & "%", "") & " ")
@@ -469,6 +492,11 @@ Partial Public Class dlgImportarVentasTPV
                                     BasG19 = Math.Round(BasG19, 2) + Math.Round(BaseDcto10, 2)
                                     ImporteIvaG19 = Math.Round(ImporteIvaG19, 2) + Math.Round(BaseDcto, 2)
                                     TipoIva19 = PorcIva2
+                                ElseIf TIVAOtro = "" Or TIVAOtro = Cadena2 Then
+                                    TIVAOtro = Cadena2
+                                    BasGOtro = Math.Round(BasGOtro, 2) + Math.Round(BaseDcto10, 2)
+                                    ImporteIvaGOtro = Math.Round(ImporteIvaGOtro, 2) + Math.Round(BaseDcto, 2)
+                                    TipoIvaOtro = PorcIva2
                                 End If
                             End If
                         End If
@@ -529,7 +557,7 @@ Partial Public Class dlgImportarVentasTPV
         'Ultima Factura
         If Define <> "" And NCliente <> "" Then
             'Si hay alguna linea en la factura anterior
-            ImporteIva = Math.Round(ImporteIvaG10, 2) + Math.Round(ImporteIvaG16, 2) + Math.Round(ImporteIvaG19, 2)
+            ImporteIva = Math.Round(ImporteIvaG10, 2) + Math.Round(ImporteIvaG16, 2) + Math.Round(ImporteIvaG19, 2) + Math.Round(ImporteIvaGOtro, 2)
             TotalFactura = Math.Round(BaseImponible, 2) + Math.Round(ImporteIva, 2)
 
             Consulta = "INSERT INTO Facturas (NFactura,Fecha,NCliente,NOrden,NComercial,PorcentajeComercial,Observaciones,ImprimirObservaciones,Importe,Descuento,DtoPPago,PorcDto,DtoTotal,Valor,Descuento2,BaseImponible,IvaXLinea,TipoIVA,ImporteIVA,NRetencion,ImporteRetencion,Total,FPago,CPago,NCuenta) " & _
@@ -569,6 +597,15 @@ Partial Public Class dlgImportarVentasTPV
                 oComando.CommandText = Consulta
                 oComando.ExecuteNonQuery()
             End If
+            If BasGOtro <> 0 Then
+                TotalIva = Math.Round(BasGOtro, 2) + Math.Round(ImporteIvaGOtro, 2)
+                Consulta = "INSERT INTO IvaFactura (NFactura,TipoIva,BaseImponible,CuotaIva,CuotaRecargo,Total) " & _
+                            "VALUES (@NFactura,@TipoIva,'" & Replace(Math.Round(BasGOtro, 2), ",", ".") & "','" & Replace(Math.Round(ImporteIvaGOtro, 2), ",", ".") & "','0','" & Replace(Math.Round(TotalIva, 2), ",", ".") & "')"
+                AsignarParametro(oComando, "@NFactura", Define)
+                AsignarParametro(oComando, "@TipoIva", TipoIvaOtro)
+                oComando.CommandText = Consulta
+                oComando.ExecuteNonQuery()
+            End If
             'Añadimos la forma de pago
             Consulta = "INSERT INTO VencimientosFacturas (NFactura,Numero,Fecha,FechaCobro,Clase,Total,Cobrado,CantidadCobrada) " & _
                        "VALUES (@NFactura,'1','" & dtFecha.Text & "','" & dtFecha.Text & "','3','" & Replace(TotalFactura, ",", ".") & "','1','" & Replace(TotalFactura, ",", ".") & "')"
@@ -582,6 +619,12 @@ Partial Public Class dlgImportarVentasTPV
         ' This is the only commit. If any ExecuteNonQuery above throws, this line is never
         ' reached.
         Transaccion.Commit()
+        Catch
+            If Not Transaccion Is Nothing Then Transaccion.Rollback()
+            Throw
+        Finally
+            Conexion.Close()
+        End Try
 
         lblProgreso.Text = ""
 
