@@ -3,6 +3,8 @@ Imports GestionComercial.ModuloComun
 Partial Public Class dlgPedido
     Inherits System.Windows.Forms.Form
 
+    Private mClienteRechazadoPorRiesgo As Boolean = False
+
 #Region "Eventos formularios"
 
     Private Sub frmArticulosPedidos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
@@ -40,6 +42,7 @@ Partial Public Class dlgPedido
 
 
     Private Sub CargarDatosCliente()
+        mClienteRechazadoPorRiesgo = False
         If txtNCliente.Text <> "" Then
             Dim ds As New DataSet
             ' The typed code is trimmed and left-padded with zeros to the box's MaxLength, so "42"
@@ -90,6 +93,7 @@ Partial Public Class dlgPedido
                         txtNCliente.Text = ""
                         txtCliente.Text = ""
                         Me.Pedido.NCliente = ""
+                        mClienteRechazadoPorRiesgo = True
                         Exit Sub
                     End If
 

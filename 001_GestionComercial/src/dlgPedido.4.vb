@@ -487,9 +487,10 @@ Partial Public Class dlgPedido
         If e.KeyCode = Keys.Enter Then
             If txtNCliente.Text <> "" Then
                 CargarDatosCliente()
-                ' An empty number box after loading is taken to mean the customer was not found.
+                ' An empty number box after loading means the customer was not found or was rejected
+                ' by the risk check.
                 If txtNCliente.Text = "" Then
-                    MsgBox("No existe el cliente especificado", MsgBoxStyle.Exclamation)
+                    If Not mClienteRechazadoPorRiesgo Then MsgBox("No existe el cliente especificado", MsgBoxStyle.Exclamation)
                     txtNCliente.Focus()
                 End If
             Else

@@ -120,6 +120,8 @@ Partial Public Class dlgPresupuesto
                 If clsCliente.ExisteRiesgoCliente(Me.txtNCliente.Text, clsPresupuesto.PermitirRiesgo, clsCliente.TiposDocumentosCliente.Presupuesto, 0, True) Then
                     txtNCliente.Text = ""
                     txtCliente.Text = ""
+                    Presupuesto.NCliente = ""
+                    Exit Sub
                 End If
                 Presupuesto.NCliente = Me.txtNCliente.Text
 

@@ -9,6 +9,8 @@ Imports System.Drawing.Printing
 Partial Public Class frmDetalleAlbaran
     Inherits System.Windows.Forms.Form
 
+    Private mClienteRechazadoPorRiesgo As Boolean = False
+
     Private Sub ActualizarDatosClase()
 
         Me.Albaran.SerieAlbaran = cbSerie.Text
@@ -232,7 +234,7 @@ Partial Public Class frmDetalleAlbaran
                 ' An empty code after loading means the customer was not found or was rejected by
                 ' the risk check.
                 If txtNCliente.Text = "" Then
-                    MsgBox("No existe el cliente especificado", vbExclamation)
+                    If Not mClienteRechazadoPorRiesgo Then MsgBox("No existe el cliente especificado", vbExclamation)
                     txtNCliente.Focus()
                 End If
             Else
@@ -249,6 +251,7 @@ Partial Public Class frmDetalleAlbaran
     Private Sub CargarDatosCliente()
         Dim DS2 As New DataSet
         Dim DS As New DataSet
+        mClienteRechazadoPorRiesgo = False
 
         If txtNCliente.Text <> "" Then
             ' The typed code is trimmed and left-padded with zeros to the box's MaxLength, so with
@@ -259,7 +262,7 @@ Partial Public Class frmDetalleAlbaran
 
                 ' Reloading the customer already on the note asks first. Answering No puts the
                 ' stored code back and leaves every field as the user edited it.
-                If Albaran.NCliente = txtNCliente.Text Then
+                If Albaran.NCliente = ExtraeCampo(DS.Tables(0).Rows(0)("Codigo"), "", "dd/MM/yy") Then
                     If MsgBox("¿Quiere volver a cargar los datos predeterminados del cliente y sobreescribir los especificados en el documento?", vbYesNo) = MsgBoxResult.No Then
                         txtNCliente.Text = Albaran.NCliente
 
@@ -270,12 +273,14 @@ Partial Public Class frmDetalleAlbaran
                 txtCliente.Text = ExtraeCampo(DS.Tables(0).Rows(0)("Nombre"), "", "dd/MM/yy")
 
 
-                ' If the risk check returns True, the customer is cleared and Albaran.NCliente
-                ' becomes empty. txtNCliente_KeyDown then reports the customer as missing, even
-                ' though it exists.
+                ' If the risk check returns True, the customer is cleared, Albaran.NCliente
+                ' becomes empty and none of the customer's defaults are loaded.
                 If clsCliente.ExisteRiesgoCliente(txtNCliente.Text, clsAlbaranSalida.PermitirRiesgo(), clsCliente.TiposDocumentosCliente.Albaran, 0D, True) Then
                     txtNCliente.Text = ""
                     txtCliente.Text = ""
+                    Albaran.NCliente = ""
+                    mClienteRechazadoPorRiesgo = True
+                    Exit Sub
                 End If
                 Albaran.NCliente = txtNCliente.Text
 

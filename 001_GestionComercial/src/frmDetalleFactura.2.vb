@@ -3,6 +3,8 @@ Imports System.Math
 Partial Public Class frmDetalleFactura
     Inherits System.Windows.Forms.Form
 
+    Private mClienteRechazadoPorRiesgo As Boolean = False
+
     ''' <summary>
     ''' Reopens the serial reader on every activation, because closing this form closes the shared
     ''' port.
@@ -454,6 +456,7 @@ Partial Public Class frmDetalleFactura
     End Sub
 
     Private Sub CargarDatosCliente()
+        mClienteRechazadoPorRiesgo = False
         'Cargar cliente
         If Factura.NCliente = txtNCliente.Text.PadLeft(6, "0"c) Then
             If MsgBox("¿Quiere volver a cargar los datos predeterminados del cliente y sobreescribir los especificados en el documento?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
@@ -465,6 +468,7 @@ Partial Public Class frmDetalleFactura
         If clsCliente.ExisteRiesgoCliente(txtNCliente.Text, clsFacturaSalida.PermitirRiesgo(), clsCliente.TiposDocumentosCliente.Factura, 0, True) Then
             txtNCliente.Text = ""
             txtCliente.Text = ""
+            mClienteRechazadoPorRiesgo = True
         End If
 
         ActualizarDatosClase()

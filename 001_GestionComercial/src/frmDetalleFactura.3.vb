@@ -211,9 +211,10 @@ Partial Public Class frmDetalleFactura
             If Not txtNCliente.Text = "" Then
                 Me.CargarDatosCliente()
                 ' A code whose length is not exactly MaxLength after loading counts as not found,
-                ' so valid customer codes must fill the field completely.
+                ' so valid customer codes must fill the field completely. A customer rejected by
+                ' the risk check has already been told why.
                 If txtNCliente.Text.Length <> txtNCliente.MaxLength Then
-                    MsgBox("No existe el cliente especificado", MsgBoxStyle.Exclamation)
+                    If Not mClienteRechazadoPorRiesgo Then MsgBox("No existe el cliente especificado", MsgBoxStyle.Exclamation)
                     txtNCliente.Focus()
                 End If
             Else
