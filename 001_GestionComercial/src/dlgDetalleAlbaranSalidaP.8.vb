@@ -176,6 +176,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
             lbNFPago.Text = dlg.Codigo
             lbFPago.Text = dlg.Nombre
         End If
+        dlg.Dispose()
     End Sub
 
 End Class

@@ -298,6 +298,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
             lbNFPago.Text = dlg.FPago
             lbFPago.Text = dlg.Descripcion
         End If
+        dlg.Dispose()
     End Sub
 
     Private Sub dgVencimientos_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgVencimientos.CellContentClick

@@ -19,6 +19,7 @@ Partial Public Class dlgPedido
         dlg.ShowDialog()
         If dlg.Codigo <> "" Then cbTransportista.SelectedValue = dlg.Codigo
 
+        dlg.Dispose()
     End Sub
 
     Private Sub btnTransportistas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTransportistas.Click
@@ -32,6 +33,7 @@ Partial Public Class dlgPedido
             CargarComboTransportistas()
             cbTransportista.SelectedValue = dlg.Codigo
         End If
+        dlg.Dispose()
     End Sub
 
     Private Sub cbSerie_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbSerie.SelectedIndexChanged
@@ -68,6 +70,7 @@ Partial Public Class dlgPedido
             lbFPago.Text = dlg.Nombre
         End If
 
+        dlg.Dispose()
     End Sub
 
     Private Sub GenerarVencimientos()
@@ -112,6 +115,7 @@ Partial Public Class dlgPedido
             lbFPago.Text = dlg.Descripcion
         End If
 
+        dlg.Dispose()
     End Sub
 
 #End Region
@@ -222,6 +226,7 @@ Partial Public Class dlgPedido
             CargarComboRepresentantes()
             cbRepresentante.SelectedValue = dlg.Codigo
         End If
+        dlg.Dispose()
     End Sub
 
     Private Sub btnAñadirVto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAñadirVto.Click

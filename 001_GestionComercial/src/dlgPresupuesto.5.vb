@@ -374,6 +374,7 @@ Partial Public Class dlgPresupuesto
 
         frmB.ShowDialog()
         If frmB.Codigo <> "" Then cbTransportista.SelectedValue = frmB.Codigo
+        frmB.Dispose()
     End Sub
 
     Private Sub btnTransportistas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTransportistas.Click
@@ -388,6 +389,7 @@ Partial Public Class dlgPresupuesto
             CargarComboTransportistas()
             cbTransportista.SelectedValue = frmT.Codigo
         End If
+        frmT.Dispose()
     End Sub
 
     Private Sub cbSerie_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbSerie.SelectedIndexChanged
@@ -423,6 +425,7 @@ Partial Public Class dlgPresupuesto
             lbNFPago.Text = frmB.Codigo
             lbFPago.Text = frmB.Nombre
         End If
+        frmB.Dispose()
     End Sub
 
     Private Sub GenerarVencimientos()
@@ -463,6 +466,7 @@ Partial Public Class dlgPresupuesto
 
         End If
 
+        frmF.Dispose()
     End Sub
     Private Sub dgVencimientos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgVencimientos.CellEndEdit
 
@@ -546,6 +550,7 @@ Partial Public Class dlgPresupuesto
             CargarComboRepresentantes()
             cbRepresentante.SelectedValue = frmR.Codigo
         End If
+        frmR.Dispose()
     End Sub
     Private Sub btnAñadirVto_Click(sender As Object, e As EventArgs) Handles btnAñadirVto.Click
         Dim vlocNFilaAñadida As Integer

@@ -71,6 +71,7 @@ Partial Public Class frmDetalleAlbaran
         If Not Buscador.Codigo = "" Then
             cbTransportista.SelectedValue = Buscador.Codigo
         End If
+        Buscador.Dispose()
     End Sub
     Private Sub btnTransportistas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTransportistas.Click
         Dim Tra As New dlgTransportistas
@@ -83,6 +84,7 @@ Partial Public Class frmDetalleAlbaran
             CargarComboTransportistas()
             cbTransportista.SelectedValue = Tra.Codigo
         End If
+        Tra.Dispose()
     End Sub
 
 
@@ -121,6 +123,7 @@ Partial Public Class frmDetalleAlbaran
             lbNFPago.Text = Buscador.Codigo
             lbFPago.Text = Buscador.Nombre
         End If
+        Buscador.Dispose()
     End Sub
     ''' <summary>
     ''' Controls are pushed into Albaran before the schedule is rebuilt, so the schedule uses the
@@ -143,6 +146,7 @@ Partial Public Class frmDetalleAlbaran
             lbNFPago.Text = FormPag.FPago
             lbFPago.Text = FormPag.Descripcion
         End If
+        FormPag.Dispose()
     End Sub
 
     Private Sub TotalVencimientos()
@@ -197,6 +201,7 @@ Partial Public Class frmDetalleAlbaran
             cbRepresentante.SelectedValue = Rep.Codigo
 
         End If
+        Rep.Dispose()
     End Sub
 
     Private Sub btnAñadirVto_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAñadirVto.Click
@@ -462,6 +467,7 @@ Partial Public Class frmDetalleAlbaran
             End If
 
         End If
+        Buscador.Dispose()
     End Sub
     Private Sub btnAñadirArticulo_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAñadirArticulo.Click
         Dim Fila As Integer

@@ -199,6 +199,7 @@ Partial Public Class frmDetalleEmbarque
             lbNFPago.Text = ListaArticulosBuscador.Codigo
             lbFPago.Text = ListaArticulosBuscador.Nombre
         End If
+        ListaArticulosBuscador.Dispose()
     End Sub
 
 End Class

@@ -325,6 +325,7 @@ Partial Public Class frmDetalleEmbarque
             lbFPago.Text = Dialogo.Descripcion
         End If
 
+        Dialogo.Dispose()
     End Sub
 
     Private Sub dgVencimientos_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgVencimientos.CellContentClick

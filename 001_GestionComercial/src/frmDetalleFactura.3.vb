@@ -443,6 +443,7 @@ Partial Public Class frmDetalleFactura
             lbNFPago.Text = Buscador.Codigo
             lbFPago.Text = Buscador.Nombre
         End If
+        Buscador.Dispose()
     End Sub
 
     Private Sub btnFPago_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFPago.Click
@@ -455,6 +456,7 @@ Partial Public Class frmDetalleFactura
             lbNFPago.Text = dtFPago.FPago
             lbFPago.Text = dtFPago.Descripcion
         End If
+        dtFPago.Dispose()
     End Sub
 
 

@@ -107,6 +107,7 @@ Partial Public Class frmDetalleFactura
             ' list before it is selected.
             cbRepresentante.SelectedValue = f.Codigo
         End If
+        f.Dispose()
     End Sub
 
     Private Sub lbTotal_Click(sender As System.Object, e As System.EventArgs) Handles lbTotal.Click
