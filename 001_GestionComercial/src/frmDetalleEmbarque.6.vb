@@ -81,8 +81,8 @@ Partial Public Class frmDetalleEmbarque
 
                 ' The totals add the per-row rounded amounts, so they agree with the figures shown
                 ' in each row, for example 90.00 at 21 gives 18.90.
-                cImporteIVA = cImporteIVA + Math.Round(CDec(Fila.Cells(1).Value) * (PIva / 100), 2)
-                cImporteRE = cImporteRE + Math.Round(CDec(Fila.Cells(1).Value) * (PRE / 100), 2)
+                cImporteIVA = cImporteIVA + Math.Round(CDec(Fila.Cells(1).Value) * (PIva / 100), 2, System.MidpointRounding.AwayFromZero)
+                cImporteRE = cImporteRE + Math.Round(CDec(Fila.Cells(1).Value) * (PRE / 100), 2, System.MidpointRounding.AwayFromZero)
 
             End If
         Next
