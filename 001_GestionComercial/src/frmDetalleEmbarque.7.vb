@@ -218,22 +218,21 @@ Partial Public Class frmDetalleEmbarque
                                 If Mid(tDia, i, 1) = "," Or Len(tDia) = i Then
                                     If Len(tDia) = i Then iDiasExtra = CInt(CStr(iDiasExtra) & CStr(CInt(Mid(tDia, i, 1))))
                                     dBaseVto = dDia.AddDays(iDiasExtra)
-                                    ' The payment day is chosen from the document date's day, not
-                                    ' from each offset date. Every due date in the list therefore
-                                    ' uses the same payment-day slot, moved to its own month.
-                                    If dDia.Day <= iDiaPago1 Then
+                                    ' The payment day is chosen from each offset date's day, so
+                                    ' every due date in the list gets its own payment-day slot.
+                                    If dBaseVto.Day <= iDiaPago1 Then
                                         Do While Date.DaysInMonth(dBaseVto.Year, dBaseVto.Month) < iDiaPago1
                                             dBaseVto = dBaseVto.AddMonths(1)
                                         Loop
                                         dBaseVto = iDiaPago1 & "/" & dBaseVto.Month & "/" & dBaseVto.Year
                                     Else
-                                        If dDia.Day <= iDiaPago2 Then
+                                        If dBaseVto.Day <= iDiaPago2 Then
                                             Do While Date.DaysInMonth(dBaseVto.Year, dBaseVto.Month) < iDiaPago2
                                                 dBaseVto = dBaseVto.AddMonths(1)
                                             Loop
                                             dBaseVto = iDiaPago2 & "/" & dBaseVto.Month & "/" & dBaseVto.Year
                                         Else
-                                            If dDia.Day <= iDiaPago3 Then
+                                            If dBaseVto.Day <= iDiaPago3 Then
                                                 Do While Date.DaysInMonth(dBaseVto.Year, dBaseVto.Month) < iDiaPago3
                                                     dBaseVto = dBaseVto.AddMonths(1)
                                                 Loop
@@ -286,10 +285,10 @@ Partial Public Class frmDetalleEmbarque
 
             End If
 
-            ' The total is refreshed only when due dates were regenerated.
-            Call TotalVencimientos()
-
         End If
+
+        ' The total is refreshed whenever the grid was cleared.
+        Call TotalVencimientos()
 
     End Sub
 
