@@ -285,6 +285,7 @@ Partial Public Class frmDetalleFactura
                     For Each fila As dsAplicacion.DetalleFacturaSalidaRow In Me.Factura.dtDetalleFactura
                         If Not fila.NAlbaran = "" Then
                             Me.Factura.NFactura = fila.NAlbaran
+                            Me.lbNFactura.Text = Mid(fila.NAlbaran, cbSerie.Text.Length + 1)
                             bFactura = True
                             Exit For
                         End If
@@ -297,6 +298,7 @@ Partial Public Class frmDetalleFactura
                         Editando = False
                         cbSerie.Text = Factura.SerieFactura
                         Editando = True
+                        ActualizarCodigoFactura(True)
                     End If
                 End If
             End If
