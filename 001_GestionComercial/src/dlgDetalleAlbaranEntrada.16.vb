@@ -45,7 +45,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
 
     Private Sub TimerLectorPuertoSerie_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerLectorPuertoSerie.Tick
         If Not Principal.ActiveMdiChild Is Nothing Then
-            If Principal.ActiveMdiChild.Name = Me.Name Then
+            If Principal.ActiveMdiChild Is Me Then
                 ' The timer is stopped while one read is handled and restarted afterwards. Scanner
                 ' data is only consumed while this form is the active MDI child; otherwise
                 ' DatosLeidos is left untouched.

@@ -54,7 +54,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
     Private Sub TimerLectorPuertoSerie_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerLectorPuertoSerie.Tick
         'EXTRAE LA LECTURA DEL PUERTOSERIE, BUSCA EL ARTICULO Y CREA UNA LINEA DE CONCEPTOS CON EL ARTICULO
         If Not Principal.ActiveMdiChild Is Nothing Then
-            If Principal.ActiveMdiChild.Name = Me.Name Then
+            If Principal.ActiveMdiChild Is Me Then
                 ' The timer is paused while a read is handled so that no further tick can start on
                 ' the same read. It is restarted below.
                 Me.TimerLectorPuertoSerie.Stop()

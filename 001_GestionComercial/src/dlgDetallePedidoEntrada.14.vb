@@ -25,7 +25,7 @@ Partial Public Class dlgDetallePedidoEntrada
     ''' </summary>
     Private Sub TimerLectorPuertoSerie_Tick(sender As Object, e As EventArgs) Handles TimerLectorPuertoSerie.Tick
         If Principal.ActiveMdiChild IsNot Nothing Then
-            If Principal.ActiveMdiChild.Name = Name Then
+            If Principal.ActiveMdiChild Is Me Then
                 Dim cadenaLeida As String
                 TimerLectorPuertoSerie.Stop()
                 TimerLectorPuertoSerie.Enabled = False

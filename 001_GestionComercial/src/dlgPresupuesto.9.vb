@@ -353,7 +353,7 @@ Partial Public Class dlgPresupuesto
     ''' </summary>
     Private Sub TimerLectorPuertoSerie_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerLectorPuertoSerie.Tick
         If Principal.ActiveMdiChild Is Nothing Then Exit Sub
-        If Principal.ActiveMdiChild.Name = Name Then
+        If Principal.ActiveMdiChild Is Me Then
             TimerLectorPuertoSerie.Stop()
             TimerLectorPuertoSerie.Enabled = False
             Try

@@ -5,10 +5,9 @@ Partial Public Class frmDetalleAlbaran
 
     Private Sub TimerLectorPuertoSerie_Tick(sender As System.Object, e As System.EventArgs) Handles TimerLectorPuertoSerie.Tick
         ' Only the active MDI child takes the reader buffer. Any other form leaves the data alone
-        ' and keeps its timer running. The check compares form names, so every open copy of this
-        ' form counts as the active one.
+        ' and keeps its timer running.
         If Not Principal.ActiveMdiChild Is Nothing Then
-            If Principal.ActiveMdiChild.Name = Name Then
+            If Principal.ActiveMdiChild Is Me Then
                 Dim arg, carg, Dato, NuevoCodigo, Referencia, Lote As String
                 Dim Cant As Double
                 Dim FilaNueva, IndArticulo As Integer

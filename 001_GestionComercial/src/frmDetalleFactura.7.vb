@@ -155,7 +155,7 @@ Partial Public Class frmDetalleFactura
         ' cannot take the reading. If the form is not active, the data is left in
         ' LectorPuertoSerie for whichever form is.
         If Principal.ActiveMdiChild IsNot Nothing Then
-            If Principal.ActiveMdiChild.Name = Me.Name Then
+            If Principal.ActiveMdiChild Is Me Then
 
                 ' The timer is stopped while a scan is processed, so a tick cannot start a second
                 ' lookup on the same DatosLeidos before it is cleared. It is restarted at the end

@@ -6,7 +6,7 @@ Partial Public Class frmDetalleFacturaEntrada
         ' Reads are handled only while this form is the active MDI child, so another open form
         ' does not take data meant for it.
         If Not ModuloComun.Principal.ActiveMdiChild Is Nothing Then
-            If ModuloComun.Principal.ActiveMdiChild.Name = Me.Name Then
+            If ModuloComun.Principal.ActiveMdiChild Is Me Then
                 ' Paro el timer
                 TimerLectorPuertoSerie.Stop()
                 TimerLectorPuertoSerie.Enabled = False

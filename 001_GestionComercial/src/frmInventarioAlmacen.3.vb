@@ -7,7 +7,7 @@ Partial Class frmInventarioAlmacen
         ' Reads are handled only while this form is the active MDI child; otherwise the read stays
         ' in the buffer.
         If Not Principal.ActiveMdiChild Is Nothing Then
-            If Principal.ActiveMdiChild.Name = Me.Name Then
+            If Principal.ActiveMdiChild Is Me Then
                 ' The timer stays stopped while a read is handled, so the DoEvents call below
                 ' cannot start a second tick on the same read.
                 TimerLectorPuertoSerie.Stop()

@@ -204,7 +204,7 @@ Public Class frmSelecPreparacionArticulosCompuestosSalidaTermAlm
         ' Scanned data is only used when this form is the active MDI child. The timer stays
         ' stopped while the scan is handled, because DoEvents and opening the preparation form
         ' could otherwise start another tick.
-        If Principal.ActiveMdiChild.Name = Me.Name Then
+        If Principal.ActiveMdiChild Is Me Then
             'paramos el timer
             Me.TimerLectorPuertoSerie.Stop()
             Me.TimerLectorPuertoSerie.Enabled = False

@@ -304,7 +304,7 @@ Public Class frmSelecPreparacionPedidosSalidaTermAlm
         ' Scans are only handled while this is the active MDI child. Otherwise the read data stays
         ' in DatosLeidos for whichever form is active.
         If Not Principal.ActiveMdiChild Is Nothing Then
-            If Principal.ActiveMdiChild.Name = Me.Name Then
+            If Principal.ActiveMdiChild Is Me Then
                 'Detenemos el Timer, para evitar entradas múltiples al mismo tiempo
                 TimerLectorPuertoSerie.Stop()
                 TimerLectorPuertoSerie.Enabled = False
