@@ -108,7 +108,7 @@ Partial Public Class frmDetalleFacturaEntrada
         If ExtraeCampo(resC.Tables(0).Rows(0).Item(0), "", "dd/MM/yy") = "" Then
             Return (Mid(Year(dpFecha.Value), 3, 4) & "00001")
         Else
-            Return (Mid(Year(dpFecha.Value), 3, 4) & Format(CDbl(Mid(ExtraeCampo(resC.Tables(0).Rows(0).Item(0), "", "dd/MM/yy"), 5, 5)) + 1, "00000"))
+            Return (Mid(Year(dpFecha.Value), 3, 4) & Format(CDbl(Mid(ExtraeCampo(resC.Tables(0).Rows(0).Item(0), "", "dd/MM/yy"), 4, 5)) + 1, "00000"))
         End If
     End Function
 
@@ -172,8 +172,8 @@ Partial Public Class frmDetalleFacturaEntrada
         End If
 
         ' The invoice key is one series character plus seven characters. The gap check runs only
-        ' when the series differs from the one the invoice was loaded with.
-        If cbSerie.Text <> Microsoft.VisualBasic.Left(NFacturaAnt, 1) Then
+        ' when the series differs from the one the invoice was loaded with and no edit is in progress.
+        If cbSerie.Text <> Microsoft.VisualBasic.Left(NFacturaAnt, 1) AndAlso Not editando Then
             lbNFactura.Text = ComprobarHuecos(lbNFactura.Text)
         End If
 
@@ -214,7 +214,7 @@ Partial Public Class frmDetalleFacturaEntrada
         ' The year is part of the number, so a date change may alter numbering. This is skipped
         ' while modifying an existing invoice.
         If Not modificando Then
-            lbNFactura.Text = ComprobarHuecos(lbNFactura.Text)
+            lbNFactura.Text = ComprobarHuecos(AsignarCodigoFactura)
         End If
 
         GenerarVencimientos()
