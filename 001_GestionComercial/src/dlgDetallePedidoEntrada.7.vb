@@ -176,6 +176,7 @@ Partial Public Class dlgDetallePedidoEntrada
             F1.Impresora.ReportSource = objeto
             F1.Impresora.Refresh()
             F1.ShowDialog()
+            F1.Dispose()
         Else
             If SolicitarImpresora Then
                 PrintDialog1 = New PrintDialog
@@ -193,6 +194,8 @@ Partial Public Class dlgDetallePedidoEntrada
                 objeto.PrintToPrinter(1, False, 0, 0)
             End If
         End If
+        objeto.Close()
+        objeto.Dispose()
 
     End Sub
 

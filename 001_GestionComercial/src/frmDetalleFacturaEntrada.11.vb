@@ -68,6 +68,7 @@ Partial Public Class frmDetalleFacturaEntrada
                 dlgImp.Impresora.ReportSource = objeto
                 dlgImp.Impresora.Refresh()
                 dlgImp.ShowDialog()
+                dlgImp.Dispose()
             Else
                 If SolicitarImpresora = True Then
                     Dim Dialogo As New PrintDialog
@@ -83,6 +84,8 @@ Partial Public Class frmDetalleFacturaEntrada
                     objeto.PrintToPrinter(1, False, 0, 0)
                 End If
             End If
+            objeto.Close()
+            objeto.Dispose()
         Else
             MsgBox("NO EXISTE LA FACTURA A IMPRIMIR", MsgBoxStyle.Information)
         End If
