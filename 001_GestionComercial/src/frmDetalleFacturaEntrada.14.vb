@@ -199,13 +199,13 @@ Partial Public Class frmDetalleFacturaEntrada
                     dgConceptos.Rows(Fila).ErrorText = ""
                 End If
 
-                ' The colour check runs after the duplicate check and sets ErrorText again, so its
-                ' result is the message left on the row. A group of "00" means the raw material
+                ' The colour check runs after the duplicate check. A colour error replaces its
+                ' message, and a valid colour leaves it on the row. A group of "00" means the raw material
                 ' has no colour group.
                 If ExtraeCampo(DT.Rows(0).Item("nGrupoColores"), "00", "dd/MM/yy") <> "00" Then
                     ConsultaSQL("Select * from colores left outer join gruposcolores on gruposcolores.ngrupocolores=colores.ngrupocolores left outer join materiasprimas on  materiasprimas.ngrupocolores=gruposcolores.ngrupocolores where nmateriaprima='" & Replace(CStr(dgConceptos.Rows(Fila).Tag), "'", "''") & "' and Colores.Color='" & Replace(CStr(dgConceptos.Rows(Fila).Cells(cColor.Name).Value), "'", "''") & "'", DT, -1)
                     If DT.Rows.Count > 0 Then
-                        dgConceptos.Rows(Fila).ErrorText = ""
+                        If existelinea = False Then dgConceptos.Rows(Fila).ErrorText = ""
                     Else
                         dgConceptos.Rows(Fila).ErrorText = "El color especificado no pertenece al grupo de colores de la materia prima"
                     End If
