@@ -173,7 +173,7 @@ Partial Public Class frmDetalleFacturaEntrada
 
                                     ' Comprobar Existencia Referencia
                                     Dim vDatosArticulo As New clsDatosArticulo
-                                    vDatosArticulo.CargarDatosDesdeColumna(vReferencia, clsDatosArticulo.ColumnasDatos.Referencia, clsDatosArticulo.TiposBusquedas.Identica, , , , , Me.txtNProveedor.Text)
+                                    vDatosArticulo.CargarDatosDesdeColumna(vReferencia, clsDatosArticulo.ColumnasDatos.Referencia, clsDatosArticulo.TiposBusquedas.Identica, , , , , , Me.txtNProveedor.Text)
                                     If vDatosArticulo.NArticulo <> 0 Then
 
 
