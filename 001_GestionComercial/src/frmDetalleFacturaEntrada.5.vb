@@ -42,7 +42,7 @@ Partial Public Class frmDetalleFacturaEntrada
         'Los compruebo
         If FMenor <> "" And FMayor <> "" Then
             ' Both bounds are inclusive, so a date equal to a neighbour's date is accepted.
-            If dpFecha.Value < CDate(FMenor) Or dpFecha.Value > CDate(FMayor) Then
+            If dpFecha.Value.Date < CDate(FMenor) Or dpFecha.Value.Date > CDate(FMayor) Then
                 MsgBox("La fecha de la factura debe estar comprendida entre el " & FMenor & " y el " & FMayor, MsgBoxStyle.Exclamation)
                 Exit Function
             End If
@@ -53,7 +53,7 @@ Partial Public Class frmDetalleFacturaEntrada
                 Exit Function
             End If
         ElseIf FMenor = "" And FMayor <> "" Then
-            If dpFecha.Value > CDate(FMayor) Then
+            If dpFecha.Value.Date > CDate(FMayor) Then
                 MsgBox("La fecha de la factura debe ser menor o igual que el " & FMayor, MsgBoxStyle.Exclamation)
                 Exit Function
             End If
