@@ -146,6 +146,8 @@ Partial Public Class frmDetalleFacturaEntrada
             End If
 
         Next
+        CalcularImporte()
+        CalcularTotal()
     End Sub
 
     Private Sub CargarConceptosAlbaranes()
