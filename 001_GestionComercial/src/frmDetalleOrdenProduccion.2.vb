@@ -189,6 +189,10 @@ Partial Public Class frmDetalleOrdenProduccion
                     If MsgBox("¿Desea añadir a la orden los artículos base que componen el artículo?", MsgBoxStyle.YesNo + vbInformation) = MsgBoxResult.Yes Then
                         'cargamos los artículos que componen el compuesto
                         dtDatos = objCompuesto.CargarTablaArticulosBaseCompuesto
+                        Dim CantidadCompuesto As Double = 0
+                        For Each FilaCombinacion As DataRow In dtArticulosCompuestos.Rows
+                            CantidadCompuesto += CDbl(TextoNumerico(FilaCombinacion("Cantidad")))
+                        Next
                         For Each FilaDatosBase As DataRow In dtDatos.Rows
                             ' The same article object is reloaded with each base article, so from
                             ' here on it no longer describes the compound.
@@ -201,6 +205,8 @@ Partial Public Class frmDetalleOrdenProduccion
                                 _dlgSeleccionPlantilla.ShowDialog()
                                 If _dlgSeleccionPlantilla.OK Then
                                     NPlantilla = _dlgSeleccionPlantilla.NPlantillaProduccion
+                                Else
+                                    Continue For
                                 End If
                             Else
                                 NPlantilla = objCompuesto.NPlantillaProduccion
@@ -211,11 +217,11 @@ Partial Public Class frmDetalleOrdenProduccion
                                 If fila.Tag = FilaDatosBase("NArticuloC") And fila.Cells(cTalla.Name).Value = FilaDatosBase("Talla") And fila.Cells(cColor.Name).Value = FilaDatosBase("Color") Then Existe = True
                             Next
                             If Existe = True Then
-                                MsgBox("Atención: Ya se ha introducido la combinación del artículo " & _dlgBuscadorArticulos.Referencia & " - " & _dlgBuscadorArticulos.Nombre & " anteriormente", vbInformation)
+                                MsgBox("Atención: Ya se ha introducido la combinación del artículo " & objCompuesto.Referencia & " - " & objCompuesto.Nombre & " anteriormente", vbInformation)
                             Else
                                 ' Each base article's quantity is its quantity per compound times
-                                ' the quantity taken from F, e.g. 2.5 per unit × 4 units = 10.
-                                InsertarArticulo(FilaDatosBase("NArticuloC"), FilaDatosBase("Talla"), FilaDatosBase("Color"), CStr(CDbl(TextoNumerico(F("Cantidad"))) * CDbl(TextoNumerico(FilaDatosBase("Cantidad")))), NPlantilla)
+                                ' the compound's total quantity, e.g. 2.5 per unit × 4 units = 10.
+                                InsertarArticulo(FilaDatosBase("NArticuloC"), FilaDatosBase("Talla"), FilaDatosBase("Color"), CStr(CantidadCompuesto * CDbl(TextoNumerico(FilaDatosBase("Cantidad")))), NPlantilla)
                             End If
                         Next
                     End If
