@@ -69,7 +69,7 @@ Partial Public Class frmDetalleOrdenProduccion
                     ' Value are set after the swap for the same reason as the checkbox cell.
                     dgParametros.Rows(CarIni).Cells(cValor.Index) = cb
                     dgParametros.Rows(CarIni).Cells(cValor.Index).Tag = 3
-                    dgParametros.Rows(CarIni).Cells(cValor.Index).Value = ExtraeCampo(Fila("Valor"), 0, "dd/MM/yy")
+                    dgParametros.Rows(CarIni).Cells(cValor.Index).Value = ExtraeCampo(Fila("Valor"), Nothing, "dd/MM/yy")
             End Select
             ' Rows with a missing type added no grid row, so nothing is written for them here.
             If ExtraeCampo(Fila("TipoDato"), -1, "dd/MM/yy") <> -1 Then
@@ -135,6 +135,10 @@ Partial Public Class frmDetalleOrdenProduccion
     ''' 1 the numeric filter. Types 2 and 3 do not use a text box, so no handler is attached.
     ''' </summary>
     Private Sub dgParametros_EditingControlShowing(sender As System.Object, e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgParametros.EditingControlShowing
+        If Not EditingControlTexto Is Nothing Then
+            RemoveHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
+            RemoveHandler EditingControlTexto.TextChanged, AddressOf editingControlNum_TextChanged
+        End If
         If dgParametros.SelectedCells.Count > 0 Then
             Select Case dgParametros.Columns(dgParametros.SelectedCells(0).ColumnIndex).Name
                 Case cValor.Name
@@ -285,7 +289,8 @@ Partial Public Class frmDetalleOrdenProduccion
 
     End Sub
     Private Sub AbrirDocumento_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles AbrirDocumento.FileOk
-        ' The stream opened here stays open and is read only when the document is added.
+        ' The stream opened here is read and closed when the document is added.
+        If strDocumento IsNot Nothing Then strDocumento.Close()
         strDocumento = AbrirDocumento.OpenFile
         NombreDocumento = System.IO.Path.GetFileName(AbrirDocumento.FileName)
         ExtensionDocumento = System.IO.Path.GetExtension(AbrirDocumento.FileName)
@@ -306,6 +311,7 @@ Partial Public Class frmDetalleOrdenProduccion
         Dim Buffer As Byte()
         ' Relies on the dialog's stream being a FileStream, so that its Length and Position can be
         ' used.
+        If strDocumento Is Nothing Then strDocumento = AbrirDocumento.OpenFile
         Dim fs = CType(strDocumento, System.IO.FileStream)
         dgDocumentacion.Rows.Add()
         dgDocumentacion.Rows(dgDocumentacion.Rows.Count - 1).Cells(cNombreDocumentacion.Index).Value = NombreDocumento
@@ -318,6 +324,8 @@ Partial Public Class frmDetalleOrdenProduccion
         dgDocumentacion.Rows(dgDocumentacion.Rows.Count - 1).Tag = Buffer
         fs.Position = 0
         fs.Read(Buffer, 0, fs.Length)
+        fs.Close()
+        strDocumento = Nothing
 
 
     End Sub
