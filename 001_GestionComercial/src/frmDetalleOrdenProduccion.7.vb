@@ -49,6 +49,8 @@ Partial Public Class frmDetalleOrdenProduccion
 
             ' The placeholder new row has no data and would fail the CLng(Row.Tag) conversion.
             If Not Row.IsNewRow Then
+                EstaEnvasado1 = False : EstaEnvasado2 = False : EstaEnvasado3 = False
+                NNivelSaldoEnvase1 = 0 : NNivelSaldoEnvase2 = 0 : NNivelSaldoEnvase3 = 0
 
                 'Si no hay envases, no hay modificaciones
                 If Row.Cells(cEnvase1.Name).Value = False Then Row.Cells(cModEnvase1.Name).Tag = Nothing
@@ -178,7 +180,7 @@ Partial Public Class frmDetalleOrdenProduccion
                                                                                     RowEtiquetado("IDEtiqueta"), _
                                                                                     RowEtiquetado("NCopias"), _
                                                                                     RowEtiquetado("NivelSaldo"), _
-                                                                                    RowEtiquetado("Nombre"), _
+                                                                                    ExtraeCampo(RowEtiquetado("Nombre"), "", "dd/MM/yy"), _
                                                                                     3, RowEtiquetado("NDiseñoEtiqueta"))
                     Next
                 End If
