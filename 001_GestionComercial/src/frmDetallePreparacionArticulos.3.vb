@@ -349,6 +349,8 @@ Partial Public Class frmDetallePreparacionArticulos
                 If CDbl(dgConceptos.Rows(e.RowIndex).Cells(cCantidadPreparar.Name).Value) < CDbl(dgConceptos.Rows(e.RowIndex).Cells(cCantidadPreparada.Name).Value) Then
                     MsgBox("La cantidad a preparar no puede ser mayor que la cantidad preparada")
                     dgConceptos.Rows(e.RowIndex).Cells(cCantidadPreparar.Name).Value = ValorAnteriorFila
+                    ComprobarUbicacionesArticuloPreparar(e.RowIndex)
+                    ObtenerComposicionArticulos(dgConceptos.Rows(e.RowIndex))
                     Exit Sub
                 End If
 
@@ -454,7 +456,7 @@ Partial Public Class frmDetallePreparacionArticulos
                     ind = dgArticulosBase.Rows.Add()
 
                     DatosArticulo.CargarDatosDesdeColumna(Fila.Item("NArticuloC"), clsDatosArticulo.ColumnasDatos.NArticulo, clsDatosArticulo.TiposBusquedas.Identica, Fila.Item("Talla"), Fila.Item("Color"), Fila.Item("NMedida"), "", "", "", "", False, "", "")
-                    AsignarDatosFilaConceptosArticulosBase(ind, DatosArticulo, TextoNumerico(FilaAB.Cells(cPrepararAB.Name).Value, "0", -1, False) + (ExtraeCampo(Fila.Item("Cantidad"), 0, "dd/MM/yy") * TextoNumerico(FilaArt.Cells(cCantidadPreparar.Name).Value, "0", -1, False)))
+                    AsignarDatosFilaConceptosArticulosBase(ind, DatosArticulo, ExtraeCampo(Fila.Item("Cantidad"), 0, "dd/MM/yy") * TextoNumerico(FilaArt.Cells(cCantidadPreparar.Name).Value, "0", -1, False))
                 Else
                     'Ha encontrado el registro que buscamos, en ind
                     'Obtenemos los datos del articulo Base, incluido el stock
