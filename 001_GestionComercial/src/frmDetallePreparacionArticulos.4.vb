@@ -331,6 +331,8 @@ Partial Public Class frmDetallePreparacionArticulos
             dgArticulosBase.Rows(Fila).Cells(cUbicacionesStockPreparadoAB.Name).Tag = Nothing
             dgArticulosBase.Rows(Fila).Cells(cUbicacionesStockPreparadoAB.Name).Tag = UbicacionesPreparados
         End If
+
+        ValidarCantidadUbicacionesFilaArticuloBase(Fila)
     End Sub
 #End Region
 
