@@ -284,6 +284,7 @@ Partial Public Class frmDetallePreparacionArticulos
                                     dgConceptos.Rows(e.RowIndex).Cells(cUbicacionesStockPreparar.Name).Tag = Nothing
                                     dgConceptos.Rows(e.RowIndex).Cells(cUbicacionesStockPreparar.Name).Tag = dUbicacionesPreparar
                                 End If
+                                ValidarDatosFila(e.RowIndex)
                             Else
                                 MsgBox("No se puede mostrar la ventana de ubicaciones. La cantidad especificada en esta linea es igual a cero.", MsgBoxStyle.Information)
                             End If
@@ -299,6 +300,7 @@ Partial Public Class frmDetallePreparacionArticulos
                                     dgConceptos.Rows(e.RowIndex).Cells(cUbicacionesStockPreparado.Name).Tag = Nothing
                                     dgConceptos.Rows(e.RowIndex).Cells(cUbicacionesStockPreparado.Name).Tag = dUbicacionesPreparado
                                 End If
+                                ValidarDatosFila(e.RowIndex)
                             Else
                                 MsgBox("No se puede mostrar la ventana de ubicaciones. La cantidad especificada en esta linea es igual a cero.", MsgBoxStyle.Information)
                             End If

@@ -302,6 +302,7 @@ Partial Public Class frmDetallePreparacionPedidos
                                     Me.dgConceptos.Rows(e.RowIndex).Cells(Me.cUbicacionesStockPreparar.Name).Tag = Nothing
                                     Me.dgConceptos.Rows(e.RowIndex).Cells(Me.cUbicacionesStockPreparar.Name).Tag = ubicaciones
                                 End If
+                                Me.ValidarDatosFila(e.RowIndex)
                             Else
                                 MsgBox("No se puede mostrar la ventana de ubicaciones. La cantidad especificada en esta linea es igual a cero.", MsgBoxStyle.Information)
                             End If
@@ -315,6 +316,7 @@ Partial Public Class frmDetallePreparacionPedidos
                                     Me.dgConceptos.Rows(e.RowIndex).Cells(Me.cUbicacionesStockPreparado.Name).Tag = Nothing
                                     Me.dgConceptos.Rows(e.RowIndex).Cells(Me.cUbicacionesStockPreparado.Name).Tag = ubicaciones
                                 End If
+                                Me.ValidarDatosFila(e.RowIndex)
                             Else
                                 MsgBox("No se puede mostrar la ventana de ubicaciones. La cantidad especificada en esta linea es igual a cero.", MsgBoxStyle.Information)
                             End If
