@@ -207,6 +207,7 @@ Partial Public Class frmDetallePreparacionArticulos
 
             End If
         End If
+        FBuscador.Dispose()
 
     End Sub
 
