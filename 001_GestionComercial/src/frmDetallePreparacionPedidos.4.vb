@@ -127,6 +127,7 @@ Partial Public Class frmDetallePreparacionPedidos
                     UbicacionesStor(lIndice).Altura = ModuloComun.ExtraeCampo(vRow("Altura"), 0, "dd/MM/yy")
                     UbicacionesStor(lIndice).Cantidad = ModuloComun.ExtraeCampo(vRow("Cantidad"), "", "dd/MM/yy")
                     UbicacionesStor(lIndice).Bloqueo = ModuloComun.ExtraeCampo(vRow("Bloqueo"), False, "dd/MM/yy")
+                    UbicacionesStor(lIndice).NLote = ModuloComun.ExtraeCampo(vRow("NLote"), "", "dd/MM/yy")
                     lIndice += 1
                 Next
                 FilaGrid.Cells(cUbicacionesStockPreparado.Name).Tag = UbicacionesStor
