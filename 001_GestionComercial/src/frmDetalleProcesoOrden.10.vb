@@ -627,15 +627,18 @@ Partial Public Class frmDetalleProcesoOrden
                         RegistrarCambioEstadoOrden(frmLogin.NOperario, TerminalProduccion.NTerminal, NOrden, 2)
                     End If
                     ' On finishing, the form is hidden and the timers stay off. Timers restart
-                    ' only in the Else branch, so a cancelled dialog or login also leaves them
-                    ' off.
+                    ' for any other target, and also when the dialog or login is cancelled.
                     Ocultar()
                 Else
                     ActivarTimers(True)
                     CargaProceso()
                     CargarFasesProceso()
                 End If
+            Else
+                ActivarTimers(True)
             End If
+        Else
+            ActivarTimers(True)
         End If
     End Sub
 
