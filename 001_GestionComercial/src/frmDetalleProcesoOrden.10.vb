@@ -637,9 +637,11 @@ Partial Public Class frmDetalleProcesoOrden
             Else
                 ActivarTimers(True)
             End If
+            frmLogin.Dispose()
         Else
             ActivarTimers(True)
         End If
+        dlg.Dispose()
     End Sub
 
 

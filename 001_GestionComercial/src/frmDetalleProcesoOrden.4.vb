@@ -53,8 +53,8 @@ Partial Public Class frmDetalleProcesoOrden
         CantidadAutomaticaEnvase3 = ExtraeCampo(dDetalleProceso("CantidadAutomaticaEnvase3"), 0)
 
         EtiquetadoEnvase1 = IIf(New DataView(oOrden.dtDetalleEtiquetadoOrden, "IDLineaArticulo='" & IDLinea & "' AND NProceso='" & NProceso & "' AND TipoEtiqueta='1'", "", DataViewRowState.CurrentRows).ToTable.Rows.Count > 0, True, False)
-        EtiquetadoEnvase2 = IIf(New DataView(oOrden.dtDetalleEtiquetadoOrden, "IDLineaArticulo='" & IDLinea & "' AND NProceso='" & NProceso & "' AND TipoEtiqueta='1'", "", DataViewRowState.CurrentRows).ToTable.Rows.Count > 0, True, False)
-        EtiquetadoEnvase3 = IIf(New DataView(oOrden.dtDetalleEtiquetadoOrden, "IDLineaArticulo='" & IDLinea & "' AND NProceso='" & NProceso & "' AND TipoEtiqueta='1'", "", DataViewRowState.CurrentRows).ToTable.Rows.Count > 0, True, False)
+        EtiquetadoEnvase2 = IIf(New DataView(oOrden.dtDetalleEtiquetadoOrden, "IDLineaArticulo='" & IDLinea & "' AND NProceso='" & NProceso & "' AND TipoEtiqueta='2'", "", DataViewRowState.CurrentRows).ToTable.Rows.Count > 0, True, False)
+        EtiquetadoEnvase3 = IIf(New DataView(oOrden.dtDetalleEtiquetadoOrden, "IDLineaArticulo='" & IDLinea & "' AND NProceso='" & NProceso & "' AND TipoEtiqueta='3'", "", DataViewRowState.CurrentRows).ToTable.Rows.Count > 0, True, False)
         EtiquetadoUnidad = IIf(New DataView(oOrden.dtDetalleEtiquetadoOrden, "IDLineaArticulo='" & IDLinea & "' AND NProceso='" & NProceso & "' AND TipoEtiqueta='0'", "", DataViewRowState.CurrentRows).ToTable.Rows.Count > 0, True, False)
 
         TipoEnvasadoProcesosAnteriores = clsOrdenProduccion.ObtenerUltimoTipoEnvasadoProcesosAnteriores(NOrden, IDLinea, NProceso)
@@ -316,6 +316,7 @@ Partial Public Class frmDetalleProcesoOrden
         ' is then allowed to open it.
         If Not (o.ObtenerEstadoProceso(IDLinea, NProceso) = 1) Then
             If MsgBox("Atencion: el proceso no está abierto, ¿Desea abrirlo ahora?", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+                dlg.Dispose()
                 ActivarTimers(True)
                 Exit Sub
             Else
@@ -389,6 +390,7 @@ Partial Public Class frmDetalleProcesoOrden
             Bloquear(False)
 
         End If
+        dlg.Dispose()
         ActivarTimers(True)
         ' Restarting the counters makes the lock and exit countdowns run from this interaction.
         ResetearContadoresBloqueo()

@@ -61,6 +61,7 @@ Partial Public Class frmDetalleProcesoOrden
 
             Bloquear(False)
         End If
+        Login.Dispose()
 
         ActivarTimers(True)
     End Sub
@@ -81,6 +82,7 @@ Partial Public Class frmDetalleProcesoOrden
                     MsgBox("Atención: No puede cerrar la sesión de otro operario", MsgBoxStyle.Information)
                     ' The timers are re-enabled here because this early return skips the common
                     ' re-enable below.
+                    Login.Dispose()
                     ActivarTimers(True)
                     Return
                 End If
@@ -88,6 +90,7 @@ Partial Public Class frmDetalleProcesoOrden
                 clsOrdenProduccion.SalidaOperarioProceso(NOrden, IDLinea, NProceso, NOper)
                 CargarTablaOperarios()
             End If
+            Login.Dispose()
 
             ActivarTimers(True)
         Else
@@ -244,6 +247,7 @@ Partial Public Class frmDetalleProcesoOrden
 
                                 ResetearContadoresBloqueo()
                             End If
+                            Login.Dispose()
 
                             ActivarTimers(True)
                         Else
