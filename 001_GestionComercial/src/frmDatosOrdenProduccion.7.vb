@@ -137,6 +137,7 @@ Partial Public Class frmDatosOrdenProduccion
             ActualizarEnvases()
 
         End If
+        dlgUnidades.Dispose()
 
     End Sub
 

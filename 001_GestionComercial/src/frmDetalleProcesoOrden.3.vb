@@ -160,6 +160,7 @@ Partial Public Class frmDetalleProcesoOrden
 
 
         End If
+        dlgCantidades.Dispose()
         ' Runs on both the confirmed path and the cancelled path.
         ActivarTimers(True)
     End Sub

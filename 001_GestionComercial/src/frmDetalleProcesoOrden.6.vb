@@ -192,6 +192,7 @@ Partial Public Class frmDetalleProcesoOrden
             dAviso.Close()
             CargaProceso()
         End If
+        dValidacion.Dispose()
         ActivarTimers(True)
     End Sub
 End Class
