@@ -94,6 +94,7 @@ Partial Public Class frmDetalleProcesoOrden
                 clsOrdenProduccion.ImprimirAlbaranEntregaUnidades(NAlbaranExterno, False, False, Pdoc)
             End If
         End If
+        APEnviarUnidadesProveedor.Dispose()
         ActivarTimers(True)
         ResetearContadoresBloqueo()
     End Sub

@@ -390,6 +390,7 @@ Partial Public Class frmDetalleProcesoOrden
 
 
         End If
+        Dialogo.Dispose()
         ' Reached for both accepted and cancelled dialogs, so the timers and the block counters
         ' are always restored when the routine finishes.
         ActivarTimers(True)
