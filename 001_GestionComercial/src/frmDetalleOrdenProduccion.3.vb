@@ -105,9 +105,10 @@ Partial Public Class frmDetalleOrdenProduccion
         Panel7.Enabled = activo
     End Sub
     Private Sub ActualizarDatosControles()
-        ' If the order's series is not in the list, the first series is shown instead, as long as
-        ' the list has items.
+        ' If the order's series is not in the list, for example a hidden series, it is added to the
+        ' list. The first series is shown only for an order without a series.
         cbSerie.SelectedIndex = cbSerie.FindStringExact(Orden.SerieOrden)
+        If cbSerie.SelectedIndex < 0 And Orden.SerieOrden <> "" Then cbSerie.SelectedIndex = cbSerie.Items.Add(Orden.SerieOrden)
         If cbSerie.SelectedIndex < 0 And cbSerie.Items.Count > 0 Then
             cbSerie.SelectedIndex = 0
         End If

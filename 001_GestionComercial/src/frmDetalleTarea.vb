@@ -219,7 +219,7 @@ Public Class frmDetalleTarea
         btnCancelar.Enabled = activo
         ' Closing and changing state are blocked while editing, so they never act on unsaved data.
         btnCerrar.Enabled = Not activo
-        btnCambioEstado.Enabled = Not activo
+        btnCambioEstado.Enabled = Not activo And Tarea.NTareaModificando <> ""
 
         cbSerie.Enabled = activo
         dtFecha.Enabled = activo
@@ -231,8 +231,10 @@ Public Class frmDetalleTarea
     Private Sub ActualizarDatosControles()
 
         ' FindStringExact gives -1 when the series is not in the list, for example a hidden
-        ' series. In that case the first series is used.
+        ' series. In that case the task's series is added to the list, and the first series is
+        ' used only when the task has no series.
         cbSerie.SelectedIndex = cbSerie.FindStringExact(Tarea.SerieTarea)
+        If cbSerie.SelectedIndex < 0 And Tarea.SerieTarea <> "" Then cbSerie.SelectedIndex = cbSerie.Items.Add(Tarea.SerieTarea)
         If cbSerie.SelectedIndex < 0 And cbSerie.Items.Count > 0 Then cbSerie.SelectedIndex = 0
         dtFecha.Value = Tarea.FechaTarea
         ' NTarea is the series followed by the code, and Mid drops only the first character. For
@@ -374,9 +376,10 @@ Public Class frmDetalleTarea
 
     Private Sub btnCambioEstado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCambioEstado.Click
 
-        ' Reloads the task named by NTareaCargar, so the dialog starts from the stored state. This
+        ' Reloads the task shown in the form, so the dialog starts from the stored state. This
         ' button is disabled while editing, so there are no unsaved edits to lose.
-        Tarea = New clsTareaProduccion(NTareaCargar)
+        Dim NTareaEstado As String = Tarea.NTareaModificando
+        Tarea = New clsTareaProduccion(NTareaEstado)
 
         Dim Cambio_Estado As New dlgCambioEstadoTarea
         Cambio_Estado.Owner = Me
@@ -386,20 +389,20 @@ Public Class frmDetalleTarea
         Cambio_Estado.ShowDialog()
 
         If Cambio_Estado.ok Then
-            clsTareaProduccion.CambiarEstadoTarea(NTareaCargar, Cambio_Estado.EstadoFinal)
+            clsTareaProduccion.CambiarEstadoTarea(NTareaEstado, Cambio_Estado.EstadoFinal)
 
             ' Workers are released only when the new state is INACTIVA. This runs after the state
             ' is stored and before the change is logged.
             If Cambio_Estado.EstadoFinal = clsTareaProduccion.EstadosTareas.INACTIVA Then
-                clsTareaProduccion.SalidaTodosOperariosTarea(NTareaCargar)
+                clsTareaProduccion.SalidaTodosOperariosTarea(NTareaEstado)
             End If
 
             ' The change is logged against the current operator and this terminal, whatever the
             ' new state is.
-            clsTareaProduccion.RegistrarCambioEstadoTarea(NOperarioActual, TerminalProduccion.NTerminal, NTareaCargar, Cambio_Estado.EstadoFinal)
+            clsTareaProduccion.RegistrarCambioEstadoTarea(NOperarioActual, TerminalProduccion.NTerminal, NTareaEstado, Cambio_Estado.EstadoFinal)
 
             ' Reloads from storage so the status label shows the state just written.
-            Tarea = New clsTareaProduccion(NTareaCargar)
+            Tarea = New clsTareaProduccion(NTareaEstado)
             ActualizarDatosControles()
         End If
 
