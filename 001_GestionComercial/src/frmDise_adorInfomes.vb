@@ -15,7 +15,7 @@ Public Class frmDiseñadorInfomes
         If guardarSinPreguntar Then
             Diseñador.SaveReport(System.IO.Path.GetTempPath & "tempImp2.rpt")
             Me.DialogResult = Windows.Forms.DialogResult.OK
-            Me.Close()
+            Exit Sub
         End If
         ' Asks only when the designer raised Changed. Otherwise DialogResult stays unchanged.
         If Modificado Then
@@ -42,7 +42,8 @@ Public Class frmDiseñadorInfomes
             Diseñador.ReportObject = Report
             Diseñador.Refresh()
             System.Windows.Forms.Application.DoEvents()
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
