@@ -174,7 +174,7 @@ Public Class frmEmbarques
 
         If txtOperario.Text <> "" Then
             ' Operarios is named through the BasePrincipal database with the default schema
-            ' ("db..table").
+            ' ("db..table"), as RedibujaTabla joins it.
             FOperario = " AND  " & BasePrincipal & "..Operarios.Nombre COLLATE SQL_Latin1_General_CP850_CI_AI LIKE '%" & Replace(txtOperario.Text, "'", "''") & "%'"
         Else
             FOperario = ""
@@ -194,7 +194,7 @@ Public Class frmEmbarques
         ConsultaSQL("SELECT DISTINCT Embarques.*,Navieras.Nombre AS Naviera,Transitarios.Nombre AS Transitario,null as ColorFila " & _
                                 " FROM Embarques LEFT OUTER JOIN Navieras ON Embarques.NNaviera = Navieras.NNaviera LEFT OUTER JOIN Transitarios ON Embarques.NTransitario = Transitarios.NTransitario" & _
                                 " LEFT OUTER JOIN DetalleEmbarque ON Embarques.NEmbarque = DetalleEmbarque.NEmbarque LEFT OUTER JOIN PedidosEntrada ON DetalleEmbarque.NPedido = PedidosEntrada.NPedido" & _
-                                " LEFT OUTER JOIN  Operarios ON PedidosEntrada.NOperario = Operarios.NOperario LEFT OUTER JOIN  " & _
+                                " LEFT OUTER JOIN  " & BasePrincipal & "..Operarios ON PedidosEntrada.NOperario = " & BasePrincipal & "..Operarios.NOperario LEFT OUTER JOIN  " & _
                                 "Proveedores ON PedidosEntrada.NProveedor = Proveedores.NProveedor Where 1=1 " & Filtro & " order by Embarques.NEmbarque", TablaDatos, -1)
         For Each Fila As DataRow In TablaDatos.Rows
             ' In the archived view, every row gets the same colour and shows "ARCHIVADO" whatever
