@@ -203,6 +203,9 @@ Public Class frmEstadisticaRiesgoClientes
         frmP.Impresora.ReportSource = rpt
         frmP.Impresora.Refresh()
         frmP.ShowDialog()
+        frmP.Dispose()
+        rpt.Close()
+        rpt.Dispose()
 
     End Sub
 
