@@ -326,6 +326,7 @@ Partial Public Class frmFacturacion347
             txtCliente3.Text = New_Buscador.Nombre
             ActivarTimer()
         End If
+        New_Buscador.Dispose()
     End Sub
 
     ''' <summary>
