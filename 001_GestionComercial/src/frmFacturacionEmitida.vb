@@ -600,8 +600,8 @@ Public Class frmFacturacionEmitida
 
     Private Sub btnBuscarProvincia_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBuscarProvincia.Click
         Dim dlg As New dlgBuscador
-        ' A country at index 1 or above is required. Index 0 is refused along with no selection.
-        If cbPais.SelectedIndex <= 0 Then
+        ' A selected country is required. Any index from 0 up is accepted; only no selection is refused.
+        If cbPais.SelectedIndex < 0 Then
             MsgBox("Debe seleccionar un país antes de elegir una provincia", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
