@@ -272,6 +272,7 @@ Public Class frmFacturacionRecibida347
             txtCliente3.Text = nuevoBuscador.Nombre
             ActivarTimer()
         End If
+        nuevoBuscador.Dispose()
 
     End Sub
 
