@@ -30,11 +30,11 @@ Partial Public Class frmFacturas
         If f.Codigo <> "" Then
             With New clsFacturaSalida(f.Codigo, False)
                 ' The view is switched to whichever set contains the found invoice. Switching
-                ' clears the grid. The archived view reloads through the timer, while the
-                ' non-archived view reloads on the spot.
+                ' clears the grid. Both views reload on the spot, so the rows are there to be
+                ' searched.
                 If .Archivado Then
                     VerArchivados()
-                    InicializaTimer()
+                    RedibujaTabla()
                 Else
                     VerNoArchivados()
                 End If
