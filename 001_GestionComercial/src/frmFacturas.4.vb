@@ -399,10 +399,10 @@ Partial Public Class frmFacturas
                     ' The flag is stored as '1' or '0'. The invoice number has quotes doubled for
                     ' the SQL literal.
                     EjecutaSQL("UPDATE Facturas SET ComisionesLiquidadas='1' WHERE NFactura='" & Replace(Convert.ToString(fila.Cells(cNFactura.Index).Value), "'", "''") & "'", True, Nothing, Nothing)
-                    dgFacturas.SelectedRows(0).Cells(cComisionesLiquidadas.Index).Value = "SI"
+                    fila.Cells(cComisionesLiquidadas.Index).Value = "SI"
                 Else
                     EjecutaSQL("UPDATE Facturas SET ComisionesLiquidadas='0' where NFactura='" & Replace(Convert.ToString(fila.Cells(cNFactura.Index).Value), "'", "''") & "'", True, Nothing, Nothing)
-                    dgFacturas.SelectedRows(0).Cells(cComisionesLiquidadas.Index).Value = "NO"
+                    fila.Cells(cComisionesLiquidadas.Index).Value = "NO"
                 End If
             Next
 
