@@ -59,7 +59,7 @@ Public Class frmFacturasEntrada
         ' The list is re-read so the printed rows and totals follow the current filter controls.
         Filtrar()
         If frmImpr.tipoListado = 0 Then  ''Si el listado es de facturas
-            datosImp.Cabecera.AddCabeceraRow(ayuda, lbTotal.Text, lbTotal.Text, lbTotalPte.Text, NombreEmpresa.ToUpper, _
+            datosImp.Cabecera.AddCabeceraRow(ayuda, lbTotal.Text, lbTotalCob.Text, lbTotalPte.Text, NombreEmpresa.ToUpper, _
                                              "LISTADO DE FACTURAS DE PROVEEDOR", "", "", "", "", _
                                              "", "", "", "", "", "", "", "", "", "", _
                                              "", "", "", "", "", "", "", "", "", "", _
@@ -129,7 +129,9 @@ Public Class frmFacturasEntrada
                     ' The supplier summaries are grouped on the server from Filtro, not from the
                     ' rows shown in Tabla.
                     consulta = "SELECT Proveedores.CIF, SUM(FacturasEntrada.BaseImponible) AS Base, proveedores.Nombre AS Cliente, Proveedores.Poblacion As Pobl  " & _
-                        "FROM FacturasEntrada INNER JOIN  proveedores ON FacturasEntrada.NProveedor = proveedores.NProveedor   Where 1=1 " & Filtro & _
+                        "FROM FacturasEntrada INNER JOIN  proveedores ON FacturasEntrada.NProveedor = proveedores.NProveedor LEFT OUTER JOIN " & _
+                        " " & BasePrincipal & "..Operarios ON FacturasEntrada.NOperario= " & BasePrincipal & "..Operarios.NOperario LEFT OUTER JOIN" & _
+                        " SeriesFacturasEntrada ON substring(FacturasEntrada.NFactura,1,1) = SeriesFacturasEntrada.Serie   Where 1=1 " & Filtro & _
                         " GROUP BY FacturasEntrada.NProveedor, proveedores.CIF,Proveedores.Poblacion, proveedores.Nombre"
                     ConsultaSQL(consulta, dts)
 
@@ -155,7 +157,9 @@ Public Class frmFacturasEntrada
                     dlgImpr.ShowDialog()
                 Else
                     consultaIva = "SELECT proveedores.CIF, SUM(FacturasEntrada.ImporteIva) AS Iva, proveedores.Nombre AS Cliente, Proveedores.Poblacion As Pobl " & _
-                        " FROM FacturasEntrada INNER JOIN  proveedores ON FacturasEntrada.NProveedor = proveedores.NProveedor " & _
+                        " FROM FacturasEntrada INNER JOIN  proveedores ON FacturasEntrada.NProveedor = proveedores.NProveedor LEFT OUTER JOIN " & _
+                        " " & BasePrincipal & "..Operarios ON FacturasEntrada.NOperario= " & BasePrincipal & "..Operarios.NOperario LEFT OUTER JOIN" & _
+                        " SeriesFacturasEntrada ON substring(FacturasEntrada.NFactura,1,1) = SeriesFacturasEntrada.Serie " & _
                          " Where 1=1 " & Filtro & " GROUP BY FacturasEntrada.NProveedor, proveedores.CIF,  Proveedores.Poblacion, proveedores.Nombre"
                     ConsultaSQL(consultaIva, dts)
                     For Each dtrSuma In dts.Tables(0).Rows
