@@ -49,9 +49,8 @@ Partial Public Class frmGestionArticulos
                             Dim Parametros As SqlParameter() = {New SqlParameter("@Codigo", Buscador.Codigo), New SqlParameter("@NArticulo", CStr(FilaDV("NArticulo")))}
                             ' Changing the family also clears the subfamily in the database,
                             ' because the subfamily search is scoped to a family and the old
-                            ' subfamily would no longer belong to the new one. Only NFamilia is
-                            ' updated in the grid row, so the grid's subfamily value stays as it
-                            ' was until the table is reloaded.
+                            ' subfamily would no longer belong to the new one. The grid row's
+                            ' subfamily is cleared as well, so it matches the database.
                             Dim sql As String = "UPDATE Articulos SET NFamilia=@Codigo, NSubfamilia=Null, FechaModificacion='" & SqlFecha(Now, True) & "' WHERE NArticulo=@NArticulo"
                             ' The modification date is taken from Now on each iteration, so rows
                             ' updated in one run can differ by the seconds the loop takes.
@@ -63,6 +62,7 @@ Partial Public Class frmGestionArticulos
                                 ' Writing through the bound DataRowView's row changes dtArticulos
                                 ' directly, so the grid shows the new value without a reload.
                                 FilaDV.Row("NFamilia") = CInt(Buscador.Codigo)
+                                FilaDV.Row("NSubfamilia") = DBNull.Value
                             End If
 
                         End If
