@@ -106,6 +106,7 @@ Partial Public Class frmGestionArticulos
       ElseIf e.Node.Level = 2 Then
         CodigoActual = e.Node.Parent.Tag
         Codigo2Actual = e.Node.Tag
+        Codigo3Actual = "0"
         Select Case AgrupacionActual
           Case AgrupacionesArbol.FamiliaSubfamilia
             lbSeleccionActual.Text = "Familia: " & e.Node.Parent.Text & vbCrLf & "Subfamilia: " & e.Node.Text
@@ -118,7 +119,7 @@ Partial Public Class frmGestionArticulos
         Codigo3Actual = e.Node.Tag
         Select Case AgrupacionActual
           Case AgrupacionesArbol.FamiliaSubfamilia
-            lbSeleccionActual.Text = "Familia: " & e.Node.Parent.Parent.Text & vbCrLf & "Subfamilia: " & e.Node.Parent.Text & "Categoria: " & e.Node.Text
+            lbSeleccionActual.Text = "Familia: " & e.Node.Parent.Parent.Text & vbCrLf & "Subfamilia: " & e.Node.Parent.Text & vbCrLf & "Categoria: " & e.Node.Text
             miAsignarSubfamilia.Enabled = True
             miAsignarCategoria.Enabled = True
         End Select
@@ -178,6 +179,7 @@ Partial Public Class frmGestionArticulos
           Select Case AgrupacionActual
             Case AgrupacionesArbol.FamiliaSubfamilia
               Condicion = " AND a.NFamilia='" & CodigoActual & "' AND a.NSubfamilia='" & Codigo2Actual & "'"
+              If Not String.IsNullOrEmpty(Codigo3Actual) AndAlso Codigo3Actual <> "0" Then Condicion = Condicion & " AND a.NCategoria='" & Codigo3Actual & "'"
           End Select
         End If
       End If
