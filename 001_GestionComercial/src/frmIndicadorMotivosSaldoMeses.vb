@@ -46,7 +46,9 @@ Public Class frmIndicadorMotivosSaldoMeses
         Dim CondicionSQL As String
         Dim Dias As Integer, Unidades As Integer
 
-        ' Exactly one checked year gives the monthly breakdown; any other count goes to the year
+        If lvAños.CheckedItems.Count = 0 Then Exit Sub
+
+        ' Exactly one checked year gives the monthly breakdown; any greater count goes to the year
         ' comparison.
         If lvAños.CheckedItems.Count = 1 Then
             Condiciones = "Motivos Saldo Año " & lvAños.CheckedItems(0).Text & " "
