@@ -64,6 +64,11 @@ Public Class frmIndicadorUnidadesProducidasProcesoMeses
     End Sub
 
     Private Sub btnFiltrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFiltrar.Click
+        If lvAños.CheckedItems.Count = 0 Then
+            MsgBox("Seleccione al menos un año", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+
         'Recojo el proceso de producción
         Dim iProceso As Integer = CInt(cbProcesosProduccion.SelectedValue)
         'Preparo la cadena que permitirá filtrar por sección
@@ -420,7 +425,9 @@ Public Class frmIndicadorUnidadesProducidasProcesoMeses
             DS.Condiciones2.AddCondiciones2Row(Condiciones, "", "", "", "", "", "")
 
             For Each dr As DataRow In dtResult.Rows
-                DS.IndUnidadesProducidasProcesoMeses.AddIndUnidadesProducidasProcesoMesesRow(CInt(dr("NMes")), CStr(dr("Mes")), CInt(ExtraeCampo(dr("UnidadesOK"), 0, "dd/MM/yy")), CInt(ExtraeCampo(dr("UnidadesSaldo"), 0, "dd/MM/yy")), CInt(ExtraeCampo(dr("UnidadesDesechadas"), 0, "dd/MM/yy")), CInt(ExtraeCampo(dr("Total"), 0, "dd/MM/yy")))
+                ' Column 2 is UnidadesOK followed by the first year of the result.
+                Dim sAño As String = Mid(dtResult.Columns(2).ColumnName, Len("UnidadesOK") + 1)
+                DS.IndUnidadesProducidasProcesoMeses.AddIndUnidadesProducidasProcesoMesesRow(CInt(dr("NMes")), CStr(dr("Mes")), CInt(ExtraeCampo(dr("UnidadesOK" & sAño), 0, "dd/MM/yy")), CInt(ExtraeCampo(dr("UnidadesSaldo" & sAño), 0, "dd/MM/yy")), CInt(ExtraeCampo(dr("UnidadesDesechadas" & sAño), 0, "dd/MM/yy")), CInt(ExtraeCampo(dr("Total" & sAño), 0, "dd/MM/yy")))
             Next
 
             Informe.SetDataSource(DS)
