@@ -31,7 +31,7 @@ Partial Public Class frmIndicarArticulosPreparacionArticulosCompuestosSalidaTerm
         ' When the measure does not exist for this article, size and colour, the method returns
         ' without showing the dialog or any message.
         If clsDatosArticulo.ExisteMedida(NArticulo, Talla, Color, NMedida) Then
-            Dim dlgCantidadPreparada As New dlgCantidadPreparadaTermAlmArticulosCompuestos
+            Using dlgCantidadPreparada As New dlgCantidadPreparadaTermAlmArticulosCompuestos
 
             If Not EsArticuloBase Then
                 dlgCantidadPreparada.Owner = Me
@@ -228,7 +228,7 @@ Partial Public Class frmIndicarArticulosPreparacionArticulosCompuestosSalidaTerm
                     If NuevaFila Then 'Si es nuevo ponemos el indice
                         ' New index for a base-article location row: one more than the highest
                         ' Indice for its concept.
-                        Dim iIndice As Integer = CInt(TextoNumerico(ExtraeCampo(PreparacionArticulosCompuestos.dtVistaDetallePreparacionUbicaciones.Compute("MAX(Indice)", "NConcepto='" & dgArticulosBase.Rows(Fila).Cells(cNConceptoAB.Name).Value & "'"), 0, "dd/MM/yy"), "0", -1, False)) + 1
+                        Dim iIndice As Integer = CInt(TextoNumerico(ExtraeCampo(PreparacionArticulosCompuestos.dtVistaDetallePreparacionUbicacionesArticulosBase.Compute("MAX(Indice)", "NConcepto='" & dgArticulosBase.Rows(Fila).Cells(cNConceptoAB.Name).Value & "'"), 0, "dd/MM/yy"), "0", -1, False)) + 1
                         dgArticulosBase.Rows(Fila).Cells(cIndiceAB.Name).Value = iIndice.ToString
                         ' A new base-article location row starts with nothing to prepare.
                         dgArticulosBase.Rows(Fila).Cells(cPrepararAB.Name).Value = "0"
@@ -258,6 +258,7 @@ Partial Public Class frmIndicarArticulosPreparacionArticulosCompuestosSalidaTerm
                     End If
                 End If
             End If
+            End Using
         End If
     End Sub
 

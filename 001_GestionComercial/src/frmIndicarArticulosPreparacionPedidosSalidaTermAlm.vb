@@ -490,6 +490,7 @@ Public Class frmIndicarArticulosPreparacionPedidosSalidaTermAlm
                     ' warehouse, aisle, row and height all match.
                     If TablaFiltrada.Count > 0 Then
                         MsgBox("Ya existe esta ubicacion en la preparacion para el pedido, artículo y medida especificados. No se ha podido añadir", MsgBoxStyle.Information)
+                        dlgUbicaciones.Dispose()
                         Exit Sub
                     End If
 
@@ -577,6 +578,7 @@ Public Class frmIndicarArticulosPreparacionPedidosSalidaTermAlm
                 End If
 
             End If
+            dlgUbicaciones.Dispose()
 
         End If
 

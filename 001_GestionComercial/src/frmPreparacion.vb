@@ -251,6 +251,7 @@ Public Class frmPreparacion
                         Dim dv As New DataView(PreparacionPedidos.dtVistaDetallePreparacionUbicaciones, "NPedido='" & dlg.lbNPedido.Text & "' AND NArticulo='" & dlg.NArticulo & "' AND Talla='" & dlg.Talla & "' AND Color='" & dlg.Color & "' AND NMedida='" & dlg.NMedida & "' AND NAlmacen='" & dlg.NAlmacen & "' AND NPasillo='" & dlg.Pasillo & "' AND Hilera='" & dlg.Hilera & "' AND Altura='" & dlg.Altura & "'", "", DataViewRowState.CurrentRows)
                         If dv.Count > 0 Then
                             MsgBox("Ya existe esta ubicacion en la preparacion para el pedido, artículo y medida especificados. No se ha podido añadir", MsgBoxStyle.Information)
+                            dlg.Dispose()
                             Return ok
                         Else
                             Dim NewRow As New ListViewItem
@@ -313,6 +314,7 @@ Public Class frmPreparacion
                     End If
                 End If
             End If
+            dlg.Dispose()
         End If
         Return ok
     End Function
