@@ -157,6 +157,7 @@ Partial Public Class frmIndicarArticulosPreparacionArticulosCompuestosSalidaTerm
                         ' A new location row starts with nothing to prepare. The amount to prepare
                         ' stays on the row it was copied from.
                         dgConceptos.Rows(Fila).Cells(cCantidadPreparar.Name).Value = "0"
+                        dgConceptos.Rows(Fila).Cells(cCantidadConfirmada.Name).Value = "0"
                         ' The row is found again by location, concept and index instead of by
                         ' position. This snapshot is taken before ActualizarDatosControles,
                         ' because the refresh can move the row to a different position.
@@ -232,6 +233,7 @@ Partial Public Class frmIndicarArticulosPreparacionArticulosCompuestosSalidaTerm
                         dgArticulosBase.Rows(Fila).Cells(cIndiceAB.Name).Value = iIndice.ToString
                         ' A new base-article location row starts with nothing to prepare.
                         dgArticulosBase.Rows(Fila).Cells(cPrepararAB.Name).Value = "0"
+                        dgArticulosBase.Rows(Fila).Cells(cCantidadConfirmadaAB.Name).Value = "0"
                         ' Snapshot taken before the refresh so the added row can be found again by
                         ' location, concept and index.
                         Dim dtrConcepto As dsAplicacion.VistaDetallePreparacionArticulosCompuestosUbicRow = AsignarDatosTablaFila(dgArticulosBase.Rows(Fila), True)

@@ -541,6 +541,7 @@ Public Class frmIndicarArticulosPreparacionPedidosSalidaTermAlm
                     ' A new location gets a target of 0. The original location keeps the whole
                     ' target.
                     dgConceptos.Rows.Item(Fila).Cells(cCantidadPreparar.Name).Value = "0"
+                    dgConceptos.Rows.Item(Fila).Cells(cCantidadConfirmada.Name).Value = "0"
 
                     'actualizar tablas
                     Dim NuevaUb As dsAplicacion.VistaDetallePreparacionPedidosUbicRow = Me.AsignarDatosTablaFila(dgConceptos.Rows.Item(Fila))
