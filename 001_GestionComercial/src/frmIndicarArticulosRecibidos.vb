@@ -40,9 +40,9 @@ Public Class frmIndicarArticulosRecibidos
         ' clsMateriasPrimas; all others go through clsDatosArticulo with size, colour and measure.
         If NArticulo = "Mat. Prima" Then
             Dim NArticulos, Color, NLote As String
-            NArticulos = Tabla.Items(indice).SubItems(cNArticulo.Name).Text
-            Color = Tabla.Items(indice).SubItems(cColor.Name).Text
-            NLote = Tabla.Items(indice).SubItems(cNLote.Name).Text
+            NArticulos = Tabla.Items(indice).SubItems(1).Text
+            Color = Tabla.Items(indice).SubItems(10).Text
+            NLote = ""
             If clsMateriasPrimas.ExisteMateriaPrima(NArticulos) Then
                 Dim form As New dlgAsignarCantidades()
                 form.Owner = Me
@@ -91,7 +91,9 @@ Public Class frmIndicarArticulosRecibidos
                         Ubica.SubItems.Add(CStr(Ubicaciones(i).Pasillo))
                         Ubica.SubItems.Add(CStr(Ubicaciones(i).Hilera))
                         Ubica.SubItems.Add(CStr(Ubicaciones(i).Altura))
-
+                        If dv.Count > 0 Then
+                            CantidadDisponible = ExtraeCampo((dv.Item(0)("Cantidad")), 0, "dd/MM/yy")
+                        End If
                         Ubica.SubItems.Add(CStr(CantidadDisponible))
                         Ubica.SubItems.Add(CStr(Ubicaciones(i).Cantidad))
                         Ubica.SubItems.Add(form.NMedida) ' Medida
@@ -141,6 +143,7 @@ Public Class frmIndicarArticulosRecibidos
                         Tabla.Items(indice).BackColor = System.Drawing.Color.LightCoral
                     End If
                 End If
+                form.Dispose()
             End If
         Else
             Dim NArticulos, Talla, Color, NMedi As String
@@ -242,6 +245,7 @@ Public Class frmIndicarArticulosRecibidos
                         Tabla.Items(indice).BackColor = System.Drawing.Color.LightCoral
                     End If
                 End If
+                form.Dispose()
             End If
         End If
     End Sub
@@ -518,6 +522,7 @@ Public Class frmIndicarArticulosRecibidos
                 Fila = -1
             End If
         End If
+        form.Dispose()
         CompruebaArticulo = Fila
     End Function
 
@@ -664,8 +669,8 @@ Public Class frmIndicarArticulosRecibidos
         Row.NombreTipoIva = FilaGrid.SubItems(19).Text
         Row.NTipoIva = NumeroTipoIva(FilaGrid.SubItems(19).Text)
         Row.NPedido = FilaGrid.SubItems(20).Text
-        Row.NProveedor = FilaGrid.SubItems(21).Text
-        Row.NombreProveedor = FilaGrid.SubItems(22).Text
+        Row.NProveedor = FilaGrid.SubItems(22).Text
+        Row.NombreProveedor = FilaGrid.SubItems(23).Text
 
         AsignarDatosTablaFila = Row
     End Function
