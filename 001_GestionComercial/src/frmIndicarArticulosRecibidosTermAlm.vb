@@ -288,6 +288,7 @@ Public Class frmIndicarArticulosRecibidosTermAlm
                             ValidarCantidadUbicacionesFila(e.RowIndex)
 
                         End If
+                        dlgArtAlm.Dispose()
 
                     End If
 
@@ -392,6 +393,7 @@ Public Class frmIndicarArticulosRecibidosTermAlm
                             ValidarCantidadUbicacionesFila(e.RowIndex)
 
                         End If
+                        dlgArtAlm.Dispose()
                     End If
 
             End Select
@@ -483,7 +485,7 @@ Public Class frmIndicarArticulosRecibidosTermAlm
                 'Crear Albarán de Entrada al cambiar de Proveedor
                 If CabPrimera <> Row.Cells(cNProveedor.Name).Value Then
 
-                    If CabPrimera <> "" And dtPedidos.Rows.Count > 0 And SwAlbaran = True Then
+                    If CabPrimera <> "" And dtLineasPedido.Rows.Count > 0 Then
                         If GuardarAlbaranEntrada(AlbaranCabEntrada, dtLineasPedido) = False Then
                             MsgBox("Error Guardando Albaranes de Entrada. Revise los albaranes de entradas creados", MsgBoxStyle.Critical)
                             ' Receipts already saved for earlier suppliers remain saved. Suppliers
@@ -553,7 +555,7 @@ Public Class frmIndicarArticulosRecibidosTermAlm
             End If
         Next
 
-        If CabPrimera <> "" And dtLineasPedido.Rows.Count > 0 And SwAlbaran = True Then
+        If CabPrimera <> "" And dtLineasPedido.Rows.Count > 0 Then
             If GuardarAlbaranEntrada(AlbaranCabEntrada, dtLineasPedido) = False Then
                 MsgBox("Error Guardando Albaranes de Entrada. Revise los albaranes de entradas creados", MsgBoxStyle.Critical)
             End If
