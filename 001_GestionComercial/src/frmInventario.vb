@@ -243,6 +243,17 @@ Public Class frmInventario
 
         ' Filter checkboxes can fire before any inventory is open. In that case nothing is loaded.
         If IsNothing(Me.Inventario) Then Exit Sub
+        ' A reload asked for while the grid is being filled is left to Timer2, which runs it once
+        ' the fill ends.
+        If bloqueovalidacion Then
+            Timer2.Enabled = True
+            Timer2.Start()
+            Exit Sub
+        End If
+        ' Any reload still pending on Timer2 is covered by this one, so it is cancelled before
+        ' the filters are read.
+        Timer2.Enabled = False
+        Timer2.Stop()
 
         If chUbicacion.Checked Then
             filtroalmacen = " AND StockUbicacion.NAlmacen='" & cbAlmacen.SelectedValue & "'"
@@ -306,9 +317,6 @@ Public Class frmInventario
         bloqueovalidacion = False
         pProgreso.Visible = False
         Me.Tabla.Visible = True
-        ' Any reload still pending on Timer2 is covered by this one, so it is cancelled.
-        Timer2.Enabled = False
-        Timer2.Stop()
     End Sub
 
     Private Sub Limpiar()
@@ -390,12 +398,6 @@ Public Class frmInventario
         ' edited. Removing it here keeps one handler per edit.
         If Not EditingControlTexto Is Nothing Then RemoveHandler EditingControlTexto.TextChanged, AddressOf editingControlNum_TextChanged
 
-        If e.ColumnIndex = cCantidad.Index Then
-            ' A non-empty count ticks the confirm box on its own, so typing a quantity also
-            ' confirms it.
-            If CStr(Tabla.Item(cCantidad.Index, e.RowIndex).Value) <> "" Then Tabla.Item(cConfirmado.Index, e.RowIndex).Value = True
-        End If
-
         If e.ColumnIndex = cCantidad.Index Or e.ColumnIndex = cConfirmado.Index Then
             ' The Ubicacion cell holds four parts joined by "-": almacen, pasillo, hilera, altura.
             ' Fewer parts, or a non-numeric pasillo, hilera or altura, raises an error here.
@@ -416,6 +418,12 @@ Public Class frmInventario
                 If MsgBox("Atención: Este artículo se encuentra en preparación. Se va a sumar la cantidad en preparación al recuento de la ubicación actual. ¿Está seguro que desea continuar?", MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.No Then
                     Exit Sub
                 End If
+            End If
+
+            If e.ColumnIndex = cCantidad.Index Then
+                ' A non-empty count ticks the confirm box on its own, so typing a quantity also
+                ' confirms it.
+                If CStr(Tabla.Item(cCantidad.Index, e.RowIndex).Value) <> "" Then Tabla.Item(cConfirmado.Index, e.RowIndex).Value = True
             End If
 
             ' The stored count is the typed count plus the quantity in preparation. For example,
@@ -487,8 +495,10 @@ Public Class frmInventario
     Private Sub btnCancelarInventario_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelarInventario.Click
         If MsgBox("Atención: Se va a cancelar el inventario actual, esto implica que el stock se regularizará a fecha de apertura del inventario ¿Desea continuar con la cancelación?", MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.Yes Then
             Me.Inventario.CancelarInventario()
+            Me.Inventario = Nothing
             Call Limpiar()
             Call Habilitar(False)
+            btnImprimir.Enabled = False
             Timer1.Enabled = False
             Timer1.Stop()
         End If
@@ -631,8 +641,10 @@ Public Class frmInventario
     Private Sub btnCerrarInventario_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCerrarInventario.Click
         ' This only clears the screen. The inventory stays pending and nothing is saved here.
         ' Limpiar empties lbEstado, so Habilitar takes the read-only branch.
+        Me.Inventario = Nothing
         Limpiar()
         Habilitar(False)
+        btnImprimir.Enabled = False
         Timer1.Enabled = False
         Timer1.Stop()
     End Sub
@@ -677,6 +689,8 @@ Public Class frmInventario
             impresion.Impresora.ReportSource = listado
             impresion.Impresora.Refresh()
             impresion.ShowDialog()
+            impresion.Impresora.ReportSource = Nothing
+            listado.Dispose()
         Else
             Dim listado As New InventarioValorado
 
@@ -684,7 +698,10 @@ Public Class frmInventario
             impresion.Impresora.ReportSource = listado
             impresion.Impresora.Refresh()
             impresion.ShowDialog()
+            impresion.Impresora.ReportSource = Nothing
+            listado.Dispose()
         End If
+        impresion.Dispose()
     End Sub
 
     ''' <summary>
@@ -698,6 +715,8 @@ Public Class frmInventario
 
         confirmados = Me.Inventario.ComprobarMovimientosDespuesConfirmacion
 
+        ' The grid is updated on the UI thread.
+        Me.Invoke(New MethodInvoker(Sub()
         For Each fila As DataGridViewRow In Tabla.Rows
             ' The movements cell is cleared first, so rows with no newer movements show blank.
             If CStr(fila.Cells(cMovimientos.Name).Value) <> "" Then fila.Cells(cMovimientos.Name).Value = ""
@@ -710,6 +729,7 @@ Public Class frmInventario
                 End If
             Next
         Next
+                                    End Sub))
         preparaciones = Me.Inventario.ComprobarPreparacionesEnCurso
 
     End Sub
