@@ -44,6 +44,8 @@ Partial Public Class frmInventarioAlmacen
 
 
     Private Sub btnCerrarInventario_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCerrarInventario.Click
+        ' The closed count is let go, so the location filters no longer reload it.
+        Inventario = Nothing
         Call Limpiar()
         Call Habilitar(False)
         ' The timer runs only while an inventory is open.
@@ -75,11 +77,16 @@ Partial Public Class frmInventarioAlmacen
                 Dim f As New dlgCantidadTermAlm
                 f.Owner = Me
                 If f.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    Dim CantidadAnterior As Object = Tabla.Item(cCantidad.Name, e.RowIndex).Value
+                    Dim ConfirmadoAnterior As Object = Tabla.Item(cConfirmado.Name, e.RowIndex).Value
                     ' The line is marked confirmed before validation, so the quantity is saved as
-                    ' a confirmed count.
+                    ' a confirmed count. If nothing is saved, the line shows its values again.
                     Tabla.Item(cConfirmado.Name, e.RowIndex).Value = True
                     Tabla.Item(cCantidad.Name, e.RowIndex).Value = f.Cantidad
-                    Call ValidacionLinea(e.RowIndex)
+                    If Not ValidacionLinea(e.RowIndex) Then
+                        Tabla.Item(cCantidad.Name, e.RowIndex).Value = CantidadAnterior
+                        Tabla.Item(cConfirmado.Name, e.RowIndex).Value = ConfirmadoAnterior
+                    End If
                 End If
             End If
         End If
@@ -94,7 +101,7 @@ Partial Public Class frmInventarioAlmacen
         End If
     End Sub
 
-    Private Sub ValidacionLinea(ByVal NLinea As Integer)
+    Private Function ValidacionLinea(ByVal NLinea As Integer) As Boolean
         ' The location cell holds four parts joined by "-": warehouse, aisle, row and level. Only
         ' the warehouse stays text. The other three are converted to Integer, so a location with
         ' fewer than four parts or a non-numeric part throws here.
@@ -102,13 +109,12 @@ Partial Public Class frmInventarioAlmacen
         Dim NAlmacen As String = datos(0), NPasillo As Integer = datos(1), Hilera As Integer = datos(2), Altura As Integer = datos(3)
 
         ' c is the quantity of this article currently in picking at this location. If the user
-        ' accepts, it is added to the counted quantity before saving. Answering No exits before
-        ' anything is saved, so the grid keeps whatever Confirmado and Cantidad the caller already
-        ' wrote.
+        ' accepts, it is added to the counted quantity before saving. Answering No returns False
+        ' before anything is saved.
         Dim c As Decimal = Inventario.ComprobarPreparacionesEnCurso(Tabla.Item(cNArticulo.Name, NLinea).Value, Tabla.Item(cTalla.Name, NLinea).Value, Tabla.Item(cColor.Name, NLinea).Value, NAlmacen, NPasillo, Hilera, Altura)
         If c <> 0 Then
             If MsgBox("Atención: Este artículo se encuentra en preparación. Se va a sumar la cantidad en preparación al recuento de la ubicación actual. ¿Está seguro que desea continuar?", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.No Then
-                Exit Sub
+                Return False
             End If
         End If
 
@@ -136,7 +142,8 @@ Partial Public Class frmInventarioAlmacen
         ' Movements shown so far are cleared after a save. The background pass fills them in again
         ' on its next run.
         Tabla.Item(cMovimientos.Name, NLinea).Value = ""
-    End Sub
+        Return True
+    End Function
 
     ''' <summary>
     ''' The background pass makes two passes over the grid. The first adds the movements made after
@@ -144,6 +151,10 @@ Partial Public Class frmInventarioAlmacen
     ''' shows a current stock of 7. Only the first matching row of the result is used for each line.
     ''' </summary>
     Private Sub bw_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bw.DoWork
+        If Me.InvokeRequired Then
+            Me.Invoke(New System.ComponentModel.DoWorkEventHandler(AddressOf bw_DoWork), sender, e)
+            Exit Sub
+        End If
         Dim dt As New DataTable
 
         dt = Inventario.ComprobarMovimientosDespuesConfirmacion
@@ -241,13 +252,18 @@ Partial Public Class frmInventarioAlmacen
             f.Impresora.ReportSource = r
             f.Impresora.Refresh()
             f.ShowDialog()
+            f.Impresora.ReportSource = Nothing
+            r.Dispose()
         Else
             Dim r As New InventarioValorado
             r.SetDataSource(dts)
             f.Impresora.ReportSource = r
             f.Impresora.Refresh()
             f.ShowDialog()
+            f.Impresora.ReportSource = Nothing
+            r.Dispose()
         End If
+        f.Dispose()
     End Sub
 
     Private Sub ImprimirCódigosBarrasCantidadesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimirCodigosBarras.Click
@@ -257,6 +273,9 @@ Partial Public Class frmInventarioAlmacen
         f.Impresora.ReportSource = r
         f.Impresora.Refresh()
         f.ShowDialog()
+        f.Impresora.ReportSource = Nothing
+        r.Dispose()
+        f.Dispose()
 
     End Sub
 End Class
