@@ -17,6 +17,9 @@ Partial Class frmInventarioAlmacen
                     Dim DatosLeidos As String = PermitirCaracteres(LectorPuertoSerie.DatosLeidos, "0123456789ABCDEFGHIJKLMNOPQRSTUVWXYZ/*-+,.;:_#@|?¿¡!%$", 1, -1)
                     ' Codes are told apart by their first three characters.
                     If Len(DatosLeidos) < 3 Then
+                        LectorPuertoSerie.DatosLeidos = ""
+                        TimerLectorPuertoSerie.Enabled = True
+                        TimerLectorPuertoSerie.Start()
                         Exit Sub
                     End If
                     ' While pending, scans can pick a location or an item, key digits, save or
