@@ -5,6 +5,9 @@ Imports System.ComponentModel
 Partial Public Class frmInventarioAlmacen
     Inherits System.Windows.Forms.Form
 
+    Private bCargandoTabla As Boolean = False
+    Private bRecargarTabla As Boolean = False
+
     Private Sub btnCerrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCerrar.Click
         ' The timer is stopped before closing so that no tick starts the background worker during
         ' teardown.
@@ -135,6 +138,12 @@ Partial Public Class frmInventarioAlmacen
         If IsNothing(Inventario) Then
             Exit Sub
         End If
+        ' A request arriving while the grid is being filled is deferred until the fill ends.
+        If bCargandoTabla Then
+            bRecargarTabla = True
+            Exit Sub
+        End If
+        bCargandoTabla = True
 
         StrFiltro = " AND StockUbicacion.NAlmacen='" & cbAlmacen.SelectedValue & "'"
 
@@ -188,6 +197,11 @@ Partial Public Class frmInventarioAlmacen
         bloqueovalidacion = False
         pProgreso.Visible = False
         Tabla.Visible = True
+        bCargandoTabla = False
+        If bRecargarTabla Then
+            bRecargarTabla = False
+            CargarTabla()
+        End If
     End Sub
 
     Private Sub btnNuevo_Click(sender As Object, e As EventArgs) Handles btnNuevo.Click
