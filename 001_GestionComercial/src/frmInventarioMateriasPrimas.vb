@@ -310,7 +310,7 @@ Public Class frmInventarioMateriasPrimas
             End If
             Total = Total + r.CosteMedio * r.CantidadActual
             ' Lets the progress bar repaint while the grid fills.
-            System.Windows.Forms.Application.DoEvents()
+            BarraProgreso.Refresh()
         Next
 
         lbTotal.Text = Format(Total, "0.00")
@@ -456,8 +456,10 @@ Public Class frmInventarioMateriasPrimas
     Private Sub btnCancelarInventario_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelarInventario.Click
         If MsgBox("Atención: Se va a cancelar el inventario actual, esto implica que el stock se regularizará a fecha de apertura del inventario ¿Desea continuar con la cancelación?", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             Me.Inventario.CancelarInventario()
+            Me.Inventario = Nothing
             Limpiar()
             Habilitar(False)
+            btnImprimir.Enabled = False
             Timer1.Enabled = False
             Timer1.Stop()
         End If
@@ -577,8 +579,10 @@ Public Class frmInventarioMateriasPrimas
     Private Sub btnCerrarInventario_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCerrarInventario.Click
         ' Nothing is saved here. Counts were already saved cell by cell, so the count can be
         ' reopened later from the search.
+        Me.Inventario = Nothing
         Limpiar()
         Habilitar(False)
+        btnImprimir.Enabled = False
         Timer1.Enabled = False
         Timer1.Stop()
     End Sub
@@ -612,13 +616,18 @@ Public Class frmInventarioMateriasPrimas
             dv.Impresora.ReportSource = Listado
             dv.Impresora.Refresh()
             dv.ShowDialog()
+            dv.Impresora.ReportSource = Nothing
+            Listado.Dispose()
         Else
             Dim Listado As New InventarioValorado
             Listado.SetDataSource(DataSetImp)
             dv.Impresora.ReportSource = Listado
             dv.Impresora.Refresh()
             dv.ShowDialog()
+            dv.Impresora.ReportSource = Nothing
+            Listado.Dispose()
         End If
+        dv.Dispose()
 
 
     End Sub
@@ -626,6 +635,14 @@ Public Class frmInventarioMateriasPrimas
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bw.DoWork
         Dim T As New DataTable
         T = Me.Inventario.ComprobarMovimientosDespuesConfirmacion
+        ' The grid is updated in bw_RunWorkerCompleted, on the UI thread.
+        e.Result = T
+
+    End Sub
+
+    Private Sub bw_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bw.RunWorkerCompleted
+        If Not e.Error Is Nothing Then Exit Sub
+        Dim T As DataTable = CType(e.Result, DataTable)
 
         For Each r As DataGridViewRow In Tabla.Rows
             ' Previous movement figures are blanked first, so rows with no movement in this pass
