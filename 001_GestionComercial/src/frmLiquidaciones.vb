@@ -439,7 +439,7 @@ Public Class frmLiquidaciones
                             " LEFT OUTER JOIN Clientes On Facturas.NCliente=Clientes.NCliente " & _
                            " LEFT OUTER JOIN SeriesFacturas ON SeriesFacturas.Serie=Substring(Facturas.NFactura,1,1)  " & _
                             " Where Facturas.Total <> 0 " & FactOcultas & _
-                            " AND (VencimientosFacturas.Clase='" & clsFacturaSalida.ClasesVencimientos.Remesa & "' or VencimientosFacturas.Clase='" & clsFacturaSalida.ClasesVencimientos.Pagare & "')" & _
+                            " AND (VencimientosFacturas.Clase='" & clsFacturaSalida.ClasesVencimientos.Efecto & "' or VencimientosFacturas.Clase='" & clsFacturaSalida.ClasesVencimientos.Cheque & "')" & _
                             " and VencimientosFacturas.Cobrado='True' and isNUll(VencimientosFacturas.NLiquidacion,'')=''" & _
                             " and VencimientosFacturas.Fecha between '" & dtDesdeLiq.Value.ToShortDateString & " 00:00:00' and '" & dtHastaLiq.Value.ToShortDateString & " 23:59:59' and Facturas.NRepresentante='" & TextoSQL(cbRepresentante.SelectedValue) & "'" & _
                             " Group By VencimientosFacturas.Fecha,Facturas.Fecha,VencimientosFacturas.Numero,VencimientosFacturas.Total,Clientes.Nombre,VencimientosFacturas.NFactura,VencimientosFacturas.Total,Facturas.Total,Facturas.BaseImponible" & _
