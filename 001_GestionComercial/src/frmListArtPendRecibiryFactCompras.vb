@@ -23,6 +23,7 @@ Public Class frmListArtPendRecibiryFactCompras
                     txtRefArticulo.Tag = dlgBusArticulos.Codigo
                     Call CargarDatosArticulo()
                 End If
+                dlgBusArticulos.Dispose()
             Else
                 Call CargarDatosArticulo()
             End If
@@ -181,7 +182,7 @@ Public Class frmListArtPendRecibiryFactCompras
                     "LEFT OUTER JOIN Familias ON Articulos.NFamilia=Familias.NFamilia " & _
                     "LEFT OUTER JOIN Categorias ON Articulos.NCategoria=Categorias.NCategoria " & _
                     "LEFT OUTER JOIN Temporadas ON Articulos.NTemporada=Temporadas.NTemporada " & _
-                    "LEFT OUTER JOIN (SELECT DetalleAlbaranEntrada.NArticulo,DetalleAlbaranEntrada.Talla,DetalleAlbaranEntrada.Color,SUM(DetalleAlbaranEntrada.Cantidad * DetalleAlbaranEntrada.CantidadMedida) as CantidadRecibida FROM DetalleAlbaranEntrada INNER JOIN AlbaranesEntrada ON AlbaranesEntrada.NAlbaran=DetalleAlbaranEntrada.Nalbaran INNER JOIN Proveedores ON AlbaranesEntrada.NProveedor=Proveedores.NProveedor " & _
+                    "LEFT OUTER JOIN (SELECT DetalleAlbaranEntrada.NArticulo,DetalleAlbaranEntrada.Talla,DetalleAlbaranEntrada.Color,SUM(DetalleAlbaranEntrada.Cantidad * DetalleAlbaranEntrada.CantidadMedida) as CantidadRecibida FROM DetalleAlbaranEntrada INNER JOIN AlbaranesEntrada ON AlbaranesEntrada.NAlbaran=DetalleAlbaranEntrada.Nalbaran INNER JOIN Proveedores ON AlbaranesEntrada.NProveedor=Proveedores.NProveedor WHERE 1=1 " & CondFecha2 & _
                     " GROUP BY DetalleAlbaranEntrada.NArticulo,DetalleAlbaranEntrada.Talla,DetalleAlbaranEntrada.Color) as DetAlbEntArticulo ON CombinacionesArticulo.NArticulo = DetAlbEntArticulo.NArticulo AND CombinacionesArticulo.Talla = DetAlbEntArticulo.Talla AND CombinacionesArticulo.Color = DetAlbEntArticulo.Color " & _
                     "INNER JOIN (SELECT DetallePedidoEntrada.NArticulo,DetallePedidoEntrada.Talla,DetallePedidoEntrada.Color,SUM((CASE WHEN DetallePedidoEntrada.Cantidad > DetallePedidoEntrada.CantidadServida AND DetallePedidoEntrada.Cantidad > 0 THEN DetallePedidoEntrada.Cantidad - DetallePedidoEntrada.CantidadServida ELSE 0 END) * DetallePedidoEntrada.CantidadMedida) as CantidadPendienteRecibir FROM DetallePedidoEntrada INNER JOIN PedidosEntrada ON DetallePedidoEntrada.NPedido=PedidosEntrada.NPedido INNER JOIN Proveedores ON PedidosEntrada.NProveedor=Proveedores.NProveedor WHERE ISNULL(PedidosEntrada.Archivado,'0')='0' " & CondProveedor + CondFecha1 & _
                     "GROUP BY DetallePedidoEntrada.NArticulo,DetallePedidoEntrada.Talla,DetallePedidoEntrada.Color) as DetPedEntArticulo ON CombinacionesArticulo.NArticulo = DetPedEntArticulo.NArticulo AND CombinacionesArticulo.Talla = DetPedEntArticulo.Talla AND CombinacionesArticulo.Color = DetPedEntArticulo.Color " & _
@@ -581,6 +582,8 @@ Public Class frmListArtPendRecibiryFactCompras
         FormImp.Impresora.ReportSource = RPT
         FormImp.Impresora.Refresh()
         FormImp.ShowDialog()
+        FormImp.Dispose()
+        RPT.Dispose()
     End Sub
 
     Private Sub cbTipoCoste_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbTipoCoste.SelectedIndexChanged
