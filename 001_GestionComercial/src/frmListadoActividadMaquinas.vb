@@ -9,10 +9,11 @@ Public Class frmListadoActividadMaquinas
             ' Both bounds are inclusive and sent as text with the seconds forced to 00. The units
             ' filter applies only when chFecha is checked.
             Campos = " AND Fecha BETWEEN '" & Format(dtDesde.Value, "dd/MM/yyyy HH:mm:00") & "' AND '" & Format(dtHasta.Value, "dd/MM/yyyy HH:mm:00") & "'"
-            ' A state record counts if its start or its end lies inside the range.
-            CamposMarchasParos = " AND (FechaInicio BETWEEN '" & Format(dtDesde.Value, "dd/MM/yyyy HH:mm:00") & "' AND '" & Format(dtHasta.Value, "dd/MM/yyyy HH:mm:00") & "' " & _
-                 "OR FechaFin BETWEEN '" & Format(dtDesde.Value, "dd/MM/yyyy HH:mm:00") & "' AND '" & Format(dtHasta.Value, "dd/MM/yyyy HH:mm:00") & "')"
         End If
+        ' A state record counts if it overlaps the range, which is also the clip window; an open
+        ' record runs to the end of the range.
+        CamposMarchasParos = " AND (FechaInicio <= '" & Format(dtHasta.Value, "dd/MM/yyyy HH:mm:00") & "' " & _
+             "AND isnull(FechaFin,'" & Format(dtHasta.Value, "dd/MM/yyyy HH:mm:00") & "') >= '" & Format(dtDesde.Value, "dd/MM/yyyy HH:mm:00") & "')"
         Dim Campos1 As String = Campos
         Dim TotalOK As Integer, TotalSaldo As Integer, TotalDesechar As Integer, TotalFabricadas As Integer
         Dim TotalTiempoMarcha As Integer, TotalTiempoParo As Integer
@@ -241,16 +242,16 @@ Public Class frmListadoActividadMaquinas
 
     End Sub
     ''' <summary>
-    ''' Returns the EstadoMaquina of the first record, ordered by FechaFin, whose end is at or
-    ''' before FechaInicio. An open record also passes, because its null FechaFin is compared as
-    ''' FechaInicio itself. With no matching record the function falls through and returns False, so
+    ''' Returns the EstadoMaquina of the latest record, ordered by FechaFin descending, whose end is
+    ''' at or before FechaInicio. An open record does not pass, because its FechaFin is null.
+    ''' With no matching record the function falls through and returns False, so
     ''' a machine with no history counts as stopped.
     ''' </summary>
     Private Function ObtenerEstadoAnteriorMaquina(ByVal NMaquina As Integer, ByVal FechaInicio As Date) As Boolean
         Dim dt As New DataTable
         ConsultaSQL("SELECT TOP 1 EstadoMaquina FROM RegistroEstadoMaquinas " & _
-                    "WHERE NMaquina='" & NMaquina & "' AND isnull(FechaFin,'" & FechaInicio & "')<='" & FechaInicio & "' " & _
-                    "ORDER BY FechaFin", dt, -1)
+                    "WHERE NMaquina='" & NMaquina & "' AND FechaFin<='" & FechaInicio & "' " & _
+                    "ORDER BY FechaFin DESC", dt, -1)
         If dt.Rows.Count > 0 Then
             Return ExtraeCampo(dt.Rows(0)("EstadoMaquina"), False, "dd/MM/yy")
         End If
