@@ -14,7 +14,7 @@ Partial Public Class frmListadoArtPendServiryFactVentas
     Private Sub txtRefArticulo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtRefArticulo.KeyDown
         If e.KeyCode = Keys.Enter Then
             If txtRefArticulo.Text = "" Then
-                Dim f As New dlgBuscadorArticulos
+                Using f As New dlgBuscadorArticulos
 
                 f.Owner = Me
                 f.ShowDialog()
@@ -27,6 +27,7 @@ Partial Public Class frmListadoArtPendServiryFactVentas
                     Me.txtRefArticulo.Tag = f.Codigo
                     CargarDatosArticulo()
                 End If
+                End Using
             Else
                 CargarDatosArticulo()
             End If

@@ -28,6 +28,7 @@ Public Class frmListadoArticulos
                     txtRefArticulo.Tag = f.Codigo
                     CargarDatosArticulo()
                 End If
+                f.Dispose()
             Else
                 CargarDatosArticulo()
             End If

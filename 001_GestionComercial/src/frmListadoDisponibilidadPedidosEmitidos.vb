@@ -13,6 +13,7 @@ Public Class frmListadoDisponibilidadPedidosEmitidos
                     txtRefArticulo.Tag = dlgBuscador.Codigo
                     CargarDatosArticulo()
                 End If
+                dlgBuscador.Dispose()
             Else
                 CargarDatosArticulo()
             End If

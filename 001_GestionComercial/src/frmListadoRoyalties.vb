@@ -25,6 +25,7 @@ Public Class frmListadoRoyalties
                     txtRefArticulo.Tag = dlgArticulo.Codigo
                     CargarDatosArticulo()
                 End If
+                dlgArticulo.Dispose()
             Else
                 CargarDatosArticulo()
             End If

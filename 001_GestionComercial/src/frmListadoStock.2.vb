@@ -30,6 +30,7 @@ Partial Public Class frmListadoStock
                     txtRefArticulo.Tag = frmB.Codigo
                     CargarDatosArticulo()
                 End If
+                frmB.Dispose()
             Else : CargarDatosArticulo()
             End If
         End If

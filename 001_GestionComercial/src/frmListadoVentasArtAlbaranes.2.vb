@@ -35,6 +35,7 @@ Partial Public Class frmListadoVentasArtAlbaranes
                     ' reference and code together.
                     CargarDatosArticulo()
                 End If
+                f.Dispose()
             Else
                 CargarDatosArticulo()
             End If
