@@ -85,7 +85,7 @@ Partial Public Class frmListadoArtPendServiryFactVentas
         ' Otherwise the alias is unknown to the query.
         If chSoloVendidos.Checked = True Then
             Condiciones += "Solo artículos con alguna unidad vendida." & vbCrLf
-            Where += " AND  (ISNULL(DetFacArticulo.CantidadFacturas,0) " & IIf(cbFacturado.SelectedIndex = 1, "", "+ ISNULL(DetAlbArticulo.CantidadAlbaranes,0)") & " + ISNULL(DetPedArticulo.CantidadPendienteServir,0))>0"
+            Where += " AND  (ISNULL(DetFacArticulo.CantidadFacturas,0) " & IIf(cbFacturado.SelectedIndex = 0, "+ ISNULL(DetAlbArticulo.CantidadAlbaranes,0)", "") & " + ISNULL(DetPedArticulo.CantidadPendienteServir,0))>0"
         End If
 
         'Tratamos las fecha de venta
@@ -216,7 +216,7 @@ Partial Public Class frmListadoArtPendServiryFactVentas
                         ' The filter value comes from the group row, so every item row of this
                         ' family falls under its node. The rows keep the query's order by
                         ' reference, colour and size.
-                        dvNodo.RowFilter = "RefFamilia='" & ExtraeCampo(Row(0), "", "dd/MM/yy") & "'"
+                        dvNodo.RowFilter = "RefFamilia='" & Replace(CStr(ExtraeCampo(Row(0), "", "dd/MM/yy")), "'", "''") & "'"
 
                         Dim Nodo As AdvancedDataGridView.TreeGridNode = TreeGrid.Nodes.Add(CStr(ExtraeCampo(Row(1), "", "dd/MM/yy")))
                         GenerarNodoGrupo(Nodo, Row, dvNodo.ToTable)
@@ -230,7 +230,7 @@ Partial Public Class frmListadoArtPendServiryFactVentas
 
                     For Each Row As DataRow In dtGroup.Rows
 
-                        dvNodo.RowFilter = "RefCategoria='" & ExtraeCampo(Row(0), "", "dd/MM/yy") & "'"
+                        dvNodo.RowFilter = "RefCategoria='" & Replace(CStr(ExtraeCampo(Row(0), "", "dd/MM/yy")), "'", "''") & "'"
 
                         Dim Nodo As AdvancedDataGridView.TreeGridNode = TreeGrid.Nodes.Add(CStr(ExtraeCampo(Row(1), "", "dd/MM/yy")))
                         GenerarNodoGrupo(Nodo, Row, dvNodo.ToTable)
@@ -244,7 +244,7 @@ Partial Public Class frmListadoArtPendServiryFactVentas
 
                     For Each Row As DataRow In dtGroup.Rows
 
-                        dvNodo.RowFilter = "RefTemporada='" & ExtraeCampo(Row(0), "", "dd/MM/yy") & "'"
+                        dvNodo.RowFilter = "RefTemporada='" & Replace(CStr(ExtraeCampo(Row(0), "", "dd/MM/yy")), "'", "''") & "'"
 
                         Dim Nodo As AdvancedDataGridView.TreeGridNode = TreeGrid.Nodes.Add(CStr(ExtraeCampo(Row(1), "", "dd/MM/yy")))
                         GenerarNodoGrupo(Nodo, Row, dvNodo.ToTable)
