@@ -1,6 +1,10 @@
 Public Class frmListadoArticulosProduccion
 
+    ' True while Filtrar fills the grids, since DoEvents lets other events run meanwhile.
+    Private Filtrando As Boolean
+
     Private Sub btnFiltrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFiltrar.Click
+        If Filtrando Then Exit Sub
         Filtrar()
     End Sub
 
@@ -152,6 +156,8 @@ Public Class frmListadoArticulosProduccion
         FilaT = dgTotales.Rows.Add
         dgTotales.Rows(FilaT).Visible = False
 
+        Filtrando = True
+        Try
         For Each wRowProcesos In tProcesos.Rows
 
             ArtActual = ExtraeCampo(wRowProcesos.Item("NArticulo"), "", "dd/MM/yy")
@@ -274,7 +280,12 @@ Public Class frmListadoArticulosProduccion
             If BarraProgreso.Value < BarraProgreso.Maximum Then BarraProgreso.Value = BarraProgreso.Value + 1
             ' Lets the progress bar repaint while the loop runs on the UI thread.
             Application.DoEvents()
+            ' Closing the window meanwhile disposes it, so the fill stops there.
+            If IsDisposed Then Exit Sub
         Next
+        Finally
+            Filtrando = False
+        End Try
 
         dgTotales.Rows(FilaT).DefaultCellStyle.BackColor = Color.LightGreen
         ' Totals columns copy the article grid widths so each total sits under its column. This is
