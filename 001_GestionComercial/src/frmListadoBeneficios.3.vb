@@ -156,7 +156,13 @@ Partial Public Class frmListadoBeneficios
                         TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).Cells(cImporteV.Name).Value = Format(PrecioVentaAnt, "#,##" & Aplicacion.Decimales.DecimVenta)
                         TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).Cells(cImporteC.Name).Value = Format(PrecioCompraAnt, "#,##" & Aplicacion.Decimales.DecimVenta)
                         TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).Cells(cBeneficioEur.Name).Value = Format(PrecioVentaAnt - PrecioCompraAnt, "#,##" & Aplicacion.Decimales.DecimCompra)
-                        If PrecioCompraAnt <> 0 Then
+                        If rbBeneficioPrecio.Checked Then
+                            If PrecioVentaAnt <> 0 Then
+                                TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).Cells(cBeneficioPorc.Name).Value = Format(100 * ((PrecioVentaAnt - PrecioCompraAnt) / PrecioVentaAnt), "#,##" & Aplicacion.Decimales.DecimVenta)
+                            Else
+                                TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).Cells(cBeneficioPorc.Name).Value = 0
+                            End If
+                        ElseIf PrecioCompraAnt <> 0 Then
                             TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).Cells(cBeneficioPorc.Name).Value = Format(((PrecioVentaAnt / PrecioCompraAnt) - 1) * 100, "#,##" & Aplicacion.Decimales.DecimVenta)
                         Else
                             TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).Cells(cBeneficioPorc.Name).Value = 0
