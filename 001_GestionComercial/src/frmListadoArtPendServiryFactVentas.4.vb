@@ -276,6 +276,8 @@ Partial Public Class frmListadoArtPendServiryFactVentas
         Imprimir.Impresora.ReportSource = objClase
         Imprimir.Impresora.Refresh()
         Imprimir.ShowDialog()
+        Imprimir.Dispose()
+        objClase.Dispose()
 
     End Sub
 

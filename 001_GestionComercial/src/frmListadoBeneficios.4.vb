@@ -35,7 +35,7 @@ Partial Public Class frmListadoBeneficios
             cad = cad & IIf(lbRefFamilia.Text <> "", "Familia: " & lbRefFamilia.Text & " - " & lbFamilia.Text, "") & vbCrLf
         End If
         If chSubfamilia.Checked Then
-            cad = cad & IIf(lbRefSubfamilia.Text <> "", "Familia: " & lbRefSubfamilia.Text & " - " & lbSubfamilia.Text, "") & vbCrLf
+            cad = cad & IIf(lbRefSubfamilia.Text <> "", "Subfamilia: " & lbRefSubfamilia.Text & " - " & lbSubfamilia.Text, "") & vbCrLf
         End If
         If ckMarca.Checked Then
             cad = cad & IIf(lbRefMarca.Text <> "", "Marca: " & lbRefMarca.Text & " - " & lbMarca.Text, "") & vbCrLf
@@ -109,6 +109,8 @@ Partial Public Class frmListadoBeneficios
         visu.Impresora.ReportSource = informe
         visu.Impresora.Refresh()
         visu.ShowDialog()
+        visu.Dispose()
+        informe.Dispose()
 
     End Sub
 

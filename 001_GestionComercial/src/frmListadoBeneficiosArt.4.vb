@@ -379,6 +379,8 @@ Partial Public Class frmListadoBeneficiosArt
         Impresora.Impresora.ReportSource = rptImp
         Impresora.Impresora.Refresh()
         Impresora.ShowDialog()
+        Impresora.Dispose()
+        rptImp.Dispose()
     End Sub
 
     Private Sub chCliente_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chCliente.CheckedChanged

@@ -347,6 +347,8 @@ Public Class frmListadoVentasFacturasMeses
         frm.Owner = Me
         frm.Impresora.ReportSource = rpt
         frm.ShowDialog()
+        frm.Dispose()
+        rpt.Dispose()
     End Sub
 
     Private Sub frmFacturacionEmitida_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

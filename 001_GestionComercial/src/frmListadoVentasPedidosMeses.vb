@@ -423,6 +423,8 @@ Public Class frmListadoVentasPedidosMeses
         dlg.Owner = Me
         dlg.Impresora.ReportSource = rptInforme
         dlg.ShowDialog()
+        dlg.Dispose()
+        rptInforme.Dispose()
     End Sub
 
     Private Sub frmFacturacionEmitida_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -514,6 +516,8 @@ Public Class frmListadoVentasPedidosMeses
         dlg.Owner = Me
         dlg.Impresora.ReportSource = rptInforme
         dlg.ShowDialog()
+        dlg.Dispose()
+        rptInforme.Dispose()
     End Sub
 
     Private Sub ckVerObjetivos_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckVerObjetivos.CheckedChanged

@@ -330,6 +330,8 @@ Public Class frmListadoVentasPedidosProvincias
         frm.Owner = Me
         frm.Impresora.ReportSource = rpt
         frm.ShowDialog()
+        frm.Dispose()
+        rpt.Dispose()
     End Sub
 
     Private Sub frmFacturacionEmitida_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
