@@ -11,7 +11,7 @@ Partial Public Class frmListadoBeneficiosArt
             ' Pressing Enter on an empty box opens the article search dialog. With a reference
             ' already typed, the article data is loaded straight from that text.
             If txtRefArticulo.Text = "" Then
-                Dim f As New dlgBuscadorArticulos
+                Using f As New dlgBuscadorArticulos
                 f.Owner = Me
                 f.ShowDialog()
                 ' If the dialog is cancelled, the box stays empty and no article data is loaded.
@@ -22,6 +22,7 @@ Partial Public Class frmListadoBeneficiosArt
                     txtRefArticulo.Tag = f.Codigo
                     CargarDatosArticulo()
                 End If
+                End Using
             Else
                 CargarDatosArticulo()
             End If
