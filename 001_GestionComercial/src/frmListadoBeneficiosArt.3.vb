@@ -174,9 +174,9 @@ Partial Public Class frmListadoBeneficiosArt
                 StrSqlGrupoCFamilia = ""
                 StrSqlGrupoCFamilia2 = ""
             Case 6
-                StrGrupoSelect = "ISNULL(DetFacturas.NFactura,'') as NGrupo,DetFacturas.Cliente as NombreGrupo," 'Agrupamos por Factura
-                StrSqlGrupo = "ISNULL(DetFacturas.NFactura,''),DetFacturas.Cliente ,"
-                StrSqlGrupoCFamilia = "ISNULL(Facturas.NFactura,'') as NFactura,Clientes.Nombre as Cliente," 'Agrupamos por Factura
+                StrGrupoSelect = "ISNULL(DetFacturas.NFactura,'') as NGrupo,DetFacturas.ClienteFactura as NombreGrupo," 'Agrupamos por Factura
+                StrSqlGrupo = "ISNULL(DetFacturas.NFactura,''),DetFacturas.ClienteFactura ,"
+                StrSqlGrupoCFamilia = "ISNULL(Facturas.NFactura,'') as NFactura,Clientes.Nombre as ClienteFactura," 'Agrupamos por Factura
                 StrSqlGrupoCFamilia2 = "Facturas.NFactura,Clientes.Nombre, "
             Case Else
                 StrGrupoSelect = ""
@@ -334,7 +334,7 @@ Partial Public Class frmListadoBeneficiosArt
             dtAux = dvAux.ToTable(True, {"NGrupo", "NombreGrupo"})
 
             For Each Droweditable In dtAux.Rows
-                dvEditable.RowFilter = "NGrupo='" & ExtraeCampo(Droweditable(0), "", "dd/MM/yy") & "'"
+                dvEditable.RowFilter = "NGrupo='" & Replace(CStr(ExtraeCampo(Droweditable(0), "", "dd/MM/yy")), "'", "''") & "'"
                 TreeGridNode = TreeGrid.Nodes.Add(CStr(ExtraeCampo(Droweditable(1), "", "dd/MM/yy")))
                 ' Each group gets only its own rows. The last argument asks for a second level
                 ' only when a second, different grouping is chosen.

@@ -84,7 +84,7 @@ Partial Public Class frmListadoBeneficiosArt
 
             For Each Fila As DataRow In Grupos.Rows
                 ' Codes are matched as strings inside quotes, so NGrupo2 must compare as text.
-                dvGrupos.RowFilter = "NGrupo2='" & ExtraeCampo(Fila(0), "", "dd/MM/yy") & "'"
+                dvGrupos.RowFilter = "NGrupo2='" & Replace(CStr(ExtraeCampo(Fila(0), "", "dd/MM/yy")), "'", "''") & "'"
                 NodoNuevo = Nodo.Nodes.Add(ExtraeCampo(Fila(1), "", "dd/MM/yy"))
                 GenerarNodoGrupo(NodoNuevo, Fila, dvGrupos.ToTable, False)
             Next
