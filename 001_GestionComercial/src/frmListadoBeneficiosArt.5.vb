@@ -44,9 +44,9 @@ Partial Public Class frmListadoBeneficiosArt
 
     Private Sub btnBuscarProvincia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarProvincia.Click
         Dim f As New dlgBuscador
-        ' Index 0 counts as no country chosen, as does -1 when nothing is selected. Provinces can
-        ' only be searched within a country.
-        If cbPais.SelectedIndex <= 0 Then
+        ' Only -1, when nothing is selected, counts as no country chosen. Provinces can only be
+        ' searched within a country.
+        If cbPais.SelectedIndex < 0 Then
             MsgBox("Debe seleccionar un país antes de elegir una provincia", MsgBoxStyle.Exclamation)
         Else
             f.Owner = Me
@@ -85,7 +85,10 @@ Partial Public Class frmListadoBeneficiosArt
     End Sub
 
     Private Sub CopiarSelecciónToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopiarSelecciónToolStripMenuItem.Click
-        Clipboard.SetDataObject(TreeGrid.GetClipboardContent())
+        Dim contenido As DataObject = TreeGrid.GetClipboardContent()
+        If contenido IsNot Nothing Then
+            Clipboard.SetDataObject(contenido)
+        End If
 
     End Sub
 

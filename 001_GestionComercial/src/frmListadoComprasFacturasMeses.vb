@@ -282,7 +282,10 @@ Public Class frmListadoComprasFacturasMeses
         Tabla.SelectAll()
     End Sub
     Private Sub CopiarSelecciónToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopiarSelecciónToolStripMenuItem.Click
-        Clipboard.SetDataObject(Tabla.GetClipboardContent())
+        Dim contenido As DataObject = Tabla.GetClipboardContent()
+        If contenido IsNot Nothing Then
+            Clipboard.SetDataObject(contenido)
+        End If
     End Sub
     Private Sub Tabla_Sorted(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tabla.Sorted
         ' Sorting changes the row order, so styling is applied again to whatever row is now last.

@@ -393,6 +393,9 @@ Public Class frmListadoVentasFacturasMeses
     End Sub
 
     Private Sub CopiarSelecciónToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopiarSelecciónToolStripMenuItem.Click
-        Clipboard.SetDataObject(Tabla.GetClipboardContent)
+        Dim contenido As DataObject = Tabla.GetClipboardContent()
+        If contenido IsNot Nothing Then
+            Clipboard.SetDataObject(contenido)
+        End If
     End Sub
 End Class

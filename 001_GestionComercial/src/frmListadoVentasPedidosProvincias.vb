@@ -469,7 +469,10 @@ Public Class frmListadoVentasPedidosProvincias
     End Sub
 
     Private Sub CopiarSelecciónToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopiarSelecciónToolStripMenuItem.Click
-        Clipboard.SetDataObject(TreeGrid.GetClipboardContent())
+        Dim contenido As DataObject = TreeGrid.GetClipboardContent()
+        If contenido IsNot Nothing Then
+            Clipboard.SetDataObject(contenido)
+        End If
     End Sub
 
     Private Sub cbProvincia_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cbProvincia.SelectedIndexChanged
