@@ -99,14 +99,14 @@ Public Class frmListadoDisponibilidadPedidosEmitidos
             FiltroCliente = IIf(lbNCliente.Text <> "", " AND Pedidos.NCliente='" & CStr(lbNCliente.Tag) & "'", "")
         End If
         If ckFechaPedido.Checked Then
-            Condiciones += "Fecha del pedido entre " & Format(dtDesdePedido.Value, "dd/MM/yyyy") & "y" & Format(dtHastaPedido.Value, "dd/MM/yyyy") & vbCrLf
+            Condiciones += "Fecha del pedido entre " & Format(dtDesdePedido.Value, "dd/MM/yyyy") & " y " & Format(dtHastaPedido.Value, "dd/MM/yyyy") & vbCrLf
             ' The lower bound is midnight of the start day. Appending 23:59:59 to the end date
             ' takes in the whole last day. The dates are sent as dd/MM/yyyy text, so the server
             ' has to read them day first.
             FiltroFechaPedido = " AND Pedidos.FechaPedido BETWEEN '" & Format(dtDesdePedido.Value, "dd/MM/yyyy") & "' AND '" & Format(dtHastaPedido.Value, "dd/MM/yyyy") & " 23:59:59' "
         End If
         If ckFechaEntrega.Checked Then
-            Condiciones += "Fecha de entrega entre " & Format(dtDesdeEntrega.Value, "dd/MM/yyyy") & "y" & Format(dtHastaEntrega.Value, "dd/MM/yyyy") & vbCrLf
+            Condiciones += "Fecha de entrega entre " & Format(dtDesdeEntrega.Value, "dd/MM/yyyy") & " y " & Format(dtHastaEntrega.Value, "dd/MM/yyyy") & vbCrLf
             FiltroFechaEntrega = " AND Pedidos.FechaEntrega BETWEEN '" & Format(dtDesdeEntrega.Value, "dd/MM/yyyy") & "' AND '" & Format(dtHastaEntrega.Value, "dd/MM/yyyy") & " 23:59:59' "
         End If
         If chRepresentante.Checked Then
@@ -158,7 +158,7 @@ Public Class frmListadoDisponibilidadPedidosEmitidos
                         ' Doubling apostrophes keeps a name such as O'Neil from breaking the
                         ' RowFilter expression. Children keep dtPedidos order, because dvClientes
                         ' has no Sort.
-                        dvClientes.RowFilter = "Cliente='" & Replace(CStr(ExtraeCampo(drc("Cliente"))), "'", "''") & "'"
+                        dvClientes.RowFilter = "NCliente='" & Replace(CStr(ExtraeCampo(drc("NCliente"))), "'", "''") & "' AND Cliente='" & Replace(CStr(ExtraeCampo(drc("Cliente"))), "'", "''") & "'"
                         Dim RowNodeCliente As AdvancedDataGridView.TreeGridNode = Me.TreeGrid.Nodes.Add(CStr(ExtraeCampo(drc("Cliente"))))
                         GenerarNodoGrupo(RowNodeCliente, drc, dvClientes.ToTable, "Cliente")
                     Next
@@ -169,7 +169,7 @@ Public Class frmListadoDisponibilidadPedidosEmitidos
                     cNPedido.HeaderText = "Representante / Nº Pedido"
                     Dim dvRepresentantes As New DataView(dtPedidos)
                     For Each drc As DataRow In dt.Rows
-                        dvRepresentantes.RowFilter = "Representante='" & Replace(CStr(ExtraeCampo(drc("Representante"))), "'", "''") & "'"
+                        dvRepresentantes.RowFilter = "NRepresentante='" & Replace(CStr(ExtraeCampo(drc("NRepresentante"))), "'", "''") & "' AND Representante='" & Replace(CStr(ExtraeCampo(drc("Representante"))), "'", "''") & "'"
                         Dim RowNodeRepresentante As AdvancedDataGridView.TreeGridNode = Me.TreeGrid.Nodes.Add(CStr(ExtraeCampo(drc("Representante"))))
                         GenerarNodoGrupo(RowNodeRepresentante, drc, dvRepresentantes.ToTable, "Representante")
                     Next
