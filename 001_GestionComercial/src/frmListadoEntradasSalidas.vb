@@ -289,8 +289,8 @@ Public Class frmListadoEntradasSalidas
 
         ' Entries and exits are read in two halves joined by UNION ALL. Each half supplies a
         ' constant 0 for the other half's quantity, and the rows are then summed per article,
-        ' colour, size and default measure. Because Medida is also grouped, one colour and size
-        ' can show on more than one line when its default measures differ.
+        ' colour, size and default measure. Only one default measure is taken per colour and
+        ' size, so each colour and size shows on a single line.
         strSql = " Select T1.NArticulo ,T1.Referencia,T1.Nombre,T1.Color,T1.Talla," & _
                 "Sum(T1.CantidadEntrada) as CantidadEntrada,Sum(T1.CantidadSalida) as CantidadSalida " & _
                 "FROM " & _
@@ -298,11 +298,11 @@ Public Class frmListadoEntradasSalidas
                 "0 AS CantidadSalida, DetalleAlbaranEntrada.Cantidad*DetalleAlbaranEntrada.CantidadMedida AS CantidadEntrada, " & _
                 "MedidasArticulosPorDefecto.NMedidaArticulo as Medida  " & _
                 "FROM " & _
-                " (SELECT NArticulo, Talla, Color, CodBarras, CodBarras2 FROM  StockArticulos GROUP BY NArticulo, Talla, Color, CodBarras, CodBarras2)  AS StockArticulos " & _
+                " (SELECT NArticulo, Talla, Color FROM  StockArticulos GROUP BY NArticulo, Talla, Color)  AS StockArticulos " & _
                 "INNER JOIN Articulos ON articulos.NArticulo=StockArticulos.NArticulo  " & _
                 "LEFT OUTER JOIN Temporadas ON Articulos.NTemporada = Temporadas.NTemporada  " & _
                 "LEFT OUTER JOIN Familias ON Articulos.NFamilia = Familias.NFamilia  " & _
-                "LEFT OUTER JOIN MedidasArticulosPorDefecto ON StockArticulos.NArticulo = MedidasArticulosPorDefecto.NArticulo AND StockArticulos.Talla = MedidasArticulosPorDefecto.Talla AND StockArticulos.Color = MedidasArticulosPorDefecto.Color " & _
+                "LEFT OUTER JOIN (SELECT NArticulo, Talla, Color, MIN(NMedidaArticulo) AS NMedidaArticulo FROM MedidasArticulosPorDefecto GROUP BY NArticulo, Talla, Color) AS MedidasArticulosPorDefecto ON StockArticulos.NArticulo = MedidasArticulosPorDefecto.NArticulo AND StockArticulos.Talla = MedidasArticulosPorDefecto.Talla AND StockArticulos.Color = MedidasArticulosPorDefecto.Color " & _
                 "LEFT OUTER JOIN  DetalleAlbaranEntrada ON DetalleAlbaranEntrada.NArticulo = StockArticulos.NArticulo AND DetalleAlbaranEntrada.Talla = StockArticulos.Talla AND  DetalleAlbaranEntrada.Color = StockArticulos.Color " & _
                 "LEFT OUTER JOIN AlbaranesEntrada ON AlbaranesEntrada.NAlbaran = DetalleAlbaranEntrada.NAlbaran " & _
                 "Where 1=1 " & clausulaWhere & fechaHasta & " " & _
@@ -310,11 +310,11 @@ Public Class frmListadoEntradasSalidas
                 " SELECT Articulos.NArticulo, Articulos.Referencia, Articulos.Nombre, StockArticulos.Color, StockArticulos.Talla, DetalleAlbaran.Cantidad*DetalleAlbaran.CantidadMedida AS CantidadSalida , " & _
                 "0 AS CantidadEntrada, MedidasArticulosPorDefecto.NMedidaArticulo as Medida  " & _
                 "FROM " & _
-                " (SELECT NArticulo, Talla, Color, CodBarras, CodBarras2 FROM  StockArticulos GROUP BY NArticulo, Talla, Color, CodBarras, CodBarras2) AS StockArticulos " & _
+                " (SELECT NArticulo, Talla, Color FROM  StockArticulos GROUP BY NArticulo, Talla, Color) AS StockArticulos " & _
                 "INNER JOIN Articulos ON articulos.NArticulo=StockArticulos.NArticulo  " & _
                 "LEFT OUTER JOIN Temporadas ON Articulos.NTemporada = Temporadas.NTemporada  " & _
                 "LEFT OUTER JOIN Familias ON Articulos.NFamilia = Familias.NFamilia  " & _
-                "LEFT OUTER JOIN MedidasArticulosPorDefecto ON StockArticulos.NArticulo = MedidasArticulosPorDefecto.NArticulo AND StockArticulos.Talla = MedidasArticulosPorDefecto.Talla AND StockArticulos.Color = MedidasArticulosPorDefecto.Color " & _
+                "LEFT OUTER JOIN (SELECT NArticulo, Talla, Color, MIN(NMedidaArticulo) AS NMedidaArticulo FROM MedidasArticulosPorDefecto GROUP BY NArticulo, Talla, Color) AS MedidasArticulosPorDefecto ON StockArticulos.NArticulo = MedidasArticulosPorDefecto.NArticulo AND StockArticulos.Talla = MedidasArticulosPorDefecto.Talla AND StockArticulos.Color = MedidasArticulosPorDefecto.Color " & _
                 "LEFT OUTER JOIN  DetalleAlbaran ON DetalleAlbaran.NArticulo = StockArticulos.NArticulo AND DetalleAlbaran.Talla = StockArticulos.Talla AND  DetalleAlbaran.Color = StockArticulos.Color " & _
                 "LEFT OUTER JOIN Albaranes ON Albaranes.NAlbaran = DetalleAlbaran.NAlbaran " & _
                 "WHERE 1=1 " & clausulaWhere & fechaDesde & ") AS T1  " & _
@@ -364,6 +364,8 @@ Public Class frmListadoEntradasSalidas
         dlg.Impresora.Refresh()
 
         dlg.ShowDialog()
+        dlg.Dispose()
+        rpt.Dispose()
 
 
     End Sub
