@@ -238,6 +238,7 @@ Public Class frmListadoPersonalizado
         Dim dtValoresFiltrosListado As dsAplicacion.ValoresFiltrosListadoDiseñadoDataTable = LeerDatosFiltros()
 
         For Each drValoresFiltros In dtValoresFiltrosListado
+            If Not CType(flpFiltros.Controls.Find("ch" & drValoresFiltros.NFiltro, True)(0), CheckBox).Checked Then Continue For
             Dim drFiltro As dsAplicacion.FiltrosListadoDiseñadoRow = Listado.CargarDatosFiltro(drValoresFiltros.NFiltro)
 
             Select Case drFiltro.TipoFiltro
@@ -298,6 +299,9 @@ Public Class frmListadoPersonalizado
         dlg.Impresora.ReportSource = rp
         dlg.Impresora.Refresh()
         dlg.ShowDialog()
+        dlg.Dispose()
+        rp.Close()
+        rp.Dispose()
     End Sub
 
     Private Sub btnGenerarLista_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnGenerarLista.Click
@@ -320,7 +324,7 @@ Public Class frmListadoPersonalizado
             Select Case strTipoDato
                 ' Numeric columns are right-aligned; all other types keep the grid's default
                 ' alignment.
-                Case GetType(Short).ToString, GetType(Integer).ToString, GetType(Long).ToString, GetType(Integer).ToString, GetType(Decimal).ToString, GetType(Double).ToString
+                Case GetType(Byte).ToString, GetType(Short).ToString, GetType(Integer).ToString, GetType(Long).ToString, GetType(Single).ToString, GetType(Decimal).ToString, GetType(Double).ToString
                     dgColumn.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             End Select
         Next
