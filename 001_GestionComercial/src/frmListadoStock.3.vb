@@ -83,6 +83,8 @@ Partial Public Class frmListadoStock
 
         dlgImp.Impresora.Refresh()
         dlgImp.ShowDialog()
+        dlgImp.Dispose()
+        rpt.Dispose()
 
     End Sub
 
@@ -103,6 +105,7 @@ Partial Public Class frmListadoStock
 
 
         'MONTAMOS EL STRING CON LAS CONDICIONES DEL FILTRADO
+        Condiciones = ""
 
         If ckArticulo.Checked Then
             Condiciones = Condiciones & IIf(txtRefArticulo.Text <> "", "Artículo: " & txtRefArticulo.Text & " - " & Me.lbNomArticulo.Text, "") & vbCrLf
@@ -198,7 +201,7 @@ Partial Public Class frmListadoStock
         ConsultaStock = "Select StockArticulos.Color,StockArticulos.Talla,VistaStockArticulos.CantidadPreparar as StockPrep,VistaStockArticulos.CantidadReservada as StockReserv, " & _
                         " VistaStockArticulos.StockDisponible as StockDisp2," & _
                         "Sum(isnull(StUbic.Cantidad,0)) as StockTotal," & _
-                        "Sum(StUbic.Cantidad)-VistaStockArticulos.CantidadPreparar -VistaStockArticulos.CantidadReservada as StockDisp, " & _
+                        "Sum(isnull(StUbic.Cantidad,0))-VistaStockArticulos.CantidadPreparar -VistaStockArticulos.CantidadReservada as StockDisp, " & _
                         " MedidasArticulosPorDefecto.NMedidaArticulo as Medida," & _
                         "Articulos.Referencia,Articulos.NArticulo ,Articulos.Nombre ,"
         'Temporada

@@ -132,6 +132,8 @@ Partial Public Class frmListadoStockComercial
         Dlg.Impresora.ReportSource = Impresion
         Dlg.Impresora.Refresh()
         Dlg.ShowDialog()
+        Dlg.Dispose()
+        Impresion.Dispose()
     End Sub
 
 #End Region
