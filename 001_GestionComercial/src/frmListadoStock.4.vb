@@ -78,9 +78,8 @@ Partial Public Class frmListadoStock
         End If
         If ckArticulosStockFecha.Checked Then
             FiltroSeleccionado = FiltroSeleccionado & "Sólo articulos con stock." & vbNewLine
-            ' This goes in HAVING and tests the StockUbicacion sum, not StockTotal at the date. An
-            ' item can show here with a zero dated stock, or be left out with a nonzero one.
-            CondicionStockNegativoFecha = " AND Sum(StUbic.Cantidad)<>0 "
+            ' This goes in HAVING and tests StockTotal, the sum of the movements up to the date.
+            CondicionStockNegativoFecha = " AND Sum(MovimientosArticulos.Cantidad)<>0 "
         End If
         If ckAlmacenFecha.Checked Then
             ' If the warehouse box is ticked but no warehouse is listed, no warehouse condition is
@@ -171,6 +170,9 @@ Partial Public Class frmListadoStock
             dlgImp.Impresora.ReportSource = rptLibre
             dlgImp.Impresora.Refresh()
             dlgImp.ShowDialog()
+            dlgImp.Dispose()
+            rptLibre.Close()
+            rptLibre.Dispose()
 
 
         Else
