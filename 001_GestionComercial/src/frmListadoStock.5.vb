@@ -518,7 +518,7 @@ Partial Public Class frmListadoStock
     End Sub
 
     ''' <summary>
-    ''' Tab 0 prints the general list, and tab 1 generates the periods list with both flags set.
+    ''' Tab 0 prints the general list, and tab 1 generates the periods list without values.
     ''' Other tab indexes do nothing.
     ''' </summary>
     Private Sub NoValoradoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NoValoradoToolStripMenuItem.Click
@@ -526,7 +526,7 @@ Partial Public Class frmListadoStock
             Case 0
                 Imprimir()
             Case 1
-                FiltrarFecha(True, True)
+                FiltrarFecha(True, False)
         End Select
     End Sub
 
