@@ -21,6 +21,7 @@ Partial Public Class frmListadoStockComercial
                     txtRefArticulo.Tag = buscador.Codigo
                     CargarDatosArticulo()
                 End If
+                buscador.Dispose()
             Else
                 CargarDatosArticulo()
             End If
@@ -80,6 +81,7 @@ Partial Public Class frmListadoStockComercial
         Else
             dtFiltroArticulos.RejectChanges()
         End If
+        frm.Dispose()
     End Sub
 
     ''' <summary>
