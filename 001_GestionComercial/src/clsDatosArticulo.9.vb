@@ -47,8 +47,8 @@ Partial Public Class clsDatosArticulo
                          "ON ArticulosPedidos.NPedido=Pedidos2.NPedido GROUP BY ArticulosPedidos.NArticulo,ArticulosPedidos.Talla,ArticulosPedidos.Color) AS ArticulosPedidoAnalizado " & _
                          "ON CombinacionesArticulos.NArticulo = ArticulosPedidoAnalizado.NArticulo AND CombinacionesArticulos.Talla = ArticulosPedidoAnalizado.Talla AND CombinacionesArticulos.Color = ArticulosPedidoAnalizado.Color " &
                          "LEFT OUTER JOIN (SELECT DetallePedidoEntrada.NArticulo,DetallePedidoEntrada.Talla,DetallePedidoEntrada.Color," & _
-                                        "SUM((CASE WHEN DetallePedidoEntrada.Cantidad > DetallePedidoEntrada.CantidadServida AND DetallePedidoEntrada.Cantidad > 0 " & _
-                                        "THEN DetallePedidoEntrada.Cantidad - DetallePedidoEntrada.CantidadServida ELSE 0 END) * ISNULL(DetallePedidoEntrada.CantidadMedida,1)) as CantidadPendienteRecibir " & _
+                                        "SUM((CASE WHEN DetallePedidoEntrada.Cantidad > ISNULL(DetallePedidoEntrada.CantidadServida, 0) AND DetallePedidoEntrada.Cantidad > 0 " & _
+                                        "THEN DetallePedidoEntrada.Cantidad - ISNULL(DetallePedidoEntrada.CantidadServida, 0) ELSE 0 END) * ISNULL(DetallePedidoEntrada.CantidadMedida,1)) as CantidadPendienteRecibir " & _
                                         "FROM DetallePedidoEntrada INNER JOIN PedidosEntrada ON DetallePedidoEntrada.NPedido=PedidosEntrada.NPedido " & _
                                         "WHERE ISNULL(PedidosEntrada.Archivado,'0')='0' AND ISNULL(PedidosEntrada.Estado,'PENDIENTE')<>'SERVIDO' AND PedidosEntrada.FechaEntrega < '" & SqlFecha(FechaEntrega, False) & "' " & _
                                         "GROUP BY DetallePedidoEntrada.NArticulo,DetallePedidoEntrada.Talla,DetallePedidoEntrada.Color) as DetPedEntArticulo " & _

@@ -53,19 +53,19 @@ Partial Public Class frmListadoStockComercial
         ' These options add further AND predicates on the joined quantities, so checking several
         ' keeps only rows that meet them all.
         If ckArticulosStock.Checked Then
-            Condiciones = "Sólo articulos con stock."
+            Condiciones = String.Concat(Condiciones, "Sólo articulos con stock.", vbNewLine)
             Instruccion = Instruccion & " AND ISNULL(VistaStockArticulosSinBloqueo.StockDisponible,0) <> 0 "
         End If
         If chPendientesServir.Checked Then
-            Condiciones = "Sólo articulos con cantidad pendiente de servir."
+            Condiciones = String.Concat(Condiciones, "Sólo articulos con cantidad pendiente de servir.", vbNewLine)
             Instruccion = Instruccion & " AND ISNULL(DetPedArticulo.CantidadPendienteServir,0) <> 0 "
         End If
         If chPendientesRecibir.Checked Then
-            Condiciones = "Sólo articulos con cantidad pendiente de recibir."
+            Condiciones = String.Concat(Condiciones, "Sólo articulos con cantidad pendiente de recibir.", vbNewLine)
             Instruccion = Instruccion & " AND ISNULL(DetPedEntArticulo.CantidadPendienteRecibir,0) <> 0 "
         End If
         If chPendienteProducir.Checked Then
-            Condiciones = "Sólo articulos con cantidad pendiente de producir."
+            Condiciones = String.Concat(Condiciones, "Sólo articulos con cantidad pendiente de producir.", vbNewLine)
             Instruccion = Instruccion & " AND ISNULL(DetOrdenArticulo.CantidadPendienteFabricar,0) <> 0 "
         End If
 
@@ -86,12 +86,12 @@ Partial Public Class frmListadoStockComercial
                              " LEFT OUTER JOIN Temporadas ON Articulos.NTemporada=Temporadas.NTemporada " & _
                              " LEFT OUTER JOIN (SELECT DetalleAlbaranEntrada.NArticulo,DetalleAlbaranEntrada.Talla,DetalleAlbaranEntrada.Color,SUM(DetalleAlbaranEntrada.Cantidad * DetalleAlbaranEntrada.CantidadMedida) as CantidadRecibida" & _
                              " FROM DetalleAlbaranEntrada GROUP BY DetalleAlbaranEntrada.NArticulo,DetalleAlbaranEntrada.Talla,DetalleAlbaranEntrada.Color) as DetAlbEntArticulo ON CombinacionesArticulo.NArticulo = DetAlbEntArticulo.NArticulo AND CombinacionesArticulo.Talla = DetAlbEntArticulo.Talla AND CombinacionesArticulo.Color = DetAlbEntArticulo.Color " & _
-                             " LEFT OUTER JOIN (SELECT DetallePedidoEntrada.NArticulo,DetallePedidoEntrada.Talla,DetallePedidoEntrada.Color, SUM((CASE WHEN DetallePedidoEntrada.Cantidad > DetallePedidoEntrada.CantidadServida AND DetallePedidoEntrada.Cantidad > 0 THEN DetallePedidoEntrada.Cantidad - DetallePedidoEntrada.CantidadServida ELSE 0 END) * DetallePedidoEntrada.CantidadMedida) as CantidadPendienteRecibir " & _
+                             " LEFT OUTER JOIN (SELECT DetallePedidoEntrada.NArticulo,DetallePedidoEntrada.Talla,DetallePedidoEntrada.Color, SUM((CASE WHEN DetallePedidoEntrada.Cantidad > ISNULL(DetallePedidoEntrada.CantidadServida, 0) AND DetallePedidoEntrada.Cantidad > 0 THEN DetallePedidoEntrada.Cantidad - ISNULL(DetallePedidoEntrada.CantidadServida, 0) ELSE 0 END) * DetallePedidoEntrada.CantidadMedida) as CantidadPendienteRecibir " & _
                              " FROM DetallePedidoEntrada " & _
                              " INNER JOIN PedidosEntrada ON DetallePedidoEntrada.NPedido=PedidosEntrada.NPedido " & _
                              " WHERE ISNULL(PedidosEntrada.Archivado,'0')='0' AND ISNULL(DetallePedidoEntrada.Origen,'1')='1' " & _
                              " GROUP BY DetallePedidoEntrada.NArticulo,DetallePedidoEntrada.Talla,DetallePedidoEntrada.Color) as DetPedEntArticulo ON CombinacionesArticulo.NArticulo = DetPedEntArticulo.NArticulo AND CombinacionesArticulo.Talla = DetPedEntArticulo.Talla AND CombinacionesArticulo.Color = DetPedEntArticulo.Color " & _
-                             " LEFT OUTER JOIN (SELECT DetalleArticulosOrden.NArticulo,DetalleArticulosOrden.Talla,DetalleArticulosOrden.Color, SUM((CASE WHEN DetalleArticulosOrden.CantidadProducir > isnull(DetalleArticulosOrden.CantidadProducida, 0) AND DetalleArticulosOrden.CantidadProducir > 0 THEN DetalleArticulosOrden.CantidadProducir -  isnull(DetalleArticulosOrden.CantidadProducida, 0) ELSE 0 END) / DetalleArticulosOrden.CantidadMedida) as CantidadPendienteFabricar, " & _
+                             " LEFT OUTER JOIN (SELECT DetalleArticulosOrden.NArticulo,DetalleArticulosOrden.Talla,DetalleArticulosOrden.Color, SUM((CASE WHEN DetalleArticulosOrden.CantidadProducir > isnull(DetalleArticulosOrden.CantidadProducida, 0) AND DetalleArticulosOrden.CantidadProducir > 0 THEN DetalleArticulosOrden.CantidadProducir -  isnull(DetalleArticulosOrden.CantidadProducida, 0) ELSE 0 END) / (CASE ISNULL(DetalleArticulosOrden.CantidadMedida, 0) WHEN 0 THEN 1 ELSE DetalleArticulosOrden.CantidadMedida END)) as CantidadPendienteFabricar, " & _
                              " SUM(isnull(DetalleArticulosOrden.CantidadProducida, 0)) AS CantidadProducida " & _
                              " FROM DetalleArticulosOrden " & _
                              " INNER JOIN Ordenes ON DetalleArticulosOrden.NOrden=Ordenes.NOrden " & _
@@ -104,7 +104,7 @@ Partial Public Class frmListadoStockComercial
                                                " GROUP BY DetalleAlbaran.NArticulo,DetalleAlbaran.Talla,DetalleAlbaran.Color ) as DetAlbArticulo ON CombinacionesArticulo.NArticulo = DetAlbArticulo.NArticulo AND CombinacionesArticulo.Talla = DetAlbArticulo.Talla AND CombinacionesArticulo.Color = DetAlbArticulo.Color  " & _
                              " LEFT OUTER JOIN (SELECT DetalleFactura.NArticulo,DetalleFactura.Talla,DetalleFactura.Color,SUM(DetalleFactura.Cantidad * DetalleFactura.CantidadMedida) as CantidadFacturas" & _
                              " FROM DetalleFactura GROUP BY DetalleFactura.NArticulo,DetalleFactura.Talla,DetalleFactura.Color) as DetFacArticulo ON CombinacionesArticulo.NArticulo = DetFacArticulo.NArticulo AND CombinacionesArticulo.Talla = DetFacArticulo.Talla AND CombinacionesArticulo.Color = DetFacArticulo.Color " & _
-                             " LEFT OUTER JOIN (SELECT ArticulosPedidos.NArticulo,ArticulosPedidos.Talla,ArticulosPedidos.Color, SUM((CASE WHEN ArticulosPedidos.Cantidad > ArticulosPedidos.CantidadServida AND ArticulosPedidos.Cantidad > 0 THEN ArticulosPedidos.Cantidad - ArticulosPedidos.CantidadServida ELSE 0 END) * ArticulosPedidos.CantidadMedida) as CantidadPendienteServir " & _
+                             " LEFT OUTER JOIN (SELECT ArticulosPedidos.NArticulo,ArticulosPedidos.Talla,ArticulosPedidos.Color, SUM((CASE WHEN ArticulosPedidos.Cantidad > ISNULL(ArticulosPedidos.CantidadServida, 0) AND ArticulosPedidos.Cantidad > 0 THEN ArticulosPedidos.Cantidad - ISNULL(ArticulosPedidos.CantidadServida, 0) ELSE 0 END) * ArticulosPedidos.CantidadMedida) as CantidadPendienteServir " & _
                              " FROM ArticulosPedidos INNER JOIN Pedidos ON ArticulosPedidos.NPedido=Pedidos.NPedido " & _
                              " WHERE ISNULL(Pedidos.Archivado,'0')='0' " & _
                              " GROUP BY ArticulosPedidos.NArticulo,ArticulosPedidos.Talla,ArticulosPedidos.Color) as DetPedArticulo ON CombinacionesArticulo.NArticulo = DetPedArticulo.NArticulo AND CombinacionesArticulo.Talla = DetPedArticulo.Talla AND CombinacionesArticulo.Color = DetPedArticulo.Color " & _
@@ -193,7 +193,7 @@ Partial Public Class frmListadoStockComercial
                     For Each Fila As DataRow In dt.Rows
                         ' The filter matches the reference exactly, including the '' group for
                         ' articles with no family.
-                        dv2.RowFilter = "RefFamilia='" & ModuloComun.ExtraeCampo(Fila.Item(0), "", "dd/MM/yy") & "'"
+                        dv2.RowFilter = "RefFamilia='" & Replace(ModuloComun.ExtraeCampo(Fila.Item(0), "", "dd/MM/yy"), "'", "''") & "'"
                         Dim n1 As AdvancedDataGridView.TreeGridNode = TreeGrid.Nodes.Add(CStr(ModuloComun.ExtraeCampo(Fila.Item(1), "", "dd/MM/yy")))
                         GenerarNodoGrupo(n1, Fila, dv2.ToTable)
                     Next
@@ -205,7 +205,7 @@ Partial Public Class frmListadoStockComercial
 
                     Dim dv2 As New DataView(dtStockComercial)
                     For Each Fila As DataRow In dt.Rows
-                        dv2.RowFilter = "RefCategoria='" & ModuloComun.ExtraeCampo(Fila.Item(0), "", "dd/MM/yy") & "'"
+                        dv2.RowFilter = "RefCategoria='" & Replace(ModuloComun.ExtraeCampo(Fila.Item(0), "", "dd/MM/yy"), "'", "''") & "'"
                         Dim n1 As AdvancedDataGridView.TreeGridNode = TreeGrid.Nodes.Add(CStr(ModuloComun.ExtraeCampo(Fila.Item(1), "", "dd/MM/yy")))
                         GenerarNodoGrupo(n1, Fila, dv2.ToTable)
                     Next
@@ -217,7 +217,7 @@ Partial Public Class frmListadoStockComercial
 
                     Dim dv2 As New DataView(dtStockComercial)
                     For Each Fila As DataRow In dt.Rows
-                        dv2.RowFilter = "RefTemporada='" & ModuloComun.ExtraeCampo(Fila.Item(0), "", "dd/MM/yy") & "'"
+                        dv2.RowFilter = "RefTemporada='" & Replace(ModuloComun.ExtraeCampo(Fila.Item(0), "", "dd/MM/yy"), "'", "''") & "'"
                         Dim n1 As AdvancedDataGridView.TreeGridNode = TreeGrid.Nodes.Add(CStr(ModuloComun.ExtraeCampo(Fila.Item(1), "", "dd/MM/yy")))
                         GenerarNodoGrupo(n1, Fila, dv2.ToTable)
                     Next

@@ -250,7 +250,7 @@ Public Class frmPrevisionFacturacion
                                 " INNER JOIN Pedidos ON Pedidos.NPedido=ArticulosPedidos.NPedido " & _
                                 "LEFT OUTER JOIN" & vbTab & _
                                 "(SELECT DetallePedidoEntrada.NArticulo,DetallePedidoEntrada.Talla,DetallePedidoEntrada.Color, " & _
-                                "SUM((CASE WHEN DetallePedidoEntrada.Cantidad > DetallePedidoEntrada.CantidadServida AND DetallePedidoEntrada.Cantidad > 0 THEN DetallePedidoEntrada.Cantidad - DetallePedidoEntrada.CantidadServida ELSE 0 END) * ISNULL(DetallePedidoEntrada.CantidadMedida,1)) as CantidadPendienteRecibirInicio " & _
+                                "SUM((CASE WHEN DetallePedidoEntrada.Cantidad > ISNULL(DetallePedidoEntrada.CantidadServida, 0) AND DetallePedidoEntrada.Cantidad > 0 THEN DetallePedidoEntrada.Cantidad - ISNULL(DetallePedidoEntrada.CantidadServida, 0) ELSE 0 END) * ISNULL(DetallePedidoEntrada.CantidadMedida,1)) as CantidadPendienteRecibirInicio " & _
                                 "FROM DetallePedidoEntrada " & _
                                 "INNER JOIN PedidosEntrada ON DetallePedidoEntrada.NPedido=PedidosEntrada.NPedido " & _
                                 "INNER JOIN SeriesPedidosEntrada ON SUBSTRING(PedidosEntrada.NPedido,1,1) = SeriesPedidosEntrada.Serie " & _
@@ -258,7 +258,7 @@ Public Class frmPrevisionFacturacion
                                 "GROUP BY DetallePedidoEntrada.NArticulo,DetallePedidoEntrada.Talla,DetallePedidoEntrada.Color) as DetPedEntArticuloInicio ON ArticulosPedidos.NArticulo = DetPedEntArticuloInicio.NArticulo AND ArticulosPedidos.Talla = DetPedEntArticuloInicio.Talla AND ArticulosPedidos.Color = DetPedEntArticuloInicio.Color " & _
                                 " LEFT OUTER JOIN" & vbTab & _
                                 "(SELECT DetallePedidoEntrada2.NArticulo,DetallePedidoEntrada2.Talla,DetallePedidoEntrada2.Color, " & _
-                                "SUM((CASE WHEN DetallePedidoEntrada2.Cantidad > DetallePedidoEntrada2.CantidadServida AND DetallePedidoEntrada2.Cantidad > 0 THEN DetallePedidoEntrada2.Cantidad - DetallePedidoEntrada2.CantidadServida ELSE 0 END) * ISNULL(DetallePedidoEntrada2.CantidadMedida,1)) as CantidadPendienteRecibirPeriodo " & _
+                                "SUM((CASE WHEN DetallePedidoEntrada2.Cantidad > ISNULL(DetallePedidoEntrada2.CantidadServida, 0) AND DetallePedidoEntrada2.Cantidad > 0 THEN DetallePedidoEntrada2.Cantidad - ISNULL(DetallePedidoEntrada2.CantidadServida, 0) ELSE 0 END) * ISNULL(DetallePedidoEntrada2.CantidadMedida,1)) as CantidadPendienteRecibirPeriodo " & _
                                 "FROM DetallePedidoEntrada as DetallePedidoEntrada2 " & _
                                 "INNER JOIN PedidosEntrada as PedidosEntrada2 ON DetallePedidoEntrada2.NPedido=PedidosEntrada2.NPedido " & _
                                 "INNER JOIN SeriesPedidosEntrada as SeriesPedidosEntrada2 ON SUBSTRING(PedidosEntrada2.NPedido,1,1) = SeriesPedidosEntrada2.Serie " & _
