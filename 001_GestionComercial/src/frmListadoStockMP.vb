@@ -152,6 +152,8 @@ Public Class frmListadoStockMP
         dlg.Impresora.ReportSource = reporte
         dlg.Impresora.Refresh()
         dlg.ShowDialog()
+        dlg.Dispose()
+        reporte.Dispose()
     End Sub
 
     Private Sub btnBuscarM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarM.Click
