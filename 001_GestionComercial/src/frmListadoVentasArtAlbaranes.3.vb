@@ -142,8 +142,8 @@ Partial Public Class frmListadoVentasArtAlbaranes
                 REAgrupacion2 = ""
                 REAgrupacion3 = ""
             Case 6
-                REAgrupacion = "ISNULL(DetAlb.NAlbaran,'') as NGrupo,DetAlb.Cliente as NombreGrupo,"
-                REAgrupacion2 = "ISNULL(Albaranes.NAlbaran,'') as NAlbaran,Clientes.Nombre as Cliente,"
+                REAgrupacion = "ISNULL(DetAlb.NAlbaran,'') as NGrupo,DetAlb.ClienteAlbaran as NombreGrupo,"
+                REAgrupacion2 = "ISNULL(Albaranes.NAlbaran,'') as NAlbaran,Clientes.Nombre as ClienteAlbaran,"
                 REAgrupacion3 = "Albaranes.NAlbaran,Clientes.Nombre, "
             Case 7
                 REAgrupacion = "ISNULL(NTarifa,'') as NGrupo,Tarifa  as NombreGrupo,"
@@ -270,7 +270,7 @@ Partial Public Class frmListadoVentasArtAlbaranes
             Dim Row As DataRow
             Dim Nodo As TreeGridNode
             For Each Row In dtTotales.Rows
-                dvVentas.RowFilter = "NGrupo='" & ModuloComun.ExtraeCampo(Row(0)) & "'"
+                dvVentas.RowFilter = "NGrupo='" & Replace(CStr(ModuloComun.ExtraeCampo(Row(0))), "'", "''") & "'"
                 Nodo = TreeGrid.Nodes.Add(CStr(ModuloComun.ExtraeCampo(Row(1))))
                 ' The last argument asks for a second level only when one is selected and it
                 ' differs from the first.
