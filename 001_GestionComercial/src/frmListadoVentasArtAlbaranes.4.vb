@@ -46,7 +46,7 @@ Partial Public Class frmListadoVentasArtAlbaranes
             ' Generamos el nodo Grupo
             Nodo.DefaultCellStyle.BackColor = Color.LightBlue
             For Each Rw As DataRow In dt.Rows
-                dv.RowFilter = "NGrupo2='" & ExtraeCampo(Rw(0),, "dd/MM/yy") & "'"
+                dv.RowFilter = "NGrupo2='" & Replace(CStr(ExtraeCampo(Rw(0),, "dd/MM/yy")), "'", "''") & "'"
                 Dim Nodo2 As AdvancedDataGridView.TreeGridNode = Nodo.Nodes.Add(CStr(ExtraeCampo(Rw(1),, "dd/MM/yy")))
                 ' Rw has exactly two columns, so the child takes the two-column branch:
                 ' NombreGrupo2 becomes the name, and NGrupo2 is shown only when it differs from
@@ -366,6 +366,8 @@ Partial Public Class frmListadoVentasArtAlbaranes
         dlgImprimir.Impresora.ReportSource = prptListado
         dlgImprimir.Impresora.Refresh()
         dlgImprimir.ShowDialog()
+        dlgImprimir.Dispose()
+        prptListado.Dispose()
     End Sub
 
     Private Sub chCliente_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chCliente.CheckedChanged
@@ -512,8 +514,8 @@ Partial Public Class frmListadoVentasArtAlbaranes
     Private Sub btnBuscarProvincia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarProvincia.Click
         Dim dlgBuscador As New dlgBuscador
 
-        ' Index 0 is refused as well as -1, so the first country in the list cannot be used here.
-        If cbPais.SelectedIndex <= 0 Then
+        ' Only -1 (no country selected) is refused.
+        If cbPais.SelectedIndex < 0 Then
             MsgBox("Debe seleccionar un país antes de elegir una provincia", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
