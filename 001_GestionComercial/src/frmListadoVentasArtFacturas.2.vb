@@ -21,6 +21,7 @@ Partial Public Class frmListadoVentasArtFacturas
                     txtRefArticulo.Tag = f.Codigo
                     CargarDatosArticulo()
                 End If
+                f.Dispose()
             Else
                 CargarDatosArticulo()
             End If
