@@ -158,8 +158,8 @@ Partial Public Class frmListadoVentasArtFacturas
                 JoinGrupo = ""
                 Condiciones = ""
             Case 6  ' Factura
-                Grupo = "ISNULL(DetFacturas.NFactura,'') as NGrupo,DetFacturas.Cliente as NombreGrupo,"
-                JoinGrupo = "ISNULL(Facturas.NFactura,'') as NFactura,Clientes.Nombre as Cliente,"
+                Grupo = "ISNULL(DetFacturas.NFactura,'') as NGrupo,DetFacturas.ClienteFactura as NombreGrupo,"
+                JoinGrupo = "ISNULL(Facturas.NFactura,'') as NFactura,Clientes.Nombre as ClienteFactura,"
                 Condiciones = "Facturas.NFactura,Clientes.Nombre, "
             Case 7  ' tarifa
                 Grupo = "ISNULL(NTarifa,'') as NGrupo,Tarifa  as NombreGrupo,"
