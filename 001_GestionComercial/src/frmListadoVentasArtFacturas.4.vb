@@ -50,7 +50,7 @@ Partial Public Class frmListadoVentasArtFacturas
                 ' The filter narrows the copy to the rows of this subgroup. For example, code 7
                 ' gives the filter NGrupo2='7'. ToTable makes a separate table each time, so
                 ' changing RowFilter on the next pass leaves the children already built untouched.
-                dtGruposSegunda.RowFilter = "NGrupo2='" & ExtraeCampo(SubNodoGrupo(0), "", "dd/MM/yy") & "'"
+                dtGruposSegunda.RowFilter = "NGrupo2='" & Replace(CStr(ExtraeCampo(SubNodoGrupo(0), "", "dd/MM/yy")), "'", "''") & "'"
                 Dim SubNodoGrupoAgrupacion As AdvancedDataGridView.TreeGridNode = Nodo.Nodes.Add(CStr(ExtraeCampo(SubNodoGrupo(1), "", "dd/MM/yy")))
                 ' Passing False makes the subgroup list its rows as article leaves instead of
                 ' splitting again.
@@ -341,6 +341,8 @@ Partial Public Class frmListadoVentasArtFacturas
         dlgImprimir.Impresora.ReportSource = rpt
         dlgImprimir.Impresora.Refresh()
         dlgImprimir.ShowDialog()
+        dlgImprimir.Dispose()
+        rpt.Dispose()
     End Sub
     Private Sub chCliente_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chCliente.CheckedChanged
         If chCliente.Checked = True Then
@@ -470,9 +472,9 @@ Partial Public Class frmListadoVentasArtFacturas
     End Sub
     Private Sub btnBuscarProvincia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarProvincia.Click
         Dim dlgBuscador As New dlgBuscador
-        ' Index 0 is treated the same as no selection (-1), so the first country in the list does
-        ' not enable the province search.
-        If cbPais.SelectedIndex <= 0 Then
+        ' Only no selection (-1) blocks the province search, so every country in the list,
+        ' including the first, enables it.
+        If cbPais.SelectedIndex < 0 Then
             MsgBox("Debe seleccionar un país antes de elegir una provincia", MsgBoxStyle.Exclamation)
             Exit Sub
         Else
@@ -507,7 +509,10 @@ Partial Public Class frmListadoVentasArtFacturas
     End Sub
 
     Private Sub CopiarSelecciónToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopiarSelecciónToolStripMenuItem.Click
-        Clipboard.SetDataObject(TreeGrid.GetClipboardContent())
+        Dim contenido As DataObject = TreeGrid.GetClipboardContent()
+        If contenido IsNot Nothing Then
+            Clipboard.SetDataObject(contenido)
+        End If
     End Sub
 
     Private Sub cbAgrupacion_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbAgrupacion.SelectedIndexChanged

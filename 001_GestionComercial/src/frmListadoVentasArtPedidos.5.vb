@@ -3,9 +3,9 @@ Partial Public Class frmListadoVentasArtPedidos
 
     Private Sub btnBuscarProvincia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarProvincia.Click
         Dim frmB As New dlgBuscador
-        ' Both -1 (nothing selected) and index 0 are rejected, so a country at index 1 or later
-        ' must be picked before the province search opens.
-        If cbPais.SelectedIndex <= 0 Then
+        ' Only -1 (nothing selected) is rejected, so every country in the list, the first
+        ' included, opens the province search.
+        If cbPais.SelectedIndex < 0 Then
             MsgBox("Debe seleccionar un país antes de elegir una provincia", MsgBoxStyle.Exclamation)
         Else
             frmB.Owner = Me
@@ -48,7 +48,10 @@ Partial Public Class frmListadoVentasArtPedidos
     End Sub
 
     Private Sub CopiarSelecciónToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopiarSelecciónToolStripMenuItem.Click
-        Clipboard.SetDataObject(TreeGrid.GetClipboardContent)
+        Dim contenido As DataObject = TreeGrid.GetClipboardContent()
+        If contenido IsNot Nothing Then
+            Clipboard.SetDataObject(contenido)
+        End If
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chEstado.CheckedChanged
