@@ -15,7 +15,7 @@ Partial Public Class frmListadoVentasArtPedidos
     Private Sub txtRefArticulo_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtRefArticulo.KeyDown
         If e.KeyCode = Keys.Enter Then
             If txtRefArticulo.Text = "" Then
-                Dim f As New dlgBuscadorArticulos
+                Using f As New dlgBuscadorArticulos
                 f.Owner = Me
                 f.ShowDialog()
                 ' Text holds the visible reference and Tag holds the article code, so both are set
@@ -25,6 +25,7 @@ Partial Public Class frmListadoVentasArtPedidos
                     txtRefArticulo.Tag = f.Codigo
                     CargarDatosArticulo()
                 End If
+                End Using
             Else
                 ' When a reference was typed, the data is loaded from that text, with no dialog
                 ' shown.
