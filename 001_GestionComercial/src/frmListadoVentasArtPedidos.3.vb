@@ -199,8 +199,8 @@ Partial Public Class frmListadoVentasArtPedidos
         If cbAgrupacion.SelectedIndex <> cbAgrupacion2.SelectedIndex Then
             Select Case cbAgrupacion2.SelectedIndex - 1
                 Case 0 ' cliente
-                    CampoGrupo2 = "ISNULL(DetPedidos.Cliente,'') as NGrupo2, ISNULL(DetPedidos.Cliente,'') as NombreGrupo2,"
-                    TablaDatosGrupo2 = "Clientes.Nombre as Cliente,"
+                    CampoGrupo2 = "ISNULL(DetPedidos.Cliente2,'') as NGrupo2, ISNULL(DetPedidos.Cliente2,'') as NombreGrupo2,"
+                    TablaDatosGrupo2 = "Clientes.Nombre as Cliente2,"
                     CampoAgrupacion2 = "Clientes.Nombre,"
                 Case 1 ' representante
                     CampoGrupo2 = "ISNULL(DetPedidos.Representante,'') as NGrupo2, ISNULL(DetPedidos.Representante,'') as NombreGrupo2,"
@@ -271,7 +271,7 @@ Partial Public Class frmListadoVentasArtPedidos
             "LEFT OUTER JOIN (SELECT " & TablaDatosGrupo & TablaDatosGrupo2 & _
             "ArticulosPedidos.NArticulo,ArticulosPedidos.Talla,ArticulosPedidos.Color, " & _
             "SUM(ISNULL(ArticulosPedidos.Cantidad,0)* isNull(ArticulosPedidos.CantidadMedida,0)) AS Cantidad, " & _
-            "SUM(ISNULL(ArticulosPedidos.CantidadServida,0)) AS CantidadServida, " & _
+            "SUM(ISNULL(ArticulosPedidos.CantidadServida,0) * ISNULL(ArticulosPedidos.CantidadMedida,0)) AS CantidadServida, " & _
             "SUM((CASE WHEN ISNULL(ArticulosPedidos.Cantidad,0) <> 0 THEN ISNULL(ArticulosPedidos.Cantidad,0) - ISNULL(ArticulosPedidos.CantidadServida,0) ELSE 0 END) * ISNULL(ArticulosPedidos.CantidadMedida,0)) as CantidadPendienteServir, " & _
             "SUM(ISNULL(ArticulosPedidos.Importe,0) * (1 - (ISNULL(Pedidos.DtoPPago,0)/100))) AS Importe " & _
             "FROM ArticulosPedidos " & _
@@ -308,7 +308,7 @@ Partial Public Class frmListadoVentasArtPedidos
             For Each rowGrupos1 In DatosGrupos1.Rows
                 ' The second view is refiltered per group, so each group node receives only its
                 ' own rows.
-                FilasGrupos2.RowFilter = "NGrupo='" & ExtraeCampo(rowGrupos1(0), "", "dd/MM/yy") & "'"
+                FilasGrupos2.RowFilter = "NGrupo='" & CStr(ExtraeCampo(rowGrupos1(0), "", "dd/MM/yy")).Replace("'", "''") & "'"
                 Fila = TreeGrid.Nodes.Add(CStr(ExtraeCampo(rowGrupos1(1), "", "dd/MM/yy")))
                 ' The second level is expanded only when one is chosen and it differs from the
                 ' first, matching how the SQL was built.
