@@ -64,7 +64,7 @@ Partial Public Class frmListadoVentasArtPedidos
             For Each r As DataRow In dtGrupo2.Rows
                 ' dv filters the same group table down to one sub-group. Its ToTable copy becomes
                 ' the child's dtGrupo, so the child's sums cover only that sub-group.
-                dv.RowFilter = "NGrupo2='" & ExtraeCampo(r(0)) & "'"
+                dv.RowFilter = "NGrupo2='" & Replace(CStr(ExtraeCampo(r(0))), "'", "''") & "'"
                 Dim NewNodo = Nodo.Nodes.Add(ExtraeCampo(r(1)))
                 GenerarNodoGrupo(NewNodo, r, dv.ToTable, False)
             Next
@@ -343,6 +343,8 @@ Partial Public Class frmListadoVentasArtPedidos
         dlgImpr.Impresora.ReportSource = objrpt
         dlgImpr.Impresora.Refresh()
         dlgImpr.ShowDialog()
+        dlgImpr.Dispose()
+        objrpt.Dispose()
 
     End Sub
 
