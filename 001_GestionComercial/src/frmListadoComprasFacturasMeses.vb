@@ -35,6 +35,7 @@ Public Class frmListadoComprasFacturasMeses
         If dlg.Codigo <> "" Then
             txtProveedor.Text = dlg.Nombre
         End If
+        dlg.Dispose()
 
     End Sub
     Private Sub ckSerie_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckSerie.CheckedChanged

@@ -32,6 +32,7 @@ Public Class frmListadoComprasPedidosMeses
         If objBuscador.Codigo <> "" Then
             txtProveedor.Text = CStr(objBuscador.Nombre)
         End If
+        objBuscador.Dispose()
     End Sub
 
     Private Sub ckSerie_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckSerie.CheckedChanged

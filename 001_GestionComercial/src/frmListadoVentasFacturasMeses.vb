@@ -61,6 +61,7 @@ Public Class frmListadoVentasFacturasMeses
         ' Only the name is copied, since the filter matches on the name with LIKE, not on the
         ' code.
         If dlg.Codigo <> "" Then txtCliente.Text = dlg.Nombre
+        dlg.Dispose()
     End Sub
 
     Private Sub ckSerie_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckSerie.CheckedChanged

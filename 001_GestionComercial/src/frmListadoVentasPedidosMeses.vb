@@ -51,6 +51,7 @@ Public Class frmListadoVentasPedidosMeses
         If fBuscador.Codigo <> "" Then
             txtCliente.Text = fBuscador.Nombre
         End If
+        fBuscador.Dispose()
     End Sub
 
     Private Sub ckSerie_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckSerie.CheckedChanged
