@@ -305,7 +305,6 @@ Public Class frmListadoVentasPedidosMeses
             Tabla.Columns(1).Visible = False                        ' NElemento
             Tabla.Columns(2).Width = 300                            ' Nombre
             Tabla.Columns(2).DefaultCellStyle.BackColor = Color.LemonChiffon
-            ActualizarPropiedadesTabla()
 
             ' The bottom row is written to, so at least one row must exist.
             If Tabla.Columns.Count > 1 And Tabla.Rows.Count > 0 Then                             'Si hay columnas añadidas de meses
@@ -318,6 +317,7 @@ Public Class frmListadoVentasPedidosMeses
                     dtTablaCruzada.Rows(dtTablaCruzada.Rows.Count - 1)("Total Obj") = ExtraeCampo(dtTablaCruzada.Compute("SUM([Total Obj])", ""), 0, "dd/MM/yy")
                 End If
             End If
+            ActualizarPropiedadesTabla()
         End If
     End Sub
 
@@ -369,7 +369,7 @@ Public Class frmListadoVentasPedidosMeses
         sCadenaFiltros = sCadenaFiltros & "Detallado Por: '" & cbDetalle.Text & "'" & Chr(13) + Chr(10)
 
         Dim rptInforme As Object
-        If Not ckVerObjetivos.Checked Then
+        If Not dtTablaCruzada.Columns.Contains("Total Obj") Then
             ' The plain report has no target fields. The targets report also reads the
             ' Enero1…Diciembre1 fields filled below.
             rptInforme = New rptListadoVentasPedidosAnual
@@ -399,7 +399,7 @@ Public Class frmListadoVentasPedidosMeses
                 dr.Octubre = ExtraeCampo(row.Item("Octubre"), Nothing, "dd/MM/yy")
                 dr.Noviembre = ExtraeCampo(row.Item("Noviembre"), Nothing, "dd/MM/yy")
                 dr.Diciembre = ExtraeCampo(row.Item("Diciembre"), Nothing, "dd/MM/yy")
-                If ckVerObjetivos.Checked Then
+                If dtTablaCruzada.Columns.Contains("Total Obj") Then
                     dr.Enero1 = ExtraeCampo(row.Item("Enero Obj"), Nothing, "dd/MM/yy")
                     dr.Febrero1 = ExtraeCampo(row.Item("Febrero Obj"), Nothing, "dd/MM/yy")
                     dr.Marzo1 = ExtraeCampo(row.Item("Marzo Obj"), Nothing, "dd/MM/yy")
@@ -510,7 +510,9 @@ Public Class frmListadoVentasPedidosMeses
             For n As Integer = 1 To 12
                 ' Reads the " Obj" columns, which only exist when targets were on for the last
                 ' query. The button is shown only while ckVerObjetivos is checked.
-                dsImp.ImpresionMeses.AddImpresionMesesRow(MonthName(n, False).ToUpper, ExtraeCampo(row.Item(2), Nothing, "dd/MM/yy"), ExtraeCampo(row.Item(MonthName(n, False)), Nothing, "dd/MM/yy"), ExtraeCampo(row.Item(MonthName(n, False) & " Obj"), Nothing, "dd/MM/yy"), "")
+                Dim oObj As Object = Nothing
+                If dtTablaCruzada.Columns.Contains(MonthName(n, False) & " Obj") Then oObj = row.Item(MonthName(n, False) & " Obj")
+                dsImp.ImpresionMeses.AddImpresionMesesRow(MonthName(n, False).ToUpper, ExtraeCampo(row.Item(2), Nothing, "dd/MM/yy"), ExtraeCampo(row.Item(MonthName(n, False)), Nothing, "dd/MM/yy"), ExtraeCampo(oObj, Nothing, "dd/MM/yy"), "")
             Next
         Next
 
