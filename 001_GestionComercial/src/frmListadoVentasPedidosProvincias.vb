@@ -433,7 +433,7 @@ Public Class frmListadoVentasPedidosProvincias
     Private Sub btnBuscarProvincia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarProvincia.Click
         Dim dlg As New dlgBuscador
 
-        If cbPais.SelectedIndex <= 0 Then
+        If cbPais.SelectedIndex < 0 Then
             MsgBox("Debe seleccionar un país antes de elegir una provincia", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
