@@ -102,6 +102,8 @@ Public Class frmListadosPersonalizados
                 Next
             End If
         End If
+
+        dlg.Dispose()
     End Sub
 
     Private Sub btnCerrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCerrar.Click
