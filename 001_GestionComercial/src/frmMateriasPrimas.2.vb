@@ -182,6 +182,7 @@ Partial Public Class frmMateriasPrimas
                     Case 3
                         tipeDato = "Lista Valores"
                         valorComboCell = New DataGridViewComboBoxCell
+                        valor = Nothing
                         dsValores = New DataSet
                         ' The row is added empty and filled by column name. This is because the
                         ' cValor cell has to be swapped for a combo cell before its value is set.
