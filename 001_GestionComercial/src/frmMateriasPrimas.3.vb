@@ -299,7 +299,7 @@ Partial Public Class frmMateriasPrimas
 
     Private Sub btnEliminarColores_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarColores.Click
         Dim NGrupoColores As String
-        If dgColores.SelectedRows.Count < 0 Then
+        If dgColores.SelectedRows.Count = 0 Then
             MsgBox("Seleccione una o mas filas para eliminarlas", MsgBoxStyle.Information)
             Exit Sub
         End If
