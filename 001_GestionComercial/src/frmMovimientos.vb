@@ -139,9 +139,11 @@ Public Class frmMovimientos
 
     If chArticulo.Checked Then
       ' The reference gets no wildcards, so it must match exactly unless the user types % in it. A
-      ' blank reference box matches only blank references. The name, in contrast, is wrapped in
+      ' blank reference box applies no reference filter. The name, in contrast, is wrapped in
       ' %…%.
-      filtroRef = " AND Articulos.Referencia LIKE '" & Replace(txtReferencia.Text, "'", "''") & "'"
+      If txtReferencia.Text <> "" Then
+        filtroRef = " AND Articulos.Referencia LIKE '" & Replace(txtReferencia.Text, "'", "''") & "'"
+      End If
       filtroArticulo = " AND Articulos.Nombre LIKE '%" & Replace(txtArticulo.Text, "'", "''") & "%'"
     End If
 
