@@ -146,6 +146,7 @@ Public Class frmMovimientosMP
         ' Every fragment starts with " AND " and follows "WHERE 1=1", so any subset of filters can
         ' be joined. A fragment left unassigned is Nothing and adds nothing to the text.
         Consulta = oFecha & oTipoDocumento & oNDocumento & oOperario & oLote & oArticulo & oMateria & oAlmacen & oPasillo & oHilera & oAltura
+        If OrdenDatos <> "" Then Consulta = Consulta & " ORDER BY " & OrdenDatos
         ' TipoDocumento is cast to varchar so the cell can later hold the enum name text instead
         ' of the number.
         ConsultaSQL("SELECT MovimientosMateriasPrimas.ID, cast(MovimientosMateriasPrimas.TipoDocumento as varchar) as TipoDocumento, MovimientosMateriasPrimas.NDocumento, MovimientosMateriasPrimas.Fecha, Operarios.Nombre AS Operario,  MateriasPrimas.Referencia, MateriasPrimas.Nombre AS Materia,  MovimientosMateriasPrimas.Color,  MovimientosMateriasPrimas.NAlmacen + '-' + CAST(MovimientosMateriasPrimas.NPasillo AS varchar) + '-' + CAST(MovimientosMateriasPrimas.Hilera AS varchar)  + '-' + CAST(MovimientosMateriasPrimas.Altura AS varchar) AS Ubicacion, MovimientosMateriasPrimas.Cantidad, MovimientosMateriasPrimas.NLote FROM MovimientosMateriasPrimas " & _
@@ -323,6 +324,7 @@ Public Class frmMovimientosMP
             Label7.Visible = False
             Label9.Visible = False
         End If
+        IniciaTimer()
     End Sub
     Private Sub cbTipoDocumento_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbTipoDocumento.SelectedIndexChanged
         IniciaTimer()
