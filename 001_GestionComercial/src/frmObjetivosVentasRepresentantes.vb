@@ -369,6 +369,9 @@ Public Class frmObjetivosVentasRepresentantes
 
 
     Private Sub Tabla_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles Tabla.EditingControlShowing
+        If EditingControlTexto IsNot Nothing Then
+            RemoveHandler EditingControlTexto.TextChanged, AddressOf editingControlNum_TextChanged
+        End If
         If Tabla.SelectedCells.Count > 0 Then
             Select Case Tabla.Columns(Tabla.SelectedCells(0).ColumnIndex).Name
                 Case "NElemento", "Referencia", "Nombre"
