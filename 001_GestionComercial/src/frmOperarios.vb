@@ -199,6 +199,7 @@ Public Class frmOperarios
             Me.btnSiguiente.Enabled = True
             CargarOperario(fmb.Codigo)
         End If
+        fmb.Dispose()
     End Sub
 
     Private Sub btnModificar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModificar.Click
@@ -437,6 +438,7 @@ Public Class frmOperarios
             lbNRepresentante.Text = fmb.Codigo
             lbNomRepresentante.Text = fmb.Nombre
         End If
+        fmb.Dispose()
     End Sub
 
     Private Sub ckRepresentante_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckRepresentante.CheckedChanged
@@ -463,6 +465,8 @@ Public Class frmOperarios
         Dlg.Impresora.ReportSource = rptObj
         Dlg.Impresora.Refresh()
         Dlg.ShowDialog()
+        Dlg.Dispose()
+        rptObj.Dispose()
     End Sub
 
     Private Sub btnBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscar.Click
