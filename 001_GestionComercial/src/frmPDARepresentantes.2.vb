@@ -95,6 +95,7 @@ Partial Public Class frmPDARepresentantes
 
         TablaSeleccion.Items.Clear()
         For Each fila1 As DataRow In terminal.dtSeleccionDatos.Rows
+            prov = "" : nombre = ""
             ' TipoEleccion 0 to 6 picks the label and the lookup table; 0 (all articles) has no
             ' lookup.
             Select Case ExtraeCampo(fila1("TipoEleccion"), "", "dd/MM/yy")
@@ -114,7 +115,7 @@ Partial Public Class frmPDARepresentantes
                     texto = "Subfamilia"
                     ' Subfamilies are keyed by the text "NFamilia/NSubfamilia", so family 3 with
                     ' subfamily 12 is stored and matched as "3/12".
-                    ConsultaSQL("SELECT Familias.Nombre + ' / ' + Subfamilias.Nombre AS Subfamilia FROM Subfamilias INNER JOIN Familias ON Subfamilias.NFamilia = Familias.NFamilia WHERE cast(Subfamilias.NFamilia as  varchar)+'/'+cast(Subfamilias.NSubfamilia as varchar)='" & Replace(CStr(ExtraeCampo(fila1("CodigoEleccion"), "", "dd/MM/yy")), "'", "''") & "'", ds)
+                    ConsultaSQL("SELECT Subfamilias.Referencia, Familias.Nombre + ' / ' + Subfamilias.Nombre AS Subfamilia FROM Subfamilias INNER JOIN Familias ON Subfamilias.NFamilia = Familias.NFamilia WHERE cast(Subfamilias.NFamilia as  varchar)+'/'+cast(Subfamilias.NSubfamilia as varchar)='" & Replace(CStr(ExtraeCampo(fila1("CodigoEleccion"), "", "dd/MM/yy")), "'", "''") & "'", ds)
                     If ds.Tables(0).Rows.Count > 0 Then
                         prov = ExtraeCampo(ds.Tables(0).Rows(0)("Referencia"), "", "dd/MM/yy")
                         nombre = ExtraeCampo(ds.Tables(0).Rows(0)("Subfamilia"), "", "dd/MM/yy")
@@ -184,10 +185,10 @@ Partial Public Class frmPDARepresentantes
     ''' </summary>
     Private Sub ActualizarHistorico()
 
-        ' Both bounds are strict and built as day-first text, so the range runs from the start of
+        ' Both bounds are inclusive and built as day-first text, so the range runs from the start of
         ' the From day to the last second of the To day. The query text depends on how the server
         ' reads dd/MM/yyyy.
-        Dim condhistorico As String = "Fecha > '" & Format(dtDesde.Value, "dd/MM/yyyy 00:00:00") & "' AND  Fecha <'" & Format(dtHasta.Value, "dd/MM/yyyy 23:59:59") & "'"
+        Dim condhistorico As String = "Fecha >= '" & Format(dtDesde.Value, "dd/MM/yyyy 00:00:00") & "' AND  Fecha <='" & Format(dtHasta.Value, "dd/MM/yyyy 23:59:59") & "'"
         ActualizarDatosTabla(terminal.ObtenerHistoricoEnvios(condhistorico), TablaHistorico, "", 0, False, Nothing)
 
     End Sub
