@@ -70,7 +70,7 @@ Partial Public Class frmPDARepresentantes
 
             If Not System.IO.Directory.Exists(terminal.RutaSincronizacion) Then
                 BloquearEnvio(False)
-                MsgBox("No se puede encontrar la ruta de sincronización del terminal " & Me.Codigo, vbInformation)
+                MsgBox("No se puede encontrar la ruta de sincronización del terminal " & Codigo, vbInformation)
                 Exit Sub
             Else
                 ' This is set before the worker thread starts, so the value is already in place
