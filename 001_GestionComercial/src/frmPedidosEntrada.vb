@@ -496,6 +496,7 @@ Public Class frmPedidosEntrada
         Dim CondicionesEst As String
         Dim CondicionesFecCreacion As String
         Dim CondicionesFecEntrega As String
+        Dim CondicionesFecEmbarque As String
         Dim CondicionesOperario As String
         Dim CondicionesNPedidoCli As String
 
@@ -507,9 +508,10 @@ Public Class frmPedidosEntrada
         If cbEstado.SelectedIndex > 0 Then CondicionesEst = "Pedidos en estado " & cbEstado.Text & vbCrLf Else CondicionesEst = ""
         If chFechaCreacion.Checked = True Then CondicionesFecCreacion = "Pedidos realizados entre " + Format(dtFechaCIni.Value, "dd/MM/yyyy") + " y " + Format(dtFechaCFin.Value, "dd/MM/yyyy") + vbCrLf Else CondicionesFecCreacion = ""
         If chFechaFinalizacion.Checked = True Then CondicionesFecEntrega = "Pedidos finalizados entre " + Format(dtFechaFIni.Value, "dd/MM/yyyy") + " y " + Format(dtFechaFFin.Value, "dd/MM/yyyy") + vbCrLf Else CondicionesFecEntrega = ""
+        If chFechaEmbarque.Checked = True Then CondicionesFecEmbarque = "Pedidos embarcados entre " + Format(dtFechaEIni.Value, "dd/MM/yyyy") + " y " + Format(dtFechaEFin.Value, "dd/MM/yyyy") + vbCrLf Else CondicionesFecEmbarque = ""
         If txtOperario.Text <> "" Then CondicionesOperario = "Operario: " & txtOperario.Text & vbCrLf Else CondicionesOperario = ""
 
-        CondicionesDelListado = Archivos & CondicionesNumPed & CondicionesNPedidoCli & CondicionesCli & CondicionesEst & CondicionesFecCreacion & CondicionesFecEntrega & CondicionesOperario
+        CondicionesDelListado = Archivos & CondicionesNumPed & CondicionesNPedidoCli & CondicionesCli & CondicionesEst & CondicionesFecCreacion & CondicionesFecEntrega & CondicionesFecEmbarque & CondicionesOperario
 
         DsImprimir = New DataSetImp
         ' The conditions text repeats the active filters so the printout shows what the list was
