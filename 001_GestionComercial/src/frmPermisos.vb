@@ -80,7 +80,7 @@ Public Class frmPermisos
         ' The name check runs for new groups and for renamed groups only.
         If txtNombre.Tag = "" Or UCase(txtNombre.Tag) <> UCase(Trim(txtNombre.Text)) Then
             Dim Con As New DataSet
-            ConsultaSQLPrincipal("SELECT Nombre FROM GruposPermisos  WHERE Nombre='" & Replace(txtNombre.Text, "'", "''") & "'", Con)
+            ConsultaSQLPrincipal("SELECT Nombre FROM GruposPermisos  WHERE Nombre='" & Replace(Trim(txtNombre.Text), "'", "''") & "'", Con)
             If Con.Tables(0).Rows.Count > 0 Then
                 MsgBox("El nombre de grupo introducido ya se encuentra en el sistema, cámbielo y vuelva a guardar", MsgBoxStyle.Information)
                 txtNombre.Focus()
@@ -182,6 +182,7 @@ Public Class frmPermisos
     End Sub
 
     Private Sub Limpiar()
+        Codigo = ""
         With Me
             .Tag = ""
             .txtNombre.Text = ""
@@ -295,6 +296,8 @@ Public Class frmPermisos
         Static Evento As Boolean
         Dim Con As New DataSet
         Dim Con2 As New DataSet
+        ' Nothing changes while a group is being created or edited.
+        If btnCancelar.Enabled Then Exit Sub
         ' These run before the guard and also when the selection is cleared.
         btnModificar.Enabled = True
         btnEliminar.Enabled = True
