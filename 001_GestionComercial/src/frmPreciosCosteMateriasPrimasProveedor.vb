@@ -72,10 +72,14 @@ Public Class frmPreciosCosteMateriasPrimasProveedor
                 Else
                     Conexion.Close()
                     MsgBox("Error guardando los precios. No se ha realizado ningún cambio en la base de datos" & Chr(13) & Chr(10) & "Detalle del error: " + f, MsgBoxStyle.Information)
+                    TablaTarifas.Enabled = True
+                    BarraP.Value = 0
                 End If
             Catch ex As Exception
                 Conexion.Close()
                 MsgBox("Error guardando los precios. No se ha realizado ningún cambio en la base de datos" & Chr(13) & Chr(10) & "Detalle del error: " + ex.Message, MsgBoxStyle.Information)
+                TablaTarifas.Enabled = True
+                BarraP.Value = 0
             End Try
         End If
 
@@ -478,6 +482,7 @@ Public Class frmPreciosCosteMateriasPrimasProveedor
         If dlg.Codigo <> "" Then
             ' The code shown here is the key that both the filter query and the save update use
             ' for the supplier.
+            If dlg.Codigo <> lbNProveedor.Text Then dtMateriasPrimas.Rows.Clear()
             lbNProveedor.Text = dlg.Codigo
             lbNombreProveedor.Text = dlg.Nombre
         End If
