@@ -631,9 +631,14 @@ Public Class frmIndicarArticulosPreparacionPedidosSalidaTermAlm
         FilaGrid.Cells(cCantidadConfirmada.Name).Value = CStr(Row.CantidadConfirmadaUbicacion * IIf(PreparacionPedidos.Devolucion, -1, 1))
 
         ' The Tag gets a separate table of this NConcepto's lots, so edits in the dialog do not
-        ' reach dtDetalleLotes until ActualizarDatosClase. Rows without lots keep Tag empty.
+        ' reach dtDetalleLotes until ActualizarDatosClase. Only the first location row of the
+        ' concept in the grid receives them, so they are counted once; the other rows keep Tag empty.
         Dim dtTemp As New DataView(PreparacionPedidos.dtDetalleLotes, "NConcepto='" & Row.NConcepto & "'", "", DataViewRowState.CurrentRows)
-        If dtTemp.ToTable.Rows.Count > 0 Then
+        Dim LotesAsignados As Boolean = False
+        For Each FilaLote As DataGridViewRow In dgConceptos.Rows
+            If FilaLote.Cells(cNConcepto.Name).Value = Row.NConcepto.ToString AndAlso Not IsNothing(FilaLote.Cells(cCantidadPreparada.Name).Tag) Then LotesAsignados = True
+        Next
+        If dtTemp.ToTable.Rows.Count > 0 And Not LotesAsignados Then
             FilaGrid.Cells(cCantidadPreparada.Name).Tag = dtTemp.ToTable
         End If
 

@@ -258,6 +258,7 @@ Public Class frmPreparacion
                             ' The copy, appended at the end, keeps the old location and
                             ' quantities; row Fila is then overwritten with the new location.
                             AsignarDatosFilaTabla(AsignarDatosTablaFila(Tabla.Items(Fila)), NewRow)
+                            NewRow.SubItems(cCantidadPreparada.Index).Tag = Tabla.Items(Fila).SubItems(cCantidadPreparada.Index).Tag
                             Tabla.Items.Add(NewRow)
                         End If
                     End If
@@ -325,6 +326,7 @@ Public Class frmPreparacion
             cColor.Width = 0
         End If
         CargarPreparacionPedidos()
+        If PreparacionPedidos.NPreparacion <> PreparacionPedidos.NPreparacionModificando Then Exit Sub
         If PreparacionPedidos.Devolucion Then
             lbDevolucion.Visible = True
         Else
@@ -442,10 +444,14 @@ Public Class frmPreparacion
         FilaGrid.SubItems.Add(Row.CantidadConfirmadaUbicacion * IIf(PreparacionPedidos.Devolucion, -1, 1))
         FilaGrid.SubItems.Add(Row.NCliente)
         FilaGrid.SubItems.Add(Row.Indice)
-        ' Lots are looked up by concept, so every location row of the same concept receives the
-        ' lots of that concept. The Tag stays Nothing when there are none.
+        ' Lots are looked up by concept, and only the first location row of the concept in the
+        ' grid receives them, so they are counted once. The Tag stays Nothing otherwise.
         Dim dv As New DataView(PreparacionPedidos.dtDetalleLotes, "NConcepto='" & Row.NConcepto & "'", "", DataViewRowState.CurrentRows)
-        If (dv.ToTable.Rows.Count > 0) Then
+        Dim LotesAsignados As Boolean = False
+        For Each itmLote As ListViewItem In Tabla.Items
+            If itmLote.SubItems(24).Text = Row.NConcepto.ToString AndAlso Not IsNothing(itmLote.SubItems(cCantidadPreparada.Index).Tag) Then LotesAsignados = True
+        Next
+        If (dv.ToTable.Rows.Count > 0) And Not LotesAsignados Then
             FilaGrid.SubItems(cCantidadPreparada.Index).Tag = dv.ToTable
         End If
     End Sub
