@@ -479,6 +479,7 @@ Public Class frmPreparacionesArticulosCompuestos
         If frm.Codigo <> "" Then
             txtOperario.Text = frm.Nombre
         End If
+        frm.Dispose()
     End Sub
 
     ''' <summary>

@@ -565,6 +565,7 @@ Public Class frmPreparacionesPedidos
         If dlg.Codigo <> "" Then
             txtOperario.Text = dlg.Nombre
         End If
+        dlg.Dispose()
     End Sub
 
     ''' <summary>
