@@ -2,6 +2,7 @@ Public Class frmPrincipalPDA
 
     Private Permisos As String
     Public LeyendoCodigo As Boolean
+    Private FuenteBotones As New Font("Tahoma", 9, FontStyle.Bold)
 
     ''' <summary>
     ''' KeyPreview is on, so these keys reach the form even when a child control has focus.
@@ -150,7 +151,7 @@ Public Class frmPrincipalPDA
         Dim Boton As ToolStripButton
         Dim Datos As DatoBoton
 
-        Fuente = New Font("Tahoma", 9, FontStyle.Bold)
+        Fuente = FuenteBotones
         Boton = New ToolStripButton
         Datos.ID = ID
         Datos.Formulario = Formulario
@@ -196,7 +197,7 @@ Public Class frmPrincipalPDA
     Private Sub AbrirVentana(ByVal Formulario As String)
         Dim Ens As Reflection.Assembly
         Dim TipoObjeto As Type
-        Dim ObjetoForm As Form
+        Dim ObjetoForm As Form = Nothing
         Dim Argumentos(1) As String
 
         If Formulario <> "" Then
@@ -210,7 +211,9 @@ Public Class frmPrincipalPDA
                 ObjetoForm.ShowDialog()
             Catch ex As Exception
                 MsgBox("No se ha podido acceder a la ventana solicitada. Consulte con su administrador" & vbCrLf & _
-                "Detalles: no se encuentra el formulario '" & Formulario & "'", MsgBoxStyle.Exclamation)
+                "Detalles: formulario '" & Formulario & "': " & ex.Message, MsgBoxStyle.Exclamation)
+            Finally
+                If ObjetoForm IsNot Nothing Then ObjetoForm.Dispose()
             End Try
         End If
     End Sub
