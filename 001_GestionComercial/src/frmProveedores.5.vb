@@ -62,8 +62,6 @@ Partial Public Class frmProveedores
         Else
             BenefCuent = ""
         End If
-        'BORRAMOS CONTACTOS ANTERIORES
-        EjecutaSQL("DELETE FROM ContactosProveedor WHERE NProveedor='" & TextoSQL(txtCodigo.Text) & "'")
         'AHORA GUARDAMOS LOS DATOS DEL PROVEEDOR EN LA TABLA Proveedores
         If Modificado = True Then
             'SI HEMOS MODIFICADO UN PROVEEDOR EXISTENTE
@@ -111,6 +109,8 @@ Partial Public Class frmProveedores
                        "" & TextoSQL(Replace(txtDiaPago1.Text, ",", ".")) & "','" & TextoSQL(Replace(txtDiaPago2.Text, ",", ".")) & "','" & TextoSQL(Replace(txtDiaPago3.Text, ",", ".")) & "','" & _
                        "" & cbMesNoPago.SelectedIndex & "','" & TextoSQL(BenefCuent) & "', '" & ExtraeCodigoRetencion(cbTipoRetencion.Text) & "')")
         End If
+        'BORRAMOS CONTACTOS ANTERIORES
+        EjecutaSQL("DELETE FROM ContactosProveedor WHERE NProveedor='" & TextoSQL(txtCodigo.Text) & "'")
         'AÑADIMOS LOS CONTACTOS A LA TABLA ContactosProveedores
         For i = 0 To ListaContactos.Items.Count - 1
             EjecutaSQL("INSERT INTO ContactosProveedor(NProveedor,NContacto,Nombre,Cargo,Telefono,Fax,EMail) VALUES ('" & _
@@ -192,6 +192,7 @@ Partial Public Class frmProveedores
             CargarProveedor(Dlg.Codigo)
             CargarContactos(Dlg.Codigo)
         End If
+        Dlg.Dispose()
     End Sub
 
     Private Sub btnImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimir.Click
@@ -217,7 +218,9 @@ Partial Public Class frmProveedores
             frmI.Impresora.ReportSource = Lst
             frmI.Impresora.Refresh()
             frmI.ShowDialog()
+            frmI.Dispose()
         End If
+        dlg.Dispose()
     End Sub
 
     Private Sub btnAnterior_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnterior.Click
@@ -353,6 +356,7 @@ Partial Public Class frmProveedores
             lbNFPago.Text = Dlg.Codigo
             lbFPago.Text = Dlg.Nombre
         End If
+        Dlg.Dispose()
 
     End Sub
 
@@ -365,6 +369,7 @@ Partial Public Class frmProveedores
             lbNFPago.Text = Dlg.FPago
             lbFPago.Text = Dlg.Descripcion
         End If
+        Dlg.Dispose()
     End Sub
 
     Private Sub btnCuentas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCuentas.Click
@@ -376,6 +381,7 @@ Partial Public Class frmProveedores
         If Dlg.Ok Then
             cbCuentas.Text = Dlg.Nombre
         End If
+        Dlg.Dispose()
 
     End Sub
 
