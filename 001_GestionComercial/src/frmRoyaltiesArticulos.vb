@@ -320,9 +320,9 @@ Public Class frmRoyaltiesArticulos
                     Dim dt As New DataTable
                     ConsultaSQL("Select * from ValoresRoyaltiesArticulos Where NArticulo='" & TextoSQL(dr.Item("NArticulo")) & "' and Talla='" & TextoSQL(dr.Item("Talla")) & "' and Color='" & TextoSQL(dr.Item("Color")) & "'", dt, -1)
                     If dt.Rows.Count > 0 Then
-                        EjecutaSQL("Update ValoresRoyaltiesArticulos Set " & TipoValor & "='" & CDec(dlgAsignarValores.txtValor.Text) & "' " & " Where NArticulo='" & TextoSQL(dr.Item("NArticulo")) & "' and Talla='" & TextoSQL(dr.Item("Talla")) & "' and Color='" & TextoSQL(dr.Item("Color")) & "'", True, Nothing, Nothing)
+                        EjecutaSQL("Update ValoresRoyaltiesArticulos Set " & TipoValor & "='" & Str(CDec(dlgAsignarValores.txtValor.Text)) & "' " & " Where NArticulo='" & TextoSQL(dr.Item("NArticulo")) & "' and Talla='" & TextoSQL(dr.Item("Talla")) & "' and Color='" & TextoSQL(dr.Item("Color")) & "'", True, Nothing, Nothing)
                     Else
-                        EjecutaSQL("Insert into ValoresRoyaltiesArticulos (NArticulo,Talla,Color," & TipoValor & ") values (" & "'" & TextoSQL(dr.Item("NArticulo")) & "','" & TextoSQL(dr.Item("Talla")) & "','" & TextoSQL(dr.Item("Color")) & "','" & CDec(dlgAsignarValores.txtValor.Text) & "')", True, Nothing, Nothing)
+                        EjecutaSQL("Insert into ValoresRoyaltiesArticulos (NArticulo,Talla,Color," & TipoValor & ") values (" & "'" & TextoSQL(dr.Item("NArticulo")) & "','" & TextoSQL(dr.Item("Talla")) & "','" & TextoSQL(dr.Item("Color")) & "','" & Str(CDec(dlgAsignarValores.txtValor.Text)) & "')", True, Nothing, Nothing)
                     End If
                 Next
             Else
