@@ -71,8 +71,8 @@ Partial Public Class frmStock
                     Dim Ds As New DataSet
                     ConsultaSQL("Select Cantidad from stockubicacion where narticulo='" & EscapaComillas(RArticulos.Cells(cNArticulo.Name).Value) & "' and nalmacen='" & EscapaComillas(CodAlmacen) & "' " & _
                                 " and npasillo='" & EscapaComillas(CodPasillo) & "' and hilera='" & EscapaComillas(CodHilera) & "' " & _
-                                " and altura='" & EscapaComillas(CodAltura) & "' and talla=" & IIf(CStr(RArticulos.Cells(cTallaArticulo.Name).Value) = "", "null", "'" & EscapaComillas(RArticulos.Cells(cTallaArticulo.Name).Value) & "'") & _
-                                " and color=" & IIf(CStr(RArticulos.Cells(cColorArticulo.Name).Value) = "", "null", "'" & EscapaComillas(RArticulos.Cells(cColorArticulo.Name).Value) & "'"), Ds)
+                                " and altura='" & EscapaComillas(CodAltura) & "' and ISNULL(talla,'')='" & IIf(CStr(RArticulos.Cells(cTallaArticulo.Name).Value) = "", "NINGUNA", EscapaComillas(RArticulos.Cells(cTallaArticulo.Name).Value)) & "'" & _
+                                " and ISNULL(color,'')='" & IIf(CStr(RArticulos.Cells(cColorArticulo.Name).Value) = "", "NINGUNO", EscapaComillas(RArticulos.Cells(cColorArticulo.Name).Value)) & "'", Ds)
                     ' Existing stock at this location is first subtracted in full and the entered
                     ' quantity then added, so the net result sets stock to the new value. When no
                     ' row exists, only the addition runs.
