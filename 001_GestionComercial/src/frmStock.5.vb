@@ -125,9 +125,9 @@ Partial Public Class frmStock
     ''' </summary>
     Private Sub Imprimir()
         Dim formato
-        Dim importe = 0
+        Dim importe As Double = 0
         Dim stockModerador = 0
-        Dim precioModerador = 0
+        Dim precioModerador As Double = 0
         Dim stockMostrar As Double = 0
         Dim TRow As New DataGridViewRow
         Dim ds As New DataSetImp
@@ -174,6 +174,8 @@ Partial Public Class frmStock
         dlgImprimir.Impresora.ReportSource = formato
         dlgImprimir.Impresora.Refresh()
         dlgImprimir.ShowDialog()
+        dlgImprimir.Dispose()
+        formato.Dispose()
 
     End Sub
 
