@@ -73,11 +73,12 @@ Partial Public Class frmStock
                 ConsultaSQL(" SELECT  Articulos.*, Articulos.Nombre AS NomArt, TiposIva.Nombre as NomIva,Articulos.Referencia,Articulos.NModelo,Familias.Nombre AS Familia,Calidades.Calidad,MArcas.MArca  FROM Articulos LEFT OUTER JOIN  Familias On Articulos.NFamilia=Familias.NFamilia LEFT OUTER JOIN  Calidades On Articulos.NCalidad=Calidades.NCalidad LEFT OUTER JOIN  Marcas On Articulos.NMarca=Marcas.NMarca LEFT OUTER JOIN  TiposIva ON Articulos.NIva=TiposIva.NIva WHERE NArticulo='" & Replace(FilaActual.Cells(cNArticulo.Index).Value & "", "'", "''") & "'   ORDER BY NArticulo  ", DSArticulos)
                 If DSArticulos.Tables(0).Rows.Count > 0 Then
                     Dim DRArticulo As DataRow = DSArticulos.Tables(0).Rows(0)
-                    ' If the count cannot be converted, ValorUnidades keeps the value from the
-                    ' previous printed row, or 0 for the first.
+                    ' If the count cannot be converted, ValorUnidades is 0 and no labels are
+                    ' printed for the row.
                     Try
                         ValorUnidades = FilaActual.Cells(cNumEtiqArticulo.Index).Value
                     Catch ex As Exception
+                        ValorUnidades = 0
                     End Try
 
                     Dim DS As New DataSet
