@@ -333,7 +333,7 @@ Public Class frmTarifas
                     ' any transaction.
                     EjecutaSQL("Delete TarifasArticulos WHere NArticulo='" & Dialogo.Articulos(i) & "' and NTarifa='" & Tarifa & "'")
                     For Each fila As DataRow In dt.Rows
-                        EjecutaSQL("Insert into TarifasArticulos (NTarifa,NArticulo,Talla,Color,Precio,PrecioOferta,OfertaActiva) values ('" & Tarifa & "','" & Dialogo.Articulos(i) & "'," & IIf(IsDBNull(fila("Talla")), "NINGUNA", "'" & Replace(fila("Talla").ToString(), "'", "''") & "'") & "," & IIf(IsDBNull(fila("Color")), "NINGUNO", "'" & Replace(fila("Color").ToString(), "'", "''") & "'") & ",'0','0','0')")
+                        EjecutaSQL("Insert into TarifasArticulos (NTarifa,NArticulo,Talla,Color,Precio,PrecioOferta,OfertaActiva) values ('" & Tarifa & "','" & Dialogo.Articulos(i) & "'," & IIf(IsDBNull(fila("Talla")), "NULL", "'" & Replace(fila("Talla").ToString(), "'", "''") & "'") & "," & IIf(IsDBNull(fila("Color")), "NULL", "'" & Replace(fila("Color").ToString(), "'", "''") & "'") & ",'0','0','0')")
                     Next
                 Next
                 If MsgBox("¿Quiere actualizar la tabla para ver los nuevos atículos agregados a la tarifa?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
