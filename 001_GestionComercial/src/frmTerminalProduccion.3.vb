@@ -155,8 +155,8 @@ Partial Public Class frmTerminalProduccion
                 Next
                 ' Each pass appends "(...) OR ", so cutting the last 3 characters removes the
                 ' trailing "OR " and leaves a space. For example, "(A) OR (B) OR " becomes " AND
-                ' (A) OR (B) ".
-                strWhere = " AND " & Mid(strWhere, 1, (Len(strWhere) - 3))
+                ' ( (A) OR (B) )".
+                strWhere = " AND (" & Mid(strWhere, 1, (Len(strWhere) - 3)) & ")"
             Else
 
                 strWhere = " AND Ordenes.Estado ='" & cbEstado.SelectedValue & "' AND isnull(Ordenes.Archivado,0)=0 "
