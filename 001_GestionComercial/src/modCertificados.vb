@@ -239,9 +239,9 @@ Module modCertificados
         CadenaTmp = Replace(CadenaTmp, vbLf, "#$#", 1, -1, CompareMethod.Binary)
 
         InicioEstructura = InStr(CadenaTmp, "SerialNumber:", CompareMethod.Binary)
-        FinEstructura = InStr(InicioEstructura + 2, CadenaTmp, "#$#", CompareMethod.Binary)
+        FinEstructura = InStr(InicioEstructura + 16, CadenaTmp, "#$#", CompareMethod.Binary)
 
-        PublicKey = Mid(CadenaTmp, InicioEstructura + 16, FinEstructura - InicioEstructura + 10)
+        PublicKey = Mid(CadenaTmp, InicioEstructura + 16, FinEstructura - InicioEstructura - 16)
         PublicKey = Replace(PublicKey, ":", "", 1, -1, CompareMethod.Binary)
 
         If Len(PublicKey) Mod 2 = 1 Then
@@ -293,7 +293,7 @@ Module modCertificados
 
         If Not (DER = "") And Not (E2 = "") And Not (E1 = "") And Not (PublicKey = "") Then
 
-            ProcesarCertificado = True
+            ProcesarCertificado = PublicKey
 
             If CertificadoPropio Then
 
@@ -350,9 +350,11 @@ Module modCertificados
 
             End If
 
-        End If
+        Else
 
-        ProcesarCertificado = PublicKey
+            ProcesarCertificado = ""
+
+        End If
 
     End Function
 
@@ -370,7 +372,10 @@ Module modCertificados
 
         FileOpen(1, PrivateKeyPath, OpenMode.Input)
 
-        StringFichero = LineInput(1)
+        StringFichero = ""
+        Do While Not EOF(1)
+            StringFichero = StringFichero & LineInput(1) & vbLf
+        Loop
 
         FileClose(1)
 
@@ -474,7 +479,10 @@ Module modCertificados
         FileOpen(1, My.Application.Info.DirectoryPath & "\Certificados\CRLs\" & Emisor & ".dat", OpenMode.Input)
 
         BuscarCertificadoEnCRL = False
-        CadenaFichero = LineInput(1)
+        CadenaFichero = ""
+        Do While Not EOF(1)
+            CadenaFichero = CadenaFichero & LineInput(1) & vbLf
+        Loop
 
         FileClose(1)
 
