@@ -81,10 +81,10 @@ Partial Public Class clsAlbaranSalida
                                         Ubicaciones(i).Cantidad = 0
                                     Else
 
-                                        dvUbica.RowFilter = "NLote='" & Ubicaciones(i).NLote & "' AND NAlmacen='" & Ubicaciones(i).NAlmacen & "' AND NPasillo='" & Ubicaciones(i).Pasillo & "' AND Hilera='" & Ubicaciones(i).Hilera & "' AND Altura='" & Ubicaciones(i).Altura & "'"
+                                        dvUbica.RowFilter = "NLote='" & Replace(Ubicaciones(i).NLote, "'", "''") & "' AND NAlmacen='" & Replace(Ubicaciones(i).NAlmacen, "'", "''") & "' AND NPasillo='" & Ubicaciones(i).Pasillo & "' AND Hilera='" & Ubicaciones(i).Hilera & "' AND Altura='" & Ubicaciones(i).Altura & "'"
 
                                         If NAlbaranModificando <> "" Then
-                                            dvModificacion.RowFilter = "NArticulo='" & Ubicaciones(i).NArticulo & "' AND Talla='" & Ubicaciones(i).Talla & "' AND Color='" & Ubicaciones(i).Color & "' AND NLote='" & Ubicaciones(i).NLote & "' AND NAlmacen='" & Ubicaciones(i).NAlmacen & "' AND NPasillo='" & Ubicaciones(i).Pasillo & "' AND Hilera='" & Ubicaciones(i).Hilera & "' AND Altura='" & Ubicaciones(i).Altura & "'"
+                                            dvModificacion.RowFilter = "NArticulo='" & Replace(Ubicaciones(i).NArticulo, "'", "''") & "' AND Talla='" & Replace(Ubicaciones(i).Talla, "'", "''") & "' AND Color='" & Replace(Ubicaciones(i).Color, "'", "''") & "' AND NLote='" & Replace(Ubicaciones(i).NLote, "'", "''") & "' AND NAlmacen='" & Replace(Ubicaciones(i).NAlmacen, "'", "''") & "' AND NPasillo='" & Ubicaciones(i).Pasillo & "' AND Hilera='" & Ubicaciones(i).Hilera & "' AND Altura='" & Ubicaciones(i).Altura & "'"
                                         End If
 
                                         ' With no stock row and no held row at the location, the
@@ -178,7 +178,7 @@ Partial Public Class clsAlbaranSalida
                                                     CantidadDisponible = CDec(ExtraeCampo(FilaU("Cantidad"), 0, "dd/MM/yy")) / CantidadMedidaModificada
 
                                                     If NAlbaranModificando <> "" Then
-                                                        dvModificacion.RowFilter = "NArticulo='" & Fila.NArticulo & "' AND Talla='" & Fila.Talla & "' AND Color='" & Fila.Color & "' AND NLote='" & Fila.NLote & "' AND NAlmacen='" & ExtraeCampo(FilaU("NAlmacen"), , "dd/MM/yy") & "' AND NPasillo='" & ExtraeCampo(FilaU("NPasillo"), 1, "dd/MM/yy") & "' AND Hilera='" & ExtraeCampo(FilaU("Hilera"), 1, "dd/MM/yy") & "' AND Altura='" & ExtraeCampo(FilaU("Altura"), 1, "dd/MM/yy") & "'"
+                                                        dvModificacion.RowFilter = "NArticulo='" & Replace(Fila.NArticulo, "'", "''") & "' AND Talla='" & Replace(Fila.Talla, "'", "''") & "' AND Color='" & Replace(Fila.Color, "'", "''") & "' AND NLote='" & Replace(Fila.NLote, "'", "''") & "' AND NAlmacen='" & Replace(ExtraeCampo(FilaU("NAlmacen"), , "dd/MM/yy"), "'", "''") & "' AND NPasillo='" & ExtraeCampo(FilaU("NPasillo"), 1, "dd/MM/yy") & "' AND Hilera='" & ExtraeCampo(FilaU("Hilera"), 1, "dd/MM/yy") & "' AND Altura='" & ExtraeCampo(FilaU("Altura"), 1, "dd/MM/yy") & "'"
 
                                                         If dvModificacion.Count > 0 And CantidadMedidaModificada <> 0 Then
                                                             For Each Fila1 As DataRowView In dvModificacion
@@ -305,7 +305,7 @@ Partial Public Class clsAlbaranSalida
                         NumMedMod = ExtraeCampo(fwUbica("Cantidad"), 0) / CantidadMedidaModificada
 
                         If NAlbaranModificando <> "" Then
-                            dvModificacion.RowFilter = "NArticulo='" & Fila.NArticulo & "' AND Talla='" & Fila.Talla & "' AND Color='" & Fila.Color & "' AND NLote='" & Fila.NLote & "' AND NAlmacen='" & ExtraeCampo(fwUbica("NAlmacen"), 0) & "' AND NPasillo='" & ExtraeCampo(fwUbica("NPasillo"), 1) & "' AND Hilera='" & ExtraeCampo(fwUbica("Hilera"), 1) & "' AND Altura='" & ExtraeCampo(fwUbica("Altura"), 1) & "'"
+                            dvModificacion.RowFilter = "NArticulo='" & Replace(Fila.NArticulo, "'", "''") & "' AND Talla='" & Replace(Fila.Talla, "'", "''") & "' AND Color='" & Replace(Fila.Color, "'", "''") & "' AND NLote='" & Replace(Fila.NLote, "'", "''") & "' AND NAlmacen='" & Replace(ExtraeCampo(fwUbica("NAlmacen"), 0), "'", "''") & "' AND NPasillo='" & ExtraeCampo(fwUbica("NPasillo"), 1) & "' AND Hilera='" & ExtraeCampo(fwUbica("Hilera"), 1) & "' AND Altura='" & ExtraeCampo(fwUbica("Altura"), 1) & "'"
 
                             If dvModificacion.Count > 0 And CantidadMedidaModificada <> 0 Then
                                 For Each Fila1 As DataRowView In dvModificacion

@@ -205,9 +205,9 @@ Partial Public Class dlgDetalleAlbaranEntrada
                                             ' below zero.
                                             StockGlobal = 0
                                             'Obtenemos el stock para cada ubicación 
-                                            dvw.RowFilter = "NAlmacen='" & UbicacionesLinea(Ubic).NAlmacen & "' AND NPasillo='" & UbicacionesLinea(Ubic).Pasillo & "' AND Hilera='" & UbicacionesLinea(Ubic).Hilera & "' AND Altura='" & UbicacionesLinea(Ubic).Altura & "'"
+                                            dvw.RowFilter = "NAlmacen='" & Replace(UbicacionesLinea(Ubic).NAlmacen, "'", "''") & "' AND NPasillo='" & UbicacionesLinea(Ubic).Pasillo & "' AND Hilera='" & UbicacionesLinea(Ubic).Hilera & "' AND Altura='" & UbicacionesLinea(Ubic).Altura & "'"
                                             'No obtenemos las cantidades de una ubicación del propio albarán
-                                            If ModificarAlbaran Then dvDLAE.RowFilter = "NArticulo='" & NMateriaPrimaSeleccionada & "' AND NAlmacen='" & UbicacionesLinea(Ubic).NAlmacen & "' AND NPasillo='" & UbicacionesLinea(Ubic).Pasillo & "' AND Hilera='" & UbicacionesLinea(Ubic).Hilera & "' AND Altura='" & UbicacionesLinea(Ubic).Altura & "'"
+                                            If ModificarAlbaran Then dvDLAE.RowFilter = "NArticulo='" & Replace(NMateriaPrimaSeleccionada, "'", "''") & "' AND NAlmacen='" & Replace(UbicacionesLinea(Ubic).NAlmacen, "'", "''") & "' AND NPasillo='" & UbicacionesLinea(Ubic).Pasillo & "' AND Hilera='" & UbicacionesLinea(Ubic).Hilera & "' AND Altura='" & UbicacionesLinea(Ubic).Altura & "'"
 
                                             ' Each saved location becomes one grid row, in the
                                             ' stored order.
@@ -381,9 +381,9 @@ Partial Public Class dlgDetalleAlbaranEntrada
                                         For Ubic As Integer = 0 To UbicacionesLinea.GetLength(0) - 1
                                             StockGlobal = 0
                                             'Obtenemos el stock para cada ubicación 
-                                            dvw.RowFilter = "NLote='" & NLote & "' AND NAlmacen='" & UbicacionesLinea(Ubic).NAlmacen & "' AND NPasillo='" & UbicacionesLinea(Ubic).Pasillo & "' AND Hilera='" & UbicacionesLinea(Ubic).Hilera & "' AND Altura='" & UbicacionesLinea(Ubic).Altura & "'"
+                                            dvw.RowFilter = "NLote='" & Replace(NLote, "'", "''") & "' AND NAlmacen='" & Replace(UbicacionesLinea(Ubic).NAlmacen, "'", "''") & "' AND NPasillo='" & UbicacionesLinea(Ubic).Pasillo & "' AND Hilera='" & UbicacionesLinea(Ubic).Hilera & "' AND Altura='" & UbicacionesLinea(Ubic).Altura & "'"
                                             'No obtenemos las cantidades de una ubicación del propio albarán
-                                            If ModificarAlbaran Then dvDLAE.RowFilter = "NArticulo='" & NArticuloSeleccionado & "' AND Talla='" & strTalla & "' AND Color='" & strColor & "' AND NLote='" & NLote & "' AND NAlmacen='" & UbicacionesLinea(Ubic).NAlmacen & "' AND NPasillo='" & UbicacionesLinea(Ubic).Pasillo & "' AND Hilera='" & UbicacionesLinea(Ubic).Hilera & "' AND Altura='" & UbicacionesLinea(Ubic).Altura & "'"
+                                            If ModificarAlbaran Then dvDLAE.RowFilter = "NArticulo='" & Replace(NArticuloSeleccionado, "'", "''") & "' AND Talla='" & Replace(strTalla, "'", "''") & "' AND Color='" & Replace(strColor, "'", "''") & "' AND NLote='" & Replace(NLote, "'", "''") & "' AND NAlmacen='" & Replace(UbicacionesLinea(Ubic).NAlmacen, "'", "''") & "' AND NPasillo='" & UbicacionesLinea(Ubic).Pasillo & "' AND Hilera='" & UbicacionesLinea(Ubic).Hilera & "' AND Altura='" & UbicacionesLinea(Ubic).Altura & "'"
 
                                             Dim indDtgrid As Integer = dlg.dgUbicaciones.Rows.Add
                                             With dlg.dgUbicaciones.Rows(indDtgrid)

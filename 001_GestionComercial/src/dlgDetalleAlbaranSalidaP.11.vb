@@ -198,9 +198,9 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                                             Cantidad_stock = 0
                                             ' Matches a stored location on warehouse, aisle, row
                                             ' and height only.
-                                            dvUbicacionesStock.RowFilter = "NAlmacen='" & UbicacionSeleccionada.NAlmacen & "' AND NPasillo='" & UbicacionSeleccionada.Pasillo & "' AND Hilera='" & UbicacionSeleccionada.Hilera & "' AND Altura='" & UbicacionSeleccionada.Altura & "'"
+                                            dvUbicacionesStock.RowFilter = "NAlmacen='" & Replace(UbicacionSeleccionada.NAlmacen, "'", "''") & "' AND NPasillo='" & UbicacionSeleccionada.Pasillo & "' AND Hilera='" & UbicacionSeleccionada.Hilera & "' AND Altura='" & UbicacionSeleccionada.Altura & "'"
                                             If ModificarAlbaran Then
-                                                dvUbicacionesSalida.RowFilter = "NArticulo='" & loteNMateriaPrima & "' AND NAlmacen='" & UbicacionSeleccionada.NAlmacen & "' AND NPasillo='" & UbicacionSeleccionada.Pasillo & "' AND Hilera='" & UbicacionSeleccionada.Hilera & "' AND Altura='" & UbicacionSeleccionada.Altura & "'"
+                                                dvUbicacionesSalida.RowFilter = "NArticulo='" & Replace(loteNMateriaPrima, "'", "''") & "' AND NAlmacen='" & Replace(UbicacionSeleccionada.NAlmacen, "'", "''") & "' AND NPasillo='" & UbicacionSeleccionada.Pasillo & "' AND Hilera='" & UbicacionSeleccionada.Hilera & "' AND Altura='" & UbicacionSeleccionada.Altura & "'"
                                             End If
                                             'cargar datagridview
                                             Dim nfila As Integer = frm.dgUbicaciones.Rows.Add
@@ -374,12 +374,12 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                                             ' Unlike the raw-material filter, this one also
                                             ' matches the lot alongside warehouse, aisle, row and
                                             ' height.
-                                            dvUbicacionesStock.RowFilter = "NLote='" & loteNLote & "' AND NAlmacen='" & UbicacionSeleccionada.NAlmacen & "' AND NPasillo='" & UbicacionSeleccionada.Pasillo & "' AND Hilera='" & UbicacionSeleccionada.Hilera & "' AND Altura='" & UbicacionSeleccionada.Altura & "'"
+                                            dvUbicacionesStock.RowFilter = "NLote='" & Replace(loteNLote, "'", "''") & "' AND NAlmacen='" & Replace(UbicacionSeleccionada.NAlmacen, "'", "''") & "' AND NPasillo='" & UbicacionSeleccionada.Pasillo & "' AND Hilera='" & UbicacionSeleccionada.Hilera & "' AND Altura='" & UbicacionSeleccionada.Altura & "'"
                                             If ModificarAlbaran Then
                                                 ' The query groups by NMedida and CantidadMedida as
                                                 ' well, so one location can match several rows here.
                                                 ' Each of them is subtracted with its own factor.
-                                                dvUbicacionesSalida.RowFilter = "NArticulo='" & loteNArticulo & "' AND Talla='" & loteTalla & "' AND Color='" & loteColor & "' AND NLote='" & loteNLote & "' AND NAlmacen='" & UbicacionSeleccionada.NAlmacen & "' AND NPasillo='" & UbicacionSeleccionada.Pasillo & "' AND Hilera='" & UbicacionSeleccionada.Hilera & "' AND Altura='" & UbicacionSeleccionada.Altura & "'"
+                                                dvUbicacionesSalida.RowFilter = "NArticulo='" & Replace(loteNArticulo, "'", "''") & "' AND Talla='" & Replace(loteTalla, "'", "''") & "' AND Color='" & Replace(loteColor, "'", "''") & "' AND NLote='" & Replace(loteNLote, "'", "''") & "' AND NAlmacen='" & Replace(UbicacionSeleccionada.NAlmacen, "'", "''") & "' AND NPasillo='" & UbicacionSeleccionada.Pasillo & "' AND Hilera='" & UbicacionSeleccionada.Hilera & "' AND Altura='" & UbicacionSeleccionada.Altura & "'"
                                             End If
                                             'cargar datagridview
                                             Dim nfila As Integer = frm.dgUbicaciones.Rows.Add

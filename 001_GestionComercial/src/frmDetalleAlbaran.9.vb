@@ -154,13 +154,13 @@ Partial Public Class frmDetalleAlbaran
                                     Dim fila As Integer
                                     For u As Integer = 0 To Ubicaciones.GetLength(0) - 1
                                         Stock1UnidadMedida = 0
-                                        dvStock.RowFilter = "NLote='" & Replace(NLote, "'", "''") & "' AND NAlmacen='" & Ubicaciones(u).NAlmacen & "' AND NPasillo='" & Ubicaciones(u).Pasillo & "' AND Hilera='" & Ubicaciones(u).Hilera & "' AND Altura='" & Ubicaciones(u).Altura & "'"
+                                        dvStock.RowFilter = "NLote='" & Replace(NLote, "'", "''") & "' AND NAlmacen='" & Replace(Ubicaciones(u).NAlmacen, "'", "''") & "' AND NPasillo='" & Ubicaciones(u).Pasillo & "' AND Hilera='" & Ubicaciones(u).Hilera & "' AND Altura='" & Ubicaciones(u).Altura & "'"
                                         If Albaran.NAlbaranModificando <> "" Then
                                             ' This filter is only set when an existing note is
                                             ' being edited. For a new note StockDeshAlbaran was
                                             ' never filled, so its count is 0 and nothing is added
                                             ' back.
-                                            dvStockDeshAlbaran.RowFilter = "NArticulo='" & nArticulo & "' AND Talla='" & Replace(Talla, "'", "''") & "' AND Color='" & Replace(Color, "'", "''") & "' AND NLote='" & Replace(NLote, "'", "''") & "' AND NAlmacen='" & Ubicaciones(u).NAlmacen & "' AND NPasillo='" & Ubicaciones(u).Pasillo & "' AND Hilera='" & Ubicaciones(u).Hilera & "' AND Altura='" & Ubicaciones(u).Altura & "'"
+                                            dvStockDeshAlbaran.RowFilter = "NArticulo='" & Replace(nArticulo, "'", "''") & "' AND Talla='" & Replace(Talla, "'", "''") & "' AND Color='" & Replace(Color, "'", "''") & "' AND NLote='" & Replace(NLote, "'", "''") & "' AND NAlmacen='" & Replace(Ubicaciones(u).NAlmacen, "'", "''") & "' AND NPasillo='" & Ubicaciones(u).Pasillo & "' AND Hilera='" & Ubicaciones(u).Hilera & "' AND Altura='" & Ubicaciones(u).Altura & "'"
                                         End If
 
                                         fila = DialogoUbicacionesAlbaran.dgUbicaciones.Rows.Add()
@@ -269,6 +269,7 @@ Partial Public Class frmDetalleAlbaran
             PRAplicacion = Process.Start(Application.StartupPath & "\AplicacionesExternas\LectorBasculas.exe")
             ' Blocks the calling thread until the scale program exits.
             PRAplicacion.WaitForExit()
+            PRAplicacion.Dispose()
             If System.IO.File.Exists(Application.StartupPath & "\AplicacionesExternas\Cantidad.xml") Then
                 Dim archivoXML As New DataSet
                 Dim ajustesXML As New System.Xml.XmlReaderSettings
