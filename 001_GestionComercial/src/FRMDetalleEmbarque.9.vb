@@ -135,12 +135,12 @@ Partial Public Class frmDetalleEmbarque
 
     ''' <summary>
     ''' Chooses the autocomplete list and TextChanged handler for the cell about to be edited. The
-    ''' row and column come from the first selected cell.
+    ''' row and column come from the current cell.
     ''' </summary>
     Private Sub dgConceptos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgConceptos.EditingControlShowing
         If dgConceptos.SelectedCells.Count > 0 Then
-            Dim n As Integer = dgConceptos.SelectedCells(0).RowIndex
-            Select Case dgConceptos.Columns(dgConceptos.SelectedCells(0).ColumnIndex).Name
+            Dim n As Integer = dgConceptos.CurrentCell.RowIndex
+            Select Case dgConceptos.Columns(dgConceptos.CurrentCell.ColumnIndex).Name
                 Case cReferencia.Name
                     ' The assignment converts e.Control to a text editing control, which holds
                     ' only for text columns.
@@ -230,7 +230,7 @@ Partial Public Class frmDetalleEmbarque
                     Else
                         ' Size and colour suggestions depend on the article number in the row Tag.
                         ' CStr turns a Nothing Tag into "".
-                        Dim _tActual As DataTable = clsDatosArticulo.CargarTablaTallas(CStr(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag))
+                        Dim _tActual As DataTable = clsDatosArticulo.CargarTablaTallas(CStr(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag))
                         GenerarAutoCompleteSourceTextBox(EditingControlTexto, _tActual)
                     End If
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
@@ -239,7 +239,7 @@ Partial Public Class frmDetalleEmbarque
                     If dgConceptos.Rows(n).Cells(cOrigen.Name).Value = "Mat. Prima" Then
                         EditingControlTexto.AutoCompleteMode = AutoCompleteMode.None
                     Else
-                        Dim _tActual As DataTable = clsDatosArticulo.CargarTablaColores(CStr(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag))
+                        Dim _tActual As DataTable = clsDatosArticulo.CargarTablaColores(CStr(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag))
                         GenerarAutoCompleteSourceTextBox(EditingControlTexto, _tActual)
                     End If
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
@@ -250,7 +250,7 @@ Partial Public Class frmDetalleEmbarque
                     Else
                         ' Measure suggestions depend on article, size and colour, so size and
                         ' colour should be filled before the measure.
-                        Dim _tActual As DataTable = clsDatosArticulo.CargarTablaMedidas(CStr(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag), CStr(dgConceptos.Item(cTalla.Name, dgConceptos.SelectedCells(0).RowIndex).Value), CStr(dgConceptos.Item(cColor.Name, dgConceptos.SelectedCells(0).RowIndex).Value))
+                        Dim _tActual As DataTable = clsDatosArticulo.CargarTablaMedidas(CStr(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag), CStr(dgConceptos.Item(cTalla.Name, dgConceptos.CurrentCell.RowIndex).Value), CStr(dgConceptos.Item(cColor.Name, dgConceptos.CurrentCell.RowIndex).Value))
                         GenerarAutoCompleteSourceTextBox(EditingControlTexto, _tActual)
                     End If
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged

@@ -14,10 +14,10 @@ Partial Public Class dlgDetalleAlbaranEntrada
     ''' </summary>
     Private Sub dgConceptos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgConceptos.EditingControlShowing
 
-        ' The row is taken from SelectedCells(0) and the column from the cell being edited. With
+        ' The row and the column are taken from the cell being edited. With
         ' no selection, no source is set and no handler is attached.
         If dgConceptos.SelectedCells.Count > 0 Then
-            Dim nFila As Integer = dgConceptos.SelectedCells(0).RowIndex
+            Dim nFila As Integer = dgConceptos.CurrentCell.RowIndex
             Select Case dgConceptos.Columns(dgConceptos.CurrentCell.ColumnIndex).Name
 
 
@@ -134,7 +134,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
                         ' The row Tag is read as a string key that scopes the size list to that
                         ' row. A row whose Tag is not set gets no row-specific filter value.
                         GenerarAutoCompleteSourceTextBox(EditingControlTexto,
-                                                         clsDatosArticulo.CargarTablaTallas(CStr(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag)))
+                                                         clsDatosArticulo.CargarTablaTallas(CStr(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag)))
 
                     End If
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
@@ -144,10 +144,10 @@ Partial Public Class dlgDetalleAlbaranEntrada
                         ' Unlike size, colour offers suggestions for raw materials as well, from
                         ' the raw-material colour table.
                         GenerarAutoCompleteSourceTextBox(EditingControlTexto,
-                                                         clsMateriasPrimas.CargarTablaColores(CStr(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag)))
+                                                         clsMateriasPrimas.CargarTablaColores(CStr(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag)))
                     Else
                         GenerarAutoCompleteSourceTextBox(EditingControlTexto,
-                                                         clsDatosArticulo.CargarTablaColores(CStr(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag)))
+                                                         clsDatosArticulo.CargarTablaColores(CStr(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag)))
                     End If
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
 
@@ -158,9 +158,9 @@ Partial Public Class dlgDetalleAlbaranEntrada
                     Else
                         ' Measures are filtered by the row Tag and by the size and colour already
                         ' in the row. Filling size and colour first narrows this list.
-                        Dim dtTable As DataTable = clsDatosArticulo.CargarTablaMedidas(CStr(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag),
-                                                                                       CStr(dgConceptos.Item(cTalla.Name, dgConceptos.SelectedCells(0).RowIndex).Value),
-                                                                                       CStr(dgConceptos.Item(cColor.Name, dgConceptos.SelectedCells(0).RowIndex).Value))
+                        Dim dtTable As DataTable = clsDatosArticulo.CargarTablaMedidas(CStr(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag),
+                                                                                       CStr(dgConceptos.Item(cTalla.Name, dgConceptos.CurrentCell.RowIndex).Value),
+                                                                                       CStr(dgConceptos.Item(cColor.Name, dgConceptos.CurrentCell.RowIndex).Value))
                         GenerarAutoCompleteSourceTextBox(EditingControlTexto, dtTable)
                     End If
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
@@ -170,17 +170,17 @@ Partial Public Class dlgDetalleAlbaranEntrada
                     If (ExtraeCampo(dgConceptos.Rows(nFila).Cells(cOrigen.Name).Value, cbOrigenDefecto.Text, "dd/MM/yy") = "Mat. Prima") Then
                         ' Raw-material lots are filtered by the Tag and colour only. The article
                         ' branch below also filters by size.
-                        Dim vdtLotes As DataTable = clsMateriasPrimas.CargarTablaLotes(CStr(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag),
-                                                                                       CStr(dgConceptos.Item(cColor.Name, dgConceptos.SelectedCells(0).RowIndex).Value),
+                        Dim vdtLotes As DataTable = clsMateriasPrimas.CargarTablaLotes(CStr(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag),
+                                                                                       CStr(dgConceptos.Item(cColor.Name, dgConceptos.CurrentCell.RowIndex).Value),
                                                                                        Nothing, Nothing, Nothing, Nothing)
                         GenerarAutoCompleteSourceTextBox(EditingControlTexto, vdtLotes)
                         AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
                     Else
 
                         Dim dt As DataTable = clsDatosArticulo.CargarTablaLotes(
-                                                                    CStr(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag),
-                                                                                       CStr(dgConceptos.Item(cTalla.Name, dgConceptos.SelectedCells(0).RowIndex).Value),
-                                                                                       CStr(dgConceptos.Item(cColor.Name, dgConceptos.SelectedCells(0).RowIndex).Value),
+                                                                    CStr(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag),
+                                                                                       CStr(dgConceptos.Item(cTalla.Name, dgConceptos.CurrentCell.RowIndex).Value),
+                                                                                       CStr(dgConceptos.Item(cColor.Name, dgConceptos.CurrentCell.RowIndex).Value),
                                                                                        Nothing, Nothing, Nothing, Nothing)
 
                         GenerarAutoCompleteSourceTextBox(EditingControlTexto, dt)

@@ -14,9 +14,8 @@ Partial Public Class dlgDetalleAlbaranSalidaP
         ' With no selected cell there is no row or column to resolve, so nothing is configured.
         If dgConceptos.SelectedCells.Count > 0 Then
             Dim Fila As Integer
-            ' The row comes from the first selected cell, which is assumed to be the one being
-            ' edited, and the column from the current cell.
-            Fila = dgConceptos.SelectedCells(0).RowIndex
+            ' The row and the column come from the current cell, the one being edited.
+            Fila = dgConceptos.CurrentCell.RowIndex
             Dim NombreColumna As String = dgConceptos.Columns(dgConceptos.CurrentCell.ColumnIndex).Name
             If NombreColumna = cReferencia.Name Then
                 EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
@@ -118,7 +117,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                 Else
                     ' Sizes are looked up by the row's Tag, so the row must already carry its Tag
                     ' before the size cell is edited.
-                    Dim strSQLTallas As DataTable = clsDatosArticulo.CargarTablaTallas(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag)
+                    Dim strSQLTallas As DataTable = clsDatosArticulo.CargarTablaTallas(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag)
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLTallas)
                 End If
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
@@ -127,10 +126,10 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                 Dim Origen = ExtraeCampo(dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value, cbOrigenDefecto.Text)
                 If Origen = "Mat. Prima" Then
                     ' Colours are keyed on the row's Tag for both origins.
-                    Dim strSQLColores As DataTable = clsMateriasPrimas.CargarTablaColores(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag)
+                    Dim strSQLColores As DataTable = clsMateriasPrimas.CargarTablaColores(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag)
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLColores)
                 Else
-                    Dim strSQLColores As DataTable = clsDatosArticulo.CargarTablaColores(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag)
+                    Dim strSQLColores As DataTable = clsDatosArticulo.CargarTablaColores(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag)
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLColores)
                 End If
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
@@ -142,7 +141,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                 Else
                     ' Measures depend on Tag, size and colour. Fill size and colour first, or the
                     ' list is filtered by empty values.
-                    Dim strSQLMedidas As DataTable = clsDatosArticulo.CargarTablaMedidas(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag, dgConceptos(cTalla.Name, dgConceptos.SelectedCells(0).RowIndex).Value, dgConceptos(cColor.Name, dgConceptos.SelectedCells(0).RowIndex).Value)
+                    Dim strSQLMedidas As DataTable = clsDatosArticulo.CargarTablaMedidas(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag, dgConceptos(cTalla.Name, dgConceptos.CurrentCell.RowIndex).Value, dgConceptos(cColor.Name, dgConceptos.CurrentCell.RowIndex).Value)
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLMedidas)
                 End If
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
@@ -153,13 +152,13 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                     Dim strSQLLotes As DataTable
                     ' Raw-material lots are filtered by Tag and colour only. Size is not passed
                     ' for this origin.
-                    strSQLLotes = clsMateriasPrimas.CargarTablaLotes(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag, dgConceptos(cColor.Name, dgConceptos.SelectedCells(0).RowIndex).Value)
+                    strSQLLotes = clsMateriasPrimas.CargarTablaLotes(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag, dgConceptos(cColor.Name, dgConceptos.CurrentCell.RowIndex).Value)
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLLotes)
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
                 Else
                     Dim strSQLLotes As DataTable
                     ' Finished-goods lots are filtered by Tag, size and colour.
-                    strSQLLotes = clsDatosArticulo.CargarTablaLotes(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag, dgConceptos(cTalla.Name, dgConceptos.SelectedCells(0).RowIndex).Value, dgConceptos(cColor.Name, dgConceptos.SelectedCells(0).RowIndex).Value)
+                    strSQLLotes = clsDatosArticulo.CargarTablaLotes(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag, dgConceptos(cTalla.Name, dgConceptos.CurrentCell.RowIndex).Value, dgConceptos(cColor.Name, dgConceptos.CurrentCell.RowIndex).Value)
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLLotes)
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
                 End If

@@ -83,20 +83,20 @@ Partial Public Class dlgPedido
                     ' Size and colour suggestions depend on the article number kept in the row
                     ' Tag. The measure suggestions also depend on the size and colour already
                     ' entered in the row.
-                    Dim Tabla As DataTable = clsDatosArticulo.CargarTablaTallas(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag)
+                    Dim Tabla As DataTable = clsDatosArticulo.CargarTablaTallas(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag)
                     ModuloComun.GenerarAutoCompleteSourceTextBox(EditingControlTexto, Tabla)
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
 
                 Case cColor.Name
                     EditingControlTexto = DirectCast(e.Control, DataGridViewTextBoxEditingControl)
-                    Dim Tabla As DataTable = clsDatosArticulo.CargarTablaColores(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag)
+                    Dim Tabla As DataTable = clsDatosArticulo.CargarTablaColores(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag)
                     ModuloComun.GenerarAutoCompleteSourceTextBox(EditingControlTexto, Tabla)
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
 
                 Case CMedida.Name
                     EditingControlTexto = DirectCast(e.Control, DataGridViewTextBoxEditingControl)
-                    Dim Tabla As DataTable = clsDatosArticulo.CargarTablaMedidas(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag, _
-                    dgConceptos.Item(cTalla.Name, dgConceptos.SelectedCells(0).RowIndex).Value, dgConceptos.Item(cColor.Name, dgConceptos.SelectedCells(0).RowIndex).Value)
+                    Dim Tabla As DataTable = clsDatosArticulo.CargarTablaMedidas(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag, _
+                    dgConceptos.Item(cTalla.Name, dgConceptos.CurrentCell.RowIndex).Value, dgConceptos.Item(cColor.Name, dgConceptos.CurrentCell.RowIndex).Value)
                     ModuloComun.GenerarAutoCompleteSourceTextBox(EditingControlTexto, Tabla)
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
 

@@ -153,7 +153,7 @@ Partial Public Class dlgPresupuesto
     Private Sub dgConceptos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgConceptos.EditingControlShowing
         Dim columnName As String
 
-        ' The first selected cell stands in for the row being edited. The count check avoids
+        ' The current cell gives the row being edited. The count check avoids
         ' indexing an empty selection.
         If dgConceptos.SelectedCells.Count > 0 Then
 
@@ -219,19 +219,19 @@ Partial Public Class dlgPresupuesto
                     Dim source As DataTable
                     ' Size and colour suggestions come from the article in the row Tag. Measures
                     ' are also narrowed by the size and colour already in the row.
-                    source = clsDatosArticulo.CargarTablaTallas(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag)
+                    source = clsDatosArticulo.CargarTablaTallas(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag)
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, source)
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
                 Case Me.cColor.Name
                     EditingControlTexto = e.Control
                     Dim source As DataTable
-                    source = clsDatosArticulo.CargarTablaColores(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag)
+                    source = clsDatosArticulo.CargarTablaColores(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag)
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, source)
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
                 Case Me.CMedida.Name
                     EditingControlTexto = e.Control
                     Dim source As DataTable
-                    source = clsDatosArticulo.CargarTablaMedidas(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag, dgConceptos.Item(cTalla.Name, dgConceptos.SelectedCells(0).RowIndex).Value, dgConceptos.Item(cColor.Name, dgConceptos.SelectedCells(0).RowIndex).Value)
+                    source = clsDatosArticulo.CargarTablaMedidas(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag, dgConceptos.Item(cTalla.Name, dgConceptos.CurrentCell.RowIndex).Value, dgConceptos.Item(cColor.Name, dgConceptos.CurrentCell.RowIndex).Value)
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, source)
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
 

@@ -107,12 +107,12 @@ Partial Public Class frmArticulos
     End Sub
 
     ''' <summary>
-    ''' The column is taken from the first selected cell. The handler is attached only when that
+    ''' The column is taken from the current cell. The handler is attached only when that
     ''' cell is the price column, so other columns edit without it.
     ''' </summary>
     Private Sub dgConceptos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgConceptos.EditingControlShowing
         If dgConceptos.SelectedCells.Count > 0 Then
-            Select Case dgConceptos.Columns(dgConceptos.SelectedCells(0).ColumnIndex).Name
+            Select Case dgConceptos.Columns(dgConceptos.CurrentCell.ColumnIndex).Name
                 Case cPrecioTasa.Name
                     TextodgConceptos = e.Control
                     ' Autocomplete is switched off so suggestions do not insert text while a price

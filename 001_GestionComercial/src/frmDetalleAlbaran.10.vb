@@ -264,24 +264,24 @@ Partial Public Class frmDetalleAlbaran
                     EditingControlTexto = e.Control
                     ' The row Tag holds the article found for the row. When it was cleared, the
                     ' size, colour, measure and lot lists are built without an article.
-                    Dim Tabla As DataTable = clsDatosArticulo.CargarTablaTallas(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag)
+                    Dim Tabla As DataTable = clsDatosArticulo.CargarTablaTallas(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag)
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, Tabla)
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
                 Case cColor.Name
                     EditingControlTexto = e.Control
-                    Dim Tabla As DataTable = clsDatosArticulo.CargarTablaColores(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag)
+                    Dim Tabla As DataTable = clsDatosArticulo.CargarTablaColores(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag)
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, Tabla)
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
                 Case cMedida.Name
                     EditingControlTexto = e.Control
                     ' Measures and lots also depend on the size and colour already on the row, so
                     ' those should be filled in first.
-                    Dim Tabla As DataTable = clsDatosArticulo.CargarTablaMedidas(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag, dgConceptos(cTalla.Name, dgConceptos.SelectedCells(0).RowIndex).Value, dgConceptos(cColor.Name, dgConceptos.SelectedCells(0).RowIndex).Value)
+                    Dim Tabla As DataTable = clsDatosArticulo.CargarTablaMedidas(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag, dgConceptos(cTalla.Name, dgConceptos.CurrentCell.RowIndex).Value, dgConceptos(cColor.Name, dgConceptos.CurrentCell.RowIndex).Value)
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, Tabla)
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
                 Case cNLote.Name
                     EditingControlTexto = e.Control
-                    Dim Tabla As DataTable = clsDatosArticulo.CargarTablaLotes(dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag, dgConceptos(cTalla.Name, dgConceptos.SelectedCells(0).RowIndex).Value, dgConceptos(cColor.Name, dgConceptos.SelectedCells(0).RowIndex).Value, Nothing, Nothing, Nothing, Nothing)
+                    Dim Tabla As DataTable = clsDatosArticulo.CargarTablaLotes(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag, dgConceptos(cTalla.Name, dgConceptos.CurrentCell.RowIndex).Value, dgConceptos(cColor.Name, dgConceptos.CurrentCell.RowIndex).Value, Nothing, Nothing, Nothing, Nothing)
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, Tabla)
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
                 ' Combo columns get a combo editing control. Assigning it to EditingControlTexto

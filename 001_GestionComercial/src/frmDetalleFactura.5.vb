@@ -268,19 +268,19 @@ Partial Public Class frmDetalleFactura
                     EditingControlTexto = e.Control
                     ' Sizes and colours are listed for the article already on the row. They only
                     ' make sense once the article number has been filled in.
-                    Dim tablaTallas As DataTable = clsDatosArticulo.CargarTablaTallas(dgConceptos(cNArticulo.Name, dgConceptos.SelectedCells(0).RowIndex).Value)
+                    Dim tablaTallas As DataTable = clsDatosArticulo.CargarTablaTallas(dgConceptos(cNArticulo.Name, dgConceptos.CurrentCell.RowIndex).Value)
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, tablaTallas)
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
                 Case cColor.Name
                     EditingControlTexto = e.Control
-                    Dim tablaColores As DataTable = clsDatosArticulo.CargarTablaColores(dgConceptos(cNArticulo.Name, dgConceptos.SelectedCells(0).RowIndex).Value)
+                    Dim tablaColores As DataTable = clsDatosArticulo.CargarTablaColores(dgConceptos(cNArticulo.Name, dgConceptos.CurrentCell.RowIndex).Value)
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, tablaColores)
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
                 Case cMedida.Name
                     EditingControlTexto = e.Control
                     ' Measures depend on article, size and colour together, so those three should
                     ' be set before the measure.
-                    Dim tablaMedidas As DataTable = clsDatosArticulo.CargarTablaMedidas(dgConceptos(cNArticulo.Name, dgConceptos.SelectedCells(0).RowIndex).Value, dgConceptos(cTalla.Name, dgConceptos.SelectedCells(0).RowIndex).Value, dgConceptos(cColor.Name, dgConceptos.SelectedCells(0).RowIndex).Value)
+                    Dim tablaMedidas As DataTable = clsDatosArticulo.CargarTablaMedidas(dgConceptos(cNArticulo.Name, dgConceptos.CurrentCell.RowIndex).Value, dgConceptos(cTalla.Name, dgConceptos.CurrentCell.RowIndex).Value, dgConceptos(cColor.Name, dgConceptos.CurrentCell.RowIndex).Value)
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, tablaMedidas)
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
                 ' Tax type and return reason are combo box columns. Their editing control is not a

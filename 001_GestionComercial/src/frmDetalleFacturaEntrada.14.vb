@@ -16,7 +16,7 @@ Partial Public Class frmDetalleFacturaEntrada
     ''' </summary>
     Private Sub dgConceptos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgConceptos.EditingControlShowing
         If Me.dgConceptos.SelectedCells.Count > 0 Then
-            Dim Fila As Integer = Me.dgConceptos.SelectedCells(0).RowIndex
+            Dim Fila As Integer = Me.dgConceptos.CurrentCell.RowIndex
             Dim NombreColumna As String = Me.dgConceptos.Columns(Me.dgConceptos.CurrentCell.ColumnIndex).Name
             If NombreColumna = Me.cReferencia.Name Then
                 EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
@@ -113,17 +113,17 @@ Partial Public Class frmDetalleFacturaEntrada
                     ' The row Tag carries the item or raw-material number. Validation uses it as
                     ' NMateriaPrima and as the item number, and the size and colour lists are
                     ' filtered by it.
-                    Dim DT As DataTable = clsDatosArticulo.CargarTablaTallas(Me.dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag)
+                    Dim DT As DataTable = clsDatosArticulo.CargarTablaTallas(Me.dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag)
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, DT)
                 End If
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
             ElseIf NombreColumna = Me.cColor.Name Then
                 EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
                 If ExtraeCampo(dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value, Me.cbOrigenDefecto.Text, "dd/MM/yy") = "Mat. Prima" Then
-                    Dim DT As DataTable = clsMateriasPrimas.CargarTablaColores(Me.dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag)
+                    Dim DT As DataTable = clsMateriasPrimas.CargarTablaColores(Me.dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag)
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, DT)
                 Else
-                    Dim DT As DataTable = clsDatosArticulo.CargarTablaColores(Me.dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag)
+                    Dim DT As DataTable = clsDatosArticulo.CargarTablaColores(Me.dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag)
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, DT)
                 End If
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
@@ -135,7 +135,7 @@ Partial Public Class frmDetalleFacturaEntrada
                     ' The measure suggestions depend on the size and colour already in this row.
                     ' Fill those cells before the measure, or the list is built from empty or old
                     ' values.
-                    Dim DT As DataTable = clsDatosArticulo.CargarTablaMedidas(Me.dgConceptos.Rows(dgConceptos.SelectedCells(0).RowIndex).Tag, Me.dgConceptos(cTalla.Name, dgConceptos.SelectedCells(0).RowIndex).Value, Me.dgConceptos(cColor.Name, dgConceptos.SelectedCells(0).RowIndex).Value)
+                    Dim DT As DataTable = clsDatosArticulo.CargarTablaMedidas(Me.dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag, Me.dgConceptos(cTalla.Name, dgConceptos.CurrentCell.RowIndex).Value, Me.dgConceptos(cColor.Name, dgConceptos.CurrentCell.RowIndex).Value)
                     GenerarAutoCompleteSourceTextBox(EditingControlTexto, DT)
                 End If
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged

@@ -137,9 +137,8 @@ Partial Public Class frmDetallePreparacionArticulos
 
         If dgConceptos.SelectedCells.Count > 0 Then
 
-            ' The column is taken from the first selected cell rather than from e, so it relies on
-            ' the edited cell being that selection.
-            Select Case dgConceptos.Columns(dgConceptos.SelectedCells(0).ColumnIndex).Name
+            ' The column is taken from the cell being edited.
+            Select Case dgConceptos.Columns(dgConceptos.CurrentCell.ColumnIndex).Name
                 Case cCantidadPreparar.Name, cCantidadPreparada.Name
                     EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
                     ' DataGridView reuses one text editing control across text columns. Turning
