@@ -311,4 +311,35 @@ Public Class AlbaranesTests
                                End Try
                            End Sub)
     End Sub
+
+    ''' <summary>Ventas > Albaranes > Nuevo with the code of a blocked customer, refused by the risk check: the note is left
+    ''' without the customer and without his defaults (his 10% discount was still applied), and the user is told he is
+    ''' blocked, not that he does not exist.</summary>
+    <Fact>
+    Public Sub UnClienteRechazadoPorRiesgoNoDejaSusDatosEnElAlbaran()
+        ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE NCliente='000951'")
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente,Nombre,Dto,Bloqueado) VALUES ('000951','CLIENTE BLOQUEADO',10,1)")
+        Dim Mensajes As New Avisos(Windows.Forms.DialogResult.No)
+        Try
+            EnVentanaPrincipal(Sub(Ventana)
+                                   Dim Albaran As New frmDetalleAlbaran With {.NAlbaranCargar = ""}
+                                   Try
+                                       Ventana.AbrirForm(Albaran, "Nuevo Albarán")
+                                       Windows.Forms.Application.DoEvents()
+                                       Escribir(Albaran, "txtNCliente", "951")
+                                       Llamar(Albaran, "txtNCliente_KeyDown", Albaran, New Windows.Forms.KeyEventArgs(Windows.Forms.Keys.Enter))
+                                       Assert.Equal("", Albaran.txtNCliente.Text)
+                                       Assert.Equal(0D, Miembro(Of clsAlbaranSalida)(Albaran, "Albaran").DescuentoDefectoCliente)
+                                       Assert.False(Albaran.chDescuento.Checked)
+                                   Finally
+                                       Albaran.Close()
+                                   End Try
+                               End Sub)
+            Assert.Contains(Mensajes.Textos, Function(t) t.Contains("bloqueado"))
+            Assert.DoesNotContain(Mensajes.Textos, Function(t) t.Contains("No existe el cliente"))
+        Finally
+            Mensajes.Dispose()
+            ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE NCliente='000951'")
+        End Try
+    End Sub
 End Class

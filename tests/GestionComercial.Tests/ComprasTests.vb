@@ -204,6 +204,37 @@ Public Class ComprasTests
     End Sub
 
 
+    ''' <summary>
+    ''' Compras > Embarques > Nuevo for a supplier paid on days 12 and 20, with a payment method of two due dates (5 and
+    ''' 30 days), dated 10/03/2025: each due date goes to the payment day after its own date, 20/03 and 12/04 (both took
+    ''' the payment day after the document's date, the 12th, and the first fell before its own date).
+    ''' </summary>
+    <Fact>
+    Public Sub LosVencimientosDeUnEmbarqueVanAlDiaDePagoDeCadaPlazo()
+        ModuloComun.EjecutaSQL("DELETE FROM FormasPago WHERE CPago='P44'")
+        ModuloComun.EjecutaSQL("INSERT INTO FormasPago (CPago,Descripcion,Clase,Tipo,Dias) VALUES ('P44','5 Y 30 DIAS',4,2,'5,30')")
+        NuevoProveedor("000944")
+        ModuloComun.EjecutaSQL("UPDATE Proveedores SET DiaPago1=12,DiaPago2=20 WHERE NProveedor='000944'")
+        Try
+            EnVentanaPrincipal(Sub(Ventana)
+                                   Dim Embarque As New frmDetalleEmbarque With {.Embarque = New clsEmbarque(), .NAlbaran = ""}
+                                   Ventana.AbrirForm(Embarque, "Nuevo Embarque")
+                                   Application.DoEvents()
+                                   Escribir(Embarque, "txtNProveedor", "000944")
+                                   Miembro(Of DateTimePicker)(Embarque, "dtFecha").Value = New Date(2025, 3, 10)
+                                   Elegir(Embarque, "cbFormaPago", "Forma de Pago")
+                                   Escribir(Embarque, "lbNFPago", "P44")
+                                   Escribir(Embarque, "lbTotal", "100,00")
+                                   Llamar(Embarque, "GenerarVencimientos")
+                                   Dim Vencimientos = Miembro(Of DataGridView)(Embarque, "dgVencimientos").Rows.Cast(Of DataGridViewRow)
+                                   Assert.Equal({"20/03/2025", "12/04/2025"}, Vencimientos.Select(Function(r) CStr(r.Cells("cFecha").Value)).ToArray())
+                               End Sub)
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM FormasPago WHERE CPago='P44'")
+            ModuloComun.EjecutaSQL("DELETE FROM Proveedores WHERE NProveedor='000944'")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub UnaFacturaDeProveedorGeneraVencimientosPorSuTotal()
         Dim Factura As New clsFacturaEntrada
