@@ -256,6 +256,65 @@ Public Class ComprasTests
         Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM VencimientosFacturasEntrada WHERE NFactura='" & Factura.NFactura & "'")))
     End Sub
 
+    ''' <summary>Terminal de almacén, receipt of two orders of one supplier: all of the first received (Recibir Pendiente),
+    ''' nothing of the second. Continuar saves the first order's receipt (the second order, with nothing received, made it
+    ''' save none).</summary>
+    <Fact>
+    Public Sub LoRecibidoDeUnPedidoSeGuardaAunqueElSiguienteNoTraigaNada()
+        NuevoArticulo(8207)
+        Dim Primero = NuevoPedido(8207, 3, 1), Segundo = NuevoPedido(8207, 2, 1)
+        Dim Pedidos As New dsAplicacion.PedidosDataTable
+        Pedidos.AddPedidosRow(Primero.NPedido)
+        Pedidos.AddPedidosRow(Segundo.NPedido)
+        Try
+            Using f As New frmIndicarArticulosRecibidosTermAlm With {.dtPedidos = Pedidos}
+                Abrir(f)
+                Llamar(f, "btnRecibirPendiente_Click", Nothing, EventArgs.Empty)
+                For Each Fila As DataGridViewRow In Miembro(Of DataGridView)(f, "dgConceptos").Rows
+                    If CStr(Fila.Cells("cNPedido").Value) = Segundo.NPedido Then
+                        Fila.Cells("cCantidadRecibida").Value = ""
+                        Fila.Cells("cUbicacionesStock").Tag = Nothing
+                        Llamar(f, "ValidarCantidadUbicacionesFila", Fila.Index)
+                    End If
+                Next
+                Llamar(f, "btnContinuar_Click", Nothing, EventArgs.Empty)
+            End Using
+            Assert.Equal(3D, CDec(Valor("SELECT CantidadServida FROM DetallePedidoEntrada WHERE NPedido='" & Primero.NPedido & "' AND NArticulo=8207")))
+        Finally
+            Dim Albaranes As New DataTable
+            ModuloComun.ConsultaSQL("SELECT DISTINCT NAlbaran FROM DetalleAlbaranEntrada WHERE NPedido IN ('" & Primero.NPedido & "','" & Segundo.NPedido & "')", Albaranes, -1)
+            For Each Albaran As DataRow In Albaranes.Rows
+                clsAlbaranEntrada.Eliminar(CStr(Albaran(0)))
+            Next
+            clsPedidoEntrada.Eliminar(Primero.NPedido)
+            clsPedidoEntrada.Eliminar(Segundo.NPedido)
+        End Try
+    End Sub
+
+    ''' <summary>Compras > Facturas de Entrada > Nuevo once the series holds invoice 10000 of the year: the next number is
+    ''' 10001 (the counter was read from its second digit on, so numbering went back to 00001).</summary>
+    <Fact>
+    Public Sub LaFacturaDeEntradaQueSigueALa10000EsLa10001()
+        Dim Demo As Boolean = ModuloComun.versionDemo
+        ModuloComun.versionDemo = False
+        Dim NFactura As String = ""
+        Try
+            EnVentanaPrincipal(Sub(Ventana)
+                                   Dim Factura As New frmDetalleFacturaEntrada With {.NProveedor = "000900"}
+                                   Ventana.AbrirForm(Factura, "Nueva Fact. Ent.")
+                                   Application.DoEvents()
+                                   Dim Año As String = Factura.dpFecha.Value.ToString("yy")
+                                   NFactura = Factura.cbSerie.Text & Año & "10000"
+                                   ModuloComun.EjecutaSQL("INSERT INTO FacturasEntrada (NFactura,NProveedor,Fecha) VALUES (@N,'000900',@F)", False,
+                                                          {New SqlClient.SqlParameter("@N", NFactura), New SqlClient.SqlParameter("@F", Factura.dpFecha.Value.Date)})
+                                   Assert.Equal(Año & "10001", CStr(Llamar(Factura, "AsignarCodigoFactura")))
+                               End Sub)
+        Finally
+            ModuloComun.versionDemo = Demo
+            ModuloComun.EjecutaSQL("DELETE FROM FacturasEntrada WHERE NFactura=@N", False, {New SqlClient.SqlParameter("@N", NFactura)})
+        End Try
+    End Sub
+
     ''' <summary>dlgDetalleAlbaranEntrada: a line filled from an article keeps its article, unit and a numeric price.</summary>
     <Fact>
     Public Sub UnaLineaDelAlbaranDeEntradaGuardaSuArticuloYUnidad()

@@ -50,6 +50,35 @@ Public Class ProveedoresTests
         End Using
     End Sub
 
+    ''' <summary>Proveedores > Nuevo with the code of a supplier that exists: the save is refused and that supplier keeps
+    ''' its contact (the contacts of the code were deleted before the code was found taken).</summary>
+    <Fact>
+    Public Sub UnProveedorNuevoConUnCodigoQueYaExisteNoBorraSusContactos()
+        BaseDatosPruebas.Preparar()
+        ModuloComun.EjecutaSQL("INSERT INTO Proveedores (NProveedor,Nombre,CIF) VALUES ('000951','MADERAS DEL NORTE SA','B76543214')")
+        ModuloComun.EjecutaSQL("INSERT INTO ContactosProveedor (NProveedor,NContacto,Nombre) VALUES ('000951','1','LUIS GIL')")
+        Dim Demo As Boolean = ModuloComun.versionDemo
+        ModuloComun.versionDemo = False
+        Try
+            Using f = Abrir(New frmProveedores)
+                Llamar(f, "Nuevo")
+                Escribir(f, "txtCodigo", "000951")
+                Escribir(f, "txtNombre", "RECAMBIOS DEL ESTE SL")
+                Escribir(f, "txtNIF", "B76543214")
+                Using a As New Avisos
+                    Llamar(f, "Guardar")
+                    Assert.Contains(a.Textos, Function(t) t.Contains("Ya existe este código de proveedor"))
+                End Using
+                Assert.Equal("LUIS GIL", Valor("SELECT Nombre FROM ContactosProveedor WHERE NProveedor='000951'"))
+                f.Close()
+            End Using
+        Finally
+            ModuloComun.versionDemo = Demo
+            ModuloComun.EjecutaSQL("DELETE FROM ContactosProveedor WHERE NProveedor='000951'")
+            ModuloComun.EjecutaSQL("DELETE FROM Proveedores WHERE NProveedor='000951'")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub DosTransportistasSeGuardanYSeModifican()
         BaseDatosPruebas.Preparar()
