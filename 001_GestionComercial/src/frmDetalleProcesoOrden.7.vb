@@ -258,6 +258,7 @@ Partial Public Class frmDetalleProcesoOrden
                 End If
             Catch ex As Exception
                 MsgBox("Atención: No se ha podido procesar la lectura" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation)
+                ActivarTimers(True)
             End Try
 
         End If
