@@ -314,7 +314,11 @@ Partial Public Class frmTerminalProduccion
                                         ' process the question refers to.
                                         SeleccionarProceso(Orden, Datos(1), NProceso)
 
-                                        If MsgBox("El proceso seleccionado no está abierto, ¿Desea abrirlo ahora?", MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.Yes Then
+                                        ActivarTimers(False)
+                                        Dim RespuestaAbrir As MsgBoxResult = MsgBox("El proceso seleccionado no está abierto, ¿Desea abrirlo ahora?", MsgBoxStyle.YesNo Or MsgBoxStyle.Information)
+                                        ActivarTimers(True)
+
+                                        If RespuestaAbrir = MsgBoxResult.Yes Then
 
                                             ActivarTimers(False)
 
@@ -331,7 +335,11 @@ Partial Public Class frmTerminalProduccion
                                                 clsOrdenProduccion.RegistrarCambioEstadoProceso(dlgLogin.NOperario, Module1.TerminalProduccion.NTerminal, Datos(0), Datos(1), NProceso, clsOrdenProduccion.EstadosProceso.ABIERTO)
                                                 clsOrdenProduccion.CambioEstadoProceso(Datos(0), Datos(1), NProceso, clsOrdenProduccion.EstadosProceso.ABIERTO)
 
-                                                If MsgBox("¿Desea validarse en este proceso?", MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.Yes Then
+                                                ActivarTimers(False)
+                                                Dim RespuestaValidar As MsgBoxResult = MsgBox("¿Desea validarse en este proceso?", MsgBoxStyle.YesNo Or MsgBoxStyle.Information)
+                                                ActivarTimers(True)
+
+                                                If RespuestaValidar = MsgBoxResult.Yes Then
 
                                                     ActivarTimers(False)
 
@@ -390,6 +398,7 @@ Partial Public Class frmTerminalProduccion
 
             Catch ex As Exception
                 MsgBox("Atención: No se ha podido procesar la lectura" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation)
+                ActivarTimers(True)
             End Try
 
 
