@@ -243,6 +243,63 @@ Public Class ProduccionTests
             Next
         End Try
     End Sub
+
+    <Fact>
+    Public Sub UnaTareaNuevaGuardadaCambiaDeEstado()
+        ' frmDetalleTarea opened for a new task: saved, then made inactive with Cambio de estado.
+        Dim NTarea As String = ""
+        Using f = Abrir(New frmDetalleTarea)
+            Escribir(f, "txtDescripcion", "Tarea de prueba de estado")
+            Miembro(Of Windows.Forms.ToolStripButton)(f, "btnGuardar").PerformClick()
+            NTarea = Miembro(Of clsTareaProduccion)(f, "Tarea").NTareaModificando
+            Try
+                Assert.Equal(CInt(clsTareaProduccion.EstadosTareas.ACTIVA), CInt(Valor("SELECT Estado FROM Tareas WHERE NTarea='" & NTarea & "'")))
+                ' The state dialog is answered as a user does: Inactiva, Aceptar.
+                Dim Reloj As New Windows.Forms.Timer With {.Interval = 200}
+                AddHandler Reloj.Tick, Sub()
+                                           For Each d In Windows.Forms.Application.OpenForms.OfType(Of dlgCambioEstadoTarea)().Where(Function(x) x.Visible).ToArray()
+                                               Reloj.Stop()
+                                               Miembro(Of Windows.Forms.RadioButton)(d, "rbEstado0").Checked = True
+                                               Miembro(Of Windows.Forms.Button)(d, "btnAceptar").PerformClick()
+                                           Next
+                                       End Sub
+                Reloj.Start()
+                Miembro(Of Windows.Forms.Button)(f, "btnCambioEstado").PerformClick()
+                Reloj.Stop()
+                Assert.Equal(CInt(clsTareaProduccion.EstadosTareas.INACTIVA), CInt(Valor("SELECT Estado FROM Tareas WHERE NTarea='" & NTarea & "'")))
+            Finally
+                ModuloComun.EjecutaSQL("DELETE FROM RegistroCambioEstadoTarea WHERE NTarea='" & NTarea & "'")
+                ModuloComun.EjecutaSQL("DELETE FROM Tareas WHERE NTarea='" & NTarea & "'")
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LaActividadDeUnaMaquinaCuentaLaMarchaEmpezadaAntesDelPeriodo()
+        ' Machine 873 runs from 8:00 to 18:00: frmListadoActividadMaquinas from 10:00 to 12:00 shows two hours running.
+        Dim Borrar As String() = {"DELETE FROM RegistroEstadoMaquinas WHERE NMaquina='873'", "DELETE FROM Maquinas WHERE Codigo=873"}
+        For Each Sql As String In Borrar
+            ModuloComun.EjecutaSQL(Sql)
+        Next
+        ModuloComun.EjecutaSQL("INSERT INTO Maquinas (Codigo,Nombre) VALUES (873,'Inyectora 873')")
+        Dim Dia As Date = Now.Date
+        ModuloComun.EjecutaSQL("INSERT INTO RegistroEstadoMaquinas (NMaquina,FechaInicio,FechaFin,EstadoMaquina,NParo) VALUES ('873',@Inicio,@Fin,1,0)", False,
+                               {New SqlClient.SqlParameter("@Inicio", Dia.AddHours(8)), New SqlClient.SqlParameter("@Fin", Dia.AddHours(18))})
+        Try
+            Using f = Abrir(New frmListadoActividadMaquinas)
+                Miembro(Of Windows.Forms.DateTimePicker)(f, "dtDesde").Value = Dia.AddHours(10)
+                Miembro(Of Windows.Forms.DateTimePicker)(f, "dtHasta").Value = Dia.AddHours(12)
+                Miembro(Of Windows.Forms.Button)(f, "btnFiltrar").PerformClick()
+                Dim Fila = Miembro(Of Windows.Forms.DataGridView)(f, "dgMaquinas").Rows.Cast(Of Windows.Forms.DataGridViewRow)().Single(Function(r) CStr(r.Cells("cNMaquina").Value) = "Inyectora 873")
+                Assert.Equal("02:00:00", CStr(Fila.Cells("cTiempoMarcha").Value))
+                Assert.Equal("00:00:00", CStr(Fila.Cells("cTiempoParo").Value))
+            End Using
+        Finally
+            For Each Sql As String In Borrar
+                ModuloComun.EjecutaSQL(Sql)
+            Next
+        End Try
+    End Sub
 End Class
 
 ' Job 16 (production terminal): the scale the terminal weighs raw materials with (clsBasculaProduccion, as
