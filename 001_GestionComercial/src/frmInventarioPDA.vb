@@ -82,6 +82,7 @@ Public Class frmInventarioPDA
         dlg.Altura = Altura
         dlg.Owner = Me
         dlg.ShowDialog()
+        dlg.Dispose()
 
         ' This runs after the dialog closes, in this order. Setting the warehouse reloads the
         ' aisles and setting the aisle reloads the rows, so the value set on the next combo must
