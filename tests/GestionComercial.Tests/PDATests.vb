@@ -218,6 +218,26 @@ Public Class PDATests
     End Sub
 
     <Fact>
+    Public Sub UnTerminalConSeleccionPorSubfamiliaSeCargaEnSuFicha()
+        ' frmPDARepresentantes lists the terminal's selection with each entry's reference and name (a subfamily entry
+        ' stopped the terminal from loading).
+        ModuloComun.EjecutaSQL("INSERT INTO SeleccionDatosPDARepresentantes (NTerminal, Indice, TipoEleccion, CodigoEleccion) VALUES ('1', 0, 2, '9302/1')")
+        ModuloComun.EjecutaSQL("INSERT INTO Familias (NFamilia, Nombre) VALUES ('9302', 'Textil')")
+        ModuloComun.EjecutaSQL("INSERT INTO Subfamilias (NFamilia, NSubfamilia, Nombre, Referencia) VALUES ('9302', '1', 'Toallas', 'TOA')")
+        Dim Ventana As New frmPDARepresentantes
+        Try
+            Llamar(Ventana, "CargarDatosRegistro", 1)
+            Dim Entrada = Assert.Single(Miembro(Of ListView)(Ventana, "TablaSeleccion").Items.Cast(Of ListViewItem))
+            Assert.Equal({"Subfamilia", "TOA", "Textil / Toallas"}, Entrada.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text).ToArray())
+        Finally
+            Ventana.Dispose()
+            ModuloComun.EjecutaSQL("DELETE FROM SeleccionDatosPDARepresentantes WHERE NTerminal='1'")
+            ModuloComun.EjecutaSQL("DELETE FROM Subfamilias WHERE NFamilia='9302'")
+            ModuloComun.EjecutaSQL("DELETE FROM Familias WHERE NFamilia='9302'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SinServidorDeCorreoConfiguradoNoSeEnviaNiSeAnota()
         ModuloComun.EjecutaSQL("DELETE FROM ConfiguracionSincronizacionCorreo")
         Module1.TipoActualizacionPDAS = 1

@@ -166,6 +166,29 @@ Public Class PreparacionTests
         End Try
     End Sub
 
+    ''' <summary>frmPreparacion (the PDA's preparation) with a line at two locations and a lot of 10 picked: the list, synced
+    ''' back into the preparation, keeps the lot once (each location row carried the line's lots, so they doubled).</summary>
+    <Fact>
+    Public Sub UnLoteDeUnaLineaEnDosUbicacionesSeCuentaUnaVez()
+        Dim Preparacion As New clsPreparacionPedidos
+        Dim Vista = Preparacion.dtVistaDetallePreparacionUbicaciones
+        For Altura = 1 To 2
+            Dim Fila = Vista.NewVistaDetallePreparacionPedidosUbicRow()
+            For Each Columna As DataColumn In Vista.Columns
+                Fila(Columna) = If(Columna.DataType Is GetType(String), CObj(""), Activator.CreateInstance(Columna.DataType))
+            Next
+            Fila.NConcepto = 1 : Fila.NArticulo = 8405 : Fila.Indice = Altura : Fila.NAlmacen = "01" : Fila.Altura = Altura
+            Vista.AddVistaDetallePreparacionPedidosUbicRow(Fila)
+        Next
+        Preparacion.dtDetalleLotes.AddDetallePreparacionLotesUbicacionRow(1, "L1", 10)
+        Using f As New frmPreparacion
+            Asignar(f, "PreparacionPedidos", Preparacion)
+            Llamar(f, "ActualizarDatosControles")
+            Llamar(f, "ActualizarDatosClase")
+        End Using
+        Assert.Equal(10D, CDec(Preparacion.dtDetalleLotes.Compute("SUM(CantidadPreparada)", "")))
+    End Sub
+
     ''' <summary>A composite article whose component goes a quarter to a unit, on the terminal's composite preparation
     ''' (frmIndicarArticulosPreparacionArticulosCompuestosSalidaTermAlm): a quarter prepared makes one whole unit.</summary>
     <Fact>
