@@ -331,6 +331,58 @@ Public Class StockTests
         End Try
     End Sub
 
+    ''' <summary>Almacén > Control de Stock regularizes an article whose StockArticulos row has blank size and colour (as the
+    ''' article import leaves it; its stock is kept under NINGUNA/NINGUNO): the new stock replaces the old one at the location.</summary>
+    <Fact>
+    Public Sub RegularizarUnArticuloSinTallaNiColorDejaElStockIndicado()
+        NuevoArticulo(8152)
+        ModuloComun.EjecutaSQL("UPDATE StockArticulos SET Talla='', Color='' WHERE NArticulo='8152'")
+        clsDatosArticulo.OperacionStock("8152", "", "", "01", "1", "1", "1", 5, clsDatosArticulo.OperacionesStock.Sumar,
+                                        clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Now, 1)
+        Dim Modulo = ModuloComun.moduloAlmacen
+        ModuloComun.moduloAlmacen = True
+        Try
+            Using Principal = Abrir(New Form With {.IsMdiContainer = True}), f = Abrir(New frmStock With {.MdiParent = Principal})
+                Miembro(Of CheckBox)(f, "ckArticulosSinStock").Checked = True
+                Llamar(f, "GeneraTablaArticulos")
+                Dim Fila = Miembro(Of DataGridView)(f, "TablaArticulos").Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("cNArticulo").Value) = "8152")
+                Fila.Cells("cNStockActArticulo").Value = "8"
+                Using New Avisos()
+                    Llamar(f, "Regularizar")
+                End Using
+                f.Close()
+            End Using
+            Assert.Equal(8D, StockEnUbicacion(8152))
+        Finally
+            ModuloComun.moduloAlmacen = Modulo
+            For Each Tabla In {"HistorialRegulStockArticulos", "MovimientosArticulos", "StockUbicacion", "StockArticulos", "MedidasArticulos", "MedidasArticulosPorDefecto", "Articulos"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo='8152'")
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>Movimientos de Stock filtered by part of an article's name, with the reference box left blank, lists that
+    ''' article's movements.</summary>
+    <Fact>
+    Public Sub LosMovimientosSeFiltranPorParteDelNombreSinReferencia()
+        NuevoArticulo(8154)
+        clsDatosArticulo.OperacionStock("8154", "NINGUNA", "NINGUNO", "01", "1", "1", "1", 3, clsDatosArticulo.OperacionesStock.Sumar,
+                                        clsDatosArticulo.TiposDocumentos.AjusteStock, "E8154", 1, Now, 1)
+        Try
+            Using Principal = Abrir(New Form With {.IsMdiContainer = True}), f = Abrir(New frmMovimientos With {.MdiParent = Principal})
+                Miembro(Of CheckBox)(f, "chArticulo").Checked = True
+                Escribir(f, "txtReferencia", "")
+                Escribir(f, "txtArticulo", "culo 8154")
+                Llamar(f, "GenerarTabla")
+                Assert.Equal({"E8154"}, Miembro(Of DataGridView)(f, "dgMovimientos").Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("cNDocumento").Value)).ToArray())
+            End Using
+        Finally
+            For Each Tabla In {"MovimientosArticulos", "StockUbicacion", "StockArticulos", "MedidasArticulos", "MedidasArticulosPorDefecto", "Articulos"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo='8154'")
+            Next
+        End Try
+    End Sub
+
     <Fact>
     Public Sub LaUbicacionBuscadaPorReferenciaDevuelveSuArticuloYSuTotal()
         ' Ubicaciones de un artículo: the reference typed (no article picked), Ver Ubicaciones, the row, Aceptar.
