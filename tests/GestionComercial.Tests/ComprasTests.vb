@@ -493,6 +493,38 @@ Public Class ComprasTests
                            End Sub)
     End Sub
 
+    ''' <summary>frmListArtPendRecibiryFactCompras filtered by dates: what was received outside them is not counted as
+    ''' received (10 received today, 4 pending with delivery in March 2025, listed for March 2025).</summary>
+    <Fact>
+    Public Sub LoRecibidoFueraDeLasFechasDelListadoNoCuenta()
+        NuevoArticulo(8207)
+        Dim Servido = NuevoPedido(8207, 10, 1)
+        Dim Albaran = RecibirPedido(Servido.NPedido)
+        Dim Pendiente = NuevoPedido(8207, 4, 1)
+        ModuloComun.EjecutaSQL("UPDATE PedidosEntrada SET FechaEntrega=@F WHERE NPedido=@N", False,
+                               {New SqlClient.SqlParameter("@F", New Date(2025, 3, 10)), New SqlClient.SqlParameter("@N", Pendiente.NPedido)})
+        Dim f As New frmListArtPendRecibiryFactCompras
+        Try
+            Abrir(f)
+            Miembro(Of CheckBox)(f, "ckArticulo").Checked = True
+            Escribir(f, "txtRefArticulo", "REF8207")
+            Miembro(Of CheckBox)(f, "ckFechaLiquidación").Checked = True
+            Miembro(Of DateTimePicker)(f, "dtDesde").Value = New Date(2025, 3, 1)
+            Miembro(Of DateTimePicker)(f, "dtHasta").Value = New Date(2025, 3, 31)
+            Miembro(Of Button)(f, "btnFiltrar").PerformClick()
+            Assert.Equal((4D).ToString("#,##0.00"), Miembro(Of Label)(f, "lbTotalPendienteRecibir").Text)
+            Assert.Equal((0D).ToString("#,##0.00"), Miembro(Of Label)(f, "lbTotalRecibida").Text)
+        Finally
+            f.Close()
+            clsAlbaranEntrada.Eliminar(Albaran.NAlbaran)
+            clsPedidoEntrada.Eliminar(Servido.NPedido)
+            clsPedidoEntrada.Eliminar(Pendiente.NPedido)
+            For Each Tabla In {"Articulos", "StockArticulos", "StockUbicacion", "MovimientosArticulos", "MedidasArticulos", "MedidasArticulosPorDefecto"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo='8207'")
+            Next
+        End Try
+    End Sub
+
     ''' <summary>An order with two lines of an article that has no stock gets one line in the proposal of
     ''' dlgGenerarPedidosProveedor, for what both lines lack together (5 + 5), not one such line for each.</summary>
     <Fact>

@@ -252,6 +252,39 @@ Public Class ListadosTests
         End Using
     End Sub
 
+    ''' <summary>frmListadoBeneficiosArt grouped by customer: a customer whose name has an apostrophe gets its group, with
+    ''' its article under it.</summary>
+    <Fact>
+    Public Sub ElBeneficioPorClienteAgrupaAUnClienteConApostrofo()
+        DatosAlmacenPruebas.NuevoArticulo(91805)
+        DatosFacturasPruebas.Cliente("001805", "L'Olla Moda", "4300001805", "001")
+        DatosFacturasPruebas.Factura("Z261805", "001805", "001", New Date(2026, 10, 7), 91805, "REF91805", "62034235", 3, 10D, "NINGUNA", "NINGUNO")
+        Dim f As New frmListadoBeneficiosArt
+        Try
+            f.Show()
+            Control(Of CheckBox)(f, "ckArticulo").Checked = True
+            Control(Of TextBox)(f, "txtRefArticulo").Text = "REF91805"
+            Control(Of CheckBox)(f, "ckFechaLiquidación").Checked = True
+            Control(Of DateTimePicker)(f, "dtDesde").Value = New Date(2026, 10, 1)
+            Control(Of DateTimePicker)(f, "dtHasta").Value = New Date(2026, 10, 31)
+            FormulariosPrueba.Elegir(f, "cbAgrupacion", "Cliente")
+            Control(Of Button)(f, "btnFiltrar").PerformClick()
+            Dim Grupos = Control(Of AdvancedDataGridView.TreeGridView)(f, "TreeGrid").Nodes
+            Assert.Equal(1, Grupos.Count)
+            Assert.Equal("L'Olla Moda", Grupos(0).Cells(0).Value)
+            Assert.Equal(1, Grupos(0).Nodes.Count)
+        Finally
+            f.Close()
+            For Each Tabla In {"Facturas", "DetalleFactura", "IvaFactura", "VencimientosFacturas"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NFactura='Z261805'")
+            Next
+            ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE NCliente='001805'")
+            For Each Tabla In {"Articulos", "StockArticulos", "MedidasArticulos", "MedidasArticulosPorDefecto"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo='91805'")
+            Next
+        End Try
+    End Sub
+
     ''' <summary>dlgEstadisticas, monthly sales of articles: a colour whose name has a hyphen is filtered on whole.</summary>
     <Fact>
     Public Sub LasVentasMensualesDeUnColorConGuionSeFiltranPorElColorEntero()
