@@ -222,4 +222,35 @@ Public Class FacturasTests
             ModuloComun.EjecutaSQL("DELETE FROM Facturas WHERE NFactura IN ('" & Numero(0) & "','" & Numero(2) & "')")
         End Try
     End Sub
+
+    ''' <summary>frmLiquidaciones settling by invoices lists each collected due payment of the representative once: a remittance
+    ''' receipt by its collection date, a bill (Efecto) by its due date.</summary>
+    <Fact>
+    Public Sub LaLiquidacionPorFacturasListaUnaVezCadaVencimientoCobrado()
+        Dim Tipo = ModuloComun.Aplicacion.TipoLiquidacion
+        Try
+            ModuloComun.Aplicacion.TipoLiquidacion = clsAplicacion.TiposLiquidaciones.LiquidacionFacturas
+            ModuloComun.EjecutaSQL("INSERT INTO Representantes (NRepresentante, Nombre) VALUES ('94', 'REPRESENTANTE 94')")
+            ModuloComun.EjecutaSQL("INSERT INTO Facturas (NFactura, NCliente, NRepresentante, Fecha, BaseImponible, Total) VALUES ('Q900101', 'C110', '94', @p0, 100, 121)",
+                                   False, {New SqlClient.SqlParameter("@p0", Today)})
+            For Each Vencimiento In {New With {.Numero = 1, .Clase = clsFacturaSalida.ClasesVencimientos.Efecto},
+                                     New With {.Numero = 2, .Clase = clsFacturaSalida.ClasesVencimientos.Remesa}}
+                ModuloComun.EjecutaSQL("INSERT INTO VencimientosFacturas (NFactura, Numero, Fecha, FechaCobro, Total, Cobrado, Clase) VALUES ('Q900101', @p0, @p1, @p1, 60.5, 1, @p2)",
+                                       False, {New SqlClient.SqlParameter("@p0", Vencimiento.Numero), New SqlClient.SqlParameter("@p1", Today),
+                                               New SqlClient.SqlParameter("@p2", CStr(CInt(Vencimiento.Clase)))})
+            Next
+            Using Ventana = Abrir(New frmLiquidaciones)
+                Ventana.cbRepresentante.SelectedValue = "94"
+                Llamar(Ventana, "CargarVencimientosPeriodo", True)
+                Dim Listados = Ventana.Tabla.Rows.Cast(Of Windows.Forms.DataGridViewRow)().Where(Function(r) CStr(r.Cells(Ventana.cNFactura.Index).Value) = "Q900101").
+                    Select(Function(r) CStr(r.Cells(Ventana.cNVto.Index).Value)).OrderBy(Function(n) n).ToArray()
+                Assert.Equal({"1", "2"}, Listados)
+            End Using
+        Finally
+            ModuloComun.Aplicacion.TipoLiquidacion = Tipo
+            ModuloComun.EjecutaSQL("DELETE FROM VencimientosFacturas WHERE NFactura='Q900101'")
+            ModuloComun.EjecutaSQL("DELETE FROM Facturas WHERE NFactura='Q900101'")
+            ModuloComun.EjecutaSQL("DELETE FROM Representantes WHERE NRepresentante='94'")
+        End Try
+    End Sub
 End Class

@@ -314,4 +314,51 @@ Public Class ListadosTests
             End Try
         End Using
     End Sub
+
+    ''' <summary>frmListadoEntradasSalidas: a size and colour whose stock rows in two warehouses carry different barcodes
+    ''' shows on one line, its exit counted once.</summary>
+    <Fact>
+    Public Sub LasSalidasDeUnaTallaYColorEnDosAlmacenesSeCuentanUnaVez()
+        Dim f As New frmListadoEntradasSalidas
+        Try
+            DatosFacturasPruebas.Articulo(91820, "LST-ES", "Pantalon entradas salidas", "62034235", 0.6D)
+            ModuloComun.EjecutaSQL("INSERT INTO StockArticulos (NArticulo,Talla,Color,NAlmacen,StockAct,CodBarras) VALUES ('91820','','','01',0,'8412345678905')")
+            ModuloComun.EjecutaSQL("INSERT INTO StockArticulos (NArticulo,Talla,Color,NAlmacen,StockAct,CodBarras) VALUES ('91820','','','02',0,'8412345678912')")
+            ModuloComun.EjecutaSQL("INSERT INTO DetalleAlbaran (NAlbaran,NConcepto,NArticulo,Talla,Color,Cantidad,CantidadMedida) VALUES ('Z261820','1',91820,'','',3,1)")
+            f.Show()
+            Control(Of CheckBox)(f, "ckArticulo2").Checked = True
+            Control(Of TextBox)(f, "txtRefArticulo2").Text = "LST-ES"
+            Control(Of Button)(f, "Button3").PerformClick()
+            Assert.Equal(1, CType(Control(Of DataGridView)(f, "TablaMovimientos").DataSource, DataTable).Rows.Count)
+            Assert.Equal(Format(3D, "0.00"), Control(Of Label)(f, "lbTotalSal").Text)
+        Finally
+            f.Close()
+            ModuloComun.EjecutaSQL("DELETE FROM DetalleAlbaran WHERE NAlbaran='Z261820'")
+            ModuloComun.EjecutaSQL("DELETE FROM StockArticulos WHERE NArticulo='91820'")
+            ModuloComun.EjecutaSQL("DELETE FROM Articulos WHERE NArticulo=91820")
+            ModuloComun.EjecutaSQL("DELETE FROM MedidasArticulos WHERE NArticulo='91820'")
+        End Try
+    End Sub
+
+    ''' <summary>frmListadoVentasPedidosMeses filtered without targets and printed after the targets box is ticked: the
+    ''' listing filtered, without target columns, is printed on the plain report.</summary>
+    <Fact>
+    Public Sub LasVentasMensualesFiltradasSinObjetivosSeImprimenTrasMarcarObjetivos()
+        Dim f As New frmListadoVentasPedidosMeses
+        Try
+            ModuloComun.EjecutaSQL("INSERT INTO Pedidos (NPedido, NCliente, FechaPedido, FechaEntrega) VALUES ('Z261830', '001801', @p0, @p0)",
+                                   False, {New SqlClient.SqlParameter("@p0", New Date(2026, 10, 5))})
+            ModuloComun.EjecutaSQL("INSERT INTO ArticulosPedidos (NPedido, NArticulo, Importe) VALUES ('Z261830', '91801', 100)")
+            f.Show()
+            Control(Of NumericUpDown)(f, "udAño").Value = 2026
+            Control(Of Button)(f, "btnFiltrar").PerformClick()
+            Control(Of CheckBox)(f, "ckVerObjetivos").Checked = True
+            Dim Informe = InformeImpreso(Sub() FormulariosPrueba.Miembro(Of ToolStripButton)(f, "btnImprimir").PerformClick())
+            Assert.IsType(Of rptListadoVentasPedidosAnual)(Informe)
+        Finally
+            f.Close()
+            ModuloComun.EjecutaSQL("DELETE FROM ArticulosPedidos WHERE NPedido='Z261830'")
+            ModuloComun.EjecutaSQL("DELETE FROM Pedidos WHERE NPedido='Z261830'")
+        End Try
+    End Sub
 End Class
