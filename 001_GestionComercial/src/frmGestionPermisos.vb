@@ -131,7 +131,7 @@ Public Class frmGestionPermisos
         ' comparison ignores case, so changing only the letter case skips the query.
         If (txtNombre.Tag = "") Or (UCase(txtNombre.Tag) <> UCase(Trim(txtNombre.Text))) Then
             Tabla = New DataSet
-            Call ConsultaSQL("SELECT Nombre FROM PermisosAplicacion  WHERE Nombre = '" & txtNombre.Text.Replace("'", "''") & "'", Tabla)
+            Call ConsultaSQL("SELECT Nombre FROM PermisosAplicacion  WHERE Nombre = '" & Trim(txtNombre.Text).Replace("'", "''") & "'", Tabla)
             If Tabla.Tables(0).Rows.Count > 0 Then
                 MsgBox("El nombre del permiso introducido ya se encuentra en el sistema, cámbielo y vuelva a guardar", MsgBoxStyle.Information)
                 txtNombre.Focus()
@@ -276,6 +276,7 @@ Public Class frmGestionPermisos
     End Sub
 
     Private Sub Limpiar()
+        Codigo = ""
         With Me
             .Tag = ""
             .txtNombre.Text = ""
