@@ -215,6 +215,7 @@ Public NotInheritable Class frmSplash
             Try
                 System.IO.File.Copy(RutaOrigen, Application.ExecutablePath)
             Catch
+                System.IO.File.Move(Application.StartupPath & "\" & "GestionComercial.tmp", Application.ExecutablePath)
                 MsgBox("Atención: No se ha podido actualizar la aplicación", MsgBoxStyle.Information)
                 Exit Sub
             End Try
