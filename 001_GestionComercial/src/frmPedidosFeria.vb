@@ -19,7 +19,7 @@ Public Class frmPedidosFeria
 
         For Each dr As DataRow In dt.Rows
 
-            Dim RutaSincronia As String
+            Dim RutaSincronia As String = Application.StartupPath & "\PedidosFeria\" & dr("Asunto")
             Dim dtPDA As New DataTable
 
             ConsultaSQL("Select RutaSincronizacion from TerminalesPDARepresentantes where AsuntoPDAOficina='" & Replace(dr("Asunto").ToString(), "'", "''") & "'", dtPDA, -1)
@@ -59,8 +59,11 @@ Public Class frmPedidosFeria
                 If (Trim(oPedido.NCliente) = "") Then oPedido.NuevoClienteRepresentante = True
                 oPedido.Archivado = True
                 oPedido.Guardar("", False, True)
-                clsPedidoSalida.Imprimir(oPedido.NPedido, True, clsDiseñosImpresion.CargarDiseñoCliente(oPedido.NCliente), False, False, False, Nothing, False, CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, False, "")
-                clsPedidoSalida.Eliminar(oPedido.NPedido)
+                Try
+                    clsPedidoSalida.Imprimir(oPedido.NPedido, True, clsDiseñosImpresion.CargarDiseñoCliente(oPedido.NCliente), False, False, False, Nothing, False, CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, False, "")
+                Finally
+                    clsPedidoSalida.Eliminar(oPedido.NPedido)
+                End Try
 
             End If
 
@@ -88,7 +91,7 @@ Public Class frmPedidosFeria
 
             Exit Sub
         End If
-        Dim drTemp As dsAplicacion.PedidosPDASRow = dtPedidos.Rows(IndiceFila)
+        Dim drTemp As dsAplicacion.PedidosPDASRow = CType(TablaPedidos.Rows(IndiceFila).DataBoundItem, DataRowView).Row
         Dim oRepresentante As New clsTerminalPDARepresentante(TablaPDAs.SelectedRows(0).Cells(cNPDATerminales.Index).Value)
         Dim RutaPDA As String
         If Directory.Exists(oRepresentante.RutaSincronizacion) Then
@@ -117,7 +120,7 @@ Public Class frmPedidosFeria
     End Sub
 
     Private Sub MostrarPedidoPDA(ByVal IndiceFila As Integer)
-        Dim drTemp As dsAplicacion.PedidosPDASRow = dtPedidos.Rows(IndiceFila)
+        Dim drTemp As dsAplicacion.PedidosPDASRow = CType(TablaPedidos.Rows(IndiceFila).DataBoundItem, DataRowView).Row
         Dim oRepresentante As New clsTerminalPDARepresentante(TablaPDAs.SelectedRows(0).Cells(cNPDATerminales.Index).Value)
         Dim NCliente As String = drTemp("NCliente")
         Dim NPedido As String = drTemp("Npedido")
@@ -138,6 +141,7 @@ Public Class frmPedidosFeria
                     Dim oPedido As New clsPedidoSalida(dsPedido, "A", True)
                     If drTemp("NCliente") = "" Then oPedido.NuevoClienteRepresentante = True
                     oPedido.Guardar("", False, True)
+                    Try
 
 
                     If moduloSinTallaColor = False Then
@@ -175,7 +179,9 @@ Public Class frmPedidosFeria
 
                     End If
 
+                    Finally
                     clsPedidoSalida.Eliminar(oPedido.NPedido)
+                    End Try
 
 
                 Catch ex As Exception
