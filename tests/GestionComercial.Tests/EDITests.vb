@@ -251,4 +251,29 @@ Public Class EDITests
         Xml.Load(Directory.GetFiles(Carpeta, "FACTURA_XML*.xml").Single())
         Assert.Contains("Hermanos Sur & Hijos", Xml.DocumentElement.InnerText)
     End Sub
+    ''' <summary>A certificate revoked in its issuer's stored revocation list (the list's text, one entry a line, in
+    ''' Certificados\CRLs beside the program) is found there, with its revocation date.</summary>
+    <Fact>
+    Public Sub UnCertificadoRevocadoSeEncuentraEnLaListaDeSuEmisor()
+        Dim Programa = Path.GetDirectoryName(Reflection.Assembly.GetEntryAssembly().Location)
+        Dim Crls = Path.Combine(Programa, "Certificados", "CRLs")
+        Dim Creadas = {Path.Combine(Programa, "Certificados"), Crls}.Where(Function(d) Not Directory.Exists(d)).ToArray()
+        Directory.CreateDirectory(Crls)
+        Dim Lista = Path.Combine(Crls, "EMISORPRUEBAS.dat")
+        File.WriteAllText(Lista, "Certificate Revocation List (CRL):" & vbLf &
+                                 "        Issuer: CN = CA PRUEBAS" & vbLf &
+                                 "Revoked Certificates:" & vbLf &
+                                 "    Serial Number: 0A1B2C3D" & vbLf &
+                                 "        Revocation Date: Nov 15 10:00:00 2026 GMT" & vbLf)
+        Try
+            Dim Fecha As String = ""
+            Assert.True(modCertificados.BuscarCertificadoEnCRL("0A1B2C3D", Fecha, "EMISORPRUEBAS"))
+            Assert.Equal("20261115", Fecha)
+        Finally
+            File.Delete(Lista)
+            For Each d In Creadas.Reverse()
+                Directory.Delete(d)
+            Next
+        End Try
+    End Sub
 End Class

@@ -60,6 +60,29 @@ Public Class OperariosTests
         ModuloComun.EjecutaSQL("DELETE FROM UsuariosPermisos WHERE NGrupo='" & Grupo & "'")
     End Sub
 
+    ''' <summary>A group shown in frmPermisos, then Modificar and Cancelar (the form is cleared): Eliminar finds no group
+    ''' chosen, and the group shown before stays.</summary>
+    <Fact>
+    Public Sub EliminarTrasCancelarNoBorraElGrupoQueSeMostraba()
+        BaseDatosPruebas.Preparar()
+        ModuloComun.EjecutaSQL("DELETE FROM GruposPermisos WHERE NGrupoPermisos='951'")
+        ModuloComun.EjecutaSQL("INSERT INTO GruposPermisos (NGrupoPermisos,Nombre,Permisos,Subpermisos) VALUES ('951','ALMACEN','1#','')")
+        Try
+            Using f = Abrir(New frmPermisos), Mensajes As New Avisos(DialogResult.Yes)
+                Miembro(Of ListView)(f, "ListaGrupos").Items.Cast(Of ListViewItem).First(Function(x) CStr(x.Tag) = "951").Selected = True
+                Application.DoEvents()
+                Assert.Equal("ALMACEN", Miembro(Of TextBox)(f, "txtNombre").Text)
+                Llamar(f, "Modificar")
+                Llamar(f, "Cancelar")
+                Llamar(f, "Eliminar")
+                f.Close()
+            End Using
+            Assert.Equal("ALMACEN", Valor("SELECT Nombre FROM GruposPermisos WHERE NGrupoPermisos='951'"))
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM GruposPermisos WHERE NGrupoPermisos='951'")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub LaEntradaYSalidaDelOperarioSeVenEnElControlDePresencia()
         BaseDatosPruebas.Preparar()

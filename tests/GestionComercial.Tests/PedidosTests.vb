@@ -217,4 +217,47 @@ Public Class PedidosTests
             Assert.Equal("TRANSFERENCIA 30 DIAS", d.Descripcion)
         End Using
     End Sub
+
+    ''' <summary>The trade-fair window (frmPedidosFeria) with two orders of a terminal, its list sorted by order number so
+    ''' that its first row is not the first of the table behind it: Eliminar on that row deletes the order it shows.</summary>
+    <Fact>
+    Public Sub UnPedidoDeFeriaBorradoEnLaListaOrdenadaEsElDeSuFila()
+        Dim Carpeta = CarpetaTemporal("feria")
+        For Each n In {"1", "2"}
+            Dim Datos As New DataSet
+            Dim Pedidos = Datos.Tables.Add("Pedidos")
+            For Each Columna In {"NPedido", "Cliente", "FechaPedido", "NCliente"}
+                Pedidos.Columns.Add(Columna)
+            Next
+            Pedidos.Rows.Add(n, "CLIENTE C900", "01/12/2026", "C900")
+            Datos.WriteXml(IO.Path.Combine(Carpeta, "Pedido_" & n & ".xml"))
+        Next
+        ModuloComun.EjecutaSQL("DELETE FROM TerminalesPDARepresentantes WHERE Codigo=951")
+        ModuloComun.EjecutaSQL("INSERT INTO TerminalesPDARepresentantes (Codigo, Nombre, RutaSincronizacion, AsuntoPDAOficina) VALUES (951, 'FERIA', '" & Carpeta & "', 'PEDIDOS FERIA')")
+        Dim f As New frmPedidosFeria
+        ' Closing this window ends the program (End in its FormClosing): the test closes it without that handler.
+        Dim AlCerrar = GetType(frmPedidosFeria).GetMethod("frmPedidosFeria_FormClosing", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        RemoveHandler f.FormClosing, CType([Delegate].CreateDelegate(GetType(FormClosingEventHandler), f, AlCerrar), FormClosingEventHandler)
+        Try
+            Using Mensajes As New Avisos(DialogResult.Yes)
+                Abrir(f)
+                Dim Terminales = Miembro(Of DataGridView)(f, "TablaPDAs")
+                Terminales.ClearSelection()
+                Terminales.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("cNPDATerminales").Value) = "951").Selected = True
+                Dim Lista = Miembro(Of DataGridView)(f, "TablaPedidos")
+                Dim Primero = CStr(Miembro(Of DataTable)(f, "dtPedidos").Rows(0)("NPedido"))
+                Lista.Sort(Lista.Columns("cNPedido"), If(Primero = "1", System.ComponentModel.ListSortDirection.Descending, System.ComponentModel.ListSortDirection.Ascending))
+                Dim Mostrado = CStr(Lista.Rows(0).Cells("cNPedido").Value)
+                Assert.NotEqual(Primero, Mostrado)
+                Llamar(f, "EliminarPedidoPDA", 0)
+                Assert.False(IO.File.Exists(IO.Path.Combine(Carpeta, "Pedido_" & Mostrado & ".xml")))
+                Assert.True(IO.File.Exists(IO.Path.Combine(Carpeta, "Pedido_" & Primero & ".xml")))
+            End Using
+        Finally
+            f.Close()
+            f.Dispose()
+            ModuloComun.EjecutaSQL("DELETE FROM TerminalesPDARepresentantes WHERE Codigo=951")
+            IO.Directory.Delete(Carpeta, True)
+        End Try
+    End Sub
 End Class
