@@ -33,6 +33,7 @@ Public Class PDATests
         Permisos.Columns.Add("ID", GetType(Integer))
         Permisos.Columns.Add("Valor", GetType(Boolean))
         Permisos.Rows.Add(31, True)
+        Dim PermisosAntes As DataTable = ModuloComun.DatosPermisos
         ModuloComun.DatosPermisos = Permisos
         Dim Ventana As New frmPrincipalPDA
         Try
@@ -48,6 +49,7 @@ Public Class PDATests
             Assert.Equal(0, Botones.Items.Count)
         Finally
             Ventana.Dispose()
+            ModuloComun.DatosPermisos = PermisosAntes
         End Try
     End Sub
 
