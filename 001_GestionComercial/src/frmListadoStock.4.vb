@@ -11,7 +11,6 @@ Partial Public Class frmListadoStock
         Dim DsArticulosFecha As DataSet
         Dim DsImpresion As New DataSetImp
         Dim dtArticulosFechasImp As New DataTable
-        Dim CondicionAlmacen As String = ""
 
 
         Dim RowArticuloFecha As DataGridViewRow
@@ -87,10 +86,7 @@ Partial Public Class frmListadoStock
             If dtFiltroAlmacenesFechas.Rows.Count > 0 Then
                 FiltroSeleccionado = FiltroSeleccionado & "Almacenes: " & lbAlmacenesFechas.Text & vbNewLine
                 Dim NAlmacenes As String = CargarCodigoElementosFiltro(dtFiltroAlmacenesFechas)
-                ' CondicionAlmacen filters the StUbic subquery, and SqlMovimientos filters the
-                ' outer movements. Both must carry the same warehouse and location rules, or the
-                ' two sums refer to different places.
-                CondicionAlmacen = " AND StockUbicacion.NAlmacen IN (" & NAlmacenes & ")"
+                ' SqlMovimientos filters the movements by warehouse and location.
                 SqlMovimientos = " AND MovimientosArticulos.NAlmacen IN (" & NAlmacenes & ")"
 
                 ' The location only applies when its checkbox is both visible and ticked. Each
@@ -98,22 +94,18 @@ Partial Public Class frmListadoStock
                 If ckUbicacionFechas.Visible And ckUbicacionFechas.Checked Then
                     FiltroSeleccionado = FiltroSeleccionado & "Ubicación: " & cbPasilloFecha.Text & "-" & cbHileraFecha.Text & "-" & cbAlturaFecha.Text & vbNewLine
                     If cbPasilloFecha.Text <> "" Then
-                        CondicionAlmacen = CondicionAlmacen & " AND StockUbicacion.NPasillo='" & cbPasilloFecha.Text.Replace("'", "''") & "'"
                         SqlMovimientos = SqlMovimientos & " AND MovimientosArticulos.NPasillo='" & cbPasilloFecha.Text.Replace("'", "''") & "'"
 
                     End If
                     If cbHileraFecha.Text <> "" Then
-                        CondicionAlmacen = CondicionAlmacen & " AND StockUbicacion.Hilera='" & cbHileraFecha.Text.Replace("'", "''") & "'"
                         SqlMovimientos = SqlMovimientos & " AND MovimientosArticulos.Hilera='" & cbHileraFecha.Text.Replace("'", "''") & "'"
                     End If
                     If cbAlturaFecha.Text <> "" Then
-                        CondicionAlmacen = CondicionAlmacen & " AND StockUbicacion.Altura='" & cbAlturaFecha.Text.Replace("'", "''") & "'"
                         SqlMovimientos = SqlMovimientos & " AND MovimientosArticulos.Altura='" & cbAlturaFecha.Text.Replace("'", "''") & "'"
                     End If
                 End If
             End If
         Else
-            CondicionAlmacen = ""
             SqlMovimientos = ""
         End If
 
@@ -126,9 +118,6 @@ Partial Public Class frmListadoStock
                             " Temporadas.Nombre AS Temporada, CASE Articulos.CompraVenta WHEN 1 THEN 'Si' WHEN 0 THEN 'No' END AS CV, isnull(PreciosCosteArticulos.PrecioEscandallado,PreciosCosteArticulos.PrecioCoste) as PrecioCompra " & _
                             " FROM MovimientosArticulos INNER JOIN Articulos ON MovimientosArticulos.NArticulo = Articulos.NArticulo LEFT OUTER JOIN" & _
                             " Temporadas ON Articulos.NTemporada = Temporadas.NTemporada LEFT OUTER JOIN " & _
-                            "(SELECT NArticulo, Color, Talla, SUM(Cantidad) AS Cantidad" & _
-                            " FROM stockUbicacion  WHERE(1 = 1) " & CondicionAlmacen & " GROUP BY NArticulo, Color, Talla) AS StUbic ON" & _
-                            " MovimientosArticulos.NArticulo = StUbic.NArticulo AND  MovimientosArticulos.Talla = StUbic.Talla AND MovimientosArticulos.Color = StUbic.Color LEFT OUTER JOIN" & _
                             " MedidasArticulosPorDefecto ON MovimientosArticulos.NArticulo = MedidasArticulosPorDefecto.NArticulo AND " & _
                             " MovimientosArticulos.Talla = MedidasArticulosPorDefecto.Talla And MovimientosArticulos.Color = MedidasArticulosPorDefecto.Color " & _
                             " LEFT OUTER JOIN PreciosCosteArticulos ON PreciosCosteArticulos.NArticulo = MedidasArticulosPorDefecto.NArticulo" & _
