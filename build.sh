@@ -1,5 +1,5 @@
 #!/usr/bin/env bash
-# Builds every part (001 program, 002 installer, 003 interop, stand-ins in stubs/) and runs the tests.
+# Builds every part (the program, the installer, the interop, stand-ins in stubs/) and runs the tests.
 # The tests that need the database run against the SQL Server stand-in, started here on a free port.
 # Prints a last line "N passed, N failed"; exits non-zero on any failure.
 set -u
@@ -7,8 +7,8 @@ cd "$(dirname "$0")"
 export MONO_IOMAP=all DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
 fail=0
 build() { echo "== build $1"; dotnet build "$1" -c Debug -v q -clp:NoSummary -nologo || fail=1; }
-for p in stubs/*/*.csproj 003_CRDESIGNERCTRLLib11/src/*.csproj 002_BDGestionComercial/src/*.csproj \
-         001_GestionComercial/src/GestionComercial.vbproj tests/*/*.*proj; do
+for p in stubs/*/*.csproj CRDESIGNERCTRLLib11/src/*.csproj BDGestionComercial/src/*.csproj \
+         GestionComercial/src/GestionComercial.vbproj tests/*/*.*proj; do
   [ -f "$p" ] && build "$p"
 done
 if [ $fail -ne 0 ]; then echo "build failed"; echo "0 passed, 1 failed"; exit 1; fi

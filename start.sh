@@ -5,7 +5,7 @@
 set -u
 cd "$(dirname "$0")"
 export MONO_IOMAP=all LANG=${GC_LANG:-es_ES.UTF-8}
-exe=001_GestionComercial/src/bin/Debug/net48/GestionComercial.exe
+exe=GestionComercial/src/bin/Debug/net48/GestionComercial.exe
 standin=stubs/SqlServerStandIn/bin/Debug/net10.0/SqlServerStandIn.dll
 [ -f "$exe" ] && [ -f "$standin" ] || ./build.sh >/dev/null
 data=~/.gestioncomercial/sql; mkdir -p "$data"
@@ -18,10 +18,10 @@ fi
 stubs/Correo/servidores-correo.sh start ~/.gestioncomercial/correo 25 110 >/dev/null 2>&1 || true
 stubs/MySQLTienda/servidor-mysql.sh start ~/.gestioncomercial/mysql 3306 >/dev/null 2>&1 || true
 trap "kill ${pids:-} 2>/dev/null; '$PWD'/stubs/Correo/servidores-correo.sh stop ~/.gestioncomercial/correo >/dev/null 2>&1; '$PWD'/stubs/MySQLTienda/servidor-mysql.sh stop ~/.gestioncomercial/mysql >/dev/null 2>&1" EXIT
-# A new machine has no database yet: the installer (002) creates it through its host, as on a first install; the
+# A new machine has no database yet: the installer (BDGestionComercial) creates it through its host, as on a first install; the
 # program then builds its schema (ActuBD.sql) at its first start.
 if ! ls "$data" | grep -qi '^GestionComercial\.sqlite$'; then
-  (cd 002_BDGestionComercial/src/bin/Debug/net48 && mono /usr/lib/mono/4.5/installutil.exe BDGestionComercial.dll >/dev/null)
+  (cd BDGestionComercial/src/bin/Debug/net48 && mono /usr/lib/mono/4.5/installutil.exe BDGestionComercial.dll >/dev/null)
 fi
 # The TPV's sales database (a SQL Server database too), with two sample tickets.
 stubs/TPV/cargar-tpv.sh 127.0.0.1 TPVStandar >/dev/null 2>&1 || true

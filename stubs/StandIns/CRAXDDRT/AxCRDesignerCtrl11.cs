@@ -1,5 +1,5 @@
 // Stand-in for the report designer ActiveX control's Windows Forms wrapper
-// (AxCRDESIGNERCTRLLib11.AxCRDesignerCtrl11; the control's interop is 003_CRDESIGNERCTRLLib11),
+// (AxCRDESIGNERCTRLLib11.AxCRDesignerCtrl11; the control's interop is CRDESIGNERCTRLLib11),
 // not available here: a plain UserControl that shows the design of its ReportObject (a
 // CRAXDDRT.Report) as editable lines (Name=..., Text.<object>=..., Suppress.<object>=True),
 // raises Changed when they are edited, and writes them with SaveReport.
