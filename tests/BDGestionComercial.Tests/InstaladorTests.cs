@@ -4,7 +4,7 @@ using System.Diagnostics;
 using System.IO;
 using Xunit;
 
-// Job 27: the installer class run by its host, Mono's installutil, against the SQL Server stand-in. The installer's
+// The installer class run by its host, Mono's installutil, against the SQL Server stand-in. The installer's
 // connection names the instance "(local)\QUAVORIA"; the stand-in answers the SQL Server Browser request for it.
 public class InstaladorTests
 {

@@ -1,6 +1,6 @@
 Imports GestionComercial
 
-' Job 10 (delivery notes): a delivery note made from an order as frmControlPedidos / frmDetalleAlbaran make it
+' Delivery notes: a delivery note made from an order as frmControlPedidos / frmDetalleAlbaran make it
 ' (clsAlbaranSalida built from the orders' table, each article line's stock taken from the locations its constructor picks),
 ' saved, printed; the stock leaves the warehouse and the order is served.
 Public Class AlbaranesTests

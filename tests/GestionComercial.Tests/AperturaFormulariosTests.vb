@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports System.Windows.Forms
 Imports GestionComercial
 
-' Issue 7: every form class of the program opens from the main window's own AbrirVentana (the path a menu item takes:
+' Every form class of the program opens from the main window's own AbrirVentana (the path a menu item takes:
 ' the type found by name, made with no argument or with the item's one string, shown modally or as a tab) without an
 ' error. Each dialog is closed from a timer once it is shown, each tab after it opens; a MsgBox a form shows on opening
 ' (a notice, "no data") is its behaviour: it is answered the same way and the form counts as opened. The test never

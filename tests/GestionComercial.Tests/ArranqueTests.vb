@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Imports System.Windows.Forms
 Imports GestionComercial
 
-' Job 1, the start: after the program's own start (ProgramaFixture: licence demo, connection, database created from
+' The start: after the program's own start (ProgramaFixture: licence demo, connection, database created from
 ' ActuBD.sql), the seeded operator logs in through the program's validation and the main window builds its menu
 ' from GruposMenu, Menu and PermisosMenu.
 <Collection("Programa")>

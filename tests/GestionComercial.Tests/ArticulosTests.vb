@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Windows.Forms
 Imports GestionComercial
 
-' Job 6, articles and tariffs: the code generation of a new article (reference from the configured levels,
+' Articles and tariffs: the code generation of a new article (reference from the configured levels,
 ' automatic EAN-13), the price an article takes for a customer (own price, tariff, default tariff, tariff group),
 ' a family made in dlgFamilias from the article's own Familia button, and the documents frmArticulos keeps with an
 ' article.

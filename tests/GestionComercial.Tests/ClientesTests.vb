@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports GestionComercial
 
-' Job 4, customers: frmClientes as the menu opens it (new, save with contacts and a bank account, find, modify),
+' Customers: frmClientes as the menu opens it (new, save with contacts and a bank account, find, modify),
 ' the rules its save and delete rest on, and dlgImportacionClientes reading the customers of a dBASE table.
 Public Class ClientesTests
 

@@ -1,7 +1,7 @@
 Imports GestionComercial
 Imports System.Windows.Forms
 
-' Job 12 (purchases): an order to a supplier (clsPedidoEntrada), the goods received against it (clsAlbaranEntrada, as
+' Purchases: an order to a supplier (clsPedidoEntrada), the goods received against it (clsAlbaranEntrada, as
 ' frmIndicarArticulosRecibidos joins them: the order's lines, the location each line goes to, the stock raised there)
 ' and the supplier's invoice with its due dates (clsFacturaEntrada).
 Public Class ComprasTests

@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Imports System.Windows.Forms
 Imports GestionComercial
 
-' Job 2, connection and company: dlgConfigSQL (the server, database and user go to the local settings and the
+' Connection and company: dlgConfigSQL (the server, database and user go to the local settings and the
 ' connection is tried), dlgConfiguracionGeneral (settings saved and read back), dlgDatosEmpresa (company data and
 ' logo saved and read back) and the statements dlgEmpresas and dlgCopiasSeguridad send for a new company
 ' database and a backup.

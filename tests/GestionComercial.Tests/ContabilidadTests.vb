@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Windows.Forms
 Imports GestionComercial
 
-' Job 20, accounting export: Contabilidad.Contabilizar writes the fixed-width accounting file of the ticked invoices
+' Accounting export: Contabilidad.Contabilizar writes the fixed-width accounting file of the ticked invoices
 ' (as frmContabilidad.GenerarFichero calls it) and marks them as posted; where it stops, the window says why.
 Public Class ContabilidadTests
 

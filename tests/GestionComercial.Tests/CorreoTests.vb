@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports GestionComercial
 
 ''' <summary>
-''' Job 23, mail: the company's mail settings (ConfiguracionCorreos, as dlgConfigCorreo stores them) send a document
+''' Mail: the company's mail settings (ConfiguracionCorreos, as dlgConfigCorreo stores them) send a document
 ''' as a PDF through SMTP (ModuloComun.EnvioCorreoConfirmacion, used by invoices, orders and delivery notes), and the
 ''' program's own POP3 client (Pop3.Pop3MimeClient / RxMailMessage) receives it; the reception thread's pass
 ''' (clsCorreoElectronico.CorreosEntrantes) takes an order a terminal mailed into the terminal's folder.

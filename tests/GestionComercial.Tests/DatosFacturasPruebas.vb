@@ -3,7 +3,7 @@ Imports GestionComercial
 
 ''' <summary>
 ''' Customers, articles and issued invoices written with plain INSERTs for the accounting, EDI, Intrastat and listing
-''' tests (jobs 20-22, 18). Each test uses its own invoice numbers, so the tests can share the one company database.
+''' tests (accounting, EDI, Intrastat, listings). Each test uses its own invoice numbers, so the tests can share the one company database.
 ''' A class, not a module, so its names don't mix with other tests' helpers.
 ''' </summary>
 Public NotInheritable Class DatosFacturasPruebas

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports GestionComercial
 
-' The program's data functions (ConsultaSQL, EjecutaSQL, transactions) against the SQL Server stand-in (issue 3).
+' The program's data functions (ConsultaSQL, EjecutaSQL, transactions) against the SQL Server stand-in.
 Public Class DatosSQLTests
     Implements IDisposable
     Private Const Base As String = "PruebasDatos"

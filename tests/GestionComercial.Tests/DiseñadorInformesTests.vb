@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Windows.Forms
 Imports GestionComercial
 
-' Job 19, report designer: frmDiseñadorInfomes with the designer control (the CRDESIGNERCTRLLib11 interop's AxCRDesignerCtrl11 and
+' Report designer: frmDiseñadorInfomes with the designer control (the CRDESIGNERCTRLLib11 interop's AxCRDesignerCtrl11 and
 ' CRAXDDRT, stand-ins here) opens a report as dlgDiseñosEtiquetas opens it, is edited, and on closing saves the design
 ' to tempImp2.rpt, from which the caller takes the bytes.
 Public Class DiseñadorInformesTests

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Windows.Forms
 Imports GestionComercial
 
-' Job 21, EDI: an issued invoice goes out as an EANCOM INVOIC D96A file (clsFacturaSalida.GenerarFacturaEDI, as
+' EDI: an issued invoice goes out as an EANCOM INVOIC D96A file (clsFacturaSalida.GenerarFacturaEDI, as
 ' frmFacturas' "Facturas EDI" button calls it), written segment by segment by clsGeneraFactura and the
 ' clsEANCOMSegments classes.
 Public Class EDITests

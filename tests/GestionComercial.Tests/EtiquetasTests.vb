@@ -3,7 +3,7 @@ Imports System.Net
 Imports System.Net.Sockets
 Imports GestionComercial
 
-' Job 17, labels: ImpresionEtiquetas sends a label template, its variables filled, to the label printer through the
+' Labels: ImpresionEtiquetas sends a label template, its variables filled, to the label printer through the
 ' printer's driver (Ezttnt.dll; here its stand-in libEzttnt.so, which reaches 127.0.0.1 port 9100 + the port number of
 ' the PuertoImpresora setting: COM3 is 3). A listener on that port stands for the printer and keeps what arrives.
 Public Class EtiquetasTests

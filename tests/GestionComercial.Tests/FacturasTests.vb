@@ -1,6 +1,6 @@
 Imports GestionComercial
 
-' Job 11 (invoices and collections): the delivery note invoiced as frmAlbaranes / frmDetalleFactura do it
+' Invoices and collections: the delivery note invoiced as frmAlbaranes / frmDetalleFactura do it
 ' (clsFacturaSalida built from the delivery notes' table), its series number, its due dates by payment method, printed.
 Public Class FacturasTests
 

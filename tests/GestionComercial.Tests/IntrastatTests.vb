@@ -1,7 +1,7 @@
 Imports System.IO
 Imports GestionComercial
 
-' Job 22, Intrastat: clsIntrastat builds the declaration lines of the month's invoices to other EU countries (as
+' Intrastat: clsIntrastat builds the declaration lines of the month's invoices to other EU countries (as
 ' dlgGenerarArchivoIntrastatFacturasEmitidas calls it) and writes the semicolon-separated file.
 Public Class IntrastatTests
 

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Windows.Forms
 Imports GestionComercial
 
-' Job 18, listings: frmListadoVentasArtFacturas (sales by article over invoices) filtered as a user filters it, then
+' Listings: frmListadoVentasArtFacturas (sales by article over invoices) filtered as a user filters it, then
 ' printed: its Crystal report (the report stand-in) is filled from the listing and shown in dlgImprimir's viewer,
 ' from which the test exports it.
 Public Class ListadosTests

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports GestionComercial
 
-' Job 7, raw materials: the material record of frmMateriasPrimas (clsMateriasPrimas) and its stock movements
+' Raw materials: the material record of frmMateriasPrimas (clsMateriasPrimas) and its stock movements
 ' (frmMovimientosMP, frmListadoStockMP read MovimientosMateriasPrimas / StockUbicacionMP).
 Public Class MateriasPrimasTests
 

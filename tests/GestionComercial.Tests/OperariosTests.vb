@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports GestionComercial
 
-' Job 3, operators and permissions: frmOperarios (new, save, find, modify), frmPermisos (a group of permissions
+' Operators and permissions: frmOperarios (new, save, find, modify), frmPermisos (a group of permissions
 ' with its operators), as the menu opens them, and frmControlPresencia showing a day clocked in and out.
 Public Class OperariosTests
 

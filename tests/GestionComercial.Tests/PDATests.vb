@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports GestionComercial
 
 ''' <summary>
-''' Job 24, representatives' terminals: the PDA mode's main window builds its menu from MenuPDA/PermisosMenuPDA, an
+''' Representatives' terminals: the PDA mode's main window builds its menu from MenuPDA/PermisosMenuPDA, an
 ''' order a terminal sent reaches the orders table (clsTerminalPDARepresentante.ImportarPedido, as
 ''' dlgImportarPedidosPDA runs it), and the ENVIODATOS mode (frmSplash) writes each terminal's data file and mails it.
 ''' </summary>

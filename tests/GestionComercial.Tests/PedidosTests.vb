@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports GestionComercial
 
-' Job 9 (sales orders): an order made from a quote as frmControlPresupuestos / dlgPedido make it (clsPedidoSalida built
+' Sales orders: an order made from a quote as frmControlPresupuestos / dlgPedido make it (clsPedidoSalida built
 ' from the quotes' table), saved, read back and printed; the quote is left "PASADO A PEDIDO".
 Public Class PedidosTests
 

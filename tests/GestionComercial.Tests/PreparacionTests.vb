@@ -1,6 +1,6 @@
 Imports GestionComercial
 
-' Job 14 (order preparation): a customer's order prepared from the warehouse (clsPreparacionPedidos, as
+' Order preparation: a customer's order prepared from the warehouse (clsPreparacionPedidos, as
 ' frmPreparacionesPedidos and the terminal's *TermAlm forms drive it): the quantity to prepare is cut to the stock, the
 ' lines get the locations to pick from, and the delivery note generated from what was prepared lowers the stock there.
 Public Class PreparacionTests

@@ -1,7 +1,7 @@
 Imports GestionComercial
 
 ''' <summary>
-''' Customers and document lines for the sales tests (jobs 8-11): the customer is a plain INSERT into Clientes, the
+''' Customers and document lines for the sales tests (quotes, orders, delivery notes, invoices): the customer is a plain INSERT into Clientes, the
 ''' articles come from DatosAlmacenPruebas.NuevoArticulo; a document line is a row of the program's typed table with
 ''' every column set (empty text, 0, False) before the test fills what it needs.
 ''' </summary>
@@ -80,7 +80,7 @@ Public Module DatosVentasPruebas
 
 End Module
 
-' Job 8 (quotes): a quote saved through clsPresupuesto (lines, discounts, VAT, totals, due dates), read back, printed
+' Quotes: a quote saved through clsPresupuesto (lines, discounts, VAT, totals, due dates), read back, printed
 ' through the report stand-in, and the rules its totals rest on.
 Public Class PresupuestosTests
 

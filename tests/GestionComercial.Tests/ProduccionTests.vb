@@ -1,6 +1,6 @@
 Imports GestionComercial
 
-' Jobs 15-16 (production): an order with its article line and raw material (clsOrdenProduccion), units created and
+' Production: an order with its article line and raw material (clsOrdenProduccion), units created and
 ' finished as the production terminal records them (CrearDetalleUnidades), the raw material they consume
 ' (ConsumoAutomaticoMP), the units produced counted on the order, the machine's readings (clsMaquina) and its running and
 ' stopped intervals per process, the lot an order takes from the orders that consumed the same raw material lots, and the
@@ -302,7 +302,7 @@ Public Class ProduccionTests
     End Sub
 End Class
 
-' Job 16 (production terminal): the scale the terminal weighs raw materials with (clsBasculaProduccion, as
+' Production terminal: the scale the terminal weighs raw materials with (clsBasculaProduccion, as
 ' frmTerminalProduccion starts it), reading the frames of the scale stand-in (stubs/BasculaStandIn) on the port the
 ' local settings name.
 Public Class BasculaProduccionTests
@@ -374,7 +374,7 @@ Public Class BasculaProduccionTests
     End Sub
 End Class
 
-' Job 16 (MAQ mode): a machine's I/O module (the Advantech ADAM stand-in on 127.0.0.1, at the port the local settings
+' MAQ mode: a machine's I/O module (the Advantech ADAM stand-in on 127.0.0.1, at the port the local settings
 ' give) read by clsComunicacionDispositivo: the running input sets the machine's state, the OK counter becomes a
 ' reading of the machine (ValidacionesMaquinas) and is cleared on the module.
 Public Class ComunicacionMaquinasTests

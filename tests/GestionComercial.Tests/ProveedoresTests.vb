@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports GestionComercial
 
-' Job 5, suppliers and carriers: frmProveedores (new, save with a contact, find, modify) and dlgTransportistas.
+' Suppliers and carriers: frmProveedores (new, save with a contact, find, modify) and dlgTransportistas.
 Public Class ProveedoresTests
 
     <Fact>

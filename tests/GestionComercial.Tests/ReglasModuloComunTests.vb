@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports GestionComercial
 
-' The rules the common module carries (issue 6), through the program's own functions.
+' The rules the common module carries, through the program's own functions.
 Public Class ReglasModuloComunTests
 
     <Fact>

@@ -39,7 +39,7 @@ Public Module DatosAlmacenPruebas
 
 End Module
 
-' Job 13 (stock and warehouses): the stock rules every document rests on (clsDatosArticulo.OperacionStock,
+' Stock and warehouses: the stock rules every document rests on (clsDatosArticulo.OperacionStock,
 ' StockArticulo, AjusteStockArticulo) and the inventory (clsInventario).
 Public Class StockTests
 

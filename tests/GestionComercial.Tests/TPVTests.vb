@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 Imports GestionComercial
 
 ''' <summary>
-''' Job 25, link with the point of sale (TPV): the TPV's database is a SQL Server database (SqlConnection in
+''' Link with the point of sale (TPV): the TPV's database is a SQL Server database (SqlConnection in
 ''' dlgImportarVentasTPV / dlgConfigSQLTPV, named in the local settings ConexionSQLTPV); here it is database TPV on the
 ''' tests' SQL Server stand-in, made from stubs/TPV/BaseDatosTPV.sql. dlgImportarVentasTPV imports a day's tickets
 ''' as delivery notes of the cash and card customers.

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports GestionComercial
 
-' Job 6, tariffs: dlgGruposTarifas (a group of tariffs in order, saved and read back from the list), dlgTarifas.
+' Tariffs: dlgGruposTarifas (a group of tariffs in order, saved and read back from the list), dlgTarifas.
 Public Class TarifasTests
 
     ''' <summary>Tariff 933 in a second currency, 933 DOLAR, as dlgDivisas and dlgTarifas make them.</summary>

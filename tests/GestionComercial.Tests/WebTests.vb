@@ -4,7 +4,7 @@ Imports Microsoft.Win32
 Imports GestionComercial
 
 ''' <summary>
-''' Job 26, web: the WEB mode's window (dlgInicio) connects to the web shop's MySQL with the settings dlgConfigMySQL
+''' Web: the WEB mode's window (dlgInicio) connects to the web shop's MySQL with the settings dlgConfigMySQL
 ''' keeps in the registry, and imports the shop's paid orders as orders of the program (dlgPedidos); the meta tags of
 ''' the exported articles follow clsConfiguracionMetatags (dlgConfigMetaTags). The shop: mariadb on 127.0.0.1
 ''' (stubs/MySQLTienda, its sample orders 1 paid and 2 not).
