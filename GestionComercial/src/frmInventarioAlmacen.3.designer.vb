@@ -1,4 +1,0 @@
-Partial Class frmInventarioAlmacen
-    Inherits System.Windows.Forms.Form
-
-End Class
