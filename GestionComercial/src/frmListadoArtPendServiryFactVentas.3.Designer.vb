@@ -1,4 +1,0 @@
-Partial Class frmListadoArtPendServiryFactVentas
-    Inherits System.Windows.Forms.Form
-
-End Class
