@@ -1,4 +1,0 @@
-Partial Class dlgDetalleAlbaranEntrada
-    Inherits System.Windows.Forms.Form
-
-End Class
