@@ -51,11 +51,11 @@ Partial Public Class clsEANCOMSegmentsD01BS3
     ''' <param name="DE4183_3">4183 (C)  Special Condition, Coded</param>
     ''' <param name="DE4183_4">4183 (C)  Special Condition, Coded</param>
     Public Sub SegmentALIWrite(ByRef DE3239 As String, ByRef DE9213 As String, ByRef DE4183 As String, ByRef DE4183_1 As String, ByRef DE4183_2 As String, ByRef DE4183_3 As String, ByRef DE4183_4 As String)
-        Dim leftMargin As String = "ALI+"
+        Dim Etiqueta As String = "ALI+"
         Dim strSegment As String
         ' This element order is the same order SegmentALIRead expects, index 0 to 6. Every element
         ' is limited to three characters.
-        strSegment = leftMargin _
+        strSegment = Etiqueta _
             & DESimp(TratarTexto(DE3239, 3)) _
             & DESimp(TratarTexto(DE9213, 3)) _
             & DESimp(TratarTexto(DE4183, 3)) _
@@ -103,12 +103,12 @@ Partial Public Class clsEANCOMSegmentsD01BS3
     ''' <param name="DE3055">3055 (C)  Code List Agency Qualifier</param>
     ''' <param name="DE9048">9048 (C)  Approval Number</param>
     Public Sub SegmentAPPWrite(ByRef DE9051 As String, ByRef DE9049 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE9048 As String)
-        Dim leftMargin As String
-        leftMargin = "APP+"
+        Dim Etiqueta As String
+        Etiqueta = "APP+"
         Dim strSegment As String
         ' The four APP components go into one composite, and the unused component slots are left
         ' empty. Read back, they fall at indexes 1 to 4 after the category at index 0.
-        strSegment = leftMargin _
+        strSegment = Etiqueta _
                     & Me.DESimp(TratarTexto(DE9051, 3)) _
                     & Me.DEComp(TratarTexto(DE9049, 3), TratarTexto(DE1131, 17), TratarTexto(DE3055, 3), TratarTexto(DE9048, 35), , , , , , ) _
                     & "'"
@@ -147,12 +147,12 @@ Partial Public Class clsEANCOMSegmentsD01BS3
     ''' <param name="DE3055">3055 (C)  Code List Agency Qualifier</param>
     ''' <param name="DE4294">4294 (C)  Contract Duration Period</param>
     Public Sub SegmentAPRWrite(ByRef DE4043 As String, ByRef DE5394 As String, ByRef DE5393 As String, ByRef DE4295 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE4294 As String)
-        Dim leftMargin As String
-        leftMargin = "APR+"
+        Dim Etiqueta As String
+        Etiqueta = "APR+"
         Dim strSegment As String
         ' APR writes three elements: the qualifier, a two-part relative time composite and a
         ' four-part period composite. Read back, these are seven flat fields at indexes 0 to 6.
-        strSegment = leftMargin _
+        strSegment = Etiqueta _
                     & Me.DESimp(TratarTexto(DE4043, 3)) _
                     & Me.DEComp(DE5394, TratarTexto(DE5393, 3), , , , , , , , ) _
                     & Me.DEComp(TratarTexto(DE4295, 3), TratarTexto(DE1131, 17), TratarTexto(DE3055, 3), TratarTexto(DE4294, 35), , , , , , ) _
@@ -197,12 +197,12 @@ Partial Public Class clsEANCOMSegmentsD01BS3
     ''' <param name="DE3055_1">3055 (C)  Code List Agency Qualifier</param>
     ''' <param name="DE5104">5104 (C)  Account Holder Identification</param>
     Public Sub SegmentARDWrite(ByRef DE5007 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE5006 As String, ByRef DE5105 As String, ByRef DE1131_1 As String, ByRef DE3055_1 As String, ByRef DE5104 As String)
-        Dim leftMargin As String
-        leftMargin = "ARD+"
+        Dim Etiqueta As String
+        Etiqueta = "ARD+"
         Dim strSegment As String
         ' ARD holds two four-part composites. The account number and the holder identification
         ' allow up to 70 characters each, and the code-list qualifiers up to 17.
-        strSegment = leftMargin _
+        strSegment = Etiqueta _
                     & Me.DEComp(TratarTexto(DE5007, 3), TratarTexto(DE1131, 17), TratarTexto(DE3055, 3), TratarTexto(DE5006, 70), , , , , , ) _
                     & Me.DEComp(TratarTexto(DE5105, 17), TratarTexto(DE1131_1, 17), TratarTexto(DE3055_1, 3), TratarTexto(DE5104, 70), , , , , , ) _
                     & "'"
@@ -243,12 +243,12 @@ Partial Public Class clsEANCOMSegmentsD01BS3
     ''' <param name="DE1050">1050 (M)  Sequence Number</param>
     ''' <param name="DE9424">9424 (C)  Action Request/notification description</param>
     Public Sub SegmentARRWrite(ByRef DE7164 As String, ByRef DE1050 As String, ByRef DE9424 As String)
-        Dim leftMargin As String
-        leftMargin = "ARR+"
+        Dim Etiqueta As String
+        Etiqueta = "ARR+"
         Dim strSegment As String
         ' The coded description (35 characters) and sequence number (10) share one composite. The
         ' free-text description follows as its own composite of up to 512 characters.
-        strSegment = leftMargin _
+        strSegment = Etiqueta _
                     & Me.DEComp(TratarTexto(DE7164, 35), TratarTexto(DE1050, 10), , , , , , , , ) _
                     & Me.DEComp(TratarTexto(DE9424, 512), , , , , , , , , ) _
                     & "'"

@@ -5,7 +5,7 @@ Partial Public Class clsEANCOMSegmentsD01BS3
                    ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE4215 As String,
                    ByRef DE1131_1 As String, ByRef DE3055_1 As String, ByRef DE4237 As String)
         'CPI
-        Dim A As Object
+        Dim Campos As Object
         Dim TextoSinTagSegmento As String
 
         ' Drops the first four characters, the three-letter tag plus its separator. For example,
@@ -13,16 +13,16 @@ Partial Public Class clsEANCOMSegmentsD01BS3
         ' long, or the length passed to Right is negative.
         TextoSinTagSegmento = Right(Segment, Len(Segment) - 4)
 
-        A = Split(TextoSinTagSegmento, Delimiter)
+        Campos = Split(TextoSinTagSegmento, Delimiter)
         ' Outputs are filled by position in the split result. Any output beyond the last piece
         ' keeps the value the caller passed in, so callers should clear them first.
-        If UBound(A) >= 0 Then DE5237 = A(0)
-        If UBound(A) >= 1 Then DE1131 = A(1)
-        If UBound(A) >= 2 Then DE3055 = A(2)
-        If UBound(A) >= 3 Then DE4215 = A(3)
-        If UBound(A) >= 4 Then DE1131_1 = A(4)
-        If UBound(A) >= 5 Then DE3055_1 = A(5)
-        If UBound(A) >= 6 Then DE4237 = A(6)
+        If UBound(Campos) >= 0 Then DE5237 = Campos(0)
+        If UBound(Campos) >= 1 Then DE1131 = Campos(1)
+        If UBound(Campos) >= 2 Then DE3055 = Campos(2)
+        If UBound(Campos) >= 3 Then DE4215 = Campos(3)
+        If UBound(Campos) >= 4 Then DE1131_1 = Campos(4)
+        If UBound(Campos) >= 5 Then DE3055_1 = Campos(5)
+        If UBound(Campos) >= 6 Then DE4237 = Campos(6)
     End Sub
 
     Sub SegmentCPSWrite(ByRef DE7164 As String, ByRef DE7166 As String, ByRef DE7075 As String)
@@ -34,15 +34,15 @@ Partial Public Class clsEANCOMSegmentsD01BS3
                        ByRef DE7164 As String,
                        ByRef DE7166 As String, ByRef DE7075 As String)
         'CPS
-        Dim A As Object
+        Dim Campos As Object
         Dim TextoSinTagSegmento As String
 
         TextoSinTagSegmento = Right(Segment, Len(Segment) - 4)
 
-        A = Split(TextoSinTagSegmento, Delimiter)
-        If UBound(A) >= 0 Then DE7164 = A(0)
-        If UBound(A) >= 1 Then DE7166 = A(1)
-        If UBound(A) >= 2 Then DE7075 = A(2)
+        Campos = Split(TextoSinTagSegmento, Delimiter)
+        If UBound(Campos) >= 0 Then DE7164 = Campos(0)
+        If UBound(Campos) >= 1 Then DE7166 = Campos(1)
+        If UBound(Campos) >= 2 Then DE7075 = Campos(2)
     End Sub
     Sub SegmentCPTWrite(ByRef DE4437 As String, ByRef DE1147 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE1148 As String, ByRef DE1146 As String, ByRef DE1146_1 As String, ByRef DE6345 As String)
         ' Both DE4437 and DE1147 must be non-empty for CPT to be written. Each value is cut to its
@@ -53,22 +53,22 @@ Partial Public Class clsEANCOMSegmentsD01BS3
                        ByRef DE4437 As String,
                        ByRef DE1147 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE1148 As String, ByRef DE1146 As String, ByRef DE1146_1 As String, ByRef DE6345 As String)
         'CPT
-        Dim A As Object
+        Dim Campos As Object
         Dim TextoSinTagSegmento As String
 
         TextoSinTagSegmento = Right(Segment, Len(Segment) - 4)
 
-        A = Split(TextoSinTagSegmento, Delimiter)
+        Campos = Split(TextoSinTagSegmento, Delimiter)
         ' This order must match the argument order used by SegmentCPTWrite, or values land in the
         ' wrong fields.
-        If UBound(A) >= 0 Then DE4437 = A(0)
-        If UBound(A) >= 1 Then DE1147 = A(1)
-        If UBound(A) >= 2 Then DE1131 = A(2)
-        If UBound(A) >= 3 Then DE3055 = A(3)
-        If UBound(A) >= 4 Then DE1148 = A(4)
-        If UBound(A) >= 5 Then DE1146 = A(5)
-        If UBound(A) >= 6 Then DE1146_1 = A(6)
-        If UBound(A) >= 7 Then DE6345 = A(7)
+        If UBound(Campos) >= 0 Then DE4437 = Campos(0)
+        If UBound(Campos) >= 1 Then DE1147 = Campos(1)
+        If UBound(Campos) >= 2 Then DE1131 = Campos(2)
+        If UBound(Campos) >= 3 Then DE3055 = Campos(3)
+        If UBound(Campos) >= 4 Then DE1148 = Campos(4)
+        If UBound(Campos) >= 5 Then DE1146 = Campos(5)
+        If UBound(Campos) >= 6 Then DE1146_1 = Campos(6)
+        If UBound(Campos) >= 7 Then DE6345 = Campos(7)
     End Sub
 
     Sub SegmentCSTWrite(ByRef DE1496 As String,
@@ -90,30 +90,30 @@ Partial Public Class clsEANCOMSegmentsD01BS3
                    ByRef DE7361_3 As String, ByRef DE1131_3 As String, ByRef DE3055_3 As String,
                    ByRef DE7361_4 As String, ByRef DE1131_4 As String, ByRef DE3055_4 As String)
         'CST
-        Dim A As Object
+        Dim Campos As Object
         Dim TextoSinTagSegmento As String
 
         TextoSinTagSegmento = Right(Segment, Len(Segment) - 4)
 
-        A = Split(TextoSinTagSegmento, Delimiter)
+        Campos = Split(TextoSinTagSegmento, Delimiter)
         ' Each group of three outputs follows the same order as the five DEComp groups in
         ' SegmentCSTWrite.
-        If UBound(A) >= 0 Then DE1496 = A(0)
-        If UBound(A) >= 1 Then DE7361 = A(1)
-        If UBound(A) >= 2 Then DE1131 = A(2)
-        If UBound(A) >= 3 Then DE3055 = A(3)
-        If UBound(A) >= 4 Then DE7361_1 = A(4)
-        If UBound(A) >= 5 Then DE1131_1 = A(5)
-        If UBound(A) >= 6 Then DE3055_1 = A(6)
-        If UBound(A) >= 7 Then DE7361_2 = A(7)
-        If UBound(A) >= 8 Then DE1131_2 = A(8)
-        If UBound(A) >= 9 Then DE3055_2 = A(9)
-        If UBound(A) >= 10 Then DE7361_3 = A(10)
-        If UBound(A) >= 11 Then DE1131_3 = A(11)
-        If UBound(A) >= 12 Then DE3055_3 = A(12)
-        If UBound(A) >= 13 Then DE7361_4 = A(13)
-        If UBound(A) >= 14 Then DE1131_4 = A(14)
-        If UBound(A) >= 15 Then DE3055_4 = A(15)
+        If UBound(Campos) >= 0 Then DE1496 = Campos(0)
+        If UBound(Campos) >= 1 Then DE7361 = Campos(1)
+        If UBound(Campos) >= 2 Then DE1131 = Campos(2)
+        If UBound(Campos) >= 3 Then DE3055 = Campos(3)
+        If UBound(Campos) >= 4 Then DE7361_1 = Campos(4)
+        If UBound(Campos) >= 5 Then DE1131_1 = Campos(5)
+        If UBound(Campos) >= 6 Then DE3055_1 = Campos(6)
+        If UBound(Campos) >= 7 Then DE7361_2 = Campos(7)
+        If UBound(Campos) >= 8 Then DE1131_2 = Campos(8)
+        If UBound(Campos) >= 9 Then DE3055_2 = Campos(9)
+        If UBound(Campos) >= 10 Then DE7361_3 = Campos(10)
+        If UBound(Campos) >= 11 Then DE1131_3 = Campos(11)
+        If UBound(Campos) >= 12 Then DE3055_3 = Campos(12)
+        If UBound(Campos) >= 13 Then DE7361_4 = Campos(13)
+        If UBound(Campos) >= 14 Then DE1131_4 = Campos(14)
+        If UBound(Campos) >= 15 Then DE3055_4 = Campos(15)
     End Sub
 
     Sub SegmentCTAWrite(ByRef DE3139 As String, ByRef DE3413 As String, ByRef DE3412 As String)
@@ -123,14 +123,14 @@ Partial Public Class clsEANCOMSegmentsD01BS3
     Sub SegmentCTARead(ByRef Segment As String, ByRef Delimiter As String,
                        ByRef DE3139 As String, ByRef DE3413 As String, ByRef DE3412 As String)
         'CTA
-        Dim A As Object
+        Dim Campos As Object
         Dim TextoSinTagSegmento As String
 
         TextoSinTagSegmento = Right(Segment, Len(Segment) - 4)
 
-        A = Split(TextoSinTagSegmento, Delimiter)
-        If UBound(A) >= 0 Then DE3139 = A(0)
-        If UBound(A) >= 1 Then DE3413 = A(1)
-        If UBound(A) >= 2 Then DE3412 = A(2)
+        Campos = Split(TextoSinTagSegmento, Delimiter)
+        If UBound(Campos) >= 0 Then DE3139 = Campos(0)
+        If UBound(Campos) >= 1 Then DE3413 = Campos(1)
+        If UBound(Campos) >= 2 Then DE3412 = Campos(2)
     End Sub
 End Class

@@ -10,8 +10,8 @@ Partial Public Class clsEANCOMSegmentsD01BS3
 
         Dim strSegment As String
 
-        Dim D01B001 As String
-        Dim D01B002 As String
+        Dim ElementoSimple As String
+        Dim ElementoCompuesto As String
 
         ' DE6085 is the first element, so an empty value drops the whole segment instead of
         ' writing a segment with an empty lead element.
@@ -19,12 +19,12 @@ Partial Public Class clsEANCOMSegmentsD01BS3
 
             strSegment = "DSG+"
 
-            D01B001 = Me.DESimp(Me.TratarTexto(DE6085, 3))
+            ElementoSimple = Me.DESimp(Me.TratarTexto(DE6085, 3))
             ' DEComp is always given ten components, and the unused slots are passed as empty
             ' strings.
-            D01B002 = Me.DEComp(Me.TratarTexto(DE6083, 8), Me.TratarTexto(DE1131, 17), Me.TratarTexto(DE3055, 3), Me.TratarTexto(DE6082, 70), "", "", "", "", "", "")
+            ElementoCompuesto = Me.DEComp(Me.TratarTexto(DE6083, 8), Me.TratarTexto(DE1131, 17), Me.TratarTexto(DE3055, 3), Me.TratarTexto(DE6082, 70), "", "", "", "", "", "")
 
-            strSegment = strSegment & D01B001 & D01B002 & "'"
+            strSegment = strSegment & ElementoSimple & ElementoCompuesto & "'"
 
             EscribeSegmento(strSegment)
 
@@ -40,22 +40,22 @@ Partial Public Class clsEANCOMSegmentsD01BS3
     Public Sub SegmentDSGRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE6085 As String, ByRef DE6083 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE6082 As String)
 
         Dim rest As String
-        Dim rest2
+        Dim Campos
 
         ' Drops the four-character tag and separator, such as "DSG+". A segment shorter than four
         ' characters makes the length negative, and Right raises an error.
         rest = Right(Segment, Len(Segment) - 4)
         ' One delimiter splits both simple elements and composite components, so each index counts
         ' components across the whole segment.
-        rest2 = Split(rest, Delimiter) ' Obtengo un vector con los datos que me interesan
+        Campos = Split(rest, Delimiter) ' Obtengo un vector con los datos que me interesan
 
         ' Each guard stops a short segment from reading past the array end. For a segment that is
         ' only the tag, Split returns one empty element, so only DE6085 is cleared.
-        If UBound(rest2) >= 0 Then DE6085 = rest2(0)
-        If UBound(rest2) >= 1 Then DE6083 = rest2(1)
-        If UBound(rest2) >= 2 Then DE1131 = rest2(2)
-        If UBound(rest2) >= 3 Then DE3055 = rest2(3)
-        If UBound(rest2) >= 4 Then DE6082 = rest2(4)
+        If UBound(Campos) >= 0 Then DE6085 = Campos(0)
+        If UBound(Campos) >= 1 Then DE6083 = Campos(1)
+        If UBound(Campos) >= 2 Then DE1131 = Campos(2)
+        If UBound(Campos) >= 3 Then DE3055 = Campos(3)
+        If UBound(Campos) >= 4 Then DE6082 = Campos(4)
 
 
     End Sub
@@ -98,22 +98,22 @@ Partial Public Class clsEANCOMSegmentsD01BS3
     Public Sub SegmentDSIRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE1520 As String, ByRef DE7405 As String, ByRef DE3039 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE4405 As String, ByRef DE1050 As String, ByRef DE1159 As String, ByRef DE1131_1 As String, ByRef DE3055_1 As String, ByRef DE1060 As String)
 
         Dim rest As String
-        Dim rest2
+        Dim Campos
 
         rest = Right(Segment, Len(Segment) - 4)
-        rest2 = Split(rest, Delimiter) ' Obtengo un vector con los datos que me interesan
+        Campos = Split(rest, Delimiter) ' Obtengo un vector con los datos que me interesan
 
-        If UBound(rest2) >= 0 Then DE1520 = rest2(0)
-        If UBound(rest2) >= 1 Then DE7405 = rest2(1)
-        If UBound(rest2) >= 2 Then DE3039 = rest2(2)
-        If UBound(rest2) >= 3 Then DE1131 = rest2(3)
-        If UBound(rest2) >= 4 Then DE3055 = rest2(4)
-        If UBound(rest2) >= 5 Then DE4405 = rest2(5)
-        If UBound(rest2) >= 6 Then DE1050 = rest2(6)
-        If UBound(rest2) >= 7 Then DE1159 = rest2(7)
-        If UBound(rest2) >= 8 Then DE1131_1 = rest2(8)
-        If UBound(rest2) >= 9 Then DE3055_1 = rest2(9)
-        If UBound(rest2) >= 10 Then DE1060 = rest2(10)
+        If UBound(Campos) >= 0 Then DE1520 = Campos(0)
+        If UBound(Campos) >= 1 Then DE7405 = Campos(1)
+        If UBound(Campos) >= 2 Then DE3039 = Campos(2)
+        If UBound(Campos) >= 3 Then DE1131 = Campos(3)
+        If UBound(Campos) >= 4 Then DE3055 = Campos(4)
+        If UBound(Campos) >= 5 Then DE4405 = Campos(5)
+        If UBound(Campos) >= 6 Then DE1050 = Campos(6)
+        If UBound(Campos) >= 7 Then DE1159 = Campos(7)
+        If UBound(Campos) >= 8 Then DE1131_1 = Campos(8)
+        If UBound(Campos) >= 9 Then DE3055_1 = Campos(9)
+        If UBound(Campos) >= 10 Then DE1060 = Campos(10)
 
 
     End Sub
@@ -144,14 +144,14 @@ Partial Public Class clsEANCOMSegmentsD01BS3
     Public Sub SegmentDTMRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE2005 As String, ByRef DE2380 As String, ByRef DE2379 As String)
 
         Dim rest As String
-        Dim rest2
+        Dim Campos
 
         rest = Right(Segment, Len(Segment) - 4)
-        rest2 = Split(rest, Delimiter) ' Obtengo un vector con los datos que me interesan
+        Campos = Split(rest, Delimiter) ' Obtengo un vector con los datos que me interesan
 
-        If UBound(rest2) >= 0 Then DE2005 = rest2(0)
-        If UBound(rest2) >= 1 Then DE2380 = rest2(1)
-        If UBound(rest2) >= 2 Then DE2379 = rest2(2)
+        If UBound(Campos) >= 0 Then DE2005 = Campos(0)
+        If UBound(Campos) >= 1 Then DE2380 = Campos(1)
+        If UBound(Campos) >= 2 Then DE2379 = Campos(2)
 
 
     End Sub
@@ -161,27 +161,27 @@ Partial Public Class clsEANCOMSegmentsD01BS3
     ''' </summary>
     Public Sub SegmentEDTWrite(ByRef DE6178 As String, ByRef DE9026 As String, ByRef DE9031 As String, ByRef DE4447 As String)
 
-        Dim t As String = "EDT+" & DESimp(DE6178) & _
+        Dim strSegment As String = "EDT+" & DESimp(DE6178) & _
                           DESimp(Me.TratarTexto(DE9026, 35)) & _
                           DESimp(Me.TratarTexto(DE9031, 3)) & _
                           DESimp(Me.TratarTexto(DE4447, 3)) & _
                           "'"
-        Me.EscribeSegmento(t)
+        Me.EscribeSegmento(strSegment)
 
     End Sub
 
     Public Sub SegmentEDTRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE6178 As String, ByRef DE9026 As String, ByRef DE9031 As String, ByRef DE4447 As String)
 
         Dim rest As String
-        Dim rest2
+        Dim Campos
 
         rest = Right(Segment, Len(Segment) - 4)
-        rest2 = Split(rest, Delimiter) ' Obtengo un vector con los datos que me interesan
+        Campos = Split(rest, Delimiter) ' Obtengo un vector con los datos que me interesan
 
-        If UBound(rest2) >= 0 Then DE6178 = rest2(0)
-        If UBound(rest2) >= 1 Then DE9026 = rest2(1)
-        If UBound(rest2) >= 2 Then DE9031 = rest2(2)
-        If UBound(rest2) >= 3 Then DE4447 = rest2(3)
+        If UBound(Campos) >= 0 Then DE6178 = Campos(0)
+        If UBound(Campos) >= 1 Then DE9026 = Campos(1)
+        If UBound(Campos) >= 2 Then DE9031 = Campos(2)
+        If UBound(Campos) >= 3 Then DE4447 = Campos(3)
 
     End Sub
 
@@ -211,19 +211,19 @@ Partial Public Class clsEANCOMSegmentsD01BS3
     Public Sub SegmentEFIRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE1508 As String, ByRef DE7008 As String, ByRef DE1516 As String, ByRef DE1056 As String, ByRef DE1503 As String, ByRef DE1502 As String, ByRef DE1050 As String, ByRef DE9450 As String)
 
         Dim rest As String
-        Dim rest2
+        Dim Campos
 
         rest = Right(Segment, Len(Segment) - 4)
-        rest2 = Split(rest, Delimiter) ' Obtengo un vector con los datos que me interesan
+        Campos = Split(rest, Delimiter) ' Obtengo un vector con los datos que me interesan
 
-        If UBound(rest2) >= 0 Then DE1508 = rest2(0)
-        If UBound(rest2) >= 1 Then DE7008 = rest2(1)
-        If UBound(rest2) >= 2 Then DE1516 = rest2(2)
-        If UBound(rest2) >= 3 Then DE1056 = rest2(3)
-        If UBound(rest2) >= 4 Then DE1503 = rest2(4)
-        If UBound(rest2) >= 5 Then DE1502 = rest2(5)
-        If UBound(rest2) >= 6 Then DE1050 = rest2(6)
-        If UBound(rest2) >= 7 Then DE9450 = rest2(7)
+        If UBound(Campos) >= 0 Then DE1508 = Campos(0)
+        If UBound(Campos) >= 1 Then DE7008 = Campos(1)
+        If UBound(Campos) >= 2 Then DE1516 = Campos(2)
+        If UBound(Campos) >= 3 Then DE1056 = Campos(3)
+        If UBound(Campos) >= 4 Then DE1503 = Campos(4)
+        If UBound(Campos) >= 5 Then DE1502 = Campos(5)
+        If UBound(Campos) >= 6 Then DE1050 = Campos(6)
+        If UBound(Campos) >= 7 Then DE9450 = Campos(7)
 
     End Sub
 

@@ -34,16 +34,16 @@ Partial Public Class clsEANCOMSegmentsD01BS3
 
     Public Sub SegmentELUWrite(ByRef DE9162 As String, ByRef DE7299 As String, ByRef DE1050 As String, ByRef DE4513 As String, ByRef DE6176 As String, ByRef DE9453 As String, ByRef DE9285 As String, ByRef DE9175 As String)
 
-        Dim PEQC As String
+        Dim Segmento As String
 
         ' Nothing is written when the first element is empty, so the whole segment is left out.
         If DE9162 <> "" Then
 
             ' The second TratarTexto argument is each element's length limit. DE6176 goes in
             ' without that step.
-            PEQC = "ELU+" & DESimp(TratarTexto(DE9162, 4)) & DESimp(TratarTexto(DE7299, 3)) & DESimp(TratarTexto(DE1050, 10)) & DESimp(TratarTexto(DE4513, 3)) & DESimp(DE6176) & DESimp(TratarTexto(DE9453, 3)) & DESimp(TratarTexto(DE9285, 3)) & DESimp(TratarTexto(DE9175, 3)) & "'"
+            Segmento = "ELU+" & DESimp(TratarTexto(DE9162, 4)) & DESimp(TratarTexto(DE7299, 3)) & DESimp(TratarTexto(DE1050, 10)) & DESimp(TratarTexto(DE4513, 3)) & DESimp(DE6176) & DESimp(TratarTexto(DE9453, 3)) & DESimp(TratarTexto(DE9285, 3)) & DESimp(TratarTexto(DE9175, 3)) & "'"
 
-            EscribeSegmento(PEQC)
+            EscribeSegmento(Segmento)
 
         End If
 
@@ -70,15 +70,15 @@ Partial Public Class clsEANCOMSegmentsD01BS3
     End Sub
     Public Sub SegmentELVWrite(ByRef DE9029 As String, ByRef DE9422 As String, ByRef DE7299 As String, ByRef DE4513 As String)
 
-        Dim PEQC As String
+        Dim Segmento As String
 
         If DE9029 <> "" Then
 
             ' DE9422 is the only element here allowed up to 512 characters; the rest are limited
             ' to 3.
-            PEQC = "ELV+" & DESimp(TratarTexto(DE9029, 3)) & DESimp(TratarTexto(DE9422, 512)) & DESimp(TratarTexto(DE7299, 3)) & DESimp(TratarTexto(DE4513, 3)) & "'"
+            Segmento = "ELV+" & DESimp(TratarTexto(DE9029, 3)) & DESimp(TratarTexto(DE9422, 512)) & DESimp(TratarTexto(DE7299, 3)) & DESimp(TratarTexto(DE4513, 3)) & "'"
 
-            EscribeSegmento(PEQC)
+            EscribeSegmento(Segmento)
 
         End If
 
@@ -101,15 +101,15 @@ Partial Public Class clsEANCOMSegmentsD01BS3
     End Sub
     Public Sub SegmentEMPWrite(ByRef DE9003 As String, ByRef DE9005 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE9004 As String, ByRef DE9009 As String, ByRef DE1131_1 As String, ByRef DE3055_1 As String, ByRef DE9008 As String, ByRef DE9008_1 As String, ByRef DE9007 As String, ByRef DE1131_2 As String, ByRef DE3055_2 As String, ByRef DE9006 As String, ByRef DE9006_1 As String, ByRef DE3494 As String, ByRef DE9035 As String)
 
-        Dim PEQC As String
+        Dim Segmento As String
 
         If DE9003 <> "" Then
 
             ' Each DEComp call takes ten component slots. The ones this segment does not use are
             ' passed as "".
-            PEQC = "EMP+" & DESimp(TratarTexto(DE9003, 3)) & DEComp(TratarTexto(DE9005, 3), TratarTexto(DE1131, 17), TratarTexto(DE3055, 3), TratarTexto(DE9004, 35), "", "", "", "", "", "") & DEComp(TratarTexto(DE9009, 3), TratarTexto(DE1131_1, 17), TratarTexto(DE3055_1, 3), TratarTexto(DE9008, 35), TratarTexto(DE9008_1, 35), "", "", "", "", "") & DEComp(TratarTexto(DE9007, 3), TratarTexto(DE1131_2, 17), TratarTexto(DE3055_2, 3), TratarTexto(DE9006, 35), TratarTexto(DE9006_1, 35), "", "", "", "", "") & DESimp(TratarTexto(DE3494, 35)) & DESimp(TratarTexto(DE9035, 3)) & "'"
+            Segmento = "EMP+" & DESimp(TratarTexto(DE9003, 3)) & DEComp(TratarTexto(DE9005, 3), TratarTexto(DE1131, 17), TratarTexto(DE3055, 3), TratarTexto(DE9004, 35), "", "", "", "", "", "") & DEComp(TratarTexto(DE9009, 3), TratarTexto(DE1131_1, 17), TratarTexto(DE3055_1, 3), TratarTexto(DE9008, 35), TratarTexto(DE9008_1, 35), "", "", "", "", "") & DEComp(TratarTexto(DE9007, 3), TratarTexto(DE1131_2, 17), TratarTexto(DE3055_2, 3), TratarTexto(DE9006, 35), TratarTexto(DE9006_1, 35), "", "", "", "", "") & DESimp(TratarTexto(DE3494, 35)) & DESimp(TratarTexto(DE9035, 3)) & "'"
 
-            EscribeSegmento(PEQC)
+            EscribeSegmento(Segmento)
 
         End If
 
@@ -150,14 +150,14 @@ Partial Public Class clsEANCOMSegmentsD01BS3
     End Sub
     Public Sub SegmentEQAWrite(ByRef DE8053 As String, ByRef DE8260 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE3207 As String)
 
-        Dim PEQC As String
+        Dim Segmento As String
 
         ' As with the other write routines, an empty DE8053 means no EQA segment is emitted.
         If DE8053 <> "" Then
 
-            PEQC = "EQA+" & DESimp(TratarTexto(DE8053, 3)) & DEComp(TratarTexto(DE8260, 17), TratarTexto(DE1131, 17), TratarTexto(DE3055, 3), TratarTexto(DE3207, 3), "", "", "", "", "", "") & "'"
+            Segmento = "EQA+" & DESimp(TratarTexto(DE8053, 3)) & DEComp(TratarTexto(DE8260, 17), TratarTexto(DE1131, 17), TratarTexto(DE3055, 3), TratarTexto(DE3207, 3), "", "", "", "", "", "") & "'"
 
-            EscribeSegmento(PEQC)
+            EscribeSegmento(Segmento)
 
         End If
 

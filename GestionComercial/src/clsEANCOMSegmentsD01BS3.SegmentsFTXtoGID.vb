@@ -17,7 +17,7 @@ Partial Public Class clsEANCOMSegmentsD01BS3
                                     ByRef DE3453 As String, _
                                     ByRef DE4447 As String)
 
-        Dim Datosentrada As String, Datosentrada2
+        Dim Datosentrada As String, Campos
         'FTX+AAI+'  = >DE4451
         '          <      >DE4453
         '          <      >DE4441
@@ -35,23 +35,23 @@ Partial Public Class clsEANCOMSegmentsD01BS3
         Datosentrada = Right(Segment, Len(Segment) - 4)
         ' The index of each field is fixed, so an empty element between two delimiters still takes
         ' its slot and keeps the later fields in place.
-        Datosentrada2 = Split(Datosentrada, Delimiter)
+        Campos = Split(Datosentrada, Delimiter)
 
         ' When the segment has fewer fields, the remaining arguments are left unchanged rather
         ' than cleared, so callers should reset them before reuse. For example, a split with
         ' UBound 2 sets only DE4451, DE4453 and DE4441.
-        If UBound(Datosentrada2) >= 0 Then DE4451 = Datosentrada2(0)
-        If UBound(Datosentrada2) >= 1 Then DE4453 = Datosentrada2(1)
-        If UBound(Datosentrada2) >= 2 Then DE4441 = Datosentrada2(2)
-        If UBound(Datosentrada2) >= 3 Then DE1131 = Datosentrada2(3)
-        If UBound(Datosentrada2) >= 4 Then DE3055 = Datosentrada2(4)
-        If UBound(Datosentrada2) >= 5 Then DE4440 = Datosentrada2(5)
-        If UBound(Datosentrada2) >= 6 Then DE4440_1 = Datosentrada2(6)
-        If UBound(Datosentrada2) >= 7 Then DE4440_2 = Datosentrada2(7)
-        If UBound(Datosentrada2) >= 8 Then DE4440_3 = Datosentrada2(8)
-        If UBound(Datosentrada2) >= 9 Then DE4440_4 = Datosentrada2(9)
-        If UBound(Datosentrada2) >= 10 Then DE3453 = Datosentrada2(10)
-        If UBound(Datosentrada2) >= 11 Then DE4447 = Datosentrada2(11)
+        If UBound(Campos) >= 0 Then DE4451 = Campos(0)
+        If UBound(Campos) >= 1 Then DE4453 = Campos(1)
+        If UBound(Campos) >= 2 Then DE4441 = Campos(2)
+        If UBound(Campos) >= 3 Then DE1131 = Campos(3)
+        If UBound(Campos) >= 4 Then DE3055 = Campos(4)
+        If UBound(Campos) >= 5 Then DE4440 = Campos(5)
+        If UBound(Campos) >= 6 Then DE4440_1 = Campos(6)
+        If UBound(Campos) >= 7 Then DE4440_2 = Campos(7)
+        If UBound(Campos) >= 8 Then DE4440_3 = Campos(8)
+        If UBound(Campos) >= 9 Then DE4440_4 = Campos(9)
+        If UBound(Campos) >= 10 Then DE3453 = Campos(10)
+        If UBound(Campos) >= 11 Then DE4447 = Campos(11)
 
     End Sub
 
@@ -70,16 +70,16 @@ Partial Public Class clsEANCOMSegmentsD01BS3
         '       < :DE1131
         '       < :DE3055
 
-        Dim Datosentrada As String, Datosentrada2 As String
-        Datosentrada = "GDS+"
+        Dim Segmento As String, ElementoCompuesto As String
+        Segmento = "GDS+"
 
         ' Only three components are used; the remaining slots of DEComp are passed as empty
         ' strings.
-        Datosentrada2 = DEComp(TratarTexto(DE7085, 3), TratarTexto(DE1131, 17), _
+        ElementoCompuesto = DEComp(TratarTexto(DE7085, 3), TratarTexto(DE1131, 17), _
                                TratarTexto(DE3055, 3), "", "", "", "", "", "", "")
 
-        Datosentrada = Datosentrada & Datosentrada2 & "'"
-        EscribeSegmento(Datosentrada)
+        Segmento = Segmento & ElementoCompuesto & "'"
+        EscribeSegmento(Segmento)
     End Sub
 
     ''' <summary>
@@ -93,15 +93,15 @@ Partial Public Class clsEANCOMSegmentsD01BS3
         '       < :DE1131
         '       < :DE3055
 
-        Dim Datosentrada As String, Datosentrada2
+        Dim Datosentrada As String, Campos
         ' The first four characters, the tag and its separator, are dropped, so Segment must be at
         ' least four characters long or Right raises an error.
         Datosentrada = Right(Segment, Len(Segment) - 4)
-        Datosentrada2 = Split(Datosentrada, Delimiter)
+        Campos = Split(Datosentrada, Delimiter)
 
-        If UBound(Datosentrada2) >= 0 Then DE7085 = Datosentrada2(0)
-        If UBound(Datosentrada2) >= 1 Then DE1131 = Datosentrada2(1)
-        If UBound(Datosentrada2) >= 2 Then DE3055 = Datosentrada2(2)
+        If UBound(Campos) >= 0 Then DE7085 = Campos(0)
+        If UBound(Campos) >= 1 Then DE1131 = Campos(1)
+        If UBound(Campos) >= 2 Then DE3055 = Campos(2)
     End Sub
 
 #End Region
@@ -123,15 +123,15 @@ Partial Public Class clsEANCOMSegmentsD01BS3
 
         '       < :DE7187
 
-        Dim Datosentrada As String
+        Dim Segmento As String
         ' Without DE9649, no GEI segment is written and all other values are ignored.
         If DE9649 = "" Then Exit Sub
         ' The element order is DE9649, then the composite, then DE7187, and the segment ends with
         ' the apostrophe terminator.
-        Datosentrada = "GEI+" & DESimp(TratarTexto(DE9649, 3)) & _
+        Segmento = "GEI+" & DESimp(TratarTexto(DE9649, 3)) & _
                        DEComp(TratarTexto(DE7365, 3), TratarTexto(DE1131, 17), TratarTexto(DE3055, 3), TratarTexto(DE7364, 35), "", "", "", "", "", "") & _
                        DESimp(TratarTexto(DE7187, 17)) & "'"
-        EscribeSegmento(Datosentrada)
+        EscribeSegmento(Segmento)
     End Sub
 
     ''' <summary>
@@ -154,16 +154,16 @@ Partial Public Class clsEANCOMSegmentsD01BS3
 
         '       < :DE7187
 
-        Dim Datosentrada As String, Datosentrada2
+        Dim Datosentrada As String, Campos
         Datosentrada = Right(Segment, Len(Segment) - 4)
-        Datosentrada2 = Split(Datosentrada, Delimiter)
+        Campos = Split(Datosentrada, Delimiter)
 
-        If UBound(Datosentrada2) >= 0 Then DE9649 = Datosentrada2(0)
-        If UBound(Datosentrada2) >= 1 Then DE7365 = Datosentrada2(1)
-        If UBound(Datosentrada2) >= 2 Then DE1131 = Datosentrada2(2)
-        If UBound(Datosentrada2) >= 3 Then DE3055 = Datosentrada2(3)
-        If UBound(Datosentrada2) >= 4 Then DE7364 = Datosentrada2(4)
-        If UBound(Datosentrada2) >= 5 Then DE7187 = Datosentrada2(5)
+        If UBound(Campos) >= 0 Then DE9649 = Campos(0)
+        If UBound(Campos) >= 1 Then DE7365 = Campos(1)
+        If UBound(Campos) >= 2 Then DE1131 = Campos(2)
+        If UBound(Campos) >= 3 Then DE3055 = Campos(3)
+        If UBound(Campos) >= 4 Then DE7364 = Campos(4)
+        If UBound(Campos) >= 5 Then DE7187 = Campos(5)
 
     End Sub
 
@@ -218,10 +218,10 @@ Partial Public Class clsEANCOMSegmentsD01BS3
         '       < :DE7064
         '       < :DE7233>
 
-        Dim Datosentrada As String
+        Dim Segmento As String
         ' DE1496 and each DE7224 are passed as given, without TratarTexto, unlike every other
         ' value in this segment.
-        Datosentrada = "GID+" & DESimp(DE1496) & _
+        Segmento = "GID+" & DESimp(DE1496) & _
                        DEComp(DE7224, TratarTexto(DE7065, 17), TratarTexto(DE1131, 17), TratarTexto(DE3055, 3), TratarTexto(DE7064, 35), TratarTexto(DE7233, 3), _
                                                                                         "", "", "", "") & _
                        DEComp(DE7224_1, TratarTexto(DE7065_1, 17), TratarTexto(DE1131_1, 17), TratarTexto(DE3055_1, 3), TratarTexto(DE7064_1, 35), TratarTexto(DE7233_1, 3), _
@@ -232,7 +232,7 @@ Partial Public Class clsEANCOMSegmentsD01BS3
                                                                                         "", "", "", "") & _
                        DEComp(DE7224_4, TratarTexto(DE7065_4, 17), TratarTexto(DE1131_4, 17), TratarTexto(DE3055_4, 3), TratarTexto(DE7064_4, 35), TratarTexto(DE7233_4, 3), _
                                                                                         "", "", "", "") & "'"
-        EscribeSegmento(Datosentrada)
+        EscribeSegmento(Segmento)
 
     End Sub
 

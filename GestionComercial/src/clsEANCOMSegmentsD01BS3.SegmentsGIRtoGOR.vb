@@ -29,13 +29,13 @@ Dim Segment As String
 	''' </summary>
 	Public Sub SegmentGIRRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE7297 As String, ByRef DE7402 As String, ByRef DE7405 As String, ByRef DE4405 As String, ByRef DE7402_1 As String, ByRef DE7405_1 As String, ByRef DE4405_1 As String, ByRef DE7402_2 As String, ByRef DE7405_2 As String, ByRef DE4405_2 As String, ByRef DE7402_3 As String, ByRef DE7405_3 As String, ByRef DE4405_3 As String, ByRef DE7402_4 As String, ByRef DE7405_4 As String, ByRef DE4405_4 As String)
 Dim arrCadena As Object
-Dim STR1 As String
+Dim TextoSegmento As String
 	
 		' Segment must be at least 4 characters long, or the negative length passed to Right
 		' raises an error. The 4 characters dropped are the tag and its separator.
-		STR1 = VB.Right(Segment, Len(Segment) - 4)
+		TextoSegmento = VB.Right(Segment, Len(Segment) - 4)
 		
-		arrCadena = Split(STR1, Delimiter)
+		arrCadena = Split(TextoSegmento, Delimiter)
 		
 		'Permite leer los elementos del segmento siempre que estén los delimitadores
 		'aunque no estén los elementos, sin error por elemento inexistente.
@@ -79,11 +79,11 @@ Dim Segment As String
 	
 	Public Sub SegmentGISRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE7365 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE7187 As String)
 Dim arrCadena As Object
-Dim STR1 As String
+Dim TextoSegmento As String
 		
-		STR1 = VB.Right(Segment, Len(Segment) - 4)
+		TextoSegmento = VB.Right(Segment, Len(Segment) - 4)
 		
-		arrCadena = Split(STR1, Delimiter)
+		arrCadena = Split(TextoSegmento, Delimiter)
 		
 		'Permite leer los elementos del segmento siempre que estén los delimitadores
 		'aunque no estén los elementos, sin error por elemento inexistente.

@@ -15,32 +15,32 @@ Partial Public Class clsEANCOMSegmentsD01BS3
         '** Import data from an IHC Segment       **
         '*******************************************
 
-        Dim tmpSplitMyte As Object
-        Dim tmpMyte As String
+        Dim Campos As Object
+        Dim TextoSegmento As String
 
         ' Drops the first four characters, which are the tag and its separator, such as "IHC+". If
         ' the segment is shorter than four characters, the length is negative and Right raises an
         ' ArgumentException.
-        tmpMyte = Right(Segment, Len(Segment) - 4)
+        TextoSegmento = Right(Segment, Len(Segment) - 4)
 
         ' One delimiter splits everything, so simple elements and composite components count as
         ' one flat list of positions. The text after the last delimiter is kept as is, including
         ' any terminator still on the segment.
-        tmpSplitMyte = Split(tmpMyte, Delimiter)
-        If UBound(tmpSplitMyte) >= 0 Then
-            DE3289 = tmpSplitMyte(0)
+        Campos = Split(TextoSegmento, Delimiter)
+        If UBound(Campos) >= 0 Then
+            DE3289 = Campos(0)
         End If
-        If UBound(tmpSplitMyte) >= 1 Then
-            DE3311 = tmpSplitMyte(1)
+        If UBound(Campos) >= 1 Then
+            DE3311 = Campos(1)
         End If
-        If UBound(tmpSplitMyte) >= 2 Then
-            DE1131 = tmpSplitMyte(2)
+        If UBound(Campos) >= 2 Then
+            DE1131 = Campos(2)
         End If
-        If UBound(tmpSplitMyte) >= 3 Then
-            DE3055 = tmpSplitMyte(3)
+        If UBound(Campos) >= 3 Then
+            DE3055 = Campos(3)
         End If
-        If UBound(tmpSplitMyte) >= 4 Then
-            DE3310 = tmpSplitMyte(4)
+        If UBound(Campos) >= 4 Then
+            DE3310 = Campos(4)
         End If
 
     End Sub
@@ -85,44 +85,44 @@ Partial Public Class clsEANCOMSegmentsD01BS3
         '** Import data from an IMD Segment       **
         '*******************************************
 
-        Dim tmpSplitMyte As Object
-        Dim tmpMyte As String
+        Dim Campos As Object
+        Dim TextoSegmento As String
 
-        tmpMyte = Right(Segment, Len(Segment) - 4)
+        TextoSegmento = Right(Segment, Len(Segment) - 4)
 
-        tmpSplitMyte = Split(tmpMyte, Delimiter)
-        If UBound(tmpSplitMyte) >= 0 Then
-            DE7077 = tmpSplitMyte(0)
+        Campos = Split(TextoSegmento, Delimiter)
+        If UBound(Campos) >= 0 Then
+            DE7077 = Campos(0)
         End If
-        If UBound(tmpSplitMyte) >= 1 Then
-            DE7081 = tmpSplitMyte(1)
+        If UBound(Campos) >= 1 Then
+            DE7081 = Campos(1)
         End If
-        If UBound(tmpSplitMyte) >= 2 Then
-            DE1131 = tmpSplitMyte(2)
+        If UBound(Campos) >= 2 Then
+            DE1131 = Campos(2)
         End If
-        If UBound(tmpSplitMyte) >= 3 Then
-            DE3055 = tmpSplitMyte(3)
+        If UBound(Campos) >= 3 Then
+            DE3055 = Campos(3)
         End If
-        If UBound(tmpSplitMyte) >= 4 Then
-            DE7009 = tmpSplitMyte(4)
+        If UBound(Campos) >= 4 Then
+            DE7009 = Campos(4)
         End If
-        If UBound(tmpSplitMyte) >= 5 Then
-            DE1131_1 = tmpSplitMyte(5)
+        If UBound(Campos) >= 5 Then
+            DE1131_1 = Campos(5)
         End If
-        If UBound(tmpSplitMyte) >= 6 Then
-            DE3055_1 = tmpSplitMyte(6)
+        If UBound(Campos) >= 6 Then
+            DE3055_1 = Campos(6)
         End If
-        If UBound(tmpSplitMyte) >= 7 Then
-            DE7008 = tmpSplitMyte(7)
+        If UBound(Campos) >= 7 Then
+            DE7008 = Campos(7)
         End If
-        If UBound(tmpSplitMyte) >= 8 Then
-            DE7008_1 = tmpSplitMyte(8)
+        If UBound(Campos) >= 8 Then
+            DE7008_1 = Campos(8)
         End If
-        If UBound(tmpSplitMyte) >= 9 Then
-            DE3453 = tmpSplitMyte(9)
+        If UBound(Campos) >= 9 Then
+            DE3453 = Campos(9)
         End If
-        If UBound(tmpSplitMyte) >= 10 Then
-            DE7383 = tmpSplitMyte(10)
+        If UBound(Campos) >= 10 Then
+            DE7383 = Campos(10)
         End If
 
     End Sub
@@ -157,29 +157,29 @@ Partial Public Class clsEANCOMSegmentsD01BS3
         '** Import data from an IND Segment       **
         '*******************************************
 
-        Dim tmpSplitMyte As Object
-        Dim tmpMyte As String
+        Dim Campos As Object
+        Dim TextoSegmento As String
 
-        tmpMyte = Right(Segment, Len(Segment) - 4)
+        TextoSegmento = Right(Segment, Len(Segment) - 4)
 
-        tmpSplitMyte = Split(tmpMyte, Delimiter)
-        If UBound(tmpSplitMyte) >= 0 Then
-            DE5013 = tmpSplitMyte(0)
+        Campos = Split(TextoSegmento, Delimiter)
+        If UBound(Campos) >= 0 Then
+            DE5013 = Campos(0)
         End If
-        If UBound(tmpSplitMyte) >= 1 Then
-            DE5027 = tmpSplitMyte(1)
+        If UBound(Campos) >= 1 Then
+            DE5027 = Campos(1)
         End If
-        If UBound(tmpSplitMyte) >= 2 Then
-            DE1131 = tmpSplitMyte(2)
+        If UBound(Campos) >= 2 Then
+            DE1131 = Campos(2)
         End If
-        If UBound(tmpSplitMyte) >= 3 Then
-            DE3055 = tmpSplitMyte(3)
+        If UBound(Campos) >= 3 Then
+            DE3055 = Campos(3)
         End If
-        If UBound(tmpSplitMyte) >= 4 Then
-            DE5030 = tmpSplitMyte(4)
+        If UBound(Campos) >= 4 Then
+            DE5030 = Campos(4)
         End If
-        If UBound(tmpSplitMyte) >= 5 Then
-            DE5039 = tmpSplitMyte(5)
+        If UBound(Campos) >= 5 Then
+            DE5039 = Campos(5)
         End If
 
     End Sub
@@ -220,41 +220,41 @@ Partial Public Class clsEANCOMSegmentsD01BS3
         '** Import data from an INP Segment       **
         '*******************************************
 
-        Dim tmpSplitMyte As Object
-        Dim tmpMyte As String
+        Dim Campos As Object
+        Dim TextoSegmento As String
 
-        tmpMyte = Right(Segment, Len(Segment) - 4)
+        TextoSegmento = Right(Segment, Len(Segment) - 4)
 
-        tmpSplitMyte = Split(tmpMyte, Delimiter)
-        If UBound(tmpSplitMyte) >= 0 Then
-            DE3301 = tmpSplitMyte(0)
+        Campos = Split(TextoSegmento, Delimiter)
+        If UBound(Campos) >= 0 Then
+            DE3301 = Campos(0)
         End If
-        If UBound(tmpSplitMyte) >= 1 Then
-            DE3285 = tmpSplitMyte(1)
+        If UBound(Campos) >= 1 Then
+            DE3285 = Campos(1)
         End If
-        If UBound(tmpSplitMyte) >= 2 Then
-            DE4403 = tmpSplitMyte(2)
+        If UBound(Campos) >= 2 Then
+            DE4403 = Campos(2)
         End If
-        If UBound(tmpSplitMyte) >= 3 Then
-            DE4401 = tmpSplitMyte(3)
+        If UBound(Campos) >= 3 Then
+            DE4401 = Campos(3)
         End If
-        If UBound(tmpSplitMyte) >= 4 Then
-            DE1131 = tmpSplitMyte(4)
+        If UBound(Campos) >= 4 Then
+            DE1131 = Campos(4)
         End If
-        If UBound(tmpSplitMyte) >= 5 Then
-            DE3055 = tmpSplitMyte(5)
+        If UBound(Campos) >= 5 Then
+            DE3055 = Campos(5)
         End If
-        If UBound(tmpSplitMyte) >= 6 Then
-            DE4400 = tmpSplitMyte(6)
+        If UBound(Campos) >= 6 Then
+            DE4400 = Campos(6)
         End If
-        If UBound(tmpSplitMyte) >= 7 Then
-            DE4405 = tmpSplitMyte(7)
+        If UBound(Campos) >= 7 Then
+            DE4405 = Campos(7)
         End If
-        If UBound(tmpSplitMyte) >= 8 Then
-            DE3036 = tmpSplitMyte(8)
+        If UBound(Campos) >= 8 Then
+            DE3036 = Campos(8)
         End If
-        If UBound(tmpSplitMyte) >= 9 Then
-            DE1229 = tmpSplitMyte(9)
+        If UBound(Campos) >= 9 Then
+            DE1229 = Campos(9)
         End If
 
     End Sub

@@ -18,31 +18,31 @@ Partial Public Class clsEANCOMSegmentsD01BS3
         ' The one Delimiter splits both elements and components, so positions are flat: index 0 is
         ' DE4347, then each group of four (7140, 7143, 1131, 3055) follows, e.g. the second group
         ' is indices 5 to 8.
-        Dim divisor As Object = Split(cadena, Delimiter)
+        Dim Campos As Object = Split(cadena, Delimiter)
 
         ' Each UBound check stops at the last element present; outputs past it keep their earlier
         ' value rather than being cleared.
-        If UBound(divisor) >= 0 Then DE4347 = divisor(0)
-        If UBound(divisor) >= 1 Then DE7140 = divisor(1)
-        If UBound(divisor) >= 2 Then DE7143 = divisor(2)
-        If UBound(divisor) >= 3 Then DE1131 = divisor(3)
-        If UBound(divisor) >= 4 Then DE3055 = divisor(4)
-        If UBound(divisor) >= 5 Then DE7140_1 = divisor(5)
-        If UBound(divisor) >= 6 Then DE7143_1 = divisor(6)
-        If UBound(divisor) >= 7 Then DE1131_1 = divisor(7)
-        If UBound(divisor) >= 8 Then DE3055_1 = divisor(8)
-        If UBound(divisor) >= 9 Then DE7140_2 = divisor(9)
-        If UBound(divisor) >= 10 Then DE7143_2 = divisor(10)
-        If UBound(divisor) >= 11 Then DE1131_2 = divisor(11)
-        If UBound(divisor) >= 12 Then DE3055_2 = divisor(12)
-        If UBound(divisor) >= 13 Then DE7140_3 = divisor(13)
-        If UBound(divisor) >= 14 Then DE7143_3 = divisor(14)
-        If UBound(divisor) >= 15 Then DE1131_3 = divisor(15)
-        If UBound(divisor) >= 16 Then DE3055_3 = divisor(16)
-        If UBound(divisor) >= 17 Then DE7140_4 = divisor(17)
-        If UBound(divisor) >= 18 Then DE7143_4 = divisor(18)
-        If UBound(divisor) >= 19 Then DE1131_4 = divisor(19)
-        If UBound(divisor) >= 20 Then DE3055_4 = divisor(20)
+        If UBound(Campos) >= 0 Then DE4347 = Campos(0)
+        If UBound(Campos) >= 1 Then DE7140 = Campos(1)
+        If UBound(Campos) >= 2 Then DE7143 = Campos(2)
+        If UBound(Campos) >= 3 Then DE1131 = Campos(3)
+        If UBound(Campos) >= 4 Then DE3055 = Campos(4)
+        If UBound(Campos) >= 5 Then DE7140_1 = Campos(5)
+        If UBound(Campos) >= 6 Then DE7143_1 = Campos(6)
+        If UBound(Campos) >= 7 Then DE1131_1 = Campos(7)
+        If UBound(Campos) >= 8 Then DE3055_1 = Campos(8)
+        If UBound(Campos) >= 9 Then DE7140_2 = Campos(9)
+        If UBound(Campos) >= 10 Then DE7143_2 = Campos(10)
+        If UBound(Campos) >= 11 Then DE1131_2 = Campos(11)
+        If UBound(Campos) >= 12 Then DE3055_2 = Campos(12)
+        If UBound(Campos) >= 13 Then DE7140_3 = Campos(13)
+        If UBound(Campos) >= 14 Then DE7143_3 = Campos(14)
+        If UBound(Campos) >= 15 Then DE1131_3 = Campos(15)
+        If UBound(Campos) >= 16 Then DE3055_3 = Campos(16)
+        If UBound(Campos) >= 17 Then DE7140_4 = Campos(17)
+        If UBound(Campos) >= 18 Then DE7143_4 = Campos(18)
+        If UBound(Campos) >= 19 Then DE1131_4 = Campos(19)
+        If UBound(Campos) >= 20 Then DE3055_4 = Campos(20)
 
     End Sub
 

@@ -27,14 +27,14 @@ Partial Public Class clsEANCOMSegmentsD01BS3
 		'Date.............: 18.04.09
 		'**************************************************************************
 		
-		Dim s As String
+		Dim TextoSegmento As String
 		Dim CompDeTemp As Object
 		' Drops the three-letter tag and its separator, so "SFI+A:B" leaves "A:B". A segment
 		' shorter than four characters makes Right raise an ArgumentException.
-		s = VB.Right(Segment, Len(Segment) - 4)
+		TextoSegmento = VB.Right(Segment, Len(Segment) - 4)
 		' One delimiter splits both the simple and the composite elements, so each data element is
 		' read by its flat position in the segment.
-		CompDeTemp = Split(s, Delimiter)
+		CompDeTemp = Split(TextoSegmento, Delimiter)
 		' An element missing from the end of the segment leaves its ByRef argument holding the
 		' caller's value, so clear the outputs before reusing them.
 		If UBound(CompDeTemp) >= 0 Then DE7164 = CompDeTemp(0)
@@ -65,12 +65,12 @@ Partial Public Class clsEANCOMSegmentsD01BS3
 		'Date.............: 18.04.09
 		'**************************************************************************
 		
-		Dim s As String
+		Dim TextoSegmento As String
 		Dim CompDeTemp As Object
 		' Same four-character tag removal as the other read routines; a segment shorter than
 		' "SGP+" raises an ArgumentException.
-		s = VB.Right(Segment, Len(Segment) - 4)
-		CompDeTemp = Split(s, Delimiter)
+		TextoSegmento = VB.Right(Segment, Len(Segment) - 4)
+		CompDeTemp = Split(TextoSegmento, Delimiter)
 		If UBound(CompDeTemp) >= 0 Then DE8260 = CompDeTemp(0)
 		If UBound(CompDeTemp) >= 1 Then DE1131 = CompDeTemp(1)
 		If UBound(CompDeTemp) >= 2 Then DE3055 = CompDeTemp(2)
@@ -106,12 +106,12 @@ Partial Public Class clsEANCOMSegmentsD01BS3
 		'Date.............: 18.04.09
 		'**************************************************************************
 		
-		Dim s As String
+		Dim TextoSegmento As String
 		Dim CompDeTemp As Object
 		' Same four-character tag removal; a segment shorter than "SGU+" raises an
 		' ArgumentException.
-		s = VB.Right(Segment, Len(Segment) - 4)
-		CompDeTemp = Split(s, Delimiter)
+		TextoSegmento = VB.Right(Segment, Len(Segment) - 4)
+		CompDeTemp = Split(TextoSegmento, Delimiter)
 		' Elements absent from the end of the segment leave their ByRef arguments unchanged, so a
 		' short segment keeps the caller's earlier values.
 		If UBound(CompDeTemp) >= 0 Then DE9166 = CompDeTemp(0)
@@ -149,12 +149,12 @@ Partial Public Class clsEANCOMSegmentsD01BS3
 		'Date.............: 18.04.09
 		'**************************************************************************
 		
-		Dim s As String
+		Dim TextoSegmento As String
 		Dim CompDeTemp As Object
 		' Same four-character tag removal; a segment shorter than "SPR+" raises an
 		' ArgumentException.
-		s = VB.Right(Segment, Len(Segment) - 4)
-		CompDeTemp = Split(s, Delimiter)
+		TextoSegmento = VB.Right(Segment, Len(Segment) - 4)
+		CompDeTemp = Split(TextoSegmento, Delimiter)
 		' Elements absent from the end of the segment leave their ByRef arguments unchanged; an
 		' empty element between two delimiters sets an empty string.
 		If UBound(CompDeTemp) >= 0 Then DE7293 = CompDeTemp(0)
@@ -182,12 +182,12 @@ Partial Public Class clsEANCOMSegmentsD01BS3
 		'Date.............: 18.04.09
 		'**************************************************************************
 		
-		Dim s As String
+		Dim TextoSegmento As String
 		Dim CompDeTemp As Object
 		' Same four-character tag removal; a segment shorter than "SPS+" raises an
 		' ArgumentException.
-		s = VB.Right(Segment, Len(Segment) - 4)
-		CompDeTemp = Split(s, Delimiter)
+		TextoSegmento = VB.Right(Segment, Len(Segment) - 4)
+		CompDeTemp = Split(TextoSegmento, Delimiter)
 		' The five DE6173 and DE6174 pairs follow DE6074 at flat positions 4 to 13, two positions
 		' per pair, in the order they are written.
 		If UBound(CompDeTemp) >= 0 Then DE6071 = CompDeTemp(0)

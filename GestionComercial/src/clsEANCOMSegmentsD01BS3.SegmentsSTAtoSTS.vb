@@ -22,13 +22,13 @@ Partial Public Class clsEANCOMSegmentsD01BS3
 
     End Sub
     Sub SegmentSTARead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE6331 As String, ByRef DE6314 As String, ByRef DE6411 As String, ByRef DE6313 As String, ByRef DE6321 As String)
-        Dim Demo As String
+        Dim TextoSegmento As String
         Dim SegmentArray
         ' Drops the first four characters, which are the segment tag and its separator (for
         ' example "STA+"). A segment shorter than four characters gives Right a negative length,
         ' which raises an error.
-        Demo = Right(Segment, Len(Segment) - 4)
-        SegmentArray = Split(Demo, Delimiter)
+        TextoSegmento = Right(Segment, Len(Segment) - 4)
+        SegmentArray = Split(TextoSegmento, Delimiter)
         ' Fields are taken by position. A field missing from the input leaves its ByRef argument
         ' with whatever value it had on entry, so callers should clear it first. A single Split on
         ' one delimiter puts simple and composite parts into the same flat list.
@@ -63,12 +63,12 @@ Partial Public Class clsEANCOMSegmentsD01BS3
 
     End Sub
     Sub SegmentSTCRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE6434 As String, ByRef DE7405 As String, ByRef DE3039 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE4405 As String, ByRef DE4513 As String)
-        Dim Demo As String
+        Dim TextoSegmento As String
         Dim SegmentArray
         ' Positions here follow the order of the Write parameters. DE6434 and DE7405 form the
         ' first composite.
-        Demo = Right(Segment, Len(Segment) - 4)
-        SegmentArray = Split(Demo, Delimiter)
+        TextoSegmento = Right(Segment, Len(Segment) - 4)
+        SegmentArray = Split(TextoSegmento, Delimiter)
         If UBound(SegmentArray) >= 0 Then DE6434 = SegmentArray(0)
         If UBound(SegmentArray) >= 1 Then DE7405 = SegmentArray(1)
         If UBound(SegmentArray) >= 2 Then DE3039 = SegmentArray(2)
@@ -99,10 +99,10 @@ Partial Public Class clsEANCOMSegmentsD01BS3
 
     End Sub
     Sub SegmentSTGRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE9421 As String, ByRef DE6426 As String, ByRef DE6428 As String)
-        Dim Demo As String
+        Dim TextoSegmento As String
         Dim SegmentArray
-        Demo = Right(Segment, Len(Segment) - 4)
-        SegmentArray = Split(Demo, Delimiter)
+        TextoSegmento = Right(Segment, Len(Segment) - 4)
+        SegmentArray = Split(TextoSegmento, Delimiter)
         If UBound(SegmentArray) >= 0 Then DE9421 = SegmentArray(0)
         If UBound(SegmentArray) >= 1 Then DE6426 = SegmentArray(1)
         If UBound(SegmentArray) >= 2 Then DE6428 = SegmentArray(2)
