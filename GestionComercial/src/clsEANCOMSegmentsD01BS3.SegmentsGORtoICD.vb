@@ -6,7 +6,6 @@ Partial Public Class clsEANCOMSegmentsD01BS3
     Public Sub SegmentGORRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE8323 As String, ByRef DE9415 As String, ByRef DE9411 As String, ByRef DE9417 As String, ByRef DE9353 As String, ByRef DE9415_1 As String, ByRef DE9411_1 As String, ByRef DE9417_1 As String, ByRef DE9353_1 As String, ByRef DE9415_2 As String, ByRef DE9411_2 As String, ByRef DE9417_2 As String, ByRef DE9353_2 As String, ByRef DE9415_3 As String, ByRef DE9411_3 As String, ByRef DE9417_3 As String, ByRef DE9353_3 As String)
         Dim TextoSegmento As String
         Dim Datos
-        Dim NumeroDatos As Integer
         ' Drops the first four characters, which are the tag and its separator. For "GOR+A:B" the
         ' length is 7, so Right keeps 3 characters and gives "A:B". A segment shorter than four
         ' characters gives Right a negative length, which throws.
@@ -48,7 +47,6 @@ Partial Public Class clsEANCOMSegmentsD01BS3
     Public Sub SegmentGRURead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE9164 As String, ByRef DE7299 As String, ByRef DE6176 As String, ByRef DE4513 As String, ByRef DE1050 As String)
         Dim TextoSegmento As String
         Dim Datos
-        Dim NumeroDatos As Integer
         TextoSegmento = Microsoft.VisualBasic.Right(Segment, Microsoft.VisualBasic.Len(Segment) - 4) 'Quitamos "GRU+"
         Datos = Split(TextoSegmento, Delimiter)
         If UBound(Datos) >= 0 Then DE9164 = CStr(Datos(0))
@@ -71,7 +69,6 @@ Partial Public Class clsEANCOMSegmentsD01BS3
     Public Sub SegmentHANRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE4079 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE4078 As String, ByRef DE7419 As String, ByRef DE1131_1 As String, ByRef DE3055_1 As String, ByRef DE7418 As String)
         Dim TextoSegmento As String
         Dim Datos
-        Dim NumeroDatos As Integer
         TextoSegmento = Microsoft.VisualBasic.Right(Segment, Microsoft.VisualBasic.Len(Segment) - 4) 'Quitamos "HAN+"
         Datos = Split(TextoSegmento, Delimiter)
         If UBound(Datos) >= 0 Then DE4079 = CStr(Datos(0))
@@ -99,7 +96,6 @@ Partial Public Class clsEANCOMSegmentsD01BS3
     Public Sub SegmentHYNRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE7173 As String, ByRef DE7171 As String, ByRef DE1229 As String, ByRef DE7140 As String, ByRef DE7143 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE7166 As String)
         Dim TextoSegmento As String
         Dim Datos
-        Dim NumeroDatos As Integer
         TextoSegmento = Microsoft.VisualBasic.Right(Segment, Microsoft.VisualBasic.Len(Segment) - 4) 'Quitamos "HYN+"
         Datos = Split(TextoSegmento, Delimiter)
         If UBound(Datos) >= 0 Then DE7173 = CStr(Datos(0))
