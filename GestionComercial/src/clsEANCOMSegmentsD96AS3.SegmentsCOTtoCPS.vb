@@ -7,29 +7,29 @@ Partial Public Class clsEANCOMSegmentsD96AS3
     ''' strings to DEComp's ten slots.
     ''' </summary>
     Public Sub SegmentCOTWrite(ByRef DE5047 As String, ByRef DE5049 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE5048 As String, ByRef DE4403 As String, ByRef DE4401 As String, ByRef DE1131_1 As String, ByRef DE3055_1 As String, ByRef DE4400 As String, ByRef DE5243 As String, ByRef DE1131_2 As String, ByRef DE3055_2 As String, ByRef DE5242 As String, ByRef DE5275 As String, ByRef DE1131_3 As String, ByRef DE3055_3 As String, ByRef DE5275_1 As String, ByRef DE1131_4 As String, ByRef DE3055_4 As String, ByRef DE4295 As String, ByRef DE1131_5 As String, ByRef DE3055_5 As String, ByRef DE4294 As String)
-        Dim string_Renamed As String
+        Dim Segmento As String
 
         ' Nothing is written when DE5047 is empty, so the other arguments are then ignored.
         If DE5047 <> "" Then
             ' Each value is cut to its own maximum length first. For example, DE5048 keeps at most
             ' 35 characters and DE5243 keeps at most 9.
-            string_Renamed = "COT+" & DESimp(TratarTexto(DE5047, 3)) & DEComp(TratarTexto(DE5049, 3), TratarTexto(DE1131, 3), TratarTexto(DE3055, 3), TratarTexto(DE5048, 35), "", "", "", "", "", "") & DEComp(TratarTexto(DE4403, 3), TratarTexto(DE4401, 3), TratarTexto(DE1131_1, 3), TratarTexto(DE3055_1, 3), TratarTexto(DE4400, 35), "", "", "", "", "") & DEComp(TratarTexto(DE5243, 9), TratarTexto(DE1131_2, 3), TratarTexto(DE3055_2, 3), TratarTexto(DE5242, 35), TratarTexto(DE5275, 6), TratarTexto(DE1131_3, 3), TratarTexto(DE3055_3, 3), TratarTexto(DE5275_1, 6), TratarTexto(DE1131_4, 3), TratarTexto(DE3055_4, 3)) & DEComp(TratarTexto(DE4295, 3), TratarTexto(DE1131_5, 3), TratarTexto(DE3055_5, 3), TratarTexto(DE4294, 35), "", "", "", "", "", "") & "'"
-            EscribeSegmento(string_Renamed)
+            Segmento = "COT+" & DESimp(TratarTexto(DE5047, 3)) & DEComp(TratarTexto(DE5049, 3), TratarTexto(DE1131, 3), TratarTexto(DE3055, 3), TratarTexto(DE5048, 35), "", "", "", "", "", "") & DEComp(TratarTexto(DE4403, 3), TratarTexto(DE4401, 3), TratarTexto(DE1131_1, 3), TratarTexto(DE3055_1, 3), TratarTexto(DE4400, 35), "", "", "", "", "") & DEComp(TratarTexto(DE5243, 9), TratarTexto(DE1131_2, 3), TratarTexto(DE3055_2, 3), TratarTexto(DE5242, 35), TratarTexto(DE5275, 6), TratarTexto(DE1131_3, 3), TratarTexto(DE3055_3, 3), TratarTexto(DE5275_1, 6), TratarTexto(DE1131_4, 3), TratarTexto(DE3055_4, 3)) & DEComp(TratarTexto(DE4295, 3), TratarTexto(DE1131_5, 3), TratarTexto(DE3055_5, 3), TratarTexto(DE4294, 35), "", "", "", "", "", "") & "'"
+            EscribeSegmento(Segmento)
         End If
 
     End Sub
 
     Public Sub SegmentCOTRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE5047 As String, ByRef DE5049 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE5048 As String, ByRef DE4403 As String, ByRef DE4401 As String, ByRef DE1131_1 As String, ByRef DE3055_1 As String, ByRef DE4400 As String, ByRef DE5243 As String, ByRef DE1131_2 As String, ByRef DE3055_2 As String, ByRef DE5242 As String, ByRef DE5275 As String, ByRef DE1131_3 As String, ByRef DE3055_3 As String, ByRef DE5275_1 As String, ByRef DE1131_4 As String, ByRef DE3055_4 As String, ByRef DE4295 As String, ByRef DE1131_5 As String, ByRef DE3055_5 As String, ByRef DE4294 As String)
-        Dim TDelimiter As String
+        Dim TextoSegmento As String
         Dim arrayDatos As Object
 
         ' Drops the four-character tag and separator, e.g. "CPS+1+2" leaves "1+2". A segment
         ' shorter than four characters gives Right a negative length and raises an error.
-        TDelimiter = Right(Segment, Len(Segment) - 4)
+        TextoSegmento = Right(Segment, Len(Segment) - 4)
         ' Every element and component is split on this one delimiter, so the array indexes below
         ' count components across the whole segment. The segment must use a single separator for
         ' these positions to line up.
-        arrayDatos = Split(TDelimiter, Delimiter)
+        arrayDatos = Split(TextoSegmento, Delimiter)
         ' Each field is set only when its position exists. When trailing fields are missing, the
         ' caller's existing values are left as they were, not cleared. For example, "CPS+1" sets
         ' DE7164 to "1" and leaves DE7166 and DE7075 untouched.
@@ -65,18 +65,18 @@ Partial Public Class clsEANCOMSegmentsD96AS3
     ''' every argument is empty.
     ''' </summary>
     Public Sub SegmentCPIWrite(ByRef DE5237 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE4215 As String, ByRef DE1131_1 As String, ByRef DE3055_1 As String, ByRef DE4237 As String)
-        Dim string_Renamed As String
+        Dim Segmento As String
 
-        string_Renamed = "CPI+" & DEComp(TratarTexto(DE5237, 3), TratarTexto(DE1131, 3), TratarTexto(DE3055, 3), "", "", "", "", "", "", "") & DEComp(TratarTexto(DE4215, 3), TratarTexto(DE1131_1, 3), TratarTexto(DE3055_1, 3), "", "", "", "", "", "", "") & DESimp(TratarTexto(DE4237, 3)) & "'"
-        EscribeSegmento(string_Renamed)
+        Segmento = "CPI+" & DEComp(TratarTexto(DE5237, 3), TratarTexto(DE1131, 3), TratarTexto(DE3055, 3), "", "", "", "", "", "", "") & DEComp(TratarTexto(DE4215, 3), TratarTexto(DE1131_1, 3), TratarTexto(DE3055_1, 3), "", "", "", "", "", "", "") & DESimp(TratarTexto(DE4237, 3)) & "'"
+        EscribeSegmento(Segmento)
 
     End Sub
     Public Sub SegmentCPIRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE5237 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE4215 As String, ByRef DE1131_1 As String, ByRef DE3055_1 As String, ByRef DE4237 As String)
-        Dim TDelimiter As String
+        Dim TextoSegmento As String
         Dim arrayDatos As Object
 
-        TDelimiter = Right(Segment, Len(Segment) - 4)
-        arrayDatos = Split(TDelimiter, Delimiter)
+        TextoSegmento = Right(Segment, Len(Segment) - 4)
+        arrayDatos = Split(TextoSegmento, Delimiter)
         If UBound(arrayDatos) >= 0 Then DE5237 = arrayDatos(0)
         If UBound(arrayDatos) >= 1 Then DE1131 = arrayDatos(1)
         If UBound(arrayDatos) >= 2 Then DE3055 = arrayDatos(2)
@@ -88,22 +88,22 @@ Partial Public Class clsEANCOMSegmentsD96AS3
     End Sub
 
     Public Sub SegmentCPSWrite(ByRef DE7164 As String, ByRef DE7166 As String, ByRef DE7075 As String)
-        Dim string_Renamed As String
+        Dim Segmento As String
 
         ' The segment is skipped when DE7164 is empty, whatever DE7166 and DE7075 hold.
         If DE7164 <> "" Then
-            string_Renamed = "CPS+" & DESimp(TratarTexto(DE7164, 12)) & DESimp(TratarTexto(DE7166, 12)) & DESimp(TratarTexto(DE7075, 3)) & "'"
-            EscribeSegmento(string_Renamed)
+            Segmento = "CPS+" & DESimp(TratarTexto(DE7164, 12)) & DESimp(TratarTexto(DE7166, 12)) & DESimp(TratarTexto(DE7075, 3)) & "'"
+            EscribeSegmento(Segmento)
         End If
 
     End Sub
 
     Public Sub SegmentCPSRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE7164 As String, ByRef DE7166 As String, ByRef DE7075 As String)
-        Dim TDelimiter As String
+        Dim TextoSegmento As String
         Dim arrayDatos As Object
 
-        TDelimiter = Right(Segment, Len(Segment) - 4)
-        arrayDatos = Split(TDelimiter, Delimiter)
+        TextoSegmento = Right(Segment, Len(Segment) - 4)
+        arrayDatos = Split(TextoSegmento, Delimiter)
 
         If UBound(arrayDatos) >= 0 Then DE7164 = arrayDatos(0)
         If UBound(arrayDatos) >= 1 Then DE7166 = arrayDatos(1)

@@ -21,19 +21,19 @@ Partial Public Class clsEANCOMSegmentsD96AS3
 
     Public Sub SegmentDIMRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE6145 As String, ByRef DE6411 As String, ByRef DE6168 As String, ByRef DE6140 As String, ByRef DE6008 As String)
 
-        Dim A As Object
+        Dim Campos As Object
         ' This drops the first four characters (tag plus separator). A segment shorter than four
         ' characters gives a negative length, and Right then throws ArgumentException. A segment
         ' of exactly four characters splits into one empty value.
-        A = Microsoft.VisualBasic.Split(VB.Right(Segment, Len(Segment) - 4), Delimiter)
+        Campos = Microsoft.VisualBasic.Split(VB.Right(Segment, Len(Segment) - 4), Delimiter)
 
         ' Values missing from a short segment leave the caller's ByRef argument unchanged, so
         ' callers should clear them first.
-        If UBound(A) >= 0 Then DE6145 = A(0)
-        If UBound(A) >= 1 Then DE6411 = A(1)
-        If UBound(A) >= 2 Then DE6168 = A(2)
-        If UBound(A) >= 3 Then DE6140 = A(3)
-        If UBound(A) >= 4 Then DE6008 = A(4)
+        If UBound(Campos) >= 0 Then DE6145 = Campos(0)
+        If UBound(Campos) >= 1 Then DE6411 = Campos(1)
+        If UBound(Campos) >= 2 Then DE6168 = Campos(2)
+        If UBound(Campos) >= 3 Then DE6140 = Campos(3)
+        If UBound(Campos) >= 4 Then DE6008 = Campos(4)
 
     End Sub
 
@@ -52,11 +52,11 @@ Partial Public Class clsEANCOMSegmentsD96AS3
 
     Public Sub SegmentDLIRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE1073 As String, ByRef DE1082 As String)
 
-        Dim A As Object
-        A = Microsoft.VisualBasic.Split(VB.Right(Segment, Len(Segment) - 4), Delimiter)
+        Dim Campos As Object
+        Campos = Microsoft.VisualBasic.Split(VB.Right(Segment, Len(Segment) - 4), Delimiter)
 
-        If UBound(A) >= 0 Then DE1073 = A(0)
-        If UBound(A) >= 1 Then DE1082 = A(1)
+        If UBound(Campos) >= 0 Then DE1073 = Campos(0)
+        If UBound(Campos) >= 1 Then DE1082 = Campos(1)
 
     End Sub
 
@@ -73,27 +73,27 @@ Partial Public Class clsEANCOMSegmentsD96AS3
 
     Public Sub SegmentDLMRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE4455 As String, ByRef DE4403 As String, ByRef DE4401 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE4400 As String, ByRef DE7161 As String, ByRef DE1131_1 As String, ByRef DE3055_1 As String, ByRef DE7160 As String, ByRef DE7160_1 As String, ByRef DE4457 As String)
 
-        Dim A As Object
-        A = Microsoft.VisualBasic.Split(VB.Right(Segment, Len(Segment) - 4), Delimiter)
+        Dim Campos As Object
+        Campos = Microsoft.VisualBasic.Split(VB.Right(Segment, Len(Segment) - 4), Delimiter)
 
         ' Indexes follow the order SegmentDLMWrite emits values, composites included. For example,
-        ' DE4457 is the twelfth value, A(11). This holds only if Delimiter splits both element and
+        ' DE4457 is the twelfth value, Campos(11). This holds only if Delimiter splits both element and
         ' component boundaries.
-        If UBound(A) >= 0 Then DE4455 = A(0)
-        If UBound(A) >= 1 Then DE4403 = A(1)
-        If UBound(A) >= 2 Then DE4401 = A(2)
+        If UBound(Campos) >= 0 Then DE4455 = Campos(0)
+        If UBound(Campos) >= 1 Then DE4403 = Campos(1)
+        If UBound(Campos) >= 2 Then DE4401 = Campos(2)
 
-        If UBound(A) >= 3 Then DE1131 = A(3)
-        If UBound(A) >= 4 Then DE3055 = A(4)
-        If UBound(A) >= 5 Then DE4400 = A(5)
+        If UBound(Campos) >= 3 Then DE1131 = Campos(3)
+        If UBound(Campos) >= 4 Then DE3055 = Campos(4)
+        If UBound(Campos) >= 5 Then DE4400 = Campos(5)
 
-        If UBound(A) >= 6 Then DE7161 = A(6)
-        If UBound(A) >= 7 Then DE1131_1 = A(7)
-        If UBound(A) >= 8 Then DE3055_1 = A(8)
-        If UBound(A) >= 9 Then DE7160 = A(9)
-        If UBound(A) >= 10 Then DE7160_1 = A(10)
+        If UBound(Campos) >= 6 Then DE7161 = Campos(6)
+        If UBound(Campos) >= 7 Then DE1131_1 = Campos(7)
+        If UBound(Campos) >= 8 Then DE3055_1 = Campos(8)
+        If UBound(Campos) >= 9 Then DE7160 = Campos(9)
+        If UBound(Campos) >= 10 Then DE7160_1 = Campos(10)
 
-        If UBound(A) >= 11 Then DE4457 = A(11)
+        If UBound(Campos) >= 11 Then DE4457 = Campos(11)
 
     End Sub
 
@@ -108,12 +108,12 @@ Partial Public Class clsEANCOMSegmentsD96AS3
     End Sub
     Public Sub SegmentDMSRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE1004 As String, ByRef DE1001 As String, ByRef DE7240 As String)
 
-        Dim A As Object
-        A = Microsoft.VisualBasic.Split(VB.Right(Segment, Len(Segment) - 4), Delimiter)
+        Dim Campos As Object
+        Campos = Microsoft.VisualBasic.Split(VB.Right(Segment, Len(Segment) - 4), Delimiter)
 
-        If UBound(A) >= 0 Then DE1004 = A(0)
-        If UBound(A) >= 1 Then DE1001 = A(1)
-        If UBound(A) >= 2 Then DE7240 = A(2)
+        If UBound(Campos) >= 0 Then DE1004 = Campos(0)
+        If UBound(Campos) >= 1 Then DE1001 = Campos(1)
+        If UBound(Campos) >= 2 Then DE7240 = Campos(2)
 
     End Sub
     Public Sub SegmentDOCWrite(ByRef DE1001 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE1000 As String, ByRef DE1004 As String, ByRef DE1373 As String, ByRef DE1366 As String, ByRef DE3453 As String, ByRef DE3153 As String, ByRef DE1220 As String, ByRef DE1218 As String)
@@ -129,21 +129,21 @@ Partial Public Class clsEANCOMSegmentsD96AS3
 
     Public Sub SegmentDOCRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE1001 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE1000 As String, ByRef DE1004 As String, ByRef DE1373 As String, ByRef DE1366 As String, ByRef DE3453 As String, ByRef DE3153 As String, ByRef DE1220 As String, ByRef DE1218 As String)
 
-        Dim A As Object
-        A = Microsoft.VisualBasic.Split(VB.Right(Segment, Len(Segment) - 4), Delimiter)
+        Dim Campos As Object
+        Campos = Microsoft.VisualBasic.Split(VB.Right(Segment, Len(Segment) - 4), Delimiter)
 
-        If UBound(A) >= 0 Then DE1001 = A(0)
-        If UBound(A) >= 1 Then DE1131 = A(1)
-        If UBound(A) >= 2 Then DE3055 = A(2)
-        If UBound(A) >= 3 Then DE1000 = A(3)
-        If UBound(A) >= 4 Then DE1004 = A(4)
-        If UBound(A) >= 5 Then DE1373 = A(5)
+        If UBound(Campos) >= 0 Then DE1001 = Campos(0)
+        If UBound(Campos) >= 1 Then DE1131 = Campos(1)
+        If UBound(Campos) >= 2 Then DE3055 = Campos(2)
+        If UBound(Campos) >= 3 Then DE1000 = Campos(3)
+        If UBound(Campos) >= 4 Then DE1004 = Campos(4)
+        If UBound(Campos) >= 5 Then DE1373 = Campos(5)
 
-        If UBound(A) >= 6 Then DE1366 = A(6)
-        If UBound(A) >= 7 Then DE3453 = A(7)
-        If UBound(A) >= 8 Then DE3153 = A(8)
-        If UBound(A) >= 9 Then DE1220 = A(9)
-        If UBound(A) >= 10 Then DE1218 = A(10)
+        If UBound(Campos) >= 6 Then DE1366 = Campos(6)
+        If UBound(Campos) >= 7 Then DE3453 = Campos(7)
+        If UBound(Campos) >= 8 Then DE3153 = Campos(8)
+        If UBound(Campos) >= 9 Then DE1220 = Campos(9)
+        If UBound(Campos) >= 10 Then DE1218 = Campos(10)
 
     End Sub
 

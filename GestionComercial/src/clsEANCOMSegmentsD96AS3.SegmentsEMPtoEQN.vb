@@ -32,36 +32,36 @@ Partial Public Class clsEANCOMSegmentsD96AS3
     ''' </summary>
     Sub SegmentEMPRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE9003 As String, ByRef DE9005 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE9004 As String, ByRef DE9009 As String, ByRef DE1131_1 As String, ByRef DE3055_1 As String, ByRef DE9008 As String, ByRef DE9008_1 As String, ByRef DE9007 As String, ByRef DE1131_2 As String, ByRef DE3055_2 As String, ByRef DE9006 As String, ByRef DE9006_1 As String, ByRef DE3494 As String, ByRef DE9035 As String)
 
-        Dim SegmentAuxRigth As String
-        Dim e As Object
+        Dim TextoSegmento As String
+        Dim Campos As Object
 
         ' The first four characters are the tag and its separator, such as "EMP+". A segment
         ' shorter than four characters makes Right fail on a negative length.
-        SegmentAuxRigth = Right(Segment, Len(Segment) - 4)
+        TextoSegmento = Right(Segment, Len(Segment) - 4)
 
         ' Simple elements and components come out as one flat list, so each field's index depends
         ' on every earlier slot being present in the text, even when empty.
-        e = Split(SegmentAuxRigth, Delimiter, , vbBinaryCompare)
+        Campos = Split(TextoSegmento, Delimiter, , vbBinaryCompare)
 
         ' Fields past the last value received are not assigned, so those ByRef arguments keep
         ' whatever the caller passed in.
-        If UBound(e) >= 0 Then DE9003 = e(0)
-        If UBound(e) >= 1 Then DE9005 = e(1)
-        If UBound(e) >= 2 Then DE1131 = e(2)
-        If UBound(e) >= 3 Then DE3055 = e(3)
-        If UBound(e) >= 4 Then DE9004 = e(4)
-        If UBound(e) >= 5 Then DE9009 = e(5)
-        If UBound(e) >= 6 Then DE1131_1 = e(6)
-        If UBound(e) >= 7 Then DE3055_1 = e(7)
-        If UBound(e) >= 8 Then DE9008 = e(8)
-        If UBound(e) >= 9 Then DE9008_1 = e(9)
-        If UBound(e) >= 10 Then DE9007 = e(10)
-        If UBound(e) >= 11 Then DE1131_2 = e(11)
-        If UBound(e) >= 12 Then DE3055_2 = e(12)
-        If UBound(e) >= 13 Then DE9006 = e(13)
-        If UBound(e) >= 14 Then DE9006_1 = e(14)
-        If UBound(e) >= 15 Then DE3494 = e(15)
-        If UBound(e) >= 16 Then DE9035 = e(16)
+        If UBound(Campos) >= 0 Then DE9003 = Campos(0)
+        If UBound(Campos) >= 1 Then DE9005 = Campos(1)
+        If UBound(Campos) >= 2 Then DE1131 = Campos(2)
+        If UBound(Campos) >= 3 Then DE3055 = Campos(3)
+        If UBound(Campos) >= 4 Then DE9004 = Campos(4)
+        If UBound(Campos) >= 5 Then DE9009 = Campos(5)
+        If UBound(Campos) >= 6 Then DE1131_1 = Campos(6)
+        If UBound(Campos) >= 7 Then DE3055_1 = Campos(7)
+        If UBound(Campos) >= 8 Then DE9008 = Campos(8)
+        If UBound(Campos) >= 9 Then DE9008_1 = Campos(9)
+        If UBound(Campos) >= 10 Then DE9007 = Campos(10)
+        If UBound(Campos) >= 11 Then DE1131_2 = Campos(11)
+        If UBound(Campos) >= 12 Then DE3055_2 = Campos(12)
+        If UBound(Campos) >= 13 Then DE9006 = Campos(13)
+        If UBound(Campos) >= 14 Then DE9006_1 = Campos(14)
+        If UBound(Campos) >= 15 Then DE3494 = Campos(15)
+        If UBound(Campos) >= 16 Then DE9035 = Campos(16)
 
     End Sub
 
@@ -86,18 +86,18 @@ Partial Public Class clsEANCOMSegmentsD96AS3
 
     Sub SegmentEQARead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE8053 As String, ByRef DE8260 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE3207 As String)
 
-        Dim SegmentAuxRigth As String
-        Dim e As Object
+        Dim TextoSegmento As String
+        Dim Campos As Object
 
-        SegmentAuxRigth = Right(Segment, Len(Segment) - 4)
+        TextoSegmento = Right(Segment, Len(Segment) - 4)
 
-        e = Split(SegmentAuxRigth, Delimiter, , vbBinaryCompare)
+        Campos = Split(TextoSegmento, Delimiter, , vbBinaryCompare)
 
-        If UBound(e) >= 0 Then DE8053 = e(0)
-        If UBound(e) >= 1 Then DE8260 = e(1)
-        If UBound(e) >= 2 Then DE1131 = e(2)
-        If UBound(e) >= 3 Then DE3055 = e(3)
-        If UBound(e) >= 4 Then DE3207 = e(4)
+        If UBound(Campos) >= 0 Then DE8053 = Campos(0)
+        If UBound(Campos) >= 1 Then DE8260 = Campos(1)
+        If UBound(Campos) >= 2 Then DE1131 = Campos(2)
+        If UBound(Campos) >= 3 Then DE3055 = Campos(3)
+        If UBound(Campos) >= 4 Then DE3207 = Campos(4)
 
     End Sub
 
@@ -131,25 +131,25 @@ Partial Public Class clsEANCOMSegmentsD96AS3
     ''' </summary>
     Sub SegmentEQDRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE8053 As String, ByRef DE8260 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE3207 As String, ByRef DE8155 As String, ByRef DE1131_1 As String, ByRef DE3055_1 As String, ByRef DE8154 As String, ByRef DE8077 As String, ByRef DE8249 As String, ByRef DE8169 As String)
 
-        Dim SegmentAuxRigth As String
-        Dim e As Object
+        Dim TextoSegmento As String
+        Dim Campos As Object
 
-        SegmentAuxRigth = Right(Segment, Len(Segment) - 4)
+        TextoSegmento = Right(Segment, Len(Segment) - 4)
 
-        e = Split(SegmentAuxRigth, Delimiter, , vbBinaryCompare)
+        Campos = Split(TextoSegmento, Delimiter, , vbBinaryCompare)
 
-        If UBound(e) >= 0 Then DE8053 = e(0)
-        If UBound(e) >= 1 Then DE8260 = e(1)
-        If UBound(e) >= 2 Then DE1131 = e(2)
-        If UBound(e) >= 3 Then DE3055 = e(3)
-        If UBound(e) >= 4 Then DE3207 = e(4)
-        If UBound(e) >= 5 Then DE8155 = e(5)
-        If UBound(e) >= 6 Then DE1131_1 = e(6)
-        If UBound(e) >= 7 Then DE3055_1 = e(7)
-        If UBound(e) >= 8 Then DE8154 = e(8)
-        If UBound(e) >= 9 Then DE8077 = e(9)
-        If UBound(e) >= 10 Then DE8249 = e(10)
-        If UBound(e) >= 11 Then DE8169 = e(11)
+        If UBound(Campos) >= 0 Then DE8053 = Campos(0)
+        If UBound(Campos) >= 1 Then DE8260 = Campos(1)
+        If UBound(Campos) >= 2 Then DE1131 = Campos(2)
+        If UBound(Campos) >= 3 Then DE3055 = Campos(3)
+        If UBound(Campos) >= 4 Then DE3207 = Campos(4)
+        If UBound(Campos) >= 5 Then DE8155 = Campos(5)
+        If UBound(Campos) >= 6 Then DE1131_1 = Campos(6)
+        If UBound(Campos) >= 7 Then DE3055_1 = Campos(7)
+        If UBound(Campos) >= 8 Then DE8154 = Campos(8)
+        If UBound(Campos) >= 9 Then DE8077 = Campos(9)
+        If UBound(Campos) >= 10 Then DE8249 = Campos(10)
+        If UBound(Campos) >= 11 Then DE8169 = Campos(11)
 
     End Sub
 
@@ -172,15 +172,15 @@ Partial Public Class clsEANCOMSegmentsD96AS3
 
     Sub SegmentEQNRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE6350 As String, ByRef DE6353 As String)
 
-        Dim SegmentAuxRigth As String
-        Dim e As Object
+        Dim TextoSegmento As String
+        Dim Campos As Object
 
-        SegmentAuxRigth = Right(Segment, Len(Segment) - 4)
+        TextoSegmento = Right(Segment, Len(Segment) - 4)
 
-        e = Split(SegmentAuxRigth, Delimiter, , vbBinaryCompare)
+        Campos = Split(TextoSegmento, Delimiter, , vbBinaryCompare)
 
-        If UBound(e) >= 0 Then DE6350 = e(0)
-        If UBound(e) >= 1 Then DE6353 = e(1)
+        If UBound(Campos) >= 0 Then DE6350 = Campos(0)
+        If UBound(Campos) >= 1 Then DE6353 = Campos(1)
 
     End Sub
 

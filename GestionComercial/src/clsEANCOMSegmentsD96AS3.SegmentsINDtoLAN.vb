@@ -41,11 +41,11 @@ Partial Public Class clsEANCOMSegmentsD96AS3
         ' Drops the first four characters, the three-letter tag and the separator after it, so
         ' "IND+X" leaves "X". If Segment is Nothing or shorter than four characters, the length
         ' becomes negative and Right throws.
-        Dim PalOcu As String = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) ' quita IND seg.
+        Dim TextoSegmento As String = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) ' quita IND seg.
 
-        ' Fields are taken only by their position after one split on Delimiter. If PalOcu is
+        ' Fields are taken only by their position after one split on Delimiter. If TextoSegmento is
         ' empty, Split still returns one empty element, so DE5013 is set to "".
-        arrArray4Split = Split(PalOcu, Delimiter)
+        arrArray4Split = Split(TextoSegmento, Delimiter)
         ' When the segment has fewer fields than parameters, the missing ones are not assigned.
         ' The caller's earlier values stay in them, so clear the variables before reusing them.
         If UBound(arrArray4Split) >= 0 Then DE5013 = arrArray4Split(0)
@@ -104,9 +104,9 @@ Partial Public Class clsEANCOMSegmentsD96AS3
         Dim arrArray4Split As Object
         ' The same four-character strip as in SegmentINDRead applies here, with the same failure
         ' on a segment shorter than four characters.
-        Dim PalOcu As String = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) ' quita INP seg.
+        Dim TextoSegmento As String = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) ' quita INP seg.
 
-        arrArray4Split = Split(PalOcu, Delimiter)
+        arrArray4Split = Split(TextoSegmento, Delimiter)
         If UBound(arrArray4Split) >= 0 Then DE3301 = arrArray4Split(0)
         If UBound(arrArray4Split) >= 1 Then DE3285 = arrArray4Split(1)
         If UBound(arrArray4Split) >= 2 Then DE4403 = arrArray4Split(2)
@@ -162,9 +162,9 @@ Partial Public Class clsEANCOMSegmentsD96AS3
     ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE4400 As String)
         'Remove the name of the segment and the deleimter sign (first 4 characters)
         Dim arrArray4Split As Object
-        Dim PalOcu As String = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) ' quita INV seg.
+        Dim TextoSegmento As String = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) ' quita INV seg.
 
-        arrArray4Split = Split(PalOcu, Delimiter)
+        arrArray4Split = Split(TextoSegmento, Delimiter)
         If UBound(arrArray4Split) >= 0 Then DE4501 = arrArray4Split(0)
         If UBound(arrArray4Split) >= 1 Then DE7491 = arrArray4Split(1)
         If UBound(arrArray4Split) >= 2 Then DE4499 = arrArray4Split(2)
@@ -206,9 +206,9 @@ Partial Public Class clsEANCOMSegmentsD96AS3
     ByRef DE4511 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE4510 As String)
         'Remove the name of the segment and the delimiter sign (first 4 characters)
         Dim arrArray4Split As Object
-        Dim PalOcu As String = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) ' quita IRQ seg.
+        Dim TextoSegmento As String = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) ' quita IRQ seg.
 
-        arrArray4Split = Split(PalOcu, Delimiter)
+        arrArray4Split = Split(TextoSegmento, Delimiter)
         If UBound(arrArray4Split) >= 0 Then DE4511 = arrArray4Split(0)
         If UBound(arrArray4Split) >= 1 Then DE1131 = arrArray4Split(1)
         If UBound(arrArray4Split) >= 2 Then DE3055 = arrArray4Split(2)
@@ -247,9 +247,9 @@ Partial Public Class clsEANCOMSegmentsD96AS3
     ByRef DE3455 As String, ByRef DE3453 As String, ByRef DE3452 As String)
         'Remove the name of the segment and the deleimter sign (first 4 characters)
         Dim arrArray4Split As Object
-        Dim PalOcu As String = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) ' quita LAN seg.
+        Dim TextoSegmento As String = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) ' quita LAN seg.
 
-        arrArray4Split = Split(PalOcu, Delimiter)
+        arrArray4Split = Split(TextoSegmento, Delimiter)
         If UBound(arrArray4Split) >= 0 Then DE3455 = arrArray4Split(0)
         If UBound(arrArray4Split) >= 1 Then DE3453 = arrArray4Split(1)
         ' The last field read keeps any terminator left on Segment.

@@ -20,7 +20,7 @@ Partial Public Class clsEANCOMSegmentsD96AS3
     ''' </summary>
     Public Sub SegmentLINRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE1082 As String, ByRef DE1229 As String, ByRef DE7140 As String, ByRef DE7143 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE5495 As String, ByRef DE1082_1 As String, ByRef DE1222 As String, ByRef DE7083 As String)
         Dim strSegment As String
-        Dim tstSegment As Object
+        Dim Campos As Object
 
         ' Drops the four-character tag such as "LIN+". A Segment shorter than four characters
         ' makes Len - 4 negative, and Right raises an error. Example: "LIN+1++123:EN" with
@@ -28,45 +28,45 @@ Partial Public Class clsEANCOMSegmentsD96AS3
         ' because only Delimiter splits it.
         strSegment = Microsoft.VisualBasic.Right(Segment, Microsoft.VisualBasic.Len(Segment) - 4)
         ' Binary comparison matches the delimiter character exactly, with no case folding.
-        tstSegment = Split(strSegment, Delimiter, , CompareMethod.Binary)
-        If UBound(tstSegment) >= 0 Then
-            DE1082 = tstSegment(0)
+        Campos = Split(strSegment, Delimiter, , CompareMethod.Binary)
+        If UBound(Campos) >= 0 Then
+            DE1082 = Campos(0)
 
         End If
-        If UBound(tstSegment) >= 1 Then
-            DE1229 = tstSegment(1)
+        If UBound(Campos) >= 1 Then
+            DE1229 = Campos(1)
 
         End If
-        If UBound(tstSegment) >= 2 Then
-            DE7140 = tstSegment(2)
+        If UBound(Campos) >= 2 Then
+            DE7140 = Campos(2)
 
         End If
-        If UBound(tstSegment) >= 3 Then
-            DE7143 = tstSegment(3)
+        If UBound(Campos) >= 3 Then
+            DE7143 = Campos(3)
 
         End If
-        If UBound(tstSegment) >= 4 Then
-            DE1131 = tstSegment(4)
+        If UBound(Campos) >= 4 Then
+            DE1131 = Campos(4)
 
         End If
-        If UBound(tstSegment) >= 5 Then
-            DE3055 = tstSegment(5)
+        If UBound(Campos) >= 5 Then
+            DE3055 = Campos(5)
 
         End If
-        If UBound(tstSegment) >= 6 Then
-            DE5495 = tstSegment(6)
+        If UBound(Campos) >= 6 Then
+            DE5495 = Campos(6)
 
         End If
-        If UBound(tstSegment) >= 7 Then
-            DE1082_1 = tstSegment(7)
+        If UBound(Campos) >= 7 Then
+            DE1082_1 = Campos(7)
 
         End If
-        If UBound(tstSegment) >= 8 Then
-            DE1222 = tstSegment(8)
+        If UBound(Campos) >= 8 Then
+            DE1222 = Campos(8)
 
         End If
-        If UBound(tstSegment) >= 9 Then
-            DE7083 = tstSegment(9)
+        If UBound(Campos) >= 9 Then
+            DE7083 = Campos(9)
 
         End If
     End Sub
@@ -93,64 +93,64 @@ Partial Public Class clsEANCOMSegmentsD96AS3
     ''' </summary>
     Public Sub SegmentLOCRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE3227 As String, ByRef DE3225 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE3224 As String, ByRef DE3223 As String, ByRef DE1131_1 As String, ByRef DE3055_1 As String, ByRef DE3222 As String, ByRef DE3233 As String, ByRef DE1131_2 As String, ByRef DE3055_2 As String, ByRef DE3232 As String, ByRef DE5479 As String)
         Dim strSegment As String
-        Dim tstSegment As Object
+        Dim Campos As Object
 
         strSegment = Microsoft.VisualBasic.Right(Segment, Microsoft.VisualBasic.Len(Segment) - 4)
-        tstSegment = Split(strSegment, Delimiter, , CompareMethod.Binary)
-        If UBound(tstSegment) >= 0 Then
-            DE3227 = tstSegment(0)
+        Campos = Split(strSegment, Delimiter, , CompareMethod.Binary)
+        If UBound(Campos) >= 0 Then
+            DE3227 = Campos(0)
 
         End If
-        If UBound(tstSegment) >= 1 Then
-            DE3225 = tstSegment(1)
+        If UBound(Campos) >= 1 Then
+            DE3225 = Campos(1)
 
         End If
-        If UBound(tstSegment) >= 2 Then
-            DE1131 = tstSegment(2)
+        If UBound(Campos) >= 2 Then
+            DE1131 = Campos(2)
 
         End If
-        If UBound(tstSegment) >= 3 Then
-            DE3055 = tstSegment(3)
+        If UBound(Campos) >= 3 Then
+            DE3055 = Campos(3)
 
         End If
-        If UBound(tstSegment) >= 4 Then
-            DE3224 = tstSegment(4)
+        If UBound(Campos) >= 4 Then
+            DE3224 = Campos(4)
 
         End If
-        If UBound(tstSegment) >= 5 Then
-            DE3223 = tstSegment(5)
+        If UBound(Campos) >= 5 Then
+            DE3223 = Campos(5)
 
         End If
-        If UBound(tstSegment) >= 6 Then
-            DE1131_1 = tstSegment(6)
+        If UBound(Campos) >= 6 Then
+            DE1131_1 = Campos(6)
 
         End If
-        If UBound(tstSegment) >= 7 Then
-            DE3055_1 = tstSegment(7)
+        If UBound(Campos) >= 7 Then
+            DE3055_1 = Campos(7)
 
         End If
-        If UBound(tstSegment) >= 8 Then
-            DE3222 = tstSegment(8)
+        If UBound(Campos) >= 8 Then
+            DE3222 = Campos(8)
 
         End If
-        If UBound(tstSegment) >= 9 Then
-            DE3233 = tstSegment(9)
+        If UBound(Campos) >= 9 Then
+            DE3233 = Campos(9)
 
         End If
-        If UBound(tstSegment) >= 10 Then
-            DE1131_2 = tstSegment(10)
+        If UBound(Campos) >= 10 Then
+            DE1131_2 = Campos(10)
 
         End If
-        If UBound(tstSegment) >= 11 Then
-            DE3055_2 = tstSegment(11)
+        If UBound(Campos) >= 11 Then
+            DE3055_2 = Campos(11)
 
         End If
-        If UBound(tstSegment) >= 12 Then
-            DE3232 = tstSegment(12)
+        If UBound(Campos) >= 12 Then
+            DE3232 = Campos(12)
 
         End If
-        If UBound(tstSegment) >= 13 Then
-            DE5479 = tstSegment(13)
+        If UBound(Campos) >= 13 Then
+            DE5479 = Campos(13)
 
         End If
     End Sub
@@ -174,52 +174,52 @@ Partial Public Class clsEANCOMSegmentsD96AS3
     ''' </summary>
     Public Sub SegmentMEARead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE6311 As String, ByRef DE6313 As String, ByRef DE6321 As String, ByRef DE6155 As String, ByRef DE6154 As String, ByRef DE6411 As String, ByRef DE6314 As String, ByRef DE6162 As String, ByRef DE6152 As String, ByRef DE6432 As String, ByRef DE7383 As String)
         Dim strSegment As String
-        Dim tstSegment As Object
+        Dim Campos As Object
 
         strSegment = Microsoft.VisualBasic.Right(Segment, Microsoft.VisualBasic.Len(Segment) - 4)
-        tstSegment = Split(strSegment, Delimiter, , CompareMethod.Binary)
-        If UBound(tstSegment) >= 0 Then
-            DE6311 = tstSegment(0)
+        Campos = Split(strSegment, Delimiter, , CompareMethod.Binary)
+        If UBound(Campos) >= 0 Then
+            DE6311 = Campos(0)
 
         End If
-        If UBound(tstSegment) >= 1 Then
-            DE6313 = tstSegment(1)
+        If UBound(Campos) >= 1 Then
+            DE6313 = Campos(1)
 
         End If
-        If UBound(tstSegment) >= 2 Then
-            DE6321 = tstSegment(2)
+        If UBound(Campos) >= 2 Then
+            DE6321 = Campos(2)
 
         End If
-        If UBound(tstSegment) >= 3 Then
-            DE6155 = tstSegment(3)
+        If UBound(Campos) >= 3 Then
+            DE6155 = Campos(3)
 
         End If
-        If UBound(tstSegment) >= 4 Then
-            DE6154 = tstSegment(4)
+        If UBound(Campos) >= 4 Then
+            DE6154 = Campos(4)
 
         End If
-        If UBound(tstSegment) >= 5 Then
-            DE6411 = tstSegment(5)
+        If UBound(Campos) >= 5 Then
+            DE6411 = Campos(5)
 
         End If
-        If UBound(tstSegment) >= 6 Then
-            DE6314 = tstSegment(6)
+        If UBound(Campos) >= 6 Then
+            DE6314 = Campos(6)
 
         End If
-        If UBound(tstSegment) >= 7 Then
-            DE6162 = tstSegment(7)
+        If UBound(Campos) >= 7 Then
+            DE6162 = Campos(7)
 
         End If
-        If UBound(tstSegment) >= 8 Then
-            DE6152 = tstSegment(8)
+        If UBound(Campos) >= 8 Then
+            DE6152 = Campos(8)
 
         End If
-        If UBound(tstSegment) >= 9 Then
-            DE6432 = tstSegment(9)
+        If UBound(Campos) >= 9 Then
+            DE6432 = Campos(9)
 
         End If
-        If UBound(tstSegment) >= 10 Then
-            DE7383 = tstSegment(10)
+        If UBound(Campos) >= 10 Then
+            DE7383 = Campos(10)
 
         End If
     End Sub

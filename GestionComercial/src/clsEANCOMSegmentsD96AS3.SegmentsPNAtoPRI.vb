@@ -40,16 +40,16 @@ Partial Public Class clsEANCOMSegmentsD96AS3
     End Sub
     Public Sub SegmentPNARead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE3035 As String, ByRef DE7402 As String, ByRef DE7405 As String, ByRef DE4405 As String, ByRef DE3039 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE3403 As String, ByRef DE3397 As String, ByRef DE3405 As String, ByRef DE3398 As String, ByRef DE3401 As String, ByRef DE3295 As String, ByRef DE3405_1 As String, ByRef DE3398_1 As String, ByRef DE3401_1 As String, ByRef DE3295_1 As String, ByRef DE3405_2 As String, ByRef DE3398_2 As String, ByRef DE3401_2 As String, ByRef DE3295_2 As String, ByRef DE3405_3 As String, ByRef DE3398_3 As String, ByRef DE3401_3 As String, ByRef DE3295_3 As String, ByRef DE3405_4 As String, ByRef DE3398_4 As String, ByRef DE3401_4 As String, ByRef DE3295_4 As String)
 
-        Dim Pos As String
+        Dim TextoSegmento As String
         Dim MyArr As Object
         ' Drops the four-character tag such as "PNA+", so the segment must be at least four
         ' characters long or Right raises an error. Any trailing "'" is not removed here and stays
         ' in the last field.
-        Pos = Right(Segment, Len(Segment) - 4)
+        TextoSegmento = Right(Segment, Len(Segment) - 4)
         ' One delimiter splits simple and composite elements alike, so components come back
         ' flattened in order: index 0 is DE3035, 1 to 3 are DE7402, DE7405 and DE4405, and so on
         ' up to DE3295_4 at 28.
-        MyArr = Split(Pos, Delimiter)
+        MyArr = Split(TextoSegmento, Delimiter)
         ' Only fields present in the segment are assigned; parameters past the last field keep
         ' whatever value the caller passed in.
         If UBound(MyArr) >= 0 Then DE3035 = MyArr(0)
@@ -101,12 +101,12 @@ Partial Public Class clsEANCOMSegmentsD96AS3
     End Sub
     Public Sub SegmentPRCRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE7187 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE7186 As String, ByRef DE7186_1 As String)
 
-        Dim Pos As String
+        Dim TextoSegmento As String
         Dim MyArr As Object
         ' Same layout as the PNA reader: the tag is dropped and fields map by position, with
         ' missing trailing fields leaving the caller's values unchanged.
-        Pos = Right(Segment, Len(Segment) - 4)
-        MyArr = Split(Pos, Delimiter)
+        TextoSegmento = Right(Segment, Len(Segment) - 4)
+        MyArr = Split(TextoSegmento, Delimiter)
         If UBound(MyArr) >= 0 Then DE7187 = MyArr(0)
         If UBound(MyArr) >= 1 Then DE1131 = MyArr(1)
         If UBound(MyArr) >= 2 Then DE3055 = MyArr(2)

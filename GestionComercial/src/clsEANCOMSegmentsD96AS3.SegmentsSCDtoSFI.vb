@@ -54,16 +54,16 @@ Partial Public Class clsEANCOMSegmentsD96AS3
         '*****************************************************
 
         Dim Elements As Object
-        Dim w As String
+        Dim TextoSegmento As String
 
         ' Drops the first four characters, the tag and its separator ("SCD+"). Segment must be at
         ' least four characters long, or Right is given a negative length and throws.
-        w = Right(Segment, Len(Segment) - 4) 'take off the Segment-identifier
+        TextoSegmento = Right(Segment, Len(Segment) - 4) 'take off the Segment-identifier
         ' Values are matched by position alone, so every value in Segment must be separated by
         ' Delimiter; values split by any other character stay joined in one argument. A trailing '
         ' left on Segment stays on the last value read. Elements is an Object, so the UBound and
         ' indexing below rely on late binding and need Option Strict Off.
-        Elements = Split(w, Delimiter)
+        Elements = Split(TextoSegmento, Delimiter)
 
         ' Values past the end of Elements are never assigned, so those arguments keep whatever the
         ' caller passed in rather than being cleared. With Delimiter "+", "SCD+1+2" changes only
@@ -109,12 +109,12 @@ Partial Public Class clsEANCOMSegmentsD96AS3
         'Segment SEG - End part
         '*****************************************************
         Dim Elements As Object
-        Dim w As String
+        Dim TextoSegmento As String
 
-        ' With Delimiter "+", "SEG+1+2+3" gives w = "1+2+3", and DE9166, DE1507 and DE4513 become
+        ' With Delimiter "+", "SEG+1+2+3" gives TextoSegmento = "1+2+3", and DE9166, DE1507 and DE4513 become
         ' "1", "2" and "3".
-        w = Right(Segment, Len(Segment) - 4) 'take off the Segment-identifier
-        Elements = Split(w, Delimiter)
+        TextoSegmento = Right(Segment, Len(Segment) - 4) 'take off the Segment-identifier
+        Elements = Split(TextoSegmento, Delimiter)
 
         If UBound(Elements) >= 0 Then DE9166 = Elements(0)
         If UBound(Elements) >= 1 Then DE1507 = Elements(1)
@@ -150,10 +150,10 @@ Partial Public Class clsEANCOMSegmentsD96AS3
         'Segment SEL - End part
         '*****************************************************
         Dim Elements As Object
-        Dim w As String
+        Dim TextoSegmento As String
 
-        w = Right(Segment, Len(Segment) - 4) 'take off the Segment-identifier
-        Elements = Split(w, Delimiter)
+        TextoSegmento = Right(Segment, Len(Segment) - 4) 'take off the Segment-identifier
+        Elements = Split(TextoSegmento, Delimiter)
 
         If UBound(Elements) >= 0 Then DE9308 = Elements(0)
         If UBound(Elements) >= 1 Then DE9303 = Elements(1)
@@ -189,10 +189,10 @@ Partial Public Class clsEANCOMSegmentsD96AS3
         'Segment SEQ - End part
         '*****************************************************
         Dim Elements As Object
-        Dim w As String
+        Dim TextoSegmento As String
 
-        w = Right(Segment, Len(Segment) - 4) 'take off the Segment-identifier
-        Elements = Split(w, Delimiter)
+        TextoSegmento = Right(Segment, Len(Segment) - 4) 'take off the Segment-identifier
+        Elements = Split(TextoSegmento, Delimiter)
 
         If UBound(Elements) >= 0 Then DE1245 = Elements(0)
         If UBound(Elements) >= 1 Then DE1050 = Elements(1)

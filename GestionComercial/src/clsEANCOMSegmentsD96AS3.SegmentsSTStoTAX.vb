@@ -1,15 +1,15 @@
 Partial Public Class clsEANCOMSegmentsD96AS3
     Public Sub SegmentSTSRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE9015 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE9011 As String, ByRef DE1131_1 As String, ByRef DE3055_1 As String, ByRef DE9010 As String, ByRef DE9013 As String, ByRef DE1131_2 As String, ByRef DE3055_2 As String, ByRef DE9012 As String, ByRef DE9013_1 As String, ByRef DE1131_3 As String, ByRef DE3055_3 As String, ByRef DE9012_1 As String, ByRef DE9013_2 As String, ByRef DE1131_4 As String, ByRef DE3055_4 As String, ByRef DE9012_2 As String, ByRef DE9013_3 As String, ByRef DE1131_5 As String, ByRef DE3055_5 As String, ByRef DE9012_3 As String, ByRef DE9013_4 As String, ByRef DE1131_6 As String, ByRef DE3055_6 As String, ByRef DE9012_4 As String)
-        Dim Fname As String
+        Dim TextoSegmento As String
         Dim vSegE As Object
 
         ' Drops the first four characters, the three-letter tag and its separator. A segment
         ' shorter than four characters gives Right a negative length, which raises an error.
-        Fname = Right(Segment, Len(Segment) - 4)
+        TextoSegmento = Right(Segment, Len(Segment) - 4)
 
         ' All indexes below are flat positions in this one split. Composite parts count as
         ' separate slots only when they are split by the same Delimiter.
-        vSegE = Split(Fname, Delimiter)
+        vSegE = Split(TextoSegmento, Delimiter)
 
         ' Each field is set only if its piece exists. Missing trailing fields keep whatever value
         ' the caller passed in, so callers should clear them first.
@@ -118,13 +118,13 @@ Partial Public Class clsEANCOMSegmentsD96AS3
         EscribeSegmento(Cadena)
     End Sub
     Public Sub SegmentTAXRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE5283 As String, ByRef DE5153 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE5152 As String, ByRef DE5289 As String, ByRef DE1131_1 As String, ByRef DE3055_1 As String, ByRef DE5286 As String, ByRef DE5279 As String, ByRef DE1131_2 As String, ByRef DE3055_2 As String, ByRef DE5278 As String, ByRef DE5273 As String, ByRef DE1131_3 As String, ByRef DE3055_3 As String, ByRef DE5305 As String, ByRef DE3446 As String)
-        Dim Fname As String
+        Dim TextoSegmento As String
         Dim vSegE As Object
 
         ' Same four-character tag strip as in SegmentSTSRead. Shorter input fails in the same way.
-        Fname = Right(Segment, Len(Segment) - 4)
+        TextoSegmento = Right(Segment, Len(Segment) - 4)
 
-        vSegE = Split(Fname, Delimiter)
+        vSegE = Split(TextoSegmento, Delimiter)
 
         ' Reads 18 positions in the same order as the SegmentTAXWrite parameters. Fields beyond
         ' the split count keep their incoming values.
