@@ -16,7 +16,6 @@ Partial Public Class clsEANCOMSegmentsD96AS3
     Public Sub SegmentMEMRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE7449 As String, ByRef DE7451 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE7450 As String, ByRef DE7453 As String, ByRef DE1131_1 As String, ByRef DE3055_1 As String, ByRef DE7452 As String, ByRef DE7455 As String, ByRef DE7457 As String, ByRef DE1131_2 As String, ByRef DE3055_2 As String, ByRef DE7456 As String, ByRef DE5243 As String, ByRef DE1131_3 As String, ByRef DE3055_3 As String, ByRef DE5242 As String, ByRef DE5275 As String, ByRef DE1131_4 As String, ByRef DE3055_4 As String, ByRef DE5275_1 As String, ByRef DE1131_5 As String, ByRef DE3055_5 As String, ByRef DE4295 As String, ByRef DE1131_6 As String, ByRef DE3055_6 As String, ByRef DE4294 As String)
         Dim Linea As String
         Dim Temporal As Object
-        Dim Contador As Short
         ' Drops the three-letter tag and its following separator. A Segment shorter than four
         ' characters gives Right a negative length, which raises an error.
         Linea = VB.Right(Segment, Len(Segment) - 4)
@@ -67,7 +66,6 @@ Partial Public Class clsEANCOMSegmentsD96AS3
     Public Sub SegmentMKSRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE7293 As String, ByRef DE3496 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE1229 As String)
         Dim Linea As String
         Dim Temporal As Object
-        Dim Contador As Short
         Linea = VB.Right(Segment, Len(Segment) - 4)
         Temporal = Split(Linea, Delimiter)
         If UBound(Temporal) >= 0 Then DE7293 = Temporal(0)
@@ -88,7 +86,6 @@ Partial Public Class clsEANCOMSegmentsD96AS3
     Public Sub SegmentMOARead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE5025 As String, ByRef DE5004 As String, ByRef DE6345 As String, ByRef DE6343 As String, ByRef DE4405 As String)
         Dim Linea As String
         Dim Temporal As Object
-        Dim Contador As Short
         ' With Segment "MOA+203:150" and Delimiter ":", this gives DE5025 "203" and DE5004 "150"
         ' and leaves the other three unchanged. A terminator still on Segment would stay on the
         ' last field read.

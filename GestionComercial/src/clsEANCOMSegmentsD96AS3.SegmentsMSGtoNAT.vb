@@ -17,10 +17,6 @@ Partial Public Class clsEANCOMSegmentsD96AS3
 
 
         Dim Segment As String
-        Dim Errores As String
-        Dim Dat As String
-        Dim Tex As String
-        Dim Comp As String
 
 
         '//// validamos que no efectue la llamada al procedimiento de escritura sin datos
@@ -101,10 +97,6 @@ Partial Public Class clsEANCOMSegmentsD96AS3
         '------------------------------------------------------------------------------------------------------
 
         Dim Segment As String
-        Dim Errores As String
-        Dim Dat As String
-        Dim Tex As String
-        Dim Comp As String
 
 
         '//// validamos que no efectue la llamada al procedimiento de escritura sin datos
@@ -214,10 +206,6 @@ Partial Public Class clsEANCOMSegmentsD96AS3
         '------------------------------------------------------------------------------------------------------
 
         Dim Segment As String
-        Dim Errores As String
-        Dim Dat As String
-        Dim Tex As String
-        Dim Comp As String
 
 
         '//// validamos que no efectue la llamada al procedimiento de escritura sin datos
