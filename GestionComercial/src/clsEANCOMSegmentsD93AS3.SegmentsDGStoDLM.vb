@@ -130,7 +130,7 @@ Partial Public Class clsEANCOMSegmentsD93AS3
                              ByRef DE8211 As String)
 
         Dim AuxString As String
-        Dim Productos
+        Dim Campos
 
         ' Drops the first four characters, which are the tag and its separator (for example
         ' "DGS+"). A segment shorter than four characters gives a negative length, and Right then
@@ -139,34 +139,34 @@ Partial Public Class clsEANCOMSegmentsD93AS3
 
         ' Split on an empty remainder gives one empty piece, so only DE8273 becomes "". Fields
         ' past the last piece are not assigned and keep the values the caller passed in.
-        Productos = Split(AuxString, Delimiter)
-        If UBound(Productos) >= 0 Then DE8273 = Productos(0)
-        If UBound(Productos) >= 1 Then DE8351 = Productos(1)
-        If UBound(Productos) >= 2 Then DE8078 = Productos(2)
-        If UBound(Productos) >= 3 Then DE8092 = Productos(3)
+        Campos = Split(AuxString, Delimiter)
+        If UBound(Campos) >= 0 Then DE8273 = Campos(0)
+        If UBound(Campos) >= 1 Then DE8351 = Campos(1)
+        If UBound(Campos) >= 2 Then DE8078 = Campos(2)
+        If UBound(Campos) >= 3 Then DE8092 = Campos(3)
 
         ' Pieces 4 to 7 are the pairs DE7124/DE7088 and DE7106/DE6411, matching the two composites
         ' after DE8092 in the writer. Pieces 14 to 16 are the three DE8246 values.
-        If UBound(Productos) >= 4 Then DE7124 = Productos(4)
-        If UBound(Productos) >= 5 Then DE7088 = Productos(5)
+        If UBound(Campos) >= 4 Then DE7124 = Campos(4)
+        If UBound(Campos) >= 5 Then DE7088 = Campos(5)
 
-        If UBound(Productos) >= 6 Then DE7106 = Productos(6)
-        If UBound(Productos) >= 7 Then DE6411 = Productos(7)
+        If UBound(Campos) >= 6 Then DE7106 = Campos(6)
+        If UBound(Campos) >= 7 Then DE6411 = Campos(7)
 
-        If UBound(Productos) >= 8 Then DE8339 = Productos(8)
-        If UBound(Productos) >= 9 Then DE8364 = Productos(9)
-        If UBound(Productos) >= 10 Then DE8410 = Productos(10)
-        If UBound(Productos) >= 11 Then DE8126 = Productos(11)
-        If UBound(Productos) >= 12 Then DE8158 = Productos(12)
-        If UBound(Productos) >= 13 Then DE8186 = Productos(13)
+        If UBound(Campos) >= 8 Then DE8339 = Campos(8)
+        If UBound(Campos) >= 9 Then DE8364 = Campos(9)
+        If UBound(Campos) >= 10 Then DE8410 = Campos(10)
+        If UBound(Campos) >= 11 Then DE8126 = Campos(11)
+        If UBound(Campos) >= 12 Then DE8158 = Campos(12)
+        If UBound(Campos) >= 13 Then DE8186 = Campos(13)
 
-        If UBound(Productos) >= 14 Then DE8246 = Productos(14)
-        If UBound(Productos) >= 15 Then DE8246_1 = Productos(15)
-        If UBound(Productos) >= 16 Then DE8246_2 = Productos(16)
+        If UBound(Campos) >= 14 Then DE8246 = Campos(14)
+        If UBound(Campos) >= 15 Then DE8246_1 = Campos(15)
+        If UBound(Campos) >= 16 Then DE8246_2 = Campos(16)
 
-        If UBound(Productos) >= 17 Then DE8255 = Productos(17)
-        If UBound(Productos) >= 18 Then DE8325 = Productos(18)
-        If UBound(Productos) >= 19 Then DE8211 = Productos(19)
+        If UBound(Campos) >= 17 Then DE8255 = Campos(17)
+        If UBound(Campos) >= 18 Then DE8325 = Campos(18)
+        If UBound(Campos) >= 19 Then DE8211 = Campos(19)
 
 
     End Sub
@@ -220,16 +220,16 @@ Partial Public Class clsEANCOMSegmentsD93AS3
                              ByRef DE6008 As String)
 
         Dim AuxString As String
-        Dim Productos
+        Dim Campos
 
         AuxString = Right(Segment, Len(Segment) - 4)
 
-        Productos = Split(AuxString, Delimiter)
-        If UBound(Productos) >= 0 Then DE6145 = Productos(0)
-        If UBound(Productos) >= 1 Then DE6411 = Productos(1)
-        If UBound(Productos) >= 2 Then DE6168 = Productos(2)
-        If UBound(Productos) >= 3 Then DE6140 = Productos(3)
-        If UBound(Productos) >= 4 Then DE6008 = Productos(4)
+        Campos = Split(AuxString, Delimiter)
+        If UBound(Campos) >= 0 Then DE6145 = Campos(0)
+        If UBound(Campos) >= 1 Then DE6411 = Campos(1)
+        If UBound(Campos) >= 2 Then DE6168 = Campos(2)
+        If UBound(Campos) >= 3 Then DE6140 = Campos(3)
+        If UBound(Campos) >= 4 Then DE6008 = Campos(4)
 
 
     End Sub
@@ -268,13 +268,13 @@ Partial Public Class clsEANCOMSegmentsD93AS3
                              ByRef DE1082 As String)
 
         Dim AuxString As String
-        Dim Productos
+        Dim Campos
 
         AuxString = Right(Segment, Len(Segment) - 4)
 
-        Productos = Split(AuxString, Delimiter)
-        If UBound(Productos) >= 0 Then DE1073 = Productos(0)
-        If UBound(Productos) >= 1 Then DE1082 = Productos(1)
+        Campos = Split(AuxString, Delimiter)
+        If UBound(Campos) >= 0 Then DE1073 = Campos(0)
+        If UBound(Campos) >= 1 Then DE1082 = Campos(1)
 
     End Sub
 #End Region

@@ -25,27 +25,27 @@ Partial Public Class clsEANCOMSegmentsD93AS3
 
     Public Sub SegmentGINRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE7405 As String, ByRef DE7402 As String, ByRef DE7402_1 As String, ByRef DE7402_2 As String, ByRef DE7402_3 As String, ByRef DE7402_4 As String, ByRef DE7402_5 As String, ByRef DE7402_6 As String, ByRef DE7402_7 As String, ByRef DE7402_8 As String, ByRef DE7402_9 As String)
         Dim vCad As String
-        Dim segmento
+        Dim Campos
         ' Drops the four-character tag and its separator. For example, "GIN+BJ" has length 6, so
         ' Right keeps 2 characters, "BJ". A Segment shorter than 4 characters gives Right a
         ' negative length.
         vCad = Microsoft.VisualBasic.Right(Segment, Microsoft.VisualBasic.Len(Segment) - 4)
         ' Every piece is mapped by position in the same order as the writer's parameters, so both
         ' must change together.
-        segmento = Microsoft.VisualBasic.Split(vCad, Delimiter)
+        Campos = Microsoft.VisualBasic.Split(vCad, Delimiter)
         ' Arguments with no matching piece are left untouched and keep whatever value the caller
         ' passed in.
-        If UBound(segmento) >= 0 Then DE7405 = segmento(0)
-        If UBound(segmento) >= 1 Then DE7402 = segmento(1)
-        If UBound(segmento) >= 2 Then DE7402_1 = segmento(2)
-        If UBound(segmento) >= 3 Then DE7402_2 = segmento(3)
-        If UBound(segmento) >= 4 Then DE7402_3 = segmento(4)
-        If UBound(segmento) >= 5 Then DE7402_4 = segmento(5)
-        If UBound(segmento) >= 6 Then DE7402_5 = segmento(6)
-        If UBound(segmento) >= 7 Then DE7402_6 = segmento(7)
-        If UBound(segmento) >= 8 Then DE7402_7 = segmento(8)
-        If UBound(segmento) >= 9 Then DE7402_8 = segmento(9)
-        If UBound(segmento) >= 10 Then DE7402_9 = segmento(10)
+        If UBound(Campos) >= 0 Then DE7405 = Campos(0)
+        If UBound(Campos) >= 1 Then DE7402 = Campos(1)
+        If UBound(Campos) >= 2 Then DE7402_1 = Campos(2)
+        If UBound(Campos) >= 3 Then DE7402_2 = Campos(3)
+        If UBound(Campos) >= 4 Then DE7402_3 = Campos(4)
+        If UBound(Campos) >= 5 Then DE7402_4 = Campos(5)
+        If UBound(Campos) >= 6 Then DE7402_5 = Campos(6)
+        If UBound(Campos) >= 7 Then DE7402_6 = Campos(7)
+        If UBound(Campos) >= 8 Then DE7402_7 = Campos(8)
+        If UBound(Campos) >= 9 Then DE7402_8 = Campos(9)
+        If UBound(Campos) >= 10 Then DE7402_9 = Campos(10)
     End Sub
 
 
@@ -74,21 +74,21 @@ Partial Public Class clsEANCOMSegmentsD93AS3
 
     Public Sub SegmentGIRRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE7297 As String, ByRef DE7402 As String, ByRef DE7405 As String, ByRef DE7402_1 As String, ByRef DE7405_1 As String, ByRef DE7402_2 As String, ByRef DE7405_2 As String, ByRef DE7402_3 As String, ByRef DE7405_3 As String, ByRef DE7402_4 As String, ByRef DE7405_4 As String)
         Dim vCad As String
-        Dim segmento
+        Dim Campos
         ' The tag is stripped by length only, so any four-character tag is accepted here.
         vCad = Microsoft.VisualBasic.Right(Segment, Microsoft.VisualBasic.Len(Segment) - 4)
-        segmento = Microsoft.VisualBasic.Split(vCad, Delimiter)
-        If UBound(segmento) >= 0 Then DE7297 = segmento(0)
-        If UBound(segmento) >= 1 Then DE7402 = segmento(1)
-        If UBound(segmento) >= 2 Then DE7405 = segmento(2)
-        If UBound(segmento) >= 3 Then DE7402_1 = segmento(3)
-        If UBound(segmento) >= 4 Then DE7405_1 = segmento(4)
-        If UBound(segmento) >= 5 Then DE7402_2 = segmento(5)
-        If UBound(segmento) >= 6 Then DE7405_2 = segmento(6)
-        If UBound(segmento) >= 7 Then DE7402_3 = segmento(7)
-        If UBound(segmento) >= 8 Then DE7405_3 = segmento(8)
-        If UBound(segmento) >= 9 Then DE7402_4 = segmento(9)
-        If UBound(segmento) >= 10 Then DE7405_4 = segmento(10)
+        Campos = Microsoft.VisualBasic.Split(vCad, Delimiter)
+        If UBound(Campos) >= 0 Then DE7297 = Campos(0)
+        If UBound(Campos) >= 1 Then DE7402 = Campos(1)
+        If UBound(Campos) >= 2 Then DE7405 = Campos(2)
+        If UBound(Campos) >= 3 Then DE7402_1 = Campos(3)
+        If UBound(Campos) >= 4 Then DE7405_1 = Campos(4)
+        If UBound(Campos) >= 5 Then DE7402_2 = Campos(5)
+        If UBound(Campos) >= 6 Then DE7405_2 = Campos(6)
+        If UBound(Campos) >= 7 Then DE7402_3 = Campos(7)
+        If UBound(Campos) >= 8 Then DE7405_3 = Campos(8)
+        If UBound(Campos) >= 9 Then DE7402_4 = Campos(9)
+        If UBound(Campos) >= 10 Then DE7405_4 = Campos(10)
     End Sub
 
 
@@ -109,13 +109,13 @@ Partial Public Class clsEANCOMSegmentsD93AS3
 
     Public Sub SegmentGISRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE7365 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE7187 As String)
         Dim vCad As String
-        Dim segmento
+        Dim Campos
         vCad = Microsoft.VisualBasic.Right(Segment, Microsoft.VisualBasic.Len(Segment) - 4)
-        segmento = Microsoft.VisualBasic.Split(vCad, Delimiter)
-        If UBound(segmento) >= 0 Then DE7365 = segmento(0)
-        If UBound(segmento) >= 1 Then DE1131 = segmento(1)
-        If UBound(segmento) >= 2 Then DE3055 = segmento(2)
-        If UBound(segmento) >= 3 Then DE7187 = segmento(3)
+        Campos = Microsoft.VisualBasic.Split(vCad, Delimiter)
+        If UBound(Campos) >= 0 Then DE7365 = Campos(0)
+        If UBound(Campos) >= 1 Then DE1131 = Campos(1)
+        If UBound(Campos) >= 2 Then DE3055 = Campos(2)
+        If UBound(Campos) >= 3 Then DE7187 = Campos(3)
 
     End Sub
 

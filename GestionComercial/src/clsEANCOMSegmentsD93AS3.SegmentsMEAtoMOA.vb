@@ -29,30 +29,30 @@ HayError:
     End Sub
     Public Sub SegmentMEARead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE6311 As String, ByRef DE6313 As String, ByRef DE6321 As String, ByRef DE6155 As String, ByRef DE6411 As String, ByRef DE6314 As String, ByRef DE6162 As String, ByRef DE6152 As String, ByRef DE7383 As String)
 
-        Dim cadsin As String
-        Dim Aplicacion
+        Dim TextoSegmento As String
+        Dim Campos
 
 
         ' Drops the first four characters, the tag and its separator. A Segment shorter than four
         ' characters makes Right throw. A trailing "'" is not removed, so it stays on the last
         ' field that is read.
-        cadsin = Right(Segment, Len(Segment) - 4)
+        TextoSegmento = Right(Segment, Len(Segment) - 4)
 
         ' Fields are taken by position after splitting on Delimiter alone. Pieces beyond the last
         ' output are ignored.
-        Aplicacion = Split(cadsin, Delimiter)
+        Campos = Split(TextoSegmento, Delimiter)
 
         ' Each guard leaves a ByRef argument as the caller passed it when the segment has fewer
         ' pieces, so outputs are not cleared between reads.
-        If UBound(Aplicacion) >= 0 Then DE6311 = Aplicacion(0)
-        If UBound(Aplicacion) >= 1 Then DE6313 = Aplicacion(1)
-        If UBound(Aplicacion) >= 2 Then DE6321 = Aplicacion(2)
-        If UBound(Aplicacion) >= 3 Then DE6155 = Aplicacion(3)
-        If UBound(Aplicacion) >= 4 Then DE6411 = Aplicacion(4)
-        If UBound(Aplicacion) >= 5 Then DE6314 = Aplicacion(5)
-        If UBound(Aplicacion) >= 6 Then DE6162 = Aplicacion(6)
-        If UBound(Aplicacion) >= 7 Then DE6152 = Aplicacion(7)
-        If UBound(Aplicacion) >= 8 Then DE7383 = Aplicacion(8)
+        If UBound(Campos) >= 0 Then DE6311 = Campos(0)
+        If UBound(Campos) >= 1 Then DE6313 = Campos(1)
+        If UBound(Campos) >= 2 Then DE6321 = Campos(2)
+        If UBound(Campos) >= 3 Then DE6155 = Campos(3)
+        If UBound(Campos) >= 4 Then DE6411 = Campos(4)
+        If UBound(Campos) >= 5 Then DE6314 = Campos(5)
+        If UBound(Campos) >= 6 Then DE6162 = Campos(6)
+        If UBound(Campos) >= 7 Then DE6152 = Campos(7)
+        If UBound(Campos) >= 8 Then DE7383 = Campos(8)
 
     End Sub
 #End Region
@@ -90,46 +90,46 @@ HayError:
     End Sub
     Public Sub SegmentMEMRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE7449 As String, ByRef DE7451 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE7450 As String, ByRef DE7453 As String, ByRef DE1131_1 As String, ByRef DE3055_1 As String, ByRef DE7452 As String, ByRef DE7455 As String, ByRef DE7457 As String, ByRef DE1131_2 As String, ByRef DE3055_2 As String, ByRef DE7456 As String, ByRef DE5243 As String, ByRef DE1131_3 As String, ByRef DE3055_3 As String, ByRef DE5242 As String, ByRef DE5275 As String, ByRef DE1131_4 As String, ByRef DE3055_4 As String, ByRef DE5275_1 As String, ByRef DE1131_5 As String, ByRef DE3055_5 As String, ByRef DE4295 As String, ByRef DE1131_6 As String, ByRef DE3055_6 As String, ByRef DE4294 As String)
 
-        Dim cadsin As String
-        Dim Aplicacion
+        Dim TextoSegmento As String
+        Dim Campos
 
 
         ' Same parsing rules as SegmentMEARead: a segment shorter than four characters throws, and
         ' the trailing "'" stays on the last piece.
-        cadsin = Right(Segment, Len(Segment) - 4)
+        TextoSegmento = Right(Segment, Len(Segment) - 4)
 
-        Aplicacion = Split(cadsin, Delimiter)
+        Campos = Split(TextoSegmento, Delimiter)
 
         ' The 28 outputs map to pieces 0 to 27 in the order of the write parameters. Missing
         ' pieces leave the caller's values untouched.
-        If UBound(Aplicacion) >= 0 Then DE7449 = Aplicacion(0)
-        If UBound(Aplicacion) >= 1 Then DE7451 = Aplicacion(1)
-        If UBound(Aplicacion) >= 2 Then DE1131 = Aplicacion(2)
-        If UBound(Aplicacion) >= 3 Then DE3055 = Aplicacion(3)
-        If UBound(Aplicacion) >= 4 Then DE7450 = Aplicacion(4)
-        If UBound(Aplicacion) >= 5 Then DE7453 = Aplicacion(5)
-        If UBound(Aplicacion) >= 6 Then DE1131_1 = Aplicacion(6)
-        If UBound(Aplicacion) >= 7 Then DE3055_1 = Aplicacion(7)
-        If UBound(Aplicacion) >= 8 Then DE7452 = Aplicacion(8)
-        If UBound(Aplicacion) >= 9 Then DE7455 = Aplicacion(9)
-        If UBound(Aplicacion) >= 10 Then DE7457 = Aplicacion(10)
-        If UBound(Aplicacion) >= 11 Then DE1131_2 = Aplicacion(11)
-        If UBound(Aplicacion) >= 12 Then DE3055_2 = Aplicacion(12)
-        If UBound(Aplicacion) >= 13 Then DE7456 = Aplicacion(13)
-        If UBound(Aplicacion) >= 14 Then DE5243 = Aplicacion(14)
-        If UBound(Aplicacion) >= 15 Then DE1131_3 = Aplicacion(15)
-        If UBound(Aplicacion) >= 16 Then DE3055_3 = Aplicacion(16)
-        If UBound(Aplicacion) >= 17 Then DE5242 = Aplicacion(17)
-        If UBound(Aplicacion) >= 18 Then DE5275 = Aplicacion(18)
-        If UBound(Aplicacion) >= 19 Then DE1131_4 = Aplicacion(19)
-        If UBound(Aplicacion) >= 20 Then DE3055_4 = Aplicacion(20)
-        If UBound(Aplicacion) >= 21 Then DE5275_1 = Aplicacion(21)
-        If UBound(Aplicacion) >= 22 Then DE1131_5 = Aplicacion(22)
-        If UBound(Aplicacion) >= 23 Then DE3055_5 = Aplicacion(23)
-        If UBound(Aplicacion) >= 24 Then DE4295 = Aplicacion(24)
-        If UBound(Aplicacion) >= 25 Then DE1131_6 = Aplicacion(25)
-        If UBound(Aplicacion) >= 26 Then DE3055_6 = Aplicacion(26)
-        If UBound(Aplicacion) >= 27 Then DE4294 = Aplicacion(27)
+        If UBound(Campos) >= 0 Then DE7449 = Campos(0)
+        If UBound(Campos) >= 1 Then DE7451 = Campos(1)
+        If UBound(Campos) >= 2 Then DE1131 = Campos(2)
+        If UBound(Campos) >= 3 Then DE3055 = Campos(3)
+        If UBound(Campos) >= 4 Then DE7450 = Campos(4)
+        If UBound(Campos) >= 5 Then DE7453 = Campos(5)
+        If UBound(Campos) >= 6 Then DE1131_1 = Campos(6)
+        If UBound(Campos) >= 7 Then DE3055_1 = Campos(7)
+        If UBound(Campos) >= 8 Then DE7452 = Campos(8)
+        If UBound(Campos) >= 9 Then DE7455 = Campos(9)
+        If UBound(Campos) >= 10 Then DE7457 = Campos(10)
+        If UBound(Campos) >= 11 Then DE1131_2 = Campos(11)
+        If UBound(Campos) >= 12 Then DE3055_2 = Campos(12)
+        If UBound(Campos) >= 13 Then DE7456 = Campos(13)
+        If UBound(Campos) >= 14 Then DE5243 = Campos(14)
+        If UBound(Campos) >= 15 Then DE1131_3 = Campos(15)
+        If UBound(Campos) >= 16 Then DE3055_3 = Campos(16)
+        If UBound(Campos) >= 17 Then DE5242 = Campos(17)
+        If UBound(Campos) >= 18 Then DE5275 = Campos(18)
+        If UBound(Campos) >= 19 Then DE1131_4 = Campos(19)
+        If UBound(Campos) >= 20 Then DE3055_4 = Campos(20)
+        If UBound(Campos) >= 21 Then DE5275_1 = Campos(21)
+        If UBound(Campos) >= 22 Then DE1131_5 = Campos(22)
+        If UBound(Campos) >= 23 Then DE3055_5 = Campos(23)
+        If UBound(Campos) >= 24 Then DE4295 = Campos(24)
+        If UBound(Campos) >= 25 Then DE1131_6 = Campos(25)
+        If UBound(Campos) >= 26 Then DE3055_6 = Campos(26)
+        If UBound(Campos) >= 27 Then DE4294 = Campos(27)
 
     End Sub
 #End Region

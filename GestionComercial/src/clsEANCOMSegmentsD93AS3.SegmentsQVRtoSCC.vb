@@ -16,22 +16,22 @@ Partial Public Class clsEANCOMSegmentsD93AS3
     End Sub
     Public Sub SegmentQVRRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE6064 As String, ByRef DE6063 As String, ByRef DE4221 As String, ByRef DE4295 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE4294 As String)
         'Quantity variances
-        Dim SegTMP As String
-        Dim SegSTR As Object
+        Dim TextoSegmento As String
+        Dim Campos As Object
         ' Right keeps the last Len - 4 characters, dropping the three-letter tag and the "+" after
         ' it. A segment shorter than four characters gives a negative length, and Right then
         ' throws.
-        SegTMP = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) '  Quita "QVR+"
-        SegSTR = Split(SegTMP, Delimiter)
+        TextoSegmento = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) '  Quita "QVR+"
+        Campos = Split(TextoSegmento, Delimiter)
         ' Pieces are assigned by position only. An output with no matching piece is not cleared;
         ' being ByRef, it keeps the caller's earlier value.
-        If UBound(SegSTR) >= 0 Then DE6064 = SegSTR(0)
-        If UBound(SegSTR) >= 1 Then DE6063 = SegSTR(1)
-        If UBound(SegSTR) >= 2 Then DE4221 = SegSTR(2)
-        If UBound(SegSTR) >= 3 Then DE4295 = SegSTR(3)
-        If UBound(SegSTR) >= 4 Then DE1131 = SegSTR(4)
-        If UBound(SegSTR) >= 5 Then DE3055 = SegSTR(5)
-        If UBound(SegSTR) >= 6 Then DE4294 = SegSTR(6)
+        If UBound(Campos) >= 0 Then DE6064 = Campos(0)
+        If UBound(Campos) >= 1 Then DE6063 = Campos(1)
+        If UBound(Campos) >= 2 Then DE4221 = Campos(2)
+        If UBound(Campos) >= 3 Then DE4295 = Campos(3)
+        If UBound(Campos) >= 4 Then DE1131 = Campos(4)
+        If UBound(Campos) >= 5 Then DE3055 = Campos(5)
+        If UBound(Campos) >= 6 Then DE4294 = Campos(6)
     End Sub
 
     Public Sub SegmentRCSWrite(ByRef DE7293 As String, ByRef DE7295 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE1229 As String)
@@ -45,15 +45,15 @@ Partial Public Class clsEANCOMSegmentsD93AS3
     End Sub
     Public Sub SegmentRCSRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE7293 As String, ByRef DE7295 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE1229 As String)
         'Requirements and conditions section
-        Dim SegTMP As String
-        Dim SegSTR As Object
-        SegTMP = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) '  Quita "RCS+"
-        SegSTR = Split(SegTMP, Delimiter)
-        If UBound(SegSTR) >= 0 Then DE7293 = SegSTR(0)
-        If UBound(SegSTR) >= 1 Then DE7295 = SegSTR(1)
-        If UBound(SegSTR) >= 2 Then DE1131 = SegSTR(2)
-        If UBound(SegSTR) >= 3 Then DE3055 = SegSTR(3)
-        If UBound(SegSTR) >= 4 Then DE1229 = SegSTR(4)
+        Dim TextoSegmento As String
+        Dim Campos As Object
+        TextoSegmento = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) '  Quita "RCS+"
+        Campos = Split(TextoSegmento, Delimiter)
+        If UBound(Campos) >= 0 Then DE7293 = Campos(0)
+        If UBound(Campos) >= 1 Then DE7295 = Campos(1)
+        If UBound(Campos) >= 2 Then DE1131 = Campos(2)
+        If UBound(Campos) >= 3 Then DE3055 = Campos(3)
+        If UBound(Campos) >= 4 Then DE1229 = Campos(4)
     End Sub
 
     Public Sub SegmentRELWrite(ByRef DE9141 As String, ByRef DE9143 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE9142 As String)
@@ -67,15 +67,15 @@ Partial Public Class clsEANCOMSegmentsD93AS3
     End Sub
     Public Sub SegmentRELRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE9141 As String, ByRef DE9143 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE9142 As String)
         'Relationship
-        Dim SegTMP As String
-        Dim SegSTR As Object
-        SegTMP = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) '  Quita "REL+"
-        SegSTR = Split(SegTMP, Delimiter)
-        If UBound(SegSTR) >= 0 Then DE9141 = SegSTR(0)
-        If UBound(SegSTR) >= 1 Then DE9143 = SegSTR(1)
-        If UBound(SegSTR) >= 2 Then DE1131 = SegSTR(2)
-        If UBound(SegSTR) >= 3 Then DE3055 = SegSTR(3)
-        If UBound(SegSTR) >= 4 Then DE9142 = SegSTR(4)
+        Dim TextoSegmento As String
+        Dim Campos As Object
+        TextoSegmento = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) '  Quita "REL+"
+        Campos = Split(TextoSegmento, Delimiter)
+        If UBound(Campos) >= 0 Then DE9141 = Campos(0)
+        If UBound(Campos) >= 1 Then DE9143 = Campos(1)
+        If UBound(Campos) >= 2 Then DE1131 = Campos(2)
+        If UBound(Campos) >= 3 Then DE3055 = Campos(3)
+        If UBound(Campos) >= 4 Then DE9142 = Campos(4)
     End Sub
 
     Public Sub SegmentRFFWrite(ByRef DE1153 As String, ByRef DE1154 As String, ByRef DE1156 As String, ByRef DE4000 As String)
@@ -88,16 +88,16 @@ Partial Public Class clsEANCOMSegmentsD93AS3
     End Sub
     Public Sub SegmentRFFRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE1153 As String, ByRef DE1154 As String, ByRef DE1156 As String, ByRef DE4000 As String)
         'Reference
-        Dim SegTMP As String
-        Dim SegSTR As Object
-        SegTMP = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) '  Quita "RFF+"
-        SegSTR = Split(SegTMP, Delimiter)
+        Dim TextoSegmento As String
+        Dim Campos As Object
+        TextoSegmento = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) '  Quita "RFF+"
+        Campos = Split(TextoSegmento, Delimiter)
         ' Example: "RFF+ON:12345" with Delimiter ":" leaves "ON:12345", giving DE1153 = "ON" and
         ' DE1154 = "12345". DE1156 and DE4000 keep whatever the caller passed in.
-        If UBound(SegSTR) >= 0 Then DE1153 = SegSTR(0)
-        If UBound(SegSTR) >= 1 Then DE1154 = SegSTR(1)
-        If UBound(SegSTR) >= 2 Then DE1156 = SegSTR(2)
-        If UBound(SegSTR) >= 3 Then DE4000 = SegSTR(3)
+        If UBound(Campos) >= 0 Then DE1153 = Campos(0)
+        If UBound(Campos) >= 1 Then DE1154 = Campos(1)
+        If UBound(Campos) >= 2 Then DE1156 = Campos(2)
+        If UBound(Campos) >= 3 Then DE4000 = Campos(3)
     End Sub
 
     Public Sub SegmentRNGWrite(ByRef DE6167 As String, ByRef DE6411 As String, ByRef DE6162 As String, ByRef DE6152 As String)
@@ -111,14 +111,14 @@ Partial Public Class clsEANCOMSegmentsD93AS3
     End Sub
     Public Sub SegmentRNGRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE6167 As String, ByRef DE6411 As String, ByRef DE6162 As String, ByRef DE6152 As String)
         'Range details
-        Dim SegTMP As String
-        Dim SegSTR As Object
-        SegTMP = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) '  Quita "RNG+"
-        SegSTR = Split(SegTMP, Delimiter)
-        If UBound(SegSTR) >= 0 Then DE6167 = SegSTR(0)
-        If UBound(SegSTR) >= 1 Then DE6411 = SegSTR(1)
-        If UBound(SegSTR) >= 2 Then DE6162 = SegSTR(2)
-        If UBound(SegSTR) >= 3 Then DE6152 = SegSTR(3)
+        Dim TextoSegmento As String
+        Dim Campos As Object
+        TextoSegmento = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) '  Quita "RNG+"
+        Campos = Split(TextoSegmento, Delimiter)
+        If UBound(Campos) >= 0 Then DE6167 = Campos(0)
+        If UBound(Campos) >= 1 Then DE6411 = Campos(1)
+        If UBound(Campos) >= 2 Then DE6162 = Campos(2)
+        If UBound(Campos) >= 3 Then DE6152 = Campos(3)
     End Sub
 
     Public Sub SegmentRTEWrite(ByRef DE5419 As String, ByRef DE5420 As String, ByRef DE5284 As String, ByRef DE6411 As String)
@@ -134,14 +134,14 @@ Partial Public Class clsEANCOMSegmentsD93AS3
     End Sub
     Public Sub SegmentRTERead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE5419 As String, ByRef DE5420 As String, ByRef DE5284 As String, ByRef DE6411 As String)
         'Rate details
-        Dim SegTMP As String
-        Dim SegSTR As Object
-        SegTMP = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) '  Quita "RTE+"
-        SegSTR = Split(SegTMP, Delimiter)
-        If UBound(SegSTR) >= 0 Then DE5419 = SegSTR(0)
-        If UBound(SegSTR) >= 1 Then DE5420 = SegSTR(1)
-        If UBound(SegSTR) >= 2 Then DE5284 = SegSTR(2)
-        If UBound(SegSTR) >= 3 Then DE6411 = SegSTR(3)
+        Dim TextoSegmento As String
+        Dim Campos As Object
+        TextoSegmento = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) '  Quita "RTE+"
+        Campos = Split(TextoSegmento, Delimiter)
+        If UBound(Campos) >= 0 Then DE5419 = Campos(0)
+        If UBound(Campos) >= 1 Then DE5420 = Campos(1)
+        If UBound(Campos) >= 2 Then DE5284 = Campos(2)
+        If UBound(Campos) >= 3 Then DE6411 = Campos(3)
     End Sub
 
     Public Sub SegmentSCCWrite(ByRef DE4017 As String, ByRef DE4493 As String, ByRef DE2013 As String, ByRef DE2015 As String, ByRef DE2017 As String)
@@ -155,15 +155,15 @@ Partial Public Class clsEANCOMSegmentsD93AS3
     End Sub
     Public Sub SegmentSCCRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE4017 As String, ByRef DE4493 As String, ByRef DE2013 As String, ByRef DE2015 As String, ByRef DE2017 As String)
         'Scheduling conditions
-        Dim SegTMP As String
-        Dim SegSTR As Object
-        SegTMP = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) '  Quita "SCC+"
-        SegSTR = Split(SegTMP, Delimiter)
-        If UBound(SegSTR) >= 0 Then DE4017 = SegSTR(0)
-        If UBound(SegSTR) >= 1 Then DE4493 = SegSTR(1)
-        If UBound(SegSTR) >= 2 Then DE2013 = SegSTR(2)
-        If UBound(SegSTR) >= 3 Then DE2015 = SegSTR(3)
-        If UBound(SegSTR) >= 4 Then DE2017 = SegSTR(4)
+        Dim TextoSegmento As String
+        Dim Campos As Object
+        TextoSegmento = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4) '  Quita "SCC+"
+        Campos = Split(TextoSegmento, Delimiter)
+        If UBound(Campos) >= 0 Then DE4017 = Campos(0)
+        If UBound(Campos) >= 1 Then DE4493 = Campos(1)
+        If UBound(Campos) >= 2 Then DE2013 = Campos(2)
+        If UBound(Campos) >= 3 Then DE2015 = Campos(3)
+        If UBound(Campos) >= 4 Then DE2017 = Campos(4)
     End Sub
 
 End Class

@@ -40,11 +40,11 @@ Imports TextBoxConFormatoVB
     End Sub
 
     Public Sub SegmentAGRWrite(ByRef DE7431 As String, ByRef DE7433 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE7434 As String, ByRef DE9419 As String)
-        Dim DE As String
+        Dim Segmento As String
         Dim Valor As String
         Dim Valor2 As String
 
-        DE = "AGR+"
+        Segmento = "AGR+"
         Valor2 = TratarTexto(DE7431, 3)
         Valor = TratarTexto(DE7433, 3)
         ' Valor2 first holds DE7431 and is then reused for the whole composite. DEComp takes
@@ -52,136 +52,136 @@ Imports TextBoxConFormatoVB
         Valor2 = DEComp(Valor2, Valor, TratarTexto(DE1131, 3), TratarTexto(DE3055, 3), TratarTexto(DE7434, 70), "", "", "", "", "")
         Valor = TratarTexto(DE9419, 3)
         ' DE9419 goes after the composite as a separate simple element.
-        DE = DE & Valor2 & DESimp(Valor) & "'"
-        EscribeSegmento(DE)
+        Segmento = Segmento & Valor2 & DESimp(Valor) & "'"
+        EscribeSegmento(Segmento)
     End Sub
 
     Public Sub SegmentAGRRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE7431 As String, ByRef DE7433 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE7434 As String, ByRef DE9419 As String)
-        Dim Actuales As String
-        Dim Cadena As Object
+        Dim TextoSegmento As String
+        Dim Campos As Object
 
 
         'Cojo el resto de la cadena para tratar
-        Actuales = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4)
+        TextoSegmento = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4)
         'No necesito la función DarFormato del módulo VBFuncionesAuxiliares-TradEANCOM porque el delimitador está fijado a la E0.
         'Obtener el primer y sucesivos campo
-        Cadena = Split(Actuales, Delimiter)
+        Campos = Split(TextoSegmento, Delimiter)
 
         ' Fields missing from the segment leave their ByRef arguments unchanged rather than
         ' cleared. Extra fields are ignored. Right(Segment, Len(Segment) - 4) drops only the
         ' 4-character tag, so a segment shorter than 4 characters raises an error. Any
         ' terminator in Segment stays in the last field.
-        If UBound(Cadena) >= 0 Then DE7431 = Cadena(0)
-        If UBound(Cadena) >= 1 Then DE7433 = Cadena(1)
-        If UBound(Cadena) >= 2 Then DE1131 = Cadena(2)
-        If UBound(Cadena) >= 3 Then DE3055 = Cadena(3)
-        If UBound(Cadena) >= 4 Then DE7434 = Cadena(4)
-        If UBound(Cadena) >= 5 Then DE9419 = Cadena(5)
+        If UBound(Campos) >= 0 Then DE7431 = Campos(0)
+        If UBound(Campos) >= 1 Then DE7433 = Campos(1)
+        If UBound(Campos) >= 2 Then DE1131 = Campos(2)
+        If UBound(Campos) >= 3 Then DE3055 = Campos(3)
+        If UBound(Campos) >= 4 Then DE7434 = Campos(4)
+        If UBound(Campos) >= 5 Then DE9419 = Campos(5)
     End Sub
 
     Public Sub SegmentAJTWrite(ByRef DE4465 As String, ByRef DE1082 As String)
-        Dim DE As String
+        Dim Segmento As String
 
         ' When DE4465 is empty, nothing is written at all, so the segment count does not
         ' change.
         If DE4465 = "" Then Exit Sub
-        DE = "AJT+"
+        Segmento = "AJT+"
         ' DE1082 does not go through TratarTexto, so its length is not limited here.
-        DE = DE & DESimp(TratarTexto(DE4465, 3)) & DESimp(DE1082) & "'"
-        EscribeSegmento(DE)
+        Segmento = Segmento & DESimp(TratarTexto(DE4465, 3)) & DESimp(DE1082) & "'"
+        EscribeSegmento(Segmento)
     End Sub
     Public Sub SegmentAJTRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE4465 As String, ByRef DE1082 As String)
-        Dim Actuales As String
-        Dim Cadena As Object
+        Dim TextoSegmento As String
+        Dim Campos As Object
 
         'Cojo el resto de la cadena para tratar
-        Actuales = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4)
+        TextoSegmento = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4)
 
         'No necesito la función DarFormato del módulo VBFuncionesAuxiliares-TradEANCOM porque el delimitador está fijado a la E0.
         'Obtener el primer y sucesivos campos
-        Cadena = Split(Actuales, Delimiter)
+        Campos = Split(TextoSegmento, Delimiter)
 
-        If UBound(Cadena) >= 0 Then DE4465 = Cadena(0)
-        If UBound(Cadena) >= 1 Then DE1082 = Cadena(1)
+        If UBound(Campos) >= 0 Then DE4465 = Campos(0)
+        If UBound(Campos) >= 1 Then DE1082 = Campos(1)
     End Sub
 
     Public Sub SegmentALCWrite(ByRef DE5463 As String, ByRef DE1230 As String, ByRef DE5189 As String, ByRef DE4471 As String, ByRef DE1227 As String, ByRef DE7161 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE7160 As String)
-        Dim DE As String
+        Dim Segmento As String
         ' When DE5463 is empty, no ALC segment is written, even if the other fields have
         ' values.
         If DE5463 = "" Then Exit Sub
-        DE = "ALC+" & DESimp(TratarTexto(DE5463, 3)) & DEComp(TratarTexto(DE1230, 35), TratarTexto(DE5189, 3), "", "", "", "", "", "", "", "") & DESimp(TratarTexto(DE4471, 3)) & DESimp(TratarTexto(DE1227, 3)) & DEComp(TratarTexto(DE7161, 3), TratarTexto(DE1131, 3), TratarTexto(DE3055, 3), TratarTexto(DE7160, 35), "", "", "", "", "", "") & "'"
-        EscribeSegmento(DE)
+        Segmento = "ALC+" & DESimp(TratarTexto(DE5463, 3)) & DEComp(TratarTexto(DE1230, 35), TratarTexto(DE5189, 3), "", "", "", "", "", "", "", "") & DESimp(TratarTexto(DE4471, 3)) & DESimp(TratarTexto(DE1227, 3)) & DEComp(TratarTexto(DE7161, 3), TratarTexto(DE1131, 3), TratarTexto(DE3055, 3), TratarTexto(DE7160, 35), "", "", "", "", "", "") & "'"
+        EscribeSegmento(Segmento)
     End Sub
     Public Sub SegmentALCRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE5463 As String, ByRef DE1230 As String, ByRef DE5189 As String, ByRef DE4471 As String, ByRef DE1227 As String, ByRef DE7161 As String, ByRef DE1131 As String, ByRef DE3055 As String, ByRef DE7160 As String)
-        Dim Actuales As String
-        Dim Cadena As Object
+        Dim TextoSegmento As String
+        Dim Campos As Object
 
         'Cojo el resto de la cadena para tratar
-        Actuales = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4)
+        TextoSegmento = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4)
 
         'No necesito la función DarFormato del módulo VBFuncionesAuxiliares-TradEANCOM porque el delimitador está fijado a la E0.
         'Obtener el primer y sucesivos campos
-        Cadena = Split(Actuales, Delimiter)
+        Campos = Split(TextoSegmento, Delimiter)
 
-        If UBound(Cadena) >= 0 Then DE5463 = Cadena(0)
-        If UBound(Cadena) >= 1 Then DE1230 = Cadena(1)
-        If UBound(Cadena) >= 2 Then DE5189 = Cadena(2)
-        If UBound(Cadena) >= 3 Then DE4471 = Cadena(3)
-        If UBound(Cadena) >= 4 Then DE1227 = Cadena(4)
-        If UBound(Cadena) >= 5 Then DE7161 = Cadena(5)
-        If UBound(Cadena) >= 6 Then DE1131 = Cadena(6)
-        If UBound(Cadena) >= 7 Then DE3055 = Cadena(7)
-        If UBound(Cadena) >= 8 Then DE7160 = Cadena(8)
+        If UBound(Campos) >= 0 Then DE5463 = Campos(0)
+        If UBound(Campos) >= 1 Then DE1230 = Campos(1)
+        If UBound(Campos) >= 2 Then DE5189 = Campos(2)
+        If UBound(Campos) >= 3 Then DE4471 = Campos(3)
+        If UBound(Campos) >= 4 Then DE1227 = Campos(4)
+        If UBound(Campos) >= 5 Then DE7161 = Campos(5)
+        If UBound(Campos) >= 6 Then DE1131 = Campos(6)
+        If UBound(Campos) >= 7 Then DE3055 = Campos(7)
+        If UBound(Campos) >= 8 Then DE7160 = Campos(8)
     End Sub
 
     Public Sub SegmentALIWrite(ByRef DE3239 As String, ByRef DE9213 As String, ByRef DE4183 As String, ByRef DE4183_1 As String, ByRef DE4183_2 As String, ByRef DE4183_3 As String, ByRef DE4183_4 As String)
-        Dim DE As String
+        Dim Segmento As String
 
-        DE = "ALI+" & DESimp(TratarTexto(DE3239, 3)) & DESimp(TratarTexto(DE9213, 3)) & DESimp(TratarTexto(DE4183, 3)) & DESimp(TratarTexto(DE4183_1, 3)) & DESimp(TratarTexto(DE4183_2, 3)) & DESimp(TratarTexto(DE4183_3, 3)) & DESimp(TratarTexto(DE4183_4, 3)) & "'"
-        EscribeSegmento(DE)
+        Segmento = "ALI+" & DESimp(TratarTexto(DE3239, 3)) & DESimp(TratarTexto(DE9213, 3)) & DESimp(TratarTexto(DE4183, 3)) & DESimp(TratarTexto(DE4183_1, 3)) & DESimp(TratarTexto(DE4183_2, 3)) & DESimp(TratarTexto(DE4183_3, 3)) & DESimp(TratarTexto(DE4183_4, 3)) & "'"
+        EscribeSegmento(Segmento)
     End Sub
     Public Sub SegmentALIRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE3239 As String, ByRef DE9213 As String, ByRef DE4183 As String, ByRef DE4183_1 As String, ByRef DE4183_2 As String, ByRef DE4183_3 As String, ByRef DE4183_4 As String)
-        Dim Actuales As String
-        Dim Cadena As Object
+        Dim TextoSegmento As String
+        Dim Campos As Object
 
         'Cojo el resto de la cadena para tratar
-        Actuales = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4)
+        TextoSegmento = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4)
         'No necesito la función DarFormato del módulo VBFuncionesAuxiliares-TradEANCOM porque el delimitador está fijado a la E0.
         'Obtener el primer y sucesivos campos
-        Cadena = Split(Actuales, Delimiter)
+        Campos = Split(TextoSegmento, Delimiter)
 
-        If UBound(Cadena) >= 0 Then DE3239 = Cadena(0)
-        If UBound(Cadena) >= 1 Then DE9213 = Cadena(1)
-        If UBound(Cadena) >= 2 Then DE4183 = Cadena(2)
-        If UBound(Cadena) >= 3 Then DE4183_1 = Cadena(3)
-        If UBound(Cadena) >= 4 Then DE4183_2 = Cadena(4)
-        If UBound(Cadena) >= 5 Then DE4183_3 = Cadena(5)
-        If UBound(Cadena) >= 6 Then DE4183_4 = Cadena(6)
+        If UBound(Campos) >= 0 Then DE3239 = Campos(0)
+        If UBound(Campos) >= 1 Then DE9213 = Campos(1)
+        If UBound(Campos) >= 2 Then DE4183 = Campos(2)
+        If UBound(Campos) >= 3 Then DE4183_1 = Campos(3)
+        If UBound(Campos) >= 4 Then DE4183_2 = Campos(4)
+        If UBound(Campos) >= 5 Then DE4183_3 = Campos(5)
+        If UBound(Campos) >= 6 Then DE4183_4 = Campos(6)
     End Sub
 
     Public Sub SegmentAPIWrite(ByRef DE4043 As String, ByRef DE5394 As String, ByRef DE5393 As String, ByRef DE4295 As String, ByRef DE4294 As String)
-        Dim DE As String
+        Dim Segmento As String
 
         ' DE5394 does not go through TratarTexto, unlike the other components.
-        DE = "API+" & DESimp(TratarTexto(DE4043, 3)) & DEComp(DE5394, TratarTexto(DE5393, 3), "", "", "", "", "", "", "", "") & DEComp(TratarTexto(DE4295, 3), TratarTexto(DE4294, 35), "", "", "", "", "", "", "", "") & "'"
-        EscribeSegmento(DE)
+        Segmento = "API+" & DESimp(TratarTexto(DE4043, 3)) & DEComp(DE5394, TratarTexto(DE5393, 3), "", "", "", "", "", "", "", "") & DEComp(TratarTexto(DE4295, 3), TratarTexto(DE4294, 35), "", "", "", "", "", "", "", "") & "'"
+        EscribeSegmento(Segmento)
     End Sub
     Public Sub SegmentAPIRead(ByRef Segment As String, ByRef Delimiter As String, ByRef DE4043 As String, ByRef DE5394 As String, ByRef DE5393 As String, ByRef DE4295 As String, ByRef DE4294 As String)
-        Dim Actuales As String
-        Dim Cadena As Object
+        Dim TextoSegmento As String
+        Dim Campos As Object
 
         'Cojo el resto de la cadena para tratar
-        Actuales = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4)
+        TextoSegmento = Microsoft.VisualBasic.Right(Segment, Len(Segment) - 4)
         'No necesito la función DarFormato del módulo VBFuncionesAuxiliares-TradEANCOM porque el delimitador está fijado a la E0.
         'Obtener el primer y sucesivos campos
-        Cadena = Split(Actuales, Delimiter)
+        Campos = Split(TextoSegmento, Delimiter)
 
-        If UBound(Cadena) >= 0 Then DE4043 = Cadena(0)
-        If UBound(Cadena) >= 1 Then DE5394 = Cadena(1)
-        If UBound(Cadena) >= 2 Then DE5393 = Cadena(2)
-        If UBound(Cadena) >= 3 Then DE4295 = Cadena(3)
-        If UBound(Cadena) >= 4 Then DE4294 = Cadena(4)
+        If UBound(Campos) >= 0 Then DE4043 = Campos(0)
+        If UBound(Campos) >= 1 Then DE5394 = Campos(1)
+        If UBound(Campos) >= 2 Then DE5393 = Campos(2)
+        If UBound(Campos) >= 3 Then DE4295 = Campos(3)
+        If UBound(Campos) >= 4 Then DE4294 = Campos(4)
     End Sub
 
 
