@@ -4,7 +4,7 @@ Imports System.Data.SqlClient
 
 
 Partial Public Class clsEANCOMSegmentsD93AS3
-#Region "Declaraciones"
+#Region "Segmentos"
 
 #Region "Segmento BUS"
     ' BUS+3055+4025+4022+3279+4383+3055+4463
