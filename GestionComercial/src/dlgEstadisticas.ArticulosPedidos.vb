@@ -17,7 +17,7 @@ Partial Public Class dlgEstadisticas
     Friend WithEvents Label41 As System.Windows.Forms.Label
     Friend WithEvents lbTotalBenef2 As System.Windows.Forms.Label
 
-    Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Dim Datos3 As New DataSet
         Dim Datos4 As New DataSet
         Dim Imp As Double

@@ -434,7 +434,7 @@ Partial Public Class dlgEstadisticas
     ''' <summary>
     ''' The list is loaded before the summary.
     ''' </summary>
-    Private Sub Button5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFiltrar5.Click
+    Private Sub btnFiltrar5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFiltrar5.Click
         CargarListaVentas2()
         CargarResumenVentas2()
     End Sub
