@@ -25,10 +25,10 @@ Partial Public Class dlgEstadisticas
         Dim Benef As Double
         Dim BuscaEnt As String
         Dim BuscaArt2 As String = ""
-        Dim BuscaCA As String = ""
+        Dim BuscaColor As String = ""
         Dim Texto As String
         Dim BuscaClt3 As String = ""
-        Dim BuscaEstados As String = ""
+        Dim BuscaTalla As String = ""
         Dim TextoBuscaArt As String
 
         If chNombre6.Checked And txtArticulo6.Text <> "" Then
@@ -43,17 +43,17 @@ Partial Public Class dlgEstadisticas
         If cbColores6.SelectedIndex > 0 Then
             ' The combo text must have the form "x - value", since the part after the first "-" is
             ' the colour compared. Index 0 is the no-filter entry, so it adds no condition.
-            BuscaCA = " AND ArticulosPedidos.Color='" & Replace(cbColores6.Text.Split(New Char() {"-"c}, 2)(1).Trim, "'", "''") & "' "
+            BuscaColor = " AND ArticulosPedidos.Color='" & Replace(cbColores6.Text.Split(New Char() {"-"c}, 2)(1).Trim, "'", "''") & "' "
         Else
-            BuscaCA = ""
+            BuscaColor = ""
         End If
 
         If cbTallas6.SelectedIndex > 0 Then
             ' The size combo follows the same "x - value" rule as the colour combo, with index 0
             ' meaning no filter.
-            BuscaEstados = " AND ArticulosPedidos.Talla='" & Replace(cbTallas6.Text.Split(New Char() {"-"c}, 2)(1).Trim, "'", "''") & "' "
+            BuscaTalla = " AND ArticulosPedidos.Talla='" & Replace(cbTallas6.Text.Split(New Char() {"-"c}, 2)(1).Trim, "'", "''") & "' "
         Else
-            BuscaEstados = ""
+            BuscaTalla = ""
         End If
 
         If chCliente3.Checked Then
@@ -93,7 +93,7 @@ Partial Public Class dlgEstadisticas
             ConsultaSQL(" SELECT     Articulos.Nombre, Articulos.Referencia2, Articulos.Referencia,ArticulosPedidos.Talla,ArticulosPedidos.Color, Articulos.NArticulo, ISNULL(SUM(ArticulosPedidos.Importe), 0) AS Imp, ISNULL(SUM(ArticulosPedidos.Cantidad), 0)  AS Cant ,AVG(IsNull(PreciosCosteArticulos.PrecioCoste,0))*ISNULL(SUM(ArticulosPedidos.Cantidad), 0) AS ImporteCoste " & _
 " FROM ArticulosPedidos INNER JOIN  Pedidos ON ArticulosPedidos.NPedido = Pedidos.NPedido INNER JOIN  Articulos ON ArticulosPedidos.NArticulo = Articulos.NArticulo LEFT OUTER JOIN Clientes On Pedidos.NCliente=Clientes.NCliente " & _
 " LEFT OUTER JOIN  PreciosCosteArticulos ON PreciosCosteArticulos.NArticulo=ArticulosPedidos.NArticulo And PreciosCosteArticulos.Talla=ArticulosPedidos.Talla and PreciosCosteArticulos.Color=ArticulosPedidos.Color " & _
-" WHERE  1=1 " & TextoBuscaArt & "" & BuscaArt2 & BuscaCA & BuscaEstados & BuscaEnt & BuscaClt3 & _
+" WHERE  1=1 " & TextoBuscaArt & "" & BuscaArt2 & BuscaColor & BuscaTalla & BuscaEnt & BuscaClt3 & _
 " GROUP BY Articulos.NArticulo, Articulos.Nombre, Articulos.Referencia2, Articulos.Referencia,ArticulosPedidos.Talla,ArticulosPedidos.Color Order By NArticulo", Datos3)
             If Datos3.Tables(0).Rows.Count > 0 Then
                 Dim Datos As New DataSetImp()
@@ -124,7 +124,7 @@ Partial Public Class dlgEstadisticas
             ConsultaSQL(" SELECT     Articulos.Nombre, Articulos.Referencia2, Articulos.Referencia, Articulos.NArticulo, ISNULL(SUM(ArticulosPedidos.Importe), 0) AS Imp, ISNULL(SUM(ArticulosPedidos.Cantidad), 0)  AS Cant ,AVG(IsNull(PreciosCosteArticulos.PrecioCoste,0))*ISNULL(SUM(ArticulosPedidos.Cantidad), 0) AS ImporteCoste " & _
 " FROM ArticulosPedidos INNER JOIN  Pedidos ON ArticulosPedidos.NPedido = Pedidos.NPedido INNER JOIN  Articulos ON ArticulosPedidos.NArticulo = Articulos.NArticulo LEFT OUTER JOIN Clientes On Pedidos.NCliente=Clientes.NCliente " & _
 " LEFT OUTER JOIN  PreciosCosteArticulos ON PreciosCosteArticulos.NArticulo=ArticulosPedidos.NArticulo And PreciosCosteArticulos.Talla=ArticulosPedidos.Talla and PreciosCosteArticulos.Color=ArticulosPedidos.Color " & _
-" WHERE   1=1 " & TextoBuscaArt & "" & BuscaEnt & BuscaArt2 & BuscaCA & BuscaEstados & BuscaClt3 & _
+" WHERE   1=1 " & TextoBuscaArt & "" & BuscaEnt & BuscaArt2 & BuscaColor & BuscaTalla & BuscaClt3 & _
 " GROUP BY Articulos.NArticulo, Articulos.Nombre, Articulos.Referencia2, Articulos.Referencia Order By NArticulo", Datos3)
 
             If Datos3.Tables(0).Rows.Count > 0 Then

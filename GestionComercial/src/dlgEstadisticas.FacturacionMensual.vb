@@ -11,7 +11,7 @@ Partial Public Class dlgEstadisticas
 
     Private Sub ImprimirFacturacionMensual()
         Dim SumaCant, SumaImp As Double
-        Dim CadSeries, Per, CadNFacturas, CadAño, ImpPer, CadTalla, CadColor As String
+        Dim CadSeries, Per, CadArticulo, CadAño, ImpPer, CadTalla, CadColor As String
         Dim TMensual, TArt As New DataSet  'DataSets
         Dim Consul2Row, ArticuloRow, ArticuloRow2 As System.Data.DataRow   'Filas auxiliares
         Dim dlgImp As dlgImprimir
@@ -20,9 +20,9 @@ Partial Public Class dlgEstadisticas
         If chNombre2.Checked = True And txtArticulo2.Text <> "" Then
             ' Single quotes are doubled so the text stays inside the SQL literal. The collation
             ' makes the LIKE match ignore case and accents.
-            CadNFacturas = " AND Articulos.Nombre COLLATE SQL_Latin1_General_CP850_CI_AI LIKE '%" & txtArticulo2.Text.Replace("'", "''") & "%'"
+            CadArticulo = " AND Articulos.Nombre COLLATE SQL_Latin1_General_CP850_CI_AI LIKE '%" & txtArticulo2.Text.Replace("'", "''") & "%'"
         Else
-            CadNFacturas = ""
+            CadArticulo = ""
         End If
         If cbColores2.SelectedIndex > 0 Then
             ' Only the text after the first "-" of the combo entry is compared, so "03 - ROJO"
@@ -65,7 +65,7 @@ Partial Public Class dlgEstadisticas
         ConsultaSQL(" SELECT    Month(Facturas.Fecha) As mes, ISNULL(SUM(DetalleFactura.Importe), 0) AS Imp, ISNULL(SUM(DetalleFactura.Cantidad), 0)  AS Cant " & _
                     " FROM DetalleFactura INNER JOIN  Facturas ON DetalleFactura.NFactura = Facturas.NFactura INNER JOIN  Articulos ON DetalleFactura.NArticulo = Articulos.NArticulo LEFT OUTER JOIN" & _
                     "  SeriesFacturas ON LEFT(Facturas.NFactura, 1) = SeriesFacturas.Serie " & _
-                    " WHERE   1=1 " & CadSeries & "  AND (isNull(SeriesFacturas.proforma,'false') = 'False') " & Per & CadNFacturas & CadColor & CadTalla & _
+                    " WHERE   1=1 " & CadSeries & "  AND (isNull(SeriesFacturas.proforma,'false') = 'False') " & Per & CadArticulo & CadColor & CadTalla & _
                     " GROUP BY Month(Facturas.Fecha) order by Month(Facturas.Fecha)", TMensual)
         If TMensual.Tables(0).Rows.Count > 0 Then
             For Each Consul2Row In TMensual.Tables(0).Rows
@@ -83,7 +83,7 @@ Partial Public Class dlgEstadisticas
             ConsultaSQL(" SELECT     Articulos.Nombre, Articulos.Referencia, Articulos.NArticulo, ISNULL(SUM(DetalleFactura.Importe), 0) AS Imp, ISNULL(SUM(DetalleFactura.Cantidad), 0)  AS Cant " & _
                         " FROM DetalleFactura INNER JOIN  Facturas ON DetalleFactura.NFactura = Facturas.NFactura INNER JOIN  Articulos ON DetalleFactura.NArticulo = Articulos.NArticulo LEFT OUTER JOIN" & _
                         "  SeriesFacturas ON LEFT(Facturas.NFactura, 1) = SeriesFacturas.Serie " & _
-                        " WHERE   1=1 " & CadSeries & " AND (isNull(SeriesFacturas.proforma,'False') = 'False') " & CadAño & CadNFacturas & CadColor & CadTalla & _
+                        " WHERE   1=1 " & CadSeries & " AND (isNull(SeriesFacturas.proforma,'False') = 'False') " & CadAño & CadArticulo & CadColor & CadTalla & _
                         " GROUP BY Articulos.NArticulo, Articulos.Nombre, Articulos.Referencia Order By NArticulo", TMensual)
 
             ' With no matching article the report is not built and nothing is shown.
@@ -115,7 +115,7 @@ Partial Public Class dlgEstadisticas
             ConsultaSQL(" SELECT Articulos.Nombre, Articulos.Referencia,DetalleFactura.Talla,DetalleFactura.Color, Articulos.NArticulo, ISNULL(SUM(DetalleFactura.Importe), 0) AS Imp, ISNULL(SUM(DetalleFactura.Cantidad), 0)  AS Cant " & _
                         " FROM DetalleFactura INNER JOIN  Facturas ON DetalleFactura.NFactura = Facturas.NFactura INNER JOIN  Articulos ON DetalleFactura.NArticulo = Articulos.NArticulo LEFT OUTER JOIN" & _
                         "  SeriesFacturas ON LEFT(Facturas.NFactura, 1) = SeriesFacturas.Serie " & _
-                        " WHERE   1=1 " & CadSeries & "   AND (isNull(SeriesFacturas.proforma,'False') = 'False') " & CadAño & CadNFacturas & CadColor & CadTalla & _
+                        " WHERE   1=1 " & CadSeries & "   AND (isNull(SeriesFacturas.proforma,'False') = 'False') " & CadAño & CadArticulo & CadColor & CadTalla & _
                         " GROUP BY Articulos.NArticulo, Articulos.Nombre, Articulos.Referencia,DetalleFactura.Talla,DetalleFactura.Color Order By NArticulo", TMensual)
 
             If TMensual.Tables(0).Rows.Count > 0 Then

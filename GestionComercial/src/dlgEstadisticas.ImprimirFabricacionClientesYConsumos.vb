@@ -148,10 +148,10 @@ Partial Public Class dlgEstadisticas
         ' Only the first six header columns carry data; the rest are blank by position.
         result.Cabecera.AddCabeceraRow(SubTitulo, Tiporesultados, TituloListado, lbTotalBase.Text, lbTotalIva.Text, lbTotalFactura.Text, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
         Dim dialogo As New dlgImprimir
-        Dim ESfacturar As New listadoFacturacionMensualCli
+        Dim listado As New listadoFacturacionMensualCli
         dialogo.Owner = Me
-        ESfacturar.SetDataSource(result)
-        dialogo.Impresora.ReportSource = ESfacturar
+        listado.SetDataSource(result)
+        dialogo.Impresora.ReportSource = listado
         dialogo.Impresora.Refresh()
         dialogo.ShowDialog()
     End Sub
