@@ -4,7 +4,7 @@ Partial Public Class dlgEstadisticas
     Friend WithEvents btnBuscarCliente As System.Windows.Forms.Button
     Friend WithEvents btnBuscarCli As System.Windows.Forms.Button
 
-#Region "Código Antiguo"
+#Region "Filtros de Consumos Articulos y Ventas Mensuales Clientes"
 
     Private Sub CargarComboPoblaciones()
         Dim dstPoblaciones As New DataSet
@@ -40,7 +40,7 @@ Partial Public Class dlgEstadisticas
         cbPais.SelectedIndex = 0
         cbPais.EndUpdate()
     End Sub
-#Region "Secundario"
+#Region "Consumos Articulos"
     Private Sub cbProvincia_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cbProvincia.KeyPress
         ' Provinces can only be typed once a country is chosen. e.Handled takes RellenaCombo's
         ' result, so when it returns True the combo does not process the key itself.
@@ -325,7 +325,7 @@ Partial Public Class dlgEstadisticas
         lbTotal.Text = Format(ImporteTotal, "#,##0.00")
     End Sub
 #End Region
-#Region "Secundario1"
+#Region "Ventas Mensuales Clientes"
     Private Sub chCliente2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chCliente2.CheckedChanged
         If chCliente2.Checked = True Then
             txtNombre2.Visible = True

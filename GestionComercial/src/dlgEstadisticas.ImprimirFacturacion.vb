@@ -9,7 +9,7 @@ Partial Public Class dlgEstadisticas
     Friend WithEvents txtFamilia As System.Windows.Forms.TextBox
     Friend WithEvents chFamilia As System.Windows.Forms.CheckBox
 
-#Region "Facturacion and Pedidos"
+#Region "Facturacion"
 
     Private Sub ImprimirFacturacion()
         Dim sumCant As Double
