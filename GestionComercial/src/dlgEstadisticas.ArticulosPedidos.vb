@@ -19,7 +19,6 @@ Partial Public Class dlgEstadisticas
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Dim Datos3 As New DataSet
-        Dim Datos4 As New DataSet
         Dim Imp As Double
         Dim Cant As Double
         Dim Benef As Double
@@ -96,7 +95,6 @@ Partial Public Class dlgEstadisticas
 " WHERE  1=1 " & TextoBuscaArt & "" & BuscaArt2 & BuscaColor & BuscaTalla & BuscaEnt & BuscaClt3 & _
 " GROUP BY Articulos.NArticulo, Articulos.Nombre, Articulos.Referencia2, Articulos.Referencia,ArticulosPedidos.Talla,ArticulosPedidos.Color Order By NArticulo", Datos3)
             If Datos3.Tables(0).Rows.Count > 0 Then
-                Dim Datos As New DataSetImp()
 
                 For Each DFila As DataRow In Datos3.Tables(0).Rows
                     ' Column order is code, Referencia, Referencia2, name, size, colour, quantity,
@@ -129,7 +127,6 @@ Partial Public Class dlgEstadisticas
 
             If Datos3.Tables(0).Rows.Count > 0 Then
 
-                Dim Datos As New DataSetImp()
 
                 For Each DFila As DataRow In Datos3.Tables(0).Rows
 

@@ -23,7 +23,6 @@ Partial Public Class dlgEstadisticas
 
         Dim mensaje As String
         Dim ds1 As New DataSet
-        Dim ds2 As New DataSet
         Dim row As DataRow
 
         ' Single quotes are doubled so typed text stays inside the SQL string literal.
@@ -90,7 +89,6 @@ Partial Public Class dlgEstadisticas
                        & " WHERE  1=1 " & filtroPreforma & "  AND (isNull(SeriesFacturas.proforma,'false') = 'False') " & filtro & filtroColor & filtroTalla & filtro4 & filtro5 & " GROUP BY Articulos.NArticulo,Articulos.Referencia2, Articulos.Nombre, Articulos.Referencia,DetalleFactura.Talla,DetalleFactura.Color Order By NArticulo", ds1)
 
             If ds1.Tables(0).Rows.Count > 0 Then
-                Dim dsImp As New DataSetImp
                 For Each row In ds1.Tables(0).Rows
                     TablaArt.Items.Add(ExtraeCampo(row("NArticulo"), "", "dd/MM/yy"))
                     TablaArt.Items(TablaArt.Items.Count - 1).SubItems.Add(ExtraeCampo(row("Referencia"), "", "dd/MM/yy"))
@@ -125,7 +123,6 @@ Partial Public Class dlgEstadisticas
                                 & " WHERE   1=1 " & filtroPreforma & "  AND (isNull(SeriesFacturas.proforma,'false') = 'False') " & filtro4 & filtro & filtroColor & filtroTalla & filtro4 & filtro5 & " GROUP BY Articulos.NArticulo,Articulos.Referencia2, Articulos.Nombre, Articulos.Referencia Order By NArticulo", ds1)
 
             If ds1.Tables(0).Rows.Count > 0 Then
-                Dim dsImp As New DataSetImp
                 For Each row In ds1.Tables(0).Rows
                     TablaArt.Items.Add(ExtraeCampo(row("NArticulo"), "", "dd/MM/yy"))
                     TablaArt.Items(TablaArt.Items.Count - 1).SubItems.Add(ExtraeCampo(row("Referencia"), "", "dd/MM/yy"))

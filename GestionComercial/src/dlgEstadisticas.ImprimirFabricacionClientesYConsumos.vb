@@ -159,7 +159,6 @@ Partial Public Class dlgEstadisticas
    
     Private Sub ImprimirConsumosArticulos()
         Dim cadena As String
-        Dim ds As New DataSet
         ' cadena starts as Nothing and grows into the conditions block printed in the report
         ' header.
         If CheckBox2.Checked Then cadena = cadena & "Cliente :" & txtNombre.Text & vbCrLf

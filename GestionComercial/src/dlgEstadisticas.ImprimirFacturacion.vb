@@ -23,7 +23,6 @@ Partial Public Class dlgEstadisticas
         Dim condFamilia As String
         Dim condSerie As String
         Dim dsArticulos As New DataSet
-        Dim dsArticulosTallaColor As New DataSet
         If chNombre.Checked And txtArticulo.Text <> "" Then
             ' The CP850_CI_AI collation makes the match ignore case and accents, so "camion" finds
             ' "Camión". Quotes are doubled to keep the text inside the SQL literal.
@@ -163,7 +162,6 @@ Partial Public Class dlgEstadisticas
         Dim titulo As String
         Dim filtro As String
         Dim ds As New DataSet
-        Dim dsMat As New DataSet
         ' An empty name box gives no filter even when the box is checked. where then stays empty
         ' and reaches the report header blank.
         If chMateria.Checked And txtMateria.Text <> "" Then

@@ -10,7 +10,6 @@ Partial Public Class dlgEstadisticas
     ''' </summary>
     Private Sub CargarListaBeneficios()
         Dim ds As New DataSet
-        Dim dsC As New DataSet
         Dim dsH As New DataSet
         Dim where As String
         Dim whereC As String
@@ -105,7 +104,6 @@ Partial Public Class dlgEstadisticas
             ' their previous values.
             If ds.Tables(0).Rows.Count > 0 Then
                 Dim itemTablaBen As DataRow
-                Dim dsA As DataSetImp = New DataSetImp
                 Dim nImporteCompra As Double = 0
                 Dim nCantidadCompra As Object = 0
                 Dim nBeneficio As Object = 0
@@ -177,7 +175,6 @@ Partial Public Class dlgEstadisticas
 
             If ds.Tables(0).Rows.Count > 0 Then
                 Dim itemTablaBen As DataRow
-                Dim dsA As DataSetImp = New DataSetImp
                 Dim nImporteCompra As Double = 0
                 Dim nCantidadCompra As Object = 0
                 Dim nBeneficio As Object = 0

@@ -10,7 +10,6 @@ Partial Public Class dlgEstadisticas
         Dim baux As Double
 
         Dim Tabla3 As New System.Data.DataSet
-        Dim Tabla4 As New System.Data.DataSet
 
         Dim condicion As String
         Dim condicion2 As String
@@ -211,7 +210,6 @@ Partial Public Class dlgEstadisticas
         Dim condicion5 As String
 
         Dim Tabla3 As New System.Data.DataSet
-        Dim Tabla4 As New System.Data.DataSet
 
         Select Case tipo
             Case 0

@@ -21,7 +21,6 @@ Partial Public Class dlgEstadisticas
         Dim TotalImp As Double
 
         Dim rs As New DataSet
-        Dim rsConsumos As New DataSet
 
         Dim SQLFiltroFecha As String
         Dim PrecioIndicado As String

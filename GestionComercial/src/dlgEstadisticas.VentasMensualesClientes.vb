@@ -10,7 +10,6 @@ Partial Public Class dlgEstadisticas
 
     Private Sub CargarResumenVentas2()
         Dim TConsulta As New DataSet
-        Dim TFactura As New DataSet
         Dim Stm As String
         Dim StmP As String
         Dim TipoTxt As String
@@ -103,7 +102,6 @@ Partial Public Class dlgEstadisticas
         ' Months with no invoices produce no row. With no rows at all, the labels show 0,00.
         If TConsulta.Tables(0).Rows.Count > 0 Then
 
-            Dim ds As New DataSetImp
             Dim Consulta As DataRow
 
 
@@ -133,7 +131,6 @@ Partial Public Class dlgEstadisticas
 
     Private Sub CargarListaVentas2()
         Dim TConsulta As New DataSet
-        Dim TFactura As New DataSet
         Dim Stm As String
         Dim StmP As String
         Dim TipoTxt As String
@@ -214,7 +211,6 @@ Partial Public Class dlgEstadisticas
 
         If TConsulta.Tables(0).Rows.Count > 0 Then
 
-            Dim ds As New DataSetImp
             Dim Consulta As DataRow
 
 
@@ -254,8 +250,6 @@ Partial Public Class dlgEstadisticas
         Dim titulo As String
         Dim empresa As String
         Dim Condicion As String
-        Dim VistaDatos As New DataSet
-        Dim VistaMovi As New DataSet
         Dim ds As New DataSetImp
 
         If Me.chCliente2.Checked Then
