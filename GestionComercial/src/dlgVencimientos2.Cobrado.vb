@@ -280,7 +280,7 @@ Partial Public Class dlgVencimientos2
     ''' The customer fields are shown only while the filter is active. The timer restarts after
     ''' either change.
     ''' </summary>
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chCliente.CheckedChanged
+    Private Sub chCliente_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chCliente.CheckedChanged
         If chCliente.Checked Then
             txtNCliente.Visible = True
             lblNombre.Visible = True

@@ -159,7 +159,7 @@ Partial Public Class dlgVencimientos2
         inicializeTimer()
     End Sub
 
-    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opTalonesPagares.CheckedChanged
+    Private Sub opTalonesPagares_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opTalonesPagares.CheckedChanged
         inicializeTimer()
     End Sub
 

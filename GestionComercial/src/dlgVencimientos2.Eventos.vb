@@ -13,7 +13,7 @@ Partial Public Class dlgVencimientos2
         inicializeTimer()
     End Sub
 
-    Private Sub chRemesado_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chTipo.CheckedChanged
+    Private Sub chTipo_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chTipo.CheckedChanged
         If chTipo.Checked Then
             PanelClase.Visible = True
         Else
@@ -23,10 +23,10 @@ Partial Public Class dlgVencimientos2
     End Sub
 
 
-    Private Sub dtInicioDesde_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtVencimientoDesde.ValueChanged
+    Private Sub dtVencimientoDesde_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtVencimientoDesde.ValueChanged
         inicializeTimer()
     End Sub
-    Private Sub dtInicioFin_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtVencimientoHasta.ValueChanged
+    Private Sub dtVencimientoHasta_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtVencimientoHasta.ValueChanged
         inicializeTimer()
     End Sub
 
@@ -285,7 +285,7 @@ Partial Public Class dlgVencimientos2
 
     End Sub
 
-    Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemesar.Click
+    Private Sub btnRemesar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemesar.Click
         Remesar()
     End Sub
 
