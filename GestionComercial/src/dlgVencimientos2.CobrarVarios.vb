@@ -48,12 +48,12 @@ Partial Public Class dlgVencimientos2
         FechaVtoDev = ""
         dl.Observaciones = ""
         If dl.NOperarioCobro = 0 Then
-            Dim dto As New DataTable
+            Dim dtOperario As New DataTable
             Select Case dl.Tipo
                 Case 0, 1, 3
-                    ConsultaSQL("SELECT o.NOperario FROM Facturas f INNER JOIN Operarios o ON f.NRepresentante=o.NRepresentante WHERE f.NFactura='" & ExtraeCampo(Row.Item("NFactura"), "", "dd/MM/yy") & "'", dto, -1)
-                    If dto.Rows.Count > 0 Then
-                        dl.NOperarioCobro = ExtraeCampo(dto.Rows(0).Item("NOperario"), 0, "dd/MM/yy")
+                    ConsultaSQL("SELECT o.NOperario FROM Facturas f INNER JOIN Operarios o ON f.NRepresentante=o.NRepresentante WHERE f.NFactura='" & ExtraeCampo(Row.Item("NFactura"), "", "dd/MM/yy") & "'", dtOperario, -1)
+                    If dtOperario.Rows.Count > 0 Then
+                        dl.NOperarioCobro = ExtraeCampo(dtOperario.Rows(0).Item("NOperario"), 0, "dd/MM/yy")
                     Else
                         dl.NOperarioCobro = TextoNumerico(NOperarioActual, "0", -1, False)
                     End If

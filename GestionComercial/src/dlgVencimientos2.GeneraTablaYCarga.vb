@@ -71,8 +71,8 @@ Partial Public Class dlgVencimientos2
         tabla.Columns.Add(New DataColumn("NFactura", GetType(String)))
         tabla.Columns.Add(New DataColumn("NVencimiento", GetType(Integer)))
         If dgVencimientos.SelectedRows.Count > 0 Then
-            For Each RowVioleta As DataGridViewRow In dgVencimientos.SelectedRows
-                tabla.Rows.Add(CStr(RowVioleta.DataBoundItem("NFactura")), CInt(RowVioleta.DataBoundItem("NVencimiento")))
+            For Each filaSeleccionada As DataGridViewRow In dgVencimientos.SelectedRows
+                tabla.Rows.Add(CStr(filaSeleccionada.DataBoundItem("NFactura")), CInt(filaSeleccionada.DataBoundItem("NVencimiento")))
             Next
         End If
         If dgVencimientos.Rows.Count > 0 AndAlso dgVencimientos.FirstDisplayedCell IsNot Nothing Then
