@@ -2,7 +2,6 @@ Partial Public Class dlgVencimientos2
     Inherits System.Windows.Forms.Form
 
     Private Sub Cobrado()
-        Dim dtVencimiento As New DataSet
         Dim dtVencimientoComparar As New DataSet
         Dim FCobro As String
         Dim FRecepcionPagare As String

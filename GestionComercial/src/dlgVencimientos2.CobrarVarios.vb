@@ -243,7 +243,6 @@ Partial Public Class dlgVencimientos2
 
     Private Sub btnBuscarOperarioCobro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarOperarioCobro.Click
         Dim DLG As New dlgBuscador
-        Dim ds As New DataSet
         DLG.Owner = Me
         DLG.TipoBuscador = dlgBuscador.Buscadores.Operarios
         DLG.Cargar = True

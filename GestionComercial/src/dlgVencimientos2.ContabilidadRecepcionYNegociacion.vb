@@ -10,7 +10,6 @@ Partial Public Class dlgVencimientos2
         If Me.dgVencimientos.SelectedRows.Count <= 0 Then
             Exit Sub
         End If
-        Dim BD As New DataSet
         Dim CambiarA As Boolean
         Dim reg As DataRow = dgVencimientos.SelectedRows(0).DataBoundItem.Row
 
@@ -50,9 +49,7 @@ Partial Public Class dlgVencimientos2
         If Me.dgVencimientos.SelectedRows.Count <= 0 Then
             Exit Sub
         End If
-        Dim BD As New DataSet
         Dim CambiarA As Boolean
-        Dim Elemento As ListViewItem
         Dim reg As DataRow = dgVencimientos.SelectedRows(0).DataBoundItem.Row
 
         ' As with receipt, the first selected row sets the new value for the whole selection.

@@ -78,7 +78,6 @@ Partial Public Class dlgVencimientos2
 
     Private Sub btnBuscarCliente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Fdi As dlgBuscador
-        Dim Ds As New DataSet
         Fdi = New dlgBuscador
         Fdi.Owner = Me
         Fdi.TipoBuscador = dlgBuscador.Buscadores.Clientes
@@ -168,7 +167,6 @@ Partial Public Class dlgVencimientos2
 
     Private Sub btnBuscarCliente_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarCliente.Click
         Dim Fdi As dlgBuscador
-        Dim Ds As New DataSet
         Fdi = New dlgBuscador
         Fdi.Owner = Me
         Fdi.TipoBuscador = dlgBuscador.Buscadores.Clientes

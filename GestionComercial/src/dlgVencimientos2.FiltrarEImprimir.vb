@@ -267,7 +267,6 @@ Partial Public Class dlgVencimientos2
         Dim DS As New DataSetImp()
 
         Dim DsFactura As New DataSet
-        Dim DsCliente As New DataSet
         DS = New DataSetImp()
         Dim dlg As New dlgTipoImpresion()
 
