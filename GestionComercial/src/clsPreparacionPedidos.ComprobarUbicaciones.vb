@@ -15,7 +15,7 @@ Partial Public Class clsPreparacionPedidos
         If clsDatosArticulo.ExisteMedida(NArticulo, Fila.Talla, Fila.Color, Fila.NMedida) And Cantidad <> 0 Then
 
 
-            Dim CargarTodasUbcaciones As Boolean = False
+            Dim CargarTodasUbicaciones As Boolean = False
             If Not Ubicaciones Is Nothing Then
                 If Ubicaciones.GetLength(0) > 0 Then
                     ' The existing split is reused only when its first entry is for the same item,
@@ -25,7 +25,7 @@ Partial Public Class clsPreparacionPedidos
                         For w As Integer = 0 To Ubicaciones.GetLength(0) - 1
                             Acumulado += Ubicaciones(w).Cantidad
                         Next
-                        CargarTodasUbcaciones = False
+                        CargarTodasUbicaciones = False
                         ' When the existing entries already add up to the quantity, the split is
                         ' left exactly as it is.
                         If Acumulado <> Cantidad Then
@@ -146,15 +146,15 @@ Partial Public Class clsPreparacionPedidos
                         End If
 
                     Else
-                        CargarTodasUbcaciones = True
+                        CargarTodasUbicaciones = True
                     End If
                 Else
-                    CargarTodasUbcaciones = True
+                    CargarTodasUbicaciones = True
                 End If
             Else
-                CargarTodasUbcaciones = True
+                CargarTodasUbicaciones = True
             End If
-            If CargarTodasUbcaciones Then
+            If CargarTodasUbicaciones Then
                 ' The split is rebuilt from scratch. It fills locations in query order until the
                 ' quantity is used up.
                 Ubicaciones = Nothing

@@ -77,7 +77,7 @@ Partial Public Class clsPreparacionPedidos
     Public Shared Sub ImprimirAlbaranesPreparacion(NPreparacion As String, Copias As Integer, NDiseño As String)
 
         Dim TablaAlbaranes As DataTable
-        Dim i As DataRow
+        Dim FilaAlbaran As DataRow
         Dim Albaran As clsAlbaranSalida
 
         Dim DiseñosImpresion As New clsDiseñosImpresion
@@ -88,9 +88,9 @@ Partial Public Class clsPreparacionPedidos
         TablaAlbaranes = CargarAlbaranesPreparacion(NPreparacion)
 
 
-        For Each i In TablaAlbaranes.Rows
+        For Each FilaAlbaran In TablaAlbaranes.Rows
 
-            Albaran = New clsAlbaranSalida(ExtraeCampo(i("NAlbaran"), "", "dd/MM/yy"))
+            Albaran = New clsAlbaranSalida(ExtraeCampo(FilaAlbaran("NAlbaran"), "", "dd/MM/yy"))
 
             ' An empty NDiseño is sent on as "0". Each delivery note is printed on its own with
             ' the requested number of copies.
@@ -103,15 +103,15 @@ Partial Public Class clsPreparacionPedidos
     Public Shared Sub ImprimirPackingListsPreparacion(NPreparacion As String)
 
         Dim TablaAlbaranes As DataTable
-        Dim i As DataRow
+        Dim FilaAlbaran As DataRow
         Dim Albaran As clsAlbaranSalida
 
         TablaAlbaranes = CargarAlbaranesPreparacion(NPreparacion)
 
 
-        For Each i In TablaAlbaranes.Rows
+        For Each FilaAlbaran In TablaAlbaranes.Rows
 
-            Albaran = New clsAlbaranSalida(ExtraeCampo(i("NAlbaran"), "", "dd/MM/yy"))
+            Albaran = New clsAlbaranSalida(ExtraeCampo(FilaAlbaran("NAlbaran"), "", "dd/MM/yy"))
 
 
             ' Packing lists always use design "0" and a single copy, whatever the caller wants for
@@ -125,7 +125,7 @@ Partial Public Class clsPreparacionPedidos
     Public Shared Sub ImprimirEtiquetasBultosPreparacion(NPreparacion As String)
 
         Dim TablaAlbaranes As DataTable
-        Dim i As DataRow
+        Dim FilaAlbaran As DataRow
         Dim Dlg As dlgTipoImpresion
         TablaAlbaranes = CargarAlbaranesPreparacion(NPreparacion)
 
@@ -139,8 +139,8 @@ Partial Public Class clsPreparacionPedidos
 
         ' If the dialog is cancelled, no labels are printed.
         If Dlg.ok Then
-            For Each i In TablaAlbaranes.Rows
-                clsAlbaranSalida.ImprimirEtiquetasBultosCrystal(ExtraeCampo(i("NAlbaran"), "", "dd/MM/yy"), Dlg.NombreDiseño)
+            For Each FilaAlbaran In TablaAlbaranes.Rows
+                clsAlbaranSalida.ImprimirEtiquetasBultosCrystal(ExtraeCampo(FilaAlbaran("NAlbaran"), "", "dd/MM/yy"), Dlg.NombreDiseño)
             Next
         End If
         Dlg.Dispose()

@@ -303,12 +303,12 @@ Partial Public Class clsPreparacionPedidos
                                             'Crear el detalle de ubicaciones.
                                             dvDetalleUbicacionesPreparado.RowFilter = "NConcepto='" & ExtraeCampo(dveDetallePedidos("NConcepto"), "-1") & "'"
                                             If dvDetalleUbicacionesPreparado.Count > 0 Then
-                                                Dim nUbiacion As Integer = 0
+                                                Dim nUbicacion As Integer = 0
                                                 ' Locations are numbered from 0 within each note
                                                 ' line.
                                                 For Each dveDetalleUbicaciones In dvDetalleUbicacionesPreparado
                                                     Albaran.dtDetalleUbicaciones.AddDetalleUbicacionesRow(NDetalle, _
-                                                                                                          nUbiacion, _
+                                                                                                          nUbicacion, _
                                                                                                           ExtraeCampo(dveDetalleUbicaciones("NAlmacen"), 0), _
                                                                                                           dveDetalleUbicaciones("NombreAlmacen"), _
                                                                                                           dveDetalleUbicaciones("NPasillo"), _
@@ -316,7 +316,7 @@ Partial Public Class clsPreparacionPedidos
                                                                                                           dveDetalleUbicaciones("Altura"), _
                                                                                                           ExtraeCampo(dveDetalleUbicaciones("Cantidad"), 0), _
                                                                                                           dveDetalleUbicaciones("Bloqueo"))
-                                                    nUbiacion += 1
+                                                    nUbicacion += 1
                                                 Next
                                             End If
 
@@ -374,10 +374,10 @@ Partial Public Class clsPreparacionPedidos
                                                 'Crear el detalle de ubicaciones.
                                                 dvDetalleUbicacionesPreparado.RowFilter = "NConcepto='" & ExtraeCampo(dveDetallePedidos("NConcepto"), "-1") & "' AND NLote='" & rowDetalleAlbaran.NLote & "'"
                                                 If dvDetalleUbicacionesPreparado.Count > 0 Then
-                                                    Dim nUbiacion As Integer = 0
+                                                    Dim nUbicacion As Integer = 0
                                                     For Each dveDetalleLotes In dvDetalleUbicacionesPreparado
                                                         Albaran.dtDetalleUbicaciones.AddDetalleUbicacionesRow(NDetalle, _
-                                                                                                              nUbiacion, _
+                                                                                                              nUbicacion, _
                                                                                                               ExtraeCampo(dveDetalleLotes("NAlmacen"), 0), _
                                                                                                               dveDetalleLotes("NombreAlmacen"), _
                                                                                                               dveDetalleLotes("NPasillo"), _
@@ -385,7 +385,7 @@ Partial Public Class clsPreparacionPedidos
                                                                                                               dveDetalleLotes("Altura"), _
                                                                                                               ExtraeCampo(dveDetalleLotes("Cantidad"), 0), _
                                                                                                               dveDetalleLotes("Bloqueo"))
-                                                        nUbiacion += 1
+                                                        nUbicacion += 1
                                                     Next
                                                 End If
 
