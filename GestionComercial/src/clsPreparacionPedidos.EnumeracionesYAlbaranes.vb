@@ -83,7 +83,6 @@ Partial Public Class clsPreparacionPedidos
         Dim DiseñosImpresion As New clsDiseñosImpresion
 
 
-        Dim DatosArticulo As New clsDatosArticulo
 
         TablaAlbaranes = CargarAlbaranesPreparacion(NPreparacion)
 

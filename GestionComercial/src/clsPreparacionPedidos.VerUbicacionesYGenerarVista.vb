@@ -24,8 +24,6 @@ Partial Public Class clsPreparacionPedidos
         Dim FilaGrid As Integer
 
         Dim I As Integer
-        Dim J As Integer
-        Dim UbicacionesCurr() As clsAlbaranSalida.strUbicacionStock
 
         Dim FilaGridView As DataGridViewRow
 
