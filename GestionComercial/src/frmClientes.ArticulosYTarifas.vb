@@ -121,7 +121,7 @@ Partial Public Class frmClientes
     ''' <summary>
     ''' Adds the chosen article to the customer's own price list with a price of 0.
     ''' </summary>
-    Private Sub btnAgregar_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAgregar.Click
+    Private Sub btnAgregar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAgregar.Click
         Dim f As New dlgBuscadorArticulos
         f.Owner = Me
         f.ShowDialog()
@@ -285,7 +285,7 @@ Partial Public Class frmClientes
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub txtDto_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDto.TextChanged
+    Private Sub txtDto_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDto.TextChanged
         FormatoTextBox(sender, 5)
     End Sub
 

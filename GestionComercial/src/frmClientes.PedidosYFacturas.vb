@@ -176,11 +176,11 @@ Partial Public Class frmClientes
         End If
     End Sub
 
-    Private Sub ListView2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TablaFacturas.DoubleClick
+    Private Sub TablaFacturas_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TablaFacturas.DoubleClick
         btnVerFactura.PerformClick()
     End Sub
 
-    Private Sub ListView2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TablaFacturas.SelectedIndexChanged
+    Private Sub TablaFacturas_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TablaFacturas.SelectedIndexChanged
         If TablaFacturas.SelectedItems.Count = 1 Then
             btnVerFactura.Enabled = True
         Else

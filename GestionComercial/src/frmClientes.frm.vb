@@ -318,7 +318,7 @@ Partial Public Class frmClientes
         End While
     End Sub
 
-    Private Sub txtDto_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDtoProntoPago.TextChanged
+    Private Sub txtDtoProntoPago_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDtoProntoPago.TextChanged
         FormatoTextBox(sender, 5)
     End Sub
 
@@ -541,7 +541,7 @@ Partial Public Class frmClientes
 #Region "ALBARANES"
 
 
-    Private Sub chAlbaranFechas_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckAlbaranesFechas.CheckedChanged
+    Private Sub ckAlbaranesFechas_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckAlbaranesFechas.CheckedChanged
 
         If ckAlbaranesFechas.Checked Then
             PanelAlbaranesFechas.Visible = True
