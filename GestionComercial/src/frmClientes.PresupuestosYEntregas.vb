@@ -140,26 +140,26 @@ Partial Public Class frmClientes
     End Sub
 
     Private Sub GeneraTablaPresupuestos()
-        Dim tmp2 As String = ""
+        Dim Condiciones As String = ""
         Dim basePres As Double
         Dim totalPres As Double
         Dim DatSet As DataSet
-        Dim cad1 As Object = ""
+        Dim SerieOculta As Object = ""
 
         ' Each filter fragment starts with " AND ". They can be appended in any order after the
         ' NCliente condition.
         If chFechaPres.Checked Then
             ' The dates are sent as dd/MM/yyyy text. BETWEEN includes both the start and the end
             ' value.
-            tmp2 &= " AND (Fecha BETWEEN '" & dtIniPres.Value.ToString("dd/MM/yyyy") & "' AND '" & dtFinPres.Value.ToString("dd/MM/yyyy") & "')"
+            Condiciones &= " AND (Fecha BETWEEN '" & dtIniPres.Value.ToString("dd/MM/yyyy") & "' AND '" & dtFinPres.Value.ToString("dd/MM/yyyy") & "')"
         End If
 
         If chEstadoPres.Checked Then
             ' Index 0 in the status combo means any status, so no condition is added.
             If cbEstadoPres.SelectedIndex > 0 Then
-                tmp2 &= " AND Presupuestos.Estado='" & Replace(cbEstadoPres.Text, "'", "''") & "'"
+                Condiciones &= " AND Presupuestos.Estado='" & Replace(cbEstadoPres.Text, "'", "''") & "'"
             Else
-                tmp2 &= ""
+                Condiciones &= ""
             End If
         End If
 
@@ -167,14 +167,14 @@ Partial Public Class frmClientes
         ' archived.
         If chPresArchivado.Checked Then
         Else
-            tmp2 &= " AND isnull(Archivado,'0') = '0'"
+            Condiciones &= " AND isnull(Archivado,'0') = '0'"
         End If
 
         ' Quotes in hidden series are excluded unless the application shows them. A NULL
         ' OcultarSerie counts as visible.
         If Aplicacion.MostrarSeriesOcultas Then
         Else
-            cad1 = " AND isnull(SeriesPresupuestos.OcultarSerie,0)=0"
+            SerieOculta = " AND isnull(SeriesPresupuestos.OcultarSerie,0)=0"
         End If
 
         DatSet = New DataSet
@@ -187,7 +187,7 @@ Partial Public Class frmClientes
         TablaPresupuestos.Items.Clear()
         ' The series is the first character of NPresupuesto. For example, a quote number starting
         ' with "B" joins series "B".
-        ConsultaSQL("SELECT * FROM Presupuestos LEFT OUTER JOIN SeriesPresupuestos ON SeriesPresupuestos.Serie=Substring(Presupuestos.NPresupuesto,1,1) WHERE NCliente='" & Replace(txtCodigo.Text, "'", "''") & "' " & tmp2 & cad1 & " ORDER BY NPresupuesto", DatSet)
+        ConsultaSQL("SELECT * FROM Presupuestos LEFT OUTER JOIN SeriesPresupuestos ON SeriesPresupuestos.Serie=Substring(Presupuestos.NPresupuesto,1,1) WHERE NCliente='" & Replace(txtCodigo.Text, "'", "''") & "' " & Condiciones & SerieOculta & " ORDER BY NPresupuesto", DatSet)
 
         If DatSet.Tables(0).Rows.Count > 0 Then
             For Each dRow As DataRow In DatSet.Tables(0).Rows
