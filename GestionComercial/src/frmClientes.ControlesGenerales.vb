@@ -99,7 +99,6 @@ Partial Public Class frmClientes
     ''' <remarks></remarks>
     Private Sub Eliminar()
 
-        Dim ds As New DataSet
         Dim sSQL As String
 
         If MsgBox("¿Desea eliminar el cliente '" + txtCodigo.Text + "'?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub

@@ -246,7 +246,6 @@ Partial Public Class frmClientes
 
     Private Sub btnModificarContacto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModificarContacto.Click
         Dim NumContacto As String
-        Dim rs As New DataSet
         Dim existeNombre As Boolean
         Dim cont As Integer
         Dim frm As dlgAñadirContacto

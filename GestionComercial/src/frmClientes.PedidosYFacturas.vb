@@ -49,7 +49,6 @@ Partial Public Class frmClientes
     End Sub
 
     Private Sub btnVerPedido_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVerPedido.Click
-        Dim Datos As New DataSet
         ' The first selected row is used. The table is rebuilt from the query on every refresh.
         If TablaPedidos.SelectedItems.Count > 0 Then
             Dim NPedido As String = ""
@@ -167,7 +166,6 @@ Partial Public Class frmClientes
     End Sub
 
     Private Sub btnVerFactura_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVerFactura.Click
-        Dim DatosFac As New DataSet
         If TablaFacturas.SelectedItems.Count > 0 Then
             Dim Formulario As New frmDetalleFactura
             ' Column 1 of the invoice table holds NFactura. Column 0 is the Contabilizada text.

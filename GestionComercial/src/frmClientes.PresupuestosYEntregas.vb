@@ -238,7 +238,6 @@ Partial Public Class frmClientes
     ''' Item Text holds NPresupuesto. Only the first selected quote is opened.
     ''' </summary>
     Private Sub Button13_Click(sender As Object, e As System.EventArgs) Handles Button13.Click
-        Dim DS As New DataSet
         If TablaPresupuestos.SelectedItems.Count > 0 Then
             Dim f As New dlgPresupuesto
             f.NPresupuestoCargar = TablaPresupuestos.SelectedItems(0).Text
@@ -411,7 +410,6 @@ Partial Public Class frmClientes
 
     Private Sub btnBuscarArticulos_Click(sender As System.Object, e As System.EventArgs) Handles btnBuscarArticulos.Click
         Dim f As New dlgBuscadorArticulos
-        Dim DS As New DataSet
 
         f.Owner = Me
         f.ShowDialog()
@@ -483,7 +481,6 @@ Partial Public Class frmClientes
 
     Private Sub btnBuscarArticulosP_Click(sender As System.Object, e As System.EventArgs) Handles btnBuscarArticulosP.Click
         Dim f As New dlgBuscadorArticulos
-        Dim DS As New DataSet
 
         f.Owner = Me
         f.ShowDialog()

@@ -225,7 +225,6 @@ Partial Public Class frmClientes
     ''' display names it returns are written back.
     ''' </summary>
     Private Sub btnModificarDireccion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModificarDireccion.Click
-        Dim DSRepes As New DataSet
 
         If ListaDirecciones.SelectedItems.Count > 0 Then
             Dim D As New dlgAñadirDireccion
@@ -310,7 +309,6 @@ Partial Public Class frmClientes
     End Sub
 
     Private Sub btnEliminarDireccion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarDireccion.Click
-        Dim i As Integer
         ' Removing shrinks SelectedItems, so the loop always takes element 0 until none are left.
         ' Every selected row is removed.
         While ListaDirecciones.SelectedItems.Count > 0
@@ -574,7 +572,6 @@ Partial Public Class frmClientes
     End Sub
 
     Private Sub btnVerAlbaran_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVerAlbaran.Click
-        Dim Tabla As New DataSet
 
         ' Only the first selected note is opened, and its number is used in the window title.
         If TablaAlbaranes.SelectedItems.Count > 0 Then
