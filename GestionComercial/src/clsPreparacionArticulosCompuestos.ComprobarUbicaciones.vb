@@ -13,9 +13,9 @@ Partial Public Class clsPreparacionArticulosCompuestos
         'Esta funcion carga en el array Ubicaciones las ubicaciones para el albarán de salida que consumirá el componente
         Dim CantidadPreparar As Decimal = IIf(TipoCantidad = TiposCantidad.Preparar, Fila.CantidadPreparar, Fila.CantidadPreparada)
         Dim CantidadMedida As Decimal = ExtraeCampo(Fila.CantidadMedida, 1, "dd/MM/yy")
-        Dim Cadena As String = Fila.NArticulo
+        Dim NArticulo As String = Fila.NArticulo
         Dim Repetido As Boolean = False
-        If clsDatosArticulo.ExisteMedida(Cadena, Fila.Talla, Fila.Color, Fila.NMedida) And CantidadPreparar <> 0 Then
+        If clsDatosArticulo.ExisteMedida(NArticulo, Fila.Talla, Fila.Color, Fila.NMedida) And CantidadPreparar <> 0 Then
 
             Repetido = False
             If Not Ubicaciones Is Nothing Then
@@ -23,7 +23,7 @@ Partial Public Class clsPreparacionArticulosCompuestos
                     ' The existing array is reused only if its first entry matches the row's
                     ' article, Talla, Color and NMedida. Any other array, including an empty one
                     ' or Nothing, sets Repetido and is rebuilt from available stock.
-                    If Ubicaciones(0).NArticulo = Cadena And Ubicaciones(0).Talla = Fila.Talla And Ubicaciones(0).Color = Fila.Color And Ubicaciones(0).NMedida = Fila.NMedida Then
+                    If Ubicaciones(0).NArticulo = NArticulo And Ubicaciones(0).Talla = Fila.Talla And Ubicaciones(0).Color = Fila.Color And Ubicaciones(0).NMedida = Fila.NMedida Then
                         Dim Cantidad As Decimal = 0
                         For i As Integer = 0 To Ubicaciones.GetLength(0) - 1
                             Cantidad += Ubicaciones(i).Cantidad
@@ -157,7 +157,7 @@ Partial Public Class clsPreparacionArticulosCompuestos
             ' CargarUbicacionesStockDisponible.
             If Repetido Then
                 Ubicaciones = Nothing
-                Dim TablaUbicacionesStock As DataTable = clsDatosArticulo.CargarUbicacionesStockDisponible(Cadena, Fila.Talla, Fila.Color, Nothing, "", clsDatosArticulo.TiposOrdenUbicaciones.ConfigSalidasAlmacen, False, Nothing, True)
+                Dim TablaUbicacionesStock As DataTable = clsDatosArticulo.CargarUbicacionesStockDisponible(NArticulo, Fila.Talla, Fila.Color, Nothing, "", clsDatosArticulo.TiposOrdenUbicaciones.ConfigSalidasAlmacen, False, Nothing, True)
                 ' Locations are added only while they have positive stock. The loop stops as soon
                 ' as the quantity is covered.
                 If TablaUbicacionesStock.Rows.Count > 0 And CantidadMedida <> 0 Then

@@ -197,9 +197,9 @@ Partial Public Class clsPreparacionArticulosCompuestos
 
 		' GetValues returns the members sorted by value, giving rows PENDIENTE, EN CURSO,
 		' PREPARADO, FINALIZADO; a new member without a Case would add a second PENDIENTE row.
-		Dim vaores As Array = System.Enum.GetValues(estado.GetType)
-		For vueltas = 0 To vaores.GetLength(0) - 1
-			Select Case vaores(vueltas)
+		Dim valores As Array = System.Enum.GetValues(estado.GetType)
+		For vueltas = 0 To valores.GetLength(0) - 1
+			Select Case valores(vueltas)
 				Case EstadosPreparacion.EnCurso
 					dtEstados.Rows.Add(New Object() {"EN CURSO"})
 				Case EstadosPreparacion.Preparado
@@ -217,27 +217,27 @@ Partial Public Class clsPreparacionArticulosCompuestos
 
 	Public Shared Sub Imprimir(ByVal NPreparacionImprimir As String, ByVal OrigenImpresion As OrigenesImpresion, ByVal TipoImpresion As TiposImpresion, Optional ByVal Previsualizar As Boolean = False, Optional ByVal SolicitarImpresora As Boolean = False)
 
-		Dim clsImprimir As clsPreparacionArticulosCompuestos = New clsPreparacionArticulosCompuestos(NPreparacionImprimir)
+		Dim Preparacion As clsPreparacionArticulosCompuestos = New clsPreparacionArticulosCompuestos(NPreparacionImprimir)
 		Dim reporte
 		Dim dsInforme As New DataSet
 		Dim dtPreparaciones As New dsAplicacion.PreparacionArticulosCompuestosDataTable
 
 		' The number also goes out wrapped in asterisks, e.g. 123 becomes *123*.
-		dtPreparaciones.AddPreparacionArticulosCompuestosRow(clsImprimir.NPreparacion, "*" & clsImprimir.NPreparacion & "*", clsImprimir.Fecha, clsImprimir.Descripcion, NombreEstado(clsImprimir.Estado), clsImprimir.Observaciones)
+		dtPreparaciones.AddPreparacionArticulosCompuestosRow(Preparacion.NPreparacion, "*" & Preparacion.NPreparacion & "*", Preparacion.Fecha, Preparacion.Descripcion, NombreEstado(Preparacion.Estado), Preparacion.Observaciones)
 
 		dsInforme.Tables.Add(dtPreparaciones)
 
 		' Detalle
-		dsInforme.Tables.Add(clsImprimir.dtDetallePreparacion)
+		dsInforme.Tables.Add(Preparacion.dtDetallePreparacion)
 
 		' Vista Detalle
-		dsInforme.Tables.Add(clsImprimir.dtVistaDetallePreparacionUbicaciones)
+		dsInforme.Tables.Add(Preparacion.dtVistaDetallePreparacionUbicaciones)
 
 		' Vista Detalle Articulo Base
 		Dim vistaArticulosBaseUbic As New DataTable
 		' Both view tables share one typed table, so they would share a table name, and a DataSet
 		' rejects duplicate names; a renamed copy is added instead.
-		vistaArticulosBaseUbic = clsImprimir.dtVistaDetallePreparacionUbicacionesArticulosBase.Copy
+		vistaArticulosBaseUbic = Preparacion.dtVistaDetallePreparacionUbicacionesArticulosBase.Copy
 		vistaArticulosBaseUbic.TableName = "VistaDetallePreparacionArticulosBaseUbic"
 		dsInforme.Tables.Add(vistaArticulosBaseUbic)
 
