@@ -59,8 +59,6 @@ Partial Public Class clsPreparacionArticulosCompuestos
 	Public Sub ActualizarUbicacionesPrepararPendientes()
 
 		Dim vueltas As Integer
-		Dim numAjustadas As Decimal
-		Dim datatableAjustes As DataTable
 
 		Dim vistaDetalleUbicacionesPrepararPendientes As New DataView(Me.dtDetalleUbicacionesPreparar)
 		Dim vistaDetalleUbicacionesPreparadas As New DataView(Me.dtDetalleUbicacionesPreparado)
@@ -107,8 +105,6 @@ Partial Public Class clsPreparacionArticulosCompuestos
 	Public Sub ActualizarUbicacionesPrepararPendientesArticulosBase()
 
 		Dim vueltas As Integer
-		Dim numAjustadas As Decimal
-		Dim datatableAjustes As DataTable
 
 		Dim vistaDetalleUbicacionesPrepararPendientes As New DataView(Me.dtDetalleUbicacionesArticulosBasePreparar)
 		Dim vistaDetalleUbicacionesPreparadas As New DataView(Me.dtDetalleUbicacionesArticulosBasePreparado)
