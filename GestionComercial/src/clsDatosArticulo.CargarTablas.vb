@@ -48,7 +48,7 @@ Partial Public Class clsDatosArticulo
     Public Shared Function StockDetalladoCombinacionArticulo(ByVal NArticulo As String, ByVal Talla As String, ByVal Color As String) As strDetalleStockCombinacionArticulo
         'Devuelve el stock actual de una combinacion concreta del articulo
         Dim Tbl As New DataTable
-        Dim Funcion As New strDetalleStockCombinacionArticulo
+        Dim Detalle As New strDetalleStockCombinacionArticulo
         ' Pending per order line is (Cantidad - CantidadServida) * CantidadMedida, for example (4
         ' - 1) * 2.5 = 7.5. Lines already fully served, over-served or with Cantidad <= 0 count as
         ' 0. Orders whose Archivado is set are ignored, and a NULL Archivado counts as not
@@ -56,26 +56,26 @@ Partial Public Class clsDatosArticulo
         ' view row leaves StockActual NULL, but StockPotencial still treats it as 0.
         ConsultaSQL("Select  VistaStockArticulosSinBloqueo.CantidadStock as StockActual, CombinacionesArticulo.StockMinimo, VistaStockArticulosSinBloqueo.StockDisponible, VistaStockArticulosSinBloqueo.CantidadReservada, VistaStockArticulosSinBloqueo.CantidadPreparar, DetPedEntArticulo.CantidadPendienteRecibir, DetPedArticulo.CantidadPendienteServir,ISNULL(VistaStockArticulosSinBloqueo.CantidadStock,0) + ISNULL(DetPedEntArticulo.CantidadPendienteRecibir,0)-isNull(DetPedArticulo.CantidadPendienteServir,0) as StockPotencial FROM Articulos INNER JOIN (SELECT StockArticulos.NArticulo, StockArticulos.Talla, StockArticulos.Color, SUM(ISNULL(StockArticulos.StockMin,0)) as StockMinimo FROM StockArticulos GROUP BY StockArticulos.NArticulo,StockArticulos.Talla,StockArticulos.Color) AS CombinacionesArticulo ON Articulos.NArticulo = CombinacionesArticulo.NArticulo LEFT OUTER JOIN (SELECT DetallePedidoEntrada.NArticulo,DetallePedidoEntrada.Talla,DetallePedidoEntrada.Color,SUM((CASE WHEN DetallePedidoEntrada.Cantidad > ISNULL(DetallePedidoEntrada.CantidadServida, 0) AND DetallePedidoEntrada.Cantidad > 0 THEN DetallePedidoEntrada.Cantidad - ISNULL(DetallePedidoEntrada.CantidadServida, 0) ELSE 0 END) * DetallePedidoEntrada.CantidadMedida) as CantidadPendienteRecibir FROM DetallePedidoEntrada INNER JOIN PedidosEntrada ON DetallePedidoEntrada.NPedido=PedidosEntrada.NPedido WHERE ISNULL(PedidosEntrada.Archivado,'0')='0' GROUP BY DetallePedidoEntrada.NArticulo,DetallePedidoEntrada.Talla,DetallePedidoEntrada.Color) as DetPedEntArticulo ON CombinacionesArticulo.NArticulo = DetPedEntArticulo.NArticulo AND CombinacionesArticulo.Talla = DetPedEntArticulo.Talla AND CombinacionesArticulo.Color = DetPedEntArticulo.Color LEFT OUTER JOIN (SELECT ArticulosPedidos.NArticulo,ArticulosPedidos.Talla,ArticulosPedidos.Color,SUM((CASE WHEN ArticulosPedidos.Cantidad > ISNULL(ArticulosPedidos.CantidadServida, 0) AND ArticulosPedidos.Cantidad > 0 THEN ArticulosPedidos.Cantidad - ISNULL(ArticulosPedidos.CantidadServida, 0) ELSE 0 END) * ArticulosPedidos.CantidadMedida) as CantidadPendienteServir FROM ArticulosPedidos INNER JOIN Pedidos ON ArticulosPedidos.NPedido=Pedidos.NPedido WHERE ISNULL(Pedidos.Archivado,'0')='0' GROUP BY ArticulosPedidos.NArticulo,ArticulosPedidos.Talla,ArticulosPedidos.Color) as DetPedArticulo ON CombinacionesArticulo.NArticulo = DetPedArticulo.NArticulo AND CombinacionesArticulo.Talla = DetPedArticulo.Talla AND CombinacionesArticulo.Color = DetPedArticulo.Color LEFT OUTER JOIN VistaStockArticulosSinBloqueo ON CombinacionesArticulo.NArticulo = VistaStockArticulosSinBloqueo.NArticulo AND CombinacionesArticulo.Talla = VistaStockArticulosSinBloqueo.Talla AND CombinacionesArticulo.Color = VistaStockArticulosSinBloqueo.Color WHERE Articulos.NArticulo='" & TextoNumerico(NArticulo, "0", -1, False) & "' AND CombinacionesArticulo.Talla='" & SqlStr(Talla) & "' AND CombinacionesArticulo.Color='" & SqlStr(Color) & "' ", Tbl, -1)
         If Tbl.Rows.Count > 0 Then
-            Funcion.StockActual = ExtraeCampo(Tbl.Rows(0).Item("StockActual"), 0, "dd/MM/yy")
-            Funcion.StockMinimo = ExtraeCampo(Tbl.Rows(0).Item("StockMinimo"), 0, "dd/MM/yy")
-            Funcion.CantidadReservada = ExtraeCampo(Tbl.Rows(0).Item("CantidadReservada"), 0, "dd/MM/yy")
-            Funcion.CantidadPreparar = ExtraeCampo(Tbl.Rows(0).Item("CantidadPreparar"), 0, "dd/MM/yy")
-            Funcion.StockDisponible = ExtraeCampo(Tbl.Rows(0).Item("StockDisponible"), 0, "dd/MM/yy")
-            Funcion.CantidadPendienteRecibir = ExtraeCampo(Tbl.Rows(0).Item("CantidadPendienteRecibir"), 0, "dd/MM/yy")
-            Funcion.CantidadPendienteServir = ExtraeCampo(Tbl.Rows(0).Item("CantidadPendienteServir"), 0, "dd/MM/yy")
-            Funcion.StockPotencial = ExtraeCampo(Tbl.Rows(0).Item("StockPotencial"), 0, "dd/MM/yy")
+            Detalle.StockActual = ExtraeCampo(Tbl.Rows(0).Item("StockActual"), 0, "dd/MM/yy")
+            Detalle.StockMinimo = ExtraeCampo(Tbl.Rows(0).Item("StockMinimo"), 0, "dd/MM/yy")
+            Detalle.CantidadReservada = ExtraeCampo(Tbl.Rows(0).Item("CantidadReservada"), 0, "dd/MM/yy")
+            Detalle.CantidadPreparar = ExtraeCampo(Tbl.Rows(0).Item("CantidadPreparar"), 0, "dd/MM/yy")
+            Detalle.StockDisponible = ExtraeCampo(Tbl.Rows(0).Item("StockDisponible"), 0, "dd/MM/yy")
+            Detalle.CantidadPendienteRecibir = ExtraeCampo(Tbl.Rows(0).Item("CantidadPendienteRecibir"), 0, "dd/MM/yy")
+            Detalle.CantidadPendienteServir = ExtraeCampo(Tbl.Rows(0).Item("CantidadPendienteServir"), 0, "dd/MM/yy")
+            Detalle.StockPotencial = ExtraeCampo(Tbl.Rows(0).Item("StockPotencial"), 0, "dd/MM/yy")
         Else
-            Funcion.StockActual = 0
-            Funcion.StockMinimo = 0
-            Funcion.CantidadReservada = 0
-            Funcion.CantidadPreparar = 0
-            Funcion.StockDisponible = 0
-            Funcion.CantidadPendienteRecibir = 0
-            Funcion.CantidadPendienteServir = 0
-            Funcion.StockPotencial = 0
+            Detalle.StockActual = 0
+            Detalle.StockMinimo = 0
+            Detalle.CantidadReservada = 0
+            Detalle.CantidadPreparar = 0
+            Detalle.StockDisponible = 0
+            Detalle.CantidadPendienteRecibir = 0
+            Detalle.CantidadPendienteServir = 0
+            Detalle.StockPotencial = 0
         End If
 
-        Return Funcion
+        Return Detalle
     End Function
 
     Public Shared Function CargarTablaReferenciasArticulos(Optional ByVal Descatalogados As Boolean = False) As DataTable

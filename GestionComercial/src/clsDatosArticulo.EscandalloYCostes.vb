@@ -94,7 +94,7 @@ Partial Public Class clsDatosArticulo
                     PrecioE = 0
                     PrecioC = 0
                 End If
-                Dim va As Object
+                Dim SobreMateriaPrima As Object
                 ' The rows keep the query's order, Grupo then Indice, and order matters. A
                 ' percentage not on raw material compounds on the running PrecioE: 10 plus 10%
                 ' gives 11, and another 10% gives 12.1.
@@ -103,16 +103,16 @@ Partial Public Class clsDatosArticulo
                         Case 0  '// Si la característica es de tipo numérico
                             PrecioE += ExtraeCampo(RowEscandallo.Item("Valor"))
                         Case 1  '// Si la característica es porcentual
-                            va = ExtraeCampo(RowEscandallo.Item("SobreMateriaPrima"), False)
-                            If va = True Then '// Si es sobre materia prima
+                            SobreMateriaPrima = ExtraeCampo(RowEscandallo.Item("SobreMateriaPrima"), False)
+                            If SobreMateriaPrima = True Then '// Si es sobre materia prima
                                 ' This percentage is taken on PrecioC, not on the running total,
                                 ' so it does not compound. PrecioC is 0 when the group excludes
                                 ' the purchase cost, so the percentage then adds nothing.
-                                Dim Val As Double = (PrecioC * ExtraeCampo(RowEscandallo.Item("Valor"))) / 100
-                                PrecioE += Val
-                            ElseIf va = False Then
-                                Dim Val As Double = (PrecioE * ExtraeCampo(RowEscandallo.Item("Valor"))) / 100
-                                PrecioE += Val
+                                Dim Incremento As Double = (PrecioC * ExtraeCampo(RowEscandallo.Item("Valor"))) / 100
+                                PrecioE += Incremento
+                            ElseIf SobreMateriaPrima = False Then
+                                Dim Incremento As Double = (PrecioE * ExtraeCampo(RowEscandallo.Item("Valor"))) / 100
+                                PrecioE += Incremento
                             End If
                     End Select
                 Next
