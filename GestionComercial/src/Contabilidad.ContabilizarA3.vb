@@ -14,7 +14,6 @@ Partial Public Class Contabilidad
         Dim IdEmpresaA3 As String
         Dim Dataset As New System.Data.DataSet
         Dim CtaCliente As String, NomCliente As String, NombreCliente As String, CodContableIva As String, CodContableRecargo As String, CodCliente As String
-        Dim Subcuenta As String
         Dim Dataset4 As System.Data.DataSet
         Dim Numero As String, Ayudante As String, RefFactura As String, NumFacturacion As String, Descripcion As String, TipoRegistro As String
         Dim Fecha As Date

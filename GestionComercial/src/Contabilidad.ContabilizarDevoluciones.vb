@@ -9,7 +9,6 @@ Partial Public Class Contabilidad
     ''' </summary>
     Public Function ContabilizarDevoluciones(TablaI As ListView, Ruta As String) As String
         'Creamos un fichero .txt 
-        Dim VarF As Boolean
         Dim extra1, extra2, extra3, extra4, extra5, extra6, extra7, extra9, ConceptoRemesa As String
         Dim FIni, FCobro As Date
         Dim FFin, VarC, VarC1, VarD As String
@@ -23,7 +22,6 @@ Partial Public Class Contabilidad
         Dim DS As DataSet
         Dim i As Integer
 
-        Dim Fecha As Date
 
         Dim NC As Integer = 0
         Dim cantidad, ultimo As Integer
@@ -40,7 +38,6 @@ Partial Public Class Contabilidad
 
         Dim cantidadT As Integer
 
-        Dim Grupo As String
 
         ' Each checked item adds one (invoice, instalment number) pair. The trim below assumes at
         ' least one item is checked.

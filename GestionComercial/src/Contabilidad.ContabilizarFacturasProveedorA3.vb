@@ -7,7 +7,6 @@ Partial Public Class Contabilidad
     Function ContabilizarFacturasProveedorA3(ByVal TablaI As System.Windows.Forms.ListView, ByVal Ruta As String, ByVal CodCompra As String, ByVal CodDescuento As String, ByVal CodSuplido As String, ByVal dsIva As DataSet, ByVal DigitosSubcuenta As Integer) As String
 
         Dim ds As New DataSet
-        Dim ErrorEnInsercion As Boolean = True
         Dim Registro As Integer = 1
         Dim IdEmp As String
         Dim DescError As String

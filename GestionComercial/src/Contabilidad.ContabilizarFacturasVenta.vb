@@ -14,28 +14,20 @@ Partial Public Class Contabilidad
     Public Function Contabilizar(ByVal TablaI As ListView, ByVal Ruta As String, ByVal CodVenta As String, ByVal CodSuplido As String, ByVal dsIva As DataSet, ByVal dsRetenciones As DataSet, ByVal DigitosSubCuenta As Integer) As String
         Dim ds As New DataSet
         Dim ImporteLinea, Importe, SubTotal, ImporteNFactura, Total, DtoPPago, Descuento2, ImporteDtoPP, ImporteIVA, ImporteRecargo, BaseImponible, ImporteRetencion As Decimal
-        Dim Cuenta, Linea, CuentaCliente As String
         Dim Existe As Boolean
         Dim NFactura, NifCliente, NombreCliente, TipoPago As String
         Dim NumFactura, RefFactura As String
         Dim Contador, i As Integer
         Dim Contabilidad, SubCuenta, SubCuentaCliente, SubCuentaRecargo, SubCuentaRetencion, Detalle, CuentaRetencion As String
-        Dim DebeOHaber As String
         Dim Iva, recargo, Ftotal, CuotaIVA, CuotaRecargo, PorcentajeRetencion As Decimal
-        Dim FNTotal As Double = 0
         Dim dsivas As DataSet
         Dim FechaFactura As Date
         Dim FechaVencimiento, vIva, vRecargo, Suplido, ImporteRetencionUnico As Decimal
-        Dim Igual As Boolean = True
         Dim Nombre, Ncliente, NIva, NRecargo, RegimenContable, CTotal, CImporteIVA, CImporteRecargo, CImporteRetencion As String
-        Dim sst As String
         Dim NAsientos As Integer = 1
         Dim Serie As String
 
         Dim sw As System.IO.StreamWriter
-        Dim swRecargo As System.IO.StreamWriter
-        Dim Concepto As String
-        Dim TotalSuplidos As Decimal
         Dim Suplidos As Decimal
 
 

@@ -28,7 +28,6 @@ Partial Public Class Contabilidad
         Dim FechaContabilizar As String
         Dim Concepto As String
         Dim Subcuenta As String
-        Dim Guardado As Boolean
         Dim Sel As Boolean
         Dim NumLinea As Integer
         Dim NFactura As String
@@ -46,8 +45,6 @@ Partial Public Class Contabilidad
         Dim Agrupacion2 As Integer = 0
         Dim Agrupacion3 As Integer = 0
         Dim Importe As Double
-        Dim DigitosSC As Integer
-        Dim DigitosCC As Integer
         Dim CuentaCliente As String
         Dim CodContableAdelantos As String
         Dim Mov As DataRowView

@@ -20,7 +20,6 @@ Partial Public Class Contabilidad
         Dim NumVto As String = Nothing
         Dim VtoPagado As Integer
         Dim Cliente As String
-        Dim Posicion As Integer
         Dim i As Integer
         Dim j As Integer
         Dim Clase2 As Integer
@@ -34,7 +33,6 @@ Partial Public Class Contabilidad
         Dim FactoringAnterior As Boolean
         Dim CobroUnico As Boolean
         Dim FechaVencimiento As String
-        Dim TipoPago As String
         Dim NombreCliente As String
         Dim NombreCliente2 As String
         Dim Registros As Integer = 0

@@ -8,7 +8,6 @@ Partial Public Class Contabilidad
         Dim Cadena As String
         Dim dr As DataRow
         Dim dsAux As New DataSet
-        Dim dsCobro As New DataSet
         Dim SubCuenta As String
         Dim Entidad As String
         Dim Cliente As String

@@ -16,7 +16,6 @@ Partial Public Class Contabilidad
         Dim Grupo As Integer
         Dim CadenaDatos As String
         Dim ds As New DataSet
-        Dim ds2 As New DataSet
         Dim cm As Integer
         Dim Nombre As String
         Dim Fecha As Date

@@ -26,7 +26,6 @@ Partial Public Class Contabilidad
         Dim Suplido As Double
         Dim Iva As Double
         Dim Descuento As Double
-        Dim TotalFra As Double
         Dim SubcuentaIva As String
         Dim SubCtaIva As String
         Dim SubCuentaProveedor As String
@@ -51,7 +50,6 @@ Partial Public Class Contabilidad
         ' The file is ASCII, so characters outside ASCII cannot be written as they are. This is
         ' why the supplier name goes through QuitaAcentos before it is used in concepts.
         Dim swEscritura As New IO.StreamWriter(Ruta, False, System.Text.Encoding.ASCII, 10000)
-        Dim Contador As Integer = 0
         Dim BaseImp As Double, TotDesc As Double
         Dim SubcuentaRecargoSoportado As String
         Dim TotalRecargo As Double
