@@ -73,13 +73,13 @@ Partial Public Class frmContabilidad
         ' Steps: confirm, choose subaccounts, write the file; on success write the subaccounts
         ' file and record the run, on failure clear the posted mark on the checked rows.
         If MsgBox("¿Desea generar el fichero de apuntes y marcar los registros seleccionados como contabilizados?", vbInformation + vbYesNo) <> vbYes Then Exit Sub
-        Dim dssub As New dlgSubCuentas
-        dssub.Owner = Me
-        dssub.ShowDialog()
+        Dim dlgSub As New dlgSubCuentas
+        dlgSub.Owner = Me
+        dlgSub.ShowDialog()
         ' Cancelling the subaccount dialog stops here, before any file is written or mark changed.
-        If dssub.Aceptar = False Then Exit Sub
+        If dlgSub.Aceptar = False Then Exit Sub
         ' An empty result means success; any other text is the error message.
-        Dim res As String = cont.Contabilizar(Tabla, lblRuta.Text, dssub.txtSubEmitidas.Text, dssub.txtSuplidos.Text, dssub.dsIva, dssub.dsRetenciones, dssub.DigitosSubCuenta)
+        Dim res As String = cont.Contabilizar(Tabla, lblRuta.Text, dlgSub.txtSubEmitidas.Text, dlgSub.txtSuplidos.Text, dlgSub.dsIva, dlgSub.dsRetenciones, dlgSub.DigitosSubCuenta)
         If res = "" Then
             ' Only the standard layout writes the subaccounts file; the A3 variants skip this
             ' step.
@@ -103,14 +103,14 @@ Partial Public Class frmContabilidad
 
         Dim r As Boolean
         If MsgBox("¿Desea generar el fichero de apuntes y marcar los registros seleccionados como contabilizados?", vbInformation + vbYesNo) <> vbYes Then Exit Sub
-        Dim dssub As New dlgSubCuentas
-        dssub.Owner = Me
+        Dim dlgSub As New dlgSubCuentas
+        dlgSub.Owner = Me
         ' Set before ShowDialog so the value is in place when the dialog opens.
-        dssub.contA3 = True
-        dssub.ShowDialog()
-        If dssub.Aceptar = False Then Exit Sub
+        dlgSub.contA3 = True
+        dlgSub.ShowDialog()
+        If dlgSub.Aceptar = False Then Exit Sub
         ' The A3 call takes an extra subaccount argument, passed here as empty.
-        Dim res As String = cont.ContabilizarA3(Tabla, lblRuta.Text, dssub.txtSubEmitidas.Text, "", dssub.txtSuplidos.Text, dssub.dsIva, dssub.dsRetenciones, dssub.DigitosSubCuenta)
+        Dim res As String = cont.ContabilizarA3(Tabla, lblRuta.Text, dlgSub.txtSubEmitidas.Text, "", dlgSub.txtSuplidos.Text, dlgSub.dsIva, dlgSub.dsRetenciones, dlgSub.DigitosSubCuenta)
         If res = "" Then
             lblFecha.Text = Format(Now, "dd/MM/yyyy HH:mm:ss")
             GuardarRegistro()
@@ -182,12 +182,12 @@ Partial Public Class frmContabilidad
 
         Dim r As Boolean
         If MsgBox("¿Desea generar el fichero de apuntes y marcar los registros seleccionados como contabilizados?", vbInformation + vbYesNo) <> vbYes Then Exit Sub
-        Dim dssub As New dlgSubCuentas
-        dssub.Owner = Me
-        dssub.ShowDialog()
-        If dssub.Aceptar = False Then Exit Sub
+        Dim dlgSub As New dlgSubCuentas
+        dlgSub.Owner = Me
+        dlgSub.ShowDialog()
+        If dlgSub.Aceptar = False Then Exit Sub
         ' Collections use the cobro and returns subaccounts plus the bank list from the dialog.
-        Dim res As String = cont.ContabilizarPagos(Tabla2, lblRuta.Text, dssub.txtCobro.Text, dssub.txtSubDevoluciones.Text, dssub.DigitosSubCuenta, dssub.dsBancos)
+        Dim res As String = cont.ContabilizarPagos(Tabla2, lblRuta.Text, dlgSub.txtCobro.Text, dlgSub.txtSubDevoluciones.Text, dlgSub.DigitosSubCuenta, dlgSub.dsBancos)
         If res = "" Then
             Module1.GenerarSubcuentas(Tabla2, lblRuta2.Text)
             lblFecha.Text = Format(Now, "dd/MM/yyyy HH:mm:ss")
@@ -206,12 +206,12 @@ Partial Public Class frmContabilidad
 
         Dim r As Boolean
         If MsgBox("¿Desea generar el fichero de apuntes y marcar los registros seleccionados como contabilizados?", vbInformation + vbYesNo) <> vbYes Then Exit Sub
-        Dim dssub As New dlgSubCuentas
-        dssub.Owner = Me
-        dssub.contA3 = True
-        dssub.ShowDialog()
-        If dssub.Aceptar = False Then Exit Sub
-        Dim res As String = cont.ContabilizarPagosA3(Tabla2, lblRuta.Text, dssub.txtCobro.Text, dssub.DigitosSubCuenta, dssub.dsBancos)
+        Dim dlgSub As New dlgSubCuentas
+        dlgSub.Owner = Me
+        dlgSub.contA3 = True
+        dlgSub.ShowDialog()
+        If dlgSub.Aceptar = False Then Exit Sub
+        Dim res As String = cont.ContabilizarPagosA3(Tabla2, lblRuta.Text, dlgSub.txtCobro.Text, dlgSub.DigitosSubCuenta, dlgSub.dsBancos)
         If res = "" Then
             lblFecha.Text = Format(Now, "dd/MM/yyyy HH:mm:ss")
             GuardarRegistro()
@@ -229,11 +229,11 @@ Partial Public Class frmContabilidad
 
         Dim r As Boolean
         If MsgBox("¿Desea generar el fichero de apuntes y marcar los registros seleccionados como contabilizados?", vbInformation + vbYesNo) <> vbYes Then Exit Sub
-        Dim dssub As New dlgSubCuentas
-        dssub.Owner = Me
-        dssub.ShowDialog()
-        If dssub.Aceptar = False Then Exit Sub
-        Dim res As String = cont.ContabilizarFacturasProveedor(Tabla3, lblRuta.Text, dssub.txtCompras.Text, "", dssub.txtSuplidos.Text, dssub.dsIva, dssub.DigitosSubCuenta)
+        Dim dlgSub As New dlgSubCuentas
+        dlgSub.Owner = Me
+        dlgSub.ShowDialog()
+        If dlgSub.Aceptar = False Then Exit Sub
+        Dim res As String = cont.ContabilizarFacturasProveedor(Tabla3, lblRuta.Text, dlgSub.txtCompras.Text, "", dlgSub.txtSuplidos.Text, dlgSub.dsIva, dlgSub.DigitosSubCuenta)
         If res = "" Then
             ' Supplier documents write their subaccounts through cont.GenerarSubcuentas2, not
             ' Module1.GenerarSubcuentas.
@@ -254,12 +254,12 @@ Partial Public Class frmContabilidad
 
         Dim r As Boolean
         If MsgBox("¿Desea generar el fichero de apuntes y marcar los registros seleccionados como contabilizados?", vbInformation + vbYesNo) <> vbYes Then Exit Sub
-        Dim dssub As New dlgSubCuentas
-        dssub.Owner = Me
-        dssub.contA3 = True
-        dssub.ShowDialog()
-        If dssub.Aceptar = False Then Exit Sub
-        Dim res As String = cont.ContabilizarFacturasProveedorA3(Tabla3, lblRuta.Text, dssub.txtCompras.Text, "", dssub.txtSuplidos.Text, dssub.dsIva, dssub.DigitosSubCuenta)
+        Dim dlgSub As New dlgSubCuentas
+        dlgSub.Owner = Me
+        dlgSub.contA3 = True
+        dlgSub.ShowDialog()
+        If dlgSub.Aceptar = False Then Exit Sub
+        Dim res As String = cont.ContabilizarFacturasProveedorA3(Tabla3, lblRuta.Text, dlgSub.txtCompras.Text, "", dlgSub.txtSuplidos.Text, dlgSub.dsIva, dlgSub.DigitosSubCuenta)
         If res = "" Then
             lblFecha.Text = Format(Now, "dd/MM/yyyy HH:mm:ss")
             GuardarRegistro()
@@ -302,11 +302,11 @@ Partial Public Class frmContabilidad
 
         Dim r As Boolean
         If MsgBox("¿Desea generar el fichero de apuntes y marcar los registros seleccionados como contabilizados?", vbInformation + vbYesNo) <> vbYes Then Exit Sub
-        Dim dssub As New dlgSubCuentas
-        dssub.Owner = Me
-        dssub.ShowDialog()
-        If dssub.Aceptar = False Then Exit Sub
-        Dim res As String = cont.ContabilizarPagosFacturas(Tabla4, lblRuta.Text, dssub.txtPagoContado.Text, dssub.DigitosSubCuenta, dssub.dsBancos)
+        Dim dlgSub As New dlgSubCuentas
+        dlgSub.Owner = Me
+        dlgSub.ShowDialog()
+        If dlgSub.Aceptar = False Then Exit Sub
+        Dim res As String = cont.ContabilizarPagosFacturas(Tabla4, lblRuta.Text, dlgSub.txtPagoContado.Text, dlgSub.DigitosSubCuenta, dlgSub.dsBancos)
         If res = "" Then
             cont.GenerarSubcuentas2(Tabla4, lblRuta2.Text)
             lblFecha.Text = Format(Now, "dd/MM/yyyy HH:mm:ss")
@@ -325,12 +325,12 @@ Partial Public Class frmContabilidad
 
         Dim r As Boolean
         If MsgBox("¿Desea generar el fichero de apuntes y marcar los registros seleccionados como contabilizados?", vbInformation + vbYesNo) <> vbYes Then Exit Sub
-        Dim dssub As New dlgSubCuentas
-        dssub.Owner = Me
-        dssub.contA3 = True
-        dssub.ShowDialog()
-        If dssub.Aceptar = False Then Exit Sub
-        Dim res As String = cont.ContabilizarPagosFacturasA3(Tabla4, lblRuta.Text, dssub.txtPagoContado.Text, dssub.DigitosSubCuenta, dssub.dsBancos)
+        Dim dlgSub As New dlgSubCuentas
+        dlgSub.Owner = Me
+        dlgSub.contA3 = True
+        dlgSub.ShowDialog()
+        If dlgSub.Aceptar = False Then Exit Sub
+        Dim res As String = cont.ContabilizarPagosFacturasA3(Tabla4, lblRuta.Text, dlgSub.txtPagoContado.Text, dlgSub.DigitosSubCuenta, dlgSub.dsBancos)
         If res = "" Then
             lblFecha.Text = Format(Now, "dd/MM/yyyy HH:mm:ss")
             GuardarRegistro()

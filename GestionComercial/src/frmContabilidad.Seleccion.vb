@@ -203,7 +203,7 @@ Partial Public Class frmContabilidad
     ''' <summary>
     ''' A click on the list allows the next check change to recompute its total.
     ''' </summary>
-    Private Sub Tabla1_Click(sender As Object, e As EventArgs) Handles Tabla.Click
+    Private Sub Tabla_Click(sender As Object, e As EventArgs) Handles Tabla.Click
         BloquearCalculoSeleccion1 = False
     End Sub
 
