@@ -9,7 +9,6 @@ Partial Public Class dlgImportarVentasTPV
         Dim Consulta As String
         Dim db As New DataSet()
         Dim dc As New DataSet()
-        Dim ano As String = Now.Year
         Dim ds As DataSet
         Dim oTiposIva As DataSet
         Dim KeyTiposIva(0 To 1) As DataColumn

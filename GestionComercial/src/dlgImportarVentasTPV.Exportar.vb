@@ -20,16 +20,13 @@ Partial Public Class dlgImportarVentasTPV
         GuardarRegistroSQL()
 
         ''Cargamos los datos Iniciales.
-        Dim AñoAbrev As String = Now.Year
 
-        Dim Agencia As String
         Dim CodigoPostal As String
         Dim Poblacion As String
         Dim Direccion As String
 
         'Otros campos
         Dim LineasDetalleAlbaran As Integer = 0
-        Dim TotalAlbaran As Double
         Dim NAlbaran As String
         Dim cSQL As String
         Dim El_Ticket As String
@@ -190,7 +187,6 @@ Partial Public Class dlgImportarVentasTPV
         Conexion.Open()
 
         '':::  Inicio Transacciones :::
-        Dim cadenaTrans As String = ""
         Dim cmd As New SqlCommand
         Dim cnn As New SqlConnection(CadenaConex)
         cnn.Open()
@@ -214,13 +210,11 @@ Partial Public Class dlgImportarVentasTPV
         NCliAux = ""
         NCliente = ""
         Dim dvDatosCliente As DataView
-        Dim NumTicketAnt As String
         Dim tcantidad, tprecio, tprecdesc As Double
         Dim TotalCantidad, ImporteVenta, PrecioLinea As Double
         Dim cdescuento As Double
         TotalCantidad = 0
         ImporteVenta = 0
-        Dim acum As Integer = 0
 
         Dim Texto As String
         Dim Color As String

@@ -10,7 +10,6 @@ Partial Public Class dlgImportarVentasTPV
         Dim dsTicketDetalle As DataSet
 
         Dim FechaTicket As String
-        Dim FechaActual As String = Now.Year
 
         Dim CodCliente, NombreCliente As String
         Dim IvaCliente As String
@@ -25,13 +24,8 @@ Partial Public Class dlgImportarVentasTPV
         Dim NParte As String, i, j As Integer
         Dim MiComando As SqlCommand
         Dim MiConexion As SqlConnection
-        Dim EsConsulta As Boolean
-        Dim ConsultaSQL As String
         Dim SubtotalPieFactura, SubtotalRecargo As Double
-        Dim CodArt As String
-        Dim Referencia As String, Articulo As String
         Dim dsTICKET As New DataSet
-        Dim nFactura As String
 
         Dim fila() As Object
         Dim dcImpuestos As DataColumn()
@@ -41,55 +35,33 @@ Partial Public Class dlgImportarVentasTPV
         Dim rt As DataRow
 
         Dim archivado As String
-        Dim CPago As String
-        Dim FormaPago As String
-        Dim serieTicket As String
 
         Dim Ubicacion As String
         Dim Alm As String
         Dim Tie As String
         Dim Alb As String
         Dim Mod01, Mod02, ModCol, ModTalla As String
-        Dim ref01, ref02 As String
-        Dim Pos As Integer
-        Dim Impuestos As String
-        Dim Pais_Nom As String
-        Dim SerieActiva As Boolean
-        Dim Cual As Integer
-        Dim NumTicket As Integer
         Dim NumerodeLinea As Integer
 
         Dim DtoTicket As Double
         Dim PorcIvaTipo As Double
 
         Dim descripcion, observ, color As String
-        Dim FactCompraAlb As String
 
         Dim totalicket As Double = 0
         Dim baseimpo As Double = 0
-        Dim ivacalculado As Double
         Dim DtoTotal As Double
         Dim BaseImponible As Double
 
 
         Dim rs As DataRow
-        Dim Corregida As String
         Dim totRecargo As Double = 0
-        Dim DtoBase As Double
         Dim TotLinea As Double
-        Dim CodPais As String
-        Dim ImporteAlbaran As Double
-        Dim ImporteRecargo As Double
-        Dim TextoActual As String
         Dim codigoSerie As String
         Dim CodigoCliente As String
-        Dim descHTML As String
 
         Dim nTicketEntero As Integer = 0
-        Dim acumTotal As Double
-        Dim CodigoArticulo As String
         Dim nTicketEnterador As Integer = 0
-        Dim xPos As Integer = 0
 
         GuardarRegistro()
         GuardarRegistroSQL()
@@ -200,9 +172,7 @@ Partial Public Class dlgImportarVentasTPV
         lblProgreso.Text = "Exportando Tickets: ticket " & CType(nTicketEnterador, String) & " de " & dsDocumentoTPV.Tables(0).Rows.Count
         Application.DoEvents()
 
-        Dim Ciudad As String = ""
         archivado = ""
-        Dim Nom As String = ""
         BaseImponible = 0
         DtoTotal = 0
         NumerodeLinea = 0
