@@ -8,7 +8,7 @@ Partial Public Class frmIndicarArticulosPreparacionArticulosCompuestosSalidaTerm
         End If
     End Sub
 
-    Private Sub frmTerminalAlmacen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmIndicarArticulosPreparacionArticulosCompuestosSalidaTermAlm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Size and colour columns are hidden when the module works without them.
         If moduloSinTallaColor Then
             Me.cTalla.Visible = False
@@ -116,13 +116,13 @@ Partial Public Class frmIndicarArticulosPreparacionArticulosCompuestosSalidaTerm
         Next
     End Sub
 
-    Private Sub frmTerminalAlmacen_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmIndicarArticulosPreparacionArticulosCompuestosSalidaTermAlm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Removes the window's close box on every resize, so leaving the form goes through the
         ' buttons.
         Me.ControlBox = False
     End Sub
 
-    Private Sub btnObervaciones_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnObservaciones.Click
+    Private Sub btnObservaciones_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnObservaciones.Click
         Dim dlg As New dlgObservacionesTermAlm
         dlg.Owner = Me
         dlg.txtObservaciones.Text = PreparacionArticulosCompuestos.Observaciones
