@@ -80,7 +80,7 @@ Partial Public Class frmDetallePreparacionArticulos
         ActualizarDatosControles()
     End Sub
 
-    Private Sub frmArticulosPedidos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmDetallePreparacionArticulos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Reapplied on every resize so the window never shows its control box.
         Me.ControlBox = False
     End Sub

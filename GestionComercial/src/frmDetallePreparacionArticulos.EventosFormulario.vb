@@ -9,7 +9,7 @@ Partial Public Class frmDetallePreparacionArticulos
 #End Region
 #Region "Eventos del Formulario"
 
-    Private Sub frmArticulosPedidos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmDetallePreparacionArticulos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim boton As System.Windows.Forms.ToolStripButton
         Dim dsResultado As New DataSet
 
@@ -55,7 +55,7 @@ Partial Public Class frmDetallePreparacionArticulos
         End Select
 
     End Sub
-    Private Sub dlgPedido_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub frmDetallePreparacionArticulos_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             If Me.ActiveControl.Name = "txtObservaciones" Then Exit Sub
             ' The Enter character is marked handled everywhere except the observations box, so
@@ -153,7 +153,7 @@ Partial Public Class frmDetallePreparacionArticulos
 
     End Sub
 
-    Private Sub frmArticulosPedidos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDetallePreparacionArticulos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         ' An empty preparation is created first because Habilitar reads NPreparacionModificando
