@@ -148,7 +148,7 @@ Partial Public Class frmDetallePreparacionPedidos
     End Sub
 #End Region
 
-    Private Sub frmArticulosPedidos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmDetallePreparacionPedidos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' With no control box, btnCerrar is the only way to close the form, and Habilitar disables
         ' it while editing.
         Me.ControlBox = False

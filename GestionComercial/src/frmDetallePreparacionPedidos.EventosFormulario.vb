@@ -5,7 +5,7 @@ Partial Public Class frmDetallePreparacionPedidos
     ''' Every shortcut acts only when its toolbar button is enabled and visible, so the keyboard
     ''' cannot do anything the toolbar would not allow in the current state.
     ''' </summary>
-    Private Sub frmArticulosPedidos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmDetallePreparacionPedidos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         Dim dtsImpresion As New System.Data.DataSet
         Dim btnImp As ToolStripButton = Nothing
@@ -95,7 +95,7 @@ Partial Public Class frmDetallePreparacionPedidos
     ''' Swallows the Enter character outside txtObservaciones, since the KeyDown handler has already
     ''' dealt with that key.
     ''' </summary>
-    Private Sub dlgPedido_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub frmDetallePreparacionPedidos_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             If Me.ActiveControl.Name = "txtObservaciones" Then
                 Exit Sub
@@ -180,7 +180,7 @@ Partial Public Class frmDetallePreparacionPedidos
         End If
     End Sub
 
-    Private Sub frmArticulosPedidos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDetallePreparacionPedidos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '--Creamos instancias de clases
         PreparacionPedidos = New clsPreparacionPedidos
         ' This runs before the settings are applied, so size and colour stay hidden whatever the
