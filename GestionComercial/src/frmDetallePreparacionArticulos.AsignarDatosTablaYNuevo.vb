@@ -160,7 +160,6 @@ Partial Public Class frmDetallePreparacionArticulos
         dgConceptos.EndEdit()
 
         Dim FBuscador As New dlgBuscadorArticulos
-        Dim dsArticulo As New DataSet
 
         FBuscador.Owner = Me
         ' Only composite articles can be chosen here.

@@ -11,7 +11,6 @@ Partial Public Class frmDetallePreparacionArticulos
 
     Private Sub frmDetallePreparacionArticulos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim boton As System.Windows.Forms.ToolStripButton
-        Dim dsResultado As New DataSet
 
         boton = Nothing
         Select Case e.KeyCode
@@ -190,7 +189,6 @@ Partial Public Class frmDetallePreparacionArticulos
 
     Private Sub ActualizarDatosControles()
         Dim drDetalle As dsAplicacion.DetallePreparacionArticulosCompuestosRow
-        Dim Fila As DataGridViewRow
         Dim Color As Color
         Dim nFila As Integer
         Dim NCliente As String
@@ -280,7 +278,6 @@ Partial Public Class frmDetallePreparacionArticulos
     End Sub
 
     Private Sub Habilitar(ByVal activo As Boolean)
-        Dim Columna As DataGridViewTextBoxColumn
 
         If PreparacionArticulosCompuestos.NPreparacionModificando <> "" Then
             ' Modificar and Imprimir are only available for a preparation that already has a
