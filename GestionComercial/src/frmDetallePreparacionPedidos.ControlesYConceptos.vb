@@ -339,7 +339,6 @@ Partial Public Class frmDetallePreparacionPedidos
             RemoveHandler EditingControlTexto.TextChanged, AddressOf editingControlNum_TextChanged
             RemoveHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
         End If
-        Dim dtArticulo As New clsDatosArticulo
         ' A quantity change re-checks the matching locations before the row is validated, so the
         ' validation sees the updated tag.
         Select Case Me.dgConceptos.Columns(e.ColumnIndex).Name

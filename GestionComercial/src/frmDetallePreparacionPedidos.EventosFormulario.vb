@@ -7,7 +7,6 @@ Partial Public Class frmDetallePreparacionPedidos
     ''' </summary>
     Private Sub frmDetallePreparacionPedidos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
-        Dim dtsImpresion As New System.Data.DataSet
         Dim btnImp As ToolStripButton = Nothing
 
         Select Case e.KeyData
