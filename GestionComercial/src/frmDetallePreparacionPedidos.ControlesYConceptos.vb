@@ -5,7 +5,7 @@ Partial Public Class frmDetallePreparacionPedidos
     Inherits System.Windows.Forms.Form
 
 
-#Region "Declaraciones"
+#Region "Controles del Formulario"
 
     Private Sub ActualizarDatosControles()
         Me.cbSerie.SelectedIndex = Me.cbSerie.FindStringExact(Me.PreparacionPedidos.SeriePreparacion)
