@@ -255,14 +255,14 @@ Partial Public Class Contabilidad
                                       RellenaCar2(CuentaProveedor, 12, "0") & Mid(RellenaCar2(DescripcionProveedor, 30, " "), 1, 30) & _
                                       "2" & RellenaCar2(NumFacturaPdte, 10, " ") & _
                                       "I" & (RellenaCar2(Pstasal, 30, " ")) & "+" & _
-                                      Replace(RellenaCar(Format(CDbl(BaseImp2), "##.00"), 13, "0"), ",", ".") & _
+                                      Replace(RellenaCar(Format(BaseImp2, "##.00"), 13, "0"), ",", ".") & _
                                       RellenaCar("", 139, " ") & "EN")
 
                 Else
                     ' This is the same layout as the type 1 line, written for a zero or negative
                     ' Total.
                     sw.WriteLine("3" & IdEmp & Format(Fecha, "yyyyMMdd") & "2" & RellenaCar2(CuentaProveedor, 12, "0") _
-                                     & Mid(RellenaCar2(DescripcionProveedor, 30, " "), 1, 30) & "2" & RellenaCar2(NumFacturaPdte, 10, " ") & "I" & RellenaCar2(Pstasal, 30, " ") & IIf(BaseImp2 < 0, "-", "+") & Replace(RellenaCar(Format(Math.Abs(CDbl(BaseImp2)), "##.00"), 13, "0"), ",", ".") & RellenaCar("", 139, " ") & "EN")
+                                     & Mid(RellenaCar2(DescripcionProveedor, 30, " "), 1, 30) & "2" & RellenaCar2(NumFacturaPdte, 10, " ") & "I" & RellenaCar2(Pstasal, 30, " ") & IIf(BaseImp2 < 0, "-", "+") & Replace(RellenaCar(Format(Math.Abs(BaseImp2), "##.00"), 13, "0"), ",", ".") & RellenaCar("", 139, " ") & "EN")
 
                 End If
 
@@ -307,11 +307,11 @@ Partial Public Class Contabilidad
                                              RellenaCar2(SubcuentaGasto, 12, "0") & RellenaCar2(DescripcionGasto, 30, " ") & _
                                              "C" & RellenaCar2(NumFacturaPdte, 10, " ") & _
                                              "M" & RellenaCar2("" & Concepto1, 30, " ") & _
-                                             "01" & IIf(BaseIva < 0, "-", "+") & Replace(RellenaCar(Format(Math.Abs(CDbl(BaseIva)), "##.00"), 13, "0"), ",", ".") & _
-                                             Replace(RellenaCar(Format(CDbl(ValorIva2), "##.00"), 5, "0"), ",", ".") & IIf(CuotaIva < 0, "-", "+") & _
-                                             Replace(RellenaCar(Format(Math.Abs(CDbl(CuotaIva)), "##.00"), 13, "0"), ",", ".") & _
-                                             Replace(RellenaCar(Format(CDbl(valor2), "##.00"), 5, "0"), ",", ".") & IIf(CuotaRecargo < 0, "-", "+") & _
-                                             Replace(RellenaCar(Format(Math.Abs(CDbl(CuotaRecargo)), "##.00"), 13, "0"), ",", ".") & _
+                                             "01" & IIf(BaseIva < 0, "-", "+") & Replace(RellenaCar(Format(Math.Abs(BaseIva), "##.00"), 13, "0"), ",", ".") & _
+                                             Replace(RellenaCar(Format(ValorIva2, "##.00"), 5, "0"), ",", ".") & IIf(CuotaIva < 0, "-", "+") & _
+                                             Replace(RellenaCar(Format(Math.Abs(CuotaIva), "##.00"), 13, "0"), ",", ".") & _
+                                             Replace(RellenaCar(Format(valor2, "##.00"), 5, "0"), ",", ".") & IIf(CuotaRecargo < 0, "-", "+") & _
+                                             Replace(RellenaCar(Format(Math.Abs(CuotaRecargo), "##.00"), 13, "0"), ",", ".") & _
                                              Replace(RellenaCar(Format(CDbl(0), "##.00"), 5, "0"), ",", ".") & "+" & _
                                              Replace(RellenaCar(Format(CDbl(0), "##.00"), 13, "0"), ",", ".") & _
                                              TipoRetencionImpreso & "S" & RellenaCar("", 76, " ") & " EN")
@@ -323,13 +323,13 @@ Partial Public Class Contabilidad
                                          RellenaCar2(SubcuentaGasto, 12, "0") & RellenaCar2(DescripcionGasto, 30, " ") & _
                                          "C" & RellenaCar2(NumFacturaPdte, 10, " ") & _
                                          "M" & RellenaCar2("" & Concepto1, 30, " ") & _
-                                         "01" & IIf(BaseIva < 0, "-", "+") & Replace(RellenaCar(Format(Math.Abs(CDbl(BaseIva)), "##.00"), 13, "0"), ",", ".") & _
-                                         Replace(RellenaCar(Format(CDbl(ValorIva2), "##.00"), 5, "0"), ",", ".") & IIf(CuotaIva < 0, "-", "+") & _
-                                         Replace(RellenaCar(Format(Math.Abs(CDbl(CuotaIva)), "##.00"), 13, "0"), ",", ".") & _
-                                         Replace(RellenaCar(Format(CDbl(valor2), "##.00"), 5, "0"), ",", ".") & IIf(CuotaRecargo < 0, "-", "+") & _
-                                         Replace(RellenaCar(Format(Math.Abs(CDbl(CuotaRecargo)), "##.00"), 13, "0"), ",", ".") & _
-                                         Replace(RellenaCar(Format(CDbl(ValorRetencion2), "##.00"), 5, "0"), ",", ".") & IIf(TotalRetencion < 0, "-", "+") & _
-                                         Replace(RellenaCar(Format(Math.Abs(CDbl(TotalRetencion)), "##.00"), 13, "0"), ",", ".") & _
+                                         "01" & IIf(BaseIva < 0, "-", "+") & Replace(RellenaCar(Format(Math.Abs(BaseIva), "##.00"), 13, "0"), ",", ".") & _
+                                         Replace(RellenaCar(Format(ValorIva2, "##.00"), 5, "0"), ",", ".") & IIf(CuotaIva < 0, "-", "+") & _
+                                         Replace(RellenaCar(Format(Math.Abs(CuotaIva), "##.00"), 13, "0"), ",", ".") & _
+                                         Replace(RellenaCar(Format(valor2, "##.00"), 5, "0"), ",", ".") & IIf(CuotaRecargo < 0, "-", "+") & _
+                                         Replace(RellenaCar(Format(Math.Abs(CuotaRecargo), "##.00"), 13, "0"), ",", ".") & _
+                                         Replace(RellenaCar(Format(ValorRetencion2, "##.00"), 5, "0"), ",", ".") & IIf(TotalRetencion < 0, "-", "+") & _
+                                         Replace(RellenaCar(Format(Math.Abs(TotalRetencion), "##.00"), 13, "0"), ",", ".") & _
                                          TipoRetencionImpreso & "S" & RellenaCar("", 76, " ") & " EN")
                             Else
                                 ' The last VAT row reaches this branch while ImportePartida2 is
@@ -337,13 +337,13 @@ Partial Public Class Contabilidad
                                 sw.WriteLine("3" & IdEmp & Format(Fecha, "yyyyMMdd") & _
                                                  "9" & RellenaCar2(SubcuentaGasto, 12, "0") & RellenaCar2(DescripcionGasto, 30, " ") & _
                                                  "C" & RellenaCar2(NumFacturaPdte, 10, " ") & "U" & RellenaCar2("" & Concepto1, 30, " ") & _
-                                                  "01" & IIf(BaseIva < 0, "-", "+") & Replace(RellenaCar(Format(Math.Abs(CDbl(BaseIva)), "##.00"), 13, "0"), ",", ".") & _
-                                                 Replace(RellenaCar(Format(CDbl(ValorIva2), "##.00"), 5, "0"), ",", ".") & IIf(CuotaIva < 0, "-", "+") & _
-                                                 Replace(RellenaCar(Format(Math.Abs(CDbl(CuotaIva)), "##.00"), 13, "0"), ",", ".") & _
-                                                 Replace(RellenaCar(Format(CDbl(valor2), "##.00"), 5, "0"), ",", ".") & IIf(CuotaRecargo < 0, "-", "+") & _
-                                                 Replace(RellenaCar(Format(Math.Abs(CDbl(CuotaRecargo)), "##.00"), 13, "0"), ",", ".") & _
-                                                 Replace(RellenaCar(Format(CDbl(ValorRetencion2), "##.00"), 5, "0"), ",", ".") & IIf(TotalRetencion < 0, "-", "+") & _
-                                                 Replace(RellenaCar(Format(Math.Abs(CDbl(TotalRetencion)), "##.00"), 13, "0"), ",", ".") & _
+                                                  "01" & IIf(BaseIva < 0, "-", "+") & Replace(RellenaCar(Format(Math.Abs(BaseIva), "##.00"), 13, "0"), ",", ".") & _
+                                                 Replace(RellenaCar(Format(ValorIva2, "##.00"), 5, "0"), ",", ".") & IIf(CuotaIva < 0, "-", "+") & _
+                                                 Replace(RellenaCar(Format(Math.Abs(CuotaIva), "##.00"), 13, "0"), ",", ".") & _
+                                                 Replace(RellenaCar(Format(valor2, "##.00"), 5, "0"), ",", ".") & IIf(CuotaRecargo < 0, "-", "+") & _
+                                                 Replace(RellenaCar(Format(Math.Abs(CuotaRecargo), "##.00"), 13, "0"), ",", ".") & _
+                                                 Replace(RellenaCar(Format(ValorRetencion2, "##.00"), 5, "0"), ",", ".") & IIf(TotalRetencion < 0, "-", "+") & _
+                                                 Replace(RellenaCar(Format(Math.Abs(TotalRetencion), "##.00"), 13, "0"), ",", ".") & _
                                                  TipoRetencionImpreso & "S" & RellenaCar("", 76, " ") & " EN")
                             End If
                             J = J + 1
@@ -409,13 +409,13 @@ Partial Public Class Contabilidad
                                 If ImporteAcumuladoLineas <> 0 Then sw.WriteLine("3" & IdEmp & Format(Fecha, "yyyyMMdd") & _
                                       "9" & RellenaCar2(Subcuenta, 12, "0") & RellenaCar2(DescripcionGasto, 30, " ") & _
                                        "C" & RellenaCar2(NumFacturaPdte, 10, " ") & IIf(ImporteDescuento = 0, "U", "M") & RellenaCar2("" & Comentario, 30, " ") & _
-                                       "01" & IIf(ImporteAcumuladoLineas < 0, "-", "+") & Replace(RellenaCar(Format(Math.Abs(CDbl(ImporteAcumuladoLineas)), "##.00"), 13, "0"), ",", ".") & _
-                                       Replace(RellenaCar(Format(CDbl(ValorIva2), "##.00"), 5, "0"), ",", ".") & IIf(TotalIva < 0, "-", "+") & _
-                                       Replace(RellenaCar(Format(Math.Abs(CDbl(TotalIva)), "##.00"), 13, "0"), ",", ".") & _
-                                       Replace(RellenaCar(Format(CDbl(valor2), "##.00"), 5, "0"), ",", ".") & IIf(TotalRecargo < 0, "-", "+") & _
-                                       Replace(RellenaCar(Format(Math.Abs(CDbl(TotalRecargo)), "##.00"), 13, "0"), ",", ".") & _
-                                       Replace(RellenaCar(Format(CDbl(ValorRetencion2), "##.00"), 5, "0"), ",", ".") & IIf(TotalRetencion < 0, "-", "+") & _
-                                       Replace(RellenaCar(Format(Math.Abs(CDbl(TotalRetencion)), "##.00"), 13, "0"), ",", ".") & _
+                                       "01" & IIf(ImporteAcumuladoLineas < 0, "-", "+") & Replace(RellenaCar(Format(Math.Abs(ImporteAcumuladoLineas), "##.00"), 13, "0"), ",", ".") & _
+                                       Replace(RellenaCar(Format(ValorIva2, "##.00"), 5, "0"), ",", ".") & IIf(TotalIva < 0, "-", "+") & _
+                                       Replace(RellenaCar(Format(Math.Abs(TotalIva), "##.00"), 13, "0"), ",", ".") & _
+                                       Replace(RellenaCar(Format(valor2, "##.00"), 5, "0"), ",", ".") & IIf(TotalRecargo < 0, "-", "+") & _
+                                       Replace(RellenaCar(Format(Math.Abs(TotalRecargo), "##.00"), 13, "0"), ",", ".") & _
+                                       Replace(RellenaCar(Format(ValorRetencion2, "##.00"), 5, "0"), ",", ".") & IIf(TotalRetencion < 0, "-", "+") & _
+                                       Replace(RellenaCar(Format(Math.Abs(TotalRetencion), "##.00"), 13, "0"), ",", ".") & _
                                        TipoRetencionImpreso & "S" & RellenaCar("", 76, " ") & " " & "EN")
                             Else
                                 'Gasto
@@ -445,11 +445,11 @@ Partial Public Class Contabilidad
                                     sw.WriteLine("3" & IdEmp & Format(Fecha, "yyyyMMdd") & _
                                           "9" & RellenaCar2(Subcuenta, 12, "0") & RellenaCar2(DescripcionGasto, 30, " ") & _
                                            "C" & RellenaCar2(NumFacturaPdte, 10, " ") & "M" & RellenaCar2("" & Comentario, 30, " ") & _
-                                           "01" & IIf(ImporteLinea < 0, "-", "+") & Replace(RellenaCar(Format(Math.Abs(CDbl(ImporteLinea)), "##.00"), 13, "0"), ",", ".") & _
-                                           Replace(RellenaCar(Format(CDbl(ValorIva2), "##.00"), 5, "0"), ",", ".") & IIf(TotalIva < 0, "-", "+") & _
-                                           Replace(RellenaCar(Format(Math.Abs(CDbl(TotalIva)), "##.00"), 13, "0"), ",", ".") & _
-                                           Replace(RellenaCar(Format(CDbl(valor2), "##.00"), 5, "0"), ",", ".") & IIf(TotalRecargo < 0, "-", "+") & _
-                                           Replace(RellenaCar(Format(Math.Abs(CDbl(TotalRecargo)), "##.00"), 13, "0"), ",", ".") & _
+                                           "01" & IIf(ImporteLinea < 0, "-", "+") & Replace(RellenaCar(Format(Math.Abs(ImporteLinea), "##.00"), 13, "0"), ",", ".") & _
+                                           Replace(RellenaCar(Format(ValorIva2, "##.00"), 5, "0"), ",", ".") & IIf(TotalIva < 0, "-", "+") & _
+                                           Replace(RellenaCar(Format(Math.Abs(TotalIva), "##.00"), 13, "0"), ",", ".") & _
+                                           Replace(RellenaCar(Format(valor2, "##.00"), 5, "0"), ",", ".") & IIf(TotalRecargo < 0, "-", "+") & _
+                                           Replace(RellenaCar(Format(Math.Abs(TotalRecargo), "##.00"), 13, "0"), ",", ".") & _
                                            Replace(RellenaCar(Format(CDbl("0"), "##.00"), 5, "0"), ",", ".") & "+" & _
                                            Replace(RellenaCar(Format(CDbl("0"), "##.00"), 13, "0"), ",", ".") & _
                                            TipoRetencionImpreso & "S" & RellenaCar("", 76, " ") & " EN")

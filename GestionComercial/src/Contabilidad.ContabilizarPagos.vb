@@ -203,9 +203,9 @@ Partial Public Class Contabilidad
                             Return Err
                         End If
                         If RefDevolucion Then
-                            Concepto = "RCP." & NFactura & " Vto:" & Format(CDate(FechaContabilizar), "dd/MM/yy") & " " & CStr(DocCobr)
+                            Concepto = "RCP." & NFactura & " Vto:" & Format(CDate(FechaContabilizar), "dd/MM/yy") & " " & DocCobr
                         Else
-                            Concepto = "RCP." & NFactura & " Vto:" & Format(CDate(FechaContabilizar), "dd/MM/yy") & " " & CStr(DocCobr)
+                            Concepto = "RCP." & NFactura & " Vto:" & Format(CDate(FechaContabilizar), "dd/MM/yy") & " " & DocCobr
                         End If
 
 
@@ -316,9 +316,9 @@ Partial Public Class Contabilidad
                         End If
 
                         If RefDevolucion Then
-                            Concepto = "NEG." & NFactura & " Vto:" & Format(CDate(FechaContabilizar), "dd/MM/yy") & " " & CStr(DocCobr)
+                            Concepto = "NEG." & NFactura & " Vto:" & Format(CDate(FechaContabilizar), "dd/MM/yy") & " " & DocCobr
                         Else
-                            Concepto = "NEG." & NFactura & " Vto:" & Format(CDate(FechaContabilizar), "dd/MM/yy") & " " & CStr(DocCobr)
+                            Concepto = "NEG." & NFactura & " Vto:" & Format(CDate(FechaContabilizar), "dd/MM/yy") & " " & DocCobr
                         End If
 
                         ' Balanced pair as in reception, with CuentaNormaBancaria as counterpart;

@@ -141,7 +141,7 @@ Partial Public Class Contabilidad
             CadenaDatos = RellenaCar2("PAGO FRA. " & FacturaProveedor & " " & Proveedor, 25, " ")
             ' Debit ("D") to the supplier account.
             xw.WriteLine("4" & IdEmpresaA3 & _
-            Format(CDate(Fecha), "yyyyMMdd") & _
+            Format(Fecha, "yyyyMMdd") & _
             "0" & _
             RellenaCar2(CodigoContable, 12, "0") & _
             RellenaCar2(Proveedor, 30, " ") & _
@@ -150,13 +150,13 @@ Partial Public Class Contabilidad
             "I" & _
            RellenaCar2(CadenaDatos, 30, " ") & _
            IIf(Total < 0, "-", "+") & _
-           Replace(RellenaCar(Format(Math.Abs(CDbl(Total)), "##.00"), 13, "0"), ",", ".") & _
+           Replace(RellenaCar(Format(Math.Abs(Total), "##.00"), 13, "0"), ",", ".") & _
            RellenaCar("", 138, " ") & _
            "SEN")
             ' Credit ("H") to the bank or cash subaccount. It carries the same sign and amount as
             ' the debit so each payment balances.
             xw.WriteLine("4" & IdEmpresaA3 & _
-            Format(CDate(Fecha), "yyyyMMdd") & _
+            Format(Fecha, "yyyyMMdd") & _
             "0" & _
             RellenaCar2(Subcuenta, 12, "0") & _
             RellenaCar2("CAJA", 30, " ") & _
@@ -165,7 +165,7 @@ Partial Public Class Contabilidad
             "U" & _
            RellenaCar2(Concepto, 30, " ") & _
            IIf(Total < 0, "-", "+") & _
-           Replace(RellenaCar(Format(Math.Abs(CDbl(Total)), "##.00"), 13, "0"), ",", ".") & _
+           Replace(RellenaCar(Format(Math.Abs(Total), "##.00"), 13, "0"), ",", ".") & _
            RellenaCar("", 138, " ") & _
            "SEN")
 
