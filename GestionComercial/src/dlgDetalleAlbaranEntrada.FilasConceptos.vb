@@ -28,7 +28,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
         Me.CalcularTotal()
     End Sub
 
-    Private Sub cbTipoIVA_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbTipoIVA.SelectedIndexChanged
+    Private Sub cbTipoIVA_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbTipoIVA.SelectedIndexChanged
         modificandoIva = True
         ' The chosen type is kept in the column's Tag. Every line is then overwritten, whether or
         ' not per-line VAT is on.
@@ -45,13 +45,13 @@ Partial Public Class dlgDetalleAlbaranEntrada
         Me.CalcularTotal()
     End Sub
 
-    Private Sub txtDtoPPago_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDtoPPago.TextChanged
+    Private Sub txtDtoPPago_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDtoPPago.TextChanged
         Me.CalcularDescuento()
         Me.CalcularImporte()
         Me.CalcularTotal()
     End Sub
 
-    Private Sub cbTipoRetencion_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbTipoRetencion.SelectedIndexChanged
+    Private Sub cbTipoRetencion_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbTipoRetencion.SelectedIndexChanged
         Me.CalcularRetencion()
     End Sub
 
@@ -78,7 +78,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
 
     End Sub
 
-    Private Sub lbTotal_TextChanged1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbTotal.TextChanged
+    Private Sub lbTotal_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbTotal.TextChanged
         ' Due dates are rebuilt every time the total label's text changes, so any recalculation
         ' that alters the total also regenerates them.
         Me.GenerarVencimientos()

@@ -21,7 +21,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
         End If
     End Sub
 
-    Private Sub frmArticulosPedidos_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgDetalleAlbaranEntrada_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
         Dim TSBoton As ToolStripButton
         Dim AccesoDenegado As Boolean
         Select Case e.KeyCode
@@ -96,7 +96,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
         End Select
     End Sub
 
-    Private Sub dlgPedido_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub dlgDetalleAlbaranEntrada_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles Me.KeyPress
         If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             If Me.ActiveControl.Name = "txtObservaciones" Then Exit Sub
             ' Marking the key press handled stops the Enter character from reaching the focused
@@ -217,12 +217,12 @@ Partial Public Class dlgDetalleAlbaranEntrada
 
 #End Region
 
-#Region "Lostfocus del Campo"
+#Region "Carga del formulario"
 
     Private Sub dlgDetalleAlbaranEntrada_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
     End Sub
 
-    Private Sub frmArticulosPedidos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgDetalleAlbaranEntrada_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ConfiguracionVersionModulos()
         chValorado.Checked = True
         Bloquear(False)

@@ -159,7 +159,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
         End If
     End Sub
 
-    Private Sub btnClientes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProveedores.Click
+    Private Sub btnProveedores_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProveedores.Click
         Dim f As New frmProveedores
         f.Owner = Me
         f.ShowDialog()

@@ -203,7 +203,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
         NuevoPedido = True
     End Sub
 
-    Private Sub frmArticulosPedidos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub dlgDetalleAlbaranEntrada_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Hiding the control box on every resize removes the title-bar close button. btnCerrar is
         ' left as the close button, and Bloquear disables it while editing.
         Me.ControlBox = False

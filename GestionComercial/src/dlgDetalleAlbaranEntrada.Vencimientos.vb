@@ -363,12 +363,12 @@ Partial Public Class dlgDetalleAlbaranEntrada
         If Not TextodgVencimientos Is Nothing Then
             ' The grid reuses its editing control, so the handler added when editing starts has to
             ' come off here. Otherwise it would be attached again on every edit.
-            RemoveHandler TextodgVencimientos.TextChanged, AddressOf TextodgTextoVencimientos_TextChanged
+            RemoveHandler TextodgVencimientos.TextChanged, AddressOf TextodgVencimientos_TextChanged
         End If
         TotalVencimientos()
     End Sub
 
-    Private Sub TextodgTextoVencimientos_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextodgVencimientos_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         FormatoTextBox(sender, 6)
     End Sub
 
@@ -378,7 +378,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
             ' Formatting is hooked only while the amount column is being edited.
             If dgVencimientos.Columns(dgVencimientos.SelectedCells(0).ColumnIndex).Name = cTotal.Name Then
                 TextodgVencimientos = CType(e.Control, DataGridViewTextBoxEditingControl)
-                AddHandler TextodgVencimientos.TextChanged, AddressOf TextodgTextoVencimientos_TextChanged
+                AddHandler TextodgVencimientos.TextChanged, AddressOf TextodgVencimientos_TextChanged
             End If
         End If
     End Sub
@@ -476,7 +476,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
 
     End Sub
 
-    Private Sub txtNCliente_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNProveedor.TextChanged
+    Private Sub txtNProveedor_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNProveedor.TextChanged
         FormatoTextBox(sender, 1)
     End Sub
 
