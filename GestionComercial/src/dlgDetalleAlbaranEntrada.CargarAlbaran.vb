@@ -12,7 +12,6 @@ Partial Public Class dlgDetalleAlbaranEntrada
         Dim TablaConceptos As New DataTable
         Dim Ds As New DataSet
         Dim Ds2 As New DataSet
-        Dim Tabla As New DataTable
 
 
         dgConceptos.Rows.Clear()
@@ -65,7 +64,6 @@ Partial Public Class dlgDetalleAlbaranEntrada
                 lbProceso.Text = CargarNombreProcesoOrden(NProceso)
             End If
 
-            Dim AdaptadorVencimientos As New SqlDataAdapter("SELECT Numero,Fecha,Total,CASE Clase WHEN 0 THEN 'Talón' WHEN 1 THEN 'Pagaré' WHEN 2 THEN 'Remesa' WHEN 3 THEN 'Contado' WHEN 4 THEN 'Transferencia' END as Clase FROM VencimientosAlbaranesEntrada WHERE NAlbaran='" & NAlbaran & "' ORDER BY Numero", Conexion)
 
             ConsultaSQL("SELECT Numero,Fecha,Total,CASE Clase WHEN 0 THEN 'Talón' WHEN 1 THEN 'Pagaré' WHEN 2 THEN 'Remesa' WHEN 3 THEN 'Contado' WHEN 4 THEN 'Transferencia' END as Clase FROM VencimientosAlbaranesEntrada WHERE NAlbaran='" & NAlbaran & "' ORDER BY Numero", Ds)
             dgVencimientos.Rows.Clear()

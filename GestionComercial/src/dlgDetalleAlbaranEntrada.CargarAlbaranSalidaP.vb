@@ -8,19 +8,19 @@ Partial Public Class dlgDetalleAlbaranEntrada
     ''' </summary>
     Private Sub CargarAlbaranSalidaP()
         Dim Consulta As String, i As Integer
-        Dim DsAlbaranes As New DataSet, DsLineas As New DataSet, DsDesglose As New DataSet, aRecibir As Double
-        Dim dr As DataRow, cmp As Double, recibido As Boolean, FilaU As Integer
+        Dim DsAlbaranes As New DataSet, DsLineas As New DataSet, CantidadRecibida As Double
+        Dim dr As DataRow, CantidadEnviada As Double, recibido As Boolean, FilaU As Integer
 
-        Dim NAlbaranes As String = ""
+        Dim ListaAlbaranes As String = ""
 
         For i = 0 To NAlbsSalidaP - 1
             ' Doubling single quotes keeps each note number a single SQL string literal inside the
             ' IN list.
-            NAlbaranes = NAlbaranes & "'" & Replace(AlbsSalidaP(i), "'", "''") & "',"
+            ListaAlbaranes = ListaAlbaranes & "'" & Replace(AlbsSalidaP(i), "'", "''") & "',"
         Next
         ' This drops the trailing comma. NAlbsSalidaP must be at least 1, because with an empty
         ' list Mid would get a length of -1 and throw.
-        NAlbaranes = Mid(NAlbaranes, 1, NAlbaranes.Length - 1)
+        ListaAlbaranes = Mid(ListaAlbaranes, 1, ListaAlbaranes.Length - 1)
 
         If AlbsSalidaP.Length = 1 Then
             recibido = True
@@ -77,7 +77,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
             dtFecha.Value = Now
             ' Ordering by date and then number makes the grid sections follow the same order as
             ' the header query.
-            ConsultaSQL("SELECT * FROM AlbaranesSalidaP WHERE NAlbaran IN (" & NAlbaranes & ") ORDER BY Fecha,NAlbaran", DsLineas)
+            ConsultaSQL("SELECT * FROM AlbaranesSalidaP WHERE NAlbaran IN (" & ListaAlbaranes & ") ORDER BY Fecha,NAlbaran", DsLineas)
 
             For i = 0 To DsLineas.Tables(0).Rows.Count - 1
                 FilaU = dgConceptos.Rows.Add()
@@ -95,13 +95,13 @@ Partial Public Class dlgDetalleAlbaranEntrada
                             "ORDER BY DetalleAlbaranSalidaP.NConcepto", DsAlbaranes)
 
                 For Each dr In DsAlbaranes.Tables(0).Rows
-                    cmp = ExtraeCampo(dr.Item("Cantidad"), 0)
-                    aRecibir = ExtraeCampo(dr.Item("CantidadServida"), 0)
+                    CantidadEnviada = ExtraeCampo(dr.Item("Cantidad"), 0)
+                    CantidadRecibida = ExtraeCampo(dr.Item("CantidadServida"), 0)
 
                     ' A row is listed when some quantity is still due or the sent quantity is
                     ' negative. Sent 10 and received 4 gives a row of 6. Sent 10 and received 10
                     ' gives no row.
-                    If cmp - aRecibir > 0 Or cmp < 0 Then
+                    If CantidadEnviada - CantidadRecibida > 0 Or CantidadEnviada < 0 Then
                         FilaU = dgConceptos.Rows.Add()
 
                         ' Only Origen 2 shows as raw material. Any other value, or null through
@@ -139,10 +139,10 @@ Partial Public Class dlgDetalleAlbaranEntrada
                         ' The pending branch is tested first, so a negative quantity can still
                         ' land here. Sent -3 and received -5 gives -3 - (-5) = 2, which shows 2
                         ' rather than -3.
-                        If cmp - aRecibir > 0 Then
-                            dgConceptos.Rows.Item(FilaU).Cells(cCantidad.Name).Value = CStr(cmp - aRecibir)
-                        ElseIf cmp < 0 Then
-                            dgConceptos.Rows.Item(FilaU).Cells(cCantidad.Name).Value = CStr(cmp)
+                        If CantidadEnviada - CantidadRecibida > 0 Then
+                            dgConceptos.Rows.Item(FilaU).Cells(cCantidad.Name).Value = CStr(CantidadEnviada - CantidadRecibida)
+                        ElseIf CantidadEnviada < 0 Then
+                            dgConceptos.Rows.Item(FilaU).Cells(cCantidad.Name).Value = CStr(CantidadEnviada)
                         End If
                         ComprobarUbicacionesArticulo(FilaU)
                         ValidarCantidadUbicacionesFila(FilaU)

@@ -6,17 +6,17 @@ Partial Public Class dlgDetalleAlbaranEntrada
         Dim Datos2 As New DataSet
         Dim Datos3 As New DataSet
         Dim i, X, y As Integer
-        Dim P As String
+        Dim ListaPedidos As String
         Dim Lotes As Boolean
         Dim Dr As DataRow
-        Dim Pendientes, Cantidad As Double
-        P = ""
+        Dim CantidadPedida, CantidadServida As Double
+        ListaPedidos = ""
         ' Expects NPedidos between 1 and Pedidos.Length. Each number is quoted with its quotes
         ' doubled, so {"A1", "B'2"} gives 'A1','B''2', after the trailing comma is cut below.
         For i = 0 To NPedidos - 1
-            P = P & "'" & Replace(Pedidos(i), "'", "''") & "',"
+            ListaPedidos = ListaPedidos & "'" & Replace(Pedidos(i), "'", "''") & "',"
         Next
-        P = Mid(P, 1, P.Length - 1)
+        ListaPedidos = Mid(ListaPedidos, 1, ListaPedidos.Length - 1)
         If (Pedidos.Length = 1) Then Lotes = True
         dgConceptos.Rows.Clear()
 
@@ -60,7 +60,7 @@ Partial Public Class dlgDetalleAlbaranEntrada
             End If
             ' The note is dated today, not with the order date.
             dtFecha.Value = Now()
-            ConsultaSQL("SELECT * FROM PedidosEntrada WHERE NPedido IN (" & P & ") ORDER BY FechaPedido,NPedido", Datos2)
+            ConsultaSQL("SELECT * FROM PedidosEntrada WHERE NPedido IN (" & ListaPedidos & ") ORDER BY FechaPedido,NPedido", Datos2)
             ' Each selected order adds a header row, then its pending lines, then a blank
             ' separator row.
             For y = 0 To Datos2.Tables(0).Rows.Count - 1
@@ -82,15 +82,15 @@ Partial Public Class dlgDetalleAlbaranEntrada
                     ' SUM without GROUP BY returns one row even when nothing matches, with NULL as
                     ' its value. The default of 0 covers that case.
                     If Datos3.Tables(0).Rows.Count > 0 Then
-                        Cantidad = ExtraeCampo(Datos3.Tables(0).Rows(0)("Servido"), 0)
+                        CantidadServida = ExtraeCampo(Datos3.Tables(0).Rows(0)("Servido"), 0)
                     Else
-                        Cantidad = 0
+                        CantidadServida = 0
                     End If
-                    Pendientes = ExtraeCampo(Dr("Cantidad"), 0)
+                    CantidadPedida = ExtraeCampo(Dr("Cantidad"), 0)
                     ' Shows a line only if units are still pending. Ordered 10 with 4 received
                     ' shows 6, and 10 with 10 received is skipped. A negative ordered quantity is
                     ' always shown.
-                    If Pendientes - Cantidad > 0 Or Pendientes < 0 Then
+                    If CantidadPedida - CantidadServida > 0 Or CantidadPedida < 0 Then
                         X = dgConceptos.Rows.Add
 
                         ' Origin 2 is shown as raw material; any other value takes the default
@@ -129,11 +129,11 @@ Partial Public Class dlgDetalleAlbaranEntrada
 
                         ' Only two cases reach here: a positive remainder, which is entered as the
                         ' quantity, and a negative ordered quantity, which is entered unchanged.
-                        If Pendientes - Cantidad > 0 Then
-                            dgConceptos.Rows(X).Cells(cCantidad.Name).Value = Pendientes - Cantidad
+                        If CantidadPedida - CantidadServida > 0 Then
+                            dgConceptos.Rows(X).Cells(cCantidad.Name).Value = CantidadPedida - CantidadServida
                         Else
-                            If Pendientes < 0 Then
-                                dgConceptos.Rows(X).Cells(cCantidad.Name).Value = Pendientes
+                            If CantidadPedida < 0 Then
+                                dgConceptos.Rows(X).Cells(cCantidad.Name).Value = CantidadPedida
                             End If
                         End If
                         ' The location checks run after the quantity is set, so they see the

@@ -130,7 +130,6 @@ Partial Public Class dlgDetalleAlbaranEntrada
             dgConceptos.EndEdit()
 
             Dim dlgArticulos As New dlgBuscadorArticulos
-            Dim dtArticulos As New DataSet
 
             dlgArticulos.Owner = Me
             dlgArticulos.ShowDialog()

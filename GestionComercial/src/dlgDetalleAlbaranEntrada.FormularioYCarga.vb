@@ -111,26 +111,26 @@ Partial Public Class dlgDetalleAlbaranEntrada
 
     Private Sub CargarComboSeries()
         Dim oDS As New DataSet
-        Dim oRowCuenta As DataRow
+        Dim oRowSerie As DataRow
         Dim FiltroWhere As String
         ' Hidden series are left out unless the hidden-series toggle is on. When it is on,
         ' FiltroWhere stays Nothing, which concatenates as an empty string.
         If Aplicacion.MostrarSeriesOcultas = False Then FiltroWhere = " AND isnull(SeriesAlbaranesEntrada.OcultarSerie,0)=0"
         ConsultaSQL("SELECT * FROM SeriesAlbaranesEntrada WHERE 1=1 " & FiltroWhere & " ORDER BY Serie", oDS)
         cbSerie.Items.Clear()
-        For Each oRowCuenta In oDS.Tables(0).Rows
-            cbSerie.Items.Add(oRowCuenta("Serie"))
+        For Each oRowSerie In oDS.Tables(0).Rows
+            cbSerie.Items.Add(oRowSerie("Serie"))
         Next
         If cbSerie.Items.Count > 0 Then cbSerie.SelectedIndex = 0
     End Sub
 
     Private Sub CargarCombos()
         Dim oDatos As New DataSet
-        Dim oRowPais As DataRow
+        Dim oRowTipo As DataRow
         ConsultaSQL("SELECT * FROM TiposIVA ORDER BY Predefinido DESC, NIVA", oDatos)
-        For Each oRowPais In oDatos.Tables(0).Rows
-            cTipoIva.Items.Add(oRowPais("Nombre"))
-            cbTipoIVA.Items.Add(oRowPais("Nombre"))
+        For Each oRowTipo In oDatos.Tables(0).Rows
+            cTipoIva.Items.Add(oRowTipo("Nombre"))
+            cbTipoIVA.Items.Add(oRowTipo("Nombre"))
         Next
         If cTipoIva.Items.Count > 0 Then
             ' NullValue makes rows without an explicit VAT type show the first, predefined type.
@@ -141,8 +141,8 @@ Partial Public Class dlgDetalleAlbaranEntrada
         ' "<NINGUNO>" always sits at index 0, so the list is never empty and index 0 means no
         ' withholding.
         cbTipoRetencion.Items.Add("<NINGUNO>")
-        For Each oRowPais In oDatos.Tables(0).Rows
-            cbTipoRetencion.Items.Add(oRowPais("Nombre"))
+        For Each oRowTipo In oDatos.Tables(0).Rows
+            cbTipoRetencion.Items.Add(oRowTipo("Nombre"))
         Next
         If cbTipoRetencion.Items.Count > 0 Then
             ConsultaSQL("SELECT * FROM TiposRetencion WHERE Predefinido=1", oDatos)

@@ -14,10 +14,10 @@ Partial Public Class dlgDetalleAlbaranEntrada
         Dim Cantidad As String, Color As String, Descuento As String, Fpago As String
         Dim importe As String
         Dim Precio As String, TipoIva As String
-        Dim ColorActual As String, Operario As String, Valorado As Boolean
-        Dim NIva As String, Vendedor As String
-        Dim Fila As String, Pedido As String, Tabla As DataTable, Tabl As DataTable
-        Dim Error1 As String, Can As clsAlbaranEntrada.strUbicacionStock()
+        Dim Talla As String, Operario As String, Valorado As Boolean
+        Dim NIva As String, AlbaranSalidaP As String
+        Dim NArticulo As String, Pedido As String, Tabla As DataTable, Tabl As DataTable
+        Dim Error1 As String, Ubicaciones As clsAlbaranEntrada.strUbicacionStock()
 
 
         albar = New DataSet
@@ -170,14 +170,14 @@ Partial Public Class dlgDetalleAlbaranEntrada
                     Pedido = RowOB.Cells(cNPedido.Name).Value
                 End If
                 If RowOB.Cells(cNAlbaranSalidaP.Name).Value Is Nothing Then
-                    Vendedor = ""
+                    AlbaranSalidaP = ""
                 Else
-                    Vendedor = RowOB.Cells(cNAlbaranSalidaP.Name).Value
+                    AlbaranSalidaP = RowOB.Cells(cNAlbaranSalidaP.Name).Value
                 End If
                 If RowOB.Tag Is Nothing Then
-                    Fila = "0"
+                    NArticulo = "0"
                 Else
-                    Fila = TextoNumerico(RowOB.Tag, "0", -1, False)
+                    NArticulo = TextoNumerico(RowOB.Tag, "0", -1, False)
                 End If
 
                 If RowOB.Cells(cColor.Name).Value = "" Then
@@ -186,9 +186,9 @@ Partial Public Class dlgDetalleAlbaranEntrada
                     Color = "'" & TextoSQL(RowOB.Cells(cColor.Name).Value) & "'"
                 End If
                 If RowOB.Cells(cTalla.Name).Value = "" Then
-                    ColorActual = "NULL"
+                    Talla = "NULL"
                 Else
-                    ColorActual = "'" & TextoSQL(RowOB.Cells(cTalla.Name).Value) & "'"
+                    Talla = "'" & TextoSQL(RowOB.Cells(cTalla.Name).Value) & "'"
                 End If
 
                 If CStr(RowOB.Cells(cPrecio.Name).Value) = "" Then
@@ -219,11 +219,11 @@ Partial Public Class dlgDetalleAlbaranEntrada
                         Case Else : i = 1
                     End Select
                     Error1 = EjecutaSQLTransaccion("INSERT INTO DetalleAlbaranEntrada (NAlbaran,NConcepto,NPedido,NAlbaranSalidaP,Origen,Referencia,CodBarras,CodBarras2,ReferenciaCliente,CodBarrasCliente,ReferenciaProveedor,CodBarrasProveedor,NArticulo,Concepto,Color,Talla,Cantidad,NMedida,CantidadMedida,NLote,Precio,Dto,TipoIva,Importe,CompraVenta) VALUES ('" & cbSerie.Text & lbCodigo.Text & "','" & RowOB.Index & "','" & TextoSQL(Pedido) & _
-                    "','" & TextoSQL(Vendedor) & "','" & i & _
+                    "','" & TextoSQL(AlbaranSalidaP) & "','" & i & _
                     "','" & TextoSQL(RowOB.Cells(cReferencia.Name).Value) & "','" & TextoSQL(RowOB.Cells(cCodBarras.Name).Value) & "','" & TextoSQL(RowOB.Cells(cCodBarras2.Name).Value) & "','" & TextoSQL(RowOB.Cells(cReferenciaCliente.Name).Value) & "','" & _
                      TextoSQL(RowOB.Cells(cCodBarrasCliente.Name).Value) & "','" & TextoSQL(RowOB.Cells(cReferenciaProveedor.Name).Value) & "','" & _
-                     TextoSQL(RowOB.Cells(cCodBarrasProveedor.Name).Value) & "','" & TextoSQL(Fila) & "','" & TextoSQL(RowOB.Cells(cArticulo.Name).Value) & "'," & Color & "," & _
-                    ColorActual & "," & Cantidad & ",'" & _
+                     TextoSQL(RowOB.Cells(cCodBarrasProveedor.Name).Value) & "','" & TextoSQL(NArticulo) & "','" & TextoSQL(RowOB.Cells(cArticulo.Name).Value) & "'," & Color & "," & _
+                    Talla & "," & Cantidad & ",'" & _
                     TextoSQL(RowOB.Cells(CMedida.Name).Value) & "','" & TextoSQL(Replace(ExtraeCampo(RowOB.Cells(cCantidadMedida.Name).Value, "1", "dd/MM/yy"), ",", ".")) & "','" & _
                     TextoSQL(ExtraeCampo(RowOB.Cells(cNLote.Name).Value, "", "dd/MM/yy")) & "'," & Precio & "," & Descuento & ",'" & TextoSQL(NIva) & "'," & importe & ",'True')", Tran)
                 End If
@@ -261,22 +261,22 @@ Partial Public Class dlgDetalleAlbaranEntrada
                     End If
                 End If
                 If RowOB.Cells(cUbicacionesStock.Name).Tag IsNot Nothing And IsNumeric(RowOB.Tag) Then
-                    Can = RowOB.Cells(cUbicacionesStock.Name).Tag
-                    For i = 0 To Can.GetLength(0) - 1
+                    Ubicaciones = RowOB.Cells(cUbicacionesStock.Name).Tag
+                    For i = 0 To Ubicaciones.GetLength(0) - 1
                         If ExtraeCampo(RowOB.Cells(cOrigen.Name).Value, cbOrigenDefecto.Text) = "Mat. Prima" Then
-                            clsMateriasPrimas.OperacionStock(RowOB.Tag, RowOB.Cells(cColor.Name).Value, Can(i).NAlmacen, Can(i).Pasillo, Can(i).Hilera, Can(i).Altura, Can(i).Cantidad * Can(i).CantidadMedida, _
+                            clsMateriasPrimas.OperacionStock(RowOB.Tag, RowOB.Cells(cColor.Name).Value, Ubicaciones(i).NAlmacen, Ubicaciones(i).Pasillo, Ubicaciones(i).Hilera, Ubicaciones(i).Altura, Ubicaciones(i).Cantidad * Ubicaciones(i).CantidadMedida, _
                       clsMateriasPrimas.OperacionesStock.Sumar, clsMateriasPrimas.TiposDocumentos.AlbaranProveedor, cbSerie.Text & lbCodigo.Text, RowOB.Index, CDate(dtFecha.Text), _
                       NOperarioActual, True, ExtraeCampo(RowOB.Cells(cNLote.Name).Value, ""), Nothing)
                             EjecutaSQL("INSERT INTO DetalleAlbaranEntradaUbicaciones(NAlbaran,NConcepto,Indice,NAlmacen,NPasillo,Hilera,Altura,Cantidad) VALUES('" & cbSerie.Text & lbCodigo.Text & "','" & RowOB.Index & "','" & i & "','" & _
-                                                Can(i).NAlmacen & "','" & Can(i).Pasillo & "','" & Can(i).Hilera & "','" & Can(i).Altura & "','" & Replace(Can(i).Cantidad, ",", ".") & "')", True, Nothing, Nothing)
+                                                Ubicaciones(i).NAlmacen & "','" & Ubicaciones(i).Pasillo & "','" & Ubicaciones(i).Hilera & "','" & Ubicaciones(i).Altura & "','" & Replace(Ubicaciones(i).Cantidad, ",", ".") & "')", True, Nothing, Nothing)
                         Else
                             If ExtraeCampo(RowOB.Cells(cOrigen.Name).Value, cbOrigenDefecto.Text) = "Artículo" Then
-                                Dim Desc As New clsDatosArticulo
+                                Dim DatosArticulo As New clsDatosArticulo
                                 Dim Consumo As Boolean
-                                Desc.CargarDatosDesdeColumna(RowOB.Tag, clsDatosArticulo.ColumnasDatos.NArticulo, clsDatosArticulo.TiposBusquedas.Identica, "", "", "", "", "", txtNProveedor.Text, "", False, "", "")
-                                Consumo = Desc.Descomponer
+                                DatosArticulo.CargarDatosDesdeColumna(RowOB.Tag, clsDatosArticulo.ColumnasDatos.NArticulo, clsDatosArticulo.TiposBusquedas.Identica, "", "", "", "", "", txtNProveedor.Text, "", False, "", "")
+                                Consumo = DatosArticulo.Descomponer
                                 If Consumo = True Then
-                                    clsDatosArticulo.OperacionStock(RowOB.Tag, RowOB.Cells(cTalla.Name).Value, RowOB.Cells(cColor.Name).Value, Can(i).NAlmacen, Can(i).Pasillo, Can(i).Hilera, Can(i).Altura, Can(i).Cantidad * Can(i).CantidadMedida, _
+                                    clsDatosArticulo.OperacionStock(RowOB.Tag, RowOB.Cells(cTalla.Name).Value, RowOB.Cells(cColor.Name).Value, Ubicaciones(i).NAlmacen, Ubicaciones(i).Pasillo, Ubicaciones(i).Hilera, Ubicaciones(i).Altura, Ubicaciones(i).Cantidad * Ubicaciones(i).CantidadMedida, _
                                                 clsDatosArticulo.OperacionesStock.Sumar, clsDatosArticulo.TiposDocumentos.AlbaranProveedor, cbSerie.Text & lbCodigo.Text, RowOB.Index, CDate(dtFecha.Text), _
                                                 NOperarioActual, True, Nothing, ExtraeCampo(RowOB.Cells(cNLote.Name).Value, ""))
                                     Tabla = New DataTable
@@ -284,20 +284,20 @@ Partial Public Class dlgDetalleAlbaranEntrada
                                                         "FROM CompArticulo INNER JOIN  MedidasArticulos ON CompArticulo.NArticulo = MedidasArticulos.NArticulo AND CompArticulo.Talla = MedidasArticulos.Talla AND  " & _
                                                         "CompArticulo.Color = MedidasArticulos.Color AND CompArticulo.NMedida = MedidasArticulos.NMedida where CompArticulo.NArticulo='" & RowOB.Tag & "'", Tabla, -1)
                                     For Each Row In Tabla.Rows
-                                        clsDatosArticulo.OperacionStock(Row.Item("NArticuloC"), Row.Item("Talla"), Row.Item("Color"), Can(i).NAlmacen, Can(i).Pasillo, Can(i).Hilera, Can(i).Altura, Can(i).Cantidad * Row.Item("Cantidad") * Row.Item("CantidadMedida"), _
+                                        clsDatosArticulo.OperacionStock(Row.Item("NArticuloC"), Row.Item("Talla"), Row.Item("Color"), Ubicaciones(i).NAlmacen, Ubicaciones(i).Pasillo, Ubicaciones(i).Hilera, Ubicaciones(i).Altura, Ubicaciones(i).Cantidad * Row.Item("Cantidad") * Row.Item("CantidadMedida"), _
                                                     clsDatosArticulo.OperacionesStock.Sumar, clsDatosArticulo.TiposDocumentos.AlbaranProveedor, cbSerie.Text & lbCodigo.Text, RowOB.Index, CDate(dtFecha.Text), _
                                                     NOperarioActual, True, Nothing, ExtraeCampo(RowOB.Cells(cNLote.Name).Value, ""))
                                     Next
-                                    clsDatosArticulo.OperacionStock(RowOB.Tag, RowOB.Cells(cTalla.Name).Value, RowOB.Cells(cColor.Name).Value, Can(i).NAlmacen, Can(i).Pasillo, Can(i).Hilera, Can(i).Altura, Can(i).Cantidad * Can(i).CantidadMedida, _
+                                    clsDatosArticulo.OperacionStock(RowOB.Tag, RowOB.Cells(cTalla.Name).Value, RowOB.Cells(cColor.Name).Value, Ubicaciones(i).NAlmacen, Ubicaciones(i).Pasillo, Ubicaciones(i).Hilera, Ubicaciones(i).Altura, Ubicaciones(i).Cantidad * Ubicaciones(i).CantidadMedida, _
                                  clsDatosArticulo.OperacionesStock.Restar, clsDatosArticulo.TiposDocumentos.AlbaranProveedor, cbSerie.Text & lbCodigo.Text, RowOB.Index, CDate(dtFecha.Text), _
                                  NOperarioActual, True, Nothing, ExtraeCampo(RowOB.Cells(cNLote.Name).Value, ""))
                                 Else
-                                    clsDatosArticulo.OperacionStock(RowOB.Tag, RowOB.Cells(cTalla.Name).Value, RowOB.Cells(cColor.Name).Value, Can(i).NAlmacen, Can(i).Pasillo, Can(i).Hilera, Can(i).Altura, Can(i).Cantidad * Can(i).CantidadMedida, _
+                                    clsDatosArticulo.OperacionStock(RowOB.Tag, RowOB.Cells(cTalla.Name).Value, RowOB.Cells(cColor.Name).Value, Ubicaciones(i).NAlmacen, Ubicaciones(i).Pasillo, Ubicaciones(i).Hilera, Ubicaciones(i).Altura, Ubicaciones(i).Cantidad * Ubicaciones(i).CantidadMedida, _
                                                     clsDatosArticulo.OperacionesStock.Sumar, clsDatosArticulo.TiposDocumentos.AlbaranProveedor, cbSerie.Text & lbCodigo.Text, RowOB.Index, CDate(dtFecha.Text), _
                                                     NOperarioActual, True, Nothing, ExtraeCampo(RowOB.Cells(cNLote.Name).Value, ""))
                                 End If
                                 EjecutaSQL("INSERT INTO DetalleAlbaranEntradaUbicaciones(NAlbaran,NConcepto,Indice,NAlmacen,NPasillo,Hilera,Altura,Cantidad) VALUES('" & cbSerie.Text & lbCodigo.Text & "','" & RowOB.Index & "','" & i & "','" & _
-                                                        Can(i).NAlmacen & "','" & Can(i).Pasillo & "','" & Can(i).Hilera & "','" & Can(i).Altura & "','" & Replace(Can(i).Cantidad, ",", ".") & "')", True, Nothing, Nothing)
+                                                        Ubicaciones(i).NAlmacen & "','" & Ubicaciones(i).Pasillo & "','" & Ubicaciones(i).Hilera & "','" & Ubicaciones(i).Altura & "','" & Replace(Ubicaciones(i).Cantidad, ",", ".") & "')", True, Nothing, Nothing)
                             End If
                         End If
 

@@ -72,7 +72,6 @@ Partial Public Class dlgDetalleAlbaranEntrada
                     Dim fil As DataRow = Ds.Tables(0).Rows(0)
                     Dim ImagenBD As Byte()
                     ImagenBD = ExtraeCampo(fil!Informe, "", "dd/MM/yy")
-                    Dim Longitud As Integer = ImagenBD.Length
                     ' The stored layout is written to tempImp.rpt in the startup folder because
                     ' Load takes a file path. FileMode.Create overwrites whatever the previous
                     ' print left there.
@@ -86,7 +85,6 @@ Partial Public Class dlgDetalleAlbaranEntrada
                     Dim fil As DataRow = Ds.Tables(0).Rows(0)
                     Dim ImagenBD As Byte()
                     ImagenBD = ExtraeCampo(fil!Informe, "", "dd/MM/yy")
-                    Dim Longitud As Integer = ImagenBD.Length
                     Dim archivo As New System.IO.FileStream(Application.StartupPath & "\tempImp.rpt", IO.FileMode.Create)
                     archivo.Write(ImagenBD, 0, Convert.ToInt32(ImagenBD.Length))
                     archivo.Close()

@@ -16,21 +16,20 @@ Partial Public Class dlgDetalleAlbaranEntrada
         'si Dia de Pago1 es 0 los siguientes vencimientos se suman a la fecha del primer pago
 
         Dim Clase As String
-        Dim DiasVto As String
         Dim TipoVto As Integer
 
         Dim DiaPago1, DiaPago2, DiaPago3, MesNoPago As Integer
-        Dim DtsCliente, DtsFPago As New DataSet
+        Dim DtsProveedor, DtsFPago As New DataSet
 
         ' Commits a pending cell edit before the rows are cleared.
         dgVencimientos.EndEdit()
 
-        ConsultaSQL("SELECT * FROM Proveedores WHERE NProveedor='" & Replace(txtNProveedor.Text, "'", "''") & "'", DtsCliente)
-        If DtsCliente.Tables(0).Rows.Count > 0 Then
-            DiaPago1 = ExtraeCampo(DtsCliente.Tables(0).Rows(0)("DiaPago1"), 0, "dd/MM/yy")
-            DiaPago2 = ExtraeCampo(DtsCliente.Tables(0).Rows(0)("DiaPago2"), 0, "dd/MM/yy")
-            DiaPago3 = ExtraeCampo(DtsCliente.Tables(0).Rows(0)("DiaPago3"), 0, "dd/MM/yy")
-            MesNoPago = ExtraeCampo(DtsCliente.Tables(0).Rows(0)("mesNoPago"), 0, "dd/MM/yy")
+        ConsultaSQL("SELECT * FROM Proveedores WHERE NProveedor='" & Replace(txtNProveedor.Text, "'", "''") & "'", DtsProveedor)
+        If DtsProveedor.Tables(0).Rows.Count > 0 Then
+            DiaPago1 = ExtraeCampo(DtsProveedor.Tables(0).Rows(0)("DiaPago1"), 0, "dd/MM/yy")
+            DiaPago2 = ExtraeCampo(DtsProveedor.Tables(0).Rows(0)("DiaPago2"), 0, "dd/MM/yy")
+            DiaPago3 = ExtraeCampo(DtsProveedor.Tables(0).Rows(0)("DiaPago3"), 0, "dd/MM/yy")
+            MesNoPago = ExtraeCampo(DtsProveedor.Tables(0).Rows(0)("mesNoPago"), 0, "dd/MM/yy")
         Else
             Exit Sub
         End If
@@ -398,11 +397,11 @@ Partial Public Class dlgDetalleAlbaranEntrada
 
     Private Sub btnAñadirVto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAñadirVto.Click
         'Comprobamos que haya un proveedor seleccionado:
-        Dim DtsCliente As New DataSet
-        ConsultaSQL("SELECT * FROM Proveedores WHERE NProveedor='" & Replace(txtNProveedor.Text, "'", "''") & "'", DtsCliente)
+        Dim DtsProveedor As New DataSet
+        ConsultaSQL("SELECT * FROM Proveedores WHERE NProveedor='" & Replace(txtNProveedor.Text, "'", "''") & "'", DtsProveedor)
 
         ' Adding and deleting are refused until the code matches a supplier row.
-        If DtsCliente.Tables(0).Rows.Count = 0 Then
+        If DtsProveedor.Tables(0).Rows.Count = 0 Then
             MsgBox("Debe seleccionar un proveedor válido" & lblNombre.Text, MsgBoxStyle.Information)
         Else
             Dim FilaVencimiento As Integer
@@ -419,10 +418,10 @@ Partial Public Class dlgDetalleAlbaranEntrada
 
     Private Sub btnEliminarVto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarVto.Click
         'Comprobamos que haya un proveedor seleccionado:
-        Dim DtsCliente As New DataSet
-        ConsultaSQL("SELECT * FROM Proveedores WHERE NProveedor='" & Replace(txtNProveedor.Text, "'", "''") & "'", DtsCliente)
+        Dim DtsProveedor As New DataSet
+        ConsultaSQL("SELECT * FROM Proveedores WHERE NProveedor='" & Replace(txtNProveedor.Text, "'", "''") & "'", DtsProveedor)
 
-        If DtsCliente.Tables(0).Rows.Count = 0 Then
+        If DtsProveedor.Tables(0).Rows.Count = 0 Then
             MsgBox("Debe seleccionar un proveedor válido" & lblNombre.Text, MsgBoxStyle.Information)
         Else
             If dgVencimientos.SelectedRows.Count = 0 Then
