@@ -21,7 +21,7 @@ Partial Public Class dlgDetallePedidoEntrada
     lbImporteRetencion.Text = Format(Ret, "0.00")
   End Sub
 
-  Private Sub txtDtoPPago_TextChanged_1(sender As Object, e As EventArgs) Handles txtDtoPPago.TextChanged
+  Private Sub txtDtoPPago_TextChanged(sender As Object, e As EventArgs) Handles txtDtoPPago.TextChanged
     ' The order runs discount, then amount, then total, since each step reads the result of the
     ' one before.
     CalcularDescuento()
@@ -53,13 +53,13 @@ Partial Public Class dlgDetallePedidoEntrada
     CalcularTotal()
   End Sub
 
-  Private Sub lbTotal_TextChanged1(sender As Object, e As EventArgs) Handles lbTotal.TextChanged
+  Private Sub lbTotal_TextChanged(sender As Object, e As EventArgs) Handles lbTotal.TextChanged
     ' Every change to the displayed total regenerates the due dates, so each CalcularTotal that
     ' alters the text triggers this.
     GenerarVencimientos()
   End Sub
 
-  Private Sub cbTipoIVA_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles cbTipoIVA.SelectedIndexChanged
+  Private Sub cbTipoIVA_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbTipoIVA.SelectedIndexChanged
     ' modificandoIva stays True only while the rows are rewritten in bulk.
     modificandoIva = True
     ' The selected type is stored in the column Tag and written to every row, whether or not

@@ -16,7 +16,7 @@ Partial Public Class dlgDetallePedidoEntrada
         End If
     End Sub
 
-    Private Sub frmArticulosPedidos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgDetallePedidoEntrada_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim b As ToolStripButton = Nothing
         Select Case e.KeyCode
             Case Keys.F2
@@ -60,7 +60,7 @@ Partial Public Class dlgDetallePedidoEntrada
         End Select
     End Sub
 
-    Private Sub dlgPedido_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub dlgDetallePedidoEntrada_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             If Me.ActiveControl.Name = "txtObservaciones" Then Exit Sub
             ' Marking the Enter key press as handled stops its default processing outside the
@@ -173,7 +173,7 @@ Partial Public Class dlgDetallePedidoEntrada
         End If
     End Sub
 
-    Private Sub frmArticulosPedidos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgDetallePedidoEntrada_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.ConfiguracionVersionModulos()
         Me.CargarConfiguracion()
         Me.CargaValoresPredeterminados()

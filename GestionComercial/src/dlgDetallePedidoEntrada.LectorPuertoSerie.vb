@@ -121,7 +121,7 @@ Partial Public Class dlgDetallePedidoEntrada
         End If
     End Sub
 
-    Private Sub cbOrigenCompras_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbOrigenDefecto.SelectedIndexChanged
+    Private Sub cbOrigenDefecto_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbOrigenDefecto.SelectedIndexChanged
         ' Skips changes raised while the form is still being built.
         If Me.Created Then
             If cbOrigenDefecto.SelectedIndex >= 0 Then

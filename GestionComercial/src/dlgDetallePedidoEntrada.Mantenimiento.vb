@@ -3,7 +3,7 @@ Imports TextBoxConFormatoVB
 Partial Public Class dlgDetallePedidoEntrada
     Inherits System.Windows.Forms.Form
 
-#Region "Declaraciones"
+#Region "Mantenimiento"
 
     ''' <summary>
     ''' Nothing happens when the supplier box is empty. The entered text is matched against the
@@ -189,7 +189,7 @@ Partial Public Class dlgDetallePedidoEntrada
 
 #Region "Botonera"
 
-    Private Sub frmArticulosPedidos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub dlgDetallePedidoEntrada_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' The control box is turned off again on every resize, leaving btnCerrar as the way to
         ' close the form.
         Me.ControlBox = False

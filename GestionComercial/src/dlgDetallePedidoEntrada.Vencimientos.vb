@@ -293,11 +293,11 @@ Partial Public Class dlgDetallePedidoEntrada
         ' DataGridView reuses its editing control, so the TextChanged handler is removed here.
         ' Otherwise each new edit of the amount column would attach it again and run it once for
         ' every earlier edit.
-        If Not TextodgVencimientos Is Nothing Then RemoveHandler TextodgVencimientos.TextChanged, AddressOf TextodgTextoVencimientos_TextChanged
+        If Not TextodgVencimientos Is Nothing Then RemoveHandler TextodgVencimientos.TextChanged, AddressOf TextodgVencimientos_TextChanged
         TotalVencimientos()
     End Sub
 
-    Private Sub TextodgTextoVencimientos_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextodgVencimientos_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         FormatoTextBox(sender, 6)
     End Sub
 
@@ -308,7 +308,7 @@ Partial Public Class dlgDetallePedidoEntrada
         If dgVencimientos.SelectedCells.Count > 0 Then
             If dgVencimientos.Columns.Item(dgVencimientos.SelectedCells(0).ColumnIndex).Name = cTotal.Name Then
                 TextodgVencimientos = e.Control
-                AddHandler TextodgVencimientos.TextChanged, AddressOf TextodgTextoVencimientos_TextChanged
+                AddHandler TextodgVencimientos.TextChanged, AddressOf TextodgVencimientos_TextChanged
             End If
         End If
     End Sub
@@ -399,7 +399,7 @@ Partial Public Class dlgDetallePedidoEntrada
         Call GenerarVencimientos()
     End Sub
 
-    Private Sub cbTipoRetencion_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbTipoRetencion.SelectedIndexChanged
+    Private Sub cbTipoRetencion_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbTipoRetencion.SelectedIndexChanged
         Call CalcularRetencion()
     End Sub
 End Class
