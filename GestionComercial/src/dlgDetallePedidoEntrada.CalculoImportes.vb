@@ -55,7 +55,7 @@ Partial Public Class dlgDetallePedidoEntrada
 
         Dim DescuentoPPago As Decimal = TextoNumerico(txtDtoPPago.Text)
         Dim oDataSet As New DataSet
-        Dim baseTotal As Decimal = 0
+        Dim ivaTotal As Decimal = 0
         Dim recargoTotal As Decimal = 0
         ' The prompt-payment discount is applied to each group's base before VAT and surcharge.
         ' Example: base 100, 2% discount gives 98.00, and 21% VAT on that gives 20.58.
@@ -77,14 +77,14 @@ Partial Public Class dlgDetallePedidoEntrada
 
                 Row.Cells(5).Value = Format(CDec(Row.Cells(1).Value) + CDec(Row.Cells(3).Value) + CDec(Row.Cells(4).Value), "0.00")
 
-                ' baseTotal accumulates VAT amounts. Each group is rounded to 2 decimals before
+                ' ivaTotal accumulates VAT amounts. Each group is rounded to 2 decimals before
                 ' summing, so the label matches the sum of the displayed rows.
-                baseTotal += Math.Round(CDec(Row.Cells(1).Value) * (Porcentaje / 100), 2, MidpointRounding.AwayFromZero)
+                ivaTotal += Math.Round(CDec(Row.Cells(1).Value) * (Porcentaje / 100), 2, MidpointRounding.AwayFromZero)
                 recargoTotal += Math.Round(CDec(Row.Cells(1).Value) * (PorcentajeRecargo / 100), 2, MidpointRounding.AwayFromZero)
 
             End If
         Next
-        lbImporteIVA.Text = baseTotal.ToString("0.00")
+        lbImporteIVA.Text = ivaTotal.ToString("0.00")
         lbImporteRecargo.Text = recargoTotal.ToString("0.00")
 
         ImporteTotal = Math.Round(Importe, 2, MidpointRounding.AwayFromZero)
@@ -95,18 +95,18 @@ Partial Public Class dlgDetallePedidoEntrada
         lbBase.Tag = ImporteTotal - (ImporteTotal * DescuentoPPago / 100)
 
         'La retención la calculamos sobre el importe sin iva
-        Dim Porcentaje2 As Decimal
+        Dim PorcentajeRetencion As Decimal
         ' Withholding uses the combo text as the type name. An unknown name gives 0%.
         ConsultaSQL("SELECT * FROM TiposRetencion WHERE Nombre='" & Replace(cbTipoRetencion.Text, "'", "''") & "'", oDataSet)
         If oDataSet.Tables(0).Rows.Count > 0 Then
-            Porcentaje2 = ExtraeCampo(oDataSet.Tables(0).Rows(0).Item("Valor"), 0)
+            PorcentajeRetencion = ExtraeCampo(oDataSet.Tables(0).Rows(0).Item("Valor"), 0)
         Else
-            Porcentaje2 = 0
+            PorcentajeRetencion = 0
         End If
         ' The base is read back from the label text just formatted. Non-numeric text counts as 0.
         ' Example: base 1000.00 at 15% gives 150.00.
         Dim Base As Decimal = IIf(Not IsNumeric(lbBase.Text), 0, lbBase.Text)
-        Dim Retencion As Decimal = (Porcentaje2 * Base / 100)
+        Dim Retencion As Decimal = (PorcentajeRetencion * Base / 100)
         lbImporteRetencion.Text = Format(Retencion, "0.00")
 
     End Sub

@@ -112,7 +112,6 @@ Partial Public Class dlgDetallePedidoEntrada
       ' A pending cell edit is committed before the search dialog opens.
       dgConceptos.EndEdit()
       Dim SelectArticulos As New dlgBuscadorArticulos
-      Dim dt As New DataSet
       SelectArticulos.Owner = Me
       SelectArticulos.ShowDialog()
       ' An empty code means no article was chosen, and nothing is added.

@@ -7,7 +7,6 @@ Partial Public Class dlgDetallePedidoEntrada
 
     Private Sub Guardar()
         Dim ds As New DataSet
-        Dim DsTBase As New DataSet
         ConsultaSQL("SELECT * FROM Proveedores WHERE NProveedor='" & Replace(txtNProveedor.Text, "'", "''") & "'", ds)
         If ds.Tables(0).Rows.Count = 0 Then
             MsgBox("Debe elegir un proveedor para este pedido", MsgBoxStyle.Exclamation)
@@ -28,7 +27,7 @@ Partial Public Class dlgDetallePedidoEntrada
         Dim CantPedida As String
         Dim CantServida As String
         Dim Color As String
-        Dim Medida As String
+        Dim Talla As String
         Dim CampoOperario As String
         Dim CampoTipoRetencion As String
         Dim CampoTipoIVA As String
@@ -172,9 +171,9 @@ Partial Public Class dlgDetallePedidoEntrada
                     Color = "'" + Replace(_Row.Cells(cColor.Name).Value & "", "'", "''") + "'"
                 End If
                 If _Row.Cells(cTalla.Name).Value = "" Then
-                    Medida = "NULL"
+                    Talla = "NULL"
                 Else
-                    Medida = "'" + Replace(_Row.Cells(cTalla.Name).Value & "", "'", "''") + "'"
+                    Talla = "'" + Replace(_Row.Cells(cTalla.Name).Value & "", "'", "''") + "'"
                 End If
                 Dim Importe As String
                 Dim Precio As String
@@ -197,12 +196,12 @@ Partial Public Class dlgDetallePedidoEntrada
                 End If
                 clave(0) = _Row.Cells(cTipoIva.Name).Value
                 dr = ds.Tables(0).Rows.Find(clave)
-                Dim Periodo As String = ""
+                Dim NIva As String = ""
                 If Not (dr Is Nothing) Then
-                    Periodo = ExtraeCampo(dr("NIva"), 0, "dd/MM/yy")
+                    NIva = ExtraeCampo(dr("NIva"), 0, "dd/MM/yy")
                 End If
                 If ConsultaSQLErrores = "" Then
-                    ConsultaSQLErrores = EjecutaSQLTransaccion("INSERT INTO DetallePedidoEntrada (NPedido,NConcepto,Origen,Referencia,CodBarras,CodBarras2,ReferenciaCliente,CodBarrasCliente,ReferenciaProveedor,CodBarrasProveedor,NArticulo,Concepto,Color,Talla,Cantidad,CantidadServida,NMedida,CantidadMedida,Precio,Dto,TipoIva,Importe) VALUES ('" & cbSerie.Text & lbCodigo.Text & "','" & _Row.Index & "','" & IIf(ExtraeCampo(_Row.Cells(cOrigen.Name).Value, cbOrigenDefecto.Text, "dd/MM/yy") = "Mat. Prima", "2", "1") & "','" & Replace(_Row.Cells(cReferencia.Name).Value & "", "'", "''") & "','" & Replace(_Row.Cells(cCodBarras.Name).Value & "", "'", "''") & "','" & Replace(_Row.Cells(cCodBarras2.Name).Value & "", "'", "''") & "','" & Replace(_Row.Cells(cReferenciaCliente.Name).Value & "", "'", "''") & "','" & Replace(_Row.Cells(cCodBarrasCliente.Name).Value & "", "'", "''") & "','" & Replace(_Row.Cells(cReferenciaProveedor.Name).Value & "", "'", "''") & "','" & Replace(_Row.Cells(cCodBarrasProveedor.Name).Value & "", "'", "''") & "'," & "'" & TextoNumerico(_Row.Tag, "0", -1, False) & "','" & Replace(_Row.Cells(cArticulo.Name).Value & "", "'", "''") & "'," & Color & "," & Medida & "," & CantPedida & "," & CantServida & ",'" & Replace(_Row.Cells(CMedida.Name).Value & "", "'", "''") & "','" & Replace(ExtraeCampo(_Row.Cells(cCantidadMedida.Name).Value, "1", "dd/MM/yy"), ",", ".") & "'," & Precio & "," & Dto & ",'" & Periodo & "'," & Importe & ")", trans)
+                    ConsultaSQLErrores = EjecutaSQLTransaccion("INSERT INTO DetallePedidoEntrada (NPedido,NConcepto,Origen,Referencia,CodBarras,CodBarras2,ReferenciaCliente,CodBarrasCliente,ReferenciaProveedor,CodBarrasProveedor,NArticulo,Concepto,Color,Talla,Cantidad,CantidadServida,NMedida,CantidadMedida,Precio,Dto,TipoIva,Importe) VALUES ('" & cbSerie.Text & lbCodigo.Text & "','" & _Row.Index & "','" & IIf(ExtraeCampo(_Row.Cells(cOrigen.Name).Value, cbOrigenDefecto.Text, "dd/MM/yy") = "Mat. Prima", "2", "1") & "','" & Replace(_Row.Cells(cReferencia.Name).Value & "", "'", "''") & "','" & Replace(_Row.Cells(cCodBarras.Name).Value & "", "'", "''") & "','" & Replace(_Row.Cells(cCodBarras2.Name).Value & "", "'", "''") & "','" & Replace(_Row.Cells(cReferenciaCliente.Name).Value & "", "'", "''") & "','" & Replace(_Row.Cells(cCodBarrasCliente.Name).Value & "", "'", "''") & "','" & Replace(_Row.Cells(cReferenciaProveedor.Name).Value & "", "'", "''") & "','" & Replace(_Row.Cells(cCodBarrasProveedor.Name).Value & "", "'", "''") & "'," & "'" & TextoNumerico(_Row.Tag, "0", -1, False) & "','" & Replace(_Row.Cells(cArticulo.Name).Value & "", "'", "''") & "'," & Color & "," & Talla & "," & CantPedida & "," & CantServida & ",'" & Replace(_Row.Cells(CMedida.Name).Value & "", "'", "''") & "','" & Replace(ExtraeCampo(_Row.Cells(cCantidadMedida.Name).Value, "1", "dd/MM/yy"), ",", ".") & "'," & Precio & "," & Dto & ",'" & NIva & "'," & Importe & ")", trans)
                     If ConsultaSQLErrores <> "" Then
                         Exit For
                     End If
@@ -212,10 +211,10 @@ Partial Public Class dlgDetallePedidoEntrada
 
             End If
         Next
-        Dim CDesc As DataGridViewRow = New DataGridViewRow
-        For Each CDesc In Me.lstIva.Rows
+        Dim FilaIva As DataGridViewRow = New DataGridViewRow
+        For Each FilaIva In Me.lstIva.Rows
             If ConsultaSQLErrores = "" Then
-                ConsultaSQLErrores = EjecutaSQLTransaccion("INSERT INTO IvaPedidosEntrada (NPedido,TipoIva,BaseImponible,CuotaIva,CuotaRecargo,Total) VALUES (" & "'" & cbSerie.Text & lbCodigo.Text & "','" & CStr(CDesc.Cells(0).Value) & "','" & Replace(CDesc.Cells(1).Value, ",", ".") & "','" & Replace(CDesc.Cells(3).Value, ",", ".") & "','" & Replace(CDesc.Cells(4).Value, ",", ".") & "','" & Replace(CDesc.Cells(5).Value, ",", ".") & "')", trans)
+                ConsultaSQLErrores = EjecutaSQLTransaccion("INSERT INTO IvaPedidosEntrada (NPedido,TipoIva,BaseImponible,CuotaIva,CuotaRecargo,Total) VALUES (" & "'" & cbSerie.Text & lbCodigo.Text & "','" & CStr(FilaIva.Cells(0).Value) & "','" & Replace(FilaIva.Cells(1).Value, ",", ".") & "','" & Replace(FilaIva.Cells(3).Value, ",", ".") & "','" & Replace(FilaIva.Cells(4).Value, ",", ".") & "','" & Replace(FilaIva.Cells(5).Value, ",", ".") & "')", trans)
             End If
         Next
 

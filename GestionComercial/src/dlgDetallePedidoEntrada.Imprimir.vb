@@ -22,23 +22,22 @@ Partial Public Class dlgDetallePedidoEntrada
         Dim Poblacion As String
         Dim Pais As String
         Dim Domicilio As String
-        Dim IVas As New DataSet
-        Dim IVas2 As New DataSet
+        Dim DatosPedido As New DataSet
         CargarDatosEmpresa(Dsinformes)
-        ConsultaSQL("SELECT PedidosEntrada.*, Proveedores.Nombre As Proveedor,Proveedores.CIF,Proveedores.Direccion,Proveedores.CPostal,Proveedores.Poblacion,Proveedores.Provincia,Proveedores.Pais,Proveedores.Telefono,Proveedores.Fax,Proveedores.web FROM Proveedores INNER JOIN PedidosEntrada ON Proveedores.NProveedor = PedidosEntrada.NProveedor WHERE PedidosEntrada.NPedido='" & Replace(NPedidoImprimir, "'", "''") & "'", IVas)
+        ConsultaSQL("SELECT PedidosEntrada.*, Proveedores.Nombre As Proveedor,Proveedores.CIF,Proveedores.Direccion,Proveedores.CPostal,Proveedores.Poblacion,Proveedores.Provincia,Proveedores.Pais,Proveedores.Telefono,Proveedores.Fax,Proveedores.web FROM Proveedores INNER JOIN PedidosEntrada ON Proveedores.NProveedor = PedidosEntrada.NProveedor WHERE PedidosEntrada.NPedido='" & Replace(NPedidoImprimir, "'", "''") & "'", DatosPedido)
         ' Rows(0) needs the query to return a row. Because of the INNER JOIN, an order whose
         ' supplier is missing returns no rows, so nothing is printed.
-        If IVas.Tables(0).Rows.Count = 0 Then
+        If DatosPedido.Tables(0).Rows.Count = 0 Then
             MsgBox("No se han encontrado los datos del pedido o de su proveedor", MsgBoxStyle.Critical)
             Exit Sub
         End If
-        Poblacion = ExtraeCampo(IVas.Tables(0).Rows(0).Item("Poblacion"))
-        Dim Provincia As String = ExtraeCampo(IVas.Tables(0).Rows(0).Item("Provincia"))
-        Pais = ExtraeCampo(IVas.Tables(0).Rows(0).Item("Pais"))
-        CPostal = ExtraeCampo(IVas.Tables(0).Rows(0).Item("CPostal"))
-        Domicilio = ExtraeCampo(IVas.Tables(0).Rows(0).Item("Proveedor")) & vbCrLf & ExtraeCampo(IVas.Tables(0).Rows(0).Item("Direccion")) & vbCrLf & CPostal & " - " & Poblacion & Provincia & vbCrLf & Pais
+        Poblacion = ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("Poblacion"))
+        Dim Provincia As String = ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("Provincia"))
+        Pais = ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("Pais"))
+        CPostal = ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("CPostal"))
+        Domicilio = ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("Proveedor")) & vbCrLf & ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("Direccion")) & vbCrLf & CPostal & " - " & Poblacion & Provincia & vbCrLf & Pais
         ''Ahora vamos a utilizar el Dataset generico de impresiones. Para ello cargamos en el todos los datos del pedido de entrada
-        Dsinformes.Factura.AddFacturaRow(NPedidoImprimir, ExtraeCampo(IVas.Tables(0).Rows(0).Item("NProveedor")), Domicilio, ExtraeCampo(IVas.Tables(0).Rows(0).Item("CIF")), ExtraeCampo(IVas.Tables(0).Rows(0).Item("Direccion")), "", ExtraeCampo(IVas.Tables(0).Rows(0).Item("CPostal")) + "  " + ExtraeCampo(IVas.Tables(0).Rows(0).Item("Poblacion")), ExtraeCampo(IVas.Tables(0).Rows(0).Item("Provincia")), ExtraeCampo(IVas.Tables(0).Rows(0).Item("Pais")), ExtraeCampo(IVas.Tables(0).Rows(0).Item("FechaPedido")), 0, "", 0, ExtraeCampo(IVas.Tables(0).Rows(0).Item("tOTAL"), 0), "", "", "", "", "", "", "", ExtraeCampo(IVas.Tables(0).Rows(0).Item("Observaciones")), 0, 0, "", "", 0, 0, "", "", ExtraeCampo(IVas.Tables(0).Rows(0).Item("NPedidoProveedor")), "", "", "", "", "€", Now, "", "", ExtraeCampo(IVas.Tables(0).Rows(0).Item("FechaEntrega")), "", "", "", "", "", "", ExtraeCampo(IVas.Tables(0).Rows(0).Item("Telefono")), ExtraeCampo(IVas.Tables(0).Rows(0).Item("Fax")), ExtraeCampo(IVas.Tables(0).Rows(0).Item("web")))
+        Dsinformes.Factura.AddFacturaRow(NPedidoImprimir, ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("NProveedor")), Domicilio, ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("CIF")), ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("Direccion")), "", ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("CPostal")) + "  " + ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("Poblacion")), ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("Provincia")), ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("Pais")), ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("FechaPedido")), 0, "", 0, ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("tOTAL"), 0), "", "", "", "", "", "", "", ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("Observaciones")), 0, 0, "", "", 0, 0, "", "", ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("NPedidoProveedor")), "", "", "", "", "€", Now, "", "", ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("FechaEntrega")), "", "", "", "", "", "", ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("Telefono")), ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("Fax")), ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("web")))
         ''cargamos los detalles
         Dim id As Long
         ' Line ids start at 0 and rise by one per line, following the NConcepto order of the query
@@ -63,7 +62,7 @@ Partial Public Class dlgDetallePedidoEntrada
         ' from the order's Descuento flag. Unvalued orders ignore that flag.
         If NDiseño <> "" Then
             If Not SinValorar Then
-                Dim Dto As Boolean = ExtraeCampo(IVas.Tables(0).Rows(0).Item("Descuento"), False)
+                Dim Dto As Boolean = ExtraeCampo(DatosPedido.Tables(0).Rows(0).Item("Descuento"), False)
                 If Dto Then
                     objInforme = clsDiseñosImpresion.CargarDiseñoImpresion(NDiseño, clsDiseñosImpresion.TiposImpresiones.PedidoEntrada)
                 Else

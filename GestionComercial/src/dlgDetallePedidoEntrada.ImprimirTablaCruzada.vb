@@ -20,9 +20,8 @@ Partial Public Class dlgDetallePedidoEntrada
         Dim TablaDatosGenerales As New DataSet
         Dim TablaDatosGenerales2 As DataSet
         Dim TablaTallas As New DataSet
-        Dim Numfilas As Long = 0
 
-        Dim rsTablaTallas As DataTable
+        Dim TablaLineas As DataTable
 
         ' Single quotes are doubled because the order number is placed inside SQL string literals.
         ' Only the queries use this escaped copy; the dataset rows get NPedidoImprimir as passed.
@@ -53,13 +52,13 @@ Partial Public Class dlgDetallePedidoEntrada
                                        ExtraeCampo(.Rows(0).Item("Poblacion"))), CStr(ExtraeCampo(.Rows(0).Item("Provincia"))), CStr(ExtraeCampo(.Rows(0).Item("Pais"))), CDate(ExtraeCampo(.Rows(0).Item("FechaPedido"))), CDbl(Format(ExtraeCampo(.Rows(0).Item("BaseImponible"), 0), Aplicacion.Decimales.DecimCompra)), CStr(Format(CDbl(ExtraeCampo(.Rows(0).Item("ValorI"), 0)), "0.00")), ExtraeCampo(.Rows(0).Item("ImporteIva")), CDbl(ExtraeCampo(.Rows(0).Item("Total"))), "", "", CStr(ExtraeCampo(.Rows(0).Item("FormaPago"), "Contado")), "", "", "", "", CStr(ExtraeCampo(.Rows(0).Item("Observaciones"))), CDbl(ExtraeCampo(.Rows(0).Item("DtoPPago"), 0)), CDbl(Format(ExtraeCampo(.Rows(0).Item("TotalDto"), 0), Aplicacion.Decimales.DecimCompra)), "", "", CDbl(Format(CDbl(ExtraeCampo(.Rows(0).Item("ValorRetenc"), 0)), "0.00")), CDbl(Format(CDbl(ExtraeCampo(.Rows(0).Item("ImporteRetencion"), 0)), "0.00")), Format(CDbl(ExtraeCampo(.Rows(0).Item("ValorRec"), 0)), "0.00"), Format(CDbl(ExtraeCampo(.Rows(0).Item("ValorRec"), 0)), "0.00"), CStr(ExtraeCampo(.Rows(0).Item("CodContable"))), "", "", "", "", "€", Now, "", "", Now, "", "", "", "", "", "", CStr(ExtraeCampo(.Rows(0).Item("Telefono"))), CStr(ExtraeCampo(.Rows(0).Item("Fax"))), CStr(ExtraeCampo(.Rows(0).Item("web"))))
         End With
 
-        Dim rsTablaTallas1 As New DataTable
+        Dim TablaGruposTallas As New DataTable
         'Consultar las tallas a utilizar en la hoja de Pedidos
-        ConsultaSQL("Select  DISTINCT  Articulos.NGrupoTallas from DetallePedidoEntrada INNER JOIN  Articulos ON DetallePedidoEntrada.NArticulo = Articulos.NArticulo Where NPedido='" & NPedidoSQL & "' and ISNULL(DetallePedidoEntrada.Origen,'1')='1'", rsTablaTallas1)
+        ConsultaSQL("Select  DISTINCT  Articulos.NGrupoTallas from DetallePedidoEntrada INNER JOIN  Articulos ON DetallePedidoEntrada.NArticulo = Articulos.NArticulo Where NPedido='" & NPedidoSQL & "' and ISNULL(DetallePedidoEntrada.Origen,'1')='1'", TablaGruposTallas)
         ' Each distinct size group of the article lines adds its sizes in Orden sequence, so the
         ' report can build its size columns. A null group is queried with "is null", because "=
         ' ''" would not match it.
-        For Each rowTabla As DataRow In rsTablaTallas1.Rows
+        For Each rowTabla As DataRow In TablaGruposTallas.Rows
 
             ConsultaSQL("Select * from Tallas Where NGrupoTallas" & IIf(ExtraeCampo(rowTabla("NGrupoTallas"), "", "dd/MM/yy") = "", " is null", "='" & Replace(CStr(ExtraeCampo(rowTabla("NGrupoTallas"), "", "dd/MM/yy")), "'", "''") & "'") & " order by Orden", TablaTallas)
             'Evaluar si existe grupo de tallas para este producto
@@ -80,73 +79,73 @@ Partial Public Class dlgDetallePedidoEntrada
         Dset.Tallas.AddTallasRow("Mat", "Mat.", 0, "")
 
         Dim rsdatos1 As DataRow
-        rsTablaTallas = New DataTable
+        TablaLineas = New DataTable
         ' A null Origen counts as '1', an article line. Sorting by size group and then article
         ' keeps lines of the same group together.
-        ConsultaSQL("SELECT DetallePedidoEntrada.*, Articulos.NGrupoTallas AS NGrupoT,Articulos.Nombre As Articulo FROM  DetallePedidoEntrada INNER JOIN  Articulos ON DetallePedidoEntrada.NArticulo = Articulos.NArticulo Where NPedido='" & NPedidoSQL & "' and ISNULL(DetallePedidoEntrada.Origen,'1')='1' Order By Articulos.NGrupoTallas,DetallePedidoEntrada.NArticulo", rsTablaTallas)
-        Dim valorDtoPPAgo1 As Double
+        ConsultaSQL("SELECT DetallePedidoEntrada.*, Articulos.NGrupoTallas AS NGrupoT,Articulos.Nombre As Articulo FROM  DetallePedidoEntrada INNER JOIN  Articulos ON DetallePedidoEntrada.NArticulo = Articulos.NArticulo Where NPedido='" & NPedidoSQL & "' and ISNULL(DetallePedidoEntrada.Origen,'1')='1' Order By Articulos.NGrupoTallas,DetallePedidoEntrada.NArticulo", TablaLineas)
+        Dim PrecioNeto As Double
         'DETALLE DEL PEDIDO ARTICULOS
-        For Each rsdatos1 In rsTablaTallas.Rows
+        For Each rsdatos1 In TablaLineas.Rows
             If Pedido Then
                 ' Net unit price after the line discount. For example, Precio 20 and Dto 15 give
                 ' 20 - 20*15/100 = 17.
-                valorDtoPPAgo1 = ExtraeCampo(rsdatos1("Precio"), "", "dd/MM/yy") - (ExtraeCampo(rsdatos1("Precio"), 0, "dd/MM/yy") * ExtraeCampo(rsdatos1("Dto"), 0, "dd/MM/yy")) / 100
+                PrecioNeto = ExtraeCampo(rsdatos1("Precio"), "", "dd/MM/yy") - (ExtraeCampo(rsdatos1("Precio"), 0, "dd/MM/yy") * ExtraeCampo(rsdatos1("Dto"), 0, "dd/MM/yy")) / 100
 
                 Dset.DetallePedido.AddDetallePedidoRow(CStr(ExtraeCampo(rsdatos1("NArticulo"), "", "dd/MM/yy")), CStr(ExtraeCampo(rsdatos1("Referencia"), "", "dd/MM/yy")), CStr(ExtraeCampo(rsdatos1("Articulo"), "", "dd/MM/yy")), CStr(ExtraeCampo(rsdatos1("Color"), "", "dd/MM/yy")), CStr(ExtraeCampo(rsdatos1("Talla"), "", "dd/MM/yy")), CDbl(CStr(ExtraeCampo(rsdatos1("Cantidad"), "", "dd/MM/yy"))), _
                                                 CStr(ExtraeCampo(rsdatos1("Precio"), "", "dd/MM/yy") & IIf(CStr(ExtraeCampo(rsdatos1("Precio"), "", "dd/MM/yy")) = "", "", "€")), _
-                                                CDbl(CStr(ExtraeCampo(rsdatos1("Importe"), "", "dd/MM/yy")) & IIf(CStr(ExtraeCampo(rsdatos1("Importe"), "", "dd/MM/yy")) = "", "", "€")), CStr(ExtraeCampo(rsdatos1("NGrupoT"), "", "dd/MM/yy")), valorDtoPPAgo1, NPedidoImprimir)
+                                                CDbl(CStr(ExtraeCampo(rsdatos1("Importe"), "", "dd/MM/yy")) & IIf(CStr(ExtraeCampo(rsdatos1("Importe"), "", "dd/MM/yy")) = "", "", "€")), CStr(ExtraeCampo(rsdatos1("NGrupoT"), "", "dd/MM/yy")), PrecioNeto, NPedidoImprimir)
             Else
-                Dim CantidadServida As String
+                Dim CantidadPendiente As String
                 ' Pending quantity is Cantidad minus CantidadServida, with nulls as 0. For
                 ' example, 10 ordered and 4 served gives 6.
                 If ExtraeCampo(rsdatos1("Cantidad"), 0, "dd/MM/yy") - ExtraeCampo(rsdatos1("CantidadServida"), 0, "dd/MM/yy") = 0 Then
-                    CantidadServida = ""
+                    CantidadPendiente = ""
                 Else
-                    CantidadServida = ExtraeCampo(rsdatos1("Cantidad"), 0, "dd/MM/yy") - ExtraeCampo(rsdatos1("CantidadServida"), 0, "dd/MM/yy")
+                    CantidadPendiente = ExtraeCampo(rsdatos1("Cantidad"), 0, "dd/MM/yy") - ExtraeCampo(rsdatos1("CantidadServida"), 0, "dd/MM/yy")
                 End If
-                valorDtoPPAgo1 = ExtraeCampo(rsdatos1("Precio"), "", "dd/MM/yy") - (ExtraeCampo(rsdatos1("Precio"), 0, "dd/MM/yy") * ExtraeCampo(rsdatos1("Dto"), 0, "dd/MM/yy")) / 100
+                PrecioNeto = ExtraeCampo(rsdatos1("Precio"), "", "dd/MM/yy") - (ExtraeCampo(rsdatos1("Precio"), 0, "dd/MM/yy") * ExtraeCampo(rsdatos1("Dto"), 0, "dd/MM/yy")) / 100
 
-                Dset.DetallePedido.AddDetallePedidoRow(CStr(ExtraeCampo(rsdatos1("NArticulo"), "", "dd/MM/yy")), CStr(ExtraeCampo(rsdatos1("Referencia"), "", "dd/MM/yy")), CStr(ExtraeCampo(rsdatos1("Articulo"), "", "dd/MM/yy")), CStr(ExtraeCampo(rsdatos1("Color"), "", "dd/MM/yy")), CStr(ExtraeCampo(rsdatos1("Talla"), "", "dd/MM/yy")), CDbl(CantidadServida), _
+                Dset.DetallePedido.AddDetallePedidoRow(CStr(ExtraeCampo(rsdatos1("NArticulo"), "", "dd/MM/yy")), CStr(ExtraeCampo(rsdatos1("Referencia"), "", "dd/MM/yy")), CStr(ExtraeCampo(rsdatos1("Articulo"), "", "dd/MM/yy")), CStr(ExtraeCampo(rsdatos1("Color"), "", "dd/MM/yy")), CStr(ExtraeCampo(rsdatos1("Talla"), "", "dd/MM/yy")), CDbl(CantidadPendiente), _
                                                 CStr(ExtraeCampo(rsdatos1("Precio"), "", "dd/MM/yy") & IIf(CStr(ExtraeCampo(rsdatos1("Precio"), "", "dd/MM/yy")) = "", "", "€")), _
-                                                CDbl(CStr(ExtraeCampo(rsdatos1("Importe"), "", "dd/MM/yy")) & IIf(CStr(ExtraeCampo(rsdatos1("Importe"), "", "dd/MM/yy")) = "", "", "€")), CStr(ExtraeCampo(rsdatos1("NGrupoT"), "", "dd/MM/yy")), valorDtoPPAgo1, NPedidoImprimir)
+                                                CDbl(CStr(ExtraeCampo(rsdatos1("Importe"), "", "dd/MM/yy")) & IIf(CStr(ExtraeCampo(rsdatos1("Importe"), "", "dd/MM/yy")) = "", "", "€")), CStr(ExtraeCampo(rsdatos1("NGrupoT"), "", "dd/MM/yy")), PrecioNeto, NPedidoImprimir)
 
             End If
         Next
 
         '''''''''''''DETALLE DEL PEDIDO MATERIAS PRIMAS'''''''''''''
-        rsTablaTallas = New DataTable
+        TablaLineas = New DataTable
         ' Here a null Origen counts as '2', so a line with null Origen meets this filter and the
         ' article filter both. The left join keeps lines with no matching raw material, and their
         ' text comes from Concepto, not the joined name.
         ConsultaSQL("SELECT DetallePedidoEntrada.*, MateriasPrimas.Nombre As Articulo FROM  DetallePedidoEntrada LEFT OUTER JOIN  MateriasPrimas ON DetallePedidoEntrada.NArticulo = MateriasPrimas.NMateriaPrima " & _
-                    " Where NPedido='" & NPedidoSQL & "' and ISNULL(DetallePedidoEntrada.Origen,'2')='2' Order By DetallePedidoEntrada.NArticulo", rsTablaTallas)
-        For Each rsdatos As DataRow In rsTablaTallas.Rows
+                    " Where NPedido='" & NPedidoSQL & "' and ISNULL(DetallePedidoEntrada.Origen,'2')='2' Order By DetallePedidoEntrada.NArticulo", TablaLineas)
+        For Each rsdatos As DataRow In TablaLineas.Rows
             If Pedido Then
                 ' Raw-material lines with zero quantity are left out. Article lines have no such
                 ' filter.
                 If ExtraeCampo(rsdatos("Cantidad"), 0, "dd/MM/yy") <> 0 Then
-                    valorDtoPPAgo1 = ExtraeCampo(rsdatos("Precio"), "", "dd/MM/yy") - (ExtraeCampo(rsdatos("Precio"), 0, "dd/MM/yy") * ExtraeCampo(rsdatos("Dto"), 0, "dd/MM/yy")) / 100
+                    PrecioNeto = ExtraeCampo(rsdatos("Precio"), "", "dd/MM/yy") - (ExtraeCampo(rsdatos("Precio"), 0, "dd/MM/yy") * ExtraeCampo(rsdatos("Dto"), 0, "dd/MM/yy")) / 100
 
                     ' Size "Mat" and group "Mat." match the default size row added after the size
                     ' loop, so these lines fall in that column.
                     Dset.DetallePedido.AddDetallePedidoRow(CStr(ExtraeCampo(rsdatos("NArticulo"), "", "dd/MM/yy")), CStr(ExtraeCampo(rsdatos("Referencia"), "", "dd/MM/yy")), CStr(ExtraeCampo(rsdatos("Concepto"), "", "dd/MM/yy")), "", "Mat", CDbl(CStr(ExtraeCampo(rsdatos("Cantidad"), "", "dd/MM/yy"))), _
                                                     CStr(ExtraeCampo(rsdatos("Precio"), "", "dd/MM/yy") & IIf(CStr(ExtraeCampo(rsdatos("Precio"), "", "dd/MM/yy")) = "", "", "€")), _
-                                                    CDbl(ExtraeCampo(rsdatos("Importe"), "", "dd/MM/yy") & IIf(CStr(ExtraeCampo(rsdatos("Importe"), "", "dd/MM/yy")) = "", "", "€")), "Mat.", valorDtoPPAgo1, NPedidoImprimir)
+                                                    CDbl(ExtraeCampo(rsdatos("Importe"), "", "dd/MM/yy") & IIf(CStr(ExtraeCampo(rsdatos("Importe"), "", "dd/MM/yy")) = "", "", "€")), "Mat.", PrecioNeto, NPedidoImprimir)
                 End If
             Else
                 If ExtraeCampo(rsdatos("Cantidad"), 0, "dd/MM/yy") <> 0 Then
-                    Dim CantidadServida As String
+                    Dim CantidadPendiente As String
 
                     If ExtraeCampo(rsdatos("Cantidad"), 0, "dd/MM/yy") - ExtraeCampo(rsdatos("CantidadServida"), 0, "dd/MM/yy") = 0 Then
-                        CantidadServida = ""
+                        CantidadPendiente = ""
                     Else
-                        CantidadServida = ExtraeCampo(rsdatos("Cantidad"), 0, "dd/MM/yy") - ExtraeCampo(rsdatos("CantidadServida"), 0, "dd/MM/yy")
+                        CantidadPendiente = ExtraeCampo(rsdatos("Cantidad"), 0, "dd/MM/yy") - ExtraeCampo(rsdatos("CantidadServida"), 0, "dd/MM/yy")
                     End If
-                    valorDtoPPAgo1 = ExtraeCampo(rsdatos("Precio"), "", "dd/MM/yy") - (ExtraeCampo(rsdatos("Precio"), 0, "dd/MM/yy") * ExtraeCampo(rsdatos("Dto"), 0, "dd/MM/yy")) / 100
+                    PrecioNeto = ExtraeCampo(rsdatos("Precio"), "", "dd/MM/yy") - (ExtraeCampo(rsdatos("Precio"), 0, "dd/MM/yy") * ExtraeCampo(rsdatos("Dto"), 0, "dd/MM/yy")) / 100
 
-                    Dset.DetallePedido.AddDetallePedidoRow(CStr(ExtraeCampo(rsdatos("NArticulo"), "", "dd/MM/yy")), CStr(ExtraeCampo(rsdatos("Referencia"), "", "dd/MM/yy")), CStr(ExtraeCampo(rsdatos("Concepto"), "", "dd/MM/yy")), "", "Mat", CDbl(CantidadServida), _
+                    Dset.DetallePedido.AddDetallePedidoRow(CStr(ExtraeCampo(rsdatos("NArticulo"), "", "dd/MM/yy")), CStr(ExtraeCampo(rsdatos("Referencia"), "", "dd/MM/yy")), CStr(ExtraeCampo(rsdatos("Concepto"), "", "dd/MM/yy")), "", "Mat", CDbl(CantidadPendiente), _
                                                     CStr(ExtraeCampo(rsdatos("Precio"), "", "dd/MM/yy") & IIf(CStr(ExtraeCampo(rsdatos("Precio"), "", "dd/MM/yy")) = "", "", "€")), _
-                                                    CDbl(ExtraeCampo(rsdatos("Importe"), "", "dd/MM/yy") & IIf(CStr(ExtraeCampo(rsdatos("Importe"), "", "dd/MM/yy")) = "", "", "€")), "Mat.", valorDtoPPAgo1, NPedidoImprimir)
+                                                    CDbl(ExtraeCampo(rsdatos("Importe"), "", "dd/MM/yy") & IIf(CStr(ExtraeCampo(rsdatos("Importe"), "", "dd/MM/yy")) = "", "", "€")), "Mat.", PrecioNeto, NPedidoImprimir)
                 End If
             End If
         Next

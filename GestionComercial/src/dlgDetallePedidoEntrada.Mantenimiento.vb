@@ -11,7 +11,7 @@ Partial Public Class dlgDetallePedidoEntrada
     ''' where only a single match counts; the box is then overwritten with that row's full code.
     ''' </summary>
     Private Sub CargarDatosProveedor()
-        Dim Fichero As New DataSet 'Cremoe un nuevo objeto DataSet
+        Dim DatosProveedor As New DataSet 'Cremoe un nuevo objeto DataSet
         Dim ds As New DataSet
 
         If txtNProveedor.Text <> "" Then
@@ -20,17 +20,17 @@ Partial Public Class dlgDetallePedidoEntrada
                         " LEFT OUTER JOIN TiposIVA ON Proveedores.NIVA = TiposIVA.NIVA " & _
                         " WHERE NProveedor "
             Dim CodigoBuscado As String = Replace(Trim(txtNProveedor.Text), "'", "''")
-            ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado & "'", Fichero)
-            If Fichero.Tables(0).Rows.Count = 0 Then ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado.PadLeft(6, "0"c) & "'", Fichero)
-            If Fichero.Tables(0).Rows.Count = 0 Then ConsultaSQL(SQLProveedor & "LIKE '%" & CodigoBuscado & "'", Fichero)
+            ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado & "'", DatosProveedor)
+            If DatosProveedor.Tables(0).Rows.Count = 0 Then ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado.PadLeft(6, "0"c) & "'", DatosProveedor)
+            If DatosProveedor.Tables(0).Rows.Count = 0 Then ConsultaSQL(SQLProveedor & "LIKE '%" & CodigoBuscado & "'", DatosProveedor)
 
-            If Fichero.Tables(0).Rows.Count = 1 Then
+            If DatosProveedor.Tables(0).Rows.Count = 1 Then
                 'Obtiene datos del proveedor
-                txtNProveedor.Text = ExtraeCampo(Fichero.Tables(0).Rows(0)("Codigo"), "", "dd/MM/yy")
-                lblNombre.Text = ExtraeCampo(Fichero.Tables(0).Rows(0)("Nombre"), "", "dd/MM/yy")
-                cbTipoIVA.Text = ExtraeCampo(Fichero.Tables(0).Rows(0)("NombreIVA"), "<NINGUNO>", "dd/MM/yy")
-                cbTipoRetencion.Text = ExtraeNombreRetencion(ExtraeCampo(Fichero.Tables(0).Rows(0)("NRetencion"), "", "dd/MM/yy"))
-                cbFormaPago.SelectedIndex = ExtraeCampo(Fichero.Tables(0).Rows(0)("FPago"), 0, "dd/MM/yy")
+                txtNProveedor.Text = ExtraeCampo(DatosProveedor.Tables(0).Rows(0)("Codigo"), "", "dd/MM/yy")
+                lblNombre.Text = ExtraeCampo(DatosProveedor.Tables(0).Rows(0)("Nombre"), "", "dd/MM/yy")
+                cbTipoIVA.Text = ExtraeCampo(DatosProveedor.Tables(0).Rows(0)("NombreIVA"), "<NINGUNO>", "dd/MM/yy")
+                cbTipoRetencion.Text = ExtraeNombreRetencion(ExtraeCampo(DatosProveedor.Tables(0).Rows(0)("NRetencion"), "", "dd/MM/yy"))
+                cbFormaPago.SelectedIndex = ExtraeCampo(DatosProveedor.Tables(0).Rows(0)("FPago"), 0, "dd/MM/yy")
                 ' Only payment option 1 shows the payment-method code, description and their
                 ' buttons. Any other index hides them.
                 If cbFormaPago.SelectedIndex = 1 Then
@@ -38,8 +38,8 @@ Partial Public Class dlgDetallePedidoEntrada
                     lbFPago.Visible = True
                     btnBuscarFPago.Visible = True
                     btnFPago.Visible = True
-                    lbNFPago.Text = ExtraeCampo(Fichero.Tables(0).Rows(0)("CPago"), "", "dd/MM/yy")
-                    lbFPago.Text = ExtraeCampo(Fichero.Tables(0).Rows(0)("FormaPago"), "", "dd/MM/yy")
+                    lbNFPago.Text = ExtraeCampo(DatosProveedor.Tables(0).Rows(0)("CPago"), "", "dd/MM/yy")
+                    lbFPago.Text = ExtraeCampo(DatosProveedor.Tables(0).Rows(0)("FormaPago"), "", "dd/MM/yy")
                 Else
                     lbNFPago.Visible = False
                     lbFPago.Visible = False

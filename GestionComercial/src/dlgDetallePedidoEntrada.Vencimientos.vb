@@ -30,7 +30,7 @@ Partial Public Class dlgDetallePedidoEntrada
         End If
 
         dgVencimientos.Rows.Clear()
-        Dim cbTipo As Integer = cbFormaPago.SelectedIndex
+        Dim FPago As Integer = cbFormaPago.SelectedIndex
         ' The amount to split is the order total shown in lbTotal.
         Dim ImportePrimero As Decimal = TextoNumerico(lbTotal.Text, "0", -1, False)
         Dim Fecha As Date = dtFechaEntrega.Value
@@ -50,7 +50,7 @@ Partial Public Class dlgDetallePedidoEntrada
 
             ' Cash is a single instalment on the delivery date with no excluded-month shift,
             ' whatever the payment terms say.
-            If cbTipo = 0 Then 'Contado
+            If FPago = 0 Then 'Contado
                 Dim IndiceNuevaFila As Integer = dgVencimientos.Rows.Add()
                 dgVencimientos.Rows(IndiceNuevaFila).Cells(cNumero.Name).Value = 1
                 dgVencimientos.Rows(IndiceNuevaFila).Cells(cFecha.Name).Value = Format(Fecha, "dd/MM/yyyy")
