@@ -7,7 +7,7 @@ Imports TextBoxConFormatoVB.TextBoxFormato
 
 Partial Public Class frmDetalleFacturaEntrada
     Inherits System.Windows.Forms.Form
-#Region "Declaraciones y Métodos y Clases..."
+#Region "Autocompletado y validación de líneas"
 
     ''' <summary>
     ''' The grid reuses one text-box editing control across its text columns, so every branch below

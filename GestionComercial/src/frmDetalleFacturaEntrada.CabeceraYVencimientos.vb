@@ -354,7 +354,7 @@ Partial Public Class frmDetalleFacturaEntrada
         ' The TextChanged handler is attached only while a cTotal cell is edited. It is removed
         ' here so the reused editing control does not keep it for other columns and does not
         ' collect a second copy on the next edit.
-        If TextodgVencimientos IsNot Nothing Then RemoveHandler TextodgVencimientos.TextChanged, AddressOf TextodgTextoVencimientos_TextChanged
+        If TextodgVencimientos IsNot Nothing Then RemoveHandler TextodgVencimientos.TextChanged, AddressOf TextodgVencimientos_TextChanged
         TotalVencimientos()
     End Sub
 
@@ -362,12 +362,12 @@ Partial Public Class frmDetalleFacturaEntrada
         If dgVencimientos.SelectedCells.Count > 0 Then
             If dgVencimientos.Columns(dgVencimientos.CurrentCell.ColumnIndex).Name = cTotal.Name Then
                 Me.TextodgVencimientos = CType(e.Control, DataGridViewTextBoxEditingControl)
-                AddHandler TextodgVencimientos.TextChanged, AddressOf TextodgTextoVencimientos_TextChanged
+                AddHandler TextodgVencimientos.TextChanged, AddressOf TextodgVencimientos_TextChanged
             End If
         End If
     End Sub
 
-    Private Sub TextodgTextoVencimientos_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextodgVencimientos_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         FormatoTextBox(sender, 6)
     End Sub
 

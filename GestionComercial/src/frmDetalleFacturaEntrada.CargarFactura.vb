@@ -1,7 +1,7 @@
 Partial Public Class frmDetalleFacturaEntrada
     Inherits System.Windows.Forms.Form
 
-#Region "Declaraciones"
+#Region "Carga de la factura"
 
 #Region "Funciones"
 

@@ -278,7 +278,7 @@ Partial Public Class frmDetalleFacturaEntrada
         AddHandler EditingControlTexto.TextChanged, AddressOf editingControlNum_TextChanged
     End Sub
 
-    Private Sub lbImporteRetencion_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbImporteRetencion.TextChanged
+    Private Sub lbImporteRetencion_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbImporteRetencion.TextChanged
         FormatoTextBox(sender, 6)
 
         ' The total depends on the retention amount, so it is recalculated on every change to that
