@@ -195,11 +195,11 @@ Partial Public Class frmDetalleFacturaEntrada
 
         ImporteTotal = Math.Round(Importe, 2)
 
-        lbImporteDto.Text = Format(ImporteTotal * CDec(dDto) / 100, "#,##0.00")
+        lbImporteDto.Text = Format(ImporteTotal * dDto / 100, "#,##0.00")
         lbBase2.Text = Format(ImporteTotal, "#,##0.00")
-        lbBase.Text = Format(Importe - Importe * CDec(dDto) / 100, "#,##0.00")
+        lbBase.Text = Format(Importe - Importe * dDto / 100, "#,##0.00")
         ' The Tag keeps the discounted base as an unformatted number, next to the formatted text.
-        lbBase.Tag = ImporteTotal - ImporteTotal * CDec(dDto) / 100
+        lbBase.Tag = ImporteTotal - ImporteTotal * dDto / 100
         ConsultaSQL("SELECT * FROM TiposRetencion WHERE Nombre='" & Replace(cbTipoRetencion.Text, "'", "''") & "'", ds)
         If ds.Tables(0).Rows.Count > 0 Then
             dPorcRetencion = ExtraeCampo(ds.Tables(0).Rows(0).Item("Valor"), 0)

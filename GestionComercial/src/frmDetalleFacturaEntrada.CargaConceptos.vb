@@ -151,7 +151,7 @@ Partial Public Class frmDetalleFacturaEntrada
     End Sub
 
     Private Sub CargarConceptosAlbaranes()
-        Dim dsCabecera, dsCabeceraAlbaranes, dsCabeceraAlbAux As DataSet
+        Dim dsCabecera, dsCabeceraAlbaranes As DataSet
         ' The demo limit counts every purchase invoice already stored. At five or more the method
         ' returns before touching the grid or Bloqueo.
         If versionDemo Then
@@ -167,7 +167,6 @@ Partial Public Class frmDetalleFacturaEntrada
         End If
         dsCabeceraAlbaranes = New DataSet
         dsCabecera = New DataSet
-        dsCabeceraAlbAux = New DataSet
 
 
         ' Bloqueo stays True while rows are added and CalcularImporte runs. It is cleared only
@@ -181,21 +180,21 @@ Partial Public Class frmDetalleFacturaEntrada
         Dim i, LineaAlb As Integer
 
 
-        Dim Sql As String = ""
+        Dim ListaAlbaranes As String = ""
 
-        Dim j, n As Integer
+        Dim j As Integer
 
         ' Builds a quoted, comma-separated list for the IN clause, doubling any single quote. For
         ' example, A1 and B2 give 'A1','B2' once the trailing comma is cut.
         For j = 0 To NAlbaranes - 1
 
-            Sql = Sql & "'" & Replace(Albaranes(j), "'", "''") & "',"
+            ListaAlbaranes = ListaAlbaranes & "'" & Replace(Albaranes(j), "'", "''") & "',"
 
 
         Next
         ' The check stops Mid from cutting anything when the list is empty.
-        If Sql.Length > 1 Then
-            Sql = Mid(Sql, 1, Sql.Length - 1)
+        If ListaAlbaranes.Length > 1 Then
+            ListaAlbaranes = Mid(ListaAlbaranes, 1, ListaAlbaranes.Length - 1)
         End If
         Dim FechaAlb As String
         Dim NAlb As String
@@ -233,7 +232,7 @@ Partial Public Class frmDetalleFacturaEntrada
             cbTipoGasto.Text = ExtraeNombreGasto(ExtraeCampo(dsCabecera.Tables(0).Rows(0).Item("NGasto"), "", "dd/MM/yy"))
 
             dpFecha.Value = Now
-            ConsultaSQL("SELECT * FROM AlbaranesEntrada WHERE NAlbaran IN (" & Sql & ") ORDER BY Fecha,Nalbaran", dsCabecera)
+            ConsultaSQL("SELECT * FROM AlbaranesEntrada WHERE NAlbaran IN (" & ListaAlbaranes & ") ORDER BY Fecha,Nalbaran", dsCabecera)
 
             For i = 0 To dsCabecera.Tables(0).Rows.Count - 1
                 Dim nreg As Integer

@@ -192,17 +192,17 @@ Partial Public Class frmDetalleFacturaEntrada
                 Else
                     Importe = "'" & ComillasSQL(Replace(r.Cells(cImporte.Name).Value, ",", ".")) & "'"
                 End If
-                Dim aux As String
-                Dim aux2 As String
+                Dim NAlbaran As String
+                Dim NArticulo As String
                 If r.Tag Is Nothing Then
-                    aux2 = ""
+                    NArticulo = ""
                 Else
-                    aux2 = r.Tag
+                    NArticulo = r.Tag
                 End If
                 If r.Cells(cNAlbaran.Name).Value Is Nothing Then
-                    aux = ""
+                    NAlbaran = ""
                 Else
-                    aux = r.Cells(cNAlbaran.Name).Value
+                    NAlbaran = r.Cells(cNAlbaran.Name).Value
                 End If
 
                 KeysIva(0) = r.Cells(cTipoIva.Name).Value
@@ -220,10 +220,10 @@ Partial Public Class frmDetalleFacturaEntrada
                     If dr2 IsNot Nothing Then tipoGasto = ExtraeCampo(dr2("Codigo"), 0, "dd/MM/yy")
                 End If
 
-                EjecutaSQL("INSERT INTO DetalleFacturaEntrada (NFactura,NConcepto,NAlbaran,Origen,NArticulo,Concepto,Talla,Color,CompraVenta,Referencia,CodBarras,CodBarras2,ReferenciaCliente,CodBarrasCliente,ReferenciaProveedor,CodBarrasProveedor,Cantidad,NMedida,CantidadMedida,TipoIva,Precio,Dto,Importe,TipoGasto) VALUES ('" & cbSerie.Text + lbNFactura.Text & "'," & "'" & r.Index & "'," & "'" & ComillasSQL(aux) & "'," & "'" & IIf(ExtraeCampo(r.Cells(cOrigen.Name).Value, cbOrigenDefecto.Text, "dd/MM/yy") = "Mat. Prima", "2", "1") & "','" & ComillasSQL(aux2) & "'," & "'" & ComillasSQL(r.Cells(cArticulo.Name).Value) & "'," & "" & IIf(CStr(ExtraeCampo(r.Cells(cTalla.Name).Value, "", "dd/MM/yy")).Trim = "", "null", "'" & ComillasSQL(ExtraeCampo(r.Cells(cTalla.Name).Value, "", "dd/MM/yy")) & "'") & "," & IIf(CStr(ExtraeCampo(r.Cells(cColor.Name).Value, "", "dd/MM/yy")).Trim = "", "null", "'" & ComillasSQL(ExtraeCampo(r.Cells(cColor.Name).Value, "", "dd/MM/yy")) & "'") & ",'True'," & "'" & ComillasSQL(r.Cells(cReferencia.Name).Value) & "'," + "'" & ComillasSQL(r.Cells(cCodBarras.Name).Value) & "'," + "'" & ComillasSQL(r.Cells(cCodBarras2.Name).Value) & "'," + "'" & ComillasSQL(r.Cells(cReferenciaCliente.Name).Value) & "'," + "'" & ComillasSQL(r.Cells(cCodBarrasCliente.Name).Value) & "'," + "'" & ComillasSQL(r.Cells(cReferenciaProveedor.Name).Value) & "'," + "'" & ComillasSQL(r.Cells(cCodBarrasProveedor.Name).Value) & "'," + Cantidad & "," + "'" & ComillasSQL(r.Cells(CMedida.Name).Value) & "'," + "'" & ComillasSQL(CStr(ExtraeCampo(r.Cells(cCantidadMedida.Name).Value, "1", "dd/MM/yy")).Replace(",", ".")) & "','" & tipoIvaN & "'," + Precio + "," + Dto + "," + Importe + ", '" & tipoGasto & "')", True, Nothing, Nothing)
+                EjecutaSQL("INSERT INTO DetalleFacturaEntrada (NFactura,NConcepto,NAlbaran,Origen,NArticulo,Concepto,Talla,Color,CompraVenta,Referencia,CodBarras,CodBarras2,ReferenciaCliente,CodBarrasCliente,ReferenciaProveedor,CodBarrasProveedor,Cantidad,NMedida,CantidadMedida,TipoIva,Precio,Dto,Importe,TipoGasto) VALUES ('" & cbSerie.Text + lbNFactura.Text & "'," & "'" & r.Index & "'," & "'" & ComillasSQL(NAlbaran) & "'," & "'" & IIf(ExtraeCampo(r.Cells(cOrigen.Name).Value, cbOrigenDefecto.Text, "dd/MM/yy") = "Mat. Prima", "2", "1") & "','" & ComillasSQL(NArticulo) & "'," & "'" & ComillasSQL(r.Cells(cArticulo.Name).Value) & "'," & "" & IIf(CStr(ExtraeCampo(r.Cells(cTalla.Name).Value, "", "dd/MM/yy")).Trim = "", "null", "'" & ComillasSQL(ExtraeCampo(r.Cells(cTalla.Name).Value, "", "dd/MM/yy")) & "'") & "," & IIf(CStr(ExtraeCampo(r.Cells(cColor.Name).Value, "", "dd/MM/yy")).Trim = "", "null", "'" & ComillasSQL(ExtraeCampo(r.Cells(cColor.Name).Value, "", "dd/MM/yy")) & "'") & ",'True'," & "'" & ComillasSQL(r.Cells(cReferencia.Name).Value) & "'," + "'" & ComillasSQL(r.Cells(cCodBarras.Name).Value) & "'," + "'" & ComillasSQL(r.Cells(cCodBarras2.Name).Value) & "'," + "'" & ComillasSQL(r.Cells(cReferenciaCliente.Name).Value) & "'," + "'" & ComillasSQL(r.Cells(cCodBarrasCliente.Name).Value) & "'," + "'" & ComillasSQL(r.Cells(cReferenciaProveedor.Name).Value) & "'," + "'" & ComillasSQL(r.Cells(cCodBarrasProveedor.Name).Value) & "'," + Cantidad & "," + "'" & ComillasSQL(r.Cells(CMedida.Name).Value) & "'," + "'" & ComillasSQL(CStr(ExtraeCampo(r.Cells(cCantidadMedida.Name).Value, "1", "dd/MM/yy")).Replace(",", ".")) & "','" & tipoIvaN & "'," + Precio + "," + Dto + "," + Importe + ", '" & tipoGasto & "')", True, Nothing, Nothing)
 
-                If aux2 <> "" And albaranesCosteMedio > 0 And ExtraeCampo(r.Cells(cOrigen.Name).Value, cbOrigenDefecto.Text, "dd/MM/yy") <> "Mat. Prima" Then
-                    clsDatosArticulo.ActualizarEscandalloArticulo(aux2, -1)
+                If NArticulo <> "" And albaranesCosteMedio > 0 And ExtraeCampo(r.Cells(cOrigen.Name).Value, cbOrigenDefecto.Text, "dd/MM/yy") <> "Mat. Prima" Then
+                    clsDatosArticulo.ActualizarEscandalloArticulo(NArticulo, -1)
                 End If
             End If
         Next

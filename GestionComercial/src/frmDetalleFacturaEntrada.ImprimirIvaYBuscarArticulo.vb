@@ -2,12 +2,12 @@ Partial Public Class frmDetalleFacturaEntrada
     Inherits System.Windows.Forms.Form
 
     Public Shared Sub Imprimir(NFacturaImprimir As String, Optional Previsualizar As Boolean = False, Optional SolicitarImpresora As Boolean = False)
-        Dim B As New DataSetImp
+        Dim DatosImp As New DataSetImp
         Dim RowCabecera As DataRow
         Dim dsCabecera As New DataSet
         Dim NFacturaSQL As String = Replace(NFacturaImprimir, "'", "''")
 
-        CargarDatosEmpresa(B, False, RotateFlipType.RotateNoneFlipNone, 2500, 420)
+        CargarDatosEmpresa(DatosImp, False, RotateFlipType.RotateNoneFlipNone, 2500, 420)
 
         ' Doubled quotes in NFacturaSQL keep the invoice number inside the SQL string literal.
         ' TotalDto is Total * Descuento2 / 100 with a null discount taken as 0, e.g. 200 with 5
@@ -34,7 +34,7 @@ Partial Public Class frmDetalleFacturaEntrada
 
             ' When no payment form is linked, "Contado" is printed. A missing date falls back to
             ' the current time.
-            B.Factura.AddFacturaRow(NFacturaImprimir, ExtraeCampo(RowCabecera("NProveedor"), "", "dd/MM/yy"), DatosPro, ExtraeCampo(RowCabecera("CIF"), "", "dd/MM/yy"), ExtraeCampo(RowCabecera("Direccion"), "", "dd/MM/yy"), "", ExtraeCampo(RowCabecera("CPostal"), "", "dd/MM/yy") + "  " + ExtraeCampo(RowCabecera("Poblacion"), "", "dd/MM/yy"), ExtraeCampo(RowCabecera("Provincia"), "", "dd/MM/yy"), ExtraeCampo(RowCabecera("Pais"), "", "dd/MM/yy"), CDate(ExtraeCampo(RowCabecera("Fecha"), Now(), "dd/MM/yy")), CDbl(ExtraeCampo(RowCabecera("BaseImponible"), 0, "dd/MM/yy")), Format(CDbl(ExtraeCampo(RowCabecera("ValorI"), 0, "dd/MM/yy")), "0.00"), CDbl(ExtraeCampo(RowCabecera("ImporteIva"), 0, "dd/MM/yy")), CDbl(ExtraeCampo(RowCabecera("Total"), 0, "dd/MM/yy")), ExtraeCampo(RowCabecera("FormaPago"), "Contado", "dd/MM/yy"), "", "", "", "", "", "", ExtraeCampo(RowCabecera("Observaciones"), "", "dd/MM/yy"), ExtraeCampo(RowCabecera("Descuento2"), 0, "dd/MM/yy"), CDbl(Format(ExtraeCampo(RowCabecera("TotalDto"), 0, "dd/MM/yy"), Aplicacion.Decimales.DecimVenta)), "", "", CDbl(Format(CDbl(ExtraeCampo(RowCabecera("ValorRetenc"), 0, "dd/MM/yy")), "0.00")), CDbl(Format(CDbl(ExtraeCampo(RowCabecera("ImporteRetencion"), 0, "dd/MM/yy")), "0.00")), Format(CDbl(ExtraeCampo(RowCabecera("ImporteRecargo"), 0, "dd/MM/yy")), "0.00"), Format(CDbl(ExtraeCampo(RowCabecera("ValorRec"), 0, "dd/MM/yy")), "0.00"), ExtraeCampo(RowCabecera("FacturaProveedor"), "", "dd/MM/yy"), "FACTURA DE PROVEEDOR", "", "", "", "€", Now, "", "", Now, "", "", "", "", "", "", ExtraeCampo(RowCabecera("Telefono"), "", "dd/MM/yy"), ExtraeCampo(RowCabecera("Fax"), "", "dd/MM/yy"), ExtraeCampo(RowCabecera("web"), "", "dd/MM/yy"))
+            DatosImp.Factura.AddFacturaRow(NFacturaImprimir, ExtraeCampo(RowCabecera("NProveedor"), "", "dd/MM/yy"), DatosPro, ExtraeCampo(RowCabecera("CIF"), "", "dd/MM/yy"), ExtraeCampo(RowCabecera("Direccion"), "", "dd/MM/yy"), "", ExtraeCampo(RowCabecera("CPostal"), "", "dd/MM/yy") + "  " + ExtraeCampo(RowCabecera("Poblacion"), "", "dd/MM/yy"), ExtraeCampo(RowCabecera("Provincia"), "", "dd/MM/yy"), ExtraeCampo(RowCabecera("Pais"), "", "dd/MM/yy"), CDate(ExtraeCampo(RowCabecera("Fecha"), Now(), "dd/MM/yy")), CDbl(ExtraeCampo(RowCabecera("BaseImponible"), 0, "dd/MM/yy")), Format(CDbl(ExtraeCampo(RowCabecera("ValorI"), 0, "dd/MM/yy")), "0.00"), CDbl(ExtraeCampo(RowCabecera("ImporteIva"), 0, "dd/MM/yy")), CDbl(ExtraeCampo(RowCabecera("Total"), 0, "dd/MM/yy")), ExtraeCampo(RowCabecera("FormaPago"), "Contado", "dd/MM/yy"), "", "", "", "", "", "", ExtraeCampo(RowCabecera("Observaciones"), "", "dd/MM/yy"), ExtraeCampo(RowCabecera("Descuento2"), 0, "dd/MM/yy"), CDbl(Format(ExtraeCampo(RowCabecera("TotalDto"), 0, "dd/MM/yy"), Aplicacion.Decimales.DecimVenta)), "", "", CDbl(Format(CDbl(ExtraeCampo(RowCabecera("ValorRetenc"), 0, "dd/MM/yy")), "0.00")), CDbl(Format(CDbl(ExtraeCampo(RowCabecera("ImporteRetencion"), 0, "dd/MM/yy")), "0.00")), Format(CDbl(ExtraeCampo(RowCabecera("ImporteRecargo"), 0, "dd/MM/yy")), "0.00"), Format(CDbl(ExtraeCampo(RowCabecera("ValorRec"), 0, "dd/MM/yy")), "0.00"), ExtraeCampo(RowCabecera("FacturaProveedor"), "", "dd/MM/yy"), "FACTURA DE PROVEEDOR", "", "", "", "€", Now, "", "", Now, "", "", "", "", "", "", ExtraeCampo(RowCabecera("Telefono"), "", "dd/MM/yy"), ExtraeCampo(RowCabecera("Fax"), "", "dd/MM/yy"), ExtraeCampo(RowCabecera("web"), "", "dd/MM/yy"))
 
             Dim objeto As Object
             Dim i As Int64 = 0
@@ -51,7 +51,7 @@ Partial Public Class frmDetalleFacturaEntrada
                 Color = IIf(ExtraeCampo(RowDetalles("Color"), "", "dd/MM/yy") = "NINGUNO", "", ExtraeCampo(RowDetalles("Color"), "", "dd/MM/yy"))
 
                 ' A null price or amount prints as an empty cell rather than 0.
-                B.DetalleAlbEntrada.AddDetalleAlbEntradaRow(i, ExtraeCampo(RowDetalles("Cantidad"), "", "dd/MM/yy"), ExtraeCampo(RowDetalles("Concepto"), "", "dd/MM/yy"), "", Color, Talla, IIf(IsDBNull(RowDetalles("Precio")), "", Format(ExtraeCampo(RowDetalles("Precio"), 0, "dd/MM/yy"), Aplicacion.Decimales.DecimCompra)), ExtraeCampo(RowDetalles("Dto"), "", "dd/MM/yy"), IIf(IsDBNull(RowDetalles("Importe")), "", Format(ExtraeCampo(RowDetalles("Importe"), 0, "dd/MM/yy"), Aplicacion.Decimales.DecimCompra)), "", ExtraeCampo(RowDetalles("Referencia"), "", "dd/MM/yy"), "", "", ExtraeCampo(RowDetalles("NMedida"), "", "dd/MM/yy"), "", "", "", "", "", "", "")
+                DatosImp.DetalleAlbEntrada.AddDetalleAlbEntradaRow(i, ExtraeCampo(RowDetalles("Cantidad"), "", "dd/MM/yy"), ExtraeCampo(RowDetalles("Concepto"), "", "dd/MM/yy"), "", Color, Talla, IIf(IsDBNull(RowDetalles("Precio")), "", Format(ExtraeCampo(RowDetalles("Precio"), 0, "dd/MM/yy"), Aplicacion.Decimales.DecimCompra)), ExtraeCampo(RowDetalles("Dto"), "", "dd/MM/yy"), IIf(IsDBNull(RowDetalles("Importe")), "", Format(ExtraeCampo(RowDetalles("Importe"), 0, "dd/MM/yy"), Aplicacion.Decimales.DecimCompra)), "", ExtraeCampo(RowDetalles("Referencia"), "", "dd/MM/yy"), "", "", ExtraeCampo(RowDetalles("NMedida"), "", "dd/MM/yy"), "", "", "", "", "", "", "")
                 i = i + 1
 
             Next
@@ -61,7 +61,7 @@ Partial Public Class frmDetalleFacturaEntrada
             Else
                 objeto = New FacturaEntrada
             End If
-            objeto.SetDataSource(B)
+            objeto.SetDataSource(DatosImp)
 
             If Previsualizar = True Then
                 Dim dlgImp As New dlgImprimir
