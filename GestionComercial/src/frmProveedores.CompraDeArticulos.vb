@@ -67,12 +67,12 @@ Partial Public Class frmProveedores
     ''' <summary>
     ''' Date changes go through tmrCompras instead of running the query straight away.
     ''' </summary>
-    Private Sub dtArticulosInicio_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    Private Sub dtComprasInicio_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
          dtComprasInicio.ValueChanged
         IniciaTimer(tmrCompras)
     End Sub
 
-    Private Sub dtArticulosFin_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    Private Sub dtComprasFin_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
          dtComprasFin.ValueChanged
         IniciaTimer(tmrCompras)
     End Sub
@@ -169,7 +169,7 @@ Partial Public Class frmProveedores
         IniciaTimer(tmrCompras)
     End Sub
 
-    Private Sub btnBuscarFamilaCompras_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    Private Sub btnBuscarFamiliaCompras_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
          btnBuscarFamiliaCompras.Click
         Dim dlgBuscador As New dlgBuscador
         dlgBuscador.Owner = Me
@@ -344,7 +344,7 @@ Partial Public Class frmProveedores
         IniciaTimer(tmrArticulos)
     End Sub
 
-    Private Sub btnBuscarFamilaArticulos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    Private Sub btnBuscarFamiliaArticulos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
          btnBuscarFamiliaArticulos.Click
         Dim dlgBuscador As New dlgBuscador
         dlgBuscador.Owner = Me

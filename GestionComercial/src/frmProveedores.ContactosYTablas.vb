@@ -338,19 +338,19 @@ Partial Public Class frmProveedores
             TablaFacturas.Items(TablaFacturas.Items.Count - 1).SubItems.Add(ExtraeCampo(wFactura.Item("Fecha"), "", "dd/MM/yy"))
             TablaFacturas.Items(TablaFacturas.Items.Count - 1).SubItems.Add(Format(ExtraeCampo(wFactura.Item("BaseImponible"), 0, "dd/MM/yy"), "0.00"))
             TablaFacturas.Items(TablaFacturas.Items.Count - 1).SubItems.Add(Format(ExtraeCampo(wFactura.Item("Total"), "", "dd/MM/yy"), "0.00"))
-            TablaFacturas.Items(TablaFacturas.Items.Count - 1).SubItems.Add(Format(CDbl(Pagado), "0.00"))
-            TablaFacturas.Items(TablaFacturas.Items.Count - 1).SubItems.Add(Format(CDbl(Total - Pagado), "0.00"))
+            TablaFacturas.Items(TablaFacturas.Items.Count - 1).SubItems.Add(Format(Pagado, "0.00"))
+            TablaFacturas.Items(TablaFacturas.Items.Count - 1).SubItems.Add(Format(Total - Pagado, "0.00"))
             ' The tax column shows VAT plus surcharge together.
             TablaFacturas.Items(TablaFacturas.Items.Count - 1).SubItems.Add(ExtraeCampo(wFactura.Item("ImporteIva"), 0, "dd/MM/yy") + ExtraeCampo(wFactura.Item("ImporteRecargo"), 0, "dd/MM/yy"))
             ' The colour tests compare absolute values, so negative invoices are classed the same
             ' way as positive ones. For example, Total -50 with Pagado -50 is fully paid. A zero
             ' total with nothing paid also satisfies >=, so it gets the fully paid colour. The
             ' three branches mean fully paid, partly paid and unpaid.
-            If Math.Abs(CDbl(Pagado)) >= Math.Abs(CDbl(Total)) Then
+            If Math.Abs(Pagado) >= Math.Abs(Total) Then
                 ' Items(Cont) is the row just added. The list was cleared, no sorter is attached,
                 ' and Cont counts rows added so far.
                 TablaFacturas.Items(Cont).BackColor = Color.FromArgb(-5177424)
-            ElseIf Math.Abs(CDbl(Pagado)) > 0 Then
+            ElseIf Math.Abs(Pagado) > 0 Then
                 TablaFacturas.Items(Cont).BackColor = Color.FromArgb(-80)
             Else
                 TablaFacturas.Items(Cont).BackColor = Color.FromArgb(-20304)
