@@ -112,7 +112,7 @@ Partial Public Class dlgVencimientosFacturasProveedor
         End If
     End Sub
 
-    Private Sub dlgVencimientos2_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgVencimientosFacturasProveedor_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.Control And e.Alt And e.KeyCode = Keys.N And Not verB Then
             verB = True
             Me.Text = "Vencimientos '"
@@ -152,7 +152,7 @@ Partial Public Class dlgVencimientosFacturasProveedor
 
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chCliente.CheckedChanged
+    Private Sub chCliente_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chCliente.CheckedChanged
         If chCliente.Checked = True Then
             txtNCliente.Visible = True
             lblNombre.Visible = True
@@ -192,7 +192,7 @@ Partial Public Class dlgVencimientosFacturasProveedor
         Filtrar()
     End Sub
 
-    Private Sub chRemesado_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chTipo.CheckedChanged
+    Private Sub chTipo_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chTipo.CheckedChanged
         If chTipo.Checked = True Then
             PanelClase.Visible = True
         Else
@@ -298,7 +298,7 @@ Partial Public Class dlgVencimientosFacturasProveedor
         Filtrar()
     End Sub
 
-    Private Sub dlgVencimientos2_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub dlgVencimientosFacturasProveedor_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
@@ -311,19 +311,19 @@ Partial Public Class dlgVencimientosFacturasProveedor
         FormatoTextBox(sender, 1)
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalir.Click
+    Private Sub btnSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalir.Click
         Me.Close()
     End Sub
 
-    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
+    Private Sub btnEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
         Eliminar()
     End Sub
 
-    Private Sub ImprimirListadoVencimientosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miImprimirListadoVencimientos.Click
+    Private Sub miImprimirListadoVencimientos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miImprimirListadoVencimientos.Click
         Imprimir()
     End Sub
 
-    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCobrado.Click
+    Private Sub btnCobrado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCobrado.Click
         If dgVencimientos.SelectedRows.Count = 1 Then
             Cobrado()
         ElseIf dgVencimientos.SelectedRows.Count > 1 Then

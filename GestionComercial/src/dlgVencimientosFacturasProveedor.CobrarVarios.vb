@@ -4,7 +4,7 @@ Imports CrystalDecisions.CrystalReports.Engine
 Partial Public Class dlgVencimientosFacturasProveedor
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnContabilidad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnContabilizado.Click
+    Private Sub btnContabilizado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnContabilizado.Click
         Contabilidad()
     End Sub
 

@@ -144,7 +144,7 @@ Partial Public Class dlgVencimientosFacturasProveedor
             End If
         Next
     End Sub
-    Private Sub dlgVencimientos2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgVencimientosFacturasProveedor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Bloquear = True
         cmbTipo.SelectedIndex = 0
         ' A preset invoice number opens the dialog already filtered to it.

@@ -26,8 +26,8 @@ Partial Public Class dlgVencimientosFacturasProveedor
 
         Dim DrPaso As DataRow
 
-        Dim Pagare As Boolean
-        Dim FechaRecepcion As Boolean
+        Dim HayNoPagares As Boolean
+        Dim FaltaFechaRecepcion As Boolean
 
         For Each Registro As DataGridViewRow In dgVencimientos.SelectedRows
 
@@ -45,23 +45,23 @@ Partial Public Class dlgVencimientosFacturasProveedor
                 Exit Sub
             End If
 
-            ' Pagare becomes True when any selected row is not of class "Pagaré"; the check after
+            ' HayNoPagares becomes True when any selected row is not of class "Pagaré"; the check after
             ' the loop then blocks generation.
             If DrPaso("Clase") <> "Pagaré" Then
-                Pagare = True
+                HayNoPagares = True
             End If
 
             ' The missing receipt date warning is shown only when every row is a promissory note,
             ' because it sits in the ElseIf.
             If ExtraeCampo(DrPaso("FechaRecepcionPagare"), "", "dd/MM/yy") = "" Then
-                FechaRecepcion = True
+                FaltaFechaRecepcion = True
             End If
 
         Next
 
-        If Pagare = True Then
+        If HayNoPagares = True Then
             MsgBox("Atención: Existen vencimientos no marcados como pagaré.", MsgBoxStyle.Exclamation)
-        ElseIf FechaRecepcion = True Then
+        ElseIf FaltaFechaRecepcion = True Then
             MsgBox("Atención: Existen pagares con fecha de vencimiento no especificada", MsgBoxStyle.Exclamation)
         Else
 
@@ -90,8 +90,6 @@ Partial Public Class dlgVencimientosFacturasProveedor
 
 
                 Dim DsDatos As New DataSet
-                Dim DsCliente As New DataSet
-                Dim DsPais As New DataSet
                 Dim DsPaso As New DataSet
                 Dim Total As Double = 0
                 Dim ContArchivo As Integer = 0
@@ -382,7 +380,7 @@ Partial Public Class dlgVencimientosFacturasProveedor
         Filtrar()
     End Sub
 
-    Private Sub ImprimirPagaresNorma68ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miImprimirPagaresNorma68.Click
+    Private Sub miImprimirPagaresNorma68_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miImprimirPagaresNorma68.Click
         If dgVencimientos.SelectedRows.Count > 0 Then
 
             ' Only the first selected row decides which remittance is printed.
