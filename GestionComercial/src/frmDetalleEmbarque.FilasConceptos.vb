@@ -1,7 +1,7 @@
 Partial Public Class frmDetalleEmbarque
     Inherits System.Windows.Forms.Form
 
-    Private Sub cbTipoIVA_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbTipoIVA.SelectedIndexChanged
+    Private Sub cbTipoIVA_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbTipoIVA.SelectedIndexChanged
         'Ponemos en el tag de la columna el nuevo tipo de iva para que se ponga en todas las filas de la tabla
         modificandoIva = True
         ' The column tag keeps the chosen type. modificandoIva is True only while this loop
@@ -17,12 +17,12 @@ Partial Public Class frmDetalleEmbarque
         CalcularImporte()
         CalcularTotal()
     End Sub
-    Private Sub txtDtoPPago_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDtoPPago.TextChanged
+    Private Sub txtDtoPPago_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDtoPPago.TextChanged
         CalcularDescuento()
         CalcularImporte()
         CalcularTotal()
     End Sub
-    Private Sub cbTipoRetencion_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbTipoRetencion.SelectedIndexChanged
+    Private Sub cbTipoRetencion_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbTipoRetencion.SelectedIndexChanged
         CalcularRetencion()
     End Sub
     Private Sub CalcularRetencion()
@@ -41,7 +41,7 @@ Partial Public Class frmDetalleEmbarque
 
         lbImporteRetencion.Text = Format(ImporteRet, "0.00")
     End Sub
-    Private Sub lbTotal_TextChanged1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbTotal.TextChanged
+    Private Sub lbTotal_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbTotal.TextChanged
         ' Payment dates are rebuilt every time the total text changes, so any step that changes
         ' lbTotal also regenerates them.
         GenerarVencimientos()

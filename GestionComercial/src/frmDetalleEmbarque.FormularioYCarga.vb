@@ -9,7 +9,7 @@ Partial Public Class frmDetalleEmbarque
 
 #Region "Eventos"
 
-  Private Sub frmArticulosPedidos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+  Private Sub frmDetalleEmbarque_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
     Dim btnAux As ToolStripButton = Nothing
 
@@ -70,7 +70,7 @@ Partial Public Class frmDetalleEmbarque
 
   End Sub
 
-  Private Sub dlgPedido_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+  Private Sub frmDetalleEmbarque_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
 
     If e.KeyChar = Convert.ToChar(Keys.Enter) Then
 
@@ -200,7 +200,7 @@ Partial Public Class frmDetalleEmbarque
 
   End Sub
 
-  Private Sub frmArticulosPedidos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+  Private Sub frmDetalleEmbarque_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     ConfiguracionVersionModulos()
 

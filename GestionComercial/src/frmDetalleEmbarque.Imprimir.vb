@@ -160,7 +160,7 @@ Partial Public Class frmDetalleEmbarque
             End With
     End Sub
 
-    Private Sub btnClientes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub btnProveedores_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
                                     Handles btnProveedores.Click
         With New frmProveedores
             .Owner = Me

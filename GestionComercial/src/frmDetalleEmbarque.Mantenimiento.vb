@@ -79,7 +79,7 @@ Partial Public Class frmDetalleEmbarque
         NuevoPedido = True
     End Sub
 
-    Private Sub frmArticulosPedidos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmDetalleEmbarque_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ControlBox = False
     End Sub
 

@@ -338,14 +338,14 @@ Partial Public Class frmDetalleEmbarque
     Private Sub dgVencimientos_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgVencimientos.CellEndEdit
 
         If Not TextodgVencimientos Is Nothing Then
-            RemoveHandler TextodgVencimientos.TextChanged, AddressOf TextodgTextoVencimientos_TextChanged
+            RemoveHandler TextodgVencimientos.TextChanged, AddressOf TextodgVencimientos_TextChanged
         End If
 
         TotalVencimientos()
 
     End Sub
 
-    Private Sub TextodgTextoVencimientos_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextodgVencimientos_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
         FormatoTextBox(sender, TipoTextoFormato.Decimales)
 
@@ -357,7 +357,7 @@ Partial Public Class frmDetalleEmbarque
 
             If dgVencimientos.Columns(dgVencimientos.CurrentCell.ColumnIndex).Name = cTotal.Name Then
                 TextodgVencimientos = CType(e.Control, DataGridViewTextBoxEditingControl)
-                AddHandler TextodgVencimientos.TextChanged, AddressOf TextodgTextoVencimientos_TextChanged
+                AddHandler TextodgVencimientos.TextChanged, AddressOf TextodgVencimientos_TextChanged
             End If
 
         End If
@@ -478,7 +478,7 @@ Partial Public Class frmDetalleEmbarque
 
     End Sub
 
-    Private Sub txtNCliente_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNProveedor.TextChanged
+    Private Sub txtNProveedor_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNProveedor.TextChanged
 
         FormatoTextBox(sender, TipoTextoFormato.Entero)
 
