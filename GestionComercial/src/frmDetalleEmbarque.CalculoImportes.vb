@@ -54,8 +54,8 @@ Partial Public Class frmDetalleEmbarque
 
         Dim DtoPP As Decimal = TextoNumerico(txtDtoPPago.Text)
         Dim DSDatos As New DataSet
-        Dim cImporteIVA As Decimal = 0
-        Dim cImporteRE As Decimal = 0
+        Dim TotalIVA As Decimal = 0
+        Dim TotalRE As Decimal = 0
 
 
         For Each Fila As DataGridViewRow In lstIva.Rows
@@ -81,14 +81,14 @@ Partial Public Class frmDetalleEmbarque
 
                 ' The totals add the per-row rounded amounts, so they agree with the figures shown
                 ' in each row, for example 90.00 at 21 gives 18.90.
-                cImporteIVA = cImporteIVA + Math.Round(CDec(Fila.Cells(1).Value) * (PIva / 100), 2, System.MidpointRounding.AwayFromZero)
-                cImporteRE = cImporteRE + Math.Round(CDec(Fila.Cells(1).Value) * (PRE / 100), 2, System.MidpointRounding.AwayFromZero)
+                TotalIVA = TotalIVA + Math.Round(CDec(Fila.Cells(1).Value) * (PIva / 100), 2, System.MidpointRounding.AwayFromZero)
+                TotalRE = TotalRE + Math.Round(CDec(Fila.Cells(1).Value) * (PRE / 100), 2, System.MidpointRounding.AwayFromZero)
 
             End If
         Next
 
-        lbImporteIVA.Text = cImporteIVA.ToString("0.00")
-        lbImporteRecargo.Text = cImporteRE.ToString("0.00")
+        lbImporteIVA.Text = TotalIVA.ToString("0.00")
+        lbImporteRecargo.Text = TotalRE.ToString("0.00")
 
         ImporteTotal = Math.Round(Importe, 2)
 
@@ -112,13 +112,13 @@ Partial Public Class frmDetalleEmbarque
         ' aplicamos la retencion
 
 
-        Dim br As Decimal = CType(IIf(IsNumeric(lbBase.Text) = False, 0, lbBase.Text), Decimal)
+        Dim BaseRetencion As Decimal = CType(IIf(IsNumeric(lbBase.Text) = False, 0, lbBase.Text), Decimal)
 
         ' Withholding is taken on the discounted base read back from its formatted label, and a
         ' non-numeric label counts as 0. For example, 190.00 at 15 gives 28.50.
-        Dim mi As Decimal = (PorRetencion * br) / 100
+        Dim ImporteRetencion As Decimal = (PorRetencion * BaseRetencion) / 100
 
-        lbImporteRetencion.Text = Format(mi, "0.00")
+        lbImporteRetencion.Text = Format(ImporteRetencion, "0.00")
 
 
     End Sub

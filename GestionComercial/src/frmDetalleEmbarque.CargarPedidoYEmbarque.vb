@@ -160,7 +160,7 @@ Partial Public Class frmDetalleEmbarque
     ''' Shows the shipment (loaded by its code NAlbaran unless the caller gave one) and its lines.
     ''' A shipment not saved yet opens ready to be saved.
     ''' </summary>
-    Private Sub CargarAlbaran()
+    Private Sub CargarEmbarque()
         If Embarque Is Nothing Then Embarque = New clsEmbarque(NAlbaran)
         lbCodigo.Text = Embarque.NEmbarque
         dtFecha.Value = Embarque.FechaEmbarque

@@ -95,9 +95,9 @@ Partial Public Class frmDetalleEmbarque
     ' each query's rows must end up in the first table.
     ConsultaSQL("SELECT * FROM SeriesAlbaranesEntrada ORDER BY Serie", dataSet)
 
-    Dim tabla As DataRow
-    For Each tabla In dataSet.Tables(0).Rows
-      cbSerie.Items.Add(tabla.Item("Serie"))
+    Dim fila As DataRow
+    For Each fila In dataSet.Tables(0).Rows
+      cbSerie.Items.Add(fila.Item("Serie"))
     Next
 
     ' "P" is always added after the stored series. The count check is therefore always true, and
@@ -112,9 +112,9 @@ Partial Public Class frmDetalleEmbarque
     ' shown in empty grid cells and the header combo's selection.
     ConsultaSQL("SELECT * FROM TiposIVA ORDER BY Predefinido DESC, NIVA", dataSet)
 
-    For Each tabla In dataSet.Tables(0).Rows
-      cTipoIva.Items.Add(tabla.Item("Nombre"))
-      cbTipoIVA.Items.Add(tabla.Item("Nombre"))
+    For Each fila In dataSet.Tables(0).Rows
+      cTipoIva.Items.Add(fila.Item("Nombre"))
+      cbTipoIVA.Items.Add(fila.Item("Nombre"))
     Next
 
     If cTipoIva.Items.Count > 0 Then
@@ -126,8 +126,8 @@ Partial Public Class frmDetalleEmbarque
     ' "<NINGUNO>" goes first so that a purchase can carry no withholding, and so that index 0 is
     ' the fallback when no type is marked Predefinido.
     cbTipoRetencion.Items.Add("<NINGUNO>")
-    For Each tabla In dataSet.Tables(0).Rows
-      cbTipoRetencion.Items.Add(tabla.Item("Nombre"))
+    For Each fila In dataSet.Tables(0).Rows
+      cbTipoRetencion.Items.Add(fila.Item("Nombre"))
     Next
 
     If cbTipoRetencion.Items.Count > 0 Then
@@ -241,7 +241,7 @@ Partial Public Class frmDetalleEmbarque
       If NAlbaran = "" Then
         Nuevo()
       Else
-        CargarAlbaran()
+        CargarEmbarque()
       End If
     Else
       CargarPedido()

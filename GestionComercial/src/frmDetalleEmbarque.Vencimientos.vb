@@ -6,11 +6,11 @@ Partial Public Class frmDetalleEmbarque
     Private Sub GenerarVencimientos()
         'Genera los vecimientos en funcion de la FPago. Si es contado, incluye 1 solo vto.
 
-        Dim dsFPago, DatosProveedor As New DataSet, iDiaPago1, iDiaPago2, iDiaPago3, iMesNoPago As Integer, tSerie As String
-        Dim iDia As Integer, tDia As String
+        Dim dsFPago, DatosProveedor As New DataSet, iDiaPago1, iDiaPago2, iDiaPago3, iMesNoPago As Integer, tClase As String
+        Dim iTipoVto As Integer, tDias As String
         Dim dDia As Date
         Dim FilaNueva As Integer
-        Dim deTotal As Decimal, dtBaseVto As Date, i1VtoeqT0 As Integer
+        Dim deTotal As Decimal, dtBaseVto As Date, iFPago As Integer
 
         ' Commits any cell still being edited so the grid is not in edit mode when its rows are
         ' cleared below.
@@ -34,7 +34,7 @@ Partial Public Class frmDetalleEmbarque
         ' The grid is cleared before the payment method is checked. If the method is not found and
         ' index 0 is not selected, no rows are added and the grid stays empty.
         dgVencimientos.Rows.Clear()
-        i1VtoeqT0 = cbFormaPago.SelectedIndex
+        iFPago = cbFormaPago.SelectedIndex
         deTotal = CDec(TextoNumerico(lbTotal.Text))
 
         dDia = dtFecha.Value
@@ -42,19 +42,19 @@ Partial Public Class frmDetalleEmbarque
         ConsultaSQL("SELECT Tipo, Dias,CASE Clase WHEN 0 THEN 'Talón' WHEN 1 THEN 'Pagaré' WHEN 2 THEN 'Remesa' WHEN 3 THEN 'Contado' WHEN 4 THEN 'Transferencia' END as Clase FROM FormasPago WHERE CPago = '" & Replace(lbNFPago.Text, "'", "''") & "' ", dsFPago)
         If dsFPago.Tables(0).Rows.Count > 0 Or cbFormaPago.SelectedIndex = 0 Then
 
-            ' Only the last row read here is kept; with no row, iDia stays 0 and tDia empty, which
+            ' Only the last row read here is kept; with no row, iTipoVto stays 0 and tDias empty, which
             ' is only reached when index 0 sends the code to the cash branch.
             For Each fRow As DataRow In dsFPago.Tables(0).Rows
 
-                iDia = ExtraeCampo(fRow.Item("Tipo"), 0)
-                tDia = ExtraeCampo(fRow.Item("Dias"), "")
-                tSerie = ExtraeCampo(fRow.Item("Clase"), "")
+                iTipoVto = ExtraeCampo(fRow.Item("Tipo"), 0)
+                tDias = ExtraeCampo(fRow.Item("Dias"), "")
+                tClase = ExtraeCampo(fRow.Item("Clase"), "")
 
             Next
 
             ' Index 0 of cbFormaPago is treated as cash: one due date on the document date for the
             ' full total, whatever the payment method's type.
-            If i1VtoeqT0 = 0 Then
+            If iFPago = 0 Then
 
                 FilaNueva = dgVencimientos.Rows.Add
                 dgVencimientos.Rows.Item(FilaNueva).Cells(cNumero.Name).Value = 1
@@ -64,7 +64,7 @@ Partial Public Class frmDetalleEmbarque
 
             Else
 
-                Select Case iDia
+                Select Case iTipoVto
                     Case TipoFP.DiasFecha 'Dias adicionales a partir de la fecha
 
                         If dDia.Month = iMesNoPago Then
@@ -75,11 +75,11 @@ Partial Public Class frmDetalleEmbarque
                         dgVencimientos.Rows.Item(FilaNueva).Cells(cNumero.Name).Value = 1
                         dgVencimientos.Rows.Item(FilaNueva).Cells(cFecha.Name).Value = Format(dDia, "dd/MM/yyyy")
                         dgVencimientos.Rows.Item(FilaNueva).Cells(cTotal.Name).Value = deTotal
-                        dgVencimientos.Rows.Item(FilaNueva).Cells(cClase.Name).Value = tSerie
+                        dgVencimientos.Rows.Item(FilaNueva).Cells(cClase.Name).Value = tClase
 
                     Case TipoFP.DiasFechaFactura 'Dias adicionales a partir de la fecha de factura
                         If iDiaPago1 = 0 Then
-                            dtBaseVto = dDia.AddDays((CInt(TextoNumerico(tDia))))
+                            dtBaseVto = dDia.AddDays((CInt(TextoNumerico(tDias))))
 
 
                             If dtBaseVto.Month = iMesNoPago Then
@@ -90,10 +90,10 @@ Partial Public Class frmDetalleEmbarque
                             dgVencimientos.Rows.Item(FilaNueva).Cells(cNumero.Name).Value = 1
                             dgVencimientos.Rows.Item(FilaNueva).Cells(cFecha.Name).Value = Format(dtBaseVto, "dd/MM/yyyy")
                             dgVencimientos.Rows.Item(FilaNueva).Cells(cTotal.Name).Value = deTotal
-                            dgVencimientos.Rows.Item(FilaNueva).Cells(cClase.Name).Value = tSerie
+                            dgVencimientos.Rows.Item(FilaNueva).Cells(cClase.Name).Value = tClase
 
                         Else 'Buscar el primer dia de pago posterior al que indica DiaPago (igoal que los dias a fecha fra.)
-                            dDia = dDia.AddDays(CInt(tDia))
+                            dDia = dDia.AddDays(CInt(tDias))
                             ' The payment days are tried in order 1, 2, 3, and the first one not
                             ' earlier than the day reached is used. Past all three, DiaPago1 of
                             ' the next month is used. Example: 10 Mar plus 30 days is 9 Apr; with
@@ -140,11 +140,11 @@ Partial Public Class frmDetalleEmbarque
                             dgVencimientos.Rows.Item(FilaNueva).Cells(cNumero.Name).Value = 1
                             dgVencimientos.Rows.Item(FilaNueva).Cells(cFecha.Name).Value = Format(dDia, "dd/MM/yyyy")
                             dgVencimientos.Rows.Item(FilaNueva).Cells(cTotal.Name).Value = deTotal
-                            dgVencimientos.Rows.Item(FilaNueva).Cells(cClase.Name).Value = tSerie
+                            dgVencimientos.Rows.Item(FilaNueva).Cells(cClase.Name).Value = tClase
 
                         End If
 
-                    ' tDia holds day offsets separated by commas, e.g. "30,60,90". It is read one
+                    ' tDias holds day offsets separated by commas, e.g. "30,60,90". It is read one
                     ' character at a time, so it may contain only digits and commas and must end
                     ' in a digit; any other character makes CInt throw.
                     Case TipoFP.varios 'Vencimientos separados por ,
@@ -153,15 +153,15 @@ Partial Public Class frmDetalleEmbarque
                             Dim NumeroVtos As Integer = 1, iDiasExtra As Integer = 0, contador As Integer = 0, TotalAcumulado As Decimal = 0
                             Dim FilaNueva1 As Integer
 
-                            For i = 1 To Len(tDia)
-                                If Mid(tDia, i, 1) = "," Then
+                            For i = 1 To Len(tDias)
+                                If Mid(tDias, i, 1) = "," Then
                                     NumeroVtos = NumeroVtos + 1
                                 End If
                             Next
 
-                            For i = 1 To Len(tDia)
-                                If Mid(tDia, i, 1) = "," Or Len(tDia) = i Then
-                                    If Len(tDia) = i Then iDiasExtra = CInt(CStr(iDiasExtra) & CStr(CInt(Mid(tDia, i, 1))))
+                            For i = 1 To Len(tDias)
+                                If Mid(tDias, i, 1) = "," Or Len(tDias) = i Then
+                                    If Len(tDias) = i Then iDiasExtra = CInt(CStr(iDiasExtra) & CStr(CInt(Mid(tDias, i, 1))))
                                     ' Each offset counts from the document date, not from the
                                     ' previous due date.
                                     dtBaseVto = dDia.AddDays(iDiasExtra)
@@ -188,7 +188,7 @@ Partial Public Class frmDetalleEmbarque
                                         ' whatever remains, so the amounts always add up to
                                         ' deTotal: 100 over 3 gives 33.33, 33.33 and 33.34.
                                         dgVencimientos.Rows.Item(FilaNueva1).Cells(cTotal.Name).Value = Math.Round((deTotal / NumeroVtos), 2)
-                                        dgVencimientos.Rows.Item(FilaNueva1).Cells(cClase.Name).Value = tSerie
+                                        dgVencimientos.Rows.Item(FilaNueva1).Cells(cClase.Name).Value = tClase
                                     Else 'Si es el ultimo
                                         If dtBaseVto.Month = iMesNoPago Then
                                             dtBaseVto = dtBaseVto.AddMonths(1)
@@ -197,26 +197,26 @@ Partial Public Class frmDetalleEmbarque
                                         dgVencimientos.Rows.Item(FilaNueva1).Cells(cNumero.Name).Value = contador + 1
                                         dgVencimientos.Rows.Item(FilaNueva1).Cells(cFecha.Name).Value = Format(dtBaseVto, "dd/MM/yyyy")
                                         dgVencimientos.Rows.Item(FilaNueva1).Cells(cTotal.Name).Value = TotalAcumulado
-                                        dgVencimientos.Rows.Item(FilaNueva1).Cells(cClase.Name).Value = tSerie
+                                        dgVencimientos.Rows.Item(FilaNueva1).Cells(cClase.Name).Value = tClase
                                     End If
                                     iDiasExtra = 0
                                     contador = contador + 1
                                 Else
-                                    iDiasExtra = CInt(CStr(iDiasExtra) & CStr(CInt(Mid(tDia, i, 1))))
+                                    iDiasExtra = CInt(CStr(iDiasExtra) & CStr(CInt(Mid(tDias, i, 1))))
                                 End If
                             Next
                         Else
                             Dim NumeroVtos As Integer = 1, iDiasExtra As Integer = 0, contador As Integer = 0, TotalAcumulado As Decimal = 0
                             Dim dBaseVto As Date
                             Dim FilaNueva1 As Integer
-                            For i = 1 To Len(tDia)
-                                If Mid(tDia, i, 1) = "," Then
+                            For i = 1 To Len(tDias)
+                                If Mid(tDias, i, 1) = "," Then
                                     NumeroVtos = NumeroVtos + 1
                                 End If
                             Next
-                            For i = 1 To Len(tDia)
-                                If Mid(tDia, i, 1) = "," Or Len(tDia) = i Then
-                                    If Len(tDia) = i Then iDiasExtra = CInt(CStr(iDiasExtra) & CStr(CInt(Mid(tDia, i, 1))))
+                            For i = 1 To Len(tDias)
+                                If Mid(tDias, i, 1) = "," Or Len(tDias) = i Then
+                                    If Len(tDias) = i Then iDiasExtra = CInt(CStr(iDiasExtra) & CStr(CInt(Mid(tDias, i, 1))))
                                     dBaseVto = dDia.AddDays(iDiasExtra)
                                     ' The payment day is chosen from each offset date's day, so
                                     ' every due date in the list gets its own payment-day slot.
@@ -261,7 +261,7 @@ Partial Public Class frmDetalleEmbarque
                                         dgVencimientos.Rows.Item(FilaNueva1).Cells(cNumero.Name).Value = contador + 1
                                         dgVencimientos.Rows.Item(FilaNueva1).Cells(cFecha.Name).Value = Format(dBaseVto, "dd/MM/yyyy")
                                         dgVencimientos.Rows.Item(FilaNueva1).Cells(cTotal.Name).Value = Math.Round((deTotal / NumeroVtos), 2)
-                                        dgVencimientos.Rows.Item(FilaNueva1).Cells(cClase.Name).Value = tSerie
+                                        dgVencimientos.Rows.Item(FilaNueva1).Cells(cClase.Name).Value = tClase
                                     Else 'Si es el ultimo
                                         If dBaseVto.Month = iMesNoPago Then
                                             dBaseVto = dBaseVto.AddMonths(1)
@@ -270,12 +270,12 @@ Partial Public Class frmDetalleEmbarque
                                         dgVencimientos.Rows.Item(FilaNueva1).Cells(cNumero.Name).Value = contador + 1
                                         dgVencimientos.Rows.Item(FilaNueva1).Cells(cFecha.Name).Value = Format(dBaseVto, "dd/MM/yyyy")
                                         dgVencimientos.Rows.Item(FilaNueva1).Cells(cTotal.Name).Value = TotalAcumulado
-                                        dgVencimientos.Rows.Item(FilaNueva1).Cells(cClase.Name).Value = tSerie
+                                        dgVencimientos.Rows.Item(FilaNueva1).Cells(cClase.Name).Value = tClase
                                     End If
                                     iDiasExtra = 0
                                     contador = contador + 1
                                 Else
-                                    iDiasExtra = CInt(CStr(iDiasExtra) & CStr(CInt(Mid(tDia, i, 1))))
+                                    iDiasExtra = CInt(CStr(iDiasExtra) & CStr(CInt(Mid(tDias, i, 1))))
                                 End If
                             Next
                         End If
