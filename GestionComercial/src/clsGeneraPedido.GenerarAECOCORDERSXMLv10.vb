@@ -5,7 +5,7 @@ Option Explicit On
 Partial Public Class clsGeneraPedido
 
 
-#Region "Atributos"
+#Region "Pedidos (ORDERS) XML AECOC v1.0"
 
     '**************************************************************************
     '**************************************************************************

@@ -140,7 +140,7 @@ Partial Public Class clsGeneraPedido
         oDatosXMLFuncionesBasicas.CloseAECOCXMLFile("ordersxml")
     End Sub
 
-    Private Sub Class_Initialize_Renamed()
+    Private Sub InicializarListas()
         ' Each array has one element (upper bound 0), so index 0 exists from the start.
         DatosCondicionesDePago = New Object(0) {}
         DatosPartesInvolucradas = New Object(0) {}
@@ -151,7 +151,7 @@ Partial Public Class clsGeneraPedido
 
     Public Sub New()
         MyBase.New()
-        Class_Initialize_Renamed()
+        InicializarListas()
     End Sub
 
 End Class
