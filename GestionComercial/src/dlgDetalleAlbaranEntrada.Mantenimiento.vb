@@ -16,7 +16,6 @@ Partial Public Class dlgDetalleAlbaranEntrada
 
     Private Sub CargarDatosProveedor()
         Dim Datos As New DataSet
-        Dim FPago As New DataSet
         If txtNProveedor.Text <> "" Then
             ' An exact code is tried first, then the code padded with zeros to the six digits new
             ' suppliers get, so "12" finds "000012". Otherwise the leading wildcard matches any code
