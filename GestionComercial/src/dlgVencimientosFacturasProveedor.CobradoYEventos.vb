@@ -249,7 +249,6 @@ Partial Public Class dlgVencimientosFacturasProveedor
 
     Private Sub btnBuscarCliente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarCliente.Click
         Dim dlg As New dlgBuscador
-        Dim ds As New DataSet
         dlg.Owner = Me
         dlg.TipoBuscador = dlgBuscador.Buscadores.Proveedores
         dlg.Cargar = True

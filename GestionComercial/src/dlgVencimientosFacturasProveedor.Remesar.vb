@@ -113,7 +113,6 @@ Partial Public Class dlgVencimientosFacturasProveedor
                     Dim Importe As Double
 
                     Dim CodigoRegistro As String = "0359"
-                    Dim CODIGODIVISA As String
                     Dim NIFACREEDOR As String
                     Dim NIFPROVEEDOR As String
                     Dim NOMBREACREEDOR As String
@@ -123,10 +122,7 @@ Partial Public Class dlgVencimientosFacturasProveedor
                     Dim PROVINCIA As String
                     Dim POBLACION As String
                     Dim PAIS As String
-                    Dim MONEDA As String
-                    Dim REFERENCIA As String
                     Dim TIPOPAGO As String = "001"
-                    Dim REFEMISOR As String
                     Dim FECHAFACTURA As String
                     Dim FORMATO As String
                     Dim CodigoRegistro_Clase As String
@@ -178,9 +174,7 @@ Partial Public Class dlgVencimientosFacturasProveedor
                     Dim Sufijo As String
 
                     Dim Codigo As String
-                    Dim CodigoPais As String
                     Dim CodigoPlaza As String
-                    Dim Plaza As String
 
                     Dim IBAN As String
 
@@ -294,7 +288,6 @@ Partial Public Class dlgVencimientosFacturasProveedor
                         CodigoRegistro = "0659"
                         TIPOPAGO = "015"
 
-                        Dim NEFACTURA As String
                         Dim SECCION As Integer = 1
                         Dim TIPODATO As String = "H"
 
