@@ -185,7 +185,6 @@ Partial Public Class frmDetalleEmbarque
 
     Private Sub CargarDatosProveedor()
         Dim rs As New DataSet
-        Dim rs2 As New DataSet
 
         If txtNProveedor.Text <> "" Then
             ' An exact code is tried first, then the code padded with zeros to six digits ("12" is

@@ -58,7 +58,7 @@ Partial Public Class frmDetalleEmbarque
     Private Sub btnBuscarArticulo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarArticulo.Click
         ' Commits the cell being edited before the dialog opens, so a pending value is not lost.
         dgConceptos.EndEdit()
-        Dim FBuscador As New dlgBuscadorArticulos, DCombinaciones As New DataSet
+        Dim FBuscador As New dlgBuscadorArticulos
         FBuscador.Owner = Me
         FBuscador.ShowDialog()
 

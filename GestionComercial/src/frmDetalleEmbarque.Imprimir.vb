@@ -11,7 +11,6 @@ Partial Public Class frmDetalleEmbarque
         Dim Report As Object
         Dim Ds As New DataSetImp()
         Dim Ds_Factura As New DataSet
-        Dim Ds_Lineas As New DataSet
 
         CargarDatosEmpresa(Ds, False, RotateFlipType.RotateNoneFlipNone, 2500, 420)
         ' The INNER JOIN drops a delivery note whose supplier row is missing, so it prints nothing
