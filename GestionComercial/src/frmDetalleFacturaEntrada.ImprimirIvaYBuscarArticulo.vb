@@ -151,7 +151,6 @@ Partial Public Class frmDetalleFacturaEntrada
 
     Private Sub CalculaIva()
         Dim TotalIVA, PorDto As Decimal
-        Dim Dt As New DataSet
         Dim Fila As DataGridViewRow
 
         PorDto = CDec(TextoNumerico(txtDtoPPago.Text, "0", -1, False))
@@ -200,7 +199,6 @@ Partial Public Class frmDetalleFacturaEntrada
             ' Commits any pending cell edit before rows are inserted.
             dgConceptos.EndEdit()
             Dim dgBuscadorArticulos As New dlgBuscadorArticulos
-            Dim ds As New DataSet
             Dim rwCombinaciones As DataRow
             Dim NFila As Integer
             Dim datos As clsDatosArticulo
