@@ -3,7 +3,7 @@ Partial Public Class frmProveedores
 
     Private Sub btnModificarContacto_Click(sender As System.Object, e As System.EventArgs) Handles btnModificarContacto.Click
         Dim dlgAnadirContacto As dlgAñadirContacto, CodigoNuevo As String
-        Dim ProveedorSel As New DataSet, Repetido As Boolean
+        Dim Repetido As Boolean
 
         If ListaContactos.SelectedItems.Count > 0 Then
             dlgAnadirContacto = New dlgAñadirContacto
@@ -104,7 +104,7 @@ Partial Public Class frmProveedores
     End Sub
 
     Private Sub btnTiposGastos_Click(sender As System.Object, e As System.EventArgs) Handles btnTiposGastos.Click
-        Dim TGastos As New DataSet, dlgTGastos As dlgTiposGastos
+        Dim dlgTGastos As dlgTiposGastos
 
         dlgTGastos = New dlgTiposGastos
         dlgTGastos.Origen = True
