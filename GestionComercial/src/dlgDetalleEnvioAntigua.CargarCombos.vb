@@ -3,7 +3,7 @@ Imports GestionComercial.ModuloComun
 Partial Public Class dlgDetalleEnvioAntigua
     Inherits System.Windows.Forms.Form
 
-    Private Sub dlgDetalleEnvio_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgDetalleEnvioAntigua_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim boton As ToolStripButton = Nothing
         Select Case e.KeyCode
             Case Keys.F2
@@ -45,7 +45,7 @@ Partial Public Class dlgDetalleEnvioAntigua
         End Select
     End Sub
 
-    Private Sub dlgDetalleEnvio_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgDetalleEnvioAntigua_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Bloquear(False)
         Habilitar(False)
         ' Countries must be loaded before Nuevo, because Limpiar sets cbPais.SelectedIndex to 0,

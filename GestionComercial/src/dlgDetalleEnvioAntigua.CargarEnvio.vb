@@ -108,20 +108,20 @@ Partial Public Class dlgDetalleEnvioAntigua
 
     End Sub
     ''' <summary>
-    ''' Despite the variable name, this sums column 5 (cubic metres) of every grid row. A cell that
-    ''' cannot convert to Double counts as 0, so cells 0.5, "abc" and 1.25 give "1.75".
+    ''' Sums column 5 (cubic metres) of every grid row. A cell that cannot convert to Double
+    ''' counts as 0, so cells 0.5, "abc" and 1.25 give "1.75".
     ''' </summary>
     Private Sub CalculaTotal()
-        Dim PrecioLinea As Double
+        Dim MetrosLinea As Double
         Dim Total As Double = 0
         For Each fila As DataGridViewRow In Tabla.Rows
             Try
-                PrecioLinea = fila.Cells(5).Value
+                MetrosLinea = fila.Cells(5).Value
             Catch ex As Exception
-                PrecioLinea = 0
+                MetrosLinea = 0
             End Try
 
-            Total = Total + PrecioLinea
+            Total = Total + MetrosLinea
         Next
         lbTotal.Text = Format(Total, "0.00")
 
@@ -269,18 +269,18 @@ Partial Public Class dlgDetalleEnvioAntigua
         oBuscador.Dispose()
     End Sub
     Private Sub btnClientes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClientes.Click
-        Dim oDatosEmpresa As New frmClientes
-        oDatosEmpresa.Owner = Me
+        Dim oClientes As New frmClientes
+        oClientes.Owner = Me
 
-        oDatosEmpresa.ShowDialog()
+        oClientes.ShowDialog()
 
         ' The customer is taken only when the customers form reports ok.
-        If oDatosEmpresa.ok Then
-            txtNCliente.Text = oDatosEmpresa.codigo
-            lblNombre.Text = oDatosEmpresa.nombre
+        If oClientes.ok Then
+            txtNCliente.Text = oClientes.codigo
+            lblNombre.Text = oClientes.nombre
             CargarDatosCliente()
         End If
-        oDatosEmpresa.Dispose()
+        oClientes.Dispose()
     End Sub
     Private Sub txtNTransportista_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNTransportista.KeyDown
         Dim oDS As New DataSet

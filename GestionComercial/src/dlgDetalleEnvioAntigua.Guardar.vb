@@ -9,26 +9,26 @@ Partial Public Class dlgDetalleEnvioAntigua
 
     Private Sub Tabla_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Tabla.CellValueChanged
 
-        Dim ncant As Double, nprecio As Integer, dvalor As Double, dlargo As Double
+        Dim dAncho As Double, nCantidad As Integer, dHondo As Double, dlargo As Double
         ' tablaCargada is False while the grid is being filled in bulk, so cell assignments made
         ' then trigger no recalculation.
         If tablaCargada Then
             If e.ColumnIndex < 5 And e.ColumnIndex > 0 Then
                 For Each rw As DataGridViewRow In Tabla.Rows
                     Try
-                        nprecio = rw.Cells(1).Value()
+                        nCantidad = rw.Cells(1).Value()
                     Catch ex As Exception
-                        nprecio = 0
+                        nCantidad = 0
                     End Try
                     Try
-                        ncant = rw.Cells(2).Value()
+                        dAncho = rw.Cells(2).Value()
                     Catch ex As Exception
-                        ncant = 0
+                        dAncho = 0
                     End Try
                     Try
-                        dvalor = rw.Cells(3).Value
+                        dHondo = rw.Cells(3).Value
                     Catch ex As Exception
-                        dvalor = 0
+                        dHondo = 0
                     End Try
                     Try
                         dlargo = rw.Cells(4).Value
@@ -39,11 +39,11 @@ Partial Public Class dlgDetalleEnvioAntigua
                     ' 0.48. An unreadable cell counts as 0. A product of 0 leaves column 5
                     ' untouched, so a value typed by hand there survives until every factor is
                     ' filled in.
-                    Dim bi As Double = nprecio * ncant * dvalor * dlargo
-                    If bi <> 0 Then
+                    Dim dMetrosCub As Double = nCantidad * dAncho * dHondo * dlargo
+                    If dMetrosCub <> 0 Then
                         ' Writing column 5 raises this event again with column 5, which runs
                         ' CalculaTotal.
-                        rw.Cells(5).Value = bi
+                        rw.Cells(5).Value = dMetrosCub
                     End If
 
                 Next
@@ -113,9 +113,9 @@ Partial Public Class dlgDetalleEnvioAntigua
 
     Private Sub Guardar()
         Dim direccion As String, poblacion As String, provincia As String, pais As String
-        Dim oficial As String
+        Dim transportista As String
         Dim dt As New DataSet
-        Dim dtr0 As New DataSet
+        Dim dsCodigo As New DataSet
         ' Commits a cell still being edited so its value is part of the save.
         Tabla.EndEdit()
 
@@ -146,9 +146,9 @@ Partial Public Class dlgDetalleEnvioAntigua
         If dt.Tables(0).Rows.Count > 0 Then
             ' The carrier is stored only if it exists in Transportistas. Otherwise the unquoted
             ' literal null is written into NTransportista.
-            oficial = "'" & TextoSQL(Me.txtNTransportista.Text) & "'"
+            transportista = "'" & TextoSQL(Me.txtNTransportista.Text) & "'"
         Else
-            oficial = "null"
+            transportista = "null"
         End If
 
         ' Combo items end in their code after " - ", so the last 5, 2 and 3 characters are the
@@ -169,19 +169,19 @@ Partial Public Class dlgDetalleEnvioAntigua
             pais = "null"
         End If
 
-        dtr0 = New DataSet
-        ConsultaSQL("Select * from Paises where Codigo=" & pais & "", dtr0)
-        If dtr0.Tables(0).Rows.Count <= 0 Then
+        dsCodigo = New DataSet
+        ConsultaSQL("Select * from Paises where Codigo=" & pais & "", dsCodigo)
+        If dsCodigo.Tables(0).Rows.Count <= 0 Then
             pais = "null"
         End If
-        ConsultaSQL("Select * from Provincias where Codigo=" & provincia & "", dtr0)
+        ConsultaSQL("Select * from Provincias where Codigo=" & provincia & "", dsCodigo)
         ' The checks cascade: an unknown country also voids the province, and either one voids the
         ' town, so the messages below come in the order country, province, town.
-        If dtr0.Tables(0).Rows.Count <= 0 Or pais = "null" Then
+        If dsCodigo.Tables(0).Rows.Count <= 0 Or pais = "null" Then
             provincia = "null"
         End If
-        ConsultaSQL("Select * from Poblaciones where Codigo=" & poblacion & "", dtr0)
-        If dtr0.Tables(0).Rows.Count <= 0 Or pais = "null" Or provincia = "null" Then
+        ConsultaSQL("Select * from Poblaciones where Codigo=" & poblacion & "", dsCodigo)
+        If dsCodigo.Tables(0).Rows.Count <= 0 Or pais = "null" Or provincia = "null" Then
             poblacion = "null"
         End If
 
@@ -226,7 +226,7 @@ Partial Public Class dlgDetalleEnvioAntigua
                 "','" & TextoSQL(Me.txtNExpedicion.Text) & "','" & TextoSQL(Me.lbNAlbaran.Text) & "','" & TextoSQL(Me.txtDestino.Text) & "','" & IIf(Me.chPortes.Checked = True, "True", "False") + "'," + "'" & IIf(Me.chOficial.Checked = True, "True", "False") + "'," + "'" & _
                 TextoSQL(Me.txtNCliente.Text) & "','" & TextoSQL(Me.dtFecha.Text) & "','"
 
-        s &= TextoSQL(Me.dtFechaEntrega.Text) & "'," & oficial & ",'" & TextoSQL(Me.txtNumBultos.Text) & "','" & _
+        s &= TextoSQL(Me.dtFechaEntrega.Text) & "'," & transportista & ",'" & TextoSQL(Me.txtNumBultos.Text) & "','" & _
            TextoSQL(Me.lbEstado.Text) & "','" & TextoSQL(Me.cbDirecciones.Text) & "','" & TextoSQL(Me.txtDestinatario.Text) & "'," & poblacion & "," & provincia & "," & pais & ",'" & TextoSQL(Me.txtCodPostal.Text) & "'," & _
            "'" & TextoSQL(Replace(Me.txtPrecioCoste.Text, ",", ".")) & "','" & TextoSQL(Replace(Me.txtPrecioVenta.Text, ",", ".")) & "','" & TextoSQL(Me.txtObservaciones.Text) & "')"
 
@@ -314,7 +314,7 @@ Partial Public Class dlgDetalleEnvioAntigua
     Private Sub txtPrecioCoste_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPrecioCoste.TextChanged
         FormatoTextBox(sender, 6)
     End Sub
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPrecioVenta.TextChanged
+    Private Sub txtPrecioVenta_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPrecioVenta.TextChanged
         FormatoTextBox(sender, 6)
     End Sub
 

@@ -5,7 +5,7 @@ Imports System.Drawing.Printing
 Partial Public Class dlgDetalleEnvioAntigua
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnAñadirDireccion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAñadir.Click
+    Private Sub btnAñadir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAñadir.Click
         tablaCargada = False
         Tabla.Rows.Add()
         ' Column 0 gets the row's 1-based position, taken from the row count right after the add.
@@ -214,8 +214,8 @@ Partial Public Class dlgDetalleEnvioAntigua
         Dim dlg As dlgListadoPrecios
         Dim Bultos As String
         Dim CantTotal As Double
-        Dim Precio As String
-        Dim Peso As String
+        Dim KilosTotales As String
+        Dim MetrosTotales As String
 
         ' Index 0 counts as no town, and valuation needs a town code.
         If cbPoblacion.SelectedIndex <= 0 Then
@@ -228,11 +228,11 @@ Partial Public Class dlgDetalleEnvioAntigua
 
         ' This is the number of grid rows, not the sum of their quantities.
         Bultos = Tabla.RowCount
-        Peso = 0
-        Precio = 0
+        MetrosTotales = 0
+        KilosTotales = 0
         Dim Cant As Double = 0
-        Dim Kg As Double = 0
-        Dim Precio_Kg As Double = 0
+        Dim Metros As Double = 0
+        Dim Kilos As Double = 0
 
 
         For Each Fila As DataGridViewRow In Tabla.Rows
@@ -245,22 +245,22 @@ Partial Public Class dlgDetalleEnvioAntigua
             End Try
 
             Try
-                Kg = Fila.Cells(5).Value
+                Metros = Fila.Cells(5).Value
             Catch ex As Exception
-                Kg = 0
+                Metros = 0
             End Try
 
             Try
-                Precio_Kg = Fila.Cells(6).Value
+                Kilos = Fila.Cells(6).Value
             Catch ex As Exception
-                Precio_Kg = 0
+                Kilos = 0
             End Try
 
-            ' Peso and Precio are Strings, so each + converts the text back to a number and stores
-            ' the result as text again. For example, rows (qty 2, kg 3.5, price/kg 1.2) and (1,
-            ' 10, 0.8) give Peso 17, Precio 3.2 and CantTotal 3.
-            Peso = Peso + Cant * Kg
-            Precio = Precio + Cant * Precio_Kg
+            ' MetrosTotales and KilosTotales are Strings, so each + converts the text back to a
+            ' number and stores the result as text again. For example, rows (qty 2, m3 3.5, kg
+            ' 1.2) and (1, 10, 0.8) give MetrosTotales 17, KilosTotales 3.2 and CantTotal 3.
+            MetrosTotales = MetrosTotales + Cant * Metros
+            KilosTotales = KilosTotales + Cant * Kilos
 
             CantTotal = CantTotal + Cant
 
@@ -272,8 +272,8 @@ Partial Public Class dlgDetalleEnvioAntigua
         dlg.NProvincia = Strings.Right(cbProvincia.Text, 2)
         dlg.NPais = Strings.Right(cbPais.Text, 3)
         dlg.NPoblacion = Strings.Right(cbPoblacion.Text, 5)
-        dlg.metros = Peso
-        dlg.kgs = Precio
+        dlg.metros = MetrosTotales
+        dlg.kgs = KilosTotales
         dlg.tablaAux = Tabla
         dlg.cantTotal = CantTotal
         dlg.bultos = Bultos
@@ -357,16 +357,12 @@ Partial Public Class dlgDetalleEnvioAntigua
         Dim ObsRef As String
         Dim KgTotales As Double
         Dim Ds As New DataSetImp
-        Dim DsAux As New DataSet
         Dim DsCliente As New DataSet
         Dim Telefono As String
 
         ' This must run first, because Cabecera row 0 is read just below.
         CargarDatosEmpresa(Ds, False, RotateFlipType.RotateNoneFlipNone, 2500, 420)
         Dim Empresa As String
-        Dim Poblacion As String
-        Dim Pais As String
-        Dim Provincia As String
 
         Empresa = ExtraeCampo(Ds.Cabecera.Rows(0).Item("Nombre"), "", "dd/MM/yy")
 
