@@ -13,11 +13,11 @@ Partial Public Class dlgImpArticulos
         ' Lets the label paint before the queries below block the UI thread.
         Application.DoEvents()
 
-        Dim dsTiposIva As DataSet
+        Dim dsArt As DataSet
         ' Holds one row per existing article and distinct size/colour pair found in
         ' StockArticulos. Articles with no stock rows are absent, so their references are treated
         ' as new.
-        ConsultaSQL("Select a.NArticulo,a.Referencia,a.NGrupoTallas,a.NGrupoColores,s.Talla,s.Color From Articulos a INNER JOIN (SELECT NArticulo,Talla,Color FROM StockArticulos GROUP BY NArticulo,Talla,Color) s ON a.NArticulo=s.NArticulo ", dsTiposIva)
+        ConsultaSQL("Select a.NArticulo,a.Referencia,a.NGrupoTallas,a.NGrupoColores,s.Talla,s.Color From Articulos a INNER JOIN (SELECT NArticulo,Talla,Color FROM StockArticulos GROUP BY NArticulo,Talla,Color) s ON a.NArticulo=s.NArticulo ", dsArt)
         Dim dtTemporadas As New DataTable
         Dim dtCategorias As New DataTable
         Dim dtGrupoTallas As New DataTable
@@ -56,7 +56,6 @@ Partial Public Class dlgImpArticulos
         For Each fila As DataGridViewRow In dgArticulos.Rows
             If ExtraeCampo(fila.Cells(cMarcar.Index).Value, True, "dd/MM/yy") = True Then
                 Dim OKTallaColor As Boolean = False
-                Dim nExistente As Integer = 0
 
                 ' Without size/colour handling, every row gets group codes that parse to 0. The
                 ' size and colour keys below then always become "NINGUNA" and "NINGUNO".
@@ -89,7 +88,7 @@ Partial Public Class dlgImpArticulos
                 ' and other codes must be resolved here and a family is required. An existing
                 ' reference skips all of that and is only checked for its size and colour
                 ' combination.
-                Dim dv1 As New DataView(dsTiposIva.Tables(0), "Referencia='" & SqlStr(CStr(fila.Cells(cReferencia.Name).Value)) & "'", "", DataViewRowState.CurrentRows)
+                Dim dv1 As New DataView(dsArt.Tables(0), "Referencia='" & SqlStr(CStr(fila.Cells(cReferencia.Name).Value)) & "'", "", DataViewRowState.CurrentRows)
                 If dv1.ToTable.Rows.Count <= 0 Then
                     OKTallaColor = False
                     If CStr(fila.Cells(cFamilia.Name).Tag) = "" Then
@@ -171,7 +170,7 @@ Partial Public Class dlgImpArticulos
                 ' works the same way with "NINGUNO", cut to 100 characters.
                 Dim ValorTalla As String = Mid(IIf(CStr(fila.Cells(cTalla.Name).Value) = "" Or CInt(TextoNumerico(fila.Cells(cGrupoTallas.Name).Tag, "0", -1, False)) = 0, "NINGUNA", CStr(fila.Cells(cTalla.Name).Value)), 1, 10)
                 Dim ValorColor As String = Mid(IIf(CStr(fila.Cells(cColor.Name).Value) = "" Or CInt(TextoNumerico(fila.Cells(cGrupoColores.Name).Tag, "0", -1, False)) = 0, "NINGUNO", CStr(fila.Cells(cColor.Name).Value)), 1, 100)
-                dv1 = New DataView(dsTiposIva.Tables(0), "Referencia='" & SqlStr(fila.Cells(cReferencia.Name).Value) & "' AND Talla='" & SqlStr(ValorTalla) & "' AND Color='" & SqlStr(ValorColor) & "'", "", DataViewRowState.CurrentRows)
+                dv1 = New DataView(dsArt.Tables(0), "Referencia='" & SqlStr(fila.Cells(cReferencia.Name).Value) & "' AND Talla='" & SqlStr(ValorTalla) & "' AND Color='" & SqlStr(ValorColor) & "'", "", DataViewRowState.CurrentRows)
                 ' Final colour. Green means a new combination that passed. Yellow means the
                 ' reference, size and colour already exist. Gray means a new article with no
                 ' family; it replaces the salmon set above, while the ErrorText stays.
@@ -207,7 +206,6 @@ Partial Public Class dlgImpArticulos
         DlgB.Owner = Me
         DlgB.TipoBuscador = dlgBuscador.Buscadores.Familias
         DlgB.ShowDialog()
-        Dim ds As DataSet
         ' An empty Codigo leaves every row unchanged.
         If Not (DlgB.Codigo = "") Then
             Dim referencia As String = ""
@@ -252,7 +250,6 @@ Partial Public Class dlgImpArticulos
         DlgB.NFamilia = dgArticulos.SelectedRows(0).Cells(cFamilia.Name).Tag
         DlgB.TipoBuscador = dlgBuscador.Buscadores.Subfamilias
         DlgB.ShowDialog()
-        Dim ds As DataSet
         If Not (DlgB.Codigo = "") Then
             Dim referencia As String = ""
             For Each fila As DataGridViewRow In dgArticulos.SelectedRows

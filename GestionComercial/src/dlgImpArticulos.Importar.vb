@@ -22,8 +22,8 @@ Partial Public Class dlgImpArticulos
         Application.DoEvents()
 
         Dim CodArticulo As Integer
-        Dim NombreArticulo As String
-        Dim Empezar As Boolean = True
+        Dim ReferenciaArticulo As String
+        Dim PreciosUnicos As Boolean = True
 
         ConsultaSQL("Select a.NArticulo,a.Referencia,a.NGrupoTallas,a.NGrupoColores,s.Talla,s.Color From Articulos a INNER JOIN (SELECT NArticulo,Talla,Color FROM StockArticulos GROUP BY NArticulo,Talla,Color) s ON a.NArticulo=s.NArticulo ", dsArt)
         ConsultaSQL("SELECT MAX(NArticulo) as Maximo FROM Articulos", dsProveedores)
@@ -42,19 +42,19 @@ Partial Public Class dlgImpArticulos
         End If
 
         For Each rowArt As DataGridViewRow In dgArticulos.Rows
-            If NombreArticulo <> rowArt.Cells(cReferencia.Name).Value Then
-                NombreArticulo = rowArt.Cells(cReferencia.Name).Value
+            If ReferenciaArticulo <> rowArt.Cells(cReferencia.Name).Value Then
+                ReferenciaArticulo = rowArt.Cells(cReferencia.Name).Value
                 If rowArt.Cells(cPrecioV.Name).Tag Is Nothing Then
-                    Empezar = True
+                    PreciosUnicos = True
                     For Each row2 As DataGridViewRow In dgArticulos.Rows
                         If (row2.Cells(cReferencia.Name).Value = rowArt.Cells(cReferencia.Name).Value And row2.Cells(cPrecioV.Name).Tag Is Nothing) And (CDec(TextoNumerico(row2.Cells(cPrecioV.Name).Value)) <> CDec(TextoNumerico(rowArt.Cells(cPrecioV.Name).Value))) Then
-                            Empezar = False
+                            PreciosUnicos = False
                             Exit For
                         End If
                     Next
                     For Each rowX As DataGridViewRow In dgArticulos.Rows
                         If rowX.Cells(cReferencia.Name).Value = rowArt.Cells(cReferencia.Name).Value Then
-                            rowX.Cells(cPrecioV.Name).Tag = Empezar
+                            rowX.Cells(cPrecioV.Name).Tag = PreciosUnicos
                         End If
                     Next
                 End If
@@ -62,12 +62,9 @@ Partial Public Class dlgImpArticulos
         Next
 
 
-        Dim dtSubfamilias As New DataTable
-        Dim dtFamilias As New DataTable
         Dim dtTallas As New DataTable
         Dim dtColores As New DataTable
         Dim dtAlmacenes As New DataTable
-        Dim dtMarcas As New DataTable
         Dim dtIVA As New DataTable
 
         ConsultaSQL("Select NFamilia,Nombre from Familias", dsFamilias)
@@ -135,7 +132,7 @@ Partial Public Class dlgImpArticulos
 
                         Dim CodFam As Object = ""
                         Dim CodSub As Object = ""
-                        Dim CodMarca2 As Object = ""
+                        Dim CodMarca As Object = ""
                         Dim CodTemp As Object = ""
                         Dim CodCat As Object = ""
                         Dim CodTipoIVA As Object = ""
@@ -149,17 +146,17 @@ Partial Public Class dlgImpArticulos
                                 CodFam = CStr(ExtraeCampo(dvFam.ToTable.Rows(0).Item("NFamilia"), ""))
                             Else
                                 'En vez de ponerla a '' la planteamos de crearla en la tabla y ponerle el codigo que se haya creado.
-                                Dim CodTemp2 As Integer
-                                CodTemp2 = ExtraeCampo(dsFamilias.Tables(0).Compute("MAX(NFamilia)", ""), 0) + 1
-                                sSql = "Insert into Familias (NFamilia,Referencia,Nombre) values ('" & CodTemp2 & "','" & CStr(CodTemp2).PadLeft(4, "0") & "','" & SqlStr(Mid(row.Cells(cFamilia.Name).Value, 1, 50)) & "')"
+                                Dim CodNuevo As Integer
+                                CodNuevo = ExtraeCampo(dsFamilias.Tables(0).Compute("MAX(NFamilia)", ""), 0) + 1
+                                sSql = "Insert into Familias (NFamilia,Referencia,Nombre) values ('" & CodNuevo & "','" & CStr(CodNuevo).PadLeft(4, "0") & "','" & SqlStr(Mid(row.Cells(cFamilia.Name).Value, 1, 50)) & "')"
                                 cmd.CommandText = sSql
                                 cmd.ExecuteNonQuery()
                                 Dim drFamia As DataRow
                                 drFamia = dsFamilias.Tables(0).NewRow
-                                drFamia.Item("NFamilia") = CodTemp2
+                                drFamia.Item("NFamilia") = CodNuevo
                                 drFamia.Item("Nombre") = Mid(row.Cells(cFamilia.Name).Value, 1, 50)
                                 dsFamilias.Tables(0).Rows.Add(drFamia)
-                                CodFam = CStr(CodTemp2) '- necesitamos el código para la subfamilia.
+                                CodFam = CStr(CodNuevo) '- necesitamos el código para la subfamilia.
                             End If
                         End If
                         If CStr(row.Cells(cSubfamilia.Name).Tag) <> "" And CodFam <> "" Then
@@ -171,40 +168,40 @@ Partial Public Class dlgImpArticulos
                                 CodSub = CStr(ExtraeCampo(dvSubFam.ToTable.Rows(0).Item("NSubFamilia"), ""))
                             Else
                                 'Se crea la subfamilia.
-                                Dim CodTemp2 As Integer
-                                CodTemp2 = ExtraeCampo(dsSubfamilias.Tables(0).Compute("MAX(NSubfamilia)", ""), 0) + 1
-                                sSql = "Insert into Subfamilias (NSubfamilia,NFamilia,Referencia,Nombre) values ('" & CodTemp2 & "','" & SqlStr(CStr(CodFam)) & "','" & CStr(CodTemp2).PadLeft(4, "0") & "','" & SqlStr(Mid(row.Cells(cSubfamilia.Name).Value, 1, 50)) & "')"
+                                Dim CodNuevo As Integer
+                                CodNuevo = ExtraeCampo(dsSubfamilias.Tables(0).Compute("MAX(NSubfamilia)", ""), 0) + 1
+                                sSql = "Insert into Subfamilias (NSubfamilia,NFamilia,Referencia,Nombre) values ('" & CodNuevo & "','" & SqlStr(CStr(CodFam)) & "','" & CStr(CodNuevo).PadLeft(4, "0") & "','" & SqlStr(Mid(row.Cells(cSubfamilia.Name).Value, 1, 50)) & "')"
                                 cmd.CommandText = sSql
                                 cmd.ExecuteNonQuery()
                                 Dim drSubFamia As DataRow
                                 drSubFamia = dsSubfamilias.Tables(0).NewRow
-                                drSubFamia.Item("NSubfamilia") = CodTemp2
+                                drSubFamia.Item("NSubfamilia") = CodNuevo
                                 drSubFamia.Item("NFamilia") = CodFam
                                 drSubFamia.Item("Nombre") = Mid(row.Cells(cSubfamilia.Name).Value, 1, 50)
                                 dsSubfamilias.Tables(0).Rows.Add(drSubFamia)
-                                CodSub = CStr(CodTemp2)
+                                CodSub = CStr(CodNuevo)
                             End If
                         End If
 
                         If CStr(row.Cells(cMarca.Name).Tag) <> "" Then
-                            CodMarca2 = CStr(row.Cells(cMarca.Name).Tag)
+                            CodMarca = CStr(row.Cells(cMarca.Name).Tag)
                         ElseIf CStr(row.Cells(cMarca.Name).Value) <> "" Then
                             Dim dvMarcas As New DataView(dsMarcas.Tables(0), "Nombre='" & SqlStr(CStr(row.Cells(cMarca.Name).Value)) & "'", "", DataViewRowState.CurrentRows)
                             If dvMarcas.ToTable.Rows.Count > 0 Then
-                                CodMarca2 = CStr(ExtraeCampo(dvMarcas.ToTable.Rows(0).Item("NMarca"), ""))
+                                CodMarca = CStr(ExtraeCampo(dvMarcas.ToTable.Rows(0).Item("NMarca"), ""))
                             Else
                                 'Crear la marca.
-                                Dim CodTemp2 As Integer
-                                CodTemp2 = ExtraeCampo(dsMarcas.Tables(0).Compute("MAX(NMarca)", ""), 0) + 1
-                                sSql = "Insert into Marcas (NMarca,Referencia,Marca) values ('" & CodTemp2 & "','" & CStr(CodTemp2).PadLeft(4, "0") & "','" & SqlStr(Mid(row.Cells(cMarca.Name).Value, 1, 50)) & "')"
+                                Dim CodNuevo As Integer
+                                CodNuevo = ExtraeCampo(dsMarcas.Tables(0).Compute("MAX(NMarca)", ""), 0) + 1
+                                sSql = "Insert into Marcas (NMarca,Referencia,Marca) values ('" & CodNuevo & "','" & CStr(CodNuevo).PadLeft(4, "0") & "','" & SqlStr(Mid(row.Cells(cMarca.Name).Value, 1, 50)) & "')"
                                 cmd.CommandText = sSql
                                 cmd.ExecuteNonQuery()
                                 Dim drMarca As DataRow
                                 drMarca = dsMarcas.Tables(0).NewRow
-                                drMarca.Item("NMarca") = CodTemp2
+                                drMarca.Item("NMarca") = CodNuevo
                                 drMarca.Item("Nombre") = Mid(row.Cells(cMarca.Name).Value, 1, 50)
                                 dsMarcas.Tables(0).Rows.Add(drMarca)
-                                CodMarca2 = CStr(CodTemp2)
+                                CodMarca = CStr(CodNuevo)
 
                             End If
                         End If
@@ -246,7 +243,7 @@ Partial Public Class dlgImpArticulos
                                                       SqlBooleano(False) & "','" &
                                                       SqlBooleano(IIf(moduloWeb, True, False)) & "'," &
                                                       IIf(IsNumeric(CodTemp), "'" & CodTemp & "'", "Null") & "," &
-                                                      IIf(IsNumeric(CodMarca2), "'" & CodMarca2 & "'", "Null") & "," &
+                                                      IIf(IsNumeric(CodMarca), "'" & CodMarca & "'", "Null") & "," &
                                                       "Null" & ",'" &
                                                       SqlBooleano(True) & "','" &
                                                       "True" & "','" & SqlBooleano(False) & "','" &
@@ -312,9 +309,9 @@ Partial Public Class dlgImpArticulos
 
                         'Si talla distinta de 0 y la talla no existe en el grupo, la añadimos.
                         If CInt(TextoNumerico(CStr(NGrupoTallasActualizar))) <> 0 Then
-                            Dim drTT As DataView
-                            drTT = New DataView(dtTallas, "NGrupoTallas='" & SqlStr(CStr(NGrupoTallasActualizar)) & "' AND Talla='" & SqlStr(NombreTalla) & "'", "", DataViewRowState.CurrentRows)
-                            If drTT.Count <= 0 Then
+                            Dim dvTallas As DataView
+                            dvTallas = New DataView(dtTallas, "NGrupoTallas='" & SqlStr(CStr(NGrupoTallasActualizar)) & "' AND Talla='" & SqlStr(NombreTalla) & "'", "", DataViewRowState.CurrentRows)
+                            If dvTallas.Count <= 0 Then
                                 sSql = "Insert into Tallas (NGrupoTallas,Talla,TallaIngles,Orden) values ('" & SqlStr(CStr(NGrupoTallasActualizar)) & "','" & SqlStr(NombreTalla) & "','" & SqlStr(NombreTalla) & "','" & "100" & "')"
                                 cmd.CommandText = sSql
                                 cmd.ExecuteNonQuery()
@@ -325,9 +322,9 @@ Partial Public Class dlgImpArticulos
                             End If
                         End If
                         If CInt(TextoNumerico(NGrupoColoresActualizar)) <> 0 Then
-                            Dim drCT As DataView
-                            drCT = New DataView(dtColores, "NGrupoColores='" & SqlStr(NGrupoColoresActualizar) & "' AND Color='" & SqlStr(NombreColor) & "'", "", DataViewRowState.CurrentRows)
-                            If drCT.Count <= 0 Then
+                            Dim dvColores As DataView
+                            dvColores = New DataView(dtColores, "NGrupoColores='" & SqlStr(NGrupoColoresActualizar) & "' AND Color='" & SqlStr(NombreColor) & "'", "", DataViewRowState.CurrentRows)
+                            If dvColores.Count <= 0 Then
                                 sSql = "Insert into Colores (NGrupoColores,Color,ColorIngles) values ('" & SqlStr(NGrupoColoresActualizar) & "','" & SqlStr(NombreColor) & "','" & SqlStr(NombreColor) & "')"
                                 cmd.CommandText = sSql
                                 cmd.ExecuteNonQuery()
@@ -393,26 +390,26 @@ Partial Public Class dlgImpArticulos
                             clsDatosArticulo.AjusteStockArticulo(NArticuloActualizar, NombreTalla, NombreColor, "01", 1, 1, 1, Stock)
                         End If
 
-                        Dim dnn As DataRow = dsArt.Tables(0).NewRow
-                        dnn("NArticulo") = NArticuloActualizar
-                        dnn("Referencia") = Mid(row.Cells(cReferencia.Name).Value, 1, 50)
-                        dnn("NGrupoTallas") = NGrupoTallasActualizar
-                        dnn("NGrupoColores") = NGrupoColoresActualizar
-                        dnn("Talla") = NombreTalla
-                        dnn("Color") = NombreColor
+                        Dim drNuevo As DataRow = dsArt.Tables(0).NewRow
+                        drNuevo("NArticulo") = NArticuloActualizar
+                        drNuevo("Referencia") = Mid(row.Cells(cReferencia.Name).Value, 1, 50)
+                        drNuevo("NGrupoTallas") = NGrupoTallasActualizar
+                        drNuevo("NGrupoColores") = NGrupoColoresActualizar
+                        drNuevo("Talla") = NombreTalla
+                        drNuevo("Color") = NombreColor
                         NArticuloActualizar = CodArticulo
 
-                        dsArt.Tables(0).Rows.Add(dnn)
+                        dsArt.Tables(0).Rows.Add(drNuevo)
                         row.DefaultCellStyle.BackColor = Color.LightGreen
                     Else
                         If NArticuloActualizar > 0 Then
                             'Se actualiza el artículo, no se inserta. (código de barras, tipo de iva ó precio tarifa)
-                            Dim sString As String = ""
+                            Dim sCampos As String = ""
                             If CStr(row.Cells(cTipoIVA.Name).Tag) <> "" Then
-                                sString = sString & IIf(sString <> "", ",", "") & "NIVA='" & SqlStr(CStr(row.Cells(cTipoIVA.Name).Tag)) & "'"
+                                sCampos = sCampos & IIf(sCampos <> "", ",", "") & "NIVA='" & SqlStr(CStr(row.Cells(cTipoIVA.Name).Tag)) & "'"
                             End If
-                            If sString <> "" Then
-                                sSql = "UPDATE Articulos SET " & sString & " WHERE NArticulo='" & NArticuloActualizar & "'"
+                            If sCampos <> "" Then
+                                sSql = "UPDATE Articulos SET " & sCampos & " WHERE NArticulo='" & NArticuloActualizar & "'"
                                 cmd.CommandText = sSql
                                 cmd.ExecuteNonQuery()
                             End If

@@ -10,7 +10,7 @@ Partial Public Class dlgImpArticulos
 
     Friend WithEvents chEliminarImagenesExistentes As System.Windows.Forms.CheckBox
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImportarImagenes.Click
+    Private Sub btnImportarImagenes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImportarImagenes.Click
         Dim ImportarImagenes As Boolean
 
         ImportarImagenes = MsgBox("Se importaran a la ficha del articulo las imagenes cuya referencia coincida con la de los artículos existentes ,¿Desea continuar?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes

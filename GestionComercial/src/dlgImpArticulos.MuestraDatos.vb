@@ -405,10 +405,7 @@ Partial Public Class dlgImpArticulos
                 Case 1
 
                     Dim dtTablas As DataTable, miConn As OleDbConnection
-                    Dim bRes As Boolean
-                    Dim sConsulta As String
 
-                    Dim dt As New DataTable
 
                     Try
                         ' With Extended Properties holding only "Excel 12.0", ACE uses its default
@@ -417,9 +414,7 @@ Partial Public Class dlgImpArticulos
                         miConn = New OleDbConnection("provider=Microsoft.ACE.OLEDB.12.0; data source='" & txtRuta.Text & " '; Extended Properties=""Excel 12.0"";")
                         miConn.Open()
                         dtTablas = miConn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables_Info, Nothing)
-                        bRes = True
                     Catch ex As Exception
-                        bRes = False
                         MsgBox("Error consultando datos del archivo: " & ex.Message, MsgBoxStyle.Critical)
                         lbEspera.Visible = False
                         Exit Sub

@@ -324,7 +324,7 @@ Partial Public Class dlgImpArticulos
         FormatoTextBox(sender, FormatoDatos.Alfanumerico)
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRefProv.TextChanged
+    Private Sub txtRefProv_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRefProv.TextChanged
         FormatoTextBox(sender, FormatoDatos.Alfanumerico)
     End Sub
 
@@ -357,7 +357,7 @@ Partial Public Class dlgImpArticulos
         FormatoTextBox(sender, FormatoDatos.Alfanumerico)
     End Sub
 
-    Private Sub txtDescripcion_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNombreIngles.TextChanged
+    Private Sub txtNombreIngles_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNombreIngles.TextChanged
         FormatoTextBox(sender, FormatoDatos.Alfanumerico)
     End Sub
 
