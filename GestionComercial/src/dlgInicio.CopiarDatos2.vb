@@ -111,7 +111,7 @@ Partial Public Class dlgInicio
             Application.DoEvents()
             '--Articulos
             lbEstado.Text = "Exportando Artículos..."
-            Dim producto As String
+            Dim categoria As String
             ' The progress maximum is the row count, and Conta never goes past it within the loop.
             BarraProg.Maximum = dtArticulos.Tables(0).Rows.Count
             If dtArticulos.Tables(0).Rows.Count > 0 Then
@@ -120,14 +120,14 @@ Partial Public Class dlgInicio
                 "  quantity,minimal_quantity,price,wholesale_price,unit_price_ratio,additional_shipping_cost,reference,width,height,out_of_stock,quantity_discount,customizable," & _
                 "  uploadable_files,text_fields,active,available_for_order,`condition`,show_price,indexed,cache_is_pack,cache_has_attachments,`date_add`,date_upd) values ")
                 For Each DtRow In dtArticulos.Tables(0).Rows
-                    producto = ""
+                    categoria = ""
                     ' The default category is family+subfamily when the subfamily is neither empty
                     ' nor "0", otherwise the family alone. Example: shifted family 3 with
                     ' subfamily 7 gives '37'.
                     If CStr(ExtraeCampo(DtRow("NSubFamilia"), "", "dd/MM/yy")) <> "0" And CStr(ExtraeCampo(DtRow("NSubFamilia"), "", "dd/MM/yy")) <> "" Then
-                        producto = ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy") & ExtraeCampo(DtRow("NSubFamilia"), "", "dd/MM/yy")
+                        categoria = ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy") & ExtraeCampo(DtRow("NSubFamilia"), "", "dd/MM/yy")
                     Else
-                        producto = ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy")
+                        categoria = ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy")
                     End If
                     Dim _Precio As Double = 0
                     Dim _Stock As Double = 0
@@ -156,7 +156,7 @@ Partial Public Class dlgInicio
                     "'" & "1" & "'," & _
                     "'" & CStr(ExtraeCampo(DtRow("NMarca"), 0, "dd/MM/yy")) & "'," & _
                     "'" & CInt(TextoNumerico(ExtraeCampo(DtRow("NIva"), "0", "dd/MM/yy"), "0", -1, False)) & "'," & _
-                    "'" & producto & "'," & _
+                    "'" & categoria & "'," & _
                     "'" & "0" & "'," & _
                     "'" & IIf(ExtraeCampo(DtRow("EnRebajas"), False, "dd/MM/yy"), "1", "0") & "'," & _
                     "'" & "0" & "'," & _
@@ -209,19 +209,19 @@ Partial Public Class dlgInicio
                 sw.WriteLine("/*!40000 ALTER TABLE `" & PrefijoTablas & "_category_product` DISABLE KEYS */;")
                 sw.WriteLine("INSERT INTO `" & PrefijoTablas & "_category_product` (id_category, id_product, position) VALUES ")
                 For Each DtRow In dtArticulos.Tables(0).Rows
-                    producto = ""
+                    categoria = ""
                     If CStr(ExtraeCampo(DtRow("NSubFamilia"), "", "dd/MM/yy")) <> "0" And CStr(ExtraeCampo(DtRow("NSubFamilia"), "", "dd/MM/yy")) <> "" Then
-                        producto = ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy") & ExtraeCampo(DtRow("NSubFamilia"), "", "dd/MM/yy")
+                        categoria = ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy") & ExtraeCampo(DtRow("NSubFamilia"), "", "dd/MM/yy")
                     Else
-                        producto = ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy")
+                        categoria = ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy")
                     End If
                     ' Position 0 is always the default category, followed by the extra ones.
                     Dim Ord As Integer = 0
-                    sw.WriteLine("('" & producto & "'," & "'" & ExtraeCampo(DtRow("Narticulo"), "", "dd/MM/yy") & "'," & "'" & Ord & "'),")
+                    sw.WriteLine("('" & categoria & "'," & "'" & ExtraeCampo(DtRow("Narticulo"), "", "dd/MM/yy") & "'," & "'" & Ord & "'),")
 
                     ' Only an extra category equal to the default category is skipped. Each other
                     ' row of FamiliasArticulosWeb adds one line with the next position.
-                    Dim FAnterior As String = producto
+                    Dim FAnterior As String = categoria
                     Ord += 1
 
                     Dim Fam As New DataView(DtFamiliasArticulosWeb, "NArticulo='" & ExtraeCampo(DtRow("Narticulo"), "", "dd/MM/yy") & "'", "", DataViewRowState.CurrentRows)
@@ -229,12 +229,12 @@ Partial Public Class dlgInicio
                         ' For the extra categories, family "0" also falls back to the family
                         ' alone. A null subfamily is read as 0.
                         If CStr(ExtraeCampo(Dtr("NFamilia"), "", "dd/MM/yy")) <> "0" And CStr(ExtraeCampo(Dtr("NSubFamilia"), 0, "dd/MM/yy")) <> "0" Then
-                            producto = ExtraeCampo(Dtr("NFamilia"), "", "dd/MM/yy") & ExtraeCampo(Dtr("NSubFamilia"), "", "dd/MM/yy")
+                            categoria = ExtraeCampo(Dtr("NFamilia"), "", "dd/MM/yy") & ExtraeCampo(Dtr("NSubFamilia"), "", "dd/MM/yy")
                         Else
-                            producto = ExtraeCampo(Dtr("NFamilia"), "", "dd/MM/yy")
+                            categoria = ExtraeCampo(Dtr("NFamilia"), "", "dd/MM/yy")
                         End If
-                        If producto <> FAnterior Then
-                            sw.WriteLine("('" & producto & "'," & "'" & ExtraeCampo(DtRow("Narticulo"), "", "dd/MM/yy") & "'," & "'" & Ord & "'),")
+                        If categoria <> FAnterior Then
+                            sw.WriteLine("('" & categoria & "'," & "'" & ExtraeCampo(DtRow("Narticulo"), "", "dd/MM/yy") & "'," & "'" & Ord & "'),")
                             Ord += 1
                         End If
                     Next
@@ -518,7 +518,6 @@ Partial Public Class dlgInicio
             ' identical to conom in the combinations section, which rebuilds the same numbering
             ' independently.
             Dim Combi As Integer = 1
-            Dim Salirdl As Boolean = False
             BarraProg.Maximum = dtArticulos.Tables(0).Rows.Count
             '--Atributos de productos Tallas y colores
 
@@ -531,7 +530,7 @@ Partial Public Class dlgInicio
                     If ExtraeCampo(DtRow("UsarTallasColores"), False, "dd/MM/yy") Then
                         Dim DV As New DataView(dtSotckArticulos, "NArticulo='" & ExtraeCampo(DtRow("Narticulo"), "", "dd/MM/yy") & "'", "", DataViewRowState.CurrentRows)
                         ' The first combination written for each article is marked as its default.
-                        Dim Salirld As Boolean = True
+                        Dim PorDefecto As Boolean = True
                         For Each DtRowVT As DataRow In DV.ToTable.Rows
                             Dim _Precio As Double = 0
                             Dim _Stock As Double = 0
@@ -553,12 +552,11 @@ Partial Public Class dlgInicio
                             "'" & CStr(ExtraeCampo(DtRow("Referencia"), "", "dd/MM/yy")).Replace("'", "''") & "'," & _
                             "'" & CStr(_Precio).Replace(",", ".") & "'," & _
                             "'" & CStr(_Stock).Replace(",", ".") & "'," & _
-                            "'" & IIf(Salirld = True, "1", "0") & "'" & _
+                            "'" & IIf(PorDefecto = True, "1", "0") & "'" & _
                         ")" & ",")
 
 
-                            Salirld = False
-                            Salirdl = True
+                            PorDefecto = False
                             Combi += 1
                         Next
 
@@ -1303,7 +1301,6 @@ Partial Public Class dlgInicio
             '--Carga combinaciones
             sw.WriteLine("DELETE FROM " & PrefijoTablas & "_product_attribute_combination;")
             sw.WriteLine("")
-            Dim salir As Boolean = False
             ' conom numbers combinations exactly as Combi numbered _product_attribute rows. Both
             ' start at 1 and advance once per row of dtSotckArticulos for each article with
             ' UsarTallasColores, in the same article order (ORDER BY NArticulo) and the same row

@@ -18,10 +18,10 @@ Partial Public Class dlgInicio
             Dim mTallas As DataSet = Nothing
             Dim dmTiposIva As DataSet = Nothing
             Dim dmResultadoConsultas As DataSet = Nothing
-            Dim d1 As New DataTable
-            Dim dpl As New DataTable
-            Dim dat As New DataTable
-            Dim da As New DataTable
+            Dim dtCombinaciones As New DataTable
+            Dim dtStockAlmacen As New DataTable
+            Dim dtTarifasWeb As New DataTable
+            Dim dtFamiliasWeb As New DataTable
             ConsultaSQL("Select  [NFamilia]+1 AS NFamilia,[Nombre],[ManoObra],[Observaciones] ,[Referencia],[MetaDescripcion] ,[MetaKeywords],[MetaTitulo]  from Familias", mFamilias)
             ConsultaSQL("Select  [NFamilia]+1 AS NFamilia,[NSubfamilia],[Nombre],[ManoObra],[Observaciones] ,[Referencia],[MetaDescripcion] ,[MetaKeywords],[MetaTitulo] from Subfamilias", mSubFamilias)
             ConsultaSQL("Select  Subfamilias.[NFamilia]+1 AS NFamilia,Categorias.[NSubfamilia],Categorias.NCategoria,Categorias.[Nombre],Categorias.[Referencia],Categorias.[MetaDescripcion] ,Categorias.[MetaKeywords],Categorias.[MetaTitulo] from Categorias LEFT OUTER JOIN Subfamilias ON Subfamilias.NSubfamilia=Categorias.NSubfamilia ", mCategorias)
@@ -33,10 +33,10 @@ Partial Public Class dlgInicio
             ConsultaSQL("Select * from GruposColores  Where NGrupoColores<>'00'", mGruposColores)
             ConsultaSQL("Select * from Tallas  Where NGrupoTallas<>'00'", mTallas)
             ConsultaSQL("Select * from Colores Where NGrupoColores<>'00'", mColores)
-            ConsultaSQL("Select * from TarifasArticulos LEFT OUTER JOIN Tarifas ON Tarifas.NTarifa=TarifasArticulos.NTarifa WHere Tarifas.TarifaWeb='True' ", dat, -1)
-            ConsultaSQL("Select NArticulo,NSubfamilia,NCategoria,NFamilia+1 As NFamilia from FamiliasArticulosWeb", da, -1)
-            ConsultaSQL("Select NArticulo,Color,Talla,Sum(Cantidad) As Cantidad from StockUbicacion Where NAlmacen='01' Group By  NArticulo,Color,Talla", dpl, -1)
-            ConsultaSQL("Select DISTINCT NArticulo,Color,Talla  from StockArticulos    ", d1, -1)
+            ConsultaSQL("Select * from TarifasArticulos LEFT OUTER JOIN Tarifas ON Tarifas.NTarifa=TarifasArticulos.NTarifa WHere Tarifas.TarifaWeb='True' ", dtTarifasWeb, -1)
+            ConsultaSQL("Select NArticulo,NSubfamilia,NCategoria,NFamilia+1 As NFamilia from FamiliasArticulosWeb", dtFamiliasWeb, -1)
+            ConsultaSQL("Select NArticulo,Color,Talla,Sum(Cantidad) As Cantidad from StockUbicacion Where NAlmacen='01' Group By  NArticulo,Color,Talla", dtStockAlmacen, -1)
+            ConsultaSQL("Select DISTINCT NArticulo,Color,Talla  from StockArticulos    ", dtCombinaciones, -1)
             ConsultaMySQL("Select * from " & PrefijoTablas & "_product_attribute ", dmProductAttribute)
             Dim IdPedidoAtributo As Integer = 1
             ConsultaMySQL("Select max(id_product_attribute) from " & PrefijoTablas & "_product_attribute", dmResultadoConsultas)
@@ -206,8 +206,8 @@ Partial Public Class dlgInicio
                 Me.lbEstado.Text = "Insertando tabla de relacionados " & CStr(BarraProg.Value) & " de " & CStr(dmArticulosRelacionados.Tables(0).Rows.Count)
                 System.Windows.Forms.Application.DoEvents()
             Next
-            Dim dpc As New DataTable
-            ConsultaSQL("SELECT  NArticulo,T1.Indice,CaracteristicasGrupos.Grupo, isnull(t1.NumImpresion,CaracteristicasGrupos.NumImpresion) as NumImpresion,CaracteristicasEspeciales.Codigo AS NCaracteristica, T1.Valor, CaracteristicasEspeciales.Nombre, CaracteristicasEspeciales.TipoDato,  T1.NArticulo FROM CaracteristicasGrupos RIGHT OUTER JOIN  CaracteristicasEspeciales ON CaracteristicasGrupos.NCaracteristica = CaracteristicasEspeciales.Codigo LEFT OUTER JOIN  (SELECT DISTINCT NArticulo, Indice, NCaracteristica,NumImpresion, Valor,NomGrupo,PedirAlImprimir  FROM CaracteristicasArticulosCompraVenta) AS T1 ON CaracteristicasEspeciales.Codigo = T1.NCaracteristica and T1.NomGrupo = CaracteristicasGrupos.Grupo  WHERE 1=1 and caracteristicasespeciales.tipoproducto='1' group by   T1.Indice, CaracteristicasGrupos.Grupo, T1.NumImpresion, CaracteristicasEspeciales.Codigo, T1.Valor,  CaracteristicasEspeciales.Nombre, CaracteristicasEspeciales.TipoDato, T1.NArticulo,CaracteristicasGrupos.indice,CaracteristicasGrupos.NumImpresion order by CaracteristicasGrupos.Grupo,isnull(t1.indice,CaracteristicasGrupos.indice)", dpc, -1)
+            Dim dtFichas As New DataTable
+            ConsultaSQL("SELECT  NArticulo,T1.Indice,CaracteristicasGrupos.Grupo, isnull(t1.NumImpresion,CaracteristicasGrupos.NumImpresion) as NumImpresion,CaracteristicasEspeciales.Codigo AS NCaracteristica, T1.Valor, CaracteristicasEspeciales.Nombre, CaracteristicasEspeciales.TipoDato,  T1.NArticulo FROM CaracteristicasGrupos RIGHT OUTER JOIN  CaracteristicasEspeciales ON CaracteristicasGrupos.NCaracteristica = CaracteristicasEspeciales.Codigo LEFT OUTER JOIN  (SELECT DISTINCT NArticulo, Indice, NCaracteristica,NumImpresion, Valor,NomGrupo,PedirAlImprimir  FROM CaracteristicasArticulosCompraVenta) AS T1 ON CaracteristicasEspeciales.Codigo = T1.NCaracteristica and T1.NomGrupo = CaracteristicasGrupos.Grupo  WHERE 1=1 and caracteristicasespeciales.tipoproducto='1' group by   T1.Indice, CaracteristicasGrupos.Grupo, T1.NumImpresion, CaracteristicasEspeciales.Codigo, T1.Valor,  CaracteristicasEspeciales.Nombre, CaracteristicasEspeciales.TipoDato, T1.NArticulo,CaracteristicasGrupos.indice,CaracteristicasGrupos.NumImpresion order by CaracteristicasGrupos.Grupo,isnull(t1.indice,CaracteristicasGrupos.indice)", dtFichas, -1)
 
             BarraProg.Maximum = mArticulos.Tables(0).Rows.Count
             BarraProg.Value = 0
@@ -253,12 +253,12 @@ Partial Public Class dlgInicio
                 Dim SalAcc As Double = 0
                 Dim SalAccTarifa As Double = 0
                 If Not ExtraeCampo(DRArticulos.Item("UsarTallasColores"), False, "dd/MM/yy") Then
-                    Dim vista As New DataView(dat, "NArticulo='" & ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy") & "' and Talla='NINGUNA' and Color='NINGUNO'", "", DataViewRowState.CurrentRows)
+                    Dim vista As New DataView(dtTarifasWeb, "NArticulo='" & ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy") & "' and Talla='NINGUNA' and Color='NINGUNO'", "", DataViewRowState.CurrentRows)
                     If vista.ToTable.Rows.Count > 0 Then
                         PriAcc = ExtraeCampo(vista.ToTable.Rows(0).Item("Precio"), 0, "dd/MM/yy")
                         If ExtraeCampo(vista.ToTable.Rows(0).Item("OfertaActiva"), 0, "dd/MM/yy") Then SalAccTarifa = PriAcc * (1 + (PorcIva / 100)) - (ExtraeCampo(vista.ToTable.Rows(0).Item("PrecioOferta"), 0, "dd/MM/yy") * (1 + (PorcIva / 100)))
                     End If
-                    Dim vistaS As New DataView(dpl, "NArticulo='" & ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy") & "' and Talla='NINGUNA' and Color='NINGUNO'", "", DataViewRowState.CurrentRows)
+                    Dim vistaS As New DataView(dtStockAlmacen, "NArticulo='" & ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy") & "' and Talla='NINGUNA' and Color='NINGUNO'", "", DataViewRowState.CurrentRows)
                     If vistaS.ToTable.Rows.Count > 0 Then
                         SalAcc = ExtraeCampo(vistaS.ToTable.Rows(0).Item("Cantidad"), 0, "dd/MM/yy")
                     End If
@@ -276,7 +276,7 @@ Partial Public Class dlgInicio
                             & TextoMySQL(ExtraeCampo(DRArticulos.Item("Referencia"), "", "dd/MM/yy")) & "','" & "0" & "','" & "0" & "','" & "0" & "','" & "0" & "','" & "0" & "','" & "0" & "','" & "0" & "','" & "1" & "','" & "1" & "','" & "new" & "','" & "1" & "','" & "1" & "','" & "0" & "','" & "0" & "','" & FechaHoraMySQL(ExtraeCampo(DRArticulos.Item("FechaCreacion"), Now, "dd/MM/yy")) & "','" & FechaHoraMySQL(Now) & "')", False)
 
                 If ExtraeCampo(DRArticulos.Item("UsarTallasColores"), False, "dd/MM/yy") Then
-                    Dim VistaCombinaciones As New DataView(d1, "NArticulo='" & ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy") & "'", "", DataViewRowState.CurrentRows)
+                    Dim VistaCombinaciones As New DataView(dtCombinaciones, "NArticulo='" & ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy") & "'", "", DataViewRowState.CurrentRows)
                     Dim DrCombinaciones As DataRow
                     For Each DrCombinaciones In VistaCombinaciones.ToTable.Rows
                         Dim VistaTallas As New DataView(DrTallasColores.tALLAS, "NGrupoTallas='" & ExtraeCampo(DRArticulos.Item("NGrupoTallas"), "", "dd/MM/yy") & "' and Talla='" & SqlStr(ExtraeCampo(DrCombinaciones.Item("Talla"), "", "dd/MM/yy")) & "'", "", DataViewRowState.CurrentRows)
@@ -285,12 +285,12 @@ Partial Public Class dlgInicio
                         If VistaAtributos.ToTable.Rows.Count > 0 Then EjecutaMySQL("Insert into " & PrefijoTablas & "_product_attribute_combination (ID_Attribute,ID_Product_Attribute) values ( '" & ExtraeCampo(VistaAtributos.ToTable.Rows(0).Item("IDAtributo"), "", "dd/MM/yy") & "','" & IdPedidoAtributo & "')", False)
                         PriAcc = 0
                         SalAcc = 0
-                        Dim vista As New DataView(dat, "NArticulo='" & ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy") & "' and Talla='" + SqlStr(ExtraeCampo(DrCombinaciones.Item("Talla"), "", "dd/MM/yy")) + "' and Color='" + SqlStr(ExtraeCampo(DrCombinaciones.Item("Color"), "", "dd/MM/yy")) + "'", "", DataViewRowState.CurrentRows)
+                        Dim vista As New DataView(dtTarifasWeb, "NArticulo='" & ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy") & "' and Talla='" + SqlStr(ExtraeCampo(DrCombinaciones.Item("Talla"), "", "dd/MM/yy")) + "' and Color='" + SqlStr(ExtraeCampo(DrCombinaciones.Item("Color"), "", "dd/MM/yy")) + "'", "", DataViewRowState.CurrentRows)
                         If vista.ToTable.Rows.Count > 0 Then
                             PriAcc = ExtraeCampo(vista.ToTable.Rows(0).Item("Precio"), 0, "dd/MM/yy")
                             If ExtraeCampo(vista.ToTable.Rows(0).Item("OfertaActiva"), 0, "dd/MM/yy") Then SalAccTarifa = PriAcc * (1 + (PorcIva / 100)) - (ExtraeCampo(vista.ToTable.Rows(0).Item("PrecioOferta"), 0, "dd/MM/yy") * (1 + (PorcIva / 100)))
                         End If
-                        Dim vistaS As New DataView(dpl, "NArticulo='" & ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy") & "' and Talla='" + SqlStr(ExtraeCampo(DrCombinaciones.Item("Talla"), "", "dd/MM/yy")) + "' and Color='" + SqlStr(ExtraeCampo(DrCombinaciones.Item("Color"), "", "dd/MM/yy")) + "'", "", DataViewRowState.CurrentRows)
+                        Dim vistaS As New DataView(dtStockAlmacen, "NArticulo='" & ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy") & "' and Talla='" + SqlStr(ExtraeCampo(DrCombinaciones.Item("Talla"), "", "dd/MM/yy")) + "' and Color='" + SqlStr(ExtraeCampo(DrCombinaciones.Item("Color"), "", "dd/MM/yy")) + "'", "", DataViewRowState.CurrentRows)
                         If vistaS.ToTable.Rows.Count > 0 Then SalAcc = ExtraeCampo(vistaS.ToTable.Rows(0).Item("Cantidad"), 0, "dd/MM/yy")
                         EjecutaMySQL( _
                                       "Insert into " & PrefijoTablas & "_product_attribute (ID_Product_Attribute,ID_Product,Reference,Price,Quantity) values ( '" & _
@@ -327,7 +327,7 @@ Partial Public Class dlgInicio
 
 
                 Dim DescripcionWeb As String = Descripcion & "<BR><BR>"
-                DescripcionWeb = DescripcionWeb & CargaCampoFichaTecnica(dpc, ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy"))
+                DescripcionWeb = DescripcionWeb & CargaCampoFichaTecnica(dtFichas, ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy"))
                 If DescripcionWeb = "<BR><BR>" Then
                     DescripcionWeb = CStr(ExtraeCampo(DRArticulos.Item("Nombre"), "", "dd/MM/yy")).Replace(" ", "-")
                 End If
@@ -351,7 +351,7 @@ Partial Public Class dlgInicio
                     "Insert into " & PrefijoTablas & "_category_product (id_category, id_product, position) values ('" _
                                              & CategoriaGlobal & "','" & ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy") & "','" & Ip & "')", False)
                 Ip += 1
-                Dim VistaFamiliasWeb As New DataView(da, "NArticulo='" & ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy") & "'", "", DataViewRowState.CurrentRows)
+                Dim VistaFamiliasWeb As New DataView(dtFamiliasWeb, "NArticulo='" & ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy") & "'", "", DataViewRowState.CurrentRows)
                 Dim DrSubCategorias As DataRow
                 For Each DrSubCategorias In VistaFamiliasWeb.ToTable.Rows
                     If CType(ExtraeCampo(DrSubCategorias.Item("NFamilia"), "", "dd/MM/yy"), String) <> "0" And CType(ExtraeCampo(DrSubCategorias.Item("NSubFamilia"), 0, "dd/MM/yy"), String) <> "0" And CType(ExtraeCampo(DrSubCategorias.Item("NCategoria"), 0, "dd/MM/yy"), String) <> "0" Then

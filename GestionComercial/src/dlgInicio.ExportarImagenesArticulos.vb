@@ -134,14 +134,12 @@ Partial Public Class dlgInicio
         Dim AC1 As Image
 
         Dim NArticulo As String = ""
-        Dim PosImagen As Integer = 0
 
         Dim NFamilia As Integer
         Dim NMarca As Integer
         Dim NSubFamilia As Integer
 
-        Dim t1 As Long = 0
-        Dim t2 As Long = 0
+        Dim NContadorItems As Long = 0
 
         ' Both shop tables are emptied on every run and rebuilt by the inserts in the loop below.
         EjecutaMySQL("Delete from " & PrefijoTablas & "_image ", True)
@@ -187,7 +185,7 @@ Partial Public Class dlgInicio
 
         End If
         BarraProg.Maximum = dsImagenes.Tables(0).Rows.Count
-        BarraProg.Value = t1
+        BarraProg.Value = NContadorItems
         ' DoEvents lets the form repaint during the long run on the UI thread, and it also handles
         ' clicks in the meantime.
         Application.DoEvents()
@@ -264,8 +262,8 @@ Partial Public Class dlgInicio
             EjecutaMySQL("Insert into " & PrefijoTablas & "_image_lang (id_image, id_lang,legend) values ('" & EscapaMySQL(NArticulo) & "','3','" & "Ref.:" & EscapaMySQL(ExtraeCampo(rw.Item("Referencia"), "", "dd/MM/yy")) & " " & EscapaMySQL(ExtraeCampo(rw.Item("Nombre"), "", "dd/MM/yy")) & "')", True)
 
 
-            t1 = t1 + 1
-            BarraProg.Value = t1
+            NContadorItems = NContadorItems + 1
+            BarraProg.Value = NContadorItems
             lbEstado.Text = "Exportando imagen de  articulo " & BarraProg.Value & " de " & dsImagenes.Tables(0).Rows.Count
             Application.DoEvents()
 
@@ -276,8 +274,8 @@ Partial Public Class dlgInicio
         ' names use the same shifted number.
         ConsultaSQL("Select  ImagenesFamilias.NFamilia + 1 as NFamilia, Imagen from ImagenesFamilias ORDER BY NFamilia ", tbImagenes2, -1)
 
-        t1 = 0
-        BarraProg.Value = t1
+        NContadorItems = 0
+        BarraProg.Value = NContadorItems
 
         BarraProg.Maximum = tbImagenes2.Rows.Count
         Application.DoEvents()
@@ -324,8 +322,8 @@ Partial Public Class dlgInicio
             TBM.Dispose()
             Imagen.Dispose()
 
-            t1 = t1 + 1
-            BarraProg.Value = t1
+            NContadorItems = NContadorItems + 1
+            BarraProg.Value = NContadorItems
             lbEstado.Text = "Exportando imagen de familia " & BarraProg.Value & " de " & tbImagenes2.Rows.Count
             Application.DoEvents()
 
@@ -334,8 +332,8 @@ Partial Public Class dlgInicio
         Dim tbImagenes3 As New DataTable
         ConsultaSQL("Select  ImagenesSubfamilias.NFamilia + 1 as NFamilia,ImagenesSubfamilias.NSubfamilia, Imagen from ImagenesSubfamilias ORDER BY NFamilia,NSubfamilia ", tbImagenes3, -1)
 
-        t1 = 0
-        BarraProg.Value = t1
+        NContadorItems = 0
+        BarraProg.Value = NContadorItems
 
         BarraProg.Maximum = tbImagenes3.Rows.Count
         Application.DoEvents()
@@ -373,8 +371,8 @@ Partial Public Class dlgInicio
             TBMS.Dispose()
             Imagen.Dispose()
 
-            t1 = t1 + 1
-            BarraProg.Value = t1
+            NContadorItems = NContadorItems + 1
+            BarraProg.Value = NContadorItems
             lbEstado.Text = "Exportando imagen de subfamilia " & BarraProg.Value & " de " & tbImagenes3.Rows.Count
             Application.DoEvents()
 
@@ -384,8 +382,8 @@ Partial Public Class dlgInicio
         Dim tbImagenes4 As New DataTable
         ConsultaSQL("Select  ImagenesMarcas.NMarca as NMarca, Imagen from ImagenesMarcas ORDER BY NMarca ", tbImagenes4, -1)
 
-        t1 = 0
-        BarraProg.Value = t1
+        NContadorItems = 0
+        BarraProg.Value = NContadorItems
 
         BarraProg.Maximum = tbImagenes4.Rows.Count
         Application.DoEvents()
@@ -428,8 +426,8 @@ Partial Public Class dlgInicio
             TBMM.Dispose()
             Imagen.Dispose()
 
-            t1 = t1 + 1
-            BarraProg.Value = t1
+            NContadorItems = NContadorItems + 1
+            BarraProg.Value = NContadorItems
             lbEstado.Text = "Exportando imagen de marca " & BarraProg.Value & " de " & tbImagenes4.Rows.Count
             Application.DoEvents()
 
