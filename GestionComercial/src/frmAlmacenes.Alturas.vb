@@ -13,10 +13,10 @@ Partial Public Class frmAlmacenes
             Dim nAlmacen As String = Me.listaAlmacenes.SelectedItems(0).Text
             ' The altura is passed empty here, while btnEliminarAltura_Click passes a specific
             ' altura for its check.
-            Dim Tabla As DataTable = clsDatosArticulo.CargarTablaArticulosUbicacionesStock("", "", "", nAlmacen, nPasillo, nHilera, "", clsDatosArticulo.OrdenConsulta.Descendente)
+            Dim dtStock As DataTable = clsDatosArticulo.CargarTablaArticulosUbicacionesStock("", "", "", nAlmacen, nPasillo, nHilera, "", clsDatosArticulo.OrdenConsulta.Descendente)
             ' Any stock row returned blocks the deletion, so a hilera is deleted only when the
             ' query finds nothing.
-            If Tabla.Rows.Count > 0 Then
+            If dtStock.Rows.Count > 0 Then
                 MsgBox("La hilera esta ocupada. Vaciela primero.", MsgBoxStyle.Information)
             Else
                 'Eliminar Hilera
@@ -57,7 +57,7 @@ Partial Public Class frmAlmacenes
         'Eliminar última
         If Me.TablaHileras.Columns.Count > 0 Then
             Dim nHilera As String
-            Dim Tabla As DataTable
+            Dim dtStock As DataTable
             Dim sAltura As String
             Dim Ocupado As Boolean = False
 
@@ -65,14 +65,14 @@ Partial Public Class frmAlmacenes
             Dim sPasillo = Me.TablaPasillos.Columns(Me.TablaPasillos.SelectedCells(0).ColumnIndex).Name
             ' This takes the last altura to be the row count, so it relies on alturas being
             ' numbered 1..N with row i showing altura i+1.
-            Dim Altura1 = Me.TablaHileras.Rows.Count
-            sAltura = Altura1.ToString
+            Dim UltimaAltura = Me.TablaHileras.Rows.Count
+            sAltura = UltimaAltura.ToString
             ' Every hilera is checked before anything is deleted. If a single hilera has stock on
             ' the last altura, no hilera loses it.
             For i As Integer = 0 To Me.TablaHileras.Columns.Count - 1
                 nHilera = Me.TablaHileras.Columns(i).Name
-                Tabla = clsDatosArticulo.CargarTablaArticulosUbicacionesStock("", "", "", sAlmacen, sPasillo, nHilera, sAltura, clsDatosArticulo.OrdenConsulta.Descendente)
-                If Tabla.Rows.Count > 0 Then
+                dtStock = clsDatosArticulo.CargarTablaArticulosUbicacionesStock("", "", "", sAlmacen, sPasillo, nHilera, sAltura, clsDatosArticulo.OrdenConsulta.Descendente)
+                If dtStock.Rows.Count > 0 Then
                     Ocupado = True
                 End If
             Next
@@ -114,7 +114,6 @@ Partial Public Class frmAlmacenes
             Dim NHilera As String = ubicacion(2)
             Dim NAltura As String = ubicacion(3)
 
-            Dim DSTabla As New DataSet
             Dim DSStock As New DataSet
             'TablaHileras estaría la datagridview con una hilera por columna y una altura por fila.
             'Para saber qué altura es en cada hilera se ve en la lista o por el color que tiene su celda
@@ -189,12 +188,12 @@ Partial Public Class frmAlmacenes
             Exit Sub
         End If
         Dim Rw As DataRow
-        Dim Tabla As New DataSet
+        Dim dsStock As New DataSet
         ' This sums over every warehouse and location, so StockAct becomes the total for each
         ' article, colour and size.
         ConsultaSQL("SELECT NArticulo, Color, Talla, SUM(Cantidad) AS Cant FROM StockUbicacion " & _
-            " GROUP BY NArticulo, Color, Talla", Tabla)
-        For Each Rw In Tabla.Tables(0).Rows
+            " GROUP BY NArticulo, Color, Talla", dsStock)
+        For Each Rw In dsStock.Tables(0).Rows
             ' A comma decimal is turned into a point for the SQL literal, so 12,5 becomes 12.5. An
             ' empty size or colour matches NULL in StockArticulos. Articles with no StockUbicacion
             ' rows are not touched and keep their current StockAct.

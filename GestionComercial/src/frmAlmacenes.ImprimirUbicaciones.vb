@@ -90,8 +90,6 @@ Partial Public Class frmAlmacenes
     ''' file is missing or the printer is not ready.
     ''' </summary>
     Public Shared Function ImprimirEtiquetaUbicacion(ByVal CodigoUbicacion As String) As Boolean
-        Dim dtPasillos As New DataSet
-        Dim dtAlmacenes As New DataSet
         Dim DatosLocales As New clsDatosLocales
         ' Settings come from the first label-printer row in the local data.
         Dim ImpresoraEtiquetas As dsDatosLocales.ImpresoraEtiquetasRow = DatosLocales.DatosLocales.ImpresoraEtiquetas(0)

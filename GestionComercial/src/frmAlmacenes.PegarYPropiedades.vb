@@ -24,23 +24,23 @@ Partial Public Class frmAlmacenes
         End If
 
         If MsgBox("Se van a importar las lineas de articulos seleccionadas de la ubicación " + NUbicacionAnt + " a la actual, ¿Desea Continuar?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            Dim aLv() As String
-            aLv = NUbicacionAnt.Split("-")
+            Dim aOrigen() As String
+            aOrigen = NUbicacionAnt.Split("-")
             ' A code whose parts contain "-" does not split into four pieces. The paste then stops
             ' without any message.
-            If aLv.GetLength(0) <> 4 Then Exit Sub
-            Dim nAlmOrig As String = aLv(0)
-            Dim nPasOrig As String = aLv(1)
-            Dim hilOrig As String = aLv(2)
-            Dim altOrig As String = aLv(3)
+            If aOrigen.GetLength(0) <> 4 Then Exit Sub
+            Dim nAlmOrig As String = aOrigen(0)
+            Dim nPasOrig As String = aOrigen(1)
+            Dim hilOrig As String = aOrigen(2)
+            Dim altOrig As String = aOrigen(3)
 
-            Dim aLv2() As String
-            aLv2 = lbCodigo.Text.Split("-")
-            If aLv2.GetLength(0) <> 4 Then Exit Sub
-            Dim nAlmDest As String = aLv2(0)
-            Dim nPasDest As String = aLv2(1)
-            Dim hilDest As String = aLv2(2)
-            Dim altDest As String = aLv2(3)
+            Dim aDestino() As String
+            aDestino = lbCodigo.Text.Split("-")
+            If aDestino.GetLength(0) <> 4 Then Exit Sub
+            Dim nAlmDest As String = aDestino(0)
+            Dim nPasDest As String = aDestino(1)
+            Dim hilDest As String = aDestino(2)
+            Dim altDest As String = aDestino(3)
             For i As Integer = 0 To filas.NArticulo.Length - 1
                 If Not filas.NArticulo(i) Is Nothing Then
                     Dim dsP As New DataSet
@@ -65,14 +65,13 @@ Partial Public Class frmAlmacenes
 
             'Carga de ubicaciones
             ReDim filas.NArticulo(0)
-            Dim ds As New DataSet
-            Dim dsPasillo As New DataSet
+            Dim dsStockDestino As New DataSet
             Tabla.Items.Clear()
             ' Reloads Tabla with the destination location, only lines with quantity above zero.
             ' The columns are 0 article, 1 reference, 2 name, 3 colour, 4 size and 5 quantity, and
             ' the paste and print code index them that way.
-            ConsultaSQL("Select Articulos.Nombre AS Art,Articulos.Referencia, StockUbicacion.* From StockUbicacion  INNER JOIN Articulos ON StockUbicacion.NArticulo = Articulos.NArticulo where  isnull(cantidad,0)>0 and NAlmacen='" + TextoSql(nAlmDest) & "' and nPasillo='" & TextoSql(nPasDest) & "' and hilera='" & TextoSql(hilDest) & "' and altura='" & TextoSql(altDest) & "' order by StockUbicacion.NArticulo,StockUbicacion.Color,StockUbicacion.Talla", dsPasillo)
-            For Each rw As DataRow In dsPasillo.Tables(0).Rows
+            ConsultaSQL("Select Articulos.Nombre AS Art,Articulos.Referencia, StockUbicacion.* From StockUbicacion  INNER JOIN Articulos ON StockUbicacion.NArticulo = Articulos.NArticulo where  isnull(cantidad,0)>0 and NAlmacen='" + TextoSql(nAlmDest) & "' and nPasillo='" & TextoSql(nPasDest) & "' and hilera='" & TextoSql(hilDest) & "' and altura='" & TextoSql(altDest) & "' order by StockUbicacion.NArticulo,StockUbicacion.Color,StockUbicacion.Talla", dsStockDestino)
+            For Each rw As DataRow In dsStockDestino.Tables(0).Rows
                 Tabla.Items.Add(ExtraeCampo(rw.Item("NArticulo"), "", "dd/MM/yy"))
                 Tabla.Items(Tabla.Items.Count - 1).SubItems.Add(ExtraeCampo(rw.Item("Referencia"), "", "dd/MM/yy"))
                 Tabla.Items(Tabla.Items.Count - 1).SubItems.Add(ExtraeCampo(rw.Item("Art"), "", "dd/MM/yy"))
@@ -110,15 +109,15 @@ Partial Public Class frmAlmacenes
         Next
         ' The moduloSinTallaColor flag decides which of the two report layouts prints.
         If Not moduloSinTallaColor Then
-            Dim frmImp As New stockUbicacion
-            frmImp.SetDataSource(aData)
-            dlg.Impresora.ReportSource = frmImp
+            Dim rpt As New stockUbicacion
+            rpt.SetDataSource(aData)
+            dlg.Impresora.ReportSource = rpt
             dlg.Impresora.Refresh()
             dlg.ShowDialog()
         Else
-            Dim frmImp2 As New stockUbicacion2
-            frmImp2.SetDataSource(aData)
-            dlg.Impresora.ReportSource = frmImp2
+            Dim rpt As New stockUbicacion2
+            rpt.SetDataSource(aData)
+            dlg.Impresora.ReportSource = rpt
             dlg.Impresora.Refresh()
             dlg.ShowDialog()
         End If
@@ -174,13 +173,13 @@ Partial Public Class frmAlmacenes
         If TablaHileras.SelectedCells.Count <= 0 Then Exit Sub
 
         If MsgBox("Se van a copiar las propiedades de la ubicación " + NUbicacionAntProp + " a las ubicaciones seleccionadas, ¿Desea Continuar?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            Dim aLv() As String
-            aLv = NUbicacionAntProp.Split("-")
-            If aLv.GetLength(0) <> 4 Then Exit Sub
-            Dim nAlmOrig As String = aLv(0)
-            Dim nPasOrig As String = aLv(1)
-            Dim hilOrig As String = aLv(2)
-            Dim altOrig As String = aLv(3)
+            Dim aOrigen() As String
+            aOrigen = NUbicacionAntProp.Split("-")
+            If aOrigen.GetLength(0) <> 4 Then Exit Sub
+            Dim nAlmOrig As String = aOrigen(0)
+            Dim nPasOrig As String = aOrigen(1)
+            Dim hilOrig As String = aOrigen(2)
+            Dim altOrig As String = aOrigen(3)
 
             Dim dsMedidas As New DataSet
             ' Origin measures and sizes are read once, before any target is changed. Pasting onto

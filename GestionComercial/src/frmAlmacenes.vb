@@ -186,12 +186,12 @@ Partial Public Class frmAlmacenes
     ''' gives "100", which the two-character check in Guardar refuses.
     ''' </summary>
     Private Function AsignarCodigo() As String
-        Dim Tabla As New DataSet
+        Dim dsCodigo As New DataSet
         Dim Codigo As String = ""
 
-        ConsultaSQL("SELECT MAX(NAlmacen)+1 FROM Almacenes", Tabla)
+        ConsultaSQL("SELECT MAX(NAlmacen)+1 FROM Almacenes", dsCodigo)
 
-        For Each Fila As DataRow In Tabla.Tables(0).Rows
+        For Each Fila As DataRow In dsCodigo.Tables(0).Rows
             If IsDBNull(Fila.Item(0)) Then
                 Codigo = "01"
             Else
@@ -401,12 +401,12 @@ Partial Public Class frmAlmacenes
     ''' Rebuilds the list from scratch, ordered by code; a missing Defecto shows as "No".
     ''' </summary>
     Private Sub GeneraTabla()
-        Dim Tabla As New Data.DataSet
+        Dim dsAlmacenes As New Data.DataSet
         listaAlmacenes.Items.Clear()
 
-        ConsultaSQL("SELECT NAlmacen,Nombre,Defecto FROM Almacenes order by NAlmacen", Tabla)
+        ConsultaSQL("SELECT NAlmacen,Nombre,Defecto FROM Almacenes order by NAlmacen", dsAlmacenes)
 
-        For Each Fila As Data.DataRow In Tabla.Tables(0).Rows
+        For Each Fila As Data.DataRow In dsAlmacenes.Tables(0).Rows
             With listaAlmacenes.Items.Add(CStr(ExtraeCampo(Fila.Item("NAlmacen"), "", "dd/MM/yy")))
                 .SubItems.Add(ExtraeCampo(Fila.Item("Nombre"), "", "dd/MM/yy"))
                 .SubItems.Add(IIf(ExtraeCampo(Fila.Item("Defecto"), False, "dd/MM/yy"), "Sí", "No"))
