@@ -108,11 +108,11 @@ Partial Public Class frmInventarioAlmacen
         Dim datos() As String = Tabla.Item(cUbicacion.Name, NLinea).Value.ToString.Split("-")
         Dim NAlmacen As String = datos(0), NPasillo As Integer = datos(1), Hilera As Integer = datos(2), Altura As Integer = datos(3)
 
-        ' c is the quantity of this article currently in picking at this location. If the user
-        ' accepts, it is added to the counted quantity before saving. Answering No returns False
-        ' before anything is saved.
-        Dim c As Decimal = Inventario.ComprobarPreparacionesEnCurso(Tabla.Item(cNArticulo.Name, NLinea).Value, Tabla.Item(cTalla.Name, NLinea).Value, Tabla.Item(cColor.Name, NLinea).Value, NAlmacen, NPasillo, Hilera, Altura)
-        If c <> 0 Then
+        ' PreparacionesEnCurso is the quantity of this article currently in picking at this
+        ' location. If the user accepts, it is added to the counted quantity before saving.
+        ' Answering No returns False before anything is saved.
+        Dim PreparacionesEnCurso As Decimal = Inventario.ComprobarPreparacionesEnCurso(Tabla.Item(cNArticulo.Name, NLinea).Value, Tabla.Item(cTalla.Name, NLinea).Value, Tabla.Item(cColor.Name, NLinea).Value, NAlmacen, NPasillo, Hilera, Altura)
+        If PreparacionesEnCurso <> 0 Then
             If MsgBox("Atención: Este artículo se encuentra en preparación. Se va a sumar la cantidad en preparación al recuento de la ubicación actual. ¿Está seguro que desea continuar?", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                 Return False
             End If
@@ -123,7 +123,7 @@ Partial Public Class frmInventarioAlmacen
                                                    Tabla.Item(cUbicacion.Name, NLinea).Value, _
                                                    Tabla.Item(cTalla.Name, NLinea).Value, Tabla.Item(cColor.Name, NLinea).Value, _
                                                    Tabla.Item(cNLote.Name, NLinea).Value, Tabla.Item(cMedida.Name, NLinea).Value, _
-                                                    CDec(TextoNumerico(Tabla.Item(cCantidad.Name, NLinea).Value, "0", -1, False)) + c, Tabla.Item(cConfirmado.Name, NLinea).Value)
+                                                    CDec(TextoNumerico(Tabla.Item(cCantidad.Name, NLinea).Value, "0", -1, False)) + PreparacionesEnCurso, Tabla.Item(cConfirmado.Name, NLinea).Value)
 
         ' A confirmed line is painted green and an unconfirmed one white. Other values leave the
         ' colour unchanged.
@@ -221,7 +221,7 @@ Partial Public Class frmInventarioAlmacen
         End If
     End Sub
 
-    Private Sub ImprimirInventarioToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimirInventario.Click
+    Private Sub btnImprimirInventario_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimirInventario.Click
         Dim dts As New DataSetImp
         ' The listing conditions row carries the inventory number for the report.
         dts.CondicionesListado.AddCondicionesListadoRow(Inventario.NInventario, "", "", "", "")
@@ -266,7 +266,7 @@ Partial Public Class frmInventarioAlmacen
         f.Dispose()
     End Sub
 
-    Private Sub ImprimirCódigosBarrasCantidadesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimirCodigosBarras.Click
+    Private Sub btnImprimirCodigosBarras_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimirCodigosBarras.Click
         Dim f As New dlgImprimir
         f.Owner = Me
         Dim r As New InventarioCantidades

@@ -45,13 +45,13 @@ Partial Public Class frmInventarioAlmacen
 
 #Region "Almacen"
     Private Sub CargarAlmacenes()
-        Dim Tabla As New DataTable
-        ConsultaSQL("SELECT NAlmacen,Nombre FROM Almacenes Order By NAlmacen", Tabla, -1)
+        Dim dtAlmacenes As New DataTable
+        ConsultaSQL("SELECT NAlmacen,Nombre FROM Almacenes Order By NAlmacen", dtAlmacenes, -1)
         ' ValueMember and DisplayMember are set before DataSource, so SelectedValue already holds
         ' the code when the change events fire.
         cbAlmacen.ValueMember = "NAlmacen"
         cbAlmacen.DisplayMember = "Nombre"
-        cbAlmacen.DataSource = Tabla
+        cbAlmacen.DataSource = dtAlmacenes
     End Sub
 
     Private Sub frmInventarioAlmacen_Resize(sender As Object, e As EventArgs) Handles Me.Resize
@@ -74,13 +74,13 @@ Partial Public Class frmInventarioAlmacen
 
 #Region "Pasillo"
     Private Sub CargarPasillos()
-        Dim Tabla As New DataTable
+        Dim dtPasillos As New DataTable
         ' Codigo keeps the numeric value for comparisons like "> 0". The varchar copy is used only
         ' for display.
-        ConsultaSQL("SELECT DISTINCT NPasillo AS Codigo, cast(NPasillo as varchar) AS NPasillo FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' ORDER BY Codigo", Tabla, -1)
+        ConsultaSQL("SELECT DISTINCT NPasillo AS Codigo, cast(NPasillo as varchar) AS NPasillo FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' ORDER BY Codigo", dtPasillos, -1)
         cbPasillo.ValueMember = "Codigo"
         cbPasillo.DisplayMember = "NPasillo"
-        cbPasillo.DataSource = Tabla
+        cbPasillo.DataSource = dtPasillos
 
     End Sub
 
@@ -92,11 +92,11 @@ Partial Public Class frmInventarioAlmacen
 
 #Region "Hilera"
     Private Sub CargarHileras()
-        Dim Tabla As New DataTable
-        ConsultaSQL("SELECT DISTINCT Hilera AS Codigo, cast(Hilera as varchar) AS Hilera FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' ORDER BY Codigo", Tabla, -1)
+        Dim dtHileras As New DataTable
+        ConsultaSQL("SELECT DISTINCT Hilera AS Codigo, cast(Hilera as varchar) AS Hilera FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' ORDER BY Codigo", dtHileras, -1)
         cbHilera.DisplayMember = "Hilera"
         cbHilera.ValueMember = "Codigo"
-        cbHilera.DataSource = Tabla
+        cbHilera.DataSource = dtHileras
 
 
     End Sub
@@ -109,11 +109,11 @@ Partial Public Class frmInventarioAlmacen
 
 #Region "Altura"
     Private Sub CargarAlturas()
-        Dim Tabla As New DataTable
-        ConsultaSQL("SELECT DISTINCT Altura AS Codigo, cast(Altura as varchar) AS Altura FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' AND Hilera='" & cbHilera.SelectedValue & "' ORDER BY Codigo", Tabla, -1)
+        Dim dtAlturas As New DataTable
+        ConsultaSQL("SELECT DISTINCT Altura AS Codigo, cast(Altura as varchar) AS Altura FROM Alturas Where NAlmacen='" & cbAlmacen.SelectedValue & "' AND NPasillo='" & cbPasillo.SelectedValue & "' AND Hilera='" & cbHilera.SelectedValue & "' ORDER BY Codigo", dtAlturas, -1)
         cbAltura.DisplayMember = "Altura"
         cbAltura.ValueMember = "Codigo"
-        cbAltura.DataSource = Tabla
+        cbAltura.DataSource = dtAlturas
     End Sub
 
     Private Sub cbAltura_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbAltura.SelectedIndexChanged
