@@ -55,12 +55,12 @@ Partial Public Class frmListadoArtPendServiryFactVentas
 
     End Sub
 
-    Private Sub frmListadoStockFacturados_PaddingChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.PaddingChanged
+    Private Sub frmListadoArtPendServiryFactVentas_PaddingChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.PaddingChanged
 
     End Sub
 
 
-    Private Sub frmListadoFacturacionGeneral_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmListadoArtPendServiryFactVentas_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' The title-bar buttons are removed every time the form resizes, which leaves btnCerrar as
         ' the visible way to close the form.
         Me.ControlBox = False
@@ -99,7 +99,7 @@ Partial Public Class frmListadoArtPendServiryFactVentas
         End If
     End Sub
 
-    Private Sub btnBuscarFamila_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamilia.Click
+    Private Sub btnBuscarFamilia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamilia.Click
         Dim f As New dlgBuscador
 
         f.Owner = Me
@@ -175,7 +175,7 @@ Partial Public Class frmListadoArtPendServiryFactVentas
         End If
     End Sub
 
-    Private Sub frmListadoStock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListadoArtPendServiryFactVentas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         cbAgrupacion.SelectedIndex = 0
         cbFacturado.SelectedIndex = 0
         ' Sets the start date to the first day of the current month by building a string that VB
