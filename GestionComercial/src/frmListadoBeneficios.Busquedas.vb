@@ -31,7 +31,7 @@ Partial Public Class frmListadoBeneficios
         End If
     End Sub
 
-    Private Sub frmListadosVentas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListadoBeneficios_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Start on the first cost basis. Setting index 0 throws if the combo has no items, so it
         ' needs at least one entry from the designer.
         cbTipoCoste.SelectedIndex = 0
@@ -46,7 +46,7 @@ Partial Public Class frmListadoBeneficios
         dtDesde.Value = CDate("1/" & Now.Month & "/" & Now.Year)
     End Sub
 
-    Private Sub frmListadosVentas_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmListadoBeneficios_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' This runs on every resize, so the title-bar buttons stay hidden even if ControlBox is
         ' turned back on elsewhere. The form is then closed through btnCerrar.
         ControlBox = False

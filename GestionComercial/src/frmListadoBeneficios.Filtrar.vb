@@ -7,7 +7,7 @@ Partial Public Class frmListadoBeneficios
     ''' </summary>
     Private Sub btnFiltrar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFiltrar.Click
         Dim Campos As String = ""
-        Dim Campos2 As String = ""
+        Dim FiltroSerie As String = ""
         Dim FiltroFechas As String = ""
         Dim FiltroFechas2 As String = ""
         Dim Agrupar As String = ""
@@ -83,11 +83,11 @@ Partial Public Class frmListadoBeneficios
         ' series row that is missing counts as not hidden through isNull.
         Select Case tipo
             Case 0
-                Campos2 = " and isNull(SeriesFacturas.OcultarSerie,'False') = 'False'"
+                FiltroSerie = " and isNull(SeriesFacturas.OcultarSerie,'False') = 'False'"
             Case 1
-                Campos2 = " and isNull(SeriesFacturas.OcultarSerie,'False') = 'True'"
+                FiltroSerie = " and isNull(SeriesFacturas.OcultarSerie,'False') = 'True'"
             Case 2
-                Campos2 = ""
+                FiltroSerie = ""
         End Select
 
         ' A new table on each click keeps rows from an earlier run out of the results.
@@ -108,16 +108,16 @@ Partial Public Class frmListadoBeneficios
            " LEFT OUTER JOIN Familias On Articulos.NFamilia=Familias.NFamilia " & _
            " LEFT OUTER JOIN SubFamilias On Articulos.NSubFamilia=SubFamilias.NSubFamilia " & _
            " INNER JOIN Clientes ON Clientes.NCliente=Facturas.NCliente " & _
-           " WHERE DetalleFactura.Cantidad<>0 and DetalleFactura.CantidadMedida<>0 " & Campos & Campos2 & FiltroFechas & _
+           " WHERE DetalleFactura.Cantidad<>0 and DetalleFactura.CantidadMedida<>0 " & Campos & FiltroSerie & FiltroFechas & _
            " GROUP BY DetalleFactura.NConcepto,Facturas.NFactura,Facturas.DtoPPago,Articulos.NArticulo,Articulos.Referencia,Articulos.Nombre ,DetalleFactura.Coste,DetalleFactura.Color,DetalleFactura.Talla," & _
            "Categorias.Nombre ," & _
            " Familias.Nombre  ," & _
            " Subfamilias.Nombre Order By " & IIf(chAgrupar.Checked, Agrupar, "") & " Articulos.Narticulo,DetalleFactura.Talla,DetalleFactura.Color ", dtListadoVentas, -1)
 
-        ' When grouping is off this stays "", so numfactura2 stays "" and no final subtotal row is
+        ' When grouping is off this stays "", so GrupoAnterior stays "" and no final subtotal row is
         ' written.
-        Dim NLineaCabecera As Object = ""
-        Dim numfactura2 As String = ""
+        Dim GrupoActual As Object = ""
+        Dim GrupoAnterior As String = ""
 
         TablaBeneficios.Rows.Clear()
         If chAgrupar.Checked Then
@@ -144,14 +144,14 @@ Partial Public Class frmListadoBeneficios
             If chAgrupar.Checked Then
                 ' A group change is detected by comparing with the previous row's group name. This
                 ' relies on the ORDER BY putting the group column first.
-                NLineaCabecera = ExtraeCampo(rw(Agrupacion))
-                If NLineaCabecera <> numfactura2 Then
+                GrupoActual = ExtraeCampo(rw(Agrupacion))
+                If GrupoActual <> GrupoAnterior Then
                     'mostramos los totales de la cabecera
-                    If numfactura2 <> "" Then
+                    If GrupoAnterior <> "" Then
                         TablaBeneficios.Rows.Add()
                         ' The subtotal of the group just finished is written before the header of
                         ' the new group.
-                        TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).Cells(cArticulo.Name).Value = "Totales " & numfactura2
+                        TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).Cells(cArticulo.Name).Value = "Totales " & GrupoAnterior
                         TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).Cells(cCantidad.Name).Value = CantidadAnt
                         TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).Cells(cImporteV.Name).Value = Format(PrecioVentaAnt, "#,##" & Aplicacion.Decimales.DecimVenta)
                         TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).Cells(cImporteC.Name).Value = Format(PrecioCompraAnt, "#,##" & Aplicacion.Decimales.DecimVenta)
@@ -171,7 +171,7 @@ Partial Public Class frmListadoBeneficios
                         'cabecera
                         TablaBeneficios.Rows.Add()
                         TablaBeneficios.Rows.Add()
-                        TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).Cells(cArticulo.Name).Value = NLineaCabecera
+                        TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).Cells(cArticulo.Name).Value = GrupoActual
                         TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightSteelBlue
                         'Reseteamos a 0
                         CantidadAnt = 0
@@ -180,7 +180,7 @@ Partial Public Class frmListadoBeneficios
                     Else 'Primera fila
                         'cabecera
                         TablaBeneficios.Rows.Add()
-                        TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).Cells(cArticulo.Name).Value = NLineaCabecera
+                        TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).Cells(cArticulo.Name).Value = GrupoActual
                         TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightSteelBlue
                     End If
                 End If
@@ -290,7 +290,7 @@ Partial Public Class frmListadoBeneficios
 
 
             ' Holds the group of the row just written, ready for the change check on the next row.
-            numfactura2 = NLineaCabecera
+            GrupoAnterior = GrupoActual
         Next
 
         ' The quantity total is shown without the thousands format used on the amounts.
@@ -316,9 +316,9 @@ Partial Public Class frmListadoBeneficios
 
         ' The loop writes a group's subtotal only when the next group starts, so the last group's
         ' subtotal is written here.
-        If chAgrupar.Checked And numfactura2 <> "" Then
+        If chAgrupar.Checked And GrupoAnterior <> "" Then
             TablaBeneficios.Rows.Add()
-            TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).Cells(cArticulo.Name).Value = "Totales " & numfactura2
+            TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).Cells(cArticulo.Name).Value = "Totales " & GrupoAnterior
             TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).Cells(cCantidad.Name).Value = CantidadAnt
             TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).Cells(cImporteV.Name).Value = Format(PrecioVentaAnt, "#,##" & Aplicacion.Decimales.DecimVenta)
             TablaBeneficios.Rows(TablaBeneficios.Rows.Count - 1).Cells(cImporteC.Name).Value = Format(PrecioCompraAnt, "#,##" & Aplicacion.Decimales.DecimCompra)

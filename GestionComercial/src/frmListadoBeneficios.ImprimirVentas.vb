@@ -12,7 +12,6 @@ Partial Public Class frmListadoBeneficios
     Private Sub ImprimirVentas()
         Dim ds As New DataSetImp
         Dim informe As Object
-        Dim tabla1 As New DataTable
         Dim f As DataGridViewRow
         Dim visu As dlgImprimir
         Dim cad As String
@@ -141,7 +140,6 @@ Partial Public Class frmListadoBeneficios
     Private Sub btnBuscarArticulo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarArticulo.Click
 
         Dim Dlg As New dlgBuscadorArticulos
-        Dim ds As New DataSet
 
 
         Dlg.Owner = Me
