@@ -107,7 +107,7 @@ Partial Public Class frmListadoBeneficiosArt
     End Sub
 
 
-    Private Sub frmListadoVentasArtFacturas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmListadoBeneficiosArt_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Ctrl+Alt+N cycles tipo 0 -> 1 -> 2 -> 0. The title gains zero, one or two trailing
         ' apostrophes to show the active mode, and the list is filtered again.
         If e.Control And e.Alt And e.KeyCode = Keys.N Then
@@ -128,12 +128,12 @@ Partial Public Class frmListadoBeneficiosArt
     End Sub
 
 
-    Private Sub frmListadoStockFacturados_PaddingChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.PaddingChanged
+    Private Sub frmListadoBeneficiosArt_PaddingChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.PaddingChanged
 
     End Sub
 
 
-    Private Sub frmListadoFacturacionGeneral_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmListadoBeneficiosArt_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Runs on every resize, so the control box stays hidden whatever the window state.
         Me.ControlBox = False
     End Sub
@@ -169,7 +169,7 @@ Partial Public Class frmListadoBeneficiosArt
         End If
     End Sub
 
-    Private Sub btnBuscarFamila_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamilia.Click
+    Private Sub btnBuscarFamilia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamilia.Click
         Dim formu As dlgBuscador
         formu = New dlgBuscador
         formu.Owner = Me
@@ -246,7 +246,7 @@ Partial Public Class frmListadoBeneficiosArt
         End If
     End Sub
 
-    Private Sub frmListadoStock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListadoBeneficiosArt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         cbAgrupacion.SelectedIndex = 0
         cbAgrupacion2.SelectedIndex = 0
         CargarComboPaises()
