@@ -25,7 +25,6 @@ Partial Public Class frmListadoStock
 
     Private Sub btnBuscarArticulo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarArticulo.Click
         Dim dlgBuscador As New dlgBuscadorArticulos
-        Dim rs As New DataSet
 
         dlgBuscador.Owner = Me
         dlgBuscador.ShowDialog()
@@ -92,7 +91,6 @@ Partial Public Class frmListadoStock
     Private Sub Filtrar()
         Dim ConsultaStock As String
         Dim rsStock As DataSet
-        Dim tbArticulos As New DataTable
         Dim row As DataGridViewRow
         Dim strCondicionLeft As String = ""
         Dim strCondicionRight As String = ""

@@ -10,7 +10,6 @@ Partial Public Class frmListadoStock
         Dim FiltroSeleccionado As String = ""
         Dim DsArticulosFecha As DataSet
         Dim DsImpresion As New DataSetImp
-        Dim dtArticulosFechasImp As New DataTable
 
 
         Dim RowArticuloFecha As DataGridViewRow
@@ -205,7 +204,7 @@ Partial Public Class frmListadoStock
         Me.Close()
     End Sub
 
-    Private Sub frmListadoFacturacionGeneral_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmListadoStock_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Set on every resize, so the window never regains its control box.
         Me.ControlBox = False
     End Sub
@@ -245,7 +244,7 @@ Partial Public Class frmListadoStock
         End If
     End Sub
 
-    Private Sub btnBuscarFamila_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamilia.Click
+    Private Sub btnBuscarFamilia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamilia.Click
         Dim Buscador As New dlgBuscador
         Buscador.Owner = Me
         Buscador.TipoBuscador = dlgBuscador.Buscadores.Familias
@@ -321,7 +320,7 @@ Partial Public Class frmListadoStock
 
     End Sub
 
-    Private Sub chAlmacen_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckAlmacen.CheckedChanged
+    Private Sub ckAlmacen_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckAlmacen.CheckedChanged
         If ckAlmacen.Checked Then
             PanelAlmacenesUbicacion.Visible = True
         Else
@@ -329,7 +328,7 @@ Partial Public Class frmListadoStock
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVerReservas.Click
+    Private Sub btnVerReservas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVerReservas.Click
         Dim DetalleReservas As dlgDetalleReservas
         ' Only the first selected row is used. Nothing opens when no row is selected.
         If TablaArticulos.SelectedRows.Count > 0 Then

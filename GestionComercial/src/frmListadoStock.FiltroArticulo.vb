@@ -3,7 +3,7 @@ Imports Controles
 Partial Public Class frmListadoStock
     Inherits System.Windows.Forms.Form
 
-    Private Sub chFechaInicio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckFechaCreacion.CheckedChanged
+    Private Sub ckFechaCreacion_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckFechaCreacion.CheckedChanged
         If ckFechaCreacion.Checked = True Then
             ' The panel is made visible before focusing, because a hidden control cannot take
             ' focus.

@@ -128,7 +128,7 @@ Partial Public Class frmListadoStock
     ''' <summary>
     ''' This is bound to ckAlmacenFecha, despite its name, and shows or hides pUbicacionFecha.
     ''' </summary>
-    Private Sub ckUbicacionFecha_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckAlmacenFecha.CheckedChanged
+    Private Sub ckAlmacenFecha_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckAlmacenFecha.CheckedChanged
         If ckAlmacenFecha.Checked Then
             pUbicacionFecha.Visible = True
         Else
@@ -250,7 +250,6 @@ Partial Public Class frmListadoStock
     ''' </summary>
     Private Sub btnBuscarArticuloFecha_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarArticuloFecha.Click
         Dim dlgL As New dlgBuscadorArticulos()
-        Dim dtListado As New DataSet
 
         dlgL.Owner = Me
         dlgL.ShowDialog()
