@@ -101,11 +101,11 @@ Partial Public Class frmListadoStockComercial
 
     End Sub
 
-    Private Sub frmListadoStockFacturados_PaddingChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.PaddingChanged
+    Private Sub frmListadoStockComercial_PaddingChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.PaddingChanged
 
     End Sub
 
-    Private Sub frmListadoFacturacionGeneral_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmListadoStockComercial_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Set on every resize, so the caption buttons stay hidden and the form is closed through
         ' btnCerrar.
         Me.ControlBox = False
@@ -222,7 +222,7 @@ Partial Public Class frmListadoStockComercial
         End If
     End Sub
 
-    Private Sub frmListadoStock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListadoStockComercial_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         ' Both combos must be filled before Load runs; SelectedIndex 0 on an empty list throws
