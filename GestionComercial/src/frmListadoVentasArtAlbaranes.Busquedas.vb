@@ -94,11 +94,11 @@ Partial Public Class frmListadoVentasArtAlbaranes
 
     End Sub
 
-    Private Sub frmListadoStockFacturados_PaddingChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.PaddingChanged
+    Private Sub frmListadoVentasArtAlbaranes_PaddingChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.PaddingChanged
 
     End Sub
 
-    Private Sub frmListadoFacturacionGeneral_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmListadoVentasArtAlbaranes_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Reapplied on every resize, so the title-bar buttons stay hidden; the form is closed
         ' through btnCerrar.
         ControlBox = False
@@ -138,7 +138,7 @@ Partial Public Class frmListadoVentasArtAlbaranes
         End If
     End Sub
 
-    Private Sub btnBuscarFamila_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamilia.Click
+    Private Sub btnBuscarFamilia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamilia.Click
         Dim dlgBuscador As New dlgBuscador
 
         dlgBuscador.Owner = Me
@@ -218,7 +218,7 @@ Partial Public Class frmListadoVentasArtAlbaranes
         End If
     End Sub
 
-    Private Sub frmListadoStock_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListadoVentasArtAlbaranes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Index 0 fires cbAgrupacion_SelectedIndexChanged, which hides the second grouping panel
         ' on opening.
         cbAgrupacion.SelectedIndex = 0
@@ -402,7 +402,6 @@ Partial Public Class frmListadoVentasArtAlbaranes
 
     Private Sub btnBuscarArticulos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarArticulos.Click
         Dim dlgBuscador As New dlgBuscadorArticulos
-        Dim ds As New DataSet
 
         dlgBuscador.Owner = Me
         dlgBuscador.ShowDialog()
@@ -559,7 +558,7 @@ Partial Public Class frmListadoVentasArtAlbaranes
         If contenido IsNot Nothing Then Clipboard.SetDataObject(contenido)
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chEstado.CheckedChanged
+    Private Sub chEstado_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chEstado.CheckedChanged
         If chEstado.Checked Then
             cbEstado.Visible = True
         Else
