@@ -92,11 +92,11 @@ Partial Public Class frmListadoVentasArtFacturas
         End If
     End Sub
 
-    Private Sub frmListadoStockFacturados_PaddingChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.PaddingChanged
+    Private Sub frmListadoVentasArtFacturas_PaddingChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.PaddingChanged
 
     End Sub
 
-    Private Sub frmListadoFacturacionGeneral_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmListadoVentasArtFacturas_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' The control box is hidden again on every resize.
         Me.ControlBox = False
     End Sub
@@ -127,7 +127,7 @@ Partial Public Class frmListadoVentasArtFacturas
             PanelFamilia.Visible = False
         End If
     End Sub
-    Private Sub btnBuscarFamila_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamilia.Click
+    Private Sub btnBuscarFamilia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamilia.Click
         Dim dlgBuscador As New dlgBuscador
         dlgBuscador.Owner = Me
         dlgBuscador.TipoBuscador = dlgBuscador.Buscadores.Familias
@@ -192,7 +192,7 @@ Partial Public Class frmListadoVentasArtFacturas
             lbTemporada.Text = dlgBuscador.Nombre
         End If
     End Sub
-    Private Sub frmListadoStock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListadoVentasArtFacturas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.cbAgrupacion.SelectedIndex = 0
         Me.cbAgrupacion2.SelectedIndex = 0
         ' Binding the countries raises cbPais.SelectedIndexChanged, which also loads the
@@ -373,7 +373,6 @@ Partial Public Class frmListadoVentasArtFacturas
     End Sub
     Private Sub btnBuscarArticulos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarArticulos.Click
         Dim dlgBuscador As New dlgBuscadorArticulos
-        Dim dtsArt As New DataSet
 
         dlgBuscador.Owner = Me
         dlgBuscador.ShowDialog()
