@@ -81,12 +81,12 @@ Partial Public Class frmListadoVentasArtPedidos
         Me.Close()
     End Sub
 
-    Private Sub frmListadoStockFacturados_PaddingChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.PaddingChanged
+    Private Sub frmListadoVentasArtPedidos_PaddingChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.PaddingChanged
 
     End Sub
 
 
-    Private Sub frmListadoFacturacionGeneral_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmListadoVentasArtPedidos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Me.ControlBox = False
     End Sub
 
@@ -119,7 +119,7 @@ Partial Public Class frmListadoVentasArtPedidos
         End If
     End Sub
 
-    Private Sub btnBuscarFamila_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamilia.Click
+    Private Sub btnBuscarFamilia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamilia.Click
         Dim NewBuscador As New dlgBuscador
         NewBuscador.Owner = Me
         NewBuscador.TipoBuscador = GestionComercial.dlgBuscador.Buscadores.Familias
@@ -191,7 +191,7 @@ Partial Public Class frmListadoVentasArtPedidos
         End If
     End Sub
 
-    Private Sub frmListadoStock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListadoVentasArtPedidos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         cbAgrupacion.SelectedIndex = 0
         cbAgrupacion2.SelectedIndex = 0
         CargarComboPaises()
@@ -381,7 +381,6 @@ Partial Public Class frmListadoVentasArtPedidos
     Private Sub btnBuscarArticulos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarArticulos.Click
 
         Dim NewBuscadorArt As New dlgBuscadorArticulos
-        Dim ds As New DataSet
         NewBuscadorArt.Owner = Me
         NewBuscadorArt.ShowDialog()
         If NewBuscadorArt.OK Then

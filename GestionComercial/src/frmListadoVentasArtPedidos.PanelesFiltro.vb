@@ -54,7 +54,7 @@ Partial Public Class frmListadoVentasArtPedidos
         End If
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chEstado.CheckedChanged
+    Private Sub chEstado_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chEstado.CheckedChanged
         If chEstado.Checked Then
             cbEstado.Visible = True
         Else
