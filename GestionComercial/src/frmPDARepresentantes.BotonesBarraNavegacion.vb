@@ -152,7 +152,7 @@ Partial Public Class frmPDARepresentantes
         terminal.dtSeleccionDatos.Clear()
         For Each Fila2 In TablaSeleccion.Items
             ' Tag holds the choice type and SubItems(1).Tag holds the choice code, as set in
-            ' btnAñadirOperacion_Click.
+            ' btnAñadirSeleccion_Click.
             terminal.dtSeleccionDatos.AddSeleccionDatosPDARepresentantesRow(terminal.Codigo, Fila2.Index, Fila2.Tag, Fila2.SubItems(1).Tag)
 
         Next
@@ -331,7 +331,7 @@ Partial Public Class frmPDARepresentantes
     ''' Escape cancels while an edit is open and otherwise closes the form. Enter moves to the next
     ''' control, except in txtObservaciones, where it stays in the text.
     ''' </summary>
-    Private Sub frmTablasAuxiliares_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmPDARepresentantes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.F2
                 btnNuevo.PerformClick()
@@ -390,7 +390,7 @@ Partial Public Class frmPDARepresentantes
     ''' <summary>
     ''' The title-bar control box is turned off on every resize.
     ''' </summary>
-    Private Sub frmTablasAuxiliares_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmPDARepresentantes_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Me.ControlBox = False
 
     End Sub
@@ -560,7 +560,7 @@ Partial Public Class frmPDARepresentantes
         FormatoTextBox(sender, 1)
     End Sub
 
-    Private Sub btnAñadirOperacion_Click(sender As System.Object, e As System.EventArgs) Handles btnAñadirSeleccion.Click
+    Private Sub btnAñadirSeleccion_Click(sender As System.Object, e As System.EventArgs) Handles btnAñadirSeleccion.Click
         Dim TipoOpcion As String
         Dim Fila As ListViewItem
 

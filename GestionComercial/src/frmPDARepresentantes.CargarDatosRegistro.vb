@@ -14,7 +14,7 @@ Partial Public Class frmPDARepresentantes
 
         Dim ds As DataSet
         Dim nombre As String
-        Dim prov As String
+        Dim referencia As String
         Dim texto As String
 
 
@@ -95,7 +95,7 @@ Partial Public Class frmPDARepresentantes
 
         TablaSeleccion.Items.Clear()
         For Each fila1 As DataRow In terminal.dtSeleccionDatos.Rows
-            prov = "" : nombre = ""
+            referencia = "" : nombre = ""
             ' TipoEleccion 0 to 6 picks the label and the lookup table; 0 (all articles) has no
             ' lookup.
             Select Case ExtraeCampo(fila1("TipoEleccion"), "", "dd/MM/yy")
@@ -107,7 +107,7 @@ Partial Public Class frmPDARepresentantes
                     ' Single quotes are doubled so the code can sit inside the SQL string literal.
                     ConsultaSQL("SELECT * FROM Familias WHERE NFamilia='" & Replace(CStr(ExtraeCampo(fila1("CodigoEleccion"), "", "dd/MM/yy")), "'", "''") & "'", ds)
                     If ds.Tables(0).Rows.Count > 0 Then
-                        prov = ExtraeCampo(ds.Tables(0).Rows(0)("Referencia"), "", "dd/MM/yy")
+                        referencia = ExtraeCampo(ds.Tables(0).Rows(0)("Referencia"), "", "dd/MM/yy")
                         nombre = ExtraeCampo(ds.Tables(0).Rows(0)("Nombre"), "", "dd/MM/yy")
                     End If
 
@@ -117,7 +117,7 @@ Partial Public Class frmPDARepresentantes
                     ' subfamily 12 is stored and matched as "3/12".
                     ConsultaSQL("SELECT Subfamilias.Referencia, Familias.Nombre + ' / ' + Subfamilias.Nombre AS Subfamilia FROM Subfamilias INNER JOIN Familias ON Subfamilias.NFamilia = Familias.NFamilia WHERE cast(Subfamilias.NFamilia as  varchar)+'/'+cast(Subfamilias.NSubfamilia as varchar)='" & Replace(CStr(ExtraeCampo(fila1("CodigoEleccion"), "", "dd/MM/yy")), "'", "''") & "'", ds)
                     If ds.Tables(0).Rows.Count > 0 Then
-                        prov = ExtraeCampo(ds.Tables(0).Rows(0)("Referencia"), "", "dd/MM/yy")
+                        referencia = ExtraeCampo(ds.Tables(0).Rows(0)("Referencia"), "", "dd/MM/yy")
                         nombre = ExtraeCampo(ds.Tables(0).Rows(0)("Subfamilia"), "", "dd/MM/yy")
                     End If
 
@@ -125,7 +125,7 @@ Partial Public Class frmPDARepresentantes
                     texto = "Categoría"
                     ConsultaSQL("SELECT * FROM Categorias WHERE NCategoria='" & Replace(CStr(ExtraeCampo(fila1("CodigoEleccion"), "", "dd/MM/yy")), "'", "''") & "'", ds)
                     If ds.Tables(0).Rows.Count > 0 Then
-                        prov = ExtraeCampo(ds.Tables(0).Rows(0)("Referencia"), "", "dd/MM/yy")
+                        referencia = ExtraeCampo(ds.Tables(0).Rows(0)("Referencia"), "", "dd/MM/yy")
                         nombre = ExtraeCampo(ds.Tables(0).Rows(0)("Nombre"), "", "dd/MM/yy")
                     End If
 
@@ -133,7 +133,7 @@ Partial Public Class frmPDARepresentantes
                     texto = "Calidad"
                     ConsultaSQL("SELECT * FROM Calidades WHERE NCalidad='" & Replace(CStr(ExtraeCampo(fila1("CodigoEleccion"), "", "dd/MM/yy")), "'", "''") & "'", ds)
                     If ds.Tables(0).Rows.Count > 0 Then
-                        prov = ExtraeCampo(ds.Tables(0).Rows(0)("Referencia"), "", "dd/MM/yy")
+                        referencia = ExtraeCampo(ds.Tables(0).Rows(0)("Referencia"), "", "dd/MM/yy")
                         nombre = ExtraeCampo(ds.Tables(0).Rows(0)("Calidad"), "", "dd/MM/yy")
                     End If
 
@@ -141,7 +141,7 @@ Partial Public Class frmPDARepresentantes
                     texto = "Temporada"
                     ConsultaSQL("SELECT * FROM Temporadas WHERE NTemporada='" & Replace(CStr(ExtraeCampo(fila1("CodigoEleccion"), "", "dd/MM/yy")), "'", "''") & "'", ds)
                     If ds.Tables(0).Rows.Count > 0 Then
-                        prov = ExtraeCampo(ds.Tables(0).Rows(0)("Referencia"), "", "dd/MM/yy")
+                        referencia = ExtraeCampo(ds.Tables(0).Rows(0)("Referencia"), "", "dd/MM/yy")
                         nombre = ExtraeCampo(ds.Tables(0).Rows(0)("Nombre"), "", "dd/MM/yy")
                     End If
 
@@ -149,7 +149,7 @@ Partial Public Class frmPDARepresentantes
                     texto = "Artículo"
                     ConsultaSQL("SELECT * FROM Articulos WHERE NArticulo='" & Replace(CStr(ExtraeCampo(fila1("CodigoEleccion"), "", "dd/MM/yy")), "'", "''") & "'", ds)
                     If ds.Tables(0).Rows.Count > 0 Then
-                        prov = ExtraeCampo(ds.Tables(0).Rows(0)("Referencia"), "", "dd/MM/yy")
+                        referencia = ExtraeCampo(ds.Tables(0).Rows(0)("Referencia"), "", "dd/MM/yy")
                         nombre = ExtraeCampo(ds.Tables(0).Rows(0)("Nombre"), "", "dd/MM/yy")
                     End If
             End Select
@@ -157,7 +157,7 @@ Partial Public Class frmPDARepresentantes
             TablaSeleccion.Items.Add(texto)
             TablaSeleccion.Items(TablaSeleccion.Items.Count - 1).Tag = ExtraeCampo(fila1("TipoEleccion"), "", "dd/MM/yy")
 
-            TablaSeleccion.Items(TablaSeleccion.Items.Count - 1).SubItems.Add(prov)
+            TablaSeleccion.Items(TablaSeleccion.Items.Count - 1).SubItems.Add(referencia)
             TablaSeleccion.Items(TablaSeleccion.Items.Count - 1).SubItems.Add(nombre)
             ' The shown text is only a label, so the Tags keep the raw keys: the item Tag holds
             ' TipoEleccion and SubItems(1).Tag holds CodigoEleccion.
@@ -193,7 +193,7 @@ Partial Public Class frmPDARepresentantes
 
     End Sub
 
-    Private Sub frmTablasAuxiliares_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPDARepresentantes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CheckForIllegalCrossThreadCalls = False
         Habilitar(False)
         CargarComboRepresentantes()
