@@ -16,7 +16,7 @@ Partial Public Class frmStock
     Private Sub Regularizar()
         Dim RArticulos As New DataGridViewRow
         Dim TArticulos As New DataTable
-        Dim Numero1, Numero2 As Double
+        Dim NuevoStock, NuevoStockMin As Double
         Dim CodAlmacen, CodPasillo, CodHilera, CodAltura As String
         Dim CodTotalUbicacion As String
         If cbUbicacion.SelectedIndex <= 0 Then Exit Sub
@@ -66,7 +66,7 @@ Partial Public Class frmStock
                 ' A row with a non-numeric new stock gets no stock movement. The minimum below is
                 ' handled on its own.
                 If IsNumeric(RArticulos.Cells(cNStockActArticulo.Name).Value) Then
-                    Numero1 = RArticulos.Cells(cNStockActArticulo.Name).Value
+                    NuevoStock = RArticulos.Cells(cNStockActArticulo.Name).Value
                     'Comprobamos primero si existe el articulo en el almacen
                     Dim Ds As New DataSet
                     ConsultaSQL("Select Cantidad from stockubicacion where narticulo='" & EscapaComillas(RArticulos.Cells(cNArticulo.Name).Value) & "' and nalmacen='" & EscapaComillas(CodAlmacen) & "' " & _
@@ -77,23 +77,23 @@ Partial Public Class frmStock
                     ' quantity then added, so the net result sets stock to the new value. When no
                     ' row exists, only the addition runs.
                     If Ds.Tables(0).Rows.Count > 0 Then
-                        Dim CantizAlmacen As Double
-                        CantizAlmacen = ExtraeCampo(Ds.Tables(0).Rows(0)("Cantidad"), 0, "dd/MM/yy")
-                        clsDatosArticulo.OperacionStock(RArticulos.Cells(cNArticulo.Name).Value, RArticulos.Cells(cTallaArticulo.Name).Value, RArticulos.Cells(cColorArticulo.Name).Value, CodAlmacen, CodPasillo, CodHilera, CodAltura, CantizAlmacen, _
+                        Dim CantidadUbicacion As Double
+                        CantidadUbicacion = ExtraeCampo(Ds.Tables(0).Rows(0)("Cantidad"), 0, "dd/MM/yy")
+                        clsDatosArticulo.OperacionStock(RArticulos.Cells(cNArticulo.Name).Value, RArticulos.Cells(cTallaArticulo.Name).Value, RArticulos.Cells(cColorArticulo.Name).Value, CodAlmacen, CodPasillo, CodHilera, CodAltura, CantidadUbicacion, _
                                      clsDatosArticulo.OperacionesStock.Restar, clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Date.Now(), NOperarioActual, True, Nothing, "")
                     End If
 
-                    clsDatosArticulo.OperacionStock(RArticulos.Cells(cNArticulo.Name).Value, RArticulos.Cells(cTallaArticulo.Name).Value, RArticulos.Cells(cColorArticulo.Name).Value, CodAlmacen, CodPasillo, CodHilera, CodAltura, Numero1, _
+                    clsDatosArticulo.OperacionStock(RArticulos.Cells(cNArticulo.Name).Value, RArticulos.Cells(cTallaArticulo.Name).Value, RArticulos.Cells(cColorArticulo.Name).Value, CodAlmacen, CodPasillo, CodHilera, CodAltura, NuevoStock, _
                                      clsDatosArticulo.OperacionesStock.Sumar, clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, System.DateTime.Now, NOperarioActual, True, Nothing, "")
                     seguir = True
                 End If
 
                 If IsNumeric(RArticulos.Cells(cNStockMinArticulo.Name).Value) Then
-                    Numero2 = RArticulos.Cells(cNStockMinArticulo.Name).Value
+                    NuevoStockMin = RArticulos.Cells(cNStockMinArticulo.Name).Value
                     ' Decimal commas become points so SQL reads the number. Color and size match
                     ' empty values through ISNULL, and the minimum is set per article, not per
                     ' location.
-                    EjecutaSQL("Update StockArticulos set StockMin='" & Replace(Numero2, ",", ".") & "' where NArticulo='" & EscapaComillas(RArticulos.Cells(cNArticulo.Name).Value) & "' and ISNULL(Color,'')='" & EscapaComillas(RArticulos.Cells(cColorArticulo.Name).Value) & "' and ISNULL(Talla,'')='" & EscapaComillas(RArticulos.Cells(cTallaArticulo.Name).Value) & "'", True, Nothing, Nothing)
+                    EjecutaSQL("Update StockArticulos set StockMin='" & Replace(NuevoStockMin, ",", ".") & "' where NArticulo='" & EscapaComillas(RArticulos.Cells(cNArticulo.Name).Value) & "' and ISNULL(Color,'')='" & EscapaComillas(RArticulos.Cells(cColorArticulo.Name).Value) & "' and ISNULL(Talla,'')='" & EscapaComillas(RArticulos.Cells(cTallaArticulo.Name).Value) & "'", True, Nothing, Nothing)
                     seguir = True
                 End If
 
@@ -108,8 +108,8 @@ Partial Public Class frmStock
                                 & Ahora.ToString("dd/MM/yyyy HH:mm:ss") & "'," _
                                 & "'" & Str(CDbl(TextoNumerico(ExtraeCampo(RArticulos.Cells(cStockArticulo.Name).Value, "", "dd/MM/yy"), "0", -1, False))) & "'," _
                                 & "'" & Str(CDbl(TextoNumerico(ExtraeCampo(RArticulos.Cells(cStockMinArticulo.Name).Value, "", "dd/MM/yy"), "0", -1, False))) & "'," _
-                                & "'" & IIf(IsNumeric(ExtraeCampo(RArticulos.Cells(cNStockActArticulo.Name).Value, "", "dd/MM/yy")), Str(Numero1), Str(CDbl(TextoNumerico(ExtraeCampo(RArticulos.Cells(cStockArticulo.Name).Value, "", "dd/MM/yy"), "0", -1, False)))) & "'," _
-                                & "'" & IIf(IsNumeric(ExtraeCampo(RArticulos.Cells(cNStockMinArticulo.Name).Value, "", "dd/MM/yy")), Str(Numero2), Str(CDbl(TextoNumerico(ExtraeCampo(RArticulos.Cells(cStockMinArticulo.Name).Value, "", "dd/MM/yy"), "0", -1, False)))) & "')", True, Nothing, Nothing)
+                                & "'" & IIf(IsNumeric(ExtraeCampo(RArticulos.Cells(cNStockActArticulo.Name).Value, "", "dd/MM/yy")), Str(NuevoStock), Str(CDbl(TextoNumerico(ExtraeCampo(RArticulos.Cells(cStockArticulo.Name).Value, "", "dd/MM/yy"), "0", -1, False)))) & "'," _
+                                & "'" & IIf(IsNumeric(ExtraeCampo(RArticulos.Cells(cNStockMinArticulo.Name).Value, "", "dd/MM/yy")), Str(NuevoStockMin), Str(CDbl(TextoNumerico(ExtraeCampo(RArticulos.Cells(cStockMinArticulo.Name).Value, "", "dd/MM/yy"), "0", -1, False)))) & "')", True, Nothing, Nothing)
 
                 End If
             Next

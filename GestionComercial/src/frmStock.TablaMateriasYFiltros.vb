@@ -126,8 +126,7 @@ Partial Public Class frmStock
     Private Sub Imprimir()
         Dim formato
         Dim importe As Double = 0
-        Dim stockModerador = 0
-        Dim precioModerador As Double = 0
+        Dim precioMostrar As Double = 0
         Dim stockMostrar As Double = 0
         Dim TRow As New DataGridViewRow
         Dim ds As New DataSetImp
@@ -159,12 +158,12 @@ Partial Public Class frmStock
                     stockMostrar = 0
                 End If
                 If CStr(TRow.Cells(cPrecioMatPrima.Name).Value) <> "" Then
-                    precioModerador = CDbl(TRow.Cells(cPrecioMatPrima.Name).Value)
+                    precioMostrar = CDbl(TRow.Cells(cPrecioMatPrima.Name).Value)
                 Else
-                    precioModerador = 0
+                    precioMostrar = 0
                 End If
 
-                importe = precioModerador * stockMostrar
+                importe = precioMostrar * stockMostrar
 
                 ds.Stock.AddStockRow(CStr(TRow.Cells(cNMatPrima.Name).Value), CStr(TRow.Cells(cMedidaMatPrima.Name).Value), CStr(TRow.Cells(cNombreMatPrima.Name).Value), CStr(TRow.Cells(cColorMatPrima.Name).Value), "", "", "", CStr(TRow.Cells(cStockMatPrima.Name).Value), CStr(TRow.Cells(cStockMinMatPrima.Name).Value), CStr(TRow.Cells(cNStockMatPrima.Name).Value), CStr(TRow.Cells(cNStockMinMatPrima.Name).Value), CStr(TRow.Cells(cPrecioMatPrima.Name).Value), CStr(TRow.Cells(cNPrecioMatPrima.Name).Value), CDbl(Format(importe, "#.##0,00")), CStr(TRow.Cells(cPendEntMatPrima.Name).Value), CStr(TRow.Cells(cNombreMatPrima.Name).Value), "")
             Next
