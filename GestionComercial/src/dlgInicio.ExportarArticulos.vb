@@ -38,10 +38,10 @@ Partial Public Class dlgInicio
             ConsultaSQL("Select NArticulo,Color,Talla,Sum(Cantidad) As Cantidad from StockUbicacion Where NAlmacen='01' Group By  NArticulo,Color,Talla", dtStockAlmacen, -1)
             ConsultaSQL("Select DISTINCT NArticulo,Color,Talla  from StockArticulos    ", dtCombinaciones, -1)
             ConsultaMySQL("Select * from " & PrefijoTablas & "_product_attribute ", dmProductAttribute)
-            Dim IdPedidoAtributo As Integer = 1
+            Dim IdProductoAtributo As Integer = 1
             ConsultaMySQL("Select max(id_product_attribute) from " & PrefijoTablas & "_product_attribute", dmResultadoConsultas)
             If dmResultadoConsultas.Tables(0).Rows.Count > 0 Then
-                IdPedidoAtributo = ExtraeCampo(dmResultadoConsultas.Tables(0).Rows(0).Item(0), 0, "dd/MM/yy") + 1
+                IdProductoAtributo = ExtraeCampo(dmResultadoConsultas.Tables(0).Rows(0).Item(0), 0, "dd/MM/yy") + 1
             End If
             MSConexion.Open()
             Try
@@ -280,9 +280,9 @@ Partial Public Class dlgInicio
                     Dim DrCombinaciones As DataRow
                     For Each DrCombinaciones In VistaCombinaciones.ToTable.Rows
                         Dim VistaTallas As New DataView(DrTallasColores.tALLAS, "NGrupoTallas='" & ExtraeCampo(DRArticulos.Item("NGrupoTallas"), "", "dd/MM/yy") & "' and Talla='" & SqlStr(ExtraeCampo(DrCombinaciones.Item("Talla"), "", "dd/MM/yy")) & "'", "", DataViewRowState.CurrentRows)
-                        If VistaTallas.ToTable.Rows.Count > 0 Then EjecutaMySQL("Insert into " & PrefijoTablas & "_product_attribute_combination (ID_Attribute,ID_Product_Attribute) values ( '" & ExtraeCampo(VistaTallas.ToTable.Rows(0).Item("IDAtributo"), "", "dd/MM/yy") & "','" & IdPedidoAtributo & "')", False)
+                        If VistaTallas.ToTable.Rows.Count > 0 Then EjecutaMySQL("Insert into " & PrefijoTablas & "_product_attribute_combination (ID_Attribute,ID_Product_Attribute) values ( '" & ExtraeCampo(VistaTallas.ToTable.Rows(0).Item("IDAtributo"), "", "dd/MM/yy") & "','" & IdProductoAtributo & "')", False)
                         Dim VistaAtributos As New DataView(DrTallasColores.Colores, "NGrupoColores='" & ExtraeCampo(DRArticulos.Item("NGrupoColores"), "", "dd/MM/yy") & "' and Color='" & SqlStr(ExtraeCampo(DrCombinaciones.Item("Color"), "", "dd/MM/yy")) & "'", "", DataViewRowState.CurrentRows)
-                        If VistaAtributos.ToTable.Rows.Count > 0 Then EjecutaMySQL("Insert into " & PrefijoTablas & "_product_attribute_combination (ID_Attribute,ID_Product_Attribute) values ( '" & ExtraeCampo(VistaAtributos.ToTable.Rows(0).Item("IDAtributo"), "", "dd/MM/yy") & "','" & IdPedidoAtributo & "')", False)
+                        If VistaAtributos.ToTable.Rows.Count > 0 Then EjecutaMySQL("Insert into " & PrefijoTablas & "_product_attribute_combination (ID_Attribute,ID_Product_Attribute) values ( '" & ExtraeCampo(VistaAtributos.ToTable.Rows(0).Item("IDAtributo"), "", "dd/MM/yy") & "','" & IdProductoAtributo & "')", False)
                         PriAcc = 0
                         SalAcc = 0
                         Dim vista As New DataView(dtTarifasWeb, "NArticulo='" & ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy") & "' and Talla='" + SqlStr(ExtraeCampo(DrCombinaciones.Item("Talla"), "", "dd/MM/yy")) + "' and Color='" + SqlStr(ExtraeCampo(DrCombinaciones.Item("Color"), "", "dd/MM/yy")) + "'", "", DataViewRowState.CurrentRows)
@@ -294,12 +294,12 @@ Partial Public Class dlgInicio
                         If vistaS.ToTable.Rows.Count > 0 Then SalAcc = ExtraeCampo(vistaS.ToTable.Rows(0).Item("Cantidad"), 0, "dd/MM/yy")
                         EjecutaMySQL( _
                                       "Insert into " & PrefijoTablas & "_product_attribute (ID_Product_Attribute,ID_Product,Reference,Price,Quantity) values ( '" & _
-                                                IdPedidoAtributo & "','" & _
+                                                IdProductoAtributo & "','" & _
                                                 ExtraeCampo(DRArticulos.Item("Narticulo"), "", "dd/MM/yy") & "','" & _
                                                 TextoMySQL(ExtraeCampo(DRArticulos.Item("Referencia"), "", "dd/MM/yy")) & "','" & _
                                                 CStr(PriAcc).Replace(",", ".") & "','" & _
                                                 CStr(SalAcc).Replace(",", ".") & "')", False)
-                        IdPedidoAtributo += 1
+                        IdProductoAtributo += 1
                     Next
                 End If
                 If SalAccTarifa <> 0 Then
