@@ -57,7 +57,7 @@ Partial Public Class frmControlPedidos
         Me.btnNoArchivado.Visible = True
     End Sub
 
-    Private Sub btnArchivado_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnArchivado.Click
+    Private Sub btnArchivado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnArchivado.Click
         VerArchivados()
     End Sub
 
@@ -78,7 +78,7 @@ Partial Public Class frmControlPedidos
         End If
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRepresentante.TextChanged
+    Private Sub txtRepresentante_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRepresentante.TextChanged
         FormatoTextBox(sender, 55)
     End Sub
 
@@ -179,8 +179,8 @@ Partial Public Class frmControlPedidos
     ''' The selected order numbers are sent as one list. Resumen chooses between the two cross-table
     ''' routines and is also passed to them.
     ''' </summary>
-    Private Sub Imprimir2(ByVal pedido As Boolean, ByVal Resumen As Boolean, ByVal SinValorar As Boolean)
-        Dim oDs As New DataSetImp, fila As DataGridViewRow
+    Private Sub ImprimirTablaCruzadaPedidos(ByVal pedido As Boolean, ByVal Resumen As Boolean, ByVal SinValorar As Boolean)
+        Dim fila As DataGridViewRow
         Dim prnDialog As New PrintDialog
         Dim ListaPedidos As New ArrayList
 
@@ -422,15 +422,15 @@ Partial Public Class frmControlPedidos
     End Sub
 
     Private Sub btnExportarPedido_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExportarPedido.Click
-        Dim f As clsPedidoSalida, fila As DataGridViewRow, lista As ArrayList
+        Dim pedido As clsPedidoSalida, fila As DataGridViewRow, lista As ArrayList
 
         If Tabla.SelectedRows.Count > 0 Then
             lista = New ArrayList
             For Each fila In Tabla.SelectedRows
                 ' One order object is built per selected row, and all of them are passed in a
                 ' single call.
-                f = New clsPedidoSalida(fila.Cells(cNPedido.Name).Value)
-                lista.Add(f)
+                pedido = New clsPedidoSalida(fila.Cells(cNPedido.Name).Value)
+                lista.Add(pedido)
             Next fila
             Call clsPedidoSalida.EnviarCorreoWeb(lista)
         End If

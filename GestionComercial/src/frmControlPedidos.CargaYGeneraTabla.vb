@@ -384,10 +384,10 @@ Partial Public Class frmControlPedidos
 
 
         Filtro = FiltroRepresentante & fPendiente & fNPedido & fNPedidoCliente & fCliente & fEstado & fFechaPedido & fFechaEntrega & FiltroOperario & FiltroSeries & filtrotarifa
-        Dim Tabla_ As DataTable = clsPedidoSalida.CargarTablaPedidos(Filtro, False, "", 60, VerDisponibilidad)
+        Dim TablaPedidos As DataTable = clsPedidoSalida.CargarTablaPedidos(Filtro, False, "", 60, VerDisponibilidad)
         ' Sorting happens here by OrdenDatos, before the grid is filled, so the grid order and the
         ' colour loop below both follow this view.
-        Dim dv As New DataView(Tabla_, "", OrdenDatos, DataViewRowState.CurrentRows)
+        Dim dv As New DataView(TablaPedidos, "", OrdenDatos, DataViewRowState.CurrentRows)
         Dim TablaOrdenada As DataTable = dv.ToTable
 
         ActualizarDatosTabla(TablaOrdenada, Tabla, "ColorFila", cNPedido.Index, False, Nothing)

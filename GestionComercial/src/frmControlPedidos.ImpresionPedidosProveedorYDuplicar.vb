@@ -15,9 +15,9 @@ Partial Public Class frmControlPedidos
                 Imprimir(True, frm.NDiseño, Not frm.SinValorar, Not frm.listadoPedido)
             Else
                 If frm.listadoPedido = True Then
-                    Imprimir2(True, frm.ImpresionResumen, frm.SinValorar)
+                    ImprimirTablaCruzadaPedidos(True, frm.ImpresionResumen, frm.SinValorar)
                 Else
-                    Imprimir2(False, frm.ImpresionResumen, frm.SinValorar)
+                    ImprimirTablaCruzadaPedidos(False, frm.ImpresionResumen, frm.SinValorar)
                 End If
             End If
         End If
