@@ -219,7 +219,7 @@ Partial Public Class frmFacturas
 
         ElseIf dlgTipo.tipoListado = 2 Then
             Dim stSQL As String
-            Dim baseRow As Double
+            Dim sumaBase As Double
 
             ' Filtro is appended after "Where 1=1", so it must be empty or start with " AND". The
             ' joined tables add no selected columns; they let Filtro's conditions refer to them.
@@ -237,11 +237,11 @@ Partial Public Class frmFacturas
                 datos.Lineas.AddLineasRow("", ExtraeCampo(fila.Item("NIF"), "", "dd/MM/yy"), ExtraeCampo(fila.Item("Cliente"), "", "dd/MM/yy"), ExtraeCampo(fila.Item("Pobl"), "", "dd/MM/yy"), Format(CDbl(ExtraeCampo(fila.Item("Base"), 0, "dd/MM/yy")), "#,##0.00"), "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
                 ' The total adds the raw unrounded bases, so it can differ by a cent from the sum
                 ' of the printed two-decimal lines.
-                baseRow = baseRow + ExtraeCampo(fila.Item("base"), 0, "dd/MM/yy")
+                sumaBase = sumaBase + ExtraeCampo(fila.Item("base"), 0, "dd/MM/yy")
             Next
 
             'Para mostrar los totales de la tabla
-            datos.Cabecera.AddCabeceraRow(msgFiltro, "LISTADO DE BASE IMPONIBLE POR CLIENTES", ModuloComun.NombreEmpresa.ToUpper, Format(baseRow, "#,##0.00"), "Base Imp.", "CLIENTE", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            datos.Cabecera.AddCabeceraRow(msgFiltro, "LISTADO DE BASE IMPONIBLE POR CLIENTES", ModuloComun.NombreEmpresa.ToUpper, Format(sumaBase, "#,##0.00"), "Base Imp.", "CLIENTE", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
 
             Dim lfact As New ListadoBasesClientes
             dlg.Owner = Me
@@ -252,7 +252,7 @@ Partial Public Class frmFacturas
         Else
 
             Dim stSQL As String
-            Dim ivaRow As Double
+            Dim sumaIva As Double
 
             ' This is the same query as the per-client base listing, with VAT plus surcharge
             ' summed in place of the base.
@@ -271,11 +271,11 @@ Partial Public Class frmFacturas
                 ' Each amount is rounded before adding so the footer equals the sum of the printed
                 ' lines. For example, lines of 1.004 and 1.004 print 1.00 each and total 2.00, not
                 ' 2.01.
-                ivaRow += Math.Round(ExtraeCampo(fila.Item("iva"), 0, "dd/MM/yy"), 2)
+                sumaIva += Math.Round(ExtraeCampo(fila.Item("iva"), 0, "dd/MM/yy"), 2)
             Next
 
             'Para mostrar los totales de la tabla
-            datos.Cabecera.AddCabeceraRow(msgFiltro, "LISTADO DE IMPORTES DE IVA POR CLIENTE", ModuloComun.NombreEmpresa.ToUpper, Format(ivaRow, "#,##0.00"), "Imp. IVA", "CLIENTE", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
+            datos.Cabecera.AddCabeceraRow(msgFiltro, "LISTADO DE IMPORTES DE IVA POR CLIENTE", ModuloComun.NombreEmpresa.ToUpper, Format(sumaIva, "#,##0.00"), "Imp. IVA", "CLIENTE", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")
 
             ' The per-client base report is reused. Its title and amount caption come from the
             ' header row ("Imp. IVA").
@@ -319,7 +319,7 @@ Partial Public Class frmFacturas
         End If
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFacturarComisiones.Click
+    Private Sub btnFacturarComisiones_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFacturarComisiones.Click
         If dgFacturas.SelectedRows.Count <= 0 Then Exit Sub
 
         Dim suma As Double

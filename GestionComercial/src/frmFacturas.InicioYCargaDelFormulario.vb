@@ -29,10 +29,10 @@ Partial Public Class frmFacturas
       dgFacturas.Focus()
       dgFacturas.ClearSelection()
 
-      For Each Filas As DataRow In dtFacturas.Rows
+      For Each filaFactura As DataRow In dtFacturas.Rows
         For Each fila As DataGridViewRow In dgFacturas.Rows
           ' Both sides are compared as the invoice number appears in the grid cell.
-          If fila.Cells(cNFactura.Index).Value = ExtraeCampo(Filas("NFactura"), "", "dd/MM/yy") Then
+          If fila.Cells(cNFactura.Index).Value = ExtraeCampo(filaFactura("NFactura"), "", "dd/MM/yy") Then
             fila.Selected = True
           End If
         Next

@@ -20,7 +20,6 @@ Partial Public Class frmFacturas
 
     Private Sub btnBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscar.Click
         Dim f As New dlgBuscador
-        Dim ds As New DataSet
 
         f.Owner = Me
         f.TipoBuscador = dlgBuscador.Buscadores.FacturasVenta
@@ -123,10 +122,9 @@ Partial Public Class frmFacturas
     Private Sub RedibujaTabla()
         Dim _consulta As String
         Dim _tabla, _tablaOrdenada As DataTable
-        Dim _buscarFecha, _buscarCobrado, _buscarCodigo, _buscarContabilizado As String
+        Dim _buscarFecha, _buscarCobrado, _buscarCodigo, _buscarArchivado As String
         Dim _buscarCliente, _buscarRepresentante, _buscarSubagente, _buscarProforma, _buscarSerieOculta, _buscarTipoCliente As String
         Dim _wv As DataView
-        Dim n As Integer
         Dim FilaActual As DataRow
         Dim _totalVenta, _totalCobrado, _totalPendiente As Decimal
         Dim _totalBase, _totalIva As Decimal
@@ -155,10 +153,10 @@ Partial Public Class frmFacturas
         End If
 
         If Archivado Then
-            _buscarContabilizado = " AND (Facturas.Archivado =1) "
+            _buscarArchivado = " AND (Facturas.Archivado =1) "
         Else
             ' A NULL Archivado counts as not archived. Archived view matches only the value 1.
-            _buscarContabilizado = " AND (Facturas.Archivado =0 OR Facturas.Archivado IS NULL) "
+            _buscarArchivado = " AND (Facturas.Archivado =0 OR Facturas.Archivado IS NULL) "
         End If
 
         If chCodigo.Checked Then
@@ -209,7 +207,7 @@ Partial Public Class frmFacturas
         Else
             _buscarSerieOculta = ""
         End If
-        Filtro = _buscarFecha & _buscarContabilizado & _buscarCliente & _buscarCodigo & _buscarRepresentante & _
+        Filtro = _buscarFecha & _buscarArchivado & _buscarCliente & _buscarCodigo & _buscarRepresentante & _
                   _buscarSubagente & _buscarCobrado & _buscarSerieOculta & _buscarProforma & _buscarTipoCliente
 
         _tabla = New DataTable
@@ -280,14 +278,12 @@ Partial Public Class frmFacturas
                              cNFactura.Index, False, Nothing)
 
         ' The totals are summed over the same rows that were loaded into the grid.
-        n = 0
         For Each FilaActual In _tablaOrdenada.Rows
             _totalVenta += ExtraeCampo(FilaActual("Total"), 0, "dd/MM/yy")
             _totalCobrado += ExtraeCampo(FilaActual("TotalCobrado"), 0, "dd/MM/yy")
             _totalPendiente += ExtraeCampo(FilaActual("TotalPendiente"), 0, "dd/MM/yy")
             _totalBase += ExtraeCampo(FilaActual("BaseImp"), 0, "dd/MM/yy")
             _totalIva += ExtraeCampo(FilaActual("ImporteIva"), 0, "dd/MM/yy")
-            n += 1
         Next
         For Each fila As DataGridViewRow In dgFacturas.Rows
             ' NoVencidos comes from ISNULL(...,0), so CDec never sees a NULL here. It counts
