@@ -5,8 +5,7 @@ Partial Public Class frmDetalleFactura
 
     ''' <summary>
     ''' Clicking a row loads that row's article, size, colour and measure before checking which
-    ''' column was clicked. Quantity falls back to 0 and measure quantity to 1 when the cell is not
-    ''' numeric.
+    ''' column was clicked.
     ''' </summary>
     Private Sub dgConceptos_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgConceptos.CellClick
         If e.RowIndex >= 0 Then
@@ -14,8 +13,6 @@ Partial Public Class frmDetalleFactura
             Dim talla As String = dgConceptos.Rows(e.RowIndex).Cells(cTalla.Name).Value
             Dim Color As String = dgConceptos.Rows(e.RowIndex).Cells(cColor.Name).Value
             Dim medida As String = dgConceptos.Rows(e.RowIndex).Cells(cMedida.Name).Value
-            Dim cantidadmedida As Decimal = TextoNumerico(dgConceptos.Rows(e.RowIndex).Cells(cCantidadMedida.Name).Value, "1", -1, False)
-            Dim cantidad As Decimal = TextoNumerico(dgConceptos.Rows(e.RowIndex).Cells(cCantidad.Name).Value, "0", -1, False)
 
             'Datos que se deben rellenar por filas
             Dim articulo As New clsDatosArticulo

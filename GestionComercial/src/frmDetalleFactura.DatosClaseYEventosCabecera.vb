@@ -238,14 +238,13 @@ Partial Public Class frmDetalleFactura
     End Sub
 
     Private Sub btnClientes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClientes.Click
-        Dim dtClientes As New frmClientes
-        Dim ds As New DataSet
+        Dim frmCli As New frmClientes
 
-        dtClientes.Owner = Me
-        dtClientes.ShowDialog()
-        If dtClientes.ok Then
-            txtNCliente.Text = dtClientes.codigo
-            txtCliente.Text = dtClientes.nombre
+        frmCli.Owner = Me
+        frmCli.ShowDialog()
+        If frmCli.ok Then
+            txtNCliente.Text = frmCli.codigo
+            txtCliente.Text = frmCli.nombre
             Me.CargarDatosCliente()
         End If
     End Sub
@@ -345,7 +344,7 @@ Partial Public Class frmDetalleFactura
     End Sub
 
 
-    Private Sub dpFecha_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtFecha.ValueChanged
+    Private Sub dtFecha_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtFecha.ValueChanged
         'El código de serie sólo es actualizado cuando se trate de una nueva factura o cuando cambie la fecha.
         If Me.Created Then
             ' Renumbering happens only when the current number already exists or its first two
@@ -449,16 +448,16 @@ Partial Public Class frmDetalleFactura
     End Sub
 
     Private Sub btnFPago_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnFPago.Click
-        Dim dtFPago As New dlgFpago
-        dtFPago.Origen = True
-        dtFPago.Owner = Me
-        dtFPago.ShowDialog()
+        Dim dlg As New dlgFpago
+        dlg.Origen = True
+        dlg.Owner = Me
+        dlg.ShowDialog()
 
-        If dtFPago.Ok Then
-            lbNFPago.Text = dtFPago.FPago
-            lbFPago.Text = dtFPago.Descripcion
+        If dlg.Ok Then
+            lbNFPago.Text = dlg.FPago
+            lbFPago.Text = dlg.Descripcion
         End If
-        dtFPago.Dispose()
+        dlg.Dispose()
     End Sub
 
 

@@ -228,8 +228,7 @@ Partial Public Class frmDetalleFactura
     End Sub
 
     Private Sub btnBuscarArticulo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarArticulo.Click
-        Dim BuscadorArticulos As dlgBuscadorArticulos, _
-            Datos As New DataSet
+        Dim BuscadorArticulos As dlgBuscadorArticulos
 
         ' A pending cell edit is committed before rows are inserted from the search dialog.
         dgConceptos.EndEdit()
@@ -327,8 +326,7 @@ Partial Public Class frmDetalleFactura
     End Function
 
     Private Sub AsignarDatosFilaConceptos(ByVal Fila As Integer, ByVal DatosArticulo As clsDatosArticulo, Optional ByVal Cantidad As String = "", Optional ByVal ColumnaOrigen As String = "")
-        Dim PrecioArticulo As Decimal, _
-            DsTasas As dsAplicacion.TasasDocumentosDataTable, _
+        Dim DsTasas As dsAplicacion.TasasDocumentosDataTable, _
             TasaArticulo As dsAplicacion.TasasRow, _
             Precio As Decimal, _
             ColorFondoDefecto As Drawing.Color

@@ -59,7 +59,6 @@ Partial Public Class frmDetalleFactura
 
         End If
 
-        Dim sConcepto As ToolStripButton = Nothing
         Select Case e.KeyCode
             Case Keys.F2
                 btnNuevo.PerformClick()

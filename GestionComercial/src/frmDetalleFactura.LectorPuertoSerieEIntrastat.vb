@@ -131,25 +131,24 @@ Partial Public Class frmDetalleFactura
 #Region "Lectura de articulos por el puerto Serie"
 
     Private Sub TimerLectorPuertoSerie_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerLectorPuertoSerie.Tick
-        Dim cbArticulo As String
+        Dim CodigoLeido As String
         Dim config As clsAplicacion
         Dim NuevoArticulo As clsDatosArticulo
         Dim nFila, nFila2 As Integer
         Dim cantidad As String
         Dim nCantidad As Double
         Dim NuevoArticulo1 As clsDatosArticulo
-        Dim nc As Object
+        Dim ReferenciaLeida As Object
         Dim busqueda As String
         Dim encontrado As Boolean
-        Dim z As DataGridViewRow
+        Dim filaConcepto As DataGridViewRow
         Dim nfilaNAdd As Integer
         Dim nCantidad1 As Double
-        Dim serieLote1 As String
+        Dim ReferenciaLeida1 As String
         Dim NuevoArticulo2 As clsDatosArticulo
         Dim encontrado1 As Boolean
-        Dim z1 As DataGridViewRow
+        Dim filaConcepto1 As DataGridViewRow
         Dim nfilaNAdd1 As Integer
-        Dim config1 As clsAplicacion.TipoLect
 
         ' Scans are consumed only when this form is the active MDI child, so another open invoice
         ' cannot take the reading. If the form is not active, the data is left in
@@ -165,7 +164,7 @@ Partial Public Class frmDetalleFactura
 
                 If Not (LectorPuertoSerie.DatosLeidos = "") Then
 
-                    cbArticulo = PermitirCaracteres(LectorPuertoSerie.DatosLeidos, "0123456789ABCDEFGHIJKLMNOPQRSTUVWXYZ/*-+,.;:_#@|?¿¡!%$", 1, -1)
+                    CodigoLeido = PermitirCaracteres(LectorPuertoSerie.DatosLeidos, "0123456789ABCDEFGHIJKLMNOPQRSTUVWXYZ/*-+,.;:_#@|?¿¡!%$", 1, -1)
 
                     config = New clsAplicacion
 
@@ -176,7 +175,7 @@ Partial Public Class frmDetalleFactura
                         Case clsAplicacion.TipoLect.SoloCB
 
                             NuevoArticulo = New clsDatosArticulo
-                            NuevoArticulo.CargarDatosDesdeColumna(cbArticulo, clsDatosArticulo.ColumnasDatos.CodBarras, clsDatosArticulo.TiposBusquedas.Identica, "", "", "", "", txtNCliente.Text, "", "", False, "", "")
+                            NuevoArticulo.CargarDatosDesdeColumna(CodigoLeido, clsDatosArticulo.ColumnasDatos.CodBarras, clsDatosArticulo.TiposBusquedas.Identica, "", "", "", "", txtNCliente.Text, "", "", False, "", "")
 
                             If NuevoArticulo.NArticulo <> 0 Then
 
@@ -193,7 +192,7 @@ Partial Public Class frmDetalleFactura
                                 CalcularTotal()
                             Else
 
-                                NuevoArticulo.CargarDatosDesdeColumna(cbArticulo, clsDatosArticulo.ColumnasDatos.CodBarras2, clsDatosArticulo.TiposBusquedas.Identica, "", "", "", "", txtNCliente.Text, "", "", False, "", "")
+                                NuevoArticulo.CargarDatosDesdeColumna(CodigoLeido, clsDatosArticulo.ColumnasDatos.CodBarras2, clsDatosArticulo.TiposBusquedas.Identica, "", "", "", "", txtNCliente.Text, "", "", False, "", "")
                                 If NuevoArticulo.NArticulo <> 0 Then
 
                                     NuevoArticulo.NMedida = NuevoArticulo.NMedidaVentaDefecto
@@ -208,7 +207,7 @@ Partial Public Class frmDetalleFactura
                             End If
                         Case clsAplicacion.TipoLect.SoloRC1Ini_Fin
 
-                            nc = ""
+                            ReferenciaLeida = ""
                             cantidad = ""
                             nCantidad = 0
                             busqueda = ""
@@ -218,12 +217,12 @@ Partial Public Class frmDetalleFactura
                             ' only when the code reaches its end position; otherwise it stays
                             ' empty, and the lookup with an empty reference is expected to find
                             ' nothing.
-                            If cbArticulo.Length >= config.RefFinCB Then
-                                nc = Mid(cbArticulo, config.RefIniCB, config.RefFinCB - config.RefIniCB + 1)
+                            If CodigoLeido.Length >= config.RefFinCB Then
+                                ReferenciaLeida = Mid(CodigoLeido, config.RefIniCB, config.RefFinCB - config.RefIniCB + 1)
                             End If
 
-                            If cbArticulo.Length >= config.CantFinCB Then
-                                cantidad = Mid(cbArticulo, config.CantIniCB, config.CantFinCB - config.CantIniCB + 1)
+                            If CodigoLeido.Length >= config.CantFinCB Then
+                                cantidad = Mid(CodigoLeido, config.CantIniCB, config.CantFinCB - config.CantIniCB + 1)
                             End If
 
                             If config.CantDecCB < cantidad.Length Then
@@ -237,12 +236,12 @@ Partial Public Class frmDetalleFactura
                                 Double.TryParse(Mid(cantidad, 1, cantidad.Length - config.CantDecCB) & "," & Microsoft.VisualBasic.Right(cantidad, config.CantDecCB), nCantidad)
                             End If
 
-                            If cbArticulo.Length >= config.ConcFinCB Then
-                                busqueda = Mid(cbArticulo, config.ConcIniCB, config.ConcFinCB - config.ConcIniCB + 1)
+                            If CodigoLeido.Length >= config.ConcFinCB Then
+                                busqueda = Mid(CodigoLeido, config.ConcIniCB, config.ConcFinCB - config.ConcIniCB + 1)
                             End If
 
                             NuevoArticulo1 = New clsDatosArticulo
-                            NuevoArticulo1.CargarDatosDesdeColumna(nc, clsDatosArticulo.ColumnasDatos.Referencia, clsDatosArticulo.TiposBusquedas.Identica, "", "", "", "", txtNCliente.Text, "", "", False, "", "")
+                            NuevoArticulo1.CargarDatosDesdeColumna(ReferenciaLeida, clsDatosArticulo.ColumnasDatos.Referencia, clsDatosArticulo.TiposBusquedas.Identica, "", "", "", "", txtNCliente.Text, "", "", False, "", "")
                             If NuevoArticulo1.NArticulo <> 0 Then
 
                                 encontrado = False
@@ -250,11 +249,11 @@ Partial Public Class frmDetalleFactura
                                 ' colour and size, and its quantity is added there. Exit For stops
                                 ' after that line, so duplicate lines already in the grid are
                                 ' never both increased.
-                                For Each z In Me.dgConceptos.Rows
-                                    If ExtraeCampo(z.Cells(Me.cReferencia.Name).Value, "", "dd/MM/yy") = NuevoArticulo1.Referencia And ExtraeCampo(z.Cells(Me.cColor.Name).Value, "", "dd/MM/yy") = NuevoArticulo1.Color And ExtraeCampo(z.Cells(Me.cTalla.Name).Value, "", "dd/MM/yy") = NuevoArticulo1.Talla Then
-                                        z.Cells(Me.cCantidad.Name).Value = TextoNumerico(z.Cells(Me.cCantidad.Name).Value, "0", -1, False) + nCantidad
+                                For Each filaConcepto In Me.dgConceptos.Rows
+                                    If ExtraeCampo(filaConcepto.Cells(Me.cReferencia.Name).Value, "", "dd/MM/yy") = NuevoArticulo1.Referencia And ExtraeCampo(filaConcepto.Cells(Me.cColor.Name).Value, "", "dd/MM/yy") = NuevoArticulo1.Color And ExtraeCampo(filaConcepto.Cells(Me.cTalla.Name).Value, "", "dd/MM/yy") = NuevoArticulo1.Talla Then
+                                        filaConcepto.Cells(Me.cCantidad.Name).Value = TextoNumerico(filaConcepto.Cells(Me.cCantidad.Name).Value, "0", -1, False) + nCantidad
                                         encontrado = True
-                                        ValidarDatosFila(z.Index)
+                                        ValidarDatosFila(filaConcepto.Index)
                                         CalcularTotal()
                                         Exit For
                                     End If
@@ -278,27 +277,27 @@ Partial Public Class frmDetalleFactura
                                 End If
                             End If
                         Case clsAplicacion.TipoLect.VariosRC1
-                            serieLote1 = ""
+                            ReferenciaLeida1 = ""
                             nCantidad1 = 0
-                            If cbArticulo.Contains(config.SeparadorCB) Then
+                            If CodigoLeido.Contains(config.SeparadorCB) Then
                                 ' Split indices are zero-based, so Length - 1 must reach both
                                 ' indices before either is read. For example, with separator ";",
                                 ' IndiceRefCB = 0 and IndiceCantCB = 1, "REF01;5" gives reference
                                 ' "REF01" and quantity 5.
-                                If cbArticulo.Split(config.SeparadorCB).Length - 1 >= config.IndiceCantCB And cbArticulo.Split(config.SeparadorCB).Length - 1 >= config.IndiceRefCB Then
-                                    serieLote1 = cbArticulo.Split(config.SeparadorCB)(config.IndiceRefCB)
-                                    nCantidad1 = TextoNumerico(cbArticulo.Split(config.SeparadorCB)(config.IndiceCantCB), "0", -1, False)
+                                If CodigoLeido.Split(config.SeparadorCB).Length - 1 >= config.IndiceCantCB And CodigoLeido.Split(config.SeparadorCB).Length - 1 >= config.IndiceRefCB Then
+                                    ReferenciaLeida1 = CodigoLeido.Split(config.SeparadorCB)(config.IndiceRefCB)
+                                    nCantidad1 = TextoNumerico(CodigoLeido.Split(config.SeparadorCB)(config.IndiceCantCB), "0", -1, False)
 
                                     NuevoArticulo2 = New clsDatosArticulo
-                                    NuevoArticulo2.CargarDatosDesdeColumna(serieLote1, clsDatosArticulo.ColumnasDatos.Referencia, clsDatosArticulo.TiposBusquedas.Identica, "", "", "", "", txtNCliente.Text, "", "", False, "", "")
+                                    NuevoArticulo2.CargarDatosDesdeColumna(ReferenciaLeida1, clsDatosArticulo.ColumnasDatos.Referencia, clsDatosArticulo.TiposBusquedas.Identica, "", "", "", "", txtNCliente.Text, "", "", False, "", "")
                                     If NuevoArticulo2.NArticulo <> 0 Then
 
                                         encontrado1 = False
-                                        For Each z1 In Me.dgConceptos.Rows
-                                            If ExtraeCampo(z1.Cells(Me.cReferencia.Name).Value, "", "dd/MM/yy") = NuevoArticulo2.Referencia And ExtraeCampo(z1.Cells(Me.cColor.Name).Value, "", "dd/MM/yy") = NuevoArticulo2.Color And ExtraeCampo(z1.Cells(Me.cTalla.Name).Value, "", "dd/MM/yy") = NuevoArticulo2.Talla Then
-                                                z1.Cells(Me.cCantidad.Name).Value = TextoNumerico(z1.Cells(Me.cCantidad.Name).Value, "0", -1, False) + nCantidad1
+                                        For Each filaConcepto1 In Me.dgConceptos.Rows
+                                            If ExtraeCampo(filaConcepto1.Cells(Me.cReferencia.Name).Value, "", "dd/MM/yy") = NuevoArticulo2.Referencia And ExtraeCampo(filaConcepto1.Cells(Me.cColor.Name).Value, "", "dd/MM/yy") = NuevoArticulo2.Color And ExtraeCampo(filaConcepto1.Cells(Me.cTalla.Name).Value, "", "dd/MM/yy") = NuevoArticulo2.Talla Then
+                                                filaConcepto1.Cells(Me.cCantidad.Name).Value = TextoNumerico(filaConcepto1.Cells(Me.cCantidad.Name).Value, "0", -1, False) + nCantidad1
                                                 encontrado1 = True
-                                                ValidarDatosFila(z1.Index)
+                                                ValidarDatosFila(filaConcepto1.Index)
                                                 CalcularTotal()
                                                 Exit For
                                             End If
@@ -398,7 +397,7 @@ Partial Public Class frmDetalleFactura
         End If
     End Sub
 
-    Private Sub btnBuscarRegimenEstadistico_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarRegimenEstadisticoIntrastat.Click
+    Private Sub btnBuscarRegimenEstadisticoIntrastat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarRegimenEstadisticoIntrastat.Click
         Dim NuevoFormulario As New dlgBuscador
         Dim NuevoRESI As clsRegimenEstadisticoIntrastat
 
@@ -434,7 +433,7 @@ Partial Public Class frmDetalleFactura
         lbNombreIncotermIntrastat.Text = ""
     End Sub
 
-    Private Sub btnBorrarRegimenEstadistico_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBorrarRegimenEstadisticoIntrastat.Click
+    Private Sub btnBorrarRegimenEstadisticoIntrastat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBorrarRegimenEstadisticoIntrastat.Click
         lbNRegimenEstadisticoIntrastat.Text = ""
         lbNombreRegimenEstadisticoIntrastat.Text = ""
     End Sub
@@ -498,7 +497,6 @@ Partial Public Class frmDetalleFactura
 
     Private Sub btnCancelarEntregas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelarEntregas.Click
         Dim edAuxiliar As dlgSeleccionarEntregaACuenta
-        Dim BgColor As System.Drawing.Color
 
 
         If dgVencimientos.SelectedCells.Count > 0 Then
