@@ -207,7 +207,6 @@ Partial Public Class dlgPresupuesto
 
         'Mostramos el buscador de artículos
         Dim dlg As New dlgBuscadorArticulos
-        Dim Datos As New DataSet
 
         dlg.Owner = Me
         dlg.ShowDialog()

@@ -267,7 +267,6 @@ Partial Public Class dlgPresupuesto
     Private Sub btnBuscarRepresentante_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarRepresentante.Click
 
         Dim dlgBuscadorTemporal As New dlgBuscador
-        Dim dtsTemporal As New DataSet
 
         dlgBuscadorTemporal.Owner = Me
         dlgBuscadorTemporal.TipoBuscador = dlgBuscador.Buscadores.Representantes
@@ -306,7 +305,7 @@ Partial Public Class dlgPresupuesto
         ActualizarDatosControles()
     End Sub
 
-    Private Sub cbTarifas_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbTarifas.SelectedIndexChanged
+    Private Sub cbTarifas_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbTarifas.SelectedIndexChanged
         If BloqueoCalculos Then Exit Sub
         CambioTarifaDivisa()
     End Sub

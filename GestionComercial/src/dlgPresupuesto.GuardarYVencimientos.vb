@@ -282,12 +282,12 @@ Partial Public Class dlgPresupuesto
             dlgListado.ShowDialog()
             If dlgListado.ok Then clsPresupuesto.Imprimir(cbSerie.Text & lbCodigo.Text, True, dlgListado.NDiseño, True, False, Nothing)
         Else
-            Dim frmCapas As New dlgTipoListadoPresupuesto
+            Dim dlgListado As New dlgTipoListadoPresupuesto
 
-            frmCapas.Owner = Me
-            frmCapas.NDiseño = clsDiseñosImpresion.CargarDiseñoCliente(txtNCliente.Text)
-            frmCapas.ShowDialog()
-            If frmCapas.ok Then clsPresupuesto.Imprimir(cbSerie.Text & lbCodigo.Text, True, frmCapas.NDiseño, True, False, Nothing)
+            dlgListado.Owner = Me
+            dlgListado.NDiseño = clsDiseñosImpresion.CargarDiseñoCliente(txtNCliente.Text)
+            dlgListado.ShowDialog()
+            If dlgListado.ok Then clsPresupuesto.Imprimir(cbSerie.Text & lbCodigo.Text, True, dlgListado.NDiseño, True, False, Nothing)
         End If
 
     End Sub
@@ -367,7 +367,6 @@ Partial Public Class dlgPresupuesto
 
     Private Sub btnBuscarTransportista_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarTransportista.Click
         Dim frmB As New dlgBuscador
-        Dim rsDatos As New DataSet
 
         frmB.Owner = Me
         frmB.TipoBuscador = dlgBuscador.Buscadores.Transportistas
@@ -557,7 +556,6 @@ Partial Public Class dlgPresupuesto
 
         'Comprobamos que el cliente esté identificado
         Dim rsCliente As New DataSet
-        Dim vlocEstado As clsPresupuesto.Estados
 
         ' An instalment can only be added once the customer number exists in the Clientes table.
         ModuloComun.ConsultaSQL("SELECT * FROM Clientes WHERE NCliente='" & txtNCliente.Text.Replace("'", "''") & "'", rsCliente)

@@ -292,7 +292,7 @@ Partial Public Class dlgPresupuesto
     ''' Order matters here. Module flags and configuration set column visibility before
     ''' CargarConfiguracionTabla copies it into the header menu.
     ''' </summary>
-    Private Sub dlgPresupuestos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgPresupuesto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Presupuesto = New clsPresupuesto
         ConfiguracionVersionModulos()
         CargaValoresPredeterminados()

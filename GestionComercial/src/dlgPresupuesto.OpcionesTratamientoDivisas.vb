@@ -318,13 +318,13 @@ Partial Public Class dlgPresupuesto
                         ' Offering the sale price makes sense only if the offer is active and
                         ' differs from the current price. The list price is offered only if it is
                         ' non-zero and differs from the current price.
-                        If OfAct And CDec(PrO) <> CDec(Pr) Then
+                        If OfAct And PrO <> Pr Then
                             miCargarPrecioOfertaTarifa.Enabled = True
                         Else
                             miCargarPrecioOfertaTarifa.Enabled = False
                         End If
 
-                        If CDec(PrT) <> CDec(Pr) And CDec(PrT) <> 0 Then
+                        If PrT <> Pr And PrT <> 0 Then
                             miCargarPrecioOriginalTarifa.Enabled = True
                         Else
                             miCargarPrecioOriginalTarifa.Enabled = False
@@ -367,27 +367,27 @@ Partial Public Class dlgPresupuesto
                 Select Case Apl.TipoLecturaCB
                     Case clsAplicacion.TipoLect.Referencia
                         Dim Nfila As Integer
-                        Dim Dt As New clsDatosArticulo
+                        Dim DatosArticulo As New clsDatosArticulo
                         ' The code must match exactly. The second barcode column is tried only
                         ' when the first finds nothing, and a code found in neither is ignored
                         ' without a message.
-                        Dt.CargarDatosDesdeColumna(DL, clsDatosArticulo.ColumnasDatos.CodBarras, clsDatosArticulo.TiposBusquedas.Identica, "", "", "", "", txtNCliente.Text, "", "", False, "", "")
-                        If Not Dt.NArticulo = 0 Then
+                        DatosArticulo.CargarDatosDesdeColumna(DL, clsDatosArticulo.ColumnasDatos.CodBarras, clsDatosArticulo.TiposBusquedas.Identica, "", "", "", "", txtNCliente.Text, "", "", False, "", "")
+                        If Not DatosArticulo.NArticulo = 0 Then
                             ' The article's default sale unit and quantity are set before the row
                             ' is filled, so the new line uses them.
-                            Dt.NMedida = Dt.NMedidaVentaDefecto
-                            Dt.CantidadMedida = Dt.CantidadMedidaVentaDefecto
+                            DatosArticulo.NMedida = DatosArticulo.NMedidaVentaDefecto
+                            DatosArticulo.CantidadMedida = DatosArticulo.CantidadMedidaVentaDefecto
                             Nfila = NuevaFilaConceptos()
-                            AsignarDatosFilaConceptos(Nfila, Dt, "1", "")
+                            AsignarDatosFilaConceptos(Nfila, DatosArticulo, "1", "")
                             ValidarDatosFila(Nfila)
                             CalcularTotal()
                         Else
-                            Dt.CargarDatosDesdeColumna(DL, clsDatosArticulo.ColumnasDatos.CodBarras2, clsDatosArticulo.TiposBusquedas.Identica, "", "", "", "", txtNCliente.Text, "", "", False, "", "")
-                            If Not Dt.NArticulo = 0 Then
-                                Dt.NMedida = Dt.NMedidaVentaDefecto
-                                Dt.CantidadMedida = Dt.CantidadMedidaVentaDefecto
+                            DatosArticulo.CargarDatosDesdeColumna(DL, clsDatosArticulo.ColumnasDatos.CodBarras2, clsDatosArticulo.TiposBusquedas.Identica, "", "", "", "", txtNCliente.Text, "", "", False, "", "")
+                            If Not DatosArticulo.NArticulo = 0 Then
+                                DatosArticulo.NMedida = DatosArticulo.NMedidaVentaDefecto
+                                DatosArticulo.CantidadMedida = DatosArticulo.CantidadMedidaVentaDefecto
                                 Nfila = NuevaFilaConceptos()
-                                AsignarDatosFilaConceptos(Nfila, Dt, "1", "")
+                                AsignarDatosFilaConceptos(Nfila, DatosArticulo, "1", "")
                                 ValidarDatosFila(Nfila)
                                 CalcularTotal()
                             End If
@@ -408,13 +408,13 @@ Partial Public Class dlgPresupuesto
                         ' no longer than CantDecCB, or is not a number, NumC stays 0.
                         If Apl.CantDecCB < Cantidad.Length Then Double.TryParse(Mid(Cantidad, 1, Cantidad.Length - Apl.CantDecCB) & "," & Strings.Right(Cantidad, Apl.CantDecCB), NumC)
                         If DL.Length >= Apl.ConcFinCB Then Concepto = Mid(DL, Apl.ConcIniCB, Apl.ConcFinCB - Apl.ConcIniCB + 1)
-                        Dim Dt As New clsDatosArticulo
-                        Dt.CargarDatosDesdeColumna(Referencia, clsDatosArticulo.ColumnasDatos.Referencia, clsDatosArticulo.TiposBusquedas.Identica, "", "", "", "", txtNCliente.Text, "", "", False, "", "")
-                        If Not Dt.NArticulo = 0 Then
-                            Dt.NMedida = Dt.NMedidaVentaDefecto
-                            Dt.CantidadMedida = Dt.CantidadMedidaVentaDefecto
+                        Dim DatosArticulo As New clsDatosArticulo
+                        DatosArticulo.CargarDatosDesdeColumna(Referencia, clsDatosArticulo.ColumnasDatos.Referencia, clsDatosArticulo.TiposBusquedas.Identica, "", "", "", "", txtNCliente.Text, "", "", False, "", "")
+                        If Not DatosArticulo.NArticulo = 0 Then
+                            DatosArticulo.NMedida = DatosArticulo.NMedidaVentaDefecto
+                            DatosArticulo.CantidadMedida = DatosArticulo.CantidadMedidaVentaDefecto
                             Dim Nfila As Integer = NuevaFilaConceptos()
-                            AsignarDatosFilaConceptos(Nfila, Dt, CStr(NumC), "")
+                            AsignarDatosFilaConceptos(Nfila, DatosArticulo, CStr(NumC), "")
                             ValidarDatosFila(Nfila)
                             ' The scanned concept text is added after the row has been filled and
                             ' validated, so it extends the article name instead of replacing it.
