@@ -7,29 +7,22 @@ Imports CrystalDecisions.CrystalReports.Engine
 Partial Public Class dlgPedido
     Inherits System.Windows.Forms.Form
 
-#Region "esEntero"
+#Region "Control de edición"
     ''' <summary>
     ''' Kept so the TextChanged handlers attached to the grid's editing control can be detached in
     ''' CellEndEdit.
     ''' </summary>
     Private EditingControlTexto As DataGridViewTextBoxEditingControl
 #End Region
-    ''' <summary>
-    ''' The local names do not match what they hold: Talla takes the row Tag (the article number),
-    ''' Color takes the size cell and Modelo the colour cell. They are passed in that order to the
-    ''' lookup.
-    ''' </summary>
     Private Sub dgConceptos_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgConceptos.CellClick
         If e.RowIndex >= 0 Then
-            Dim Talla As String = dgConceptos.Rows(e.RowIndex).Tag
-            Dim Color As String = dgConceptos.Rows(e.RowIndex).Cells(cTalla.Name).Value
-            Dim Modelo As String = dgConceptos.Rows(e.RowIndex).Cells(cColor.Name).Value
-            Dim NumeroUnidades As Decimal = TextoNumerico(dgConceptos.Rows(e.RowIndex).Cells(cCantidadMedida.Name).Value, "1", -1, False)
-            Dim Unidades As Decimal = TextoNumerico(dgConceptos.Rows(e.RowIndex).Cells(cCantidad.Name).Value, "0", -1, False)
+            Dim NArticulo As String = dgConceptos.Rows(e.RowIndex).Tag
+            Dim Talla As String = dgConceptos.Rows(e.RowIndex).Cells(cTalla.Name).Value
+            Dim Color As String = dgConceptos.Rows(e.RowIndex).Cells(cColor.Name).Value
             Dim Medida As String = dgConceptos.Rows(e.RowIndex).Cells(CMedida.Name).Value
 
             Dim Articulo As New clsDatosArticulo
-            Articulo.CargarDatosDesdeColumna(Talla, clsDatosArticulo.ColumnasDatos.NArticulo, clsDatosArticulo.TiposBusquedas.Identica, Color, Modelo, Medida, "", "", "", "", False, "", "")
+            Articulo.CargarDatosDesdeColumna(NArticulo, clsDatosArticulo.ColumnasDatos.NArticulo, clsDatosArticulo.TiposBusquedas.Identica, Talla, Color, Medida, "", "", "", "", False, "", "")
             ' Only the fee button column opens the fee dialog. Clicks on other columns do nothing
             ' further here.
             If e.ColumnIndex = dgConceptos.Columns(cTasas.Name).Index Then
@@ -45,7 +38,7 @@ Partial Public Class dlgPedido
                     End If
                     f.tipoDocumento = 1
                     f.codigo = cbSerie.Text & lbCodigo.Text
-                    f.NArticulo = Talla
+                    f.NArticulo = NArticulo
                     f.Referencia = dgConceptos.Rows(e.RowIndex).Cells(cReferencia.Name).Value
                     f.Nombre = dgConceptos.Rows(e.RowIndex).Cells(cArticulo.Name).Value
                     f.ShowDialog()
@@ -58,7 +51,7 @@ Partial Public Class dlgPedido
                             If Not CDbl(fila.Cells(f.cPrecio.Name).Value) = 0.0 Then
                                 ' Each fee row stores the article number and the grid row index.
                                 ' This ties the fees to the row's position in the grid.
-                                Tablas.AddTasasDocumentosRow(Talla, fila.Cells(f.cNombre.Name).Tag, fila.Cells(f.cNombre.Name).Value, fila.Cells(f.cPrecio.Name).Value, e.RowIndex)
+                                Tablas.AddTasasDocumentosRow(NArticulo, fila.Cells(f.cNombre.Name).Tag, fila.Cells(f.cNombre.Name).Value, fila.Cells(f.cPrecio.Name).Value, e.RowIndex)
                             End If
                         Next
                         ' The whole fee table in the Tag is replaced. If the dialog is cancelled,

@@ -7,7 +7,7 @@ Partial Public Class dlgPedido
 
 #Region "Eventos formularios"
 
-    Private Sub frmArticulosPedidos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub dlgPedido_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' The control box is hidden after every resize, so the form can only be closed with
         ' btnCerrar, which is disabled while editing.
         Me.ControlBox = False

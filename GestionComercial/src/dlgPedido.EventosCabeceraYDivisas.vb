@@ -217,7 +217,7 @@ Partial Public Class dlgPedido
 #End Region
 
 
-    Private Sub ToolStripButton1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnGenerarPedidoProveedor.Click
+    Private Sub btnGenerarPedidoProveedor_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnGenerarPedidoProveedor.Click
         Dim dlgGenerarPedidos As dlgGenerarPedidosProveedor
         Dim i As Integer
         Dim FilaCopiarPedido As dsAplicacion.DetallePedidoSalidaRow

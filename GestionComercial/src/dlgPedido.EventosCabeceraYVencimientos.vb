@@ -13,7 +13,6 @@ Partial Public Class dlgPedido
 
     Private Sub btnBuscarTransportista_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarTransportista.Click
         Dim dlg As New dlgBuscador
-        Dim dslocal As New DataSet
         dlg.Owner = Me
         dlg.TipoBuscador = dlgBuscador.Buscadores.Transportistas
         dlg.ShowDialog()
@@ -143,8 +142,8 @@ Partial Public Class dlgPedido
                 Case cTotal.Index, cTotalDivisa.Index
                     ' A detached row from a new table is used only to carry the two amounts into
                     ' the calculation. It is never added to any table.
-                    Dim mit As New dsAplicacion.VencimientosDataTable
-                    Dim row As dsAplicacion.VencimientosRow = mit.NewRow
+                    Dim dtVencimientos As New dsAplicacion.VencimientosDataTable
+                    Dim row As dsAplicacion.VencimientosRow = dtVencimientos.NewRow
 
                     'CONVERTIR EN VALOR NUMÉRICO
                     row.Total = TextoNumerico(ExtraeCampo(dgVencimientos.Rows(e.RowIndex).Cells(cTotal.Name).Value, 0, "dd/MM/yy"), "0", -1, False)
@@ -239,13 +238,13 @@ Partial Public Class dlgPedido
             MsgBox("Debe seleccionar un cliente válido", MsgBoxStyle.Information)
         Else
             'Añadimos una fila vacia y la actualizamos con el mismo código que la anterior
-            Dim r As Integer = dgVencimientos.Rows.Add()
-            dgVencimientos.Rows(r).Cells(cNumero.Name).Value = dgVencimientos.Rows.Count
+            Dim NFila As Integer = dgVencimientos.Rows.Add()
+            dgVencimientos.Rows(NFila).Cells(cNumero.Name).Value = dgVencimientos.Rows.Count
             ' New lines default to the delivery date, a zero amount and the cash class. The user
             ' edits them afterwards.
-            dgVencimientos.Rows(r).Cells(cFecha.Name).Value = Format(dtFechaEntrega.Value, "dd/MM/yyyy")
-            dgVencimientos.Rows(r).Cells(cTotal.Name).Value = 0
-            dgVencimientos.Rows(r).Cells(cClase.Name).Value = clsAlbaranSalida.NombreClaseVencimiento(clsAlbaranSalida.ClasesVencimientos.Contado)
+            dgVencimientos.Rows(NFila).Cells(cFecha.Name).Value = Format(dtFechaEntrega.Value, "dd/MM/yyyy")
+            dgVencimientos.Rows(NFila).Cells(cTotal.Name).Value = 0
+            dgVencimientos.Rows(NFila).Cells(cClase.Name).Value = clsAlbaranSalida.NombreClaseVencimiento(clsAlbaranSalida.ClasesVencimientos.Contado)
 
             TotalVencimientos()
 
@@ -253,7 +252,7 @@ Partial Public Class dlgPedido
     End Sub
 
     Private Sub btnEliminarVto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarVto.Click
-        Dim dslocal As New DataSet, nFila As DataGridViewRow
+        Dim dslocal As New DataSet, Fila As DataGridViewRow
 
         ' Same customer check as when adding. Nothing is deleted without a valid customer.
         ConsultaSQL("SELECT NCliente FROM Clientes WHERE NCliente='" & txtNCliente.Text.Replace("'", "''") & "'", dslocal)
@@ -276,8 +275,8 @@ Partial Public Class dlgPedido
 
             ' Renumbers the remaining rows with 1-based positions so the sequence has no gaps
             ' after deletions.
-            For Each nFila In dgVencimientos.Rows
-                nFila.Cells(cNumero.Name).Value = nFila.Index + 1
+            For Each Fila In dgVencimientos.Rows
+                Fila.Cells(cNumero.Name).Value = Fila.Index + 1
             Next
 
             TotalVencimientos()
@@ -386,7 +385,7 @@ Partial Public Class dlgPedido
 
 #Region "Eventos Cambio de IVA General"
 
-    Private Sub cbTipoIVA_SelectedIndexChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbTipoIVA.SelectedIndexChanged
+    Private Sub cbTipoIVA_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbTipoIVA.SelectedIndexChanged
         Dim Fila As DataGridViewRow
 
         ' Overwrites the VAT of every line with the header rate, whether or not per-line VAT is
@@ -448,9 +447,8 @@ Partial Public Class dlgPedido
         dgConceptos.EndEdit() ' forzamos que salga el eliminar situado en la ultima fila.)
 
         Dim dlg As New dlgBuscadorArticulos
-        Dim dslocal As New DataSet
         Dim Art As clsDatosArticulo
-        Dim k As Integer
+        Dim NFila As Integer
 
         dlg.Owner = Me
         dlg.ShowDialog()
@@ -475,20 +473,20 @@ Partial Public Class dlgPedido
                         ' Each line starts with the article's default sale measure and quantity.
                         Art.NMedida = Art.NMedidaVentaDefecto
                         Art.CantidadMedida = Art.CantidadMedidaVentaDefecto
-                        k = NuevaFilaConceptos()
-                        AsignarDatosFilaConceptos(k, Art, fila("Cantidad"), "")
-                        ValidarDatosFila(k)
-                        ComprobarStockDisponibleFila(k, True)
+                        NFila = NuevaFilaConceptos()
+                        AsignarDatosFilaConceptos(NFila, Art, fila("Cantidad"), "")
+                        ValidarDatosFila(NFila)
+                        ComprobarStockDisponibleFila(NFila, True)
 
                     Next
 
                 Else
                     Art.NMedida = Art.NMedidaVentaDefecto
                     Art.CantidadMedida = Art.CantidadMedidaVentaDefecto
-                    k = NuevaFilaConceptos()
-                    AsignarDatosFilaConceptos(k, Art, "", "")
-                    ValidarDatosFila(k)
-                    ComprobarStockDisponibleFila(k, True)
+                    NFila = NuevaFilaConceptos()
+                    AsignarDatosFilaConceptos(NFila, Art, "", "")
+                    ValidarDatosFila(NFila)
+                    ComprobarStockDisponibleFila(NFila, True)
                 End If
 
                 'Recalculamos los Totales

@@ -205,27 +205,27 @@ Partial Public Class dlgPedido
 
     Private Sub btnBuscadorVisual_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscadorVisual.Click
         Dim Index As Integer
-        Dim ddArticulo As New GestionComercial.dlgBuscadorArticulosVisual
-        ddArticulo.NCliente = txtNCliente.Text
-        ddArticulo.Owner = Me
+        Dim BuscadorVisual As New GestionComercial.dlgBuscadorArticulosVisual
+        BuscadorVisual.NCliente = txtNCliente.Text
+        BuscadorVisual.Owner = Me
 
-        If ddArticulo.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        If BuscadorVisual.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim dtCombinaciones As New dsAplicacion.CombinacionesArticuloVariosDataTable
             Dim Datos As New clsDatosArticulo
             ' Loads the picked article without size or colour. Each combination below reloads
             ' Datos with its own size and colour.
-            Datos.CargarDatosDesdeColumna(ddArticulo.Codigo, clsDatosArticulo.ColumnasDatos.NArticulo, clsDatosArticulo.TiposBusquedas.Identica, String.Empty, _
+            Datos.CargarDatosDesdeColumna(BuscadorVisual.Codigo, clsDatosArticulo.ColumnasDatos.NArticulo, clsDatosArticulo.TiposBusquedas.Identica, String.Empty, _
                                           String.Empty, String.Empty, String.Empty, txtNCliente.Text, String.Empty, IIf(Not Aplicacion.FuncionamientoGruposTarifas, _
                                                                                                                         cbTarifas.SelectedValue, String.Empty), _
                                                              False, IIf(Aplicacion.FuncionamientoGruposTarifas, cbTarifas.SelectedValue, String.Empty), _
                                           String.Empty)
-            dtCombinaciones = ddArticulo.CombinacionesSeleccionadas
-            Dim dtMemoria As DataRow
+            dtCombinaciones = BuscadorVisual.CombinacionesSeleccionadas
+            Dim filaCombinacion As DataRow
 
 
-            For Each dtMemoria In dtCombinaciones.Rows
-                Datos.CargarDatosDesdeColumna(dtMemoria.Item("NArticulo"), clsDatosArticulo.ColumnasDatos.NArticulo, clsDatosArticulo.TiposBusquedas.Identica, _
-                                              dtMemoria.Item("Talla"), dtMemoria.Item("Color"), String.Empty, String.Empty, txtNCliente.Text, String.Empty, _
+            For Each filaCombinacion In dtCombinaciones.Rows
+                Datos.CargarDatosDesdeColumna(filaCombinacion.Item("NArticulo"), clsDatosArticulo.ColumnasDatos.NArticulo, clsDatosArticulo.TiposBusquedas.Identica, _
+                                              filaCombinacion.Item("Talla"), filaCombinacion.Item("Color"), String.Empty, String.Empty, txtNCliente.Text, String.Empty, _
                                               IIf(Not Aplicacion.FuncionamientoGruposTarifas, cbTarifas.SelectedValue, String.Empty), _
                                               False, IIf(Aplicacion.FuncionamientoGruposTarifas, cbTarifas.SelectedValue, String.Empty), _
                                               String.Empty)
@@ -239,7 +239,7 @@ Partial Public Class dlgPedido
                     ' A picked combination counts as already in the order when the row Tag equals
                     ' the article number and both size and colour match. Then its quantity
                     ' grows, and no second row is added.
-                    If dgRow.Tag = dtMemoria.Item("NArticulo") And dgRow.Cells(cTalla.Name).Value = dtMemoria.Item("talla") And dgRow.Cells(cColor.Name).Value = dtMemoria.Item("Color") Then
+                    If dgRow.Tag = filaCombinacion.Item("NArticulo") And dgRow.Cells(cTalla.Name).Value = filaCombinacion.Item("talla") And dgRow.Cells(cColor.Name).Value = filaCombinacion.Item("Color") Then
                         bEncontrado = True
                         Exit For
                     End If
@@ -247,7 +247,7 @@ Partial Public Class dlgPedido
                 If bEncontrado Then
                     ' Adds the picked quantity to the row's existing quantity. For example, a row
                     ' with 2 units plus 3 picked becomes 5.
-                    dgRow.Cells(cCantidad.Name).Value = TextoNumerico(dgRow.Cells(cCantidad.Name).Value + CDbl(dtMemoria.Item("Cantidad")))
+                    dgRow.Cells(cCantidad.Name).Value = TextoNumerico(dgRow.Cells(cCantidad.Name).Value + CDbl(filaCombinacion.Item("Cantidad")))
                     ' After Exit For, dgRow still holds the matched row, because it is declared
                     ' outside the loop. Without a match it is not used here, and a new row is
                     ' added instead.
@@ -257,7 +257,7 @@ Partial Public Class dlgPedido
                     Index = NuevaFilaConceptos()
 
                     'cargar datos a la fila
-                    AsignarDatosFilaConceptos(Index, Datos, dtMemoria.Item("Cantidad"), String.Empty)
+                    AsignarDatosFilaConceptos(Index, Datos, filaCombinacion.Item("Cantidad"), String.Empty)
 
                 End If
                 'comprobar datos fila
@@ -290,7 +290,7 @@ Partial Public Class dlgPedido
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub txtFax_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFaxEnvioCliente.TextChanged
+    Private Sub txtFaxEnvioCliente_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFaxEnvioCliente.TextChanged
         FormatoTextBox(sender, 55)
     End Sub
 
@@ -377,7 +377,7 @@ Partial Public Class dlgPedido
     End Sub
 
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReenviar.Click
+    Private Sub btnReenviar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReenviar.Click
         ' Nothing is sent unless the order asks for a copy to the customer or to the
         ' representative.
         If Me.Pedido.EnviarCopiaCliente Or Me.Pedido.EnviarCopiaRepresentante Then
@@ -506,7 +506,7 @@ Partial Public Class dlgPedido
 
 #End Region
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckNuevoCliente.CheckedChanged
+    Private Sub ckNuevoCliente_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckNuevoCliente.CheckedChanged
         txtNCliente.Visible = Not ckNuevoCliente.Checked
         txtCliente.Visible = Not ckNuevoCliente.Checked
         btnBuscar.Visible = Not ckNuevoCliente.Checked

@@ -56,7 +56,7 @@ Partial Public Class dlgPedido
             dgConceptos.Rows(Fila).Cells(cCantidadMedida.Name).Value = DatosArticulo.CantidadMedidaVentaDefecto
         End If
 
-        Dim Cantidad_ As Decimal
+        Dim CantidadMedida As Decimal
         ' With a currency selected, the price is divided by the conversion factor. For example, a
         ' price of 10 with a measure of 6 and a factor of 1.2 gives 50. If the factor is not
         ' positive, the price cell keeps its previous value.
@@ -67,13 +67,13 @@ Partial Public Class dlgPedido
         Else
             dgConceptos.Rows(Fila).Cells(cPrecio.Name).Value = (DatosArticulo.PrecioVenta * CDec(TextoNumerico(dgConceptos.Rows(Fila).Cells(cCantidadMedida.Name).Value, "1", , False))).ToString(Aplicacion.Decimales.DecimCompra)
         End If
-        Cantidad_ = TextoNumerico(dgConceptos.Rows(Fila).Cells(cCantidadMedida.Name).Value, "1", , False)
+        CantidadMedida = TextoNumerico(dgConceptos.Rows(Fila).Cells(cCantidadMedida.Name).Value, "1", , False)
 
         ' This is the unconverted price times the measure quantity, with no division by the
         ' conversion factor.
-        dgConceptos.Rows(Fila).Cells(cPrecioDivisa.Name).Value = (DatosArticulo.PrecioVenta * Cantidad_).ToString(Aplicacion.Decimales.DecimCompra)
-        dgConceptos.Rows(Fila).Cells(cPrecioTarifa.Name).Value = (DatosArticulo.PrecioVentaSinOferta * Cantidad_).ToString(Aplicacion.Decimales.DecimCompra)
-        dgConceptos.Rows(Fila).Cells(cPrecioOfertaTarifa.Name).Value = (DatosArticulo.PrecioVentaOferta * Cantidad_).ToString(Aplicacion.Decimales.DecimCompra)
+        dgConceptos.Rows(Fila).Cells(cPrecioDivisa.Name).Value = (DatosArticulo.PrecioVenta * CantidadMedida).ToString(Aplicacion.Decimales.DecimCompra)
+        dgConceptos.Rows(Fila).Cells(cPrecioTarifa.Name).Value = (DatosArticulo.PrecioVentaSinOferta * CantidadMedida).ToString(Aplicacion.Decimales.DecimCompra)
+        dgConceptos.Rows(Fila).Cells(cPrecioOfertaTarifa.Name).Value = (DatosArticulo.PrecioVentaOferta * CantidadMedida).ToString(Aplicacion.Decimales.DecimCompra)
         dgConceptos.Rows(Fila).Cells(cOfertaActivaTarifa.Name).Value = DatosArticulo.OfertaActiva
         If DatosArticulo.OfertaActiva Then
             dgConceptos.Rows(Fila).Cells(cPrecio.Name).Style.BackColor = Color.Coral
@@ -196,7 +196,6 @@ Partial Public Class dlgPedido
                 Dim CantidadMedidaServirTotales As Decimal = 0
                 Dim CantidadMedidaPrepararTotales As Decimal = 0
                 Dim CantidadMedidaReservadaTotales As Decimal = 0
-                Dim CantPendienteServir As Decimal = 0
                 Dim Descripcion As String = ""
                 If .NArticulo > 0 Then
 

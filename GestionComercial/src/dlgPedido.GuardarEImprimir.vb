@@ -359,17 +359,17 @@ Partial Public Class dlgPedido
 
         Me.Pedido.dtVencimientos = New dsAplicacion.VencimientosDataTable
 
-        Dim drVenciimientos As DataGridViewRow
+        Dim drVencimientos As DataGridViewRow
 
-        For Each drVenciimientos In dgVencimientos.Rows
-            If Not drVenciimientos.IsNewRow Then
+        For Each drVencimientos In dgVencimientos.Rows
+            If Not drVencimientos.IsNewRow Then
                 Me.Pedido.dtVencimientos.AddVencimientosRow( _
-                                CType(TextoNumerico(drVenciimientos.Cells(Me.cNumero.Name).Value, "0", -1, False), Int32), _
-                                CType(drVenciimientos.Cells(Me.cFecha.Name).Value, Date), _
-                                CType(TextoNumerico(drVenciimientos.Cells(Me.cTotal.Name).Value, "0", -1, False), Decimal), _
-                                CType(drVenciimientos.Cells(Me.cClase.Name).Value, String), _
-                                clsAlbaranSalida.NumeroClaseVencimiento(CType(drVenciimientos.Cells(Me.cClase.Name).Value, String)), _
-                                CType(TextoNumerico(drVenciimientos.Cells(Me.cTotalDivisa.Name).Value, "0", -1, False), Decimal), _
+                                CType(TextoNumerico(drVencimientos.Cells(Me.cNumero.Name).Value, "0", -1, False), Int32), _
+                                CType(drVencimientos.Cells(Me.cFecha.Name).Value, Date), _
+                                CType(TextoNumerico(drVencimientos.Cells(Me.cTotal.Name).Value, "0", -1, False), Decimal), _
+                                CType(drVencimientos.Cells(Me.cClase.Name).Value, String), _
+                                clsAlbaranSalida.NumeroClaseVencimiento(CType(drVencimientos.Cells(Me.cClase.Name).Value, String)), _
+                                CType(TextoNumerico(drVencimientos.Cells(Me.cTotalDivisa.Name).Value, "0", -1, False), Decimal), _
                                 "" _
                             )
             End If

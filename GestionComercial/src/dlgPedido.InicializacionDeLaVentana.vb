@@ -32,44 +32,44 @@ Partial Public Class dlgPedido
     Friend WithEvents cOfertaActivaTarifa As System.Windows.Forms.DataGridViewCheckBoxColumn
 
 #Region "Inicializacion de la ventana"
-    Private Sub frmArticulosPedidos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        Dim barraMenu As ToolStripButton = Nothing
+    Private Sub dlgPedido_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        Dim boton As ToolStripButton = Nothing
         Select Case e.KeyCode
             Case Keys.F2
                 ' Each shortcut runs only when its toolbar button is enabled and visible, so the
                 ' keys follow the same state as the buttons.
-                barraMenu = btnNuevo
-                If Not barraMenu Is Nothing Then
-                    If barraMenu.Enabled And barraMenu.Visible Then Nuevo()
+                boton = btnNuevo
+                If Not boton Is Nothing Then
+                    If boton.Enabled And boton.Visible Then Nuevo()
                 End If
             Case Keys.F3
-                barraMenu = btnModificar
-                If Not barraMenu Is Nothing Then
-                    If barraMenu.Enabled And barraMenu.Visible Then Modificar()
+                boton = btnModificar
+                If Not boton Is Nothing Then
+                    If boton.Enabled And boton.Visible Then Modificar()
                 End If
             Case Keys.Escape
                 ' While Cancel is enabled, Escape only cancels, and it does nothing if that button
                 ' is hidden. The window closes only when Cancel is disabled.
                 If btnCancelar.Enabled Then
-                    barraMenu = btnCancelar
-                    If Not barraMenu Is Nothing Then
-                        If barraMenu.Enabled And barraMenu.Visible Then Cancelar()
+                    boton = btnCancelar
+                    If Not boton Is Nothing Then
+                        If boton.Enabled And boton.Visible Then Cancelar()
                     End If
                 Else
-                    barraMenu = btnCerrar
-                    If Not barraMenu Is Nothing Then
-                        If barraMenu.Enabled And barraMenu.Visible Then Me.Close()
+                    boton = btnCerrar
+                    If Not boton Is Nothing Then
+                        If boton.Enabled And boton.Visible Then Me.Close()
                     End If
                 End If
             Case Keys.F4
-                barraMenu = btnGuardar
-                If Not barraMenu Is Nothing Then
-                    If barraMenu.Enabled And barraMenu.Visible Then Guardar()
+                boton = btnGuardar
+                If Not boton Is Nothing Then
+                    If boton.Enabled And boton.Visible Then Guardar()
                 End If
             Case Keys.F5
-                barraMenu = btnImprimir
-                If Not barraMenu Is Nothing Then
-                    If barraMenu.Enabled And barraMenu.Visible Then btnImprimir.PerformClick()
+                boton = btnImprimir
+                If Not boton Is Nothing Then
+                    If boton.Enabled And boton.Visible Then btnImprimir.PerformClick()
                 End If
             Case Keys.F6
                 Return
@@ -311,7 +311,7 @@ Partial Public Class dlgPedido
         Next
         AddHandler contextMenu.ItemClicked, AddressOf MostrarOcultarColumna
     End Sub
-    Private Sub frmArticulosPedidos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgPedido_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Pedido = New clsPedidoSalida
 
         ConfiguracionVersionModulos()
