@@ -61,7 +61,6 @@ Partial Public Class frmDetalleAlbaran
     End Sub
     Private Sub btnBuscarTransportista_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarTransportista.Click
         Dim Buscador As New dlgBuscador
-        Dim dtsBusqueda As New DataSet
         Buscador.Owner = Me
         Buscador.TipoBuscador = GestionComercial.dlgBuscador.Buscadores.Transportistas
 
@@ -408,7 +407,6 @@ Partial Public Class frmDetalleAlbaran
         Dim Art As clsDatosArticulo
 
         Dim Fila As Integer
-        Dim Datos As DataSet
         Dim dtsCombinaciones As dsAplicacion.CombinacionesArticuloDataTable
 
 
@@ -419,7 +417,6 @@ Partial Public Class frmDetalleAlbaran
         Dim Buscador As New dlgBuscadorArticulos
 
 
-        Datos = New DataSet
 
 
         Buscador.Owner = Me

@@ -198,7 +198,6 @@ Partial Public Class frmDetalleAlbaran
 
                                 If DialogoUbicacionesAlbaran.ShowDialog() = DialogResult.OK Then
                                     If DialogoUbicacionesAlbaran.dgUbicaciones.Rows.Count > 0 Then
-                                        Dim i As Integer = 0
                                         Dim UbicacionesSalidaAlbaran() As clsAlbaranSalida.strUbicacionStock
                                         For Each filaUbicacion As DataGridViewRow In DialogoUbicacionesAlbaran.dgUbicaciones.Rows
                                             ' Locations left at zero are dropped. If every row is
@@ -265,7 +264,6 @@ Partial Public Class frmDetalleAlbaran
         Dim PRAplicacion As System.Diagnostics.Process
 
         If System.IO.File.Exists(Application.StartupPath & "\AplicacionesExternas\LectorBasculas.exe") Then
-            PRAplicacion = New System.Diagnostics.Process
             PRAplicacion = Process.Start(Application.StartupPath & "\AplicacionesExternas\LectorBasculas.exe")
             ' Blocks the calling thread until the scale program exits.
             PRAplicacion.WaitForExit()

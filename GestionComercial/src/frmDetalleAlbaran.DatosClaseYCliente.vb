@@ -205,10 +205,8 @@ Partial Public Class frmDetalleAlbaran
     ''' Imprime el albaran
     ''' </summary>
     ''' <param name="Resumen">Tipo listado</param>
-    Private Sub Imprimir2(ByVal Resumen As Boolean, ByVal SinValorar As Boolean)
-        Dim Impre As New DataSetImp
+    Private Sub ImprimirTablaCruzadaAlbaran(ByVal Resumen As Boolean, ByVal SinValorar As Boolean)
         Dim dialog As New PrintDialog
-        Dim lArrayNombresArticulocliente As New ArrayList
 
         dialog.PrinterSettings = New System.Drawing.Printing.PrinterSettings
 
@@ -337,13 +335,13 @@ Partial Public Class frmDetalleAlbaran
                             Fila.Cells(cDto2.Name).Value = Albaran.Descuento2DefectoCliente
                             Fila.Cells(cDto.Name).Value = Albaran.DescuentoDefectoCliente
 
-                            Dim dALbaran As New clsDatosArticulo
-                            dALbaran.CargarDatosDesdeColumna(Fila.Cells(cReferencia.Name).Value, clsDatosArticulo.ColumnasDatos.Referencia, clsDatosArticulo.TiposBusquedas.EmpiezaPor, "", "", "", "", txtNCliente.Text, "", "", False, "", "")
+                            Dim DatosArticulo As New clsDatosArticulo
+                            DatosArticulo.CargarDatosDesdeColumna(Fila.Cells(cReferencia.Name).Value, clsDatosArticulo.ColumnasDatos.Referencia, clsDatosArticulo.TiposBusquedas.EmpiezaPor, "", "", "", "", txtNCliente.Text, "", "", False, "", "")
                             ' Article data is applied only when the reference lookup returns an
                             ' article number above zero. Otherwise the line keeps its current
                             ' data, apart from the new discounts.
-                            If dALbaran.NArticulo > 0 Then
-                                AsignarDatosFilaConceptos(Fila.Index, dALbaran, "", cReferencia.Name, "")
+                            If DatosArticulo.NArticulo > 0 Then
+                                AsignarDatosFilaConceptos(Fila.Index, DatosArticulo, "", cReferencia.Name, "")
                             End If
 
                             CalcularImporteFila(Fila.Index)

@@ -35,11 +35,11 @@ Partial Public Class frmDetalleAlbaran
         End If
 
         ' ---> Contador de riesgo
-        Dim sEstado As New clsAlbaranSalida(Me.Albaran.NAlbaranModificando)
+        Dim AlbaranGuardado As New clsAlbaranSalida(Me.Albaran.NAlbaranModificando)
         ' Only the change against the saved version is checked against the risk. For example, a
         ' note saved at 100.00 and now totalling 150.00 checks an increase of 50.00. A served note
         ' always checks 0.
-        If clsCliente.ExisteRiesgoCliente(txtNCliente.Text, clsAlbaranSalida.PermitirRiesgo, clsCliente.TiposDocumentosCliente.Albaran, IIf(blnServido, 0, Me.Albaran.Total - sEstado.Total), False) Then
+        If clsCliente.ExisteRiesgoCliente(txtNCliente.Text, clsAlbaranSalida.PermitirRiesgo, clsCliente.TiposDocumentosCliente.Albaran, IIf(blnServido, 0, Me.Albaran.Total - AlbaranGuardado.Total), False) Then
             ' Tag works as a latch, so the warning pops up once when the risk is first exceeded.
             ' The latch is cleared again in the Else branch once the risk is back within limits.
             If lbRiesgoExcedido.Tag = False Then
@@ -48,7 +48,7 @@ Partial Public Class frmDetalleAlbaran
 
                 ' With an unchanged total, or a served note, only the label is shown. The decision
                 ' is left to Guardar.
-                If Me.Albaran.Total <> sEstado.Total And Not blnServido Then
+                If Me.Albaran.Total <> AlbaranGuardado.Total And Not blnServido Then
                     ' ---> El albaran al estar servido puede exceder el riesgo
                     ' ---> Se mostrara el mensaje al guardar el albaran
                     MsgBox("Se ha superado el riesgo de este cliente.", MsgBoxStyle.Exclamation)
@@ -283,7 +283,7 @@ Partial Public Class frmDetalleAlbaran
     Private Sub frmDetalleAlbaran_ParentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ParentChanged
     End Sub
 
-    Private Sub frmArticulosPedidos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmDetalleAlbaran_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Me.ControlBox = False
     End Sub
 
@@ -332,7 +332,7 @@ Partial Public Class frmDetalleAlbaran
         Dim dtsCliente As DataSet = New DataSet
         Dim blnValorado As Boolean
         Dim drConcepto As New DataGridViewRow
-        Dim curEA As clsAlbaranSalida
+        Dim AlbaranGuardado As clsAlbaranSalida
         Dim Mensaje As String
 
         '' ----> Comprobar que el cliente existe en la base de datos
@@ -420,11 +420,11 @@ Partial Public Class frmDetalleAlbaran
         If ModuloComun.ExtraeCampo(Me.Albaran.dtDetalleAlbaran.Compute("COUNT(NPedido)", "NPedido<>''"), 0, "dd/MM/yy") <= 0 Then
             If lbRiesgoExcedido.Tag = True Then
                 ' ---> Comprobar si el pedido da resto a riesgo caido.
-                curEA = New clsAlbaranSalida(Me.Albaran.NAlbaranModificando)
+                AlbaranGuardado = New clsAlbaranSalida(Me.Albaran.NAlbaranModificando)
 
                 ' Saving is only questioned when the total differs from the stored version and is
                 ' positive. Resaving an unchanged note never asks.
-                If Me.Albaran.Total <> curEA.Total And Me.Albaran.Total > 0 Then
+                If Me.Albaran.Total <> AlbaranGuardado.Total And Me.Albaran.Total > 0 Then
 
                     ' PermitirRiesgo decides between asking for confirmation and refusing to save.
                     If clsAlbaranSalida.PermitirRiesgo() Then

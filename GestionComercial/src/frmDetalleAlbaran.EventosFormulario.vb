@@ -30,7 +30,7 @@ Partial Public Class frmDetalleAlbaran
     ''' <summary>
     ''' A form's KeyDown only receives keys typed into child controls when KeyPreview is on.
     ''' </summary>
-    Private Sub frmArticulosPedidos_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmDetalleAlbaran_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
         Dim Boton As ToolStripButton = Nothing
 
         Select Case e.KeyCode

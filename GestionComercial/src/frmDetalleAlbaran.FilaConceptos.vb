@@ -8,7 +8,7 @@ Imports CrystalDecisions.ReportSource
 Partial Public Class frmDetalleAlbaran
     Inherits System.Windows.Forms.Form
 
-#Region "Aplicación"
+#Region "Filas de conceptos"
 
 
 #Region "Funciones y procedimientos"

@@ -46,26 +46,26 @@ Partial Public Class frmDetalleAlbaran
 				Albaran.GenerarVencimientos()
 				ActualizarDatosControles()
 				Dim fila As DataGridViewRow
-				Dim narticulo As String
-				Dim cliente As clsDatosArticulo
+				Dim NombreArticulo As String
+				Dim DatosArticulo As clsDatosArticulo
 				Dim Lote, Precio As String
 				For Each fila In dgConceptos.Rows
 					If Not fila.IsNewRow Then
 						' Only rows whose Tag reads as a number greater than zero are reloaded;
 						' all other rows are left as they are.
 						If TextoNumerico(fila.Tag, "0", -1, False) > 0 Then
-							cliente = New clsDatosArticulo
+							DatosArticulo = New clsDatosArticulo
 							' The article code, price and lot are saved before
 							' AsignarDatosFilaConceptos overwrites them with the article defaults,
 							' and then they are written back.
-							narticulo = fila.Cells(cArticulo.Name).Value
+							NombreArticulo = fila.Cells(cArticulo.Name).Value
 							Precio = fila.Cells(cPrecio.Name).Value
 							Lote = fila.Cells(cNLote.Name).Value
-							cliente.CargarDatosDesdeColumna(fila.Tag, clsDatosArticulo.ColumnasDatos.NArticulo, clsDatosArticulo.TiposBusquedas.Identica, _
+							DatosArticulo.CargarDatosDesdeColumna(fila.Tag, clsDatosArticulo.ColumnasDatos.NArticulo, clsDatosArticulo.TiposBusquedas.Identica, _
 															fila.Cells(cTalla.Name).Value, fila.Cells(cColor.Name).Value, fila.Cells(cMedida.Name).Value, "", _
 															txtNCliente.Text, "", "", False, "", "")
-							AsignarDatosFilaConceptos(fila.Index, cliente, "", "", "")
-							fila.Cells(cArticulo.Name).Value = narticulo
+							AsignarDatosFilaConceptos(fila.Index, DatosArticulo, "", "", "")
+							fila.Cells(cArticulo.Name).Value = NombreArticulo
 							fila.Cells(cPrecio.Name).Value = Precio
 							fila.Cells(cNLote.Name).Value = Lote
 							ValidarDatosFila(fila.Index)
@@ -79,7 +79,7 @@ Partial Public Class frmDetalleAlbaran
 		End Try
 	End Sub
 
-	Private Sub dlgPedido_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+	Private Sub frmDetalleAlbaran_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
 		' Enter is swallowed everywhere except in the two multi-line observation boxes, where it
 		' must still start a new line.
 		If (e.KeyChar = Convert.ToChar(Keys.Enter)) Then
@@ -213,7 +213,7 @@ Partial Public Class frmDetalleAlbaran
 			SerieDevolucion = ExtraeCampo(dt.Tables(0).Rows(0)("SerieDevolucionesVentas"), "D", "dd/MM/yy")
 		End If
 	End Sub
-	Private Sub frmArticulosPedidos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub frmDetalleAlbaran_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		Albaran = New clsAlbaranSalida
 		ConfiguracionVersionModulos()
 		CargaValoresPredeterminados()
@@ -230,10 +230,10 @@ Partial Public Class frmDetalleAlbaran
 		If Albaran.NFactura <> "" Then btnModificar.Enabled = False
 		If cbSerie.Items.Count > 0 Then cbSerie.SelectedIndex = 0
 
-		Dim Producto As New clsAplicacion
+		Dim DatosAplicacion As New clsAplicacion
 		' With separate numbering, an order produces a new editable note. In shared numbering the
 		' note takes the order's number.
-		If Not Producto.MismaNumeracion Then
+		If Not DatosAplicacion.MismaNumeracion Then
 			If dtPedidos.Rows.Count > 0 Then
 				'Numeración independiente para pedidos y albaranes
 				Albaran = New clsAlbaranSalida(dtPedidos)

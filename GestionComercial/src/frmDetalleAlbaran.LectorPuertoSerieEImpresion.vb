@@ -8,7 +8,7 @@ Partial Public Class frmDetalleAlbaran
         ' and keeps its timer running.
         If Not Principal.ActiveMdiChild Is Nothing Then
             If Principal.ActiveMdiChild Is Me Then
-                Dim arg, carg, Dato, NuevoCodigo, Referencia, Lote As String
+                Dim CodigoLeido, Referencia, Concepto, NuevoCodigo, TextoCantidad, Lote As String
                 Dim Cant As Double
                 Dim FilaNueva, IndArticulo As Integer
                 Dim ArticuloEncontrado As Boolean
@@ -23,7 +23,7 @@ Partial Public Class frmDetalleAlbaran
                 If LectorPuertoSerie.DatosLeidos <> "" Then
                     ' The raw read is filtered against the listed character set before it is used
                     ' in any lookup or split.
-                    arg = PermitirCaracteres(LectorPuertoSerie.DatosLeidos, "0123456789ABCDEFGHIJKLMNOPQRSTUVWXYZabcdefghijklmnopqrstuvwxyz/*-+,.;:_#@|?¿¡!%$", 1, -1)
+                    CodigoLeido = PermitirCaracteres(LectorPuertoSerie.DatosLeidos, "0123456789ABCDEFGHIJKLMNOPQRSTUVWXYZabcdefghijklmnopqrstuvwxyz/*-+,.;:_#@|?¿¡!%$", 1, -1)
 
                     With New clsAplicacion
                         ' The reading mode comes from the application settings, which are read
@@ -34,7 +34,7 @@ Partial Public Class frmDetalleAlbaran
 
                                 ' A match on the main barcode always adds a new line with quantity
                                 ' 1, even if the same article is already on the note.
-                                datosArticulo.CargarDatosDesdeColumna(arg, _
+                                datosArticulo.CargarDatosDesdeColumna(CodigoLeido, _
                                                             clsDatosArticulo.ColumnasDatos.CodBarras, _
                                                             clsDatosArticulo.TiposBusquedas.Identica, _
                                                             "", "", "", "", txtNCliente.Text, "", "", False, "", "")
@@ -54,7 +54,7 @@ Partial Public Class frmDetalleAlbaran
                                     ' The second barcode column is tried only when the main one
                                     ' finds nothing. Here a line is added only if no line has the
                                     ' same reference, colour and size.
-                                    datosArticulo.CargarDatosDesdeColumna(arg, _
+                                    datosArticulo.CargarDatosDesdeColumna(CodigoLeido, _
                                                                 clsDatosArticulo.ColumnasDatos.CodBarras2, _
                                                                 clsDatosArticulo.TiposBusquedas.Identica, _
                                                                 "", "", "", "", txtNCliente.Text, "", "", False, "", "")
@@ -87,27 +87,26 @@ Partial Public Class frmDetalleAlbaran
 
                             Case clsAplicacion.TipoLect.CODIGO_ARTICULO_CANTIDAD_FRASE
                                 NuevoCodigo = ""
-                                Referencia = ""
+                                TextoCantidad = ""
                                 Cant = 0
-                                Dato = ""
+                                Concepto = ""
 
                                 ' Positions are 1-based, as used by Mid. A field is taken only
                                 ' when the read reaches its end position; otherwise it stays empty
                                 ' or zero. With RefIniCB=1 and RefFinCB=6, "ABC123000250" gives
                                 ' "ABC123".
-                                If arg.Length >= .RefFinCB Then NuevoCodigo = Mid(arg, .RefIniCB, .RefFinCB - .RefIniCB + 1)
-                                ' Referencia holds the quantity digits in this mode.
-                                If arg.Length >= .CantFinCB Then Referencia = Mid(arg, .CantIniCB, .CantFinCB - .CantIniCB + 1)
-                                If arg.Length >= .ConcFinCB Then Dato = Mid(arg, .ConcIniCB, .ConcFinCB - .ConcIniCB + 1)
+                                If CodigoLeido.Length >= .RefFinCB Then NuevoCodigo = Mid(CodigoLeido, .RefIniCB, .RefFinCB - .RefIniCB + 1)
+                                If CodigoLeido.Length >= .CantFinCB Then TextoCantidad = Mid(CodigoLeido, .CantIniCB, .CantFinCB - .CantIniCB + 1)
+                                If CodigoLeido.Length >= .ConcFinCB Then Concepto = Mid(CodigoLeido, .ConcIniCB, .ConcFinCB - .ConcIniCB + 1)
 
                                 ' The last CantDecCB digits are decimals. For example, "000250"
                                 ' with CantDecCB=2 becomes "0002,50", which is 2.5. The comma is
                                 ' read as the decimal separator only under a culture that uses it.
                                 ' If there are no more digits than CantDecCB, or they are no
                                 ' number, the quantity stays 0.
-                                If .CantDecCB < Referencia.Length Then
-                                    Double.TryParse(Mid(Referencia, 1, Referencia.Length - .CantDecCB) + _
-                                                    "," + Microsoft.VisualBasic.Right(Referencia, .CantDecCB), Cant)
+                                If .CantDecCB < TextoCantidad.Length Then
+                                    Double.TryParse(Mid(TextoCantidad, 1, TextoCantidad.Length - .CantDecCB) + _
+                                                    "," + Microsoft.VisualBasic.Right(TextoCantidad, .CantDecCB), Cant)
                                 End If
 
                                 Dim datosArticulo As New clsDatosArticulo
@@ -145,31 +144,31 @@ Partial Public Class frmDetalleAlbaran
                                         ' are added only to a newly created line's description.
                                         ' Lines whose quantity is raised keep their text.
                                         dgConceptos.Rows(FilaNueva).Cells(cArticulo.Name).Value = _
-                                                dgConceptos.Rows(FilaNueva).Cells(cArticulo.Name).Value & " " & .TextoConcepto & Dato
+                                                dgConceptos.Rows(FilaNueva).Cells(cArticulo.Name).Value & " " & .TextoConcepto & Concepto
 
                                         CalcularTotal()
                                     End If
                                 End If
 
                             Case clsAplicacion.TipoLect.CODIGO_INDICE_EXTERNA
-                                carg = ""
+                                Referencia = ""
                                 Cant = 0
 
-                                If arg.Contains(.SeparadorCB) Then
+                                If CodigoLeido.Contains(.SeparadorCB) Then
 
                                     ' Index settings are 1-based, and 0 means the field is not
                                     ' used. "A|B|C" splits into 3 parts, so every index must be 3
                                     ' or less before any part is read.
-                                    If arg.Split(.SeparadorCB).Length - 1 >= .IndiceCantCB - 1 And _
-                                                arg.Split(.SeparadorCB).Length - 1 >= .IndiceRefCB - 1 And _
-                                                arg.Split(.SeparadorCB).Length - 1 >= .IndiceCodCB - 1 And _
-                                                arg.Split(.SeparadorCB).Length - 1 >= .IndiceLoteCB - 1 Then
+                                    If CodigoLeido.Split(.SeparadorCB).Length - 1 >= .IndiceCantCB - 1 And _
+                                                CodigoLeido.Split(.SeparadorCB).Length - 1 >= .IndiceRefCB - 1 And _
+                                                CodigoLeido.Split(.SeparadorCB).Length - 1 >= .IndiceCodCB - 1 And _
+                                                CodigoLeido.Split(.SeparadorCB).Length - 1 >= .IndiceLoteCB - 1 Then
                                         'No hemos utilizado el indice LOTE
 
-                                        If .IndiceCodCB <> 0 Then NuevoCodigo = arg.Split(.SeparadorCB)(.IndiceCodCB - 1)
-                                        If .IndiceLoteCB <> 0 Then Lote = arg.Split(.SeparadorCB)(.IndiceLoteCB - 1)
-                                        If .IndiceRefCB <> 0 Then carg = arg.Split(.SeparadorCB)(.IndiceRefCB - 1)
-                                        If .IndiceCantCB <> 0 Then Cant = TextoNumerico(arg.Split(.SeparadorCB)(.IndiceCantCB - 1), "0", -1, False)
+                                        If .IndiceCodCB <> 0 Then NuevoCodigo = CodigoLeido.Split(.SeparadorCB)(.IndiceCodCB - 1)
+                                        If .IndiceLoteCB <> 0 Then Lote = CodigoLeido.Split(.SeparadorCB)(.IndiceLoteCB - 1)
+                                        If .IndiceRefCB <> 0 Then Referencia = CodigoLeido.Split(.SeparadorCB)(.IndiceRefCB - 1)
+                                        If .IndiceCantCB <> 0 Then Cant = TextoNumerico(CodigoLeido.Split(.SeparadorCB)(.IndiceCantCB - 1), "0", -1, False)
 
                                         If .IndiceCantCB = 0 Then Cant = ObtenerCantidadApliExterna()
 
@@ -177,8 +176,8 @@ Partial Public Class frmDetalleAlbaran
 
                                         ' A reference field takes precedence. Without one, the
                                         ' code field is looked up as an article number.
-                                        If carg <> "" Then
-                                            datosArticulo.CargarDatosDesdeColumna(carg, _
+                                        If Referencia <> "" Then
+                                            datosArticulo.CargarDatosDesdeColumna(Referencia, _
                                                     clsDatosArticulo.ColumnasDatos.Referencia, _
                                                     clsDatosArticulo.TiposBusquedas.Identica, _
                                                     "", "", "", "", txtNCliente.Text, "", "", False, "", "")
@@ -258,9 +257,9 @@ Partial Public Class frmDetalleAlbaran
                     clsAlbaranSalida.Imprimir(cbSerie.Text + lbCodigo.Text, Frm.rbValorado.Checked, True, Frm.NDiseño, True, Nothing, 1, False, ExportFormatType.PortableDocFormat)
                 End If
             Else
-                ' Options other than the line listing go through Imprimir2, using the summary and
+                ' Options other than the line listing go through ImprimirTablaCruzadaAlbaran, using the summary and
                 ' unvalued choices from the dialog.
-                Imprimir2(Frm.ImpresionResumen, Frm.SinValorar)
+                ImprimirTablaCruzadaAlbaran(Frm.ImpresionResumen, Frm.SinValorar)
             End If
         End If
     End Sub
