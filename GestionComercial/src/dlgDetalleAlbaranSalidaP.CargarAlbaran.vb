@@ -14,7 +14,6 @@ Partial Public Class dlgDetalleAlbaranSalidaP
         Dim DatosCabecera As New DataSet
 
         Dim Datos2 As New DataSet
-        Dim Datos3 As New DataTable
 
         Dim DTUbicacionesStock As New DataTable
 
@@ -112,7 +111,6 @@ Partial Public Class dlgDetalleAlbaranSalidaP
             End Select
 
             'Buscamos los datos de la tabla VencimientosAlbaranesSalidaP correspondientes al NAlbaran que se pasa como parámetro
-            Dim Cmd As New SqlClient.SqlDataAdapter("SELECT Numero,Fecha,Total,CASE Clase WHEN 0 THEN 'Talón' WHEN 1 THEN 'Pagaré' WHEN 2 THEN 'Remesa' WHEN 3 THEN 'Contado' WHEN 4 THEN 'Transferencia' END as Clase FROM VencimientosAlbaranesSalidaP WHERE NAlbaran='" & NAlbaranSQL & "' ORDER BY Numero", Conexion)
 
             ConsultaSQL("SELECT Numero,Fecha,Total,CASE Clase WHEN 0 THEN 'Talón' WHEN 1 THEN 'Pagaré' WHEN 2 THEN 'Remesa' WHEN 3 THEN 'Contado' WHEN 4 THEN 'Transferencia' END as Clase FROM VencimientosAlbaranesSalidaP WHERE NAlbaran='" & NAlbaranSQL & "' ORDER BY Numero", DatosCabecera)
             dgVencimientos.Rows.Clear()

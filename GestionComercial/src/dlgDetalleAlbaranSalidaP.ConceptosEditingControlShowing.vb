@@ -23,11 +23,11 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                 ' including an empty one, falls through to finished-goods lists.
                 Dim Origen = ExtraeCampo(dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value, cbOrigenDefecto.Text)
                 If Origen = "Mat. Prima" Then
-                    Dim strSQLReferencias As DataTable = clsMateriasPrimas.CargarTablaReferenciasMateriaPrima()
-                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLReferencias)
+                    Dim tablaReferencias As DataTable = clsMateriasPrimas.CargarTablaReferenciasMateriaPrima()
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, tablaReferencias)
                 Else
-                    Dim strSQLReferencias As DataTable = clsDatosArticulo.CargarTablaReferenciasArticulos()
-                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLReferencias)
+                    Dim tablaReferencias As DataTable = clsDatosArticulo.CargarTablaReferenciasArticulos()
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, tablaReferencias)
                 End If
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
             ElseIf NombreColumna = cCodBarras.Name Then
@@ -39,8 +39,8 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                     ' raw materials have none.
                     EditingControlTexto.AutoCompleteMode = AutoCompleteMode.None
                 Else
-                    Dim strSQLCodBarras As DataTable = clsDatosArticulo.CargarTablaCodBarrasArticulos()
-                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLCodBarras)
+                    Dim tablaCodBarras As DataTable = clsDatosArticulo.CargarTablaCodBarrasArticulos()
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, tablaCodBarras)
                 End If
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
             ElseIf NombreColumna = cCodBarras2.Name Then
@@ -49,8 +49,8 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                 If Origen = "Mat. Prima" Then
                     EditingControlTexto.AutoCompleteMode = AutoCompleteMode.None
                 Else
-                    Dim strSQLCodBarras As DataTable = clsDatosArticulo.CargarTablaCodBarras2Articulos()
-                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLCodBarras)
+                    Dim tablaCodBarras As DataTable = clsDatosArticulo.CargarTablaCodBarras2Articulos()
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, tablaCodBarras)
                 End If
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
             ElseIf NombreColumna = cReferenciaCliente.Name Then
@@ -59,8 +59,8 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                 If Origen = "Mat. Prima" Then
                     EditingControlTexto.AutoCompleteMode = AutoCompleteMode.None
                 Else
-                    Dim strSQLReferencias As DataTable = clsDatosArticulo.CargarTablaReferenciasClienteArticulos("")
-                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLReferencias)
+                    Dim tablaReferencias As DataTable = clsDatosArticulo.CargarTablaReferenciasClienteArticulos("")
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, tablaReferencias)
                 End If
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
             ElseIf NombreColumna = cCodBarrasCliente.Name Then
@@ -69,8 +69,8 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                 If Origen = "Mat. Prima" Then
                     EditingControlTexto.AutoCompleteMode = AutoCompleteMode.None
                 Else
-                    Dim strSQLCodBarras As DataTable = clsDatosArticulo.CargarTablaCodBarrasClienteArticulos("")
-                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLCodBarras)
+                    Dim tablaCodBarras As DataTable = clsDatosArticulo.CargarTablaCodBarrasClienteArticulos("")
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, tablaCodBarras)
                 End If
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
             ElseIf NombreColumna = cReferenciaProveedor.Name Then
@@ -80,33 +80,33 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                     ' Supplier lists are filtered by the supplier number in the header as it is
                     ' when the edit starts. Changing the supplier later does not refresh a list
                     ' already loaded.
-                    Dim strSQLReferencias As DataTable = clsMateriasPrimas.CargarTablaReferenciasProveedorMateriaPrima(txtNProveedor.Text)
-                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLReferencias)
+                    Dim tablaReferencias As DataTable = clsMateriasPrimas.CargarTablaReferenciasProveedorMateriaPrima(txtNProveedor.Text)
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, tablaReferencias)
                 Else
-                    Dim strSQLReferencias As DataTable = clsDatosArticulo.CargarTablaReferenciasProveedorArticulos(txtNProveedor.Text)
-                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLReferencias)
+                    Dim tablaReferencias As DataTable = clsDatosArticulo.CargarTablaReferenciasProveedorArticulos(txtNProveedor.Text)
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, tablaReferencias)
                 End If
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
             ElseIf NombreColumna = cCodBarrasProveedor.Name Then
                 EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
                 Dim Origen = ExtraeCampo(dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value, cbOrigenDefecto.Text)
                 If Origen = "Mat. Prima" Then
-                    Dim strSQLCodBarras As DataTable = clsMateriasPrimas.CargarTablaCodBarrasProveedorMateriaPrima(txtNProveedor.Text)
-                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLCodBarras)
+                    Dim tablaCodBarras As DataTable = clsMateriasPrimas.CargarTablaCodBarrasProveedorMateriaPrima(txtNProveedor.Text)
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, tablaCodBarras)
                 Else
-                    Dim strSQLCodBarras As DataTable = clsDatosArticulo.CargarTablaCodBarrasProveedorArticulos(txtNProveedor.Text)
-                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLCodBarras)
+                    Dim tablaCodBarras As DataTable = clsDatosArticulo.CargarTablaCodBarrasProveedorArticulos(txtNProveedor.Text)
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, tablaCodBarras)
                 End If
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
             ElseIf NombreColumna = cArticulo.Name Then
                 EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
                 Dim Origen = ExtraeCampo(dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value, cbOrigenDefecto.Text)
                 If Origen = "Mat. Prima" Then
-                    Dim strSQLNombres As DataTable = clsMateriasPrimas.CargarTablaNombresMateriaPrima()
-                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLNombres)
+                    Dim tablaNombres As DataTable = clsMateriasPrimas.CargarTablaNombresMateriaPrima()
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, tablaNombres)
                 Else
-                    Dim strSQLNombres As DataTable = clsDatosArticulo.CargarTablaNombresArticulos()
-                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLNombres)
+                    Dim tablaNombres As DataTable = clsDatosArticulo.CargarTablaNombresArticulos()
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, tablaNombres)
                 End If
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
             ElseIf NombreColumna = cTalla.Name Then
@@ -117,8 +117,8 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                 Else
                     ' Sizes are looked up by the row's Tag, so the row must already carry its Tag
                     ' before the size cell is edited.
-                    Dim strSQLTallas As DataTable = clsDatosArticulo.CargarTablaTallas(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag)
-                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLTallas)
+                    Dim tablaTallas As DataTable = clsDatosArticulo.CargarTablaTallas(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag)
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, tablaTallas)
                 End If
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
             ElseIf NombreColumna = cColor.Name Then
@@ -126,11 +126,11 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                 Dim Origen = ExtraeCampo(dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value, cbOrigenDefecto.Text)
                 If Origen = "Mat. Prima" Then
                     ' Colours are keyed on the row's Tag for both origins.
-                    Dim strSQLColores As DataTable = clsMateriasPrimas.CargarTablaColores(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag)
-                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLColores)
+                    Dim tablaColores As DataTable = clsMateriasPrimas.CargarTablaColores(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag)
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, tablaColores)
                 Else
-                    Dim strSQLColores As DataTable = clsDatosArticulo.CargarTablaColores(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag)
-                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLColores)
+                    Dim tablaColores As DataTable = clsDatosArticulo.CargarTablaColores(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag)
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, tablaColores)
                 End If
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
             ElseIf NombreColumna = CMedida.Name Then
@@ -141,25 +141,25 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                 Else
                     ' Measures depend on Tag, size and colour. Fill size and colour first, or the
                     ' list is filtered by empty values.
-                    Dim strSQLMedidas As DataTable = clsDatosArticulo.CargarTablaMedidas(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag, dgConceptos(cTalla.Name, dgConceptos.CurrentCell.RowIndex).Value, dgConceptos(cColor.Name, dgConceptos.CurrentCell.RowIndex).Value)
-                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLMedidas)
+                    Dim tablaMedidas As DataTable = clsDatosArticulo.CargarTablaMedidas(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag, dgConceptos(cTalla.Name, dgConceptos.CurrentCell.RowIndex).Value, dgConceptos(cColor.Name, dgConceptos.CurrentCell.RowIndex).Value)
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, tablaMedidas)
                 End If
                 AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
             ElseIf NombreColumna = cNLote.Name Then
                 EditingControlTexto = CType(e.Control, DataGridViewTextBoxEditingControl)
                 Dim Origen = ExtraeCampo(dgConceptos.Rows(Fila).Cells(cOrigen.Name).Value, cbOrigenDefecto.Text)
                 If Origen = "Mat. Prima" Then
-                    Dim strSQLLotes As DataTable
+                    Dim tablaLotes As DataTable
                     ' Raw-material lots are filtered by Tag and colour only. Size is not passed
                     ' for this origin.
-                    strSQLLotes = clsMateriasPrimas.CargarTablaLotes(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag, dgConceptos(cColor.Name, dgConceptos.CurrentCell.RowIndex).Value)
-                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLLotes)
+                    tablaLotes = clsMateriasPrimas.CargarTablaLotes(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag, dgConceptos(cColor.Name, dgConceptos.CurrentCell.RowIndex).Value)
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, tablaLotes)
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
                 Else
-                    Dim strSQLLotes As DataTable
+                    Dim tablaLotes As DataTable
                     ' Finished-goods lots are filtered by Tag, size and colour.
-                    strSQLLotes = clsDatosArticulo.CargarTablaLotes(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag, dgConceptos(cTalla.Name, dgConceptos.CurrentCell.RowIndex).Value, dgConceptos(cColor.Name, dgConceptos.CurrentCell.RowIndex).Value)
-                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, strSQLLotes)
+                    tablaLotes = clsDatosArticulo.CargarTablaLotes(dgConceptos.Rows(dgConceptos.CurrentCell.RowIndex).Tag, dgConceptos(cTalla.Name, dgConceptos.CurrentCell.RowIndex).Value, dgConceptos(cColor.Name, dgConceptos.CurrentCell.RowIndex).Value)
+                    GenerarAutoCompleteSourceTextBox(EditingControlTexto, tablaLotes)
                     AddHandler EditingControlTexto.TextChanged, AddressOf editingControlCar_TextChanged
                 End If
 
@@ -181,12 +181,12 @@ Partial Public Class dlgDetalleAlbaranSalidaP
     ''' WHERE on NMateriaPrima keeps only joined rows, so an unknown number yields an empty table.
     ''' </summary>
     Public Shared Function CargarTablaColoresMP(ByVal NMateriaPrima As String) As DataTable
-        Dim strSQLColores As New DataTable
+        Dim tablaColores As New DataTable
 
         ' The number is passed through TextoNumerico before being placed in the query text.
-        ConsultaSQL("SELECT Color FROM Colores left outer join MateriasPrimas on MateriasPrimas.NgrupoColores=Colores.NGrupocolores where NMateriaPrima='" & TextoNumerico(NMateriaPrima) & "'", strSQLColores)
+        ConsultaSQL("SELECT Color FROM Colores left outer join MateriasPrimas on MateriasPrimas.NgrupoColores=Colores.NGrupocolores where NMateriaPrima='" & TextoNumerico(NMateriaPrima) & "'", tablaColores)
 
-        Return strSQLColores
+        Return tablaColores
     End Function
 
 

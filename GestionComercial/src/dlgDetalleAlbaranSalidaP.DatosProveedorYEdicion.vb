@@ -5,8 +5,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
     Inherits System.Windows.Forms.Form
 
     Private Sub CargarDatosProveedor()
-        Dim DatosCliente As New DataSet
-        Dim DatosForma As New DataSet
+        Dim DatosProveedor As New DataSet
 
         If txtNProveedor.Text <> "" Then
             ' An exact code is tried first, then the code padded with zeros to six digits. Otherwise
@@ -18,29 +17,29 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                   "TiposIVA ON Proveedores.NIVA = TiposIVA.NIVA " & _
                   " WHERE NProveedor "
             Dim CodigoBuscado As String = Replace(Trim(txtNProveedor.Text), "'", "''")
-            ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado & "'", DatosCliente)
-            If DatosCliente.Tables(0).Rows.Count = 0 Then ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado.PadLeft(6, "0"c) & "'", DatosCliente)
-            If DatosCliente.Tables(0).Rows.Count = 0 Then
-                ConsultaSQL(SQLProveedor & "LIKE '%" & CodigoBuscado & "'", DatosCliente)
+            ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado & "'", DatosProveedor)
+            If DatosProveedor.Tables(0).Rows.Count = 0 Then ConsultaSQL(SQLProveedor & "= '" & CodigoBuscado.PadLeft(6, "0"c) & "'", DatosProveedor)
+            If DatosProveedor.Tables(0).Rows.Count = 0 Then
+                ConsultaSQL(SQLProveedor & "LIKE '%" & CodigoBuscado & "'", DatosProveedor)
             End If
-            If DatosCliente.Tables(0).Rows.Count = 1 Then
+            If DatosProveedor.Tables(0).Rows.Count = 1 Then
                 'recupera los datos del cliente
-                txtNProveedor.Text = ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Codigo"), "", "dd/MM/yy")
-                lblNombre.Text = ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Nombre"), "", "dd/MM/yy")
+                txtNProveedor.Text = ExtraeCampo(DatosProveedor.Tables(0).Rows(0)("Codigo"), "", "dd/MM/yy")
+                lblNombre.Text = ExtraeCampo(DatosProveedor.Tables(0).Rows(0)("Nombre"), "", "dd/MM/yy")
 
-                cbTipoIVA.Text = ExtraeCampo(DatosCliente.Tables(0).Rows(0)("NombreIVA"), "<NINGUNO>", "dd/MM/yy")
-                cbTipoRetencion.Text = ExtraeNombreRetencion(ExtraeCampo(DatosCliente.Tables(0).Rows(0)("NRetencion"), "", "dd/MM/yy"))
+                cbTipoIVA.Text = ExtraeCampo(DatosProveedor.Tables(0).Rows(0)("NombreIVA"), "<NINGUNO>", "dd/MM/yy")
+                cbTipoRetencion.Text = ExtraeNombreRetencion(ExtraeCampo(DatosProveedor.Tables(0).Rows(0)("NRetencion"), "", "dd/MM/yy"))
 
                 ' The stored FPago value is used directly as the combo index, with 0 when null.
                 ' Index 1 is the only one that shows the payment code and its lookup buttons.
-                cbFormaPago.SelectedIndex = ExtraeCampo(DatosCliente.Tables(0).Rows(0)("FPago"), 0, "dd/MM/yy")
+                cbFormaPago.SelectedIndex = ExtraeCampo(DatosProveedor.Tables(0).Rows(0)("FPago"), 0, "dd/MM/yy")
                 If cbFormaPago.SelectedIndex = 1 Then
                     lbNFPago.Visible = True
                     lbFPago.Visible = True
                     btnBuscarFPago.Visible = True
                     btnFPago.Visible = True
-                    lbNFPago.Text = ExtraeCampo(DatosCliente.Tables(0).Rows(0)("CPago"), "", "dd/MM/yy")
-                    lbFPago.Text = ExtraeCampo(DatosCliente.Tables(0).Rows(0)("FormaPago"), "", "dd/MM/yy")
+                    lbNFPago.Text = ExtraeCampo(DatosProveedor.Tables(0).Rows(0)("CPago"), "", "dd/MM/yy")
+                    lbFPago.Text = ExtraeCampo(DatosProveedor.Tables(0).Rows(0)("FormaPago"), "", "dd/MM/yy")
                 Else
                     lbNFPago.Visible = False
                     lbFPago.Visible = False
@@ -52,9 +51,9 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                 ' Predefinido is used instead. If none is marked, index 0 stays.
                 If cbTipoIVA.Items.Count > 0 Then
                     If cbTipoIVA.SelectedIndex = 0 Then
-                        ConsultaSQL("SELECT * FROM TiposIVA WHERE Predefinido=1", DatosCliente)
-                        If DatosCliente.Tables(0).Rows.Count > 0 Then
-                            cbTipoIVA.Text = ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Nombre"), "<NINGUNO>", "dd/MM/yy")
+                        ConsultaSQL("SELECT * FROM TiposIVA WHERE Predefinido=1", DatosProveedor)
+                        If DatosProveedor.Tables(0).Rows.Count > 0 Then
+                            cbTipoIVA.Text = ExtraeCampo(DatosProveedor.Tables(0).Rows(0)("Nombre"), "<NINGUNO>", "dd/MM/yy")
                         Else
                             cbTipoIVA.SelectedIndex = 0
                         End If
@@ -65,9 +64,9 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                 ' Same fallback as for IVA, applied to the withholding type.
                 If cbTipoRetencion.Items.Count > 0 Then
                     If cbTipoRetencion.SelectedIndex = 0 Then
-                        ConsultaSQL("SELECT * FROM TiposRetencion WHERE Predefinido=1", DatosCliente)
-                        If DatosCliente.Tables(0).Rows.Count > 0 Then
-                            cbTipoRetencion.Text = ExtraeCampo(DatosCliente.Tables(0).Rows(0)("Nombre"), "<NINGUNO>", "dd/MM/yy")
+                        ConsultaSQL("SELECT * FROM TiposRetencion WHERE Predefinido=1", DatosProveedor)
+                        If DatosProveedor.Tables(0).Rows.Count > 0 Then
+                            cbTipoRetencion.Text = ExtraeCampo(DatosProveedor.Tables(0).Rows(0)("Nombre"), "<NINGUNO>", "dd/MM/yy")
                         Else
                             cbTipoRetencion.SelectedIndex = 0
                         End If
@@ -229,7 +228,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
 #End Region 'Funciones
 
 #Region "Eventos Formulario"
-    Private Sub frmArticulosPedidos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub dlgDetalleAlbaranSalidaP_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' The window has no close box, so it can only close through btnCerrar, which is disabled
         ' while editing.
         Me.ControlBox = False

@@ -25,7 +25,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
         CalcularTotal()
     End Sub
 
-    Private Sub cbTipoIVA_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles cbTipoIVA.SelectedIndexChanged
+    Private Sub cbTipoIVA_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbTipoIVA.SelectedIndexChanged
         modificandoIva = True
         ' The column Tag keeps the current header rate.
         dgConceptos.Columns(cTipoIva.Name).Tag = cbTipoIVA.Text
@@ -38,13 +38,13 @@ Partial Public Class dlgDetalleAlbaranSalidaP
         CalcularTotal()
     End Sub
 
-    Private Sub txtDtoPPago_TextChanged_1(sender As Object, e As EventArgs) Handles txtDtoPPago.TextChanged
+    Private Sub txtDtoPPago_TextChanged(sender As Object, e As EventArgs) Handles txtDtoPPago.TextChanged
         CalcularDescuento()
         CalcularImporte()
         CalcularTotal()
     End Sub
 
-    Private Sub cbTipoRetencion_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles cbTipoRetencion.SelectedIndexChanged
+    Private Sub cbTipoRetencion_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbTipoRetencion.SelectedIndexChanged
         CalcularRetencion()
     End Sub
     Private Sub CalcularRetencion()
@@ -64,7 +64,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
         Importe = Porcentaje * Base / 100
         lbImporteRetencion.Text = Format(Importe, "0.00")
     End Sub
-    Private Sub lbTotal_TextChanged1(sender As Object, e As EventArgs) Handles lbTotal.TextChanged
+    Private Sub lbTotal_TextChanged(sender As Object, e As EventArgs) Handles lbTotal.TextChanged
         ' Due dates are rebuilt on every change to the total label text, so every recalculation
         ' that rewrites it triggers this.
         GenerarVencimientos()
@@ -117,7 +117,6 @@ Partial Public Class dlgDetalleAlbaranSalidaP
             ' value is not lost.
             dgConceptos.EndEdit()
             Dim BuscadorArticulos As New dlgBuscadorArticulos
-            Dim ds As New DataSet
             Dim Articulo As clsDatosArticulo
             Dim Combinaciones As dsAplicacion.CombinacionesArticuloDataTable
             BuscadorArticulos.Owner = Me

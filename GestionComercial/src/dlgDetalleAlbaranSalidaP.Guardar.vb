@@ -8,7 +8,6 @@ Partial Public Class dlgDetalleAlbaranSalidaP
 
   Private Sub Guardar()
     Dim ds As New DataSet
-    Dim ds2 As New DataSet
     ConsultaSQL("SELECT * FROM Proveedores WHERE NProveedor='" & Replace(txtNProveedor.Text, "'", "''") & "'", ds)
 
     If ds.Tables(0).Rows.Count = 0 Then

@@ -32,7 +32,6 @@ Partial Public Class dlgDetalleAlbaranSalidaP
 
         Dim impCabecera As New DataSetImp
         Dim imptablaEnter As New DataSet
-        Dim imptablaEnter1 As New DataSet
 
         CargarDatosEmpresa(impCabecera)
 
@@ -223,7 +222,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
     ''' <summary>
     ''' Enter with a code loads that supplier. Enter on an empty box opens the search instead.
     ''' </summary>
-    Private Sub txtNCliente_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNProveedor.KeyDown
+    Private Sub txtNProveedor_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNProveedor.KeyDown
         If e.KeyCode = Keys.Enter Then
             If Me.txtNProveedor.Text <> "" Then
                 Call CargarDatosProveedor()
@@ -249,7 +248,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
         f.Dispose()
     End Sub
 
-    Private Sub btnClientes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProveedores.Click
+    Private Sub btnProveedores_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProveedores.Click
         Dim f As New frmProveedores
         f.Owner = Me
         f.ShowDialog()
@@ -267,31 +266,28 @@ Partial Public Class dlgDetalleAlbaranSalidaP
     ''' </summary>
     Private Sub CalculaImporte()
 
-        Dim canContador As Decimal
-        Dim ImporDecimal As Decimal
+        Dim Cantidad As Decimal
+        Dim ImporteLinea As Decimal
         Dim Dto As Decimal
 
-        Dim ImporTotal As Decimal
-        ImporTotal = 0
-        Dim unitContador As Decimal
+        Dim Precio As Decimal
 
         For Each row As DataGridViewRow In Me.dgConceptos.Rows
             If Not row.IsNewRow Then
 
-                canContador = TextoNumerico(row.Cells(cCantidad.Name).Value)
-                unitContador = TextoNumerico(row.Cells(cPrecio.Name).Value)
+                Cantidad = TextoNumerico(row.Cells(cCantidad.Name).Value)
+                Precio = TextoNumerico(row.Cells(cPrecio.Name).Value)
                 Dto = IIf(Me.chValorado.Checked And Me.chDescuento.Checked, CDec(TextoNumerico(row.Cells(cDto.Name).Value)), 0)
 
-                ImporDecimal = (unitContador * canContador) - (unitContador * canContador * Dto / 100)
+                ImporteLinea = (Precio * Cantidad) - (Precio * Cantidad * Dto / 100)
 
                 ' A row with an empty Tag and zero quantity shows a blank amount instead of 0.
-                If CStr(row.Tag) = "" And canContador = 0 Then
+                If CStr(row.Tag) = "" And Cantidad = 0 Then
                     row.Cells(cImporte.Name).Value = ""
                 Else
-                    row.Cells(cImporte.Name).Value = Format(ImporDecimal, Aplicacion.Decimales.DecimCompra)
+                    row.Cells(cImporte.Name).Value = Format(ImporteLinea, Aplicacion.Decimales.DecimCompra)
                 End If
 
-                ImporTotal = ImporTotal + ImporDecimal
 
             End If
         Next

@@ -1,7 +1,7 @@
 Partial Public Class dlgDetalleAlbaranSalidaP
     Inherits System.Windows.Forms.Form
 
-    Private Sub dlgDetalleAlbaranEntrada_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub dlgDetalleAlbaranSalidaP_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' This runs on every activation, so the reader reopens if the port was closed while
         ' another window had focus.
         If Not Principal.PuertoSerie.IsOpen Then
@@ -9,7 +9,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
         End If
     End Sub
 
-    Private Sub dlgDetalleAlbaranEntrada_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub dlgDetalleAlbaranSalidaP_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The timer is stopped before the reader is shut down; the reader and the port are closed
         ' only if the port is open.
         TimerLectorPuertoSerie.Stop()
@@ -20,7 +20,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
         End If
     End Sub
 
-    Private Sub frmArticulosPedidos_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgDetalleAlbaranSalidaP_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         Dim Boton As ToolStripButton = Nothing
         Select Case e.KeyCode
@@ -92,7 +92,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
         End Select
     End Sub
 
-    Private Sub dlgPedido_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub dlgDetalleAlbaranSalidaP_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter is swallowed here so the form does not act on it a second time after KeyDown; the
         ' observations box is exempt so it still receives line breaks.
         If e.KeyChar = Convert.ToChar(13) Then
@@ -207,7 +207,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
         End If
     End Sub
 
-    Private Sub frmArticulosPedidos_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgDetalleAlbaranSalidaP_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ConfiguracionVersionModulos()
         chValorado.Checked = True
         Bloquear(False)

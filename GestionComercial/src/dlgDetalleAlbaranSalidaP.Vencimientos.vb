@@ -415,7 +415,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
     End Sub
 
 
-    Private Sub txtNCliente_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNProveedor.TextChanged
+    Private Sub txtNProveedor_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNProveedor.TextChanged
         FormatoTextBox(sender, TipoCeldaDatGridCliente.numero)
     End Sub
 
