@@ -100,7 +100,7 @@ Partial Public Class clsAlbaranSalida
         Me.dtIva = New dsAplicacion.IvaDataTable
 
 
-        Dim vistaiva As New DataView(CType(dtIva, DataTable))
+        Dim vistaiva As New DataView(dtIva)
 
         For Each row_albaran As dsAplicacion.DetalleAlbaranSalidaRow In Me.dtDetalleAlbaran.Rows
             Me.Importe = Me.Importe + row_albaran.Importe

@@ -128,7 +128,7 @@ Partial Public Class clsAlbaranSalida
                 ' colour, plus the order when priority control is on. It is shared by every order
                 ' and both line modes, so stock is never counted twice inside one note.
                 Dim dtArticulos As New dsAplicacion.ArticulosDetalleAlbaranDataTable
-                Dim dwArticulos As New DataView(CType(dtArticulos, DataTable))
+                Dim dwArticulos As New DataView(dtArticulos)
                 Dim dtPedido As New DataTable
                 ' One numbering runs across all orders, and it covers headings, item lines and
                 ' closing lines.
@@ -208,7 +208,7 @@ Partial Public Class clsAlbaranSalida
                                     NLinea += 1
 
                                     'añadir tasas
-                                    Dim dvTasas As New DataView(CType(dtTasasOrigen, DataTable), "NLinea=" & drPedidoLinea("NConcepto"), "NLinea", DataViewRowState.CurrentRows)
+                                    Dim dvTasas As New DataView(dtTasasOrigen, "NLinea=" & drPedidoLinea("NConcepto"), "NLinea", DataViewRowState.CurrentRows)
                                     For Each drTasa As DataRow In dvTasas.ToTable.Rows
                                         dtTasas.AddTasasDocumentosRow(drTasa("NArticulo"), drTasa("NTasa"), drTasa("Nombre"), drTasa("Precio"), NLinea - 1)
                                     Next
@@ -403,7 +403,7 @@ Partial Public Class clsAlbaranSalida
                                         NLinea += 1
 
                                         'añadir tasas
-                                        Dim dvTasas As New DataView(CType(dtTasasOrigen, DataTable), "NLinea=" & drPedidoLinea("NConcepto"), "NLinea", DataViewRowState.CurrentRows)
+                                        Dim dvTasas As New DataView(dtTasasOrigen, "NLinea=" & drPedidoLinea("NConcepto"), "NLinea", DataViewRowState.CurrentRows)
                                         For Each drTasa As DataRow In dvTasas.ToTable.Rows
                                             dtTasas.AddTasasDocumentosRow(drTasa("NArticulo"), drTasa("NTasa"), drTasa("Nombre"), drTasa("Precio"), NLinea - 1)
                                         Next

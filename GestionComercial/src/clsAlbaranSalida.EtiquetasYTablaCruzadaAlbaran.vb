@@ -30,7 +30,6 @@ Partial Public Class clsAlbaranSalida
       ArrayBinario = ExtraeCampo(row("Informe"), "", "dd/MM/yy")
 
       Dim str As System.IO.FileStream
-      Dim tam As Integer = ArrayBinario.Length
       ' Every call overwrites the same temp file. Loading by temp copy means the next call can
       ' overwrite it while this report is still open.
       str = New System.IO.FileStream(System.IO.Path.GetTempPath() & "tempImp.rpt", IO.FileMode.Create)
@@ -86,10 +85,10 @@ Partial Public Class clsAlbaranSalida
       End If
     End If
 
-    Dim kilos As Decimal = 0
+    Dim Volumen As Decimal = 0
 
     For Each dr As dsAplicacion.DetalleBultosAlbaranRow In alb.dtBultos.Rows
-      kilos += dr.Alto * dr.Ancho * dr.Profundo
+      Volumen += dr.Alto * dr.Ancho * dr.Profundo
     Next
 
     Select Case clsEnvio.TipoEtiquetadoTransportista(alb.NTransportista)
@@ -106,7 +105,7 @@ Partial Public Class clsAlbaranSalida
         If vec.GetLength(0) > 2 Then ObsEnvio3 = vec(2)
         ' The recipient is the shipping name when set, otherwise the customer name. The package
         ' count is the number of package rows.
-        clsEnvio.ImprimirEtiquetaEnvioAzkar(NAlbaran, IIf(alb.DireccionEnvio <> "", alb.DireccionEnvio, alb.NombreCliente), alb.DireccionEntrega, alb.CPostal, alb.Poblacion, CodPais, alb.dtBultos.Rows.Count, 10, kilos, clsEnvio.TiposMercanciaAzkar.Normal, ObsEnvio1, ObsEnvio2, ObsEnvio3, clsEnvio.TiposPortesAzkar.Pagados, 0, clsEnvio.TiposPortesAzkar.Pagados)
+        clsEnvio.ImprimirEtiquetaEnvioAzkar(NAlbaran, IIf(alb.DireccionEnvio <> "", alb.DireccionEnvio, alb.NombreCliente), alb.DireccionEntrega, alb.CPostal, alb.Poblacion, CodPais, alb.dtBultos.Rows.Count, 10, Volumen, clsEnvio.TiposMercanciaAzkar.Normal, ObsEnvio1, ObsEnvio2, ObsEnvio3, clsEnvio.TiposPortesAzkar.Pagados, 0, clsEnvio.TiposPortesAzkar.Pagados)
       Case Else
         ' Other carriers get one label per package row, so a note with no packages prints nothing.
         For Each dr As dsAplicacion.DetalleBultosAlbaranRow In alb.dtBultos.Rows
@@ -155,8 +154,7 @@ Partial Public Class clsAlbaranSalida
 
     Dim dt1 As New DataSet
     Dim dt2 As New DataSet
-    Dim i As Long
-    Dim TINESTO As Integer = 20
+    Dim ColumnasTallas As Integer = 20
 
     CargarDatosEmpresa(ds, False, RotateFlipType.RotateNoneFlipNone, 2500, 420)
 
@@ -205,10 +203,10 @@ Partial Public Class clsAlbaranSalida
       Dim t As DataTable = dv.ToTable(True, "Talla")
       Dim num As Double = t.Rows.Count
 
-      ' Pads the summary grid to at least TINESTO size columns. With 7 distinct sizes, 13 filler
+      ' Pads the summary grid to at least ColumnasTallas size columns. With 7 distinct sizes, 13 filler
       ' sizes are added with Orden 1007 to 1019. Each filler's Talla is num spaces, so every
       ' filler stays a separate column. If there are already 20 or more sizes, nothing is added.
-      While num < TINESTO
+      While num < ColumnasTallas
         ds.Tallas.AddTallasRow("".PadRight(num), "---".PadRight(num), 1000 + num, NAlbaran)
         ds.DetallePedido.AddDetallePedidoRow("", "", "", "", "".PadRight(num), 0, 0, 0, "---".PadRight(num), 0, NAlbaran)
         num += 1

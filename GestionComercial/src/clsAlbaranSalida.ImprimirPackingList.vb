@@ -144,15 +144,14 @@ Partial Public Class clsAlbaranSalida
              "", "", Albaran.Bultos, Albaran.DireccionEntrega, "", Now(), "", "", Now(), "", Albaran.NombreTransportista, "", "", "", "", Albaran.Telefono, Albaran.Fax, "")
 
 
-        Dim Referencia As String
+        Dim Talla As String
         Dim Color As String
 
 
         For Each DR As dsAplicacion.DetalleArticulosBultosAlbaranRow In Albaran.dtDetalleArticulosBultos
 
-            ' Referencia holds the size, not the article reference. The markers "NINGUNA" and
-            ' "NINGUNO" mean no size or colour and print as blank.
-            Referencia = IIf(DR.Talla = "NINGUNA", "", DR.Talla)
+            ' The markers "NINGUNA" and "NINGUNO" mean no size or colour and print as blank.
+            Talla = IIf(DR.Talla = "NINGUNA", "", DR.Talla)
             Color = IIf(DR.Color = "NINGUNO", "", DR.Color)
 
             'Datos del diseño
@@ -160,15 +159,15 @@ Partial Public Class clsAlbaranSalida
 
                 ' This loads article data for each line only to print the client's own barcode.
                 Dim DA As New clsDatosArticulo
-                DA.CargarDatosDesdeColumna(DR.NArticulo, clsDatosArticulo.ColumnasDatos.NArticulo, clsDatosArticulo.TiposBusquedas.Identica, Referencia, Color, "", "", Albaran.NCliente, "", "", False, "", "")
+                DA.CargarDatosDesdeColumna(DR.NArticulo, clsDatosArticulo.ColumnasDatos.NArticulo, clsDatosArticulo.TiposBusquedas.Identica, Talla, Color, "", "", Albaran.NCliente, "", "", False, "", "")
 
-                DSR.DetalleFactura.AddDetalleFacturaRow(0, DR.Cantidad, 0, DR.NombreArticulo, "", "", Color, Referencia, 0, 0, 0, "", _
+                DSR.DetalleFactura.AddDetalleFacturaRow(0, DR.Cantidad, 0, DR.NombreArticulo, "", "", Color, Talla, 0, 0, 0, "", _
                     DR.NBulto, DR.Referencia, 0, "", DR.NMedida, "", "", "", DA.CodBarrasCliente, "", "", "", "", DR.NArticulo, "", 0, "")
 
             Else
                 ' English names are looked up only when the line has a size or a colour. Lines
                 ' with neither keep the stored article name.
-                If Referencia <> "" Or Color <> "" Then
+                If Talla <> "" Or Color <> "" Then
 
                     ' ISNULL(...,'') lets articles without a size or colour group match an empty
                     ' value. Quotes are doubled so the values stay inside the SQL literals.
@@ -193,12 +192,12 @@ Partial Public Class clsAlbaranSalida
                 End If
 
                 Dim DA As New clsDatosArticulo
-                DA.CargarDatosDesdeColumna(DR.NArticulo, clsDatosArticulo.ColumnasDatos.NArticulo, clsDatosArticulo.TiposBusquedas.Identica, Referencia, Color, "", "", Albaran.NCliente, "", "", False, "", "")
+                DA.CargarDatosDesdeColumna(DR.NArticulo, clsDatosArticulo.ColumnasDatos.NArticulo, clsDatosArticulo.TiposBusquedas.Identica, Talla, Color, "", "", Albaran.NCliente, "", "", False, "", "")
 
                 ' Each English name replaces the stored one only when it is non-empty. Otherwise
                 ' the stored name, colour or size is kept.
                 DSR.DetalleFactura.AddDetalleFacturaRow(0, DR.Cantidad, 0, IIf(ArticuloIngles = "", DR.NombreArticulo, ArticuloIngles), "", "", IIf(ColorIngles = "", Color, ColorIngles), _
-                                                        IIf(TallaIngles = "", Referencia, TallaIngles), 0, 0, 0, "", DR.NBulto, DR.Referencia, 0, "", DR.NMedida, "", "", "", DA.CodBarrasCliente, "", "", "", "", DR.NArticulo, "", 0, "")
+                                                        IIf(TallaIngles = "", Talla, TallaIngles), 0, 0, 0, "", DR.NBulto, DR.Referencia, 0, "", DR.NMedida, "", "", "", DA.CodBarrasCliente, "", "", "", "", DR.NArticulo, "", 0, "")
 
             End If
         Next
@@ -210,18 +209,16 @@ Partial Public Class clsAlbaranSalida
             ConsultaSQL("Select Informe from DetalleDiseñoImpresion Where NDiseño='" & Replace(NDiseño, "'", "''") & "' and NTipoDiseño='23'", TablaImpresion)
             If TablaImpresion.Tables(0).Rows.Count > 0 Then
                 Dim b As Byte()
-                Dim Largo As Integer
                 Dim FE As System.IO.FileStream
                 Dim S As DataRow
 
                 S = TablaImpresion.Tables(0).Rows(0)
                 b = ExtraeCampo(S("Informe"), "", "dd/MM/yy")
 
-                Largo = b.Length()
                 ' FileMode.Create overwrites tempImp.rpt in the startup folder on every call. Two
                 ' prints running at the same time share this file.
                 FE = New System.IO.FileStream(Application.StartupPath + "\tempImp.rpt", System.IO.FileMode.Create)
-                FE.Write(b, 0, (CType(b.Length, Integer)))
+                FE.Write(b, 0, b.Length)
                 FE.Close()
 
                 Informe = New CrystalDecisions.CrystalReports.Engine.ReportDocument()

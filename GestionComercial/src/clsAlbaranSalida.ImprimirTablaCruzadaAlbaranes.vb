@@ -9,7 +9,6 @@ Partial Public Class clsAlbaranSalida
         Dim oDs As New DataSetImp
         Dim oDsAux As New DataSet
         Dim oDsTallas As New DataSet
-        Dim c As Long
         'Si el detalle de tallas supera lo marcado, se considera que hay tallas adicionales
         'Cuidado TotalesHorizontales no puede tener mas de 30 talas, ya que es donde se mete
         Dim TotaleshorizontalesTallas As Integer = 20

@@ -236,7 +236,7 @@ Partial Public Class clsAlbaranSalida
         Dim EmpresaDS As New DataSetImp
         Dim dt As DataTable
         Dim CodInterpais As String
-        Dim NumeroBultos As Decimal
+        Dim Volumen As Decimal
         CargarDatosEmpresa(EmpresaDS, False, RotateFlipType.RotateNoneFlipNone, 2500, 420)
         ' Labels need the company header row (Cabecera(0)), so without it nothing is printed.
         If EmpresaDS.Cabecera.Rows.Count <= 0 Then
@@ -258,11 +258,11 @@ Partial Public Class clsAlbaranSalida
             End If
 
         End If
-        ' Despite its name, this is total volume, not a count. For example, two parcels of
+        ' This is total volume, not a count. For example, two parcels of
         ' 0.5×0.4×0.3 give 0.06 + 0.06 = 0.12. The parcel count is dtBultos.Rows.Count.
-        NumeroBultos = 0
+        Volumen = 0
         For Each dlr In al.dtBultos.Rows
-            NumeroBultos = NumeroBultos + (dlr.Alto * dlr.Ancho * dlr.Profundo)
+            Volumen = Volumen + (dlr.Alto * dlr.Ancho * dlr.Profundo)
         Next
         Dim TipoEtiquetado As clsEnvio.TiposEtiquetado
 
@@ -297,7 +297,7 @@ Partial Public Class clsAlbaranSalida
                 ' customer name.
                 clsEnvio.ImprimirEtiquetaEnvioAzkar(NAlbaran, IIf(al.DireccionEnvio <> "", al.DireccionEnvio, al.NombreCliente),
                                                        al.DireccionEntrega, al.CPostal, al.Poblacion, CodInterpais, al.dtBultos.Rows.Count, _
-                                                       10, NumeroBultos, clsEnvio.TiposMercanciaAzkar.Normal, LoGip, Email, _
+                                                       10, Volumen, clsEnvio.TiposMercanciaAzkar.Normal, LoGip, Email, _
                                                        Telefono, clsEnvio.TiposPortesAzkar.Pagados, 0, clsEnvio.TiposPortesAzkar.Pagados)
             Case Else
                 ' Each parcel gets a label with its own number and the total count. A delivery

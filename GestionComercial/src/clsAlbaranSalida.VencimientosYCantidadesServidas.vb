@@ -66,7 +66,7 @@ Partial Public Class clsAlbaranSalida
                 ' month in which the customer does not pay is not applied here.
                 dtVencimientos.AddVencimientosRow(1, fvenc, Total, NombreClaseVencimiento(ClasesVencimientos.Contado), 3, TotalDivisa, "")
             Else
-                Dim issPROV As Date
+                Dim FechaVto As Date
 
 
                 ' Tipo 0 is one instalment on the delivery note date, Tipo 1 is one instalment
@@ -84,11 +84,11 @@ Partial Public Class clsAlbaranSalida
                         ' With no payment day the due date is simply the delivery note date plus
                         ' Dias.
                         If diapago1 = 0 Then
-                            issPROV = fvenc.AddDays(CInt(TextoNumerico(Dias, "0", -1, False)))
-                            If issPROV.Month = MesNoPago Then
-                                issPROV = issPROV.AddMonths(1)
+                            FechaVto = fvenc.AddDays(CInt(TextoNumerico(Dias, "0", -1, False)))
+                            If FechaVto.Month = MesNoPago Then
+                                FechaVto = FechaVto.AddMonths(1)
                             End If
-                            dtVencimientos.AddVencimientosRow(1, issPROV.Date, Total, NombreClase, NClase, TotalDivisa, "")
+                            dtVencimientos.AddVencimientosRow(1, FechaVto.Date, Total, NombreClase, NClase, TotalDivisa, "")
                         Else
 
                             fvenc = fvenc.AddDays(CInt(TextoNumerico(Dias, "0", -1, False)))
@@ -169,7 +169,7 @@ Partial Public Class clsAlbaranSalida
 
                                     ' fvenc is not changed in case 2, so every offset counts from
                                     ' the delivery note date and not from the previous instalment.
-                                    issPROV = fvenc.AddDays(PosComa)
+                                    FechaVto = fvenc.AddDays(PosComa)
                                     ' The last instalment takes Total minus the instalments
                                     ' already added, so rounding differences land on it. For
                                     ' example, 100 over three instalments gives 33.33, 33.33 and
@@ -188,15 +188,15 @@ Partial Public Class clsAlbaranSalida
                                     ' Earlier instalments are each rounded to 2 decimals, in both
                                     ' the local and the foreign currency.
                                     If NumVenc < NVenc - 1 Then
-                                        If issPROV.Month = MesNoPago Then
-                                            issPROV = issPROV.AddMonths(1)
+                                        If FechaVto.Month = MesNoPago Then
+                                            FechaVto = FechaVto.AddMonths(1)
                                         End If
-                                        dtVencimientos.AddVencimientosRow(NumVenc + 1, issPROV.Date, Math.Round(Total / NVenc, 2), NombreClase, NClase, Math.Round((TotalDivisa / NVenc), 2), "")
+                                        dtVencimientos.AddVencimientosRow(NumVenc + 1, FechaVto.Date, Math.Round(Total / NVenc, 2), NombreClase, NClase, Math.Round((TotalDivisa / NVenc), 2), "")
                                     Else
-                                        If issPROV.Month = MesNoPago Then
-                                            issPROV = issPROV.AddMonths(1)
+                                        If FechaVto.Month = MesNoPago Then
+                                            FechaVto = FechaVto.AddMonths(1)
                                         End If
-                                        dtVencimientos.AddVencimientosRow(NumVenc + 1, issPROV.Date, dblImporteVto, NombreClase, NClase, dblImporteVtoDivisa, "")
+                                        dtVencimientos.AddVencimientosRow(NumVenc + 1, FechaVto.Date, dblImporteVto, NombreClase, NClase, dblImporteVtoDivisa, "")
                                     End If
 
                                     PosComa = 0
@@ -230,31 +230,31 @@ Partial Public Class clsAlbaranSalida
                                         PosComa = PosComa & CInt(Mid(Dias, I, 1))
                                     End If
 
-                                    issPROV = fvenc.AddDays(PosComa)
+                                    FechaVto = fvenc.AddDays(PosComa)
 
                                     ' Same payment-day cascade as the single due date, applied to
                                     ' each instalment separately.
-                                    If issPROV.Day <= diapago1 Then
-                                        Do Until System.DateTime.DaysInMonth(issPROV.Year, issPROV.Month) >= diapago1
-                                            issPROV = issPROV.AddMonths(1)
+                                    If FechaVto.Day <= diapago1 Then
+                                        Do Until System.DateTime.DaysInMonth(FechaVto.Year, FechaVto.Month) >= diapago1
+                                            FechaVto = FechaVto.AddMonths(1)
                                         Loop
-                                        issPROV = diapago1 & "/" & issPROV.Month & "/" & issPROV.Year
-                                    ElseIf issPROV.Day <= diapago2 Then
-                                        Do Until System.DateTime.DaysInMonth(issPROV.Year, issPROV.Month) >= diapago2
-                                            issPROV = issPROV.AddMonths(1)
+                                        FechaVto = diapago1 & "/" & FechaVto.Month & "/" & FechaVto.Year
+                                    ElseIf FechaVto.Day <= diapago2 Then
+                                        Do Until System.DateTime.DaysInMonth(FechaVto.Year, FechaVto.Month) >= diapago2
+                                            FechaVto = FechaVto.AddMonths(1)
                                         Loop
-                                        issPROV = diapago2 & "/" & issPROV.Month & "/" & issPROV.Year
-                                    ElseIf issPROV.Day <= diapago3 Then
-                                        Do Until System.DateTime.DaysInMonth(issPROV.Year, issPROV.Month) >= diapago3
-                                            issPROV = issPROV.AddMonths(1)
+                                        FechaVto = diapago2 & "/" & FechaVto.Month & "/" & FechaVto.Year
+                                    ElseIf FechaVto.Day <= diapago3 Then
+                                        Do Until System.DateTime.DaysInMonth(FechaVto.Year, FechaVto.Month) >= diapago3
+                                            FechaVto = FechaVto.AddMonths(1)
                                         Loop
-                                        issPROV = diapago3 & "/" & issPROV.Month & "/" & issPROV.Year
+                                        FechaVto = diapago3 & "/" & FechaVto.Month & "/" & FechaVto.Year
                                     Else
-                                        issPROV = issPROV.AddMonths(1)
-                                        Do Until System.DateTime.DaysInMonth(issPROV.Year, issPROV.Month) >= diapago1
-                                            issPROV = issPROV.AddMonths(1)
+                                        FechaVto = FechaVto.AddMonths(1)
+                                        Do Until System.DateTime.DaysInMonth(FechaVto.Year, FechaVto.Month) >= diapago1
+                                            FechaVto = FechaVto.AddMonths(1)
                                         Loop
-                                        issPROV = diapago1 & "/" & issPROV.Month & "/" & issPROV.Year
+                                        FechaVto = diapago1 & "/" & FechaVto.Month & "/" & FechaVto.Year
                                     End If
 
                                     If NumVenc >= NVenc - 1 Then
@@ -267,15 +267,15 @@ Partial Public Class clsAlbaranSalida
                                     End If
 
                                     If NumVenc < NVenc - 1 Then
-                                        If issPROV.Month = MesNoPago Then
-                                            issPROV = issPROV.AddMonths(1)
+                                        If FechaVto.Month = MesNoPago Then
+                                            FechaVto = FechaVto.AddMonths(1)
                                         End If
-                                        dtVencimientos.AddVencimientosRow(NumVenc + 1, issPROV.Date, Math.Round(Total / NVenc, 2), NombreClase, NClase, Math.Round((TotalDivisa / NVenc), 2), "")
+                                        dtVencimientos.AddVencimientosRow(NumVenc + 1, FechaVto.Date, Math.Round(Total / NVenc, 2), NombreClase, NClase, Math.Round((TotalDivisa / NVenc), 2), "")
                                     Else
-                                        If issPROV.Month = MesNoPago Then
-                                            issPROV = issPROV.AddMonths(1)
+                                        If FechaVto.Month = MesNoPago Then
+                                            FechaVto = FechaVto.AddMonths(1)
                                         End If
-                                        dtVencimientos.AddVencimientosRow(NumVenc + 1, issPROV.Date, dblImporteVto, NombreClase, NClase, dblImporteVtoDivisa, "")
+                                        dtVencimientos.AddVencimientosRow(NumVenc + 1, FechaVto.Date, dblImporteVto, NombreClase, NClase, dblImporteVtoDivisa, "")
                                     End If
 
                                     PosComa = 0
