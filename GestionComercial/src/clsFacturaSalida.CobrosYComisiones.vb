@@ -80,12 +80,12 @@ Partial Public Class clsFacturaSalida
     End Structure
 
     Private Function GenerarCadenaDireccion() As String
-        Dim char_dir_ent As String
+        Dim CadenaDireccion As String
 
         ' Empty parts add no blank line. Postal code and town share one line, joined by " - " only
         ' when both are present. The country comes last with no trailing newline. VB treats
         ' Nothing as equal to "", so unset fields are skipped too.
-        char_dir_ent = NombreCliente & vbNewLine & _
+        CadenaDireccion = NombreCliente & vbNewLine & _
                     IIf(NombreComercialCliente = "", "", NombreComercialCliente & vbNewLine) & _
                     IIf(Me.DireccionEntrega = "", "", Me.DireccionEntrega & vbNewLine) & _
                         IIf(Me.CPostal = "", "", Me.CPostal) & _
@@ -95,7 +95,7 @@ Partial Public Class clsFacturaSalida
                                     IIf(Me.Provincia = "", "", Me.Provincia & vbNewLine) & _
                                         Me.Pais
 
-        Return char_dir_ent
+        Return CadenaDireccion
     End Function
 
     Public Shared Sub CancelarEntregaVencimiento(ByVal nEntrega As Integer, ByVal nVencimiento As Integer, ByVal NFactura As String, ByVal nCliente As String)

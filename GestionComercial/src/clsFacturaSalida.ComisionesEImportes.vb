@@ -187,15 +187,15 @@ Partial Public Class clsFacturaSalida
         If Not IsNothing(Tasas) Then
 
             Dim DVTasas As DataView
-            Dim Rowas As DataRow
+            Dim FilaTasa As DataRow
 
             ' Fees belong to this line when NLinea equals NConcepto. Their prices are summed and
             ' added to the unit price before quantity and discounts.
             DVTasas = New DataView(Tasas, "NLinea=" & Row.NConcepto, "NTasa", DataViewRowState.CurrentRows)
 
-            For Each Rowas In DVTasas.ToTable.Rows
+            For Each FilaTasa In DVTasas.ToTable.Rows
 
-                Tasa += Rowas("Precio")
+                Tasa += FilaTasa("Precio")
 
             Next
 

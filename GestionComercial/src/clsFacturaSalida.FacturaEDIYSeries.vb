@@ -41,7 +41,6 @@ Partial Public Class clsFacturaSalida
             TelefonoCliente = ExtraeCampo(dt.Rows(0)("Telefono"))
             CPostalCliente = ExtraeCampo(dt.Rows(0)("CPostal"))
         End If
-        Dim GLN_EmisorFactura As String
         Dim NombreEmpresaDatos As String
         Dim DireccionEmpresa As String
         Dim CPostalEmpresa As String
@@ -136,7 +135,7 @@ Partial Public Class clsFacturaSalida
             ' Lines with a zero amount, such as order-reference text lines, are not sent as EDI
             ' lines. They can still set the order number above.
             If lrDetalleFactura.Importe <> 0 Then
-                Dim PorcentajeIva As Double = 0
+                Dim ImporteIvaLinea As Double = 0
                 Dim NIVA As Object = 0
                 ConsultaSQL("Select * from TiposIva Where NIva='" & SqlStr(lrDetalleFactura.NTipoIva) & "'", dt)
                 If dt.Rows.Count > 0 Then
@@ -144,7 +143,7 @@ Partial Public Class clsFacturaSalida
                     ' This holds the tax amount of the line, not a rate. It is amount × rate /
                     ' 100, formatted to the sales decimals, so 100 at 21 gives 21.00. If the tax
                     ' type is not found, both the rate and this amount stay 0.
-                    PorcentajeIva = Format((lrDetalleFactura.Importe * NIVA) / 100, Aplicacion.Decimales.DecimVenta)
+                    ImporteIvaLinea = Format((lrDetalleFactura.Importe * NIVA) / 100, Aplicacion.Decimales.DecimVenta)
                 End If
                 gfactura.AnadirLineaFactura(lrDetalleFactura.CodBarras, _
                                                    lrDetalleFactura.Referencia, _
@@ -166,7 +165,7 @@ Partial Public Class clsFacturaSalida
                                                    lrDetalleFactura.NombreTipoIva, _
                                                    Replace(NIVA, ",", "."), _
                                                    Replace(lrDetalleFactura.Importe, ",", "."), _
-                                                   Replace(PorcentajeIva, ",", "."), _
+                                                   Replace(ImporteIvaLinea, ",", "."), _
                                                    "", _
                                                    "", _
                                                    "", _
