@@ -157,7 +157,7 @@ Partial Public Class clsPedidoSalida
             NTipoIva = ExtraeCampo(dsLectura.Tables(0).Rows(0)("NIVA"), , "dd/MM/yy")
             NTipoRetencion = ExtraeCampo(dsLectura.Tables(0).Rows(0)("NRetencion"), , "dd/MM/yy")
             Dim dsRetencion As New DataSet
-            ConsultaSQL("SELECT * FROM TiposRetencion WHERE NRetencion='" & Replace(Convert.ToString(NTipoRetencion), "'", "''") & "'", dsRetencion)
+            ConsultaSQL("SELECT * FROM TiposRetencion WHERE NRetencion='" & Replace(NTipoRetencion, "'", "''") & "'", dsRetencion)
             If dsRetencion.Tables(0).Rows.Count > 0 Then
                 NombreTipoRetencion = ExtraeCampo(dsRetencion.Tables(0).Rows(0)("Nombre"), , "dd/MM/yy")
             Else

@@ -19,7 +19,7 @@ Partial Public Class clsPedidoSalida
     End Sub
 #End Region
 
-#Region "Inicializar variables"
+#Region "Constructores"
     'Constructor que crea un pedido a partir de uno o varios presupuestos
     Public Sub New(ByVal dtPresupuestos As DataTable)
         Dim CriterioConsulta As String = ""

@@ -174,12 +174,12 @@ Partial Public Class clsPedidoSalida
         For Each Pedido As DataRow In Pedidos.Rows
             If Abortar Then Exit For
 
-            Dim NPedidoCidido As String = ExtraeCampo(Pedido("NPedido"), "", "dd/MM/yy")
+            Dim NumeroPedido As String = ExtraeCampo(Pedido("NPedido"), "", "dd/MM/yy")
             ' Missing dates fall back to today.
             Dim FechaPedido As Date = ExtraeCampo(Pedido("FechaPedido"), Now.ToString("dd/MM/yyyy"), "dd/MM/yy")
             Dim FechaEntrega As Date = ExtraeCampo(Pedido("FechaEntrega"), Now.ToString("dd/MM/yyyy"), "dd/MM/yy")
 
-            AnalizarDisponibilidadServirPedido(NPedidoCidido, FechaPedido, FechaEntrega)
+            AnalizarDisponibilidadServirPedido(NumeroPedido, FechaPedido, FechaEntrega)
 
             If BarraProgreso IsNot Nothing Then
                 BarraProgreso.Value += 1

@@ -90,7 +90,7 @@ Partial Public Class clsPedidoSalida
 
     End Function
 
-#Region "Carga"
+#Region "Cálculo de importes"
 
     Public Sub CalcularImportes()
 

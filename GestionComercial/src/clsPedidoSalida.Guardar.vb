@@ -246,7 +246,6 @@ Partial Public Class clsPedidoSalida
             If Consulta <> "" Then Exit For
         Next
 
-        Dim CadenaErrorArticulos As String = ""
 
         'Detalle del pedido
         For Each Dr As dsAplicacion.DetallePedidoSalidaRow In dtDetallePedido.Rows

@@ -9,7 +9,7 @@ Partial Public Class clsPedidoSalida
     ''' </summary>
     Public Shared Sub Imprimir(ByVal NPedido As String, ByVal español As Boolean, ByVal Valorado As Boolean, ByVal NDiseño As String, Optional ByVal Previsualizar As Boolean = False, Optional ByVal SolicitarImpresora As Boolean = False, Optional ByVal ParametrosImpresion As System.Drawing.Printing.PrinterSettings = Nothing, Optional ByVal Exportar As Boolean = False, Optional ByVal TipoExportacion As CrystalDecisions.Shared.ExportFormatType = CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, Optional ByVal ImprimirCantidadPendienteServir As Boolean = False, Optional ByVal CarpetaExportacion As String = "")
 
-        Dim VeridicodigoArticulo As String
+        Dim NombreIngles As String
 
         Dim Color As String
         Dim Talla As String
@@ -150,25 +150,25 @@ Partial Public Class clsPedidoSalida
                     ' The row must match both the colour and the size. When nothing matches, size
                     ' and colour print blank and the Spanish Concepto is used.
                     If dtArticulo.Tables(0).Rows.Count > 0 Then
-                        VeridicodigoArticulo = ExtraeCampo(dtArticulo.Tables(0).Rows(0).Item("NombreIngles"), "", "dd/MM/yy")
+                        NombreIngles = ExtraeCampo(dtArticulo.Tables(0).Rows(0).Item("NombreIngles"), "", "dd/MM/yy")
                         ' This checks rowDetPed.Talla because Talla was already blanked above. The
                         ' same holds for Color below.
                         Talla = IIf(rowDetPed.Talla = "NINGUNA", "", ExtraeCampo(dtArticulo.Tables(0).Rows(0).Item("TallaIngles"), "", "dd/MM/yy"))
                         Color = IIf(rowDetPed.Color = "NINGUNO", "", ExtraeCampo(dtArticulo.Tables(0).Rows(0).Item("ColorIngles"), "", "dd/MM/yy"))
                     Else
-                        VeridicodigoArticulo = ""
+                        NombreIngles = ""
                         Talla = ""
                         Color = ""
                     End If
                 Else 'si no tiene articulo, talla y color compuesto no es necesario buscarlos en inglés
-                    VeridicodigoArticulo = ""
+                    NombreIngles = ""
                     Talla = ""
                     Color = ""
                 End If
 
                 ' The English name replaces Concepto only when one was found. The discounts here
                 ' are passed as formatted text, while the Spanish branch passes the raw values.
-                DatosPedido.DetalleFactura.AddDetalleFacturaRow(linea, CantAImprimir, 0, IIf(VeridicodigoArticulo = "", rowDetPed.Concepto, VeridicodigoArticulo), rowDetPed.CodBarras, "", Color, Talla, _
+                DatosPedido.DetalleFactura.AddDetalleFacturaRow(linea, CantAImprimir, 0, IIf(NombreIngles = "", rowDetPed.Concepto, NombreIngles), rowDetPed.CodBarras, "", Color, Talla, _
                                                               IIf(rowDetPed.PrecioDivisa = 0, "", Format(rowDetPed.PrecioDivisa, Aplicacion.Decimales.DecimVenta)), _
                                                               Format(rowDetPed.Dto, Aplicacion.Decimales.DecimVenta), _
                                                               Format(rowDetPed.Dto2, Aplicacion.Decimales.DecimVenta), _

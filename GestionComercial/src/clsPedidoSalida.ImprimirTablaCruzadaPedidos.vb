@@ -22,28 +22,19 @@ Partial Public Class clsPedidoSalida
         Dim objDataSet As New DataSetImp
         Dim DatosCabecera As New DataSet
         Dim DatosTallas As New DataSet
-        Dim DatosLineas As New DataSet
         Dim rowPedidos As DataRow
         Dim rowLineas As DataRow
         Dim rowTallas As DataRow
-        Dim resultado As DialogResult
         Dim NumeroConcepto As String
         Dim ImporteLinea As Double
         Dim tcCantidad As String
         Dim oPedido As clsPedidoSalida
-        Dim Articulo As String
         Dim Color As String
         Dim TallaLinea As String
-        Dim DvLineas As DataView
-        Dim RecLineas As Double
-        Dim dtRecords As DataTable
         Dim RecPedidos As Double
-        Dim CtlNR As Long
         ' The minimum number of size columns in summary mode; Resumen pads the grid up to this
         ' count.
-        Dim Pest As Integer = 20
-        Dim CliTel As String
-        Dim CliMail As String
+        Dim ColumnasTallas As Integer = 20
         Dim oRepresentante As clsRepresentante
 
         Dim Pedido As String
@@ -107,10 +98,10 @@ Partial Public Class clsPedidoSalida
                 Dim view As New DataView(DatosCabecera.Tables(0))
                 Dim distinctValues As DataTable = view.ToTable(True, "Talla")
                 RecPedidos = distinctValues.Rows.Count
-                ' Filler columns are added until there are Pest of them. With 6 real sizes, 14
+                ' Filler columns are added until there are ColumnasTallas of them. With 6 real sizes, 14
                 ' fillers are added with n from 6 to 19. PadRight(n) makes each filler key
                 ' distinct, and Orden 1000+n sorts the fillers after the real sizes.
-                While RecPedidos < Pest
+                While RecPedidos < ColumnasTallas
                     objDataSet.Tallas.AddTallasRow("".PadRight(RecPedidos), "---".PadRight(RecPedidos), 1000 + RecPedidos, Nothing)
                     ' A zero-quantity line for each filler size makes its column appear in this
                     ' order's grid.

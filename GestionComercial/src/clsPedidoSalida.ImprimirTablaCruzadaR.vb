@@ -18,19 +18,19 @@ Partial Public Class clsPedidoSalida
         Dim DatosReport As New DataSetImp
         Dim DTCabecera As New DataSet
         Dim DtTallas As New DataSet
-        Dim ValueformulaR As String
+        Dim TextoPedidos As String
         ' The number of size columns the summary layout is padded to.
         Dim MaxLineas As Integer = 20
-        ValueformulaR = "Pedidos: "
+        TextoPedidos = "Pedidos: "
 
         For Each numP As String In ArrayPedidos
             Where += " or Npedido='" & Replace(numP, "'", "''") & "' "
-            ValueformulaR += numP & ","
+            TextoPedidos += numP & ","
         Next
         ' Every order adds " or Npedido='…' ", so starting at character 4 drops the leading " or".
         ' For example, " or Npedido='7' " becomes " Npedido='7' ".
         Where = Mid(Where, 4, Len(Where) - 1)
-        ValueformulaR = Mid(ValueformulaR, 1, Len(ValueformulaR) - 2)
+        TextoPedidos = Mid(TextoPedidos, 1, Len(TextoPedidos) - 2)
 
         ' datos de la empresa
         Module1.CargarDatosEmpresa(DatosReport, False, RotateFlipType.RotateNoneFlipNone, 2500, 420)
@@ -51,12 +51,12 @@ Partial Public Class clsPedidoSalida
                 For Each dr2 In DtTallas.Tables(0).Rows
                     Talla = IIf(ExtraeCampo(dr2("Talla"), "", "dd/MM/yy") = "NINGUNA", "", ExtraeCampo(dr2("Talla"), "", "dd/MM/yy"))
 
-                    DatosReport.Tallas.AddTallasRow(Talla, ExtraeCampo(dr("NGrupoTallas"), "", "dd/MM/yy"), ExtraeCampo(dr2("Orden"), "", "dd/MM/yy"), ValueformulaR)
+                    DatosReport.Tallas.AddTallasRow(Talla, ExtraeCampo(dr("NGrupoTallas"), "", "dd/MM/yy"), ExtraeCampo(dr2("Orden"), "", "dd/MM/yy"), TextoPedidos)
                 Next
             Else
                 ' A group with no sizes still gets one blank size row with order 0, so its
                 ' articles keep a column.
-                DatosReport.Tallas.AddTallasRow("", "", 0, ValueformulaR)
+                DatosReport.Tallas.AddTallasRow("", "", 0, TextoPedidos)
             End If
         Next
         ' Rows are sorted by size group, article and concept, so the detail follows the same group
@@ -101,7 +101,7 @@ Partial Public Class clsPedidoSalida
             ' sort fillers after the real sizes. For example, 14 sizes add fillers of width 14 to
             ' 19 with orders 1014 to 1019.
             While NumLinea < MaxLineas
-                DatosReport.Tallas.AddTallasRow("".PadRight(NumLinea), "---".PadRight(NumLinea), 1000 + NumLinea, ValueformulaR)
+                DatosReport.Tallas.AddTallasRow("".PadRight(NumLinea), "---".PadRight(NumLinea), 1000 + NumLinea, TextoPedidos)
                 DatosReport.DetallePedido.AddDetallePedidoRow("", "", "", "", "".PadRight(NumLinea), 0, 0, 0, "---".PadRight(NumLinea), 0, "")
                 NumLinea += 1
             End While

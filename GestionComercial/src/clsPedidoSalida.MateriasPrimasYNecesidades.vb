@@ -17,7 +17,6 @@ Partial Public Class clsPedidoSalida
         Dim dtReportes As New DataTable
         Dim dtControl As dsAplicacion.FTArticulosEtiquetasDataTable
         Dim c1 As String
-        Dim c2 As String
 
         dtControl = New dsAplicacion.FTArticulosEtiquetasDataTable
         dtControl.Rows.Add()
@@ -185,7 +184,6 @@ Partial Public Class clsPedidoSalida
                     Dim CantidadServida As Decimal = 0
                     Dim CantidadPreparada As Decimal = 0
                     Dim CantidadReservada As Decimal = 0
-                    Dim CantidadPedir As Decimal = 0
                     Dim InfoArticulosProduccionPdte As String = ""
 
                     Dim clsArticulo As New clsDatosArticulo()
