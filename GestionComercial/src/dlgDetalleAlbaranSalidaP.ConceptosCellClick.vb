@@ -242,7 +242,6 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                                         ' leaves the array as Nothing. The Tag is then cleared,
                                         ' just as it is for an empty grid.
                                         If frm.dgUbicaciones.Rows.Count > 0 Then
-                                            Dim lineas As Integer = 0
                                             Dim ubicacionesStockModificadas() As strUbicacionStock
                                             For Each fila As DataGridViewRow In frm.dgUbicaciones.Rows
                                                 ' Rows whose quantity reads as zero are dropped, so
@@ -421,7 +420,6 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                                     If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                                         'cojer datos y añadir como Tag a la celda Ubicación
                                         If frm.dgUbicaciones.Rows.Count > 0 Then
-                                            Dim lineas As Integer = 0
                                             Dim ubicacionesStockModificadas() As strUbicacionStock
                                             For Each fila As DataGridViewRow In frm.dgUbicaciones.Rows
                                                 If TextoNumerico(fila.Cells(frm.cCantidad.Index).Value, "0") <> 0 Then

@@ -143,7 +143,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                     ' FileMode.Create overwrites the same file each time, so two prints at once
                     ' share one path.
                     Dim fs As New FileStream(Application.StartupPath & "\tempImp.rpt", FileMode.Create)
-                    fs.Write(bytImagen, 0, Convert.ToInt32(bytImagen.Length))
+                    fs.Write(bytImagen, 0, bytImagen.Length)
                     fs.Close()
 
                     impReport = New ReportDocument()
@@ -160,7 +160,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                     bytImagen = ExtraeCampo(registro.Item("Informe"))
                     Dim longitud As Integer = bytImagen.Length
                     Dim fs As New FileStream(Application.StartupPath & "\tempImp.rpt", FileMode.Create)
-                    fs.Write(bytImagen, 0, Convert.ToInt32(bytImagen.Length))
+                    fs.Write(bytImagen, 0, bytImagen.Length)
                     fs.Close()
 
                     impReport = New ReportDocument()
