@@ -33,7 +33,7 @@ Partial Public Class clsAlbaranSalida
       ' Every call overwrites the same temp file. Loading by temp copy means the next call can
       ' overwrite it while this report is still open.
       str = New System.IO.FileStream(System.IO.Path.GetTempPath() & "tempImp.rpt", IO.FileMode.Create)
-      str.Write(ArrayBinario, 0, Convert.ToInt32(ArrayBinario.Length))
+      str.Write(ArrayBinario, 0, ArrayBinario.Length)
       str.Close()
       Dim doc As New ReportDocument
       doc.Load(System.IO.Path.GetTempPath() & "tempImp.rpt", OpenReportMethod.OpenReportByTempCopy)
