@@ -3,23 +3,23 @@ Partial Public Class clsPedidoSalida
     'Pedido a partir de fila de pedido
     Public Sub New(ByVal dtPedido As dsAplicacion.PedidosEDIRow, ByVal dtDetallePed As DataTable, Optional ByVal SeriePedidos As String = "A", Optional ByVal NoGenerarNuevo As Boolean = False)
         InicializarVariables()
-        Dim dtTemp As DataRow = dtPedido
+        Dim filaPedido As DataRow = dtPedido
         SeriePedido = SeriePedidos
-        NPedidoCliente = dtTemp("NPedidoCliente")
+        NPedidoCliente = filaPedido("NPedidoCliente")
         If NoGenerarNuevo Then
-            NPedido = dtTemp("NPedido")
+            NPedido = filaPedido("NPedido")
         Else
-            NPedido = AsignarCodigo(SeriePedido, dtTemp("FechaPedido"))
+            NPedido = AsignarCodigo(SeriePedido, filaPedido("FechaPedido"))
         End If
 
         ' The incoming order number is always kept here, even when NPedido gets a new one.
-        NPedidoPDA = dtTemp("NPedido")
+        NPedidoPDA = filaPedido("NPedido")
         Estado = "PENDIENTE"
-        FechaPedido = dtTemp("FechaPedido")
-        FechaEntrega = dtTemp("FechaEntrega")
+        FechaPedido = filaPedido("FechaPedido")
+        FechaEntrega = filaPedido("FechaEntrega")
         Observaciones = ""
         IvaXLinea = False
-        NCliente = dtTemp("NCliente")
+        NCliente = filaPedido("NCliente")
         Valorado = True
         Descuento = False
         Descuento2 = False
@@ -54,9 +54,9 @@ Partial Public Class clsPedidoSalida
 
             ' If reading these columns throws, the rest of the block is skipped. With NuevoCliente
             ' still False, the tariff is then taken from the customer record.
-            esClienteNuevoTemp = ExtraeCampo(dtTemp("NuevoCliente"), False)
-            nTarifaTemp = ExtraeCampo(dtTemp("NTarifa"), 0)
-            ObservacionesInternas = dtTemp("ObservacionesInternas")
+            esClienteNuevoTemp = ExtraeCampo(filaPedido("NuevoCliente"), False)
+            nTarifaTemp = ExtraeCampo(filaPedido("NTarifa"), 0)
+            ObservacionesInternas = filaPedido("ObservacionesInternas")
 
         Catch ex As Exception
 
@@ -179,7 +179,7 @@ Partial Public Class clsPedidoSalida
             ' The customer number is passed so the lookup can return that customer's own reference
             ' and barcode for the item, size and colour.
             articulo.CargarDatosDesdeColumna(ExtraeCampo(rowTemp("NArticulo")), clsDatosArticulo.ColumnasDatos.NArticulo,
-                                         clsDatosArticulo.TiposBusquedas.Identica, ExtraeCampo(rowTemp("Talla")), ExtraeCampo(rowTemp("Color")), , , ExtraeCampo(dtTemp("NCliente")))
+                                         clsDatosArticulo.TiposBusquedas.Identica, ExtraeCampo(rowTemp("Talla")), ExtraeCampo(rowTemp("Color")), , , ExtraeCampo(filaPedido("NCliente")))
 
             Dim CantidadComplementoTemp As Decimal = articulo.CantidadMedidaVentaDefecto
             ' The line price is the unit sale price times the item's default sale measure
@@ -195,8 +195,8 @@ Partial Public Class clsPedidoSalida
                                                                      ExtraeCampo(rowTemp("Cantidad"), 0), 0, 0, 0, PrecioCompuestoTemp, _
                                                                      0, 0, Descuento, Descuento2, NTipoIva, "", articulo.CodBarras, articulo.CodBarras2, _
                                                                      articulo.ReferenciaCliente, articulo.CodBarrasCliente, articulo.ReferenciaProveedor, _
-                                                                     articulo.CodBarrasProveedor, articulo.NMedidaVentaDefecto, articulo.CantidadMedidaVentaDefecto, 0, 0, "", dtTemp("NCliente"), _
-                                                                     dtTemp("Cliente"), dtTemp("FechaPedido"), 0, "", "", PrecioCompuestoTemp, 0, 0, ExtraeCampo(articulo.PrecioEscandallado, 0), PrecioCompuestoTemp, PrecioCompuestoTemp, articulo.OfertaActiva, "")
+                                                                     articulo.CodBarrasProveedor, articulo.NMedidaVentaDefecto, articulo.CantidadMedidaVentaDefecto, 0, 0, "", filaPedido("NCliente"), _
+                                                                     filaPedido("Cliente"), filaPedido("FechaPedido"), 0, "", "", PrecioCompuestoTemp, 0, 0, ExtraeCampo(articulo.PrecioEscandallado, 0), PrecioCompuestoTemp, PrecioCompuestoTemp, articulo.OfertaActiva, "")
             CalcularImportes()
             lineasActuales += 1
         Next

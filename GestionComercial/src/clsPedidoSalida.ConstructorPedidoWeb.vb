@@ -168,16 +168,16 @@ Partial Public Class clsPedidoSalida
                 Dim dtCuentasBanco As DataTable = clsCliente.CargarTablaCuentasBancariasCliente(NCliente)
 
                 If dtCuentasBanco.Rows.Count > 0 Then
-                    Dim dt As DataRow = dtCuentasBanco.Rows.Item(0)
+                    Dim filaCuenta As DataRow = dtCuentasBanco.Rows.Item(0)
 
-                    NCuentaBancaria = ExtraeCampo(dt.Item("NCuenta"), "", "dd/MM/yy")
-                    NombreCuentaBancaria = ExtraeCampo(dt.Item("Nombre"), "", "dd/MM/yy")
-                    IBANCuentaBancaria = ExtraeCampo(dt.Item("IBAN"), "", "dd/MM/yy")
+                    NCuentaBancaria = ExtraeCampo(filaCuenta.Item("NCuenta"), "", "dd/MM/yy")
+                    NombreCuentaBancaria = ExtraeCampo(filaCuenta.Item("Nombre"), "", "dd/MM/yy")
+                    IBANCuentaBancaria = ExtraeCampo(filaCuenta.Item("IBAN"), "", "dd/MM/yy")
 
-                    EntidadCuentaBancaria = ExtraeCampo(dt.Item("Entidad"), "", "dd/MM/yy")
-                    OficinaCuentaBancaria = ExtraeCampo(dt.Item("Oficina"), "", "dd/MM/yy")
-                    DCCuentaBancaria = ExtraeCampo(dt.Item("DC"), "", "dd/MM/yy")
-                    CuentaCuentaBancaria = ExtraeCampo(dt.Item("Cuenta"), "", "dd/MM/yy")
+                    EntidadCuentaBancaria = ExtraeCampo(filaCuenta.Item("Entidad"), "", "dd/MM/yy")
+                    OficinaCuentaBancaria = ExtraeCampo(filaCuenta.Item("Oficina"), "", "dd/MM/yy")
+                    DCCuentaBancaria = ExtraeCampo(filaCuenta.Item("DC"), "", "dd/MM/yy")
+                    CuentaCuentaBancaria = ExtraeCampo(filaCuenta.Item("Cuenta"), "", "dd/MM/yy")
                 End If
 
             End If
@@ -192,12 +192,12 @@ Partial Public Class clsPedidoSalida
         Dim cont As Integer = 1
         For Each MiDetPed As DataRow In dtDetallePed.Rows
 
-            Dim dtArt As New clsDatosArticulo
+            Dim articulo As New clsDatosArticulo
 
             ' The item is looked up by exact NArticulo together with the web line's size and
             ' colour, for this customer.
-            dtArt.CargarDatosDesdeColumna(ExtraeCampo(MiDetPed.Item("NArticulo"), "", "dd/MM/yy"), clsDatosArticulo.ColumnasDatos.NArticulo, clsDatosArticulo.TiposBusquedas.Identica, ExtraeCampo(MiDetPed.Item("Talla"), "", "dd/MM/yy"), ExtraeCampo(MiDetPed.Item("Color"), "", "dd/MM/yy"), "", "", ExtraeCampo(dtPedido.Item("NCliente"), "", "dd/MM/yy"), "", "", False, "", "")
-            Dim cantidadMedida As Decimal = dtArt.CantidadMedidaVentaDefecto
+            articulo.CargarDatosDesdeColumna(ExtraeCampo(MiDetPed.Item("NArticulo"), "", "dd/MM/yy"), clsDatosArticulo.ColumnasDatos.NArticulo, clsDatosArticulo.TiposBusquedas.Identica, ExtraeCampo(MiDetPed.Item("Talla"), "", "dd/MM/yy"), ExtraeCampo(MiDetPed.Item("Color"), "", "dd/MM/yy"), "", "", ExtraeCampo(dtPedido.Item("NCliente"), "", "dd/MM/yy"), "", "", False, "", "")
+            Dim cantidadMedida As Decimal = articulo.CantidadMedidaVentaDefecto
 
             Dim Precio As Double = 0
 
@@ -208,8 +208,8 @@ Partial Public Class clsPedidoSalida
             ' The web price is written to every price column of the line. Empty size and colour
             ' are stored as "NINGUNA" and "NINGUNO".
             dtDetallePedido.AddDetallePedidoSalidaRow(cont _
-                    , dtArt.NArticulo _
-                    , dtArt.Referencia _
+                    , articulo.NArticulo _
+                    , articulo.Referencia _
                     , ExtraeCampo(MiDetPed.Item("Articulo"), "", "dd/MM/yy") _
                     , ExtraeCampo(MiDetPed.Item("Talla"), "NINGUNA", "dd/MM/yy") _
                     , ExtraeCampo(MiDetPed.Item("Color"), "NINGUNO", "dd/MM/yy") _
@@ -222,16 +222,16 @@ Partial Public Class clsPedidoSalida
                     , 0 _
                     , Descuento _
                     , Descuento2 _
-                    , dtArt.NIVA _
+                    , articulo.NIVA _
                     , "" _
-                    , dtArt.CodBarras _
-                    , dtArt.CodBarras2 _
-                    , dtArt.ReferenciaCliente _
-                    , dtArt.CodBarrasCliente _
-                    , dtArt.ReferenciaProveedor _
-                    , dtArt.CodBarrasProveedor _
-                    , dtArt.NMedidaVentaDefecto _
-                    , dtArt.CantidadMedidaVentaDefecto _
+                    , articulo.CodBarras _
+                    , articulo.CodBarras2 _
+                    , articulo.ReferenciaCliente _
+                    , articulo.CodBarrasCliente _
+                    , articulo.ReferenciaProveedor _
+                    , articulo.CodBarrasProveedor _
+                    , articulo.NMedidaVentaDefecto _
+                    , articulo.CantidadMedidaVentaDefecto _
                     , 0 _
                     , 0 _
                     , "" _
@@ -244,10 +244,10 @@ Partial Public Class clsPedidoSalida
                     , Precio _
                     , 0 _
                     , 0 _
-                    , ExtraeCampo(dtArt.PrecioEscandallado, 0, "dd/MM/yy") _
+                    , ExtraeCampo(articulo.PrecioEscandallado, 0, "dd/MM/yy") _
                     , Precio _
                     , Precio _
-                    , dtArt.OfertaActiva _
+                    , articulo.OfertaActiva _
                     , "")
 
             CalcularImportes()
