@@ -23,9 +23,9 @@ Partial Public Class clsAlbaranSalida
         Dim talla As String
         Dim color As String
 
-        Dim ex As String
-        Dim eX2 As String
-        Dim eX3 As String
+        Dim NombreIngles As String
+        Dim TallaIngles As String
+        Dim ColorIngles As String
         Dim impresion As ImpresionExterna
 
         ' The euro sign is passed as the currency text for the report header, whatever the
@@ -100,21 +100,21 @@ Partial Public Class clsAlbaranSalida
                     ' With no matching article, size and colour, all three English texts stay
                     ' empty, so the Spanish values are used below.
                     If dtDetalle.Tables(0).Rows.Count > 0 Then
-                        ex = cc.ExtraeCampo(dtDetalle.Tables(0).Rows(0).Item("NombreIngles"), "", "dd/MM/yy")
-                        eX2 = IIf(dr.Talla = "NINGUNA", "", cc.ExtraeCampo(dtDetalle.Tables(0).Rows(0).Item("TallaIngles"), "", "dd/MM/yy"))
-                        eX3 = IIf(dr.Color = "NINGUNO", "", cc.ExtraeCampo(dtDetalle.Tables(0).Rows(0).Item("ColorIngles"), "", "dd/MM/yy"))
+                        NombreIngles = cc.ExtraeCampo(dtDetalle.Tables(0).Rows(0).Item("NombreIngles"), "", "dd/MM/yy")
+                        TallaIngles = IIf(dr.Talla = "NINGUNA", "", cc.ExtraeCampo(dtDetalle.Tables(0).Rows(0).Item("TallaIngles"), "", "dd/MM/yy"))
+                        ColorIngles = IIf(dr.Color = "NINGUNO", "", cc.ExtraeCampo(dtDetalle.Tables(0).Rows(0).Item("ColorIngles"), "", "dd/MM/yy"))
                     Else
-                        ex = ""
-                        eX2 = ""
-                        eX3 = ""
+                        NombreIngles = ""
+                        TallaIngles = ""
+                        ColorIngles = ""
                     End If
                 Else
-                    ex = ""
-                    eX2 = ""
-                    eX3 = ""
+                    NombreIngles = ""
+                    TallaIngles = ""
+                    ColorIngles = ""
                 End If
-                DS.DetalleFactura.AddDetalleFacturaRow(j, dr.Cantidad, 0, IIf(ex = "", dr.Concepto, ex), dr.CodBarras, "",
-                                                     IIf(eX3 = "", color, eX3), IIf(eX2 = "", talla, eX2), IIf(dr.Precio = 0, "",
+                DS.DetalleFactura.AddDetalleFacturaRow(j, dr.Cantidad, 0, IIf(NombreIngles = "", dr.Concepto, NombreIngles), dr.CodBarras, "",
+                                                     IIf(ColorIngles = "", color, ColorIngles), IIf(TallaIngles = "", talla, TallaIngles), IIf(dr.Precio = 0, "",
                                                      Format(dr.Precio, Aplicacion.Decimales.DecimVenta)),
                                                       Format(dr.Dto, Aplicacion.Decimales.DecimVenta), Format(dr.Dto2, Aplicacion.Decimales.DecimVenta), _
                                                      IIf(dr.Importe = 0, "", Format(dr.Importe, Aplicacion.Decimales.DecimVenta)), "", _
