@@ -14,7 +14,7 @@ Partial Public Class clsFacturaSalida
     Public Shared Sub Imprimir(ByVal NFactura As String, ByVal TipoImpresion As Integer, ByVal IdiomaImpresion As Integer, ByVal NDiseño As String, Optional ByVal Previsualizar As Boolean = False, Optional ByVal SolicitarImpresora As Boolean = False, Optional ByVal ParametrosImpresion As PrinterSettings = Nothing, Optional ByVal AgruparConceptos As Boolean = False, Optional ByVal Exportar As Boolean = False, Optional ByVal RutaExportacion As String = "")
         Dim objRsDisenios As System.Data.DataSet
 
-        Dim cc As New clsFacturaSalida(NFactura, False)
+        Dim Factura As New clsFacturaSalida(NFactura, False)
         Dim ds As New DataSetImp
         Dim Referencia As String
         Dim Precio As String
@@ -87,7 +87,7 @@ Partial Public Class clsFacturaSalida
             Dim TIPO_FACTURA As String
             If IdiomaImpresion = 1 Then
                 ' A return invoice is always titled as a credit memo, whatever its series.
-                If cc.Devolucion Then
+                If Factura.Devolucion Then
                     TIPO_FACTURA = "CREDIT MEMO"
                 Else
                     ' The series is taken as the first character of the invoice number. The return
@@ -104,7 +104,7 @@ Partial Public Class clsFacturaSalida
                 End If
 
             Else
-                If cc.Devolucion Then
+                If Factura.Devolucion Then
                     TIPO_FACTURA = "FACTURA DE ABONO"
                 Else
                     Select Case Mid(NFactura, 1, 1)
@@ -120,17 +120,17 @@ Partial Public Class clsFacturaSalida
             End If
 
             ' The representative's web goes into the invoice header.
-            Dim cRepresentante As New clsRepresentante(cc.NRepresentante)
+            Dim cRepresentante As New clsRepresentante(Factura.NRepresentante)
 
             ' A payment that is not of type FormaPago is printed as "Contado". Observations are
             ' printed only when ImprimirObservaciones is set. VAT and surcharge rates default to 0
             ' when null.
-            ds.Factura.AddFacturaRow(NFactura, cc.NCliente, cc.DatosImpresionCliente, cc.NIF, cc.DireccionEntrega, cc.CPostal, cc.Poblacion, cc.Provincia, cc.Pais, cc.Fecha, cc.BaseImponible, CDbl(ExtraeCampo(dtRef.Rows(0)("ValorI"), 0, "dd/MM/yy")), cc.ImporteIva, cc.Total, cc.TipoFormaPago, cc.NFormaPago, IIf(cc.TipoFormaPago = clsFacturaSalida.TiposFormasPago.FormaPago, cc.NombreFormaPago, "Contado"), cc.NombreCuentaBancaria, cc.NombreCuentaBancaria, cc.GastosSuplidos.ToString("0.00"), cc.EntidadCuentaBancaria & " " & cc.OficinaCuentaBancaria & " " & cc.DCCuentaBancaria & " " & cc.CuentaCuentaBancaria, IIf(cc.ImprimirObservaciones, cc.Observaciones, ""), cc.DescuentoProntoPago, cc.ImporteDescuentoProntoPago, "", "", ExtraeCampo(dtRef.Rows(0)("ValorRetenc"), 0, "dd/MM/yy"), cc.ImporteRetencion, CDbl(ExtraeCampo(dtRef.Rows(0)("ValorRec"), 0, "dd/MM/yy")), cc.ImporteRecargo.ToString("0.00"), cc.SubcuentaCliente, TIPO_FACTURA, IIf(cc.ImprimirRepresentante, cc.NombreRepresentante, ""), "", strDireccionEnvio, "€", ObtenerFechaServidor(), cRepresentante.Web, ExtraeCampo(dtRef.Rows(0)("Telefono"), "", "dd/MM/yy"), Now, "", "", "", "", "", "", cc.Telefono, cc.Fax, ExtraeCampo(dtRef.Rows(0)("web"), "", "dd/MM/yy"))
+            ds.Factura.AddFacturaRow(NFactura, Factura.NCliente, Factura.DatosImpresionCliente, Factura.NIF, Factura.DireccionEntrega, Factura.CPostal, Factura.Poblacion, Factura.Provincia, Factura.Pais, Factura.Fecha, Factura.BaseImponible, CDbl(ExtraeCampo(dtRef.Rows(0)("ValorI"), 0, "dd/MM/yy")), Factura.ImporteIva, Factura.Total, Factura.TipoFormaPago, Factura.NFormaPago, IIf(Factura.TipoFormaPago = clsFacturaSalida.TiposFormasPago.FormaPago, Factura.NombreFormaPago, "Contado"), Factura.NombreCuentaBancaria, Factura.NombreCuentaBancaria, Factura.GastosSuplidos.ToString("0.00"), Factura.EntidadCuentaBancaria & " " & Factura.OficinaCuentaBancaria & " " & Factura.DCCuentaBancaria & " " & Factura.CuentaCuentaBancaria, IIf(Factura.ImprimirObservaciones, Factura.Observaciones, ""), Factura.DescuentoProntoPago, Factura.ImporteDescuentoProntoPago, "", "", ExtraeCampo(dtRef.Rows(0)("ValorRetenc"), 0, "dd/MM/yy"), Factura.ImporteRetencion, CDbl(ExtraeCampo(dtRef.Rows(0)("ValorRec"), 0, "dd/MM/yy")), Factura.ImporteRecargo.ToString("0.00"), Factura.SubcuentaCliente, TIPO_FACTURA, IIf(Factura.ImprimirRepresentante, Factura.NombreRepresentante, ""), "", strDireccionEnvio, "€", ObtenerFechaServidor(), cRepresentante.Web, ExtraeCampo(dtRef.Rows(0)("Telefono"), "", "dd/MM/yy"), Now, "", "", "", "", "", "", Factura.Telefono, Factura.Fax, ExtraeCampo(dtRef.Rows(0)("web"), "", "dd/MM/yy"))
 
             Dim indice As Long = 0
 
             Dim objRsDetalleF As New DataSet
-            For Each dtDetalleFactura As dsAplicacion.DetalleFacturaSalidaRow In cc.dtDetalleFactura
+            For Each dtDetalleFactura As dsAplicacion.DetalleFacturaSalidaRow In Factura.dtDetalleFactura
                 Dim Color As String
                 Dim Talla As String
 
@@ -169,12 +169,12 @@ Partial Public Class clsFacturaSalida
                     End If
                     'fin consulta
 
-                    ds.DetalleFactura.AddDetalleFacturaRow(indice, dtDetalleFactura.Cantidad, 0, IIf(NombreIngles = "", dtDetalleFactura.Concepto, NombreIngles), dtDetalleFactura.CodBarras, "", IIf(ColorIngles = "", Color, ColorIngles), IIf(TallaIngles = "", Talla, TallaIngles), IIf(dtDetalleFactura.Precio = 0, "", Format(dtDetalleFactura.Precio, Aplicacion.Decimales.DecimVenta)), Format(dtDetalleFactura.Dto, Aplicacion.Decimales.DecimVenta), Format(dtDetalleFactura.Dto2, Aplicacion.Decimales.DecimVenta), IIf(dtDetalleFactura.Importe = 0, "", Format(dtDetalleFactura.Importe, Aplicacion.Decimales.DecimVenta)), "", dtDetalleFactura.Referencia, cc.Importe, "", dtDetalleFactura.NMedida, dtDetalleFactura.CodBarras, dtDetalleFactura.CodBarras2, dtDetalleFactura.ReferenciaCliente, dtDetalleFactura.CodBarrasCliente, dtDetalleFactura.ReferenciaCliente, dtDetalleFactura.ReferenciaProveedor, dtDetalleFactura.CodBarrasProveedor, (CDbl(dtDetalleFactura.Precio) + ObtenerTasasLinea(cc.dtTasas, dtDetalleFactura.NConcepto)) * CDbl(dtDetalleFactura.Cantidad), dtDetalleFactura.NArticulo, "", ObtenerTasasLinea(cc.dtTasas, dtDetalleFactura.NConcepto), ObtenerNombreTasasLinea(cc.dtTasas, dtDetalleFactura.NConcepto))
+                    ds.DetalleFactura.AddDetalleFacturaRow(indice, dtDetalleFactura.Cantidad, 0, IIf(NombreIngles = "", dtDetalleFactura.Concepto, NombreIngles), dtDetalleFactura.CodBarras, "", IIf(ColorIngles = "", Color, ColorIngles), IIf(TallaIngles = "", Talla, TallaIngles), IIf(dtDetalleFactura.Precio = 0, "", Format(dtDetalleFactura.Precio, Aplicacion.Decimales.DecimVenta)), Format(dtDetalleFactura.Dto, Aplicacion.Decimales.DecimVenta), Format(dtDetalleFactura.Dto2, Aplicacion.Decimales.DecimVenta), IIf(dtDetalleFactura.Importe = 0, "", Format(dtDetalleFactura.Importe, Aplicacion.Decimales.DecimVenta)), "", dtDetalleFactura.Referencia, Factura.Importe, "", dtDetalleFactura.NMedida, dtDetalleFactura.CodBarras, dtDetalleFactura.CodBarras2, dtDetalleFactura.ReferenciaCliente, dtDetalleFactura.CodBarrasCliente, dtDetalleFactura.ReferenciaCliente, dtDetalleFactura.ReferenciaProveedor, dtDetalleFactura.CodBarrasProveedor, (CDbl(dtDetalleFactura.Precio) + ObtenerTasasLinea(Factura.dtTasas, dtDetalleFactura.NConcepto)) * CDbl(dtDetalleFactura.Cantidad), dtDetalleFactura.NArticulo, "", ObtenerTasasLinea(Factura.dtTasas, dtDetalleFactura.NConcepto), ObtenerNombreTasasLinea(Factura.dtTasas, dtDetalleFactura.NConcepto))
 
                 Else
                     ' A zero price or amount prints as an empty cell. The Importe column is (price
                     ' + line taxes) * quantity, for example (10 + 0.5) * 3 = 31.5.
-                    ds.DetalleFactura.AddDetalleFacturaRow(indice, dtDetalleFactura.Cantidad, 0, dtDetalleFactura.Concepto, dtDetalleFactura.CodBarras, "", Color, Talla, IIf(dtDetalleFactura.Precio = 0, "", Format(dtDetalleFactura.Precio, Aplicacion.Decimales.DecimVenta)), dtDetalleFactura.Dto, dtDetalleFactura.Dto2, IIf(dtDetalleFactura.Importe = 0, "", Format(dtDetalleFactura.Importe, Aplicacion.Decimales.DecimVenta)), "", dtDetalleFactura.Referencia, cc.Importe, "", dtDetalleFactura.NMedida, dtDetalleFactura.CodBarras, dtDetalleFactura.CodBarras2, dtDetalleFactura.ReferenciaCliente, dtDetalleFactura.CodBarrasCliente, dtDetalleFactura.ReferenciaCliente, dtDetalleFactura.ReferenciaProveedor, dtDetalleFactura.CodBarrasProveedor, (CDbl(dtDetalleFactura.Precio) + ObtenerTasasLinea(cc.dtTasas, dtDetalleFactura.NConcepto)) * CDbl(dtDetalleFactura.Cantidad), dtDetalleFactura.NArticulo, "", ObtenerTasasLinea(cc.dtTasas, dtDetalleFactura.NConcepto), ObtenerNombreTasasLinea(cc.dtTasas, dtDetalleFactura.NConcepto))
+                    ds.DetalleFactura.AddDetalleFacturaRow(indice, dtDetalleFactura.Cantidad, 0, dtDetalleFactura.Concepto, dtDetalleFactura.CodBarras, "", Color, Talla, IIf(dtDetalleFactura.Precio = 0, "", Format(dtDetalleFactura.Precio, Aplicacion.Decimales.DecimVenta)), dtDetalleFactura.Dto, dtDetalleFactura.Dto2, IIf(dtDetalleFactura.Importe = 0, "", Format(dtDetalleFactura.Importe, Aplicacion.Decimales.DecimVenta)), "", dtDetalleFactura.Referencia, Factura.Importe, "", dtDetalleFactura.NMedida, dtDetalleFactura.CodBarras, dtDetalleFactura.CodBarras2, dtDetalleFactura.ReferenciaCliente, dtDetalleFactura.CodBarrasCliente, dtDetalleFactura.ReferenciaCliente, dtDetalleFactura.ReferenciaProveedor, dtDetalleFactura.CodBarrasProveedor, (CDbl(dtDetalleFactura.Precio) + ObtenerTasasLinea(Factura.dtTasas, dtDetalleFactura.NConcepto)) * CDbl(dtDetalleFactura.Cantidad), dtDetalleFactura.NArticulo, "", ObtenerTasasLinea(Factura.dtTasas, dtDetalleFactura.NConcepto), ObtenerNombreTasasLinea(Factura.dtTasas, dtDetalleFactura.NConcepto))
                 End If
                 ' dtRef is reused for the article features. The customer values it held were
                 ' already consumed when the invoice header row was added.
@@ -307,15 +307,15 @@ Partial Public Class clsFacturaSalida
                 Next
 
             End If
-            For Each dtResumenIva As dsAplicacion.IvaRow In cc.dtIva.Rows
+            For Each dtResumenIva As dsAplicacion.IvaRow In Factura.dtIva.Rows
                 ds.ResumenIVA.AddResumenIVARow(dtResumenIva.BaseImponible, dtResumenIva.NombreTipoIva, dtResumenIva.CuotaIva, dtResumenIva.CuotaRecargo, dtResumenIva.Total)
             Next
 
-            For Each dtVto As dsAplicacion.VencimientosRow In cc.dtVencimientos.Rows
+            For Each dtVto As dsAplicacion.VencimientosRow In Factura.dtVencimientos.Rows
                 ds.Vencimientos.AddVencimientosRow(dtVto.Numero, dtVto.Fecha, dtVto.Total, dtVto.NombreClase)
             Next
             Dim objrs As New DataSet
-            ConsultaSQL("Select * from SeriesFacturas Where Serie='" & Replace(cc.SerieFactura, "'", "''") & "'", objrs)
+            ConsultaSQL("Select * from SeriesFacturas Where Serie='" & Replace(Factura.SerieFactura, "'", "''") & "'", objrs)
             If objrs.Tables(0).Rows.Count > 0 Then
                 ' The series design replaces any earlier choice, including the customer's, only
                 ' when both ForzarDiseno and OcultarSerie are true.
@@ -329,22 +329,22 @@ Partial Public Class clsFacturaSalida
             ' a second discount takes precedence over the first, and with neither the no-discount
             ' layout is used.
             If TipoImpresion = 0 And NDiseño <> "" Then
-                If cc.Descuento2 Then
+                If Factura.Descuento2 Then
                     crConf = CargarDiseñoImpresion(NDiseño, TiposImpresiones.Factura)
-                ElseIf cc.Descuento Then
+                ElseIf Factura.Descuento Then
                     crConf = CargarDiseñoImpresion(NDiseño, TiposImpresiones.Factura1Dto)
                 Else
                     crConf = CargarDiseñoImpresion(NDiseño, TiposImpresiones.FacturaSinDto)
                 End If
             ElseIf moduloSinTallaColor Then
-                If cc.Descuento2 Then
+                If Factura.Descuento2 Then
                     ' In English, both discount cases share FacturaIngles.
                     If IdiomaImpresion = 1 Then
                         crConf = New FacturaIngles
                     Else
                         crConf = New Factura
                     End If
-                ElseIf cc.Descuento Then
+                ElseIf Factura.Descuento Then
                     If IdiomaImpresion = 1 Then
                         crConf = New FacturaIngles
                     Else
@@ -359,7 +359,7 @@ Partial Public Class clsFacturaSalida
                 End If
             Else
                 ' Size and colour layouts have no separate layout for one discount versus two.
-                If cc.Descuento Or cc.Descuento2 Then
+                If Factura.Descuento Or Factura.Descuento2 Then
                     If IdiomaImpresion = 1 Then
                         crConf = New FacturaTallaColorIngles
                     Else
