@@ -11,7 +11,7 @@ Partial Public Class clsPedidoSalida
 
     Shared Sub ImprimirTablaCruzada(ByVal NPedido As String, ByVal TotalPedido As Boolean, Optional ByVal Previsualizar As Boolean = False, Optional ByVal SolicitarImpresora As Boolean = False, Optional ByVal ParametrosImpresion As System.Drawing.Printing.PrinterSettings = Nothing, Optional ByVal Exportar As Boolean = False, Optional ByVal TipoExportacion As ExportFormatType = ExportFormatType.PortableDocFormat, Optional ByVal Resumen As Boolean = False)
         'Si se pasa a falso TotalPedido sólamente imprime las unidades pendientes de servir
-        Dim pd As New clsPedidoSalida(NPedido)
+        Dim Pedido As New clsPedidoSalida(NPedido)
         Dim Report As CrystalDecisions.CrystalReports.Engine.ReportClass
         Dim objetoimpresion As DataSetImp = New DataSetImp()
         Dim dt As DataSet = New DataSet
@@ -26,7 +26,7 @@ Partial Public Class clsPedidoSalida
                     " WHERE Pedidos.NPedido='" & Replace(NPedido, "'", "''") & "'", dt)
 
         'Cabecera: Cliente
-        objetoimpresion.Factura.AddFacturaRow(NPedido, pd.NCliente, pd.DatosImpresionCliente, pd.NIF, pd.DireccionEntrega, pd.CPostal, pd.Poblacion, pd.Provincia, pd.Pais, pd.FechaPedido, pd.BaseImponible, CDbl(ExtraeCampo(dt.Tables(0).Rows(0)("ValorI"), 0, "dd/MM/yy")), pd.ImporteIva, pd.Total, pd.TipoFormaPago, pd.NFormaPago, IIf(pd.TipoFormaPago = TiposFormasPago.FormaPago, pd.NombreFormaPago, "Contado"), "", "", "", "", IIf(pd.ImprimirObservaciones, pd.Observaciones, ""), pd.DescuentoProntoPago, pd.ImporteDescuentoProntoPagoDivisa, "", "", ExtraeCampo(dt.Tables(0).Rows(0)("ValorRetenc"), 0, "dd/MM/yy"), pd.ImporteRetencion, CDbl(ExtraeCampo(dt.Tables(0).Rows(0)("ValorRec"), 0, "dd/MM/yy")), pd.ImporteRecargo.ToString("0.00"), ExtraeCampo(dt.Tables(0).Rows(0)("CodContable"), "", "dd/MM/yy"), "PEDIDO", pd.NombreRepresentante, "", "", "€", pd.FechaEntrega, New clsRepresentante(pd.NRepresentante).Web, ExtraeCampo(dt.Tables(0).Rows(0)("Telefono"), "", "dd/MM/yy"), pd.FechaEntrega, pd.NPedidoCliente, pd.NombreTransportista, "", "", "", "", pd.Telefono, pd.Fax, ExtraeCampo(dt.Tables(0).Rows(0)("web"), "", "dd/MM/yy"))
+        objetoimpresion.Factura.AddFacturaRow(NPedido, Pedido.NCliente, Pedido.DatosImpresionCliente, Pedido.NIF, Pedido.DireccionEntrega, Pedido.CPostal, Pedido.Poblacion, Pedido.Provincia, Pedido.Pais, Pedido.FechaPedido, Pedido.BaseImponible, CDbl(ExtraeCampo(dt.Tables(0).Rows(0)("ValorI"), 0, "dd/MM/yy")), Pedido.ImporteIva, Pedido.Total, Pedido.TipoFormaPago, Pedido.NFormaPago, IIf(Pedido.TipoFormaPago = TiposFormasPago.FormaPago, Pedido.NombreFormaPago, "Contado"), "", "", "", "", IIf(Pedido.ImprimirObservaciones, Pedido.Observaciones, ""), Pedido.DescuentoProntoPago, Pedido.ImporteDescuentoProntoPagoDivisa, "", "", ExtraeCampo(dt.Tables(0).Rows(0)("ValorRetenc"), 0, "dd/MM/yy"), Pedido.ImporteRetencion, CDbl(ExtraeCampo(dt.Tables(0).Rows(0)("ValorRec"), 0, "dd/MM/yy")), Pedido.ImporteRecargo.ToString("0.00"), ExtraeCampo(dt.Tables(0).Rows(0)("CodContable"), "", "dd/MM/yy"), "PEDIDO", Pedido.NombreRepresentante, "", "", "€", Pedido.FechaEntrega, New clsRepresentante(Pedido.NRepresentante).Web, ExtraeCampo(dt.Tables(0).Rows(0)("Telefono"), "", "dd/MM/yy"), Pedido.FechaEntrega, Pedido.NPedidoCliente, Pedido.NombreTransportista, "", "", "", "", Pedido.Telefono, Pedido.Fax, ExtraeCampo(dt.Tables(0).Rows(0)("web"), "", "dd/MM/yy"))
 
         ConsultaSQL("Select  DISTINCT  Articulos.NGrupoTallas from ArticulosPedidos left outer JOIN  Articulos ON ArticulosPedidos.NArticulo = Articulos.NArticulo Where NPedido='" & Replace(NPedido, "'", "''") & "' order by Articulos.Ngrupotallas", dt)
         'Cargar todos los grupos de tallas que requiere el pedido en cuestión.
@@ -76,12 +76,12 @@ Partial Public Class clsPedidoSalida
             End While
         End If
         If Resumen Then
-            If pd.NDivisa = 0 Then
-                For Each r As dsAplicacion.IvaRow In pd.dtIva.Rows
+            If Pedido.NDivisa = 0 Then
+                For Each r As dsAplicacion.IvaRow In Pedido.dtIva.Rows
                     objetoimpresion.ResumenIVA.AddResumenIVARow(r.BaseImponible, r.NombreTipoIva, r.CuotaIva, r.CuotaRecargo, r.Total)
                 Next
             End If
-            For Each r As dsAplicacion.VencimientosRow In pd.dtVencimientos.Rows
+            For Each r As dsAplicacion.VencimientosRow In Pedido.dtVencimientos.Rows
                 objetoimpresion.Vencimientos.AddVencimientosRow(r.Numero, r.Fecha, r.TotalDivisa, r.NombreClase)
             Next
         End If
@@ -119,8 +119,8 @@ Partial Public Class clsPedidoSalida
                 End If
             End If
         Else
-            Dim f As String = FormatoExportacion(TipoExportacion)
-            Report.ExportToDisk(TipoExportacion, IO.Path.GetTempPath & "Pedido" & NPedido & f)
+            Dim Formato As String = FormatoExportacion(TipoExportacion)
+            Report.ExportToDisk(TipoExportacion, IO.Path.GetTempPath & "Pedido" & NPedido & Formato)
         End If
     End Sub
 
