@@ -75,15 +75,15 @@ Partial Public Class dlgPedido
                 Case cVerCantidadesPedidos.Name
                     ' The grid row is turned into a detail row so its article number, size and
                     ' colour can be read in typed form.
-                    Dim f As dsAplicacion.DetallePedidoSalidaRow = AsignarDatosTablaFila(dgConceptos.Rows(e.RowIndex))
+                    Dim DatosFila As dsAplicacion.DetallePedidoSalidaRow = AsignarDatosTablaFila(dgConceptos.Rows(e.RowIndex))
                     ' An article number above zero is how a line is recognised as holding an
                     ' article.
-                    If f.NArticulo > 0 Then
+                    If DatosFila.NArticulo > 0 Then
                         Dim Cantidades As New dlgCantidadArticuloPedidos
                         Cantidades.Owner = Me
-                        Cantidades.NArticulo = f.NArticulo
-                        Cantidades.Talla = f.Talla
-                        Cantidades.Color = f.Color
+                        Cantidades.NArticulo = DatosFila.NArticulo
+                        Cantidades.Talla = DatosFila.Talla
+                        Cantidades.Color = DatosFila.Color
                         Cantidades.ShowDialog()
                     Else
                         MsgBox("Esta línea no contiene un artículo.", MsgBoxStyle.Information)
