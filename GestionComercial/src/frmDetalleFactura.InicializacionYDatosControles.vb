@@ -422,11 +422,11 @@ Partial Public Class frmDetalleFactura
 
         dgVencimientos.Rows.Clear()
         For Each filaVencimiento As dsAplicacion.VencimientosRow In Factura.dtVencimientos.Rows
-            Dim f As Integer = dgVencimientos.Rows.Add
-            dgVencimientos.Rows(f).Cells(cNumero.Name).Value = filaVencimiento.Numero.ToString
-            dgVencimientos.Rows(f).Cells(cFecha.Name).Value = filaVencimiento.Fecha.ToString("dd/MM/yyyy")
-            dgVencimientos.Rows(f).Cells(cTotal.Name).Value = filaVencimiento.Total.ToString("0.00")
-            dgVencimientos.Rows(f).Cells(cClase.Name).Value = filaVencimiento.NombreClase
+            Dim NFila As Integer = dgVencimientos.Rows.Add
+            dgVencimientos.Rows(NFila).Cells(cNumero.Name).Value = filaVencimiento.Numero.ToString
+            dgVencimientos.Rows(NFila).Cells(cFecha.Name).Value = filaVencimiento.Fecha.ToString("dd/MM/yyyy")
+            dgVencimientos.Rows(NFila).Cells(cTotal.Name).Value = filaVencimiento.Total.ToString("0.00")
+            dgVencimientos.Rows(NFila).Cells(cClase.Name).Value = filaVencimiento.NombreClase
         Next
         lblTotalVencim.Text = Factura.TotalVencimientos.ToString("0.00")
         'fin vencimientos
@@ -434,13 +434,13 @@ Partial Public Class frmDetalleFactura
         lstIva.Rows.Clear()
         If Factura.dtIva.Rows.Count > 0 Then
             For Each filaIva As dsAplicacion.IvaRow In Factura.dtIva.Rows
-                Dim f As Integer = lstIva.Rows.Add
-                lstIva.Rows(f).Cells(cNTipoIvaDetIva.Name).Value = filaIva.NTipoIva
-                lstIva.Rows(f).Cells(cBaseImponibleDetIva.Name).Value = filaIva.BaseImponible.ToString("0.00")
-                lstIva.Rows(f).Cells(cNombreTipoIvaDetIva.Name).Value = filaIva.NombreTipoIva
-                lstIva.Rows(f).Cells(cCuotaIvaDetIva.Name).Value = filaIva.CuotaIva.ToString("0.00")
-                lstIva.Rows(f).Cells(cCuotaRecargoDetIva.Name).Value = filaIva.CuotaRecargo.ToString("0.00")
-                lstIva.Rows(f).Cells(CTotalDetIva.Name).Value = filaIva.Total.ToString("0.00")
+                Dim NFila As Integer = lstIva.Rows.Add
+                lstIva.Rows(NFila).Cells(cNTipoIvaDetIva.Name).Value = filaIva.NTipoIva
+                lstIva.Rows(NFila).Cells(cBaseImponibleDetIva.Name).Value = filaIva.BaseImponible.ToString("0.00")
+                lstIva.Rows(NFila).Cells(cNombreTipoIvaDetIva.Name).Value = filaIva.NombreTipoIva
+                lstIva.Rows(NFila).Cells(cCuotaIvaDetIva.Name).Value = filaIva.CuotaIva.ToString("0.00")
+                lstIva.Rows(NFila).Cells(cCuotaRecargoDetIva.Name).Value = filaIva.CuotaRecargo.ToString("0.00")
+                lstIva.Rows(NFila).Cells(CTotalDetIva.Name).Value = filaIva.Total.ToString("0.00")
             Next filaIva
         End If
         'Fin Iva
