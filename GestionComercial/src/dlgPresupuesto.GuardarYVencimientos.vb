@@ -32,17 +32,17 @@ Partial Public Class dlgPresupuesto
 
         ' Runs validation on child controls so their pending values are applied before checking.
         ValidateChildren()
-        Dim f As New DataGridViewRow
+        Dim Fila As New DataGridViewRow
         'Variable que indica el ErrorText de la línea
-        For Each f In dgConceptos.Rows
+        For Each Fila In dgConceptos.Rows
             'Comprobamos si hay algún error en la línea.Si lo hay salimos.
-            If Not f.IsNewRow Then
+            If Not Fila.IsNewRow Then
                 ' ErrorText is set by row validation. The first row with an error is selected and
                 ' scrolled into view.
-                If f.ErrorText <> "" Then
+                If Fila.ErrorText <> "" Then
                     MsgBox("Hay errores en alguna de las filas del detalle del presupuesto. Revise las filas marcadas con un asterisco rojo.", vbInformation)
-                    f.Selected = True
-                    dgConceptos.FirstDisplayedCell = f.Cells(0)
+                    Fila.Selected = True
+                    dgConceptos.FirstDisplayedCell = Fila.Cells(0)
                     Exit Sub
                 End If
             End If
@@ -65,10 +65,10 @@ Partial Public Class dlgPresupuesto
         '********** COMPROBAMOS ANTES DE GUARDAR QUE NO FALTAN VENCIMIENTOS POR DEFINIR ****
         If vlocValorado Then
             ' Instalment errors and the total match are checked only for valued quotations.
-            For Each f In dgVencimientos.Rows
+            For Each Fila In dgVencimientos.Rows
                 'Comprobamos si hay algún error en la línea.Si lo hay salimos.
-                If Not f.IsNewRow Then
-                    If f.ErrorText <> "" Then
+                If Not Fila.IsNewRow Then
+                    If Fila.ErrorText <> "" Then
                         MsgBox("Atención: Algún vencimiento no está indicado correctamente." & vbNewLine & _
                                "Revise los vencimientos marcados", vbExclamation)
                         Exit Sub
@@ -138,7 +138,7 @@ Partial Public Class dlgPresupuesto
     End Sub
 
     Private Sub ActualizarDatosClase()
-        Dim f As DataGridViewRow
+        Dim Fila As DataGridViewRow
 
         'Aquí debemos asignar los datos de los controles a la clase
         'Datos de presupuesto
@@ -225,28 +225,28 @@ Partial Public Class dlgPresupuesto
         ' disappear from the class too. The grid's new-row placeholder is always skipped.
         Presupuesto.dtDetallePresupuesto = New dsAplicacion.DetallePresupuestoDataTable
 
-        For Each f In dgConceptos.Rows
-            If Not f.IsNewRow Then
+        For Each Fila In dgConceptos.Rows
+            If Not Fila.IsNewRow Then
                 'Pasamos el contenido del DataGridView a Detalle presupuesto
-                Presupuesto.dtDetallePresupuesto.Rows.Add(AsignarDatosTablaFila(f).ItemArray)
+                Presupuesto.dtDetallePresupuesto.Rows.Add(AsignarDatosTablaFila(Fila).ItemArray)
             End If
         Next
 
         Presupuesto.dtVencimientos = New dsAplicacion.VencimientosDataTable
-        For Each f In dgVencimientos.Rows
-            If Not f.IsNewRow Then
+        For Each Fila In dgVencimientos.Rows
+            If Not Fila.IsNewRow Then
                 ' The arguments are number, date, total, class name, class number, total in the
                 ' quotation currency and an empty last field.
-                Presupuesto.dtVencimientos.AddVencimientosRow(TextoNumerico(f.Cells(cNumero.Name).Value, "0", -1, False), f.Cells(cFecha.Name).Value, TextoNumerico(f.Cells(cTotal.Name).Value, "0", -1, False), f.Cells(cClase.Name).Value, clsAlbaranSalida.NumeroClaseVencimiento(f.Cells(cClase.Name).Value), TextoNumerico(f.Cells(cTotalDivisa.Name).Value, "0", -1, False), "")
+                Presupuesto.dtVencimientos.AddVencimientosRow(TextoNumerico(Fila.Cells(cNumero.Name).Value, "0", -1, False), Fila.Cells(cFecha.Name).Value, TextoNumerico(Fila.Cells(cTotal.Name).Value, "0", -1, False), Fila.Cells(cClase.Name).Value, clsAlbaranSalida.NumeroClaseVencimiento(Fila.Cells(cClase.Name).Value), TextoNumerico(Fila.Cells(cTotalDivisa.Name).Value, "0", -1, False), "")
             End If
         Next
 
         Presupuesto.dtIva = New dsAplicacion.IvaDataTable
 
-        For Each f In lstIva.Rows
-            If Not f.IsNewRow Then
+        For Each Fila In lstIva.Rows
+            If Not Fila.IsNewRow Then
                 'Pasamos el contenido de la lista a la tabla
-                Presupuesto.dtIva.AddIvaRow(f.Cells(cNTipoIvaDetIva.Name).Value, f.Cells(cNombreTipoIvaDetIva.Name).Value, TextoNumerico(f.Cells(cBaseImponibleDetIva.Name).Value, "0", -1, False), TextoNumerico(f.Cells(cCuotaIvaDetIva.Name).Value, "0", -1, False), TextoNumerico(f.Cells(cCuotaRecargoDetIva.Name).Value, "0", -1, False), TextoNumerico(f.Cells(CTotalDetIva.Name).Value, "0", -1, False))
+                Presupuesto.dtIva.AddIvaRow(Fila.Cells(cNTipoIvaDetIva.Name).Value, Fila.Cells(cNombreTipoIvaDetIva.Name).Value, TextoNumerico(Fila.Cells(cBaseImponibleDetIva.Name).Value, "0", -1, False), TextoNumerico(Fila.Cells(cCuotaIvaDetIva.Name).Value, "0", -1, False), TextoNumerico(Fila.Cells(cCuotaRecargoDetIva.Name).Value, "0", -1, False), TextoNumerico(Fila.Cells(CTotalDetIva.Name).Value, "0", -1, False))
             End If
         Next
 
@@ -338,27 +338,27 @@ Partial Public Class dlgPresupuesto
     End Sub
 
     Private Sub chValorado_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chValorado.CheckedChanged
-        Dim f As DataGridViewRow
+        Dim Fila As DataGridViewRow
 
         'Deshabilita o habilita el resto de campos dependientes de valoración
         EstadoControlesValoraciones()
 
-        For Each f In dgConceptos.Rows
-            If Not f.IsNewRow Then
+        For Each Fila In dgConceptos.Rows
+            If Not Fila.IsNewRow Then
                 ' With the discount option on, each line's discount is overwritten with the
                 ' customer's default.
                 If chDescuento.Checked Then
-                    If Not f.IsNewRow Then f.Cells(cDto.Name).Value = Presupuesto.DescuentoDefectoCliente
+                    If Not Fila.IsNewRow Then Fila.Cells(cDto.Name).Value = Presupuesto.DescuentoDefectoCliente
                 End If
 
                 If chDescuento2.Checked Then
-                    If Not f.IsNewRow Then f.Cells(cDto2.Name).Value = Presupuesto.Descuento2DefectoCliente
+                    If Not Fila.IsNewRow Then Fila.Cells(cDto2.Name).Value = Presupuesto.Descuento2DefectoCliente
                 End If
 
 
                 ' Each line's amount and commission are recalculated before the overall total.
-                CalcularImporteFila(f.Index, Presupuesto.VisualizarDivisaEmpresa)
-                ActualizarComisionFila(f.Index)
+                CalcularImporteFila(Fila.Index, Presupuesto.VisualizarDivisaEmpresa)
+                ActualizarComisionFila(Fila.Index)
             End If
         Next
 
