@@ -15,7 +15,7 @@ Partial Public Class frmTerminalProduccion
         Salir()
     End Sub
 
-    Private Sub frmControlOrdenesTerminalProduccion_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmTerminalProduccion_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Aplicacion = New clsAplicacion()
         ' Aplicacion is created first, as the calls below may depend on it.
         lbFecha.Text = Format(ObtenerFechaServidor(Nothing), "dd/MM/yyyy HH:mm")

@@ -135,10 +135,10 @@ Partial Public Class frmTerminalProduccion
                     ' into the envase branch.
                     If Mid(DatosLeidos, 1, 2) = "OP" Then 'Tarjeta de acceso de empleado
 
-                        Dim Aux1 As String = Mid(DatosLeidos.Trim, 3)
-                        Dim Aux2 As String = ""
+                        Dim CodigoTarjeta As String = Mid(DatosLeidos.Trim, 3)
+                        Dim NombreOperario As String = ""
 
-                        Dim NOperario As Integer = clsOrdenProduccion.ComprobarTarjetaAccesoOperario(Aux1, Aux2)
+                        Dim NOperario As Integer = clsOrdenProduccion.ComprobarTarjetaAccesoOperario(CodigoTarjeta, NombreOperario)
 
                         ' A result of 0 or less means the badge was not accepted, and the scan is
                         ' ignored silently.
@@ -182,8 +182,8 @@ Partial Public Class frmTerminalProduccion
 
                     ElseIf Mid(DatosLeidos, 1, 2) = "PR" Then 'Tarjeta de código de proceso
 
-                        Dim Aux1 As String = Mid(DatosLeidos.Trim, 3)
-                        Dim Proceso() As String = Aux1.Split("/")
+                        Dim CodigoProceso As String = Mid(DatosLeidos.Trim, 3)
+                        Dim Proceso() As String = CodigoProceso.Split("/")
 
                         Dim Orden As New clsOrdenProduccion(Proceso(0))
 
@@ -212,8 +212,8 @@ Partial Public Class frmTerminalProduccion
 
                             Dim dtProcesos As New DataTable
 
-                            Dim aux As String = Mid(DatosLeidos.Trim, 1)
-                            Dim Datos() As String = aux.Split("/")
+                            Dim CodigoEnvase As String = Mid(DatosLeidos.Trim, 1)
+                            Dim Datos() As String = CodigoEnvase.Split("/")
 
                             Dim Orden As New clsOrdenProduccion(Datos(0))
 

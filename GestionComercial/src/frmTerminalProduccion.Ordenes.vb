@@ -216,18 +216,18 @@ Partial Public Class frmTerminalProduccion
 
     Private Sub btnVerMateriasPrimas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVerMateriasPrimas.Click
         If dgOrdenes.SelectedRows.Count > 0 Then
-            Dim orden As dlgMateriasPrimasOrdenTProd
+            Dim DlgMateriasPrimas As dlgMateriasPrimasOrdenTProd
             ActivarTimers(False)
-            orden = New dlgMateriasPrimasOrdenTProd
-            orden.Orden = New clsOrdenProduccion(CStr(dgOrdenes.SelectedRows(0).Cells(cNOrden.Name).Value))
-            orden.NOrden = CStr(dgOrdenes.SelectedRows(0).Cells(cNOrden.Name).Value)
-            orden.desOrden = CStr(dgOrdenes.SelectedRows(0).Cells(cDescripcion.Name).Value)
-            orden.fechaOrden = CStr(dgOrdenes.SelectedRows(0).Cells(cFecha.Name).Value)
+            DlgMateriasPrimas = New dlgMateriasPrimasOrdenTProd
+            DlgMateriasPrimas.Orden = New clsOrdenProduccion(CStr(dgOrdenes.SelectedRows(0).Cells(cNOrden.Name).Value))
+            DlgMateriasPrimas.NOrden = CStr(dgOrdenes.SelectedRows(0).Cells(cNOrden.Name).Value)
+            DlgMateriasPrimas.desOrden = CStr(dgOrdenes.SelectedRows(0).Cells(cDescripcion.Name).Value)
+            DlgMateriasPrimas.fechaOrden = CStr(dgOrdenes.SelectedRows(0).Cells(cFecha.Name).Value)
 
-            orden.ShowDialog()
+            DlgMateriasPrimas.ShowDialog()
             ' After the dialog closes, the lot number is recalculated from the order number and
             ' line the dialog holds.
-            clsOrdenProduccion.ActualizarNLote(orden.NOrden, orden.IDLineaArticulo)
+            clsOrdenProduccion.ActualizarNLote(DlgMateriasPrimas.NOrden, DlgMateriasPrimas.IDLineaArticulo)
             ActivarTimers(True)
         Else
             MsgBox("Atención: Debe seleccionar una orden", MsgBoxStyle.Information)
@@ -259,22 +259,22 @@ Partial Public Class frmTerminalProduccion
         End If
     End Sub
 
-    Private Sub btnVerMateriasPrimasArticulo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConsumoMateriasPrimasArticulo.Click
+    Private Sub btnConsumoMateriasPrimasArticulo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConsumoMateriasPrimasArticulo.Click
         If (dgOrdenes.SelectedRows.Count > 0 And dgArticulos.SelectedRows.Count > 0) Then
-            Dim orden As dlgMateriasPrimasOrdenTProd
+            Dim DlgMateriasPrimas As dlgMateriasPrimasOrdenTProd
             ActivarTimers(False)
-            orden = New dlgMateriasPrimasOrdenTProd
-            orden.Orden = New clsOrdenProduccion(CStr(dgOrdenes.SelectedRows(0).Cells(cNOrden.Name).Value))
-            orden.NOrden = CStr(dgOrdenes.SelectedRows(0).Cells(cNOrden.Name).Value)
-            orden.desOrden = CStr(dgOrdenes.SelectedRows(0).Cells(cDescripcion.Name).Value)
-            orden.fechaOrden = CStr(dgOrdenes.SelectedRows(0).Cells(cFecha.Name).Value)
-            orden.IDLineaArticulo = CInt(dgArticulos.SelectedRows(0).Cells(cIdLinea.Name).Value)
-            orden.Articulo = CStr(dgArticulos.SelectedRows(0).Cells(cArticulo.Index).Value)
-            orden.Talla = CStr(dgArticulos.SelectedRows(0).Cells(cTalla.Index).Value)
-            orden.Color = CStr(dgArticulos.SelectedRows(0).Cells(cColor.Index).Value)
-            orden.ShowDialog()
+            DlgMateriasPrimas = New dlgMateriasPrimasOrdenTProd
+            DlgMateriasPrimas.Orden = New clsOrdenProduccion(CStr(dgOrdenes.SelectedRows(0).Cells(cNOrden.Name).Value))
+            DlgMateriasPrimas.NOrden = CStr(dgOrdenes.SelectedRows(0).Cells(cNOrden.Name).Value)
+            DlgMateriasPrimas.desOrden = CStr(dgOrdenes.SelectedRows(0).Cells(cDescripcion.Name).Value)
+            DlgMateriasPrimas.fechaOrden = CStr(dgOrdenes.SelectedRows(0).Cells(cFecha.Name).Value)
+            DlgMateriasPrimas.IDLineaArticulo = CInt(dgArticulos.SelectedRows(0).Cells(cIdLinea.Name).Value)
+            DlgMateriasPrimas.Articulo = CStr(dgArticulos.SelectedRows(0).Cells(cArticulo.Index).Value)
+            DlgMateriasPrimas.Talla = CStr(dgArticulos.SelectedRows(0).Cells(cTalla.Index).Value)
+            DlgMateriasPrimas.Color = CStr(dgArticulos.SelectedRows(0).Cells(cColor.Index).Value)
+            DlgMateriasPrimas.ShowDialog()
 
-            clsOrdenProduccion.ActualizarNLote(orden.NOrden, orden.IDLineaArticulo)
+            clsOrdenProduccion.ActualizarNLote(DlgMateriasPrimas.NOrden, DlgMateriasPrimas.IDLineaArticulo)
             ActivarTimers(True)
         Else
             MsgBox("Atención: Debe seleccionar un artículo", MsgBoxStyle.Information)
@@ -354,7 +354,7 @@ Partial Public Class frmTerminalProduccion
     End Sub
 
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrActualizacion.Tick
+    Private Sub tmrActualizacion_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrActualizacion.Tick
         Actualizar()
     End Sub
     Private Sub Actualizar()
@@ -439,7 +439,7 @@ Partial Public Class frmTerminalProduccion
         Salir()
     End Sub
 
-    Private Sub btnEntradaOperario_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEntrada.Click
+    Private Sub btnEntrada_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEntrada.Click
         EntradaOperario()
     End Sub
 
