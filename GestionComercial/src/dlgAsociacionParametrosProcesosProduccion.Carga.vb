@@ -1,7 +1,7 @@
 Partial Public Class dlgAsociacionParametrosProcesosProduccion
     Inherits System.Windows.Forms.Form
 
-    Private Sub dlgColumnasFTArticulos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgAsociacionParametrosProcesosProduccion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         GeneraTablaPlantillas()
 
         dgFasesProceso.ReadOnly = True
@@ -54,14 +54,14 @@ Partial Public Class dlgAsociacionParametrosProcesosProduccion
     End Sub
 
     ''' <summary>
-    ''' Each pass overwrites tp, so the type passed to CambioTipoProceso at the end is that of the
+    ''' Each pass overwrites TipoProceso, so the type passed to CambioTipoProceso at the end is that of the
     ''' last phase in Indice order, or "INTERNO" when the template has no phases.
     ''' </summary>
     Private Sub CargarProcesos(ByVal NPlantilla As Integer)
         Dim ds As New DataSet
         Dim fila As DataRow
         Dim nfila As Integer
-        Dim tp As String = "INTERNO"
+        Dim TipoProceso As String = "INTERNO"
 
         ' Clearing first stops rows from the previous template from piling up.
         dgFasesProceso.Rows.Clear()
@@ -77,14 +77,14 @@ Partial Public Class dlgAsociacionParametrosProcesosProduccion
                 ' Maps the stored type code 0, 1 or 2 to its display text.
                 Select Case ExtraeCampo(fila("TipoProceso"), 0, "dd/MM/yy")
                     Case 0
-                        tp = "INTERNO"
+                        TipoProceso = "INTERNO"
                     Case 1
-                        tp = "EXTERNO"
+                        TipoProceso = "EXTERNO"
                     Case 2
-                        tp = "REVISIÓN"
+                        TipoProceso = "REVISIÓN"
                 End Select
 
-                dgFasesProceso.Item(cTipoProceso.Index, nfila).Value = tp
+                dgFasesProceso.Item(cTipoProceso.Index, nfila).Value = TipoProceso
 
                 dgFasesProceso.Item(cCreacion.Index, nfila).Value = ExtraeCampo(fila("Creacion"), False, "dd/MM/yy")
                 dgFasesProceso.Item(cValidacion.Index, nfila).Value = ExtraeCampo(fila("Validacion"), False, "dd/MM/yy")
@@ -129,7 +129,7 @@ Partial Public Class dlgAsociacionParametrosProcesosProduccion
             cEnvase3.HeaderText = "Envase 3: "
         End If
 
-        CambioTipoProceso(tp)
+        CambioTipoProceso(TipoProceso)
     End Sub
 
     ''' <summary>
@@ -172,8 +172,7 @@ Partial Public Class dlgAsociacionParametrosProcesosProduccion
     Private Sub CargarTablaParametros(ByVal NPlantilla As Integer)
         Dim ds As New DataSet
         Dim fila As DataRow
-        Dim l As Boolean
-        Dim tt As String
+        Dim NombreTipoDato As String
         Dim tipo As Object
 
         dgParametros.Rows.Clear()
@@ -183,22 +182,21 @@ Partial Public Class dlgAsociacionParametrosProcesosProduccion
         ConsultaSQL("SELECT CaracteristicasEspecialesProduccion.Codigo, CaracteristicasEspecialesProduccion.Nombre, CaracteristicasEspecialesProduccion.TipoDato, ProcesosProduccion.Nombre AS Proceso  FROM  ProcesosProduccion RIGHT OUTER JOIN ProduccionGrupos ON ProcesosProduccion.Codigo = ProduccionGrupos.NProceso RIGHT OUTER JOIN  CaracteristicasEspecialesProduccion ON ProduccionGrupos.NCaracteristica = CaracteristicasEspecialesProduccion.Codigo WHERE ProduccionGrupos.ngrupo='" & NPlantilla & "' ORDER BY Indice", ds)
 
         For Each fila In ds.Tables(0).Rows
-            l = False
             tipo = ExtraeCampo(fila("TipoDato"), 0, "dd/MM/yy")
             ' Maps the stored data type code to its display text for codes 0 to 3.
             Select Case tipo
                 Case 0
-                    tt = "Alfanumérico"
+                    NombreTipoDato = "Alfanumérico"
                 Case 1
-                    tt = "Numérico"
+                    NombreTipoDato = "Numérico"
                 Case 2
-                    tt = "Booleano (Sí/No)"
+                    NombreTipoDato = "Booleano (Sí/No)"
                 Case 3
-                    tt = "Lista Valores"
+                    NombreTipoDato = "Lista Valores"
             End Select
 
             ' Values go in grid column order: code, type text, name, process.
-            dgParametros.Rows.Add(ExtraeCampo(fila("Codigo"), 0, "dd/MM/yy"), tt, ExtraeCampo(fila("Nombre"), "", "dd/MM/yy"), ExtraeCampo(fila("Proceso"), "<SIN DEFINIR>", "dd/MM/yy"))
+            dgParametros.Rows.Add(ExtraeCampo(fila("Codigo"), 0, "dd/MM/yy"), NombreTipoDato, ExtraeCampo(fila("Nombre"), "", "dd/MM/yy"), ExtraeCampo(fila("Proceso"), "<SIN DEFINIR>", "dd/MM/yy"))
         Next
     End Sub
 

@@ -321,11 +321,11 @@ Partial Public Class dlgAsociacionParametrosProcesosProduccion
         Dim clientPoint As Point = dgParametros.PointToClient(New Point(e.X, e.Y))
         Dim filaDestino As Integer = dgParametros.HitTest(clientPoint.X, clientPoint.Y).RowIndex
         If filaDestino < 0 Then Exit Sub
-        Dim rowToMove As DataGridViewRow = dgParametros.Rows(filaDestino)
-        Dim rowToMove2 As DataGridViewRow = CType(e.Data.GetData(GetType(DataGridViewRow)), DataGridViewRow)
-        If rowToMove2 IsNot Nothing AndAlso rowToMove.Index <> rowToMove2.Index Then
-            dgParametros.Rows.RemoveAt(rowToMove2.Index)
-            dgParametros.Rows.Insert(rowToMove.Index, rowToMove2)
+        Dim filaEnDestino As DataGridViewRow = dgParametros.Rows(filaDestino)
+        Dim filaArrastrada As DataGridViewRow = CType(e.Data.GetData(GetType(DataGridViewRow)), DataGridViewRow)
+        If filaArrastrada IsNot Nothing AndAlso filaEnDestino.Index <> filaArrastrada.Index Then
+            dgParametros.Rows.RemoveAt(filaArrastrada.Index)
+            dgParametros.Rows.Insert(filaEnDestino.Index, filaArrastrada)
         End If
     End Sub
 

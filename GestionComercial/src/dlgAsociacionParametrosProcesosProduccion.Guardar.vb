@@ -14,7 +14,7 @@ Partial Public Class dlgAsociacionParametrosProcesosProduccion
         Dim DatSetParam As DataSet
         Dim Fila As DataGridViewRow
         Dim Indx, Codigo, Tipo As Integer
-        Dim Nombre, Consulta As String
+        Dim NParametro, Consulta As String
 
         DatSetParam = New DataSet
         Indx = 0
@@ -34,7 +34,7 @@ Partial Public Class dlgAsociacionParametrosProcesosProduccion
 
         For Each Fila In dgParametros.Rows
             'Obtener el código del proceso al que pertenece el parámetro
-            Nombre = Fila.Cells(cNParametro.Name).Value
+            NParametro = Fila.Cells(cNParametro.Name).Value
             Select Case Fila.Cells(cTipoParametro.Name).Value
                 Case "Alfanumérico"
                     Tipo = 0
@@ -53,14 +53,14 @@ Partial Public Class dlgAsociacionParametrosProcesosProduccion
                 Codigo = 0
             End If
             'Insertar parámetro
-            Consulta = "Insert into ProduccionGrupos (NGrupo, Indice, nCaracteristica,NProceso) values ('" & NPlantilla & "', '" & Indx & "', '" & TextoSQL(Nombre) & "','" & Codigo & "')"
+            Consulta = "Insert into ProduccionGrupos (NGrupo, Indice, nCaracteristica,NProceso) values ('" & NPlantilla & "', '" & Indx & "', '" & TextoSQL(NParametro) & "','" & Codigo & "')"
             Call EjecutaSQL(Consulta, True, Nothing, Nothing)
             Indx = Indx + 1
         Next
     End Sub
 
     Private Sub GuardarProcesos(ByVal NPlantilla As Integer)
-        Dim Medio1, Medio2, Medio3 As Boolean
+        Dim CreacionAutomatica1, CreacionAutomatica2, CreacionAutomatica3 As Boolean
         Dim ValEnvase1, ValEnvase2, ValEnvase3 As New Integer
         Dim VectorRes, VectorRes2, VectorRes3 As String()
         Dim Fila As DataGridViewRow
@@ -73,7 +73,7 @@ Partial Public Class dlgAsociacionParametrosProcesosProduccion
         For Each Fila In dgFasesProceso.Rows
             ' The uncommitted new-row placeholder is not saved and does not advance Indice.
             If Not Fila.IsNewRow Then
-                Medio1 = False : Medio2 = False : Medio3 = False
+                CreacionAutomatica1 = False : CreacionAutomatica2 = False : CreacionAutomatica3 = False
                 ValEnvase1 = 0 : ValEnvase2 = 0 : ValEnvase3 = 0
                 ' A package that is not ticked has its labelling tag cleared. TextoSQL then turns
                 ' the Nothing into "", so EtiquetadoEnvase is stored empty for it.
@@ -82,20 +82,20 @@ Partial Public Class dlgAsociacionParametrosProcesosProduccion
                 If Fila.Cells(cEnvase3.Name).Value = False Then Fila.Cells(cModEnvase3.Name).Tag = Nothing
                 If CStr(Fila.Cells(cEnvase1.Name).Tag) <> "" And ExtraeCampo(Fila.Cells(cEnvase1.Name).Value, False, "dd/MM/yy") = True Then
                     ' The tag holds "Medio/Valor". Part 0 is converted to Boolean and part 1 to
-                    ' Integer, so "True/5" gives Medio1 = True and ValEnvase1 = 5. The tag must
+                    ' Integer, so "True/5" gives CreacionAutomatica1 = True and ValEnvase1 = 5. The tag must
                     ' have both parts or the conversion fails.
                     VectorRes = Fila.Cells(cEnvase1.Name).Tag.ToString.Split("/")
-                    Medio1 = VectorRes(0)
+                    CreacionAutomatica1 = VectorRes(0)
                     ValEnvase1 = VectorRes(1)
                 End If
                 If CStr(Fila.Cells(cEnvase2.Name).Tag) <> "" And ExtraeCampo(Fila.Cells(cEnvase2.Name).Value, False, "dd/MM/yy") = True Then
                     VectorRes2 = Fila.Cells(cEnvase2.Name).Tag.ToString.Split("/")
-                    Medio2 = VectorRes2(0)
+                    CreacionAutomatica2 = VectorRes2(0)
                     ValEnvase2 = VectorRes2(1)
                 End If
                 If CStr(Fila.Cells(cEnvase3.Name).Tag) <> "" And ExtraeCampo(Fila.Cells(cEnvase3.Name).Value, False, "dd/MM/yy") = True Then
                     VectorRes3 = Fila.Cells(cEnvase3.Name).Tag.ToString.Split("/")
-                    Medio3 = VectorRes3(0)
+                    CreacionAutomatica3 = VectorRes3(0)
                     ValEnvase3 = VectorRes3(1)
                 End If
 
@@ -108,7 +108,7 @@ Partial Public Class dlgAsociacionParametrosProcesosProduccion
                 "','" & TextoSQL(Fila.Cells(cFinalizacion.Name).Value) & "','" & TextoSQL(Mid(dgFasesProceso.Columns(cModEnvase1.Index - 1).HeaderText, dgFasesProceso.Columns(cModEnvase1.Index - 1).HeaderText.IndexOf(":") + 3)) &
                 "','" & TextoSQL(Mid(dgFasesProceso.Columns(cModEnvase2.Index - 1).HeaderText, dgFasesProceso.Columns(cModEnvase2.Index - 1).HeaderText.IndexOf(":") + 3)) &
                 "','" & TextoSQL(Mid(dgFasesProceso.Columns(cModEnvase3.Index - 1).HeaderText, dgFasesProceso.Columns(cModEnvase3.Index - 1).HeaderText.IndexOf(":") + 3)) &
-                "','" & Medio1 & "','" & Medio2 & "','" & Medio3 & "','" & ValEnvase1 & "','" & ValEnvase2 & "','" & ValEnvase3 &
+                "','" & CreacionAutomatica1 & "','" & CreacionAutomatica2 & "','" & CreacionAutomatica3 & "','" & ValEnvase1 & "','" & ValEnvase2 & "','" & ValEnvase3 &
                 "','" & TextoSQL(Fila.Cells(cEtiquetado.Name).Tag) & "','" & TextoSQL(Fila.Cells(cModEnvase1.Name).Tag) & "','" & TextoSQL(Fila.Cells(cModEnvase2.Name).Tag) & "','" & TextoSQL(Fila.Cells(cModEnvase3.Name).Tag) &
                 "','" & TextoSQL(Fila.Cells(cConexionMaquinas.Name).Value) & "','" & TextoSQL(Fila.Cells(cEspecificarUnidadesMolde.Name).Value) & "','" & TextoSQL(Fila.Cells(cOcultarNivelesSaldo.Name).Value) & "','" & TextoSQL(Fila.Cells(cEspecificarMotivoSaldo.Name).Value) & "')"
                 Call EjecutaSQL(Consulta, True, Nothing, Nothing)
@@ -159,20 +159,20 @@ Partial Public Class dlgAsociacionParametrosProcesosProduccion
         Next
     End Sub
 
-    Private Sub btnAnyadir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMasParametro.Click
-        Dim GeneraDesdePlantilla As New dlgParametrosProduccion
+    Private Sub btnMasParametro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMasParametro.Click
+        Dim dlgParametro As New dlgParametrosProduccion
 
-        GeneraDesdePlantilla.Owner = Me
-        GeneraDesdePlantilla.ShowDialog()
+        dlgParametro.Owner = Me
+        dlgParametro.ShowDialog()
         ' An empty NCaracteristica after the dialog closes means no parameter was chosen, and no
         ' row is added.
-        If GeneraDesdePlantilla.NCaracteristica <> "" Then
+        If dlgParametro.NCaracteristica <> "" Then
             'Introduzco ahora la línea en el grid
-            dgParametros.Rows.Add(GeneraDesdePlantilla.NCaracteristica, GeneraDesdePlantilla.TipoProducto, GeneraDesdePlantilla.Nombre, "<SIN DEFINIR>")
+            dgParametros.Rows.Add(dlgParametro.NCaracteristica, dlgParametro.TipoProducto, dlgParametro.Nombre, "<SIN DEFINIR>")
         End If
     End Sub
 
-    Private Sub btnEliminarImagen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMenosParametro.Click
+    Private Sub btnMenosParametro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMenosParametro.Click
         ' Removes a row only when exactly one row is selected.
         If dgParametros.SelectedRows.Count = 1 Then
             dgParametros.Rows.Remove(dgParametros.SelectedRows(0))
