@@ -96,7 +96,7 @@ Partial Public Class dlgTarifas
     ''' page is removed and re-added instead of hidden, and the Contains checks stop it from being
     ''' added twice. A re-added page always goes last.
     ''' </summary>
-    Private Sub opTarifaFija_CheckedChanged(sender As Object, e As EventArgs) Handles opComisionFija.CheckedChanged
+    Private Sub opComisionFija_CheckedChanged(sender As Object, e As EventArgs) Handles opComisionFija.CheckedChanged
         If opComisionFija.Checked Then
             PanelComisionFija.Visible = True
             If TabControl1.TabPages.Contains(TabPage2) Then

@@ -82,7 +82,7 @@ Partial Public Class dlgTarifas
     End Sub
     Private Sub Tabla_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tabla.SelectedIndexChanged
         Dim Data As New DataSet, Data2 As New DataSet, DataSubfamilia As New DataSet
-        Dim nElemento As String, stringSubfamilia As String, stringCodigoUnion As String, stringTarifa As String
+        Dim stringTipoEleccion As String, stringEleccion As String, stringOperacion As String, stringTarifa As String
         ' When nothing is selected the handler does nothing, so the detail fields and the buttons
         ' keep their last state.
         If Tabla.SelectedItems.Count > 0 Then
@@ -112,50 +112,50 @@ Partial Public Class dlgTarifas
                 ConsultaSQL("SELECT * FROM DetalleTarifas WHERE NTarifa='" & Replace(txtCodigo.Text, "'", "''") & "' ORDER BY Indice", Data2)
                 TablaOperaciones.Items.Clear()
                 For Each row As DataRow In Data2.Tables(0).Rows
-                    stringSubfamilia = ""
+                    stringEleccion = ""
                     stringTarifa = ""
                     ' Construye el elemento que ha sido seleccionado
                     Select Case ExtraeCampo(row("TipoEleccion"), "", "dd/MM/yy")
                         Case 0
-                            nElemento = "Todos los artículos"
+                            stringTipoEleccion = "Todos los artículos"
                         Case 1
-                            nElemento = "Familia"
+                            stringTipoEleccion = "Familia"
                             ConsultaSQL("SELECT * FROM Familias WHERE NFamilia='" & Replace(ExtraeCampo(row("CodigoEleccion"), "", "dd/MM/yy"), "'", "''") & "'", DataSubfamilia)
                             If DataSubfamilia.Tables(0).Rows.Count > 0 Then
-                                stringSubfamilia = ExtraeCampo(DataSubfamilia.Tables(0).Rows(0).Item("Nombre"), "", "dd/MM/yy")
+                                stringEleccion = ExtraeCampo(DataSubfamilia.Tables(0).Rows(0).Item("Nombre"), "", "dd/MM/yy")
                             End If
                         Case 2
-                            nElemento = "Subfamilia"
+                            stringTipoEleccion = "Subfamilia"
                             ' CodigoEleccion for a subfamily holds the family and subfamily
                             ' numbers joined by a slash. For example, "3/12" matches subfamily 12
                             ' of family 3 and is shown as "Family name / Subfamily name".
                             ConsultaSQL("SELECT Familias.Nombre + ' / ' + Subfamilias.Nombre AS Subfamilia FROM Subfamilias INNER JOIN Familias ON Subfamilias.NFamilia = Familias.NFamilia WHERE cast(Subfamilias.NFamilia as  varchar)+'/'+cast(Subfamilias.NSubfamilia as varchar)='" & Replace(ExtraeCampo(row("CodigoEleccion"), "", "dd/MM/yy"), "'", "''") & "'", DataSubfamilia)
                             If DataSubfamilia.Tables(0).Rows.Count > 0 Then
-                                stringSubfamilia = ExtraeCampo(DataSubfamilia.Tables(0).Rows(0).Item("Subfamilia"), "", "dd/MM/yy")
+                                stringEleccion = ExtraeCampo(DataSubfamilia.Tables(0).Rows(0).Item("Subfamilia"), "", "dd/MM/yy")
                             End If
                         Case 3
-                            nElemento = "Categoría"
+                            stringTipoEleccion = "Categoría"
                             ConsultaSQL("SELECT * FROM Categorias WHERE NCategoria='" & Replace(ExtraeCampo(row("CodigoEleccion"), "", "dd/MM/yy"), "'", "''") & "'", DataSubfamilia)
                             If DataSubfamilia.Tables(0).Rows.Count > 0 Then
-                                stringSubfamilia = ExtraeCampo(DataSubfamilia.Tables(0).Rows(0).Item("Nombre"), "", "dd/MM/yy")
+                                stringEleccion = ExtraeCampo(DataSubfamilia.Tables(0).Rows(0).Item("Nombre"), "", "dd/MM/yy")
                             End If
                         Case 4
-                            nElemento = "Calidad"
+                            stringTipoEleccion = "Calidad"
                             ConsultaSQL("SELECT * FROM Calidades WHERE NCalidad='" & Replace(ExtraeCampo(row("CodigoEleccion"), "", "dd/MM/yy"), "'", "''") & "'", DataSubfamilia)
                             If DataSubfamilia.Tables(0).Rows.Count > 0 Then
-                                stringSubfamilia = ExtraeCampo(DataSubfamilia.Tables(0).Rows(0).Item("Calidad"), "", "dd/MM/yy")
+                                stringEleccion = ExtraeCampo(DataSubfamilia.Tables(0).Rows(0).Item("Calidad"), "", "dd/MM/yy")
                             End If
                         Case 5
-                            nElemento = "Temporada"
+                            stringTipoEleccion = "Temporada"
                             ConsultaSQL("SELECT * FROM Temporadas WHERE NTemporada='" & Replace(ExtraeCampo(row("CodigoEleccion"), "", "dd/MM/yy"), "'", "''") & "'", DataSubfamilia)
                             If DataSubfamilia.Tables(0).Rows.Count > 0 Then
-                                stringSubfamilia = ExtraeCampo(DataSubfamilia.Tables(0).Rows(0).Item("Nombre"), "", "dd/MM/yy")
+                                stringEleccion = ExtraeCampo(DataSubfamilia.Tables(0).Rows(0).Item("Nombre"), "", "dd/MM/yy")
                             End If
                         Case 6
-                            nElemento = "Artículo"
+                            stringTipoEleccion = "Artículo"
                             ConsultaSQL("SELECT * FROM Articulos WHERE NArticulo='" & Replace(ExtraeCampo(row("CodigoEleccion"), "", "dd/MM/yy"), "'", "''") & "'", DataSubfamilia)
                             If DataSubfamilia.Tables(0).Rows.Count > 0 Then
-                                stringSubfamilia = ExtraeCampo(DataSubfamilia.Tables(0).Rows(0).Item("Nombre"), "", "dd/MM/yy")
+                                stringEleccion = ExtraeCampo(DataSubfamilia.Tables(0).Rows(0).Item("Nombre"), "", "dd/MM/yy")
                             End If
                     End Select
                     ' The value is shown with two decimals after its sign. For example,
@@ -163,11 +163,11 @@ Partial Public Class dlgTarifas
                     ' culture.
                     Select Case ExtraeCampo(row("TipoOperacion"), "", "dd/MM/yy")
                         Case 0 'suma
-                            stringCodigoUnion = "+ " & Format(ExtraeCampo(row("ValorOperacion"), "", "dd/MM/yy"), "0.00")
+                            stringOperacion = "+ " & Format(ExtraeCampo(row("ValorOperacion"), "", "dd/MM/yy"), "0.00")
                         Case 1 'resta
-                            stringCodigoUnion = "- " & Format(ExtraeCampo(row("ValorOperacion"), "", "dd/MM/yy"), "0.00")
+                            stringOperacion = "- " & Format(ExtraeCampo(row("ValorOperacion"), "", "dd/MM/yy"), "0.00")
                         Case 2 'por
-                            stringCodigoUnion = "x " & Format(ExtraeCampo(row("ValorOperacion"), "", "dd/MM/yy"), "0.00")
+                            stringOperacion = "x " & Format(ExtraeCampo(row("ValorOperacion"), "", "dd/MM/yy"), "0.00")
                     End Select
                     ' A base of 0 means cost price. Any other value is the NTarifa of another
                     ' list, which is shown by its reference.
@@ -181,16 +181,16 @@ Partial Public Class dlgTarifas
                             End If
                     End Select
 
-                    TablaOperaciones.Items.Add(nElemento)
+                    TablaOperaciones.Items.Add(stringTipoEleccion)
                     ' The tags keep the raw codes next to the display text: the selection type,
                     ' the selection code and the base list. The codes can then be read back
                     ' without parsing the captions.
                     TablaOperaciones.Items(TablaOperaciones.Items.Count - 1).Tag = ExtraeCampo(row("TipoEleccion"), "", "dd/MM/yy")
 
-                    TablaOperaciones.Items(TablaOperaciones.Items.Count - 1).SubItems.Add(stringSubfamilia)
+                    TablaOperaciones.Items(TablaOperaciones.Items.Count - 1).SubItems.Add(stringEleccion)
                     TablaOperaciones.Items(TablaOperaciones.Items.Count - 1).SubItems(1).Tag = ExtraeCampo(row("CodigoEleccion"), "", "dd/MM/yy")
 
-                    TablaOperaciones.Items(TablaOperaciones.Items.Count - 1).SubItems.Add(stringCodigoUnion)
+                    TablaOperaciones.Items(TablaOperaciones.Items.Count - 1).SubItems.Add(stringOperacion)
 
                     TablaOperaciones.Items(TablaOperaciones.Items.Count - 1).SubItems.Add(stringTarifa)
                     TablaOperaciones.Items(TablaOperaciones.Items.Count - 1).SubItems(3).Tag = ExtraeCampo(row("TipoTarifa"), "", "dd/MM/yy")

@@ -27,7 +27,7 @@ Partial Public Class dlgTarifas
 
     End Sub
 
-    Private Sub dlgColores_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgTarifas_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim Boton As ToolStripButton
 
         Boton = Nothing
@@ -94,7 +94,7 @@ Partial Public Class dlgTarifas
         End If
     End Sub
 
-    Private Sub dlgColores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgTarifas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Bloquear()
         Me.Ok = False
 

@@ -181,8 +181,8 @@ Partial Public Class dlgTarifas
 
             Dim TipoOperacion As Integer = ModuloComun.ExtraeCampo(Row1("TipoOperacion"), "", "dd/MM/yy")
             Dim ValorOperacion As Decimal = ModuloComun.ExtraeCampo(Row1("ValorOperacion"), "", "dd/MM/yy")
-            Dim Cantidad1 As Decimal
-            Dim Cantidad2 As Decimal
+            Dim PrecioCoste As Decimal
+            Dim PrecioTarifa As Decimal
             Dim DSCantidad As DataSet
             Dim NewPrecio As Decimal
             Barra.Value = 0
@@ -218,18 +218,18 @@ Partial Public Class dlgTarifas
 
                         If DSCantidad.Tables(0).Rows.Count > 0 Then
                             If TipoOperacion = 0 Then
-                                Cantidad1 = ModuloComun.ExtraeCampo(DSCantidad.Tables(0).Rows(0)("PCoste"), "", "dd/MM/yy")
+                                PrecioCoste = ModuloComun.ExtraeCampo(DSCantidad.Tables(0).Rows(0)("PCoste"), "", "dd/MM/yy")
                                 ' Percentage rise on cost: cost 20 with value 10 gives 20 + 2 =
                                 ' 22.
-                                NewPrecio = Cantidad1 + ((Cantidad1 * ValorOperacion) / 100)
+                                NewPrecio = PrecioCoste + ((PrecioCoste * ValorOperacion) / 100)
                             ElseIf TipoOperacion = 1 Then
-                                Cantidad1 = ModuloComun.ExtraeCampo(DSCantidad.Tables(0).Rows(0)("PCoste"), "", "dd/MM/yy")
+                                PrecioCoste = ModuloComun.ExtraeCampo(DSCantidad.Tables(0).Rows(0)("PCoste"), "", "dd/MM/yy")
                                 ' Percentage cut: cost 20 with value 10 gives 18.
-                                NewPrecio = Cantidad1 - ((Cantidad1 * ValorOperacion) / 100)
+                                NewPrecio = PrecioCoste - ((PrecioCoste * ValorOperacion) / 100)
                             ElseIf TipoOperacion = 2 Then
-                                Cantidad1 = ModuloComun.ExtraeCampo(DSCantidad.Tables(0).Rows(0)("PCoste"), "", "dd/MM/yy")
+                                PrecioCoste = ModuloComun.ExtraeCampo(DSCantidad.Tables(0).Rows(0)("PCoste"), "", "dd/MM/yy")
                                 ' Factor: cost 20 with value 1.5 gives 30.
-                                NewPrecio = (Cantidad1 * ValorOperacion)
+                                NewPrecio = (PrecioCoste * ValorOperacion)
                             End If
 
                             ' Removes any existing price for this combination so the insert below
@@ -274,16 +274,16 @@ Partial Public Class dlgTarifas
                         ' its current price.
                         If DSCantidad.Tables(0).Rows.Count > 0 Then
                             If TipoOperacion = 0 Then
-                                Cantidad2 = ModuloComun.ExtraeCampo(DSCantidad.Tables(0).Rows(0)("Precio"), "", "dd/MM/yy")
+                                PrecioTarifa = ModuloComun.ExtraeCampo(DSCantidad.Tables(0).Rows(0)("Precio"), "", "dd/MM/yy")
                                 ' Percentage rise on the source price: 50 with value 10 gives 55.
-                                NewPrecio = Cantidad2 + ((Cantidad2 * ValorOperacion) / 100)
+                                NewPrecio = PrecioTarifa + ((PrecioTarifa * ValorOperacion) / 100)
                             ElseIf TipoOperacion = 1 Then
-                                Cantidad2 = ModuloComun.ExtraeCampo(DSCantidad.Tables(0).Rows(0)("Precio"), "", "dd/MM/yy")
-                                NewPrecio = Cantidad2 - ((Cantidad2 * ValorOperacion) / 100)
+                                PrecioTarifa = ModuloComun.ExtraeCampo(DSCantidad.Tables(0).Rows(0)("Precio"), "", "dd/MM/yy")
+                                NewPrecio = PrecioTarifa - ((PrecioTarifa * ValorOperacion) / 100)
                             ElseIf TipoOperacion = 2 Then
-                                Cantidad2 = ModuloComun.ExtraeCampo(DSCantidad.Tables(0).Rows(0)("Precio"), "", "dd/MM/yy")
+                                PrecioTarifa = ModuloComun.ExtraeCampo(DSCantidad.Tables(0).Rows(0)("Precio"), "", "dd/MM/yy")
                                 ' Factor on the source price: 50 with value 0.8 gives 40.
-                                NewPrecio = (Cantidad2 * ValorOperacion)
+                                NewPrecio = (PrecioTarifa * ValorOperacion)
                             End If
 
                             EjecutaSQL("DELETE TarifasArticulos WHERE NTarifa='" & TextoSQL(txtCodigo.Text) & _
