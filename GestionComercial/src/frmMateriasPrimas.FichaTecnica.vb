@@ -76,7 +76,7 @@ Partial Public Class frmMateriasPrimas
         Principal.AbrirForm(f, "Fact. Ent. " & TablaProveedores.SelectedItems(0).SubItems.Item(4).Text)
     End Sub
 
-    Private Sub btnAbrirColores_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModificarColor.Click
+    Private Sub btnModificarColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModificarColor.Click
         Dim dlg As New dlgColores
         dlg.Owner = Me
         dlg.ShowDialog()
@@ -94,12 +94,12 @@ Partial Public Class frmMateriasPrimas
         End If
     End Sub
 
-    Private Sub txtReferencia_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtReferencia.TextChanged
+    Private Sub txtReferencia_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtReferencia.TextChanged
         ' Alphanumeric sheet cells use the same 55 as this box, while numeric cells use 6.
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub btnEliminarImagen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarColor.Click
+    Private Sub btnEliminarColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarColor.Click
         ' Code "0" with SIN COLOR is how "no colour group" is stored.
         lbCodGrupoColores.Text = "0"
         lbGrupoColor.Text = "SIN COLOR"
@@ -130,7 +130,7 @@ Partial Public Class frmMateriasPrimas
     Private Sub ActualizarDatosControlesFT()
         Dim ds As New DataSet
         dgListaColumnas.Rows.Clear()
-        Dim tipeDato As String
+        Dim NombreTipoDato As String
         Dim neoFont As Font
         Dim cbNewCell As DataGridViewCheckBoxCell
         Dim valorComboCell As DataGridViewComboBoxCell
@@ -159,19 +159,19 @@ Partial Public Class frmMateriasPrimas
 
                 Select Case drNew.TipoDato
                     Case 0
-                        tipeDato = "Alfanumérico"
-                        dgListaColumnas.Rows.Add(drNew.NCaracteristica, tipeDato, drNew.Nombre, drNew.Valor)
+                        NombreTipoDato = "Alfanumérico"
+                        dgListaColumnas.Rows.Add(drNew.NCaracteristica, NombreTipoDato, drNew.Nombre, drNew.Valor)
                         ' An unset print field shows <NINGUNO>; otherwise, for example, 3 shows as
                         ' CAMPO 3.
                         dgListaColumnas.Rows(dgListaColumnas.Rows.Count - 1).Cells(cCampoImpresion.Name).Value = IIf(drNew.NumImpresion = Nothing, "<NINGUNO>", "CAMPO " & drNew.NumImpresion)
                     Case 1
-                        tipeDato = "Numérico"
-                        dgListaColumnas.Rows.Add(drNew.NCaracteristica, tipeDato, drNew.Nombre, drNew.Valor)
+                        NombreTipoDato = "Numérico"
+                        dgListaColumnas.Rows.Add(drNew.NCaracteristica, NombreTipoDato, drNew.Nombre, drNew.Valor)
                         dgListaColumnas.Rows(dgListaColumnas.Rows.Count - 1).Cells(cCampoImpresion.Name).Value = IIf(drNew.NumImpresion = Nothing, "<NINGUNO>", "CAMPO " & drNew.NumImpresion)
                     Case 2
-                        tipeDato = "Booleano(Sí / No)"
+                        NombreTipoDato = "Booleano(Sí / No)"
                         cbNewCell = New DataGridViewCheckBoxCell
-                        dgListaColumnas.Rows.Add(drNew.NCaracteristica, tipeDato, drNew.Nombre, CBool(IIf(Boolean.TryParse(drNew.Valor, Nothing), drNew.Valor, False)))
+                        dgListaColumnas.Rows.Add(drNew.NCaracteristica, NombreTipoDato, drNew.Nombre, CBool(IIf(Boolean.TryParse(drNew.Valor, Nothing), drNew.Valor, False)))
                         dgListaColumnas.Rows(dgListaColumnas.Rows.Count - 1).Cells(cValor.Name) = cbNewCell
                         dgListaColumnas.Rows(dgListaColumnas.Rows.Count - 1).Cells(cValor.Name).Style.Alignment = DataGridViewContentAlignment.MiddleCenter
                         ' The value is set again because the new checkbox cell replaced the one
@@ -180,7 +180,7 @@ Partial Public Class frmMateriasPrimas
                         dgListaColumnas.Rows(dgListaColumnas.Rows.Count - 1).Cells(cValor.Name).Value = CBool(IIf(Boolean.TryParse(drNew.Valor, Nothing), drNew.Valor, False))
                         dgListaColumnas.Rows(dgListaColumnas.Rows.Count - 1).Cells(cCampoImpresion.Name).Value = IIf(drNew.NumImpresion = Nothing, "<NINGUNO>", "CAMPO " & drNew.NumImpresion)
                     Case 3
-                        tipeDato = "Lista Valores"
+                        NombreTipoDato = "Lista Valores"
                         valorComboCell = New DataGridViewComboBoxCell
                         valor = Nothing
                         dsValores = New DataSet
@@ -197,7 +197,7 @@ Partial Public Class frmMateriasPrimas
                         Next
                         dgListaColumnas.Rows(dgListaColumnas.Rows.Count - 1).Cells(cValor.Name) = valorComboCell
                         dgListaColumnas.Rows(dgListaColumnas.Rows.Count - 1).Cells(cCodigo.Name).Value = drNew.NCaracteristica
-                        dgListaColumnas.Rows(dgListaColumnas.Rows.Count - 1).Cells(cTipo.Name).Value = tipeDato
+                        dgListaColumnas.Rows(dgListaColumnas.Rows.Count - 1).Cells(cTipo.Name).Value = NombreTipoDato
                         dgListaColumnas.Rows(dgListaColumnas.Rows.Count - 1).Cells(cValor.Name).Value = valor
                         dgListaColumnas.Rows(dgListaColumnas.Rows.Count - 1).Cells(cNombre.Name).Value = drNew.Nombre
                         ' cValorCombo holds the stored index, while cValor shows the matching
@@ -252,27 +252,27 @@ Partial Public Class frmMateriasPrimas
         Dim clientPoint As Point = dgListaColumnas.PointToClient(New Point(e.X, e.Y))
         Dim filaDestino As Integer = dgListaColumnas.HitTest(clientPoint.X, clientPoint.Y).RowIndex
         If filaDestino < 0 Then Exit Sub
-        Dim rowToMove As DataGridViewRow = dgListaColumnas.Rows(filaDestino)
+        Dim filaEnDestino As DataGridViewRow = dgListaColumnas.Rows(filaDestino)
 
-        If (rowToMove.Index >= 0 And rowToMove.Index < dgListaColumnas.Rows.Count) Then
-            Dim rowToMove2 As DataGridViewRow = CType(e.Data.GetData(GetType(DataGridViewRow)), DataGridViewRow)
-            ' rowToMove.Index is read after RemoveAt, so it already reflects the shift. The
+        If (filaEnDestino.Index >= 0 And filaEnDestino.Index < dgListaColumnas.Rows.Count) Then
+            Dim filaArrastrada As DataGridViewRow = CType(e.Data.GetData(GetType(DataGridViewRow)), DataGridViewRow)
+            ' filaEnDestino.Index is read after RemoveAt, so it already reflects the shift. The
             ' dragged row always lands just above the row it was dropped on. Dropping a row on
             ' itself does nothing.
-            If (rowToMove.Index <> rowToMove2.Index) Then
-                dgListaColumnas.Rows.RemoveAt(rowToMove2.Index)
-                dgListaColumnas.Rows.Insert(rowToMove.Index, rowToMove2)
+            If (filaEnDestino.Index <> filaArrastrada.Index) Then
+                dgListaColumnas.Rows.RemoveAt(filaArrastrada.Index)
+                dgListaColumnas.Rows.Insert(filaEnDestino.Index, filaArrastrada)
             End If
         End If
     End Sub
 
-    Private Sub SkillGrid_DragEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dgListaColumnas.DragEnter
-        ' Copy must match the effect passed to DoDragDrop in SkillGrid_MouseDown. Otherwise the
+    Private Sub dgListaColumnas_DragEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dgListaColumnas.DragEnter
+        ' Copy must match the effect passed to DoDragDrop in dgListaColumnas_MouseDown. Otherwise the
         ' grid refuses the drop.
         e.Effect = DragDropEffects.Copy
     End Sub
 
-    Private Sub SkillGrid_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgListaColumnas.MouseDown
+    Private Sub dgListaColumnas_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgListaColumnas.MouseDown
         ' A drag only starts from the leftmost 38 pixels (the row header area). A click inside a
         ' cell still selects and edits normally.
         If e.Button = Windows.Forms.MouseButtons.Left And e.X < 38 Then

@@ -264,9 +264,9 @@ Partial Public Class frmMateriasPrimas
 
     Private Sub btnAñadirColores_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAñadirColores.Click
         Dim NGrupoColores As String = TextoNumerico(lbCodGrupoColores.Text, "0", -1, False)
-        Dim dlgColores As New dlgAñadirColoresMP With {.NMateriaPrima = txtCodigo.Text, .NGrupoColores = NGrupoColores}
-        dlgColores.Owner = Me
-        dlgColores.Cargando = True
+        Dim dlgAñadir As New dlgAñadirColoresMP With {.NMateriaPrima = txtCodigo.Text, .NGrupoColores = NGrupoColores}
+        dlgAñadir.Owner = Me
+        dlgAñadir.Cargando = True
 
         Dim DtBase As DataTable = clsDatosArticulo.CargarTablaColoresGrupo(NGrupoColores, "")
 
@@ -274,31 +274,30 @@ Partial Public Class frmMateriasPrimas
         ' otherwise it opens empty.
         If DtBase.Rows.Count > 0 And NGrupoColores <> "0" Then
             For Each Row As DataRow In DtBase.Rows
-                Dim item As ListViewItem = dlgColores.lstColores.Items.Add(ExtraeCampo(Row.Item("Color"), "", "dd/MM/yy"))
+                Dim item As ListViewItem = dlgAñadir.lstColores.Items.Add(ExtraeCampo(Row.Item("Color"), "", "dd/MM/yy"))
                 item.SubItems.Add(ExtraeCampo(Row.Item("ColorIngles"), "", "dd/MM/yy"))
-                For Each Celda As DataGridViewRow In dgColores.Rows
+                For Each Fila As DataGridViewRow In dgColores.Rows
                     ' Colours already in the grid start checked, so confirming without changes
                     ' keeps the same set.
-                    If ExtraeCampo(Row.Item("Color"), "", "dd/MM/yy") = Celda.Cells(cColorColores.Name).Value Then item.Checked = True
+                    If ExtraeCampo(Row.Item("Color"), "", "dd/MM/yy") = Fila.Cells(cColorColores.Name).Value Then item.Checked = True
                 Next
                 item = Nothing
             Next
         End If
 
-        If dlgColores.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        If dlgAñadir.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' OK rebuilds the grid from the checked items only. Unchecked colours are dropped and
             ' the order follows the dialog list. Cancel leaves the grid as it was.
             dgColores.Rows.Clear()
-            For Each Linea As ListViewItem In dlgColores.lstColores.CheckedItems
-                Dim fns As Integer = dgColores.Rows.Add()
-                dgColores.Rows(fns).Cells(cColorColores.Name).Value = Linea.SubItems(dlgColores.cColor.Index).Text
-                dgColores.Rows(fns).Cells(cColorInglesColores.Name).Value = Linea.SubItems(dlgColores.cColorIngles.Index).Text
+            For Each Linea As ListViewItem In dlgAñadir.lstColores.CheckedItems
+                Dim NuevaFila As Integer = dgColores.Rows.Add()
+                dgColores.Rows(NuevaFila).Cells(cColorColores.Name).Value = Linea.SubItems(dlgAñadir.cColor.Index).Text
+                dgColores.Rows(NuevaFila).Cells(cColorInglesColores.Name).Value = Linea.SubItems(dlgAñadir.cColorIngles.Index).Text
             Next
         End If
     End Sub
 
     Private Sub btnEliminarColores_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarColores.Click
-        Dim NGrupoColores As String
         If dgColores.SelectedRows.Count = 0 Then
             MsgBox("Seleccione una o mas filas para eliminarlas", MsgBoxStyle.Information)
             Exit Sub
@@ -308,7 +307,6 @@ Partial Public Class frmMateriasPrimas
         ' in use keeps the rows already removed, and the rest stay selected.
         Do While dgColores.SelectedRows.Count > 0
             If Not dgColores.SelectedRows(0).IsNewRow Then
-                NGrupoColores = TextoNumerico(lbCodGrupoColores.Text, "0", -1, False)
                 ' Cells(0) is read as the colour, so the colour column must stay first.
                 If clsMateriasPrimas.ExisteColorEnMovimientos(dgColores.SelectedRows(0).Cells(0).Value, lbNMateriaP.Text) Then
                     MsgBox("No se puede eliminar el color '" & dgColores.SelectedRows(0).Cells(0).Value & "'. se está utilizando en materias primas.", MsgBoxStyle.Information)

@@ -122,12 +122,12 @@ Partial Public Class frmMateriasPrimas
     ''' </summary>
     Private Sub btnActualizarPrecioMedio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnActualizarPrecioMedio.Click
 
-        Dim dblPrecioMedio As Decimal
+        Dim PrecioMedio As Decimal
         For Each row As DataGridViewRow In dgReferenciasProveedores.Rows
             ' The new-row placeholder has no supplier to calculate for.
             If Not row.IsNewRow Then
-                dblPrecioMedio = clsMateriasPrimas.CalcularPrecioMedioProveedor(MateriaPrima.NMateriaPrima, ExtraeCampo(row.Cells(cNProveedorDatosProveedor.Name).Value), ExtraeCampo(row.Cells(cColorDatosProveedor.Name).Value), CInt(udNFacturasPrecioMedio.Value))
-                row.Cells(cPrecioMedioDatosProveedor.Name).Value = dblPrecioMedio.ToString(Aplicacion.Decimales.DecimCompra)
+                PrecioMedio = clsMateriasPrimas.CalcularPrecioMedioProveedor(MateriaPrima.NMateriaPrima, ExtraeCampo(row.Cells(cNProveedorDatosProveedor.Name).Value), ExtraeCampo(row.Cells(cColorDatosProveedor.Name).Value), CInt(udNFacturasPrecioMedio.Value))
+                row.Cells(cPrecioMedioDatosProveedor.Name).Value = PrecioMedio.ToString(Aplicacion.Decimales.DecimCompra)
             End If
         Next
     End Sub
