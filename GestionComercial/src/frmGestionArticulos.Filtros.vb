@@ -137,11 +137,11 @@ Partial Public Class frmGestionArticulos
     End Sub
 
     Private Sub AbrirArticulo(ByVal NArt As Integer)
-        Dim dlgArticulos As New frmArticulos
+        Dim frmArticulo As New frmArticulos
 
-        dlgArticulos.NArticuloInicial = NArt
-        dlgArticulos.Owner = Me
-        dlgArticulos.ShowDialog()
+        frmArticulo.NArticuloInicial = NArt
+        frmArticulo.Owner = Me
+        frmArticulo.ShowDialog()
     End Sub
 
     Private Sub dgArticulos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgArticulos.KeyDown
@@ -258,7 +258,7 @@ Partial Public Class frmGestionArticulos
         IniciarTimer()
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbFiltro.SelectedIndexChanged
+    Private Sub cbFiltro_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbFiltro.SelectedIndexChanged
         ' The cbFiltro indexes must follow the Filtros order. Any other index, such as -1, leaves
         ' both panels as they were.
         Select Case cbFiltro.SelectedIndex
@@ -335,7 +335,7 @@ Partial Public Class frmGestionArticulos
         dgArticulos.SelectAll()
     End Sub
 
-    Private Sub ckVerArticlosSubfamilias_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ckVerArticulosSubfamilias.CheckedChanged
+    Private Sub ckVerArticulosSubfamilias_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ckVerArticulosSubfamilias.CheckedChanged
         ActualizarTabla()
     End Sub
 

@@ -22,7 +22,7 @@ Partial Public Class frmGestionArticulos
     ' Limpia nodos o selecciones que hubieran
     tvAgrupacion.Nodes.Clear()
 
-    Dim MyNode As TreeNode = tvAgrupacion.Nodes.Add("<Todos>", "<Todos>")
+    Dim NodoTodos As TreeNode = tvAgrupacion.Nodes.Add("<Todos>", "<Todos>")
     Dim dvSub As New DataView
     If dt2.Rows.Count > 0 Then dvSub = New DataView(dt2, "", "Referencia", DataViewRowState.CurrentRows)
 
@@ -32,7 +32,7 @@ Partial Public Class frmGestionArticulos
     End If
 
     For Each dr As DataRow In dt.Rows
-      Dim nodo1 As TreeNode = MyNode.Nodes.Add("P" & ExtraeCampo(dr("Codigo"), 0, "dd/MM/yy"), ExtraeCampo(dr("Referencia"), "", "dd/MM/yy") & " - " & ExtraeCampo(dr("Nombre"), "", "dd/MM/yy"))
+      Dim nodo1 As TreeNode = NodoTodos.Nodes.Add("P" & ExtraeCampo(dr("Codigo"), 0, "dd/MM/yy"), ExtraeCampo(dr("Referencia"), "", "dd/MM/yy") & " - " & ExtraeCampo(dr("Nombre"), "", "dd/MM/yy"))
       nodo1.Tag = CInt(ExtraeCampo(dr("Codigo"), 0, "dd/MM/yy"))
 
       If dt2.Rows.Count > 0 Then
@@ -69,7 +69,7 @@ Partial Public Class frmGestionArticulos
     Next
 
     ' Expande el primer nodo cargado
-    MyNode.Expand()
+    NodoTodos.Expand()
 
   End Sub
 
@@ -133,7 +133,6 @@ Partial Public Class frmGestionArticulos
   Private Sub ActualizarTabla()
 
     Dim FilaSel As Integer = -1
-    Dim ColSel As Integer = -1
 
     ' Guarda los articulos seleccionados para restaurarlos posteriormete
     Dim ArticulosSel As New dsAplicacion.ArticulosDataTable
@@ -145,7 +144,6 @@ Partial Public Class frmGestionArticulos
 
     If dgArticulos.Rows.Count > 0 Then
       FilaSel = dgArticulos.FirstDisplayedScrollingRowIndex
-      ColSel = dgArticulos.FirstDisplayedScrollingColumnIndex
     End If
 
     dgArticulos.AutoGenerateColumns = False
@@ -214,7 +212,6 @@ Partial Public Class frmGestionArticulos
 
     ' Restaura los articulos seleccionados
     Dim SelArt As New DataView(ArticulosSel, "", "NArticulo", DataViewRowState.CurrentRows)
-    Dim iActual As Integer = 0
 
     dgArticulos.ClearSelection()
     If ArticulosSel.Rows.Count > 0 Then
