@@ -100,7 +100,7 @@ Partial Public Class frmDatosOrdenProduccion
     End Sub
 
     Private Sub ActualizarUnidades()
-        Dim NLinea, NEstado, NProceso, NNivSaldo As Integer
+        Dim NLinea, NEstado, NProceso, CantidadRevisada As Integer
         Dim TipoProceso As String
         ''Actualizar las unidades
         For Each Fila As DataGridViewRow In dgResumen.Rows
@@ -131,10 +131,10 @@ Partial Public Class frmDatosOrdenProduccion
                                 ' Units sent out are subtracted from the previous step's units at
                                 ' nonzero balance levels. For example, 100 units and 30 already
                                 ' sent gives 70. A negative result is shown as 0.
-                                Dim NAux As Integer = clsOrdenProduccion.ObtenerResumenUnidades(NOrden, NLinea, UltProceso, " AND t1.NivelSaldo<>0") - clsOrdenProduccion.ObtenerUnidadesAlbaranSalida(NOrden, NLinea, NProceso)
+                                Dim UnidadesPendientesEnvio As Integer = clsOrdenProduccion.ObtenerResumenUnidades(NOrden, NLinea, UltProceso, " AND t1.NivelSaldo<>0") - clsOrdenProduccion.ObtenerUnidadesAlbaranSalida(NOrden, NLinea, NProceso)
                                 ' External steps on the main row show "pending to
                                 ' send/sent/validated".
-                                dgResumen(Col.Index, Fila.Index).Value = IIf(NAux < 0, 0, NAux) & "/" & clsOrdenProduccion.ObtenerUnidadesAlbaranSalida(NOrden, NLinea, NProceso) & "/" & clsOrdenProduccion.ObtenerResumenUnidades(NOrden, NLinea, NProceso, " AND t1.OK IS NOT NULL AND t1.OK=1")
+                                dgResumen(Col.Index, Fila.Index).Value = IIf(UnidadesPendientesEnvio < 0, 0, UnidadesPendientesEnvio) & "/" & clsOrdenProduccion.ObtenerUnidadesAlbaranSalida(NOrden, NLinea, NProceso) & "/" & clsOrdenProduccion.ObtenerResumenUnidades(NOrden, NLinea, NProceso, " AND t1.OK IS NOT NULL AND t1.OK=1")
                             Case 0
                                 ' Balance rows of external steps have no pending or sent units, so
                                 ' only the third figure varies.
@@ -146,11 +146,11 @@ Partial Public Class frmDatosOrdenProduccion
                         If clsOrdenProduccion.ObtenerResumenUnidadesRevisadas(NOrden, NLinea, NProceso, NEstado).Rows.Count > 0 Then
                             ' Review steps show a single number, 0 when there are no reviewed
                             ' units for that level.
-                            NNivSaldo = ExtraeCampo(clsOrdenProduccion.ObtenerResumenUnidadesRevisadas(NOrden, NLinea, NProceso, NEstado).Rows(0)("Cantidad"), 0, "dd/MM/yy")
+                            CantidadRevisada = ExtraeCampo(clsOrdenProduccion.ObtenerResumenUnidadesRevisadas(NOrden, NLinea, NProceso, NEstado).Rows(0)("Cantidad"), 0, "dd/MM/yy")
                         Else
-                            NNivSaldo = 0
+                            CantidadRevisada = 0
                         End If
-                        dgResumen(Col.Index, Fila.Index).Value = NNivSaldo
+                        dgResumen(Col.Index, Fila.Index).Value = CantidadRevisada
                     End If
                     UltProceso = NProceso
                 ElseIf Col.Index = cCantidadProducida.Index Then

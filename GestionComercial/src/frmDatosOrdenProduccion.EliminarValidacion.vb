@@ -147,8 +147,8 @@ Partial Public Class frmDatosOrdenProduccion
     ''' </summary>
     Private Sub btnCambioEstadoProceso_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCambioEstadoProceso.Click
 
-        Dim Pro As New clsOrdenProduccion(NOrden)
-        Dim EstadoInicial As Integer = Pro.ObtenerEstadoProceso(NLinea, IDProceso)
+        Dim OrdenProduccion As New clsOrdenProduccion(NOrden)
+        Dim EstadoInicial As Integer = OrdenProduccion.ObtenerEstadoProceso(NLinea, IDProceso)
         Dim dlgCambio As New dlgCambioEstadoProceso
 
         dlgCambio.Owner = Me
@@ -156,9 +156,9 @@ Partial Public Class frmDatosOrdenProduccion
         dlgCambio.ValidacionOficina = True
         dlgCambio.ShowDialog()
         If dlgCambio.ok Then
-            ' Pro.Estado was loaded when Pro was built. Opening a process on a pending order moves
+            ' OrdenProduccion.Estado was loaded when OrdenProduccion was built. Opening a process on a pending order moves
             ' the order to state 1, which is written and logged.
-            If Pro.Estado = clsOrdenProduccion.EstadosOrden.PENDIENTE And dlgCambio.EstadoFinal = clsOrdenProduccion.EstadosProceso.ABIERTO Then
+            If OrdenProduccion.Estado = clsOrdenProduccion.EstadosOrden.PENDIENTE And dlgCambio.EstadoFinal = clsOrdenProduccion.EstadosProceso.ABIERTO Then
                 clsOrdenProduccion.CambiarEstadoOrden(NOrden, 1)
                 clsOrdenProduccion.RegistrarCambioEstadoOrden(NOperarioActual, TerminalProduccion.NTerminal, NOrden, 1)
                 CargarEstadoOrden()
@@ -166,7 +166,7 @@ Partial Public Class frmDatosOrdenProduccion
 
             ' Compared with the stored state, so choosing the same state writes and logs nothing.
             ' The change is logged before it is applied.
-            If Pro.ObtenerEstadoProceso(NLinea, IDProceso) <> dlgCambio.EstadoFinal Then
+            If OrdenProduccion.ObtenerEstadoProceso(NLinea, IDProceso) <> dlgCambio.EstadoFinal Then
                 clsOrdenProduccion.RegistrarCambioEstadoProceso(NOperarioActual, TerminalProduccion.NTerminal, NOrden, NLinea, IDProceso, dlgCambio.EstadoFinal)
                 clsOrdenProduccion.CambioEstadoProceso(NOrden, NLinea, IDProceso, dlgCambio.EstadoFinal)
             End If
@@ -182,7 +182,7 @@ Partial Public Class frmDatosOrdenProduccion
                 ' processes closed and every operator checked out of the order.
                 If clsOrdenProduccion.ComprobarFinalizacionUltimoProceso(NOrden, IDProceso) Then
                     clsOrdenProduccion.CambiarEstadoOrden(NOrden, 2)
-                    Pro.FinalizarProcesosOrden(NOperarioActual, TerminalProduccion.NTerminal)
+                    OrdenProduccion.FinalizarProcesosOrden(NOperarioActual, TerminalProduccion.NTerminal)
                     clsOrdenProduccion.SalidaTodosOperariosOrden(NOrden)
                     clsOrdenProduccion.RegistrarCambioEstadoOrden(NOperarioActual, TerminalProduccion.NTerminal, NOrden, 2)
                     CargarEstadoOrden()
@@ -199,20 +199,20 @@ Partial Public Class frmDatosOrdenProduccion
     ''' </summary>
     Private Sub btnCambioEstadoOrden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCambioEstadoOrden.Click
 
-        Dim Pro As New clsOrdenProduccion(NOrden)
+        Dim OrdenProduccion As New clsOrdenProduccion(NOrden)
         Dim dlgCambio As New dlgCambioEstadoOrden
 
         dlgCambio.Owner = Me
         dlgCambio.ValidacionOficina = True
-        dlgCambio.EstadoInicial = Pro.Estado
+        dlgCambio.EstadoInicial = OrdenProduccion.Estado
         dlgCambio.ShowDialog()
         If dlgCambio.ok Then
 
             If dlgCambio.EstadoFinal = clsOrdenProduccion.EstadosOrden.FINALIZADA Then
                 ' Reloaded so the open-process check sees current data. Answering No aborts the
                 ' whole change and writes nothing.
-                Pro = New clsOrdenProduccion(NOrden)
-                If Pro.ComprobarProcesosAbiertos Then
+                OrdenProduccion = New clsOrdenProduccion(NOrden)
+                If OrdenProduccion.ComprobarProcesosAbiertos Then
                     If MsgBox("Atención: Existen procesos que no están finalizados, ¿Desea finalizarlos?", MsgBoxStyle.YesNo + MsgBoxStyle.Information) = MsgBoxResult.No Then
                         Exit Sub
                     End If
@@ -220,14 +220,14 @@ Partial Public Class frmDatosOrdenProduccion
             End If
 
             If dlgCambio.EstadoFinal = clsOrdenProduccion.EstadosOrden.FINALIZADA Then
-                Pro.FinalizarProcesosOrden(NOperarioActual, TerminalProduccion.NTerminal)
+                OrdenProduccion.FinalizarProcesosOrden(NOperarioActual, TerminalProduccion.NTerminal)
                 clsOrdenProduccion.SalidaTodosOperariosOrden(NOrden)
                 CargarEstadoProceso(NLinea, IDProceso)
             End If
             clsOrdenProduccion.CambiarEstadoOrden(NOrden, dlgCambio.EstadoFinal)
             clsOrdenProduccion.RegistrarCambioEstadoOrden(NOperarioActual, TerminalProduccion.NTerminal, NOrden, dlgCambio.EstadoFinal)
             ' Only updates the local object, which is discarded at the end of the handler.
-            Pro.Estado = dlgCambio.EstadoFinal
+            OrdenProduccion.Estado = dlgCambio.EstadoFinal
             CargarEstadoOrden()
 
         End If

@@ -309,25 +309,25 @@ Partial Public Class frmDatosOrdenProduccion
         Dim Unidades As Integer
         'variables para obtener talla y la proveniencia de los articulos
         Dim Talla As String
-        Dim Provenencia As Integer
-        Dim cArticulo As DataGridViewCell
+        Dim ProcesoAnterior As Integer
+        Dim Celda As DataGridViewCell
 
-        For Each cArticulo In dgResumen.SelectedCells
+        For Each Celda In dgResumen.SelectedCells
 
-            IDLinea = dgResumen(cIDLinea.Index, cArticulo.RowIndex).Value
+            IDLinea = dgResumen(cIDLinea.Index, Celda.RowIndex).Value
             ' Every selected cell must sit in a column whose Tag starts with the process number
             ' followed by "/"; a cell in a column with no Tag fails here.
-            NProceso = CInt(dgResumen.Columns(cArticulo.ColumnIndex).Tag.ToString.Split("/")(0))
+            NProceso = CInt(dgResumen.Columns(Celda.ColumnIndex).Tag.ToString.Split("/")(0))
             ' The column just left of the selected one gives the process the units come from. CStr
             ' of a missing Tag is "", so a first-process column counts as provenance 0. The
             ' selected column must not be column 0.
-            If CStr(dgResumen.Columns(cArticulo.ColumnIndex - 1).Tag) = "" Then
-                Provenencia = 0
+            If CStr(dgResumen.Columns(Celda.ColumnIndex - 1).Tag) = "" Then
+                ProcesoAnterior = 0
             Else
-                Provenencia = CInt(dgResumen.Columns(cArticulo.ColumnIndex - 1).Tag.ToString.Split("/")(0))
+                ProcesoAnterior = CInt(dgResumen.Columns(Celda.ColumnIndex - 1).Tag.ToString.Split("/")(0))
             End If
 
-            IDArticulo = dgResumen(cNArticulo.Index, cArticulo.RowIndex).Value
+            IDArticulo = dgResumen(cNArticulo.Index, Celda.RowIndex).Value
 
             dtArticulosOrden = Orden.ObtenerDatosLineaArticulo(IDLinea)
 
@@ -338,7 +338,7 @@ Partial Public Class frmDatosOrdenProduccion
             ' Units still to send are the provenance units with NivelSaldo<>0, minus those already
             ' on outgoing notes for this process. For example, 100 available and 40 already sent
             ' gives 60.
-            Unidades = clsOrdenProduccion.ObtenerResumenUnidades(Me.NOrden, IDLinea, Provenencia, " AND t1.NivelSaldo<>0") - clsOrdenProduccion.ObtenerUnidadesAlbaranSalida(Me.NOrden, IDLinea, NProceso)
+            Unidades = clsOrdenProduccion.ObtenerResumenUnidades(Me.NOrden, IDLinea, ProcesoAnterior, " AND t1.NivelSaldo<>0") - clsOrdenProduccion.ObtenerUnidadesAlbaranSalida(Me.NOrden, IDLinea, NProceso)
 
             ' Only lines with a positive balance are offered, so the dialog can open with an empty
             ' table.
@@ -404,12 +404,12 @@ Partial Public Class frmDatosOrdenProduccion
         Dim Color As String
         Dim Unidades As Integer
         Dim Talla As String
-        Dim cArticulo As DataGridViewCell
+        Dim Celda As DataGridViewCell
 
-        For Each cArticulo In dgResumen.SelectedCells
-            IDLinea = dgResumen(cIDLinea.Index, cArticulo.RowIndex).Value
-            NProceso = CInt(dgResumen.Columns(cArticulo.ColumnIndex).Tag.ToString.Split("/")(0))
-            IDArticulo = dgResumen(cNArticulo.Index, cArticulo.RowIndex).Value
+        For Each Celda In dgResumen.SelectedCells
+            IDLinea = dgResumen(cIDLinea.Index, Celda.RowIndex).Value
+            NProceso = CInt(dgResumen.Columns(Celda.ColumnIndex).Tag.ToString.Split("/")(0))
+            IDArticulo = dgResumen(cNArticulo.Index, Celda.RowIndex).Value
             dtArticulosOrden = Orden.ObtenerDatosLineaArticulo(IDLinea)
 
             Talla = dtArticulosOrden.Rows(0)("Talla")
@@ -433,11 +433,11 @@ Partial Public Class frmDatosOrdenProduccion
         ' Validation and grid reloads happen only when the dialog leaves dtArticulosOrden set.
         If Not frmDetalle.dtArticulosOrden Is Nothing Then
             'Validamos las líneas seleccionadas
-            For Each cArticulo In dgResumen.SelectedCells
-                IDLinea = dgResumen(cIDLinea.Index, cArticulo.RowIndex).Value
+            For Each Celda In dgResumen.SelectedCells
+                IDLinea = dgResumen(cIDLinea.Index, Celda.RowIndex).Value
                 ' The process is read again from each cell's column, so validation targets the
                 ' column's process rather than IDProceso.
-                NProceso = CInt(dgResumen.Columns(cArticulo.ColumnIndex).Tag.ToString.Split("/")(0))
+                NProceso = CInt(dgResumen.Columns(Celda.ColumnIndex).Tag.ToString.Split("/")(0))
                 ' Only lines with units pending validation are validated, so lines with nothing
                 ' new are left alone.
                 If clsOrdenProduccion.ObtenerUnidadesPendientesValidar(Me.NOrden, IDLinea, NProceso) > 0 Then Validar(IDLinea, NProceso, 0, 0)
@@ -452,10 +452,10 @@ Partial Public Class frmDatosOrdenProduccion
 
         'CARGAMOS LOS ALBARANES DE SALIDA
         Dim strFiltro As String = " AND NOrden='" & Replace(NOrden, "'", "''") & "' AND NProceso='" & IDProceso & "'"
-        Dim TablaAlbaranesSaldia As DataTable = clsAlbaranSalidaP.CargarTablaAlbaranes(strFiltro)
+        Dim TablaAlbaranesSalida As DataTable = clsAlbaranSalidaP.CargarTablaAlbaranes(strFiltro)
         ' An empty filter and sort with CurrentRows keeps every current row. ToTable copies it and
         ' leaves out rows marked as deleted.
-        Dim datTablaAlbaranesSalida As New DataView(TablaAlbaranesSaldia, "", "", DataViewRowState.CurrentRows)
+        Dim datTablaAlbaranesSalida As New DataView(TablaAlbaranesSalida, "", "", DataViewRowState.CurrentRows)
         Dim dttTablaAlbaranesSalida As DataTable = datTablaAlbaranesSalida.ToTable
         ActualizarDatosTabla(dttTablaAlbaranesSalida, dgAlbaranesSalida, "ColorFila")
 

@@ -22,10 +22,10 @@ Partial Public Class frmDatosOrdenProduccion
     ''' when Finalizacion is set.
     ''' </summary>
     Private Sub Validar(ByVal IDLinea As Integer, ByVal NProceso As Integer, Optional ByVal ValidacionTipoEnvase As Integer = 0, Optional ByVal ValidacionNEnvase As Integer = 0)
-        Dim NPasillo As String
-        Dim NPoscionX As Integer
-        Dim NPosicionY As Integer
-        Dim Columna As Integer
+        Dim NAlmacenUnidad As String
+        Dim NPasilloUnidad As Integer
+        Dim HileraUnidad As Integer
+        Dim AlturaUnidad As Integer
         Dim CodigoUnidadProduccion As Integer
 
         Dim frmValidacion = New dlgValidacionUnidades
@@ -100,10 +100,10 @@ Partial Public Class frmDatosOrdenProduccion
                         ' receives Nothing and zeros as its location.
                         If Finalizacion Then
 
-                            NPasillo = ExtraeCampo(drUnidad("NAlmacen"))
-                            NPoscionX = ExtraeCampo(drUnidad("NPasillo"), 0)
-                            NPosicionY = ExtraeCampo(drUnidad("Hilera"), 0)
-                            Columna = ExtraeCampo(drUnidad("Altura"), 0)
+                            NAlmacenUnidad = ExtraeCampo(drUnidad("NAlmacen"))
+                            NPasilloUnidad = ExtraeCampo(drUnidad("NPasillo"), 0)
+                            HileraUnidad = ExtraeCampo(drUnidad("Hilera"), 0)
+                            AlturaUnidad = ExtraeCampo(drUnidad("Altura"), 0)
 
                         End If
 
@@ -127,7 +127,7 @@ Partial Public Class frmDatosOrdenProduccion
 
                                 End If
 
-                                clsOrdenProduccion.CrearDetalleUnidades(NOrden, IDLinea, NProceso, Creacion, False, drUnidad("NNivel"), TerminalProduccion.NTerminal, Envasado1, Envasado2, Envasado3, NumeroEnvase1, NumeroEnvase2, NumeroEnvase3, EnvasadoAutomatico1, EnvasadoAutomatico2, EnvasadoAutomatico3, CantidadAutomaticaEnvase1, CantidadAutomaticaEnvase2, CantidadAutomaticaEnvase3, Finalizacion, TerminalProduccion.EtiquetadoraEnvasado1, TerminalProduccion.EtiquetadoraEnvasado2, TerminalProduccion.EtiquetadoraEnvasado3, NOperarioActual, NPasillo, NPoscionX, NPosicionY, Columna, IIf(Creacion, Nothing, dtPendientes), IIf(Creacion, CodigoUnidadProduccion, 0), TextoNumerico(drUnidad("Cantidad"), "0", -1), , , ExtraeCampo(drUnidad("NMotivoSaldo"), 0))
+                                clsOrdenProduccion.CrearDetalleUnidades(NOrden, IDLinea, NProceso, Creacion, False, drUnidad("NNivel"), TerminalProduccion.NTerminal, Envasado1, Envasado2, Envasado3, NumeroEnvase1, NumeroEnvase2, NumeroEnvase3, EnvasadoAutomatico1, EnvasadoAutomatico2, EnvasadoAutomatico3, CantidadAutomaticaEnvase1, CantidadAutomaticaEnvase2, CantidadAutomaticaEnvase3, Finalizacion, TerminalProduccion.EtiquetadoraEnvasado1, TerminalProduccion.EtiquetadoraEnvasado2, TerminalProduccion.EtiquetadoraEnvasado3, NOperarioActual, NAlmacenUnidad, NPasilloUnidad, HileraUnidad, AlturaUnidad, IIf(Creacion, Nothing, dtPendientes), IIf(Creacion, CodigoUnidadProduccion, 0), TextoNumerico(drUnidad("Cantidad"), "0", -1), , , ExtraeCampo(drUnidad("NMotivoSaldo"), 0))
 
                                 ' The prompt is shown once per row with a quantity, so three
                                 ' levels with units give three prompts. The wait dialog stays open
@@ -155,7 +155,7 @@ Partial Public Class frmDatosOrdenProduccion
 
                                 End If
 
-                                clsOrdenProduccion.CrearDetalleUnidades(NOrden, IDLinea, NProceso, Creacion, True, drUnidad("NNivel"), TerminalProduccion.NTerminal, Envasado1, Envasado2, Envasado3, NumeroEnvase1, NumeroEnvase2, NumeroEnvase3, EnvasadoAutomatico1, EnvasadoAutomatico2, EnvasadoAutomatico3, CantidadAutomaticaEnvase1, CantidadAutomaticaEnvase2, CantidadAutomaticaEnvase3, Finalizacion, TerminalProduccion.EtiquetadoraEnvasado1, TerminalProduccion.EtiquetadoraEnvasado2, TerminalProduccion.EtiquetadoraEnvasado3, NOperarioActual, NPasillo, NPoscionX, NPosicionY, Columna, IIf(Creacion, Nothing, dtPendientes), IIf(Creacion, CodigoUnidadProduccion, 0), TextoNumerico(drUnidad("Cantidad"), "0", -1), , , ExtraeCampo(drUnidad("NMotivoSaldo"), 0))
+                                clsOrdenProduccion.CrearDetalleUnidades(NOrden, IDLinea, NProceso, Creacion, True, drUnidad("NNivel"), TerminalProduccion.NTerminal, Envasado1, Envasado2, Envasado3, NumeroEnvase1, NumeroEnvase2, NumeroEnvase3, EnvasadoAutomatico1, EnvasadoAutomatico2, EnvasadoAutomatico3, CantidadAutomaticaEnvase1, CantidadAutomaticaEnvase2, CantidadAutomaticaEnvase3, Finalizacion, TerminalProduccion.EtiquetadoraEnvasado1, TerminalProduccion.EtiquetadoraEnvasado2, TerminalProduccion.EtiquetadoraEnvasado3, NOperarioActual, NAlmacenUnidad, NPasilloUnidad, HileraUnidad, AlturaUnidad, IIf(Creacion, Nothing, dtPendientes), IIf(Creacion, CodigoUnidadProduccion, 0), TextoNumerico(drUnidad("Cantidad"), "0", -1), , , ExtraeCampo(drUnidad("NMotivoSaldo"), 0))
 
                                 If EtiquetadoUnidad Then
 
@@ -180,7 +180,7 @@ Partial Public Class frmDatosOrdenProduccion
 
                                 End If
 
-                                clsOrdenProduccion.CrearDetalleUnidades(NOrden, IDLinea, NProceso, Creacion, True, drUnidad("NNivel"), TerminalProduccion.NTerminal, Envasado1, Envasado2, Envasado3, NumeroEnvase1, NumeroEnvase2, NumeroEnvase3, EnvasadoAutomatico1, EnvasadoAutomatico2, EnvasadoAutomatico3, CantidadAutomaticaEnvase1, CantidadAutomaticaEnvase2, CantidadAutomaticaEnvase3, Finalizacion, TerminalProduccion.EtiquetadoraEnvasado1, TerminalProduccion.EtiquetadoraEnvasado2, TerminalProduccion.EtiquetadoraEnvasado3, NOperarioActual, NPasillo, NPoscionX, NPosicionY, Columna, IIf(Creacion, Nothing, dtPendientes), IIf(Creacion, CodigoUnidadProduccion, 0), TextoNumerico(drUnidad("Cantidad"), "0", -1), , , ExtraeCampo(drUnidad("NMotivoSaldo"), 0))
+                                clsOrdenProduccion.CrearDetalleUnidades(NOrden, IDLinea, NProceso, Creacion, True, drUnidad("NNivel"), TerminalProduccion.NTerminal, Envasado1, Envasado2, Envasado3, NumeroEnvase1, NumeroEnvase2, NumeroEnvase3, EnvasadoAutomatico1, EnvasadoAutomatico2, EnvasadoAutomatico3, CantidadAutomaticaEnvase1, CantidadAutomaticaEnvase2, CantidadAutomaticaEnvase3, Finalizacion, TerminalProduccion.EtiquetadoraEnvasado1, TerminalProduccion.EtiquetadoraEnvasado2, TerminalProduccion.EtiquetadoraEnvasado3, NOperarioActual, NAlmacenUnidad, NPasilloUnidad, HileraUnidad, AlturaUnidad, IIf(Creacion, Nothing, dtPendientes), IIf(Creacion, CodigoUnidadProduccion, 0), TextoNumerico(drUnidad("Cantidad"), "0", -1), , , ExtraeCampo(drUnidad("NMotivoSaldo"), 0))
 
                                 If EtiquetadoUnidad Then
 
@@ -220,10 +220,10 @@ Partial Public Class frmDatosOrdenProduccion
 
                         If Finalizacion Then
 
-                            NPasillo = ExtraeCampo(drUnidad("NAlmacen"))
-                            NPoscionX = ExtraeCampo(drUnidad("NPasillo"), 0)
-                            NPosicionY = ExtraeCampo(drUnidad("Hilera"), 0)
-                            Columna = ExtraeCampo(drUnidad("Altura"), 0)
+                            NAlmacenUnidad = ExtraeCampo(drUnidad("NAlmacen"))
+                            NPasilloUnidad = ExtraeCampo(drUnidad("NPasillo"), 0)
+                            HileraUnidad = ExtraeCampo(drUnidad("Hilera"), 0)
+                            AlturaUnidad = ExtraeCampo(drUnidad("Altura"), 0)
 
                         End If
 
@@ -237,7 +237,7 @@ Partial Public Class frmDatosOrdenProduccion
                                 ' The pending units for this level are restricted to the container
                                 ' chosen in the dialog. Only the argument matching TipoEnvasado
                                 ' gets NEnvase; the other two stay 0.
-                                clsOrdenProduccion.CrearDetalleUnidades(NOrden, IDLinea, NProceso, Creacion, False, drUnidad("NNivel"), TerminalProduccion.NTerminal, Envasado1, Envasado2, Envasado3, NumeroEnvase1, NumeroEnvase2, NumeroEnvase3, EnvasadoAutomatico1, EnvasadoAutomatico2, EnvasadoAutomatico3, CantidadAutomaticaEnvase1, CantidadAutomaticaEnvase2, CantidadAutomaticaEnvase3, Finalizacion, TerminalProduccion.EtiquetadoraEnvasado1, TerminalProduccion.EtiquetadoraEnvasado2, TerminalProduccion.EtiquetadoraEnvasado3, NOperarioActual, NPasillo, NPoscionX, NPosicionY, Columna, dtPendientes, , TextoNumerico(drUnidad("Cantidad"), "0", -1), , , ExtraeCampo(drUnidad("NMotivoSaldo"), 0))
+                                clsOrdenProduccion.CrearDetalleUnidades(NOrden, IDLinea, NProceso, Creacion, False, drUnidad("NNivel"), TerminalProduccion.NTerminal, Envasado1, Envasado2, Envasado3, NumeroEnvase1, NumeroEnvase2, NumeroEnvase3, EnvasadoAutomatico1, EnvasadoAutomatico2, EnvasadoAutomatico3, CantidadAutomaticaEnvase1, CantidadAutomaticaEnvase2, CantidadAutomaticaEnvase3, Finalizacion, TerminalProduccion.EtiquetadoraEnvasado1, TerminalProduccion.EtiquetadoraEnvasado2, TerminalProduccion.EtiquetadoraEnvasado3, NOperarioActual, NAlmacenUnidad, NPasilloUnidad, HileraUnidad, AlturaUnidad, dtPendientes, , TextoNumerico(drUnidad("Cantidad"), "0", -1), , , ExtraeCampo(drUnidad("NMotivoSaldo"), 0))
 
                                 If EtiquetadoUnidad Then
 
@@ -252,7 +252,7 @@ Partial Public Class frmDatosOrdenProduccion
                             Case 0
 
                                 clsOrdenProduccion.ObtenerUnidadesPendientesValidar(NOrden, IDLinea, NProceso, , drUnidad("NNivel"), IIf(frmValidacion.TipoEnvasado = 1, frmValidacion.NEnvase, 0), IIf(frmValidacion.TipoEnvasado = 2, frmValidacion.NEnvase, 0), IIf(frmValidacion.TipoEnvasado = 3, frmValidacion.NEnvase, 0), dtPendientes)
-                                clsOrdenProduccion.CrearDetalleUnidades(NOrden, IDLinea, NProceso, Creacion, True, drUnidad("NNivel"), TerminalProduccion.NTerminal, Envasado1, Envasado2, Envasado3, NumeroEnvase1, NumeroEnvase2, NumeroEnvase3, EnvasadoAutomatico1, EnvasadoAutomatico2, EnvasadoAutomatico3, CantidadAutomaticaEnvase1, CantidadAutomaticaEnvase2, CantidadAutomaticaEnvase3, Finalizacion, TerminalProduccion.EtiquetadoraEnvasado1, TerminalProduccion.EtiquetadoraEnvasado2, TerminalProduccion.EtiquetadoraEnvasado3, NOperarioActual, NPasillo, NPoscionX, NPosicionY, Columna, dtPendientes, , TextoNumerico(drUnidad("Cantidad"), "0", -1), , , ExtraeCampo(drUnidad("NMotivoSaldo"), 0))
+                                clsOrdenProduccion.CrearDetalleUnidades(NOrden, IDLinea, NProceso, Creacion, True, drUnidad("NNivel"), TerminalProduccion.NTerminal, Envasado1, Envasado2, Envasado3, NumeroEnvase1, NumeroEnvase2, NumeroEnvase3, EnvasadoAutomatico1, EnvasadoAutomatico2, EnvasadoAutomatico3, CantidadAutomaticaEnvase1, CantidadAutomaticaEnvase2, CantidadAutomaticaEnvase3, Finalizacion, TerminalProduccion.EtiquetadoraEnvasado1, TerminalProduccion.EtiquetadoraEnvasado2, TerminalProduccion.EtiquetadoraEnvasado3, NOperarioActual, NAlmacenUnidad, NPasilloUnidad, HileraUnidad, AlturaUnidad, dtPendientes, , TextoNumerico(drUnidad("Cantidad"), "0", -1), , , ExtraeCampo(drUnidad("NMotivoSaldo"), 0))
 
                                 If EtiquetadoUnidad Then
 
@@ -267,7 +267,7 @@ Partial Public Class frmDatosOrdenProduccion
                             Case Else 'UNIDADES REPROCESO
 
                                 clsOrdenProduccion.ObtenerUnidadesPendientesValidar(NOrden, IDLinea, NProceso, , drUnidad("NNivel"), IIf(frmValidacion.TipoEnvasado = 1, frmValidacion.NEnvase, 0), IIf(frmValidacion.TipoEnvasado = 2, frmValidacion.NEnvase, 0), IIf(frmValidacion.TipoEnvasado = 3, frmValidacion.NEnvase, 0), dtPendientes)
-                                clsOrdenProduccion.CrearDetalleUnidades(NOrden, IDLinea, NProceso, Creacion, True, drUnidad("NNivel"), TerminalProduccion.NTerminal, Envasado1, Envasado2, Envasado3, NumeroEnvase1, NumeroEnvase2, NumeroEnvase3, EnvasadoAutomatico1, EnvasadoAutomatico2, EnvasadoAutomatico3, CantidadAutomaticaEnvase1, CantidadAutomaticaEnvase2, CantidadAutomaticaEnvase3, Finalizacion, TerminalProduccion.EtiquetadoraEnvasado1, TerminalProduccion.EtiquetadoraEnvasado2, TerminalProduccion.EtiquetadoraEnvasado3, NOperarioActual, NPasillo, NPoscionX, NPosicionY, Columna, dtPendientes, , TextoNumerico(drUnidad("Cantidad"), "0", -1), , , ExtraeCampo(drUnidad("NMotivoSaldo"), 0))
+                                clsOrdenProduccion.CrearDetalleUnidades(NOrden, IDLinea, NProceso, Creacion, True, drUnidad("NNivel"), TerminalProduccion.NTerminal, Envasado1, Envasado2, Envasado3, NumeroEnvase1, NumeroEnvase2, NumeroEnvase3, EnvasadoAutomatico1, EnvasadoAutomatico2, EnvasadoAutomatico3, CantidadAutomaticaEnvase1, CantidadAutomaticaEnvase2, CantidadAutomaticaEnvase3, Finalizacion, TerminalProduccion.EtiquetadoraEnvasado1, TerminalProduccion.EtiquetadoraEnvasado2, TerminalProduccion.EtiquetadoraEnvasado3, NOperarioActual, NAlmacenUnidad, NPasilloUnidad, HileraUnidad, AlturaUnidad, dtPendientes, , TextoNumerico(drUnidad("Cantidad"), "0", -1), , , ExtraeCampo(drUnidad("NMotivoSaldo"), 0))
 
                                 If EtiquetadoUnidad Then
 
