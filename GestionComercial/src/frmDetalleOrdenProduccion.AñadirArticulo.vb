@@ -10,7 +10,7 @@ Partial Public Class frmDetalleOrdenProduccion
 #End Region
 
 #Region "Load"
-    Private Sub frmOrdenProduccion_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmDetalleOrdenProduccion_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim btnBoton As ToolStripButton = Nothing
         ' Each shortcut runs only when its toolbar button is enabled and visible, so the keyboard
         ' cannot do what the toolbar currently forbids. This handler sees keys pressed inside
@@ -64,7 +64,7 @@ Partial Public Class frmDetalleOrdenProduccion
     ''' An empty order object exists before any setup runs. It is replaced by the stored order when
     ''' an order number was passed in; otherwise a new order is started.
     ''' </summary>
-    Private Sub frmOrdenProduccion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDetalleOrdenProduccion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Orden = New clsOrdenProduccion
         ConfiguracionVersionModulos()
         EstadoControlesPorDefecto()
@@ -119,7 +119,7 @@ Partial Public Class frmDetalleOrdenProduccion
         If cbSerie.Items.Count > 0 Then cbSerie.SelectedIndex = 0
     End Sub
 
-    Private Sub frmOrdenProduccion_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmDetalleOrdenProduccion_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' The control box is hidden on every resize, so the form is closed only through the
         ' toolbar or Escape.
         Me.ControlBox = False
@@ -147,13 +147,13 @@ Partial Public Class frmDetalleOrdenProduccion
         ' An empty code means the search dialog was closed without choosing an article.
         If _dlgBuscadorArticulos.Codigo <> "" Then
             Dim Existe As Boolean
-            Dim F As DataRow
-            Dim objCompuesto As New clsDatosArticulo
-            objCompuesto.CargarDatosDesdeColumna(_dlgBuscadorArticulos.Codigo, clsDatosArticulo.ColumnasDatos.NArticulo)
+            Dim Combinacion As DataRow
+            Dim DatosArticulo As New clsDatosArticulo
+            DatosArticulo.CargarDatosDesdeColumna(_dlgBuscadorArticulos.Codigo, clsDatosArticulo.ColumnasDatos.NArticulo)
             ' Only an article that was actually found (number above 0) is processed.
-            If objCompuesto.NArticulo > 0 Then
+            If DatosArticulo.NArticulo > 0 Then
                 Dim NPlantilla As Integer
-                If objCompuesto.NPlantillaProduccion = 0 Then
+                If DatosArticulo.NPlantillaProduccion = 0 Then
                     Dim _dlgSeleccionPlantilla As New dlgSeleccionPlantillaProduccion
                     _dlgSeleccionPlantilla.Owner = Me
                     _dlgSeleccionPlantilla.ShowDialog()
@@ -165,30 +165,30 @@ Partial Public Class frmDetalleOrdenProduccion
                         Exit Sub
                     End If
                 Else
-                    NPlantilla = objCompuesto.NPlantillaProduccion
+                    NPlantilla = DatosArticulo.NPlantillaProduccion
                 End If
 
                 Dim dtArticulosCompuestos As New dsAplicacion.CombinacionesArticuloDataTable
-                dtArticulosCompuestos = objCompuesto.AñadirCombinaciones(objCompuesto.NArticulo)
-                For Each F In dtArticulosCompuestos.Rows
+                dtArticulosCompuestos = DatosArticulo.AñadirCombinaciones(DatosArticulo.NArticulo)
+                For Each Combinacion In dtArticulosCompuestos.Rows
                     Existe = False
                     For Each fila As DataGridViewRow In dgArticulos.Rows
                         ' A combination counts as a duplicate when the row Tag (article number),
                         ' size and colour all match. Duplicates are reported and skipped rather
                         ' than added twice.
-                        If fila.Tag = _dlgBuscadorArticulos.Codigo And fila.Cells(cTalla.Name).Value = F("Talla") And fila.Cells(cColor.Name).Value = F("Color") Then Existe = True
+                        If fila.Tag = _dlgBuscadorArticulos.Codigo And fila.Cells(cTalla.Name).Value = Combinacion("Talla") And fila.Cells(cColor.Name).Value = Combinacion("Color") Then Existe = True
                     Next
                     If Existe = True Then
                         MsgBox("Atención: Ya se ha introducido la combinación del artículo " & _dlgBuscadorArticulos.Referencia & " - " & _dlgBuscadorArticulos.Nombre & " anteriormente", vbInformation)
                     Else
-                        InsertarArticulo(_dlgBuscadorArticulos.Codigo, F("Talla"), F("Color"), CStr(F("Cantidad")), NPlantilla)
+                        InsertarArticulo(_dlgBuscadorArticulos.Codigo, Combinacion("Talla"), Combinacion("Color"), CStr(Combinacion("Cantidad")), NPlantilla)
                     End If
                 Next
 
-                If objCompuesto.Compuesto Then
+                If DatosArticulo.Compuesto Then
                     If MsgBox("¿Desea añadir a la orden los artículos base que componen el artículo?", MsgBoxStyle.YesNo + vbInformation) = MsgBoxResult.Yes Then
                         'cargamos los artículos que componen el compuesto
-                        dtDatos = objCompuesto.CargarTablaArticulosBaseCompuesto
+                        dtDatos = DatosArticulo.CargarTablaArticulosBaseCompuesto
                         Dim CantidadCompuesto As Double = 0
                         For Each FilaCombinacion As DataRow In dtArticulosCompuestos.Rows
                             CantidadCompuesto += CDbl(TextoNumerico(FilaCombinacion("Cantidad")))
@@ -196,10 +196,10 @@ Partial Public Class frmDetalleOrdenProduccion
                         For Each FilaDatosBase As DataRow In dtDatos.Rows
                             ' The same article object is reloaded with each base article, so from
                             ' here on it no longer describes the compound.
-                            objCompuesto.CargarDatosDesdeColumna(FilaDatosBase("NArticuloC"), clsDatosArticulo.ColumnasDatos.NArticulo)
+                            DatosArticulo.CargarDatosDesdeColumna(FilaDatosBase("NArticuloC"), clsDatosArticulo.ColumnasDatos.NArticulo)
                             ' A template number of 0 means the article has no default template, so
                             ' the user is asked for one.
-                            If objCompuesto.NPlantillaProduccion = 0 Then
+                            If DatosArticulo.NPlantillaProduccion = 0 Then
                                 Dim _dlgSeleccionPlantilla As New dlgSeleccionPlantillaProduccion
                                 _dlgSeleccionPlantilla.Owner = Me
                                 _dlgSeleccionPlantilla.ShowDialog()
@@ -209,7 +209,7 @@ Partial Public Class frmDetalleOrdenProduccion
                                     Continue For
                                 End If
                             Else
-                                NPlantilla = objCompuesto.NPlantillaProduccion
+                                NPlantilla = DatosArticulo.NPlantillaProduccion
                             End If
 
                             Existe = False
@@ -217,7 +217,7 @@ Partial Public Class frmDetalleOrdenProduccion
                                 If fila.Tag = FilaDatosBase("NArticuloC") And fila.Cells(cTalla.Name).Value = FilaDatosBase("Talla") And fila.Cells(cColor.Name).Value = FilaDatosBase("Color") Then Existe = True
                             Next
                             If Existe = True Then
-                                MsgBox("Atención: Ya se ha introducido la combinación del artículo " & objCompuesto.Referencia & " - " & objCompuesto.Nombre & " anteriormente", vbInformation)
+                                MsgBox("Atención: Ya se ha introducido la combinación del artículo " & DatosArticulo.Referencia & " - " & DatosArticulo.Nombre & " anteriormente", vbInformation)
                             Else
                                 ' Each base article's quantity is its quantity per compound times
                                 ' the compound's total quantity, e.g. 2.5 per unit × 4 units = 10.
@@ -236,29 +236,29 @@ Partial Public Class frmDetalleOrdenProduccion
     End Sub
 
     Private Sub InsertarArticulo(ByVal NArticulo As Integer, ByVal Talla As String, ByVal Color As String, ByVal Cantidad As Double, ByVal NPlantillaProduccion As Integer)
-        Dim objCompuesto As New clsDatosArticulo
-        objCompuesto.CargarDatosDesdeColumna(NArticulo, clsDatosArticulo.ColumnasDatos.NArticulo, , Talla, Color)
+        Dim DatosArticulo As New clsDatosArticulo
+        DatosArticulo.CargarDatosDesdeColumna(NArticulo, clsDatosArticulo.ColumnasDatos.NArticulo, , Talla, Color)
 
         ' The new grid row index becomes the line key (IDLinea) for the order's parameters,
         ' machines, processes, balance levels and raw materials.
         Dim indice As Integer = dgArticulos.Rows.Add()
-        dgArticulos.Rows(indice).Tag = objCompuesto.NArticulo
-        dgArticulos.Rows(indice).Cells(cReferencia.Index).Value = objCompuesto.Referencia
-        dgArticulos.Rows(indice).Cells(cArticulo.Index).Value = objCompuesto.Nombre
-        dgArticulos.Rows(indice).Cells(cTalla.Index).Value = objCompuesto.Talla
-        dgArticulos.Rows(indice).Cells(cColor.Index).Value = objCompuesto.Color
+        dgArticulos.Rows(indice).Tag = DatosArticulo.NArticulo
+        dgArticulos.Rows(indice).Cells(cReferencia.Index).Value = DatosArticulo.Referencia
+        dgArticulos.Rows(indice).Cells(cArticulo.Index).Value = DatosArticulo.Nombre
+        dgArticulos.Rows(indice).Cells(cTalla.Index).Value = DatosArticulo.Talla
+        dgArticulos.Rows(indice).Cells(cColor.Index).Value = DatosArticulo.Color
         dgArticulos.Rows(indice).Cells(cCantidad.Index).Value = Cantidad
-        dgArticulos.Rows(indice).Cells(CMedida.Index).Value = objCompuesto.NMedidaProduccionDefecto
-        dgArticulos.Rows(indice).Cells(cCantidadMedida.Index).Value = objCompuesto.CantidadMedidaProduccionDefecto
+        dgArticulos.Rows(indice).Cells(CMedida.Index).Value = DatosArticulo.NMedidaProduccionDefecto
+        dgArticulos.Rows(indice).Cells(cCantidadMedida.Index).Value = DatosArticulo.CantidadMedidaProduccionDefecto
         ' The quantity to produce is derived, not typed: the default production measure quantity
         ' times the line quantity, e.g. 12 × 5 = 60. This is why the column is read-only.
-        dgArticulos.Rows(indice).Cells(cCantidadProducir.Index).Value = CDbl(objCompuesto.CantidadMedidaProduccionDefecto) * Cantidad
+        dgArticulos.Rows(indice).Cells(cCantidadProducir.Index).Value = CDbl(DatosArticulo.CantidadMedidaProduccionDefecto) * Cantidad
         dgArticulos.Rows(indice).Cells(cPlantilla.Index).Value = NPlantillaProduccion
 
-        dgArticulos.Rows(indice).Cells(cControlarLotes.Index).Value = objCompuesto.ControlLotes
+        dgArticulos.Rows(indice).Cells(cControlarLotes.Index).Value = DatosArticulo.ControlLotes
         ' Articles without lot control get a read-only, yellow lot cell. Lot-controlled articles
         ' get a new lot number for this order straight away.
-        If Not objCompuesto.ControlLotes Then
+        If Not DatosArticulo.ControlLotes Then
             dgArticulos.Rows(indice).Cells(cNLote.Index).Style.BackColor = System.Drawing.Color.LightYellow
             dgArticulos.Rows(indice).Cells(cNLote.Index).ReadOnly = True
         Else
@@ -267,7 +267,7 @@ Partial Public Class frmDetalleOrdenProduccion
 
         ' The row is validated before the template data is loaded for the same line index.
         ValidarDatosFilaArticulo(indice)
-        CargarPlantilla(indice, NPlantillaProduccion, objCompuesto.NArticulo, objCompuesto.Talla, objCompuesto.Color, Cantidad)
+        CargarPlantilla(indice, NPlantillaProduccion, DatosArticulo.NArticulo, DatosArticulo.Talla, DatosArticulo.Color, Cantidad)
     End Sub
 
     Private Sub CargarPlantilla(ByVal IDLinea As Integer, ByVal NPlantillaProduccion As Integer, ByVal NArticulo As Integer, ByVal Talla As String, ByVal Color As String, ByVal Cantidad As Integer)
@@ -279,7 +279,7 @@ Partial Public Class frmDetalleOrdenProduccion
         Orden.AñadirNivelSaldoArticulo(IDLinea, NPlantillaProduccion, NArticulo, Talla, Color)
         Orden.AñadirMateriasPrimasArticulo(IDLinea, NPlantillaProduccion, NArticulo, Talla, Color, Cantidad)
 
-        MostarMateriasPrimas(IDLinea)
+        MostrarMateriasPrimas(IDLinea)
         MostrarProcesos(CStr(IDLinea))
         MostrarNivelesSaldo(IDLinea)
 

@@ -94,21 +94,21 @@ Partial Public Class frmDetalleOrdenProduccion
         lbCliente.Text = ""
     End Sub
     Private Sub IMPRIMIRPARÁMETROSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IMPRIMIRPARÁMETROSToolStripMenuItem.Click
-        Dim i As New dlgTipoImpresionOrdenes
-        i.Owner = Me
-        i.ShowDialog()
+        Dim dlgImpresion As New dlgTipoImpresionOrdenes
+        dlgImpresion.Owner = Me
+        dlgImpresion.ShowDialog()
         ' Printing runs only when the type dialog is accepted, using the design number chosen
         ' there.
-        If i.ok Then
-            clsOrdenProduccion.ImprimirParametros(Orden.NOrden, i.NDiseño, True, True, Nothing)
+        If dlgImpresion.ok Then
+            clsOrdenProduccion.ImprimirParametros(Orden.NOrden, dlgImpresion.NDiseño, True, True, Nothing)
         End If
     End Sub
-    Private Sub IMPRIMIRMateriasPrimasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IMPRIMIRMATPRIMASToolStripMenuItem.Click
-        Dim i As New dlgTipoImpresionOrdenes
-        i.Owner = Me
-        i.ShowDialog()
-        If i.ok Then
-            clsOrdenProduccion.ImprimirMateriasPrimas(Orden.NOrden, i.NDiseño, True, True, Nothing)
+    Private Sub IMPRIMIRMATPRIMASToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IMPRIMIRMATPRIMASToolStripMenuItem.Click
+        Dim dlgImpresion As New dlgTipoImpresionOrdenes
+        dlgImpresion.Owner = Me
+        dlgImpresion.ShowDialog()
+        If dlgImpresion.ok Then
+            clsOrdenProduccion.ImprimirMateriasPrimas(Orden.NOrden, dlgImpresion.NDiseño, True, True, Nothing)
         End If
     End Sub
 

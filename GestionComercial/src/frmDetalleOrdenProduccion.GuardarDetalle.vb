@@ -134,14 +134,13 @@ Partial Public Class frmDetalleOrdenProduccion
         GuardarNivelesSaldo(FilaArticuloSeleccionado)
         GuardarProcesos(FilaArticuloSeleccionado)
         FilaArticuloSeleccionado = IDLinea
-        MostarMateriasPrimas(IDLinea)
+        MostrarMateriasPrimas(IDLinea)
         MostrarProcesos(IDLinea)
         MostrarNivelesSaldo(IDLinea)
         BloqueoProceso = False
     End Sub
 
     Private Sub GuardarParametros(ByVal IDLinea As Integer, ByVal NProceso As Integer)
-        Dim ParametrosProceso As New dsAplicacion.DetalleParametrosArticuloOrdenDataTable
         ' While btnModificar is enabled, the method returns without touching the stored
         ' parameters.
         If btnModificar.Enabled = True Then
@@ -162,7 +161,6 @@ Partial Public Class frmDetalleOrdenProduccion
     End Sub
 
     Private Sub GuardarMaquinas(ByVal IDLinea As Integer, ByVal NProceso As Integer)
-        Dim ParametrosProceso As New dsAplicacion.DetalleMaquinasArticuloOrdenDataTable
         If btnModificar.Enabled = True Then
             Exit Sub
         End If
@@ -179,7 +177,6 @@ Partial Public Class frmDetalleOrdenProduccion
     End Sub
 
     Private Function GuardarMateriasPrimasArticulos(ByVal IDLinea As Integer)
-        Dim MateriasPrimasArticulo As New dsAplicacion.DetalleMPArticuloOrdenDataTable
         dgMateriasPrimasArticulos.EndEdit()
         Dim dv As New DataView(Orden.dtDetalleMPArticulo, "IdLineaArticulo=" & IDLinea, "", DataViewRowState.CurrentRows)
         While dv.Count > 0
@@ -195,7 +192,6 @@ Partial Public Class frmDetalleOrdenProduccion
     End Function
 
     Private Function GuardarNivelesSaldo(ByVal IDLinea As Integer) As DataTable
-        Dim NivelesSaldoArticulo As New dsAplicacion.DetalleNivelesSaldoOrdenDataTable
         dgNivelesSaldo.EndEdit()
         Dim dv As New DataView(Orden.dtDetalleNivelesSaldo, "IdLineaArticulo=" & IDLinea, "", DataViewRowState.CurrentRows)
         While dv.Count > 0
@@ -211,7 +207,7 @@ Partial Public Class frmDetalleOrdenProduccion
         Return Orden.dtDetalleNivelesSaldo
     End Function
 
-    Private Sub MostarMateriasPrimas(ByVal IDLinea As Integer)
+    Private Sub MostrarMateriasPrimas(ByVal IDLinea As Integer)
         Dim dv As New DataView(Me.Orden.dtDetalleMPArticulo, "IDLineaArticulo=" & IDLinea, "", DataViewRowState.CurrentRows)
         ' The grid is refilled from the table. This assumes the previous article's rows were saved
         ' first.

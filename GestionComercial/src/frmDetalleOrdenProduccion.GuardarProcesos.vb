@@ -27,8 +27,8 @@ Partial Public Class frmDetalleOrdenProduccion
         'NOTA: Es mejor hacer el add en vez de importar directamaente este datatable 'FrmDetalleOrdenProduccion.dtDetalleProcesos.merge(Proceso).  de esta forma ajusto al orden del dato y no regenro la columna ID del datatable(en teoria regenera ID pero de lios qu puede dar)
 
         Dim RayaModEnvase1() As String, RayaModEnvase2() As String, RayaModEnvase3() As String
-        Dim NNivelSaldoEnvase1 As Integer, NNivelSaldoEnvase2 As Integer, NNivelSaldoEnvase3 As Integer
-        Dim EstaEnvasado1 As Boolean, EstaEnvasado2 As Boolean, EstaEnvasado3 As Boolean
+        Dim CantidadAutomaticaEnvase1 As Integer, CantidadAutomaticaEnvase2 As Integer, CantidadAutomaticaEnvase3 As Integer
+        Dim CreacionAutomaticaEnvase1 As Boolean, CreacionAutomaticaEnvase2 As Boolean, CreacionAutomaticaEnvase3 As Boolean
         Dim NTipoProceso As Integer
 
         'Borro todos los envases, etiquetas, etc de esa linea de articulo
@@ -49,8 +49,8 @@ Partial Public Class frmDetalleOrdenProduccion
 
             ' The placeholder new row has no data and would fail the CLng(Row.Tag) conversion.
             If Not Row.IsNewRow Then
-                EstaEnvasado1 = False : EstaEnvasado2 = False : EstaEnvasado3 = False
-                NNivelSaldoEnvase1 = 0 : NNivelSaldoEnvase2 = 0 : NNivelSaldoEnvase3 = 0
+                CreacionAutomaticaEnvase1 = False : CreacionAutomaticaEnvase2 = False : CreacionAutomaticaEnvase3 = False
+                CantidadAutomaticaEnvase1 = 0 : CantidadAutomaticaEnvase2 = 0 : CantidadAutomaticaEnvase3 = 0
 
                 'Si no hay envases, no hay modificaciones
                 If Row.Cells(cEnvase1.Name).Value = False Then Row.Cells(cModEnvase1.Name).Tag = Nothing
@@ -60,21 +60,21 @@ Partial Public Class frmDetalleOrdenProduccion
                 'Si no es nothing Y es una cadena (viene de BBDD)
                 If Row.Cells(cEnvase1.Name).Tag <> "" And ExtraeCampo(Row.Cells(cEnvase1.Name).Value, False, "dd/MM/yy") = True Then
                     ' The Tag is read as "flag/number" split on "/". For example "True/2" gives
-                    ' packaged = True and balance level 2. A Tag without a "/" makes the (1) index
+                    ' automatic creation = True and automatic quantity 2. A Tag without a "/" makes the (1) index
                     ' fail.
                     RayaModEnvase1 = Row.Cells(cEnvase1.Name).Tag.ToString.Split("/")
-                    EstaEnvasado1 = CBool(RayaModEnvase1(0))
-                    NNivelSaldoEnvase1 = CInt(RayaModEnvase1(1))  'Dentro de cModEnvase1.Tag esta el PRODENVTipoProceso y el PRODENVUnidades
+                    CreacionAutomaticaEnvase1 = CBool(RayaModEnvase1(0))
+                    CantidadAutomaticaEnvase1 = CInt(RayaModEnvase1(1))  'Dentro de cModEnvase1.Tag esta el PRODENVTipoProceso y el PRODENVUnidades
                 End If
                 If Row.Cells(cEnvase2.Name).Tag <> "" And ExtraeCampo(Row.Cells(cEnvase2.Name).Value, False, "dd/MM/yy") = True Then
                     RayaModEnvase2 = Row.Cells(cEnvase2.Name).Tag.ToString.Split("/")
-                    EstaEnvasado2 = CBool(RayaModEnvase2(0))
-                    NNivelSaldoEnvase2 = CInt(RayaModEnvase2(1))
+                    CreacionAutomaticaEnvase2 = CBool(RayaModEnvase2(0))
+                    CantidadAutomaticaEnvase2 = CInt(RayaModEnvase2(1))
                 End If
                 If Row.Cells(cEnvase3.Name).Tag <> "" And ExtraeCampo(Row.Cells(cEnvase3.Name).Value, False, "dd/MM/yy") = True Then
                     RayaModEnvase3 = Row.Cells(cEnvase3.Name).Tag.ToString.Split("/")
-                    EstaEnvasado3 = CBool(RayaModEnvase3(0))
-                    NNivelSaldoEnvase3 = CInt(RayaModEnvase3(1))
+                    CreacionAutomaticaEnvase3 = CBool(RayaModEnvase3(0))
+                    CantidadAutomaticaEnvase3 = CInt(RayaModEnvase3(1))
                 End If
 
                 ' An unrecognised text leaves NTipoProceso unchanged by this Select. In the add
@@ -84,9 +84,9 @@ Partial Public Class frmDetalleOrdenProduccion
                 ' colon at index 8, Mid starts at 11 and returns "Caja". With no colon, IndexOf
                 ' gives -1 and only the first character is dropped.
                 Select Case Row.Cells(cTipoProceso.Name).Value
-                    Case "INTERNO" : NTipoProceso = NTipoFabricacionPropioyExternoyRevision.Interno
-                    Case "EXTERNO" : NTipoProceso = NTipoFabricacionPropioyExternoyRevision.Externo
-                    Case "REVISIÓN" : NTipoProceso = NTipoFabricacionPropioyExternoyRevision.Revision
+                    Case "INTERNO" : NTipoProceso = TiposProceso.Interno
+                    Case "EXTERNO" : NTipoProceso = TiposProceso.Externo
+                    Case "REVISIÓN" : NTipoProceso = TiposProceso.Revision
                 End Select
 
                 'ACHTUNG QUE AL HACER EL ADDPROCESO SE ME PIERDE LA INFORMACION DE VALIDACION Y AUTORIZACION
@@ -102,12 +102,12 @@ Partial Public Class frmDetalleOrdenProduccion
                                                                     Mid(dgFasesProceso.Columns(cModEnvase1.Index - 1).HeaderText, dgFasesProceso.Columns(cModEnvase1.Index - 1).HeaderText.IndexOf(":") + 3), _
                                                                     Mid(dgFasesProceso.Columns(cModEnvase2.Index - 1).HeaderText, dgFasesProceso.Columns(cModEnvase2.Index - 1).HeaderText.IndexOf(":") + 3), _
                                                                     Mid(dgFasesProceso.Columns(cModEnvase3.Index - 1).HeaderText, dgFasesProceso.Columns(cModEnvase3.Index - 1).HeaderText.IndexOf(":") + 3), _
-                                                                    EstaEnvasado1, _
-                                                                    EstaEnvasado2, _
-                                                                    EstaEnvasado3, _
-                                                                    NNivelSaldoEnvase1, _
-                                                                    NNivelSaldoEnvase2, _
-                                                                    NNivelSaldoEnvase3, _
+                                                                    CreacionAutomaticaEnvase1, _
+                                                                    CreacionAutomaticaEnvase2, _
+                                                                    CreacionAutomaticaEnvase3, _
+                                                                    CantidadAutomaticaEnvase1, _
+                                                                    CantidadAutomaticaEnvase2, _
+                                                                    CantidadAutomaticaEnvase3, _
                                                                     0, _
                                                                     NTipoProceso, _
                                                                     False, False, False, False, _
@@ -257,7 +257,7 @@ Partial Public Class frmDetalleOrdenProduccion
     ''' <summary>
     ''' Adds one balance level picked in the dialog. It requires at least one article in the order.
     ''' </summary>
-    Private Sub btnBuscarArticuloSaldo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAñadirNivelSaldo.Click
+    Private Sub btnAñadirNivelSaldo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAñadirNivelSaldo.Click
         If dgArticulos.Rows.Count = 0 Then
             MsgBox("Atención: Debe añadir un artículo a la orden", MsgBoxStyle.Information)
         Else
@@ -340,7 +340,7 @@ Partial Public Class frmDetalleOrdenProduccion
     ''' <summary>
     ''' ProcesosProduccion.TipoProceso (the index of dlgProcesosProduccion's cbTipoProceso).
     ''' </summary>
-    Private Enum NTipoFabricacionPropioyExternoyRevision As Integer
+    Private Enum TiposProceso As Integer
         Interno = 0
         Externo = 1
         Revision = 2

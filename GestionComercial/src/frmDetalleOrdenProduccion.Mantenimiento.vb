@@ -172,7 +172,7 @@ Partial Public Class frmDetalleOrdenProduccion
 
         FilaArticuloSeleccionado = 0
         NProcesoSeleccionado = 0
-        MostarMateriasPrimas(FilaArticuloSeleccionado)
+        MostrarMateriasPrimas(FilaArticuloSeleccionado)
         MostrarProcesos(FilaArticuloSeleccionado)
         MostrarNivelesSaldo(FilaArticuloSeleccionado)
 
@@ -375,7 +375,6 @@ Partial Public Class frmDetalleOrdenProduccion
     ''' the form stays in edit mode.
     ''' </summary>
     Private Sub Guardar()
-        Dim DS As New DataSet
         ' Commits a pending cell edit so it is included in the checks below.
         dgArticulos.EndEdit()
         If txtDescripcion.Text.Trim() = "" Then
@@ -423,9 +422,9 @@ Partial Public Class frmDetalleOrdenProduccion
 
             ' Copies the controls into Orden only after every check has passed.
             ActualizarDatosClase()
-            Dim Error1 As String = ""
-            If Not Orden.Guardar(Error1) Then
-                MsgBox(Error1, MsgBoxStyle.Information)
+            Dim MensajeError As String = ""
+            If Not Orden.Guardar(MensajeError) Then
+                MsgBox(MensajeError, MsgBoxStyle.Information)
             Else
                 ' Reloads by NOrdenModificando. For a new order this relies on Guardar having
                 ' filled it in. Habilitar runs after the reload, so the buttons follow the stored

@@ -268,7 +268,7 @@ Partial Public Class frmDetalleOrdenProduccion
     End Sub
 #End Region
 
-    Private Sub btnModificarArticulos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModificarArticulo.Click
+    Private Sub btnModificarArticulo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModificarArticulo.Click
         If dgArticulos.SelectedCells.Count > 0 Then
             Dim SeleccionPlantilla As New dlgSeleccionPlantillaProduccion
             SeleccionPlantilla.NPlantillaProduccion = dgArticulos(cPlantilla.Index, dgArticulos.SelectedCells(0).RowIndex).Value

@@ -15,7 +15,7 @@ Partial Public Class frmDetalleOrdenProduccion
     Inherits System.Windows.Forms.Form
 
     Private Sub MostrarParametros(ByVal IDLinea As Integer, ByVal NProceso As Integer)
-        Dim CarIni As Integer
+        Dim NFila As Integer
         Dim dtConfiguracion As New DataTable
         Dim dtValoresCaracteristicas As New DataTable
         dgParametros.Rows.Clear()
@@ -29,37 +29,37 @@ Partial Public Class frmDetalleOrdenProduccion
             ' and 3 is a list of allowed values. A missing type gives -1, which adds no row.
             Select Case ExtraeCampo(Fila("TipoDato"), -1, "dd/MM/yy")
                 Case Is = 0
-                    CarIni = dgParametros.Rows.Add()
-                    dgParametros.Rows(CarIni).Cells(cParametro.Index).Value = ExtraeCampo(Fila("Parametro"), "", "dd/MM/yy")
+                    NFila = dgParametros.Rows.Add()
+                    dgParametros.Rows(NFila).Cells(cParametro.Index).Value = ExtraeCampo(Fila("Parametro"), "", "dd/MM/yy")
                     ' The Tag holds the data-type code, which the editing and validation handlers
                     ' use to pick a filter and the range checks.
-                    dgParametros.Rows(CarIni).Cells(cValor.Index).Tag = 0
-                    dgParametros.Rows(CarIni).Cells(cValor.Index).Value = ExtraeCampo(Fila("Valor"), "", "dd/MM/yy")
+                    dgParametros.Rows(NFila).Cells(cValor.Index).Tag = 0
+                    dgParametros.Rows(NFila).Cells(cValor.Index).Value = ExtraeCampo(Fila("Valor"), "", "dd/MM/yy")
                     ' A row with no parameter name is shown, but its value cannot be edited.
                     If ExtraeCampo(Fila("Parametro"), "", "dd/MM/yy") = "" Then
-                        dgParametros.Rows(CarIni).Cells(cValor.Index).ReadOnly = True
+                        dgParametros.Rows(NFila).Cells(cValor.Index).ReadOnly = True
                     End If
                 Case Is = 1
-                    CarIni = dgParametros.Rows.Add()
-                    dgParametros.Rows(CarIni).Cells(cParametro.Index).Value = ExtraeCampo(Fila("Parametro"), "", "dd/MM/yy")
-                    dgParametros.Rows(CarIni).Cells(cValor.Index).Tag = 1
-                    dgParametros.Rows(CarIni).Cells(cValor.Index).Value = ExtraeCampo(Fila("Valor"), "", "dd/MM/yy")
-                    dgParametros.Rows(CarIni).Cells(cValorMinimo.Index).Value = ExtraeCampo(Fila("ValorMinimo"), "", "dd/MM/yy")
-                    dgParametros.Rows(CarIni).Cells(cValorMaximo.Index).Value = ExtraeCampo(Fila("ValorMaximo"), "", "dd/MM/yy")
-                    dgParametros.Rows(CarIni).Cells(cValor.Index).Style.Alignment = DataGridViewContentAlignment.MiddleRight
+                    NFila = dgParametros.Rows.Add()
+                    dgParametros.Rows(NFila).Cells(cParametro.Index).Value = ExtraeCampo(Fila("Parametro"), "", "dd/MM/yy")
+                    dgParametros.Rows(NFila).Cells(cValor.Index).Tag = 1
+                    dgParametros.Rows(NFila).Cells(cValor.Index).Value = ExtraeCampo(Fila("Valor"), "", "dd/MM/yy")
+                    dgParametros.Rows(NFila).Cells(cValorMinimo.Index).Value = ExtraeCampo(Fila("ValorMinimo"), "", "dd/MM/yy")
+                    dgParametros.Rows(NFila).Cells(cValorMaximo.Index).Value = ExtraeCampo(Fila("ValorMaximo"), "", "dd/MM/yy")
+                    dgParametros.Rows(NFila).Cells(cValor.Index).Style.Alignment = DataGridViewContentAlignment.MiddleRight
                 Case Is = 2
-                    CarIni = dgParametros.Rows.Add()
-                    dgParametros.Rows(CarIni).Cells(cParametro.Index).Value = ExtraeCampo(Fila("Parametro"), "", "dd/MM/yy")
+                    NFila = dgParametros.Rows.Add()
+                    dgParametros.Rows(NFila).Cells(cParametro.Index).Value = ExtraeCampo(Fila("Parametro"), "", "dd/MM/yy")
                     Dim cb = New DataGridViewCheckBoxCell
                     ' Putting a new cell object into the grid replaces the old cell along with its
                     ' Tag and Value, so both are set only after the swap.
-                    dgParametros.Rows(CarIni).Cells(cValor.Index) = cb
-                    dgParametros.Rows(CarIni).Cells(cValor.Index).Tag = 2
-                    dgParametros.Rows(CarIni).Cells(cValor.Index).Value = ExtraeCampo(Fila("Valor"), "", "dd/MM/yy")
-                    dgParametros.Rows(CarIni).Cells(cValor.Index).Style.Alignment = DataGridViewContentAlignment.MiddleCenter
+                    dgParametros.Rows(NFila).Cells(cValor.Index) = cb
+                    dgParametros.Rows(NFila).Cells(cValor.Index).Tag = 2
+                    dgParametros.Rows(NFila).Cells(cValor.Index).Value = ExtraeCampo(Fila("Valor"), "", "dd/MM/yy")
+                    dgParametros.Rows(NFila).Cells(cValor.Index).Style.Alignment = DataGridViewContentAlignment.MiddleCenter
                 Case Is = 3
-                    CarIni = dgParametros.Rows.Add()
-                    dgParametros.Rows(CarIni).Cells(cParametro.Index).Value = ExtraeCampo(Fila("Parametro"), "", "dd/MM/yy")
+                    NFila = dgParametros.Rows.Add()
+                    dgParametros.Rows(NFila).Cells(cParametro.Index).Value = ExtraeCampo(Fila("Parametro"), "", "dd/MM/yy")
                     Dim vistaTabla As New DataView(dtValoresCaracteristicas, "NParametro='" & ExtraeCampo(Fila("NParametro"), 0, "dd/MM/yy") & "'", "", DataViewRowState.CurrentRows)
                     Dim cb = New DataGridViewComboBoxCell
                     For Each Fila2 As DataRow In vistaTabla.ToTable.Rows
@@ -67,22 +67,22 @@ Partial Public Class frmDetalleOrdenProduccion
                     Next
                     ' The combo cell is swapped in only after its items are filled, and Tag and
                     ' Value are set after the swap for the same reason as the checkbox cell.
-                    dgParametros.Rows(CarIni).Cells(cValor.Index) = cb
-                    dgParametros.Rows(CarIni).Cells(cValor.Index).Tag = 3
-                    dgParametros.Rows(CarIni).Cells(cValor.Index).Value = ExtraeCampo(Fila("Valor"), Nothing, "dd/MM/yy")
+                    dgParametros.Rows(NFila).Cells(cValor.Index) = cb
+                    dgParametros.Rows(NFila).Cells(cValor.Index).Tag = 3
+                    dgParametros.Rows(NFila).Cells(cValor.Index).Value = ExtraeCampo(Fila("Valor"), Nothing, "dd/MM/yy")
             End Select
             ' Rows with a missing type added no grid row, so nothing is written for them here.
             If ExtraeCampo(Fila("TipoDato"), -1, "dd/MM/yy") <> -1 Then
-                dgParametros.Rows(CarIni).Cells(cParametro.Index).Tag = ExtraeCampo(Fila("NParametro"), "", "dd/MM/yy")
-                dgParametros.Rows(CarIni).Cells(cUnidadMedida.Index).Value = ExtraeCampo(Fila("Unidad"), "", "dd/MM/yy")
-                dgParametros.Rows(CarIni).Cells(cRequerido.Index).Value = ExtraeCampo(Fila("Requerido"), False, "dd/MM/yy")
+                dgParametros.Rows(NFila).Cells(cParametro.Index).Tag = ExtraeCampo(Fila("NParametro"), "", "dd/MM/yy")
+                dgParametros.Rows(NFila).Cells(cUnidadMedida.Index).Value = ExtraeCampo(Fila("Unidad"), "", "dd/MM/yy")
+                dgParametros.Rows(NFila).Cells(cRequerido.Index).Value = ExtraeCampo(Fila("Requerido"), False, "dd/MM/yy")
             End If
         Next
 
 
     End Sub
     Private Sub MostrarMaquinas(ByVal IDLinea As Integer, ByVal NProceso As Integer)
-        Dim CarIni As Integer
+        Dim NFila As Integer
         Dim dtMaquinas As New DataTable
         dgMaquinas.Rows.Clear()
         Dim TablaInfo As dsAplicacion.DetalleMaquinasArticuloOrdenDataTable = Orden.dtDetalleMaquinasArticulo
@@ -90,29 +90,29 @@ Partial Public Class frmDetalleOrdenProduccion
         dtMaquinas = VistaInfo.ToTable
 
         For Each Maquina As DataRow In dtMaquinas.Rows
-            CarIni = dgMaquinas.Rows.Add()
-            dgMaquinas.Rows(CarIni).Cells(cNMaquina.Index).Value = ExtraeCampo(Maquina("NMaquina"), "", "dd/MM/yy")
-            dgMaquinas.Rows(CarIni).Cells(cMaquina.Index).Value = ExtraeCampo(Maquina("Maquina"), "", "dd/MM/yy")
+            NFila = dgMaquinas.Rows.Add()
+            dgMaquinas.Rows(NFila).Cells(cNMaquina.Index).Value = ExtraeCampo(Maquina("NMaquina"), "", "dd/MM/yy")
+            dgMaquinas.Rows(NFila).Cells(cMaquina.Index).Value = ExtraeCampo(Maquina("Maquina"), "", "dd/MM/yy")
             ' A missing pieces-per-mold value counts as 1.
-            dgMaquinas.Rows(CarIni).Cells(cCantidadMolde.Index).Value = ExtraeCampo(Maquina("PiezasMolde"), 1, "dd/MM/yy")
+            dgMaquinas.Rows(NFila).Cells(cCantidadMolde.Index).Value = ExtraeCampo(Maquina("PiezasMolde"), 1, "dd/MM/yy")
         Next
     End Sub
     Private Sub MostrarNivelesSaldo(ByVal IDLinea As Integer)
-        Dim CarIni As Integer
+        Dim NFila As Integer
         Dim VistaInfo As DataView = New DataView(Orden.dtDetalleNivelesSaldo, "IDLineaArticulo=" & IDLinea, "", DataViewRowState.CurrentRows)
         dgNivelesSaldo.Rows.Clear()
         For Each Info As DataRow In VistaInfo.ToTable.Rows
-            CarIni = dgNivelesSaldo.Rows.Add()
+            NFila = dgNivelesSaldo.Rows.Add()
             dgNivelesSaldo.Columns(cNivelSaldo.Name).ReadOnly = True
-            dgNivelesSaldo.Rows(CarIni).Tag = ExtraeCampo(Info("NArticulo"), "", "dd/MM/yy")
-            dgNivelesSaldo.Rows(CarIni).Cells(cNivelSaldo.Name).Value = ExtraeCampo(Info("NivelSaldo"), "", "dd/MM/yy")
-            dgNivelesSaldo.Rows(CarIni).Cells(cNivelSaldo.Name).Tag = CInt(ExtraeCampo(Info("NNivel"), "", "dd/MM/yy"))
-            dgNivelesSaldo.Rows(CarIni).Cells(cReferenciaNivelesSaldo.Name).Value = ExtraeCampo(Info("Referencia"), "", "dd/MM/yy")
-            dgNivelesSaldo.Rows(CarIni).Cells(cArticuloNivelesSaldo.Name).Value = ExtraeCampo(Info("Articulo"), "", "dd/MM/yy")
-            dgNivelesSaldo.Rows(CarIni).Cells(cTallaNivelesSaldo.Name).Value = ExtraeCampo(Info("Talla"), "", "dd/MM/yy")
-            dgNivelesSaldo.Rows(CarIni).Cells(cColorNivelesSaldo.Name).Value = ExtraeCampo(Info("Color"), "", "dd/MM/yy")
+            dgNivelesSaldo.Rows(NFila).Tag = ExtraeCampo(Info("NArticulo"), "", "dd/MM/yy")
+            dgNivelesSaldo.Rows(NFila).Cells(cNivelSaldo.Name).Value = ExtraeCampo(Info("NivelSaldo"), "", "dd/MM/yy")
+            dgNivelesSaldo.Rows(NFila).Cells(cNivelSaldo.Name).Tag = CInt(ExtraeCampo(Info("NNivel"), "", "dd/MM/yy"))
+            dgNivelesSaldo.Rows(NFila).Cells(cReferenciaNivelesSaldo.Name).Value = ExtraeCampo(Info("Referencia"), "", "dd/MM/yy")
+            dgNivelesSaldo.Rows(NFila).Cells(cArticuloNivelesSaldo.Name).Value = ExtraeCampo(Info("Articulo"), "", "dd/MM/yy")
+            dgNivelesSaldo.Rows(NFila).Cells(cTallaNivelesSaldo.Name).Value = ExtraeCampo(Info("Talla"), "", "dd/MM/yy")
+            dgNivelesSaldo.Rows(NFila).Cells(cColorNivelesSaldo.Name).Value = ExtraeCampo(Info("Color"), "", "dd/MM/yy")
             ' Each level row is checked as soon as it is filled.
-            ValidarDatosFilaNivelesSaldo(CarIni)
+            ValidarDatosFilaNivelesSaldo(NFila)
         Next
     End Sub
 
