@@ -570,12 +570,12 @@ Partial Public Class frmDetalleProcesoOrden
         Dim dtOrigen As DataTable
         ' The order is loaded here only to read this step's current state for the dialog. It is
         ' loaded again after login.
-        Dim cp As New clsOrdenProduccion(NOrden)
+        Dim Orden As New clsOrdenProduccion(NOrden)
         Dim Estado As Integer
         ' The detail row for this step is found by process number and article line from a freshly
         ' loaded order. Rows(0) expects that filter to match one row, and an empty result raises
         ' an error before any dialog is shown.
-        dtvOrigen = New DataView(cp.dtDetalleProcesos, "NProceso=" & NProceso & " and idLineaArticulo=" & IDLinea, "", DataViewRowState.CurrentRows)
+        dtvOrigen = New DataView(Orden.dtDetalleProcesos, "NProceso=" & NProceso & " and idLineaArticulo=" & IDLinea, "", DataViewRowState.CurrentRows)
         dtOrigen = dtvOrigen.ToTable
         Estado = ExtraeCampo(dtOrigen.Rows(0).Item("Estado"), False)
         dlg = New dlgCambioEstadoProceso
@@ -597,17 +597,17 @@ Partial Public Class frmDetalleProcesoOrden
             If frmLogin.Ok Then
                 ' The order is reloaded after the login, so the checks below see its state at this
                 ' point and not as it was when the dialog opened.
-                cp = New clsOrdenProduccion(NOrden)
+                Orden = New clsOrdenProduccion(NOrden)
                 ' Opening any step of a pending order moves the whole order to state 1 and records
                 ' that under the logged-in operator.
-                If cp.Estado = EstadosOrden.PENDIENTE And dlg.EstadoFinal = EstadosProceso.ABIERTO Then
+                If Orden.Estado = EstadosOrden.PENDIENTE And dlg.EstadoFinal = EstadosProceso.ABIERTO Then
                     CambiarEstadoOrden(NOrden, 1)
                     RegistrarCambioEstadoOrden(frmLogin.NOperario, TerminalProduccion.NTerminal, NOrden, 1)
                 End If
                 ' This compares against the stored state, so choosing the state the step already
                 ' has records nothing. The change is logged before it is applied, and both use the
                 ' operator who logged in, not the form's NOperario.
-                If cp.ObtenerEstadoProceso(IDLinea, NProceso) <> dlg.EstadoFinal Then
+                If Orden.ObtenerEstadoProceso(IDLinea, NProceso) <> dlg.EstadoFinal Then
                     RegistrarCambioEstadoProceso(frmLogin.NOperario, TerminalProduccion.NTerminal, NOrden, IDLinea, NProceso, dlg.EstadoFinal)
                     CambioEstadoProceso(NOrden, IDLinea, NProceso, dlg.EstadoFinal)
                 End If
@@ -622,7 +622,7 @@ Partial Public Class frmDetalleProcesoOrden
                     ' order, and the change is recorded.
                     If ComprobarFinalizacionUltimoProceso(NOrden, NProceso) Then
                         CambiarEstadoOrden(NOrden, 2)
-                        cp.FinalizarProcesosOrden(frmLogin.NOperario, TerminalProduccion.NTerminal)
+                        Orden.FinalizarProcesosOrden(frmLogin.NOperario, TerminalProduccion.NTerminal)
                         SalidaTodosOperariosOrden(NOrden)
                         RegistrarCambioEstadoOrden(frmLogin.NOperario, TerminalProduccion.NTerminal, NOrden, 2)
                     End If

@@ -281,23 +281,23 @@ Partial Public Class frmDetalleProcesoOrden
     End Sub
 
     Private Sub CargarMaquinas()
-        Dim Unidades As Integer
-        Dim bRet As Boolean
+        Dim IndiceMaquina As Integer
+        Dim MaquinaAsignada As Boolean
 
         dgMaquinas.Rows.Clear()
-        For Unidades = 1 To UBound(TerminalProduccion.VisualizacionMaquinas)
-            bRet = False
+        For IndiceMaquina = 1 To UBound(TerminalProduccion.VisualizacionMaquinas)
+            MaquinaAsignada = False
             ' The assigned-machines query runs again for each configured machine.
             For Each dRowMaq As DataRow In clsOrdenProduccion.ObtenerMaquinasAsignadasProceso(NOrden, IDLinea, NProceso).Rows
-                If TerminalProduccion.VisualizacionMaquinas(Unidades).NMaquina = dRowMaq.Item("Codigo") Then
-                    bRet = True
+                If TerminalProduccion.VisualizacionMaquinas(IndiceMaquina).NMaquina = dRowMaq.Item("Codigo") Then
+                    MaquinaAsignada = True
                     Exit For
                 End If
 
             Next
 
-            If bRet Then
-                Dim Maq As New clsMaquina(TerminalProduccion.VisualizacionMaquinas(Unidades).NMaquina)
+            If MaquinaAsignada Then
+                Dim Maq As New clsMaquina(TerminalProduccion.VisualizacionMaquinas(IndiceMaquina).NMaquina)
                 dgMaquinas.Rows.Add()
 
                 dgMaquinas.Item(cNMaquina.Index, dgMaquinas.Rows.Count - 1).Value = Maq.Codigo

@@ -18,9 +18,9 @@ Partial Public Class frmDetalleProcesoOrden
 
         ' The current container of each packing step is read once, before any unit is created, and
         ' that same value is passed for every row.
-        Dim unitsEnvase1 As String = clsOrdenProduccion.ObtenerEnvaseActual(NOrden, IDLinea, 1)
-        Dim unitsEnvase2 As String = clsOrdenProduccion.ObtenerEnvaseActual(NOrden, IDLinea, 2)
-        Dim unitsEnvase3 As String = clsOrdenProduccion.ObtenerEnvaseActual(NOrden, IDLinea, 3)
+        Dim NEnvase1 As String = clsOrdenProduccion.ObtenerEnvaseActual(NOrden, IDLinea, 1)
+        Dim NEnvase2 As String = clsOrdenProduccion.ObtenerEnvaseActual(NOrden, IDLinea, 2)
+        Dim NEnvase3 As String = clsOrdenProduccion.ObtenerEnvaseActual(NOrden, IDLinea, 3)
 
         ' Timers stay off while the dialog is open and the units are created. They are turned back
         ' on at the end whether or not the dialog was confirmed.
@@ -79,7 +79,7 @@ Partial Public Class frmDetalleProcesoOrden
                             ' then printed on the label.
                             EtiquetaProcesadaID = clsOrdenProduccion.ObtenerCodigoUnidadProduccion(NOrden, IDLinea)
                             clsOrdenProduccion.CrearDetalleUnidades(NOrden, IDLinea, NProceso, True, False, row.Item("NNivel"), TerminalProduccion.NTerminal, Envasado1, Envasado2, Envasado3, _
-                                                 unitsEnvase1, unitsEnvase2, unitsEnvase3, EnvasadoAutomatico1, EnvasadoAutomatico2, EnvasadoAutomatico3, CantidadAutomaticaEnvase1, _
+                                                 NEnvase1, NEnvase2, NEnvase3, EnvasadoAutomatico1, EnvasadoAutomatico2, EnvasadoAutomatico3, CantidadAutomaticaEnvase1, _
                                                  CantidadAutomaticaEnvase2, CantidadAutomaticaEnvase3, Finalizacion, TerminalProduccion.EtiquetadoraEnvasado1, TerminalProduccion.EtiquetadoraEnvasado2, TerminalProduccion.EtiquetadoraEnvasado3, NOperario,
                                                  NAlmacen, Pasillo, Hilera, Altura, , _
                                                  EtiquetaProcesadaID, TextoNumerico(row.Item("Cantidad")), NMaquina, , ExtraeCampo(row.Item("NMotivoSaldo"), 0, "dd/MM/yy"))
@@ -88,7 +88,7 @@ Partial Public Class frmDetalleProcesoOrden
                         Case 0
                             EtiquetaProcesadaID = clsOrdenProduccion.ObtenerCodigoUnidadProduccion(NOrden, IDLinea)
                             clsOrdenProduccion.CrearDetalleUnidades(NOrden, IDLinea, NProceso, True, True, row.Item("NNivel"), TerminalProduccion.NTerminal, Envasado1, Envasado2, Envasado3, _
-                                                 unitsEnvase1, unitsEnvase2, unitsEnvase3, EnvasadoAutomatico1, EnvasadoAutomatico2, EnvasadoAutomatico3, CantidadAutomaticaEnvase1, _
+                                                 NEnvase1, NEnvase2, NEnvase3, EnvasadoAutomatico1, EnvasadoAutomatico2, EnvasadoAutomatico3, CantidadAutomaticaEnvase1, _
                                                  CantidadAutomaticaEnvase2, CantidadAutomaticaEnvase3, Finalizacion, TerminalProduccion.EtiquetadoraEnvasado1, TerminalProduccion.EtiquetadoraEnvasado2, TerminalProduccion.EtiquetadoraEnvasado3, NOperario,
                                                  NAlmacen, Pasillo, Hilera, Altura, , _
                                                  EtiquetaProcesadaID, TextoNumerico(row.Item("Cantidad")), NMaquina, , ExtraeCampo(row.Item("NMotivoSaldo"), 0, "dd/MM/yy"))
@@ -98,7 +98,7 @@ Partial Public Class frmDetalleProcesoOrden
                         Case Else
                             EtiquetaProcesadaID = clsOrdenProduccion.ObtenerCodigoUnidadProduccion(NOrden, IDLinea)
                             clsOrdenProduccion.CrearDetalleUnidades(NOrden, IDLinea, NProceso, True, True, row.Item("NNivel"), TerminalProduccion.NTerminal, Envasado1, Envasado2, Envasado3, _
-                                                 unitsEnvase1, unitsEnvase2, unitsEnvase3, EnvasadoAutomatico1, EnvasadoAutomatico2, EnvasadoAutomatico3, CantidadAutomaticaEnvase1, _
+                                                 NEnvase1, NEnvase2, NEnvase3, EnvasadoAutomatico1, EnvasadoAutomatico2, EnvasadoAutomatico3, CantidadAutomaticaEnvase1, _
                                                  CantidadAutomaticaEnvase2, CantidadAutomaticaEnvase3, Finalizacion, TerminalProduccion.EtiquetadoraEnvasado1, TerminalProduccion.EtiquetadoraEnvasado2, TerminalProduccion.EtiquetadoraEnvasado3, NOperario,
                                                  NAlmacen, Pasillo, Hilera, Altura, , _
                                                  EtiquetaProcesadaID, TextoNumerico(row.Item("Cantidad")), NMaquina, , ExtraeCampo(row.Item("NMotivoSaldo"), 0, "dd/MM/yy"))
@@ -165,7 +165,7 @@ Partial Public Class frmDetalleProcesoOrden
         ActivarTimers(True)
     End Sub
 
-    Private Sub btnEliminarUnidad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCambioEstado.Click
+    Private Sub btnCambioEstado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCambioEstado.Click
         CambioEstado()
     End Sub
 End Class

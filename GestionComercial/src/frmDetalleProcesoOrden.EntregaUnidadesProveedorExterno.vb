@@ -99,7 +99,7 @@ Partial Public Class frmDetalleProcesoOrden
         ResetearContadoresBloqueo()
     End Sub
 
-    Private Sub btnNuevaRecepcionUnidades_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRecepcionUnidadesOK.Click
+    Private Sub btnRecepcionUnidadesOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRecepcionUnidadesOK.Click
         ' Creacion chooses between creating units by hand and receiving units back from the
         ' supplier.
         If Creacion Then

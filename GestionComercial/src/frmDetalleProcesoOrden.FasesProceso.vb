@@ -294,7 +294,7 @@ Partial Public Class frmDetalleProcesoOrden
     ''' The clock uses the server's time rather than the terminal's, and every tick reloads the
     ''' process data.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrActualizacion.Tick
+    Private Sub tmrActualizacion_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrActualizacion.Tick
 
         lbFecha.Text = Format(ObtenerFechaServidor(Nothing), "dd/MM/yyyy HH:mm")
         CargaProceso()
@@ -310,11 +310,11 @@ Partial Public Class frmDetalleProcesoOrden
         Dim dlg As frmLogin = New frmLogin
         dlg.Owner = Me
 
-        Dim o As clsOrdenProduccion = New clsOrdenProduccion(NOrden)
+        Dim Orden As clsOrdenProduccion = New clsOrdenProduccion(NOrden)
 
         ' State 1 is an open process. Any other state needs the operator's consent, and the login
         ' is then allowed to open it.
-        If Not (o.ObtenerEstadoProceso(IDLinea, NProceso) = 1) Then
+        If Not (Orden.ObtenerEstadoProceso(IDLinea, NProceso) = 1) Then
             If MsgBox("Atencion: el proceso no está abierto, ¿Desea abrirlo ahora?", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                 dlg.Dispose()
                 ActivarTimers(True)
@@ -329,14 +329,14 @@ Partial Public Class frmDetalleProcesoOrden
         If dlg.Ok Then
             ' The first successful unlock of a pending order marks the whole order as started and
             ' records who started it.
-            If o.Estado = clsOrdenProduccion.EstadosOrden.PENDIENTE Then
+            If Orden.Estado = clsOrdenProduccion.EstadosOrden.PENDIENTE Then
                 clsOrdenProduccion.CambiarEstadoOrden(NOrden, clsOrdenProduccion.EstadosOrden.COMENZADO)
                 clsOrdenProduccion.RegistrarCambioEstadoOrden(dlg.NOperario, TerminalProduccion.NTerminal, NOrden, clsOrdenProduccion.EstadosOrden.COMENZADO)
             End If
 
             ' The state is re-read after login. The change is recorded before it is applied, so
             ' the log carries the operator and terminal.
-            If Not (o.ObtenerEstadoProceso(IDLinea, NProceso) = 1) Then
+            If Not (Orden.ObtenerEstadoProceso(IDLinea, NProceso) = 1) Then
                 clsOrdenProduccion.RegistrarCambioEstadoProceso(dlg.NOperario, TerminalProduccion.NTerminal, NOrden, IDLinea, NProceso, clsOrdenProduccion.EstadosProceso.COMENZADO)
                 clsOrdenProduccion.CambioEstadoProceso(NOrden, IDLinea, NProceso, clsOrdenProduccion.EstadosProceso.COMENZADO)
                 ' An automatic level with zero units per package cannot fill packages, so the
@@ -362,21 +362,21 @@ Partial Public Class frmDetalleProcesoOrden
                 CargaProceso()
             End If
 
-            Dim opDisp As Boolean = False
+            Dim OperarioEnProceso As Boolean = False
             Dim dtOperariosProceso As New DataTable
             dtOperariosProceso = clsOrdenProduccion.ObtenerOperariosProceso(NOrden, IDLinea, NProceso, Nothing)
 
             For Each r As DataRow In dtOperariosProceso.Rows
 
                 If r("NOperario") = dlg.NOperario Then
-                    opDisp = True
+                    OperarioEnProceso = True
                     Exit For
                 End If
             Next
 
             ' The operator is not yet on this process. Unless allowed on several at once, they are
             ' first signed out of every other process.
-            If Not opDisp Then
+            If Not OperarioEnProceso Then
                 If clsOrdenProduccion.ObtenerPermisoValidacionVariosProcesosOperario(dlg.NOperario) = False Then
                     clsOrdenProduccion.SalidaOperarioTodosProcesos(dlg.NOperario)
 

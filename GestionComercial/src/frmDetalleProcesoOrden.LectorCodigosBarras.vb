@@ -118,11 +118,11 @@ Partial Public Class frmDetalleProcesoOrden
                 ' code.
                 If Len(Pistola) > 2 Then
                     If Mid(Pistola, 1, 2) = "OP" Then 'Código de operario
-                        Dim NOper As String = Mid(Pistola.Trim, 3)
+                        Dim CodigoTarjeta As String = Mid(Pistola.Trim, 3)
 
                         Dim Operario As Integer
-                        Dim Cad As String = ""
-                        Operario = clsOrdenProduccion.ComprobarTarjetaAccesoOperario(NOper, Cad)
+                        Dim NombreOperario As String = ""
+                        Operario = clsOrdenProduccion.ComprobarTarjetaAccesoOperario(CodigoTarjeta, NombreOperario)
 
                         ' Only a positive operator number counts as a recognised card. Any other
                         ' result drops the scan without a message.

@@ -7,7 +7,7 @@ Partial Public Class frmDetalleProcesoOrden
 
 #End Region
 
-#Region "Control de botonoes"
+#Region "Control de botones"
 
     Private Sub btnAñadirMP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAñadirMP.Click
         Dim f As New dlgAñadirMPConsumo
