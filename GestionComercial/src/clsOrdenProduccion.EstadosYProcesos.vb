@@ -8,14 +8,14 @@ Partial Public Class clsOrdenProduccion
 
 #Region "Procedimientos"
     Public Shared Sub ImprimirAsignacionOrdenesMaquina(ByVal NProceso As Integer, ByVal Proceso As String, ByVal NMaquina As Integer, Optional ByVal Previsualizar As Boolean = False, Optional ByVal SolicitarImpresora As Boolean = False, Optional ByVal ParametrosImpresion As PrinterSettings = Nothing)
-        Dim DataSetImp As New DataSetImp
+        Dim DatosImpresion As New DataSetImp
         Dim dtLineas As New DataTable
         ' The header row holds the process name and machine. The detail table below holds one row
         ' per open order line for that process and machine.
-        DataSetImp.AsignacionProcesoMaquina.AddAsignacionProcesoMaquinaRow(Proceso, NMaquina)
+        DatosImpresion.AsignacionProcesoMaquina.AddAsignacionProcesoMaquinaRow(Proceso, NMaquina)
         dtLineas = ObtenerLineasPedidosAbiertos(NProceso, NMaquina)
         For Each Linea As DataRow In dtLineas.Rows
-            DataSetImp.DetalleArticulosOrden.AddDetalleArticulosOrdenRow(ExtraeCampo(Linea.Item("IDLineaArticulo"), "", "dd/MM/yy"), ExtraeCampo(Linea.Item("Articulo"), "", "dd/MM/yy"), ExtraeCampo(Linea.Item("Talla"), "", "dd/MM/yy"), ExtraeCampo(Linea.Item("Color"), "", "dd/MM/yy"), ExtraeCampo(Linea.Item("Cantidad"), "", "dd/MM/yy"), ExtraeCampo(Linea.Item("NMedida"), "", "dd/MM/yy"), ExtraeCampo(Linea.Item("Referencia"), "", "dd/MM/yy"), ExtraeCampo(Linea.Item("NArticulo"), "", "dd/MM/yy"), ExtraeCampo(Linea.Item("CantidadProducir"), "", "dd/MM/yy"), ExtraeCampo(Linea.Item("NOrden"), "", "dd/MM/yy"))
+            DatosImpresion.DetalleArticulosOrden.AddDetalleArticulosOrdenRow(ExtraeCampo(Linea.Item("IDLineaArticulo"), "", "dd/MM/yy"), ExtraeCampo(Linea.Item("Articulo"), "", "dd/MM/yy"), ExtraeCampo(Linea.Item("Talla"), "", "dd/MM/yy"), ExtraeCampo(Linea.Item("Color"), "", "dd/MM/yy"), ExtraeCampo(Linea.Item("Cantidad"), "", "dd/MM/yy"), ExtraeCampo(Linea.Item("NMedida"), "", "dd/MM/yy"), ExtraeCampo(Linea.Item("Referencia"), "", "dd/MM/yy"), ExtraeCampo(Linea.Item("NArticulo"), "", "dd/MM/yy"), ExtraeCampo(Linea.Item("CantidadProducir"), "", "dd/MM/yy"), ExtraeCampo(Linea.Item("NOrden"), "", "dd/MM/yy"))
         Next
         Dim ImpresoAsignacionOrdenes
 
@@ -25,7 +25,7 @@ Partial Public Class clsOrdenProduccion
             ImpresoAsignacionOrdenes = New AsignacionOrdenesMaquina
         End If
         If Not ImpresoAsignacionOrdenes Is Nothing Then
-            ImpresoAsignacionOrdenes.SetDataSource(DataSetImp)
+            ImpresoAsignacionOrdenes.SetDataSource(DatosImpresion)
             ' Preview takes precedence over asking for a printer, which takes precedence over the
             ' given PrinterSettings.
             If Previsualizar Then

@@ -24,14 +24,14 @@ Partial Public Class clsOrdenProduccion
 											 Optional ByVal IDUnidadInicio As Integer = 0, Optional ByVal dtUnidades As DataTable = Nothing)
 
 
-		Dim cls As New clsOrdenProduccion(NOrden)
+		Dim Orden As New clsOrdenProduccion(NOrden)
 
-		Dim dsDiseño As dsAplicacion.DetalleEtiquetadoOrdenDataTable = cls.dtDetalleEtiquetadoOrden
+		Dim dsDiseño As dsAplicacion.DetalleEtiquetadoOrdenDataTable = Orden.dtDetalleEtiquetadoOrden
 
 		Dim dv As New DataView(dsDiseño, "IDLineaArticulo='" & IDLinea & "' AND NProceso='" & NProceso & "' AND TipoEtiqueta='0' AND NNivelSaldo='" & NNivel & "'", _
 							   "", DataViewRowState.CurrentRows)
 
-		Dim dtLineas As DataTable = cls.ObtenerDatosLineaArticulo(IDLinea)
+		Dim dtLineas As DataTable = Orden.ObtenerDatosLineaArticulo(IDLinea)
 
 		Dim NDatos As Integer
 
@@ -45,7 +45,7 @@ Partial Public Class clsOrdenProduccion
 			dtLineas.Rows(0)("Talla"), _
 			dtLineas.Rows(0)("Color"), _
 			Unidades / NDatos * ExtraeCampo(fRow!NCopias, 0), _
-			  cls.NCliente, _
+			  Orden.NCliente, _
 									 -1, _
 									 dtLineas.Rows(0)("NLote"), 1)
 
@@ -81,9 +81,9 @@ Partial Public Class clsOrdenProduccion
 											  ByVal Etiquetadora As String)
 
 
-		Dim cls As New clsOrdenProduccion(NOrden)
+		Dim Orden As New clsOrdenProduccion(NOrden)
 
-		Dim dsDiseño As dsAplicacion.DetalleEtiquetadoOrdenDataTable = cls.dtDetalleEtiquetadoOrden
+		Dim dsDiseño As dsAplicacion.DetalleEtiquetadoOrdenDataTable = Orden.dtDetalleEtiquetadoOrden
 
 		Dim dv As New DataView(dsDiseño, "IDLineaArticulo='" & IDLinea & "' AND NProceso='" & NProceso & "' AND TipoEtiqueta='" & TipoEnvase & "'", _
 							   "", DataViewRowState.CurrentRows)

@@ -37,43 +37,43 @@ Partial Public Class clsOrdenProduccion
                                                                           ExtraeCampo(drDetalleMPArticuloOrden.Cantidad, "", "dd/MM/yy"), ExtraeCampo(drDetalleMPArticuloOrden.Color, "", "dd/MM/yy"), ExtraeCampo(drDetalleMPArticuloOrden.IDLineaArticulo, "", "dd/MM/yy"))
         Next
 
-        ' Name is declared without a type, so the SetDataSource, PrintOptions and PrintToPrinter
+        ' Informe is declared without a type, so the SetDataSource, PrintOptions and PrintToPrinter
         ' calls below are late-bound and only fail at run time if the object lacks them.
-        Dim Name
+        Dim Informe
         ' A design number of "0" or an empty one means no saved design, so the built-in report is
         ' used instead.
         If NDiseño <> "0" And NDiseño <> "" Then
-            Name = clsDiseñosImpresion.CargarDiseñoImpresion(NDiseño, clsDiseñosImpresion.TiposImpresiones.MateriasPrimasOrdenProduccion)
+            Informe = clsDiseñosImpresion.CargarDiseñoImpresion(NDiseño, clsDiseñosImpresion.TiposImpresiones.MateriasPrimasOrdenProduccion)
         Else
             If Not moduloSinTallaColor Then
 
-                Name = New MateriasPrimasOrden
+                Informe = New MateriasPrimasOrden
 
 
             Else
 
-                Name = New MateriasPrimasOrden
+                Informe = New MateriasPrimasOrden
 
 
             End If
 
         End If
 
-        ' Name can only be Nothing here when a saved design was requested and
+        ' Informe can only be Nothing here when a saved design was requested and
         ' CargarDiseñoImpresion returned nothing for it.
-        If Not (Name Is Nothing) Then
+        If Not (Informe Is Nothing) Then
 
             ' The dataset must be attached before previewing or printing, or the report has no
             ' rows to show.
-            Name.SetDataSource(Impresion)
+            Informe.SetDataSource(Impresion)
             ' Only one output mode runs, in this order: preview, printer dialog, given settings,
             ' then straight to the report's printer.
             If Previsualizar Then
-                Dim c As New dlgImprimir
-                c.Impresora.ReportSource = Name
-                c.Impresora.Refresh()
-                c.ShowDialog()
-                c.Dispose()
+                Dim dlgVisualizar As New dlgImprimir
+                dlgVisualizar.Impresora.ReportSource = Informe
+                dlgVisualizar.Impresora.Refresh()
+                dlgVisualizar.ShowDialog()
+                dlgVisualizar.Dispose()
 
             ElseIf SolicitarImpresora Then
                 'solicitamos los valores de la impresora mediante el diálogo predeterminado.
@@ -83,23 +83,23 @@ Partial Public Class clsOrdenProduccion
                 dialogo.PrinterSettings = New PrinterSettings
                 ' Cancelling the dialog prints nothing and shows no message.
                 If dialogo.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    Name.PrintOptions.PrinterName = dialogo.PrinterSettings.PrinterName
-                    Name.PrintToPrinter(dialogo.PrinterSettings.Copies, dialogo.PrinterSettings.Collate, dialogo.PrinterSettings.FromPage, dialogo.PrinterSettings.ToPage)
+                    Informe.PrintOptions.PrinterName = dialogo.PrinterSettings.PrinterName
+                    Informe.PrintToPrinter(dialogo.PrinterSettings.Copies, dialogo.PrinterSettings.Collate, dialogo.PrinterSettings.FromPage, dialogo.PrinterSettings.ToPage)
                 End If
             ElseIf ParametrosImpresion IsNot Nothing Then
 
 
-                Name.PrintOptions.PrinterName = ParametrosImpresion.PrinterName
-                Name.PrintToPrinter(ParametrosImpresion.Copies, ParametrosImpresion.Collate, ParametrosImpresion.FromPage, ParametrosImpresion.ToPage)
+                Informe.PrintOptions.PrinterName = ParametrosImpresion.PrinterName
+                Informe.PrintToPrinter(ParametrosImpresion.Copies, ParametrosImpresion.Collate, ParametrosImpresion.FromPage, ParametrosImpresion.ToPage)
 
             Else
                 ' One uncollated copy; page numbers 0 and 0 ask Crystal Reports for every page.
-                Name.PrintToPrinter(1, False, 0, 0)
+                Informe.PrintToPrinter(1, False, 0, 0)
 
             End If
 
-            Name.Close()
-            Name.Dispose()
+            Informe.Close()
+            Informe.Dispose()
 
         Else
             MsgBox("No se ha especificado el diseño de impresión.", MsgBoxStyle.Exclamation)
@@ -162,59 +162,59 @@ Partial Public Class clsOrdenProduccion
                                                                           ExtraeCampo(drDetalleMPArticuloOrden.Cantidad, "", "dd/MM/yy"), ExtraeCampo(drDetalleMPArticuloOrden.Color, "", "dd/MM/yy"), ExtraeCampo(drDetalleMPArticuloOrden.IDLineaArticulo, "", "dd/MM/yy"))
         Next
 
-        Dim Name
+        Dim Informe
         If NDiseño <> "0" And NDiseño <> "" Then
             ' The design type differs from the raw-materials sheet, so a design saved for one
             ' sheet type is looked up separately from the other.
-            Name = clsDiseñosImpresion.CargarDiseñoImpresion(NDiseño, clsDiseñosImpresion.TiposImpresiones.ParametrosMateriasPrimasOrdenesProduccion)
+            Informe = clsDiseñosImpresion.CargarDiseñoImpresion(NDiseño, clsDiseñosImpresion.TiposImpresiones.ParametrosMateriasPrimasOrdenesProduccion)
         Else
             If Not moduloSinTallaColor Then
 
-                Name = New ParametrosMateriasPrimasOrden
+                Informe = New ParametrosMateriasPrimasOrden
 
 
             Else
 
-                Name = New ParametrosMateriasPrimasOrden
+                Informe = New ParametrosMateriasPrimasOrden
 
 
             End If
 
         End If
 
-        If Not (Name Is Nothing) Then
+        If Not (Informe Is Nothing) Then
 
-            Name.SetDataSource(Impresion)
+            Informe.SetDataSource(Impresion)
             If Previsualizar Then
 
-                Dim c As New dlgImprimir
-                c.Impresora.ReportSource = Name
-                c.Impresora.Refresh()
-                c.ShowDialog()
-                c.Dispose()
+                Dim dlgVisualizar As New dlgImprimir
+                dlgVisualizar.Impresora.ReportSource = Informe
+                dlgVisualizar.Impresora.Refresh()
+                dlgVisualizar.ShowDialog()
+                dlgVisualizar.Dispose()
             ElseIf SolicitarImpresora Then
 
                 'solicitamos los valores de la impresora mediante el diálogo predeterminado.
                 Dim dialogo As New PrintDialog
                 dialogo.PrinterSettings = New PrinterSettings
                 If dialogo.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    Name.PrintOptions.PrinterName = dialogo.PrinterSettings.PrinterName
-                    Name.PrintToPrinter(dialogo.PrinterSettings.Copies, dialogo.PrinterSettings.Collate, dialogo.PrinterSettings.FromPage, dialogo.PrinterSettings.ToPage)
+                    Informe.PrintOptions.PrinterName = dialogo.PrinterSettings.PrinterName
+                    Informe.PrintToPrinter(dialogo.PrinterSettings.Copies, dialogo.PrinterSettings.Collate, dialogo.PrinterSettings.FromPage, dialogo.PrinterSettings.ToPage)
                 End If
 
             ElseIf ParametrosImpresion IsNot Nothing Then
 
 
-                Name.PrintOptions.PrinterName = ParametrosImpresion.PrinterName
-                Name.PrintToPrinter(ParametrosImpresion.Copies, ParametrosImpresion.Collate, ParametrosImpresion.FromPage, ParametrosImpresion.ToPage)
+                Informe.PrintOptions.PrinterName = ParametrosImpresion.PrinterName
+                Informe.PrintToPrinter(ParametrosImpresion.Copies, ParametrosImpresion.Collate, ParametrosImpresion.FromPage, ParametrosImpresion.ToPage)
 
             Else
 
-                Name.PrintToPrinter(1, False, 0, 0)
+                Informe.PrintToPrinter(1, False, 0, 0)
 
             End If
-            Name.Close()
-            Name.Dispose()
+            Informe.Close()
+            Informe.Dispose()
         Else
             MsgBox("No se ha especificado el diseño de impresión.", MsgBoxStyle.Exclamation)
         End If

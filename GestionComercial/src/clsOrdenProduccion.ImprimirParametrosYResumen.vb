@@ -14,16 +14,16 @@ Partial Public Class clsOrdenProduccion
     ''' printer, given settings or default printer.
     ''' </summary>
     Public Shared Sub ImprimirParametros(ByVal NOrden As String, ByVal NDiseño As String, Optional ByVal Previsualizar As Boolean = False, Optional ByVal SolicitarImpresora As Boolean = False, Optional ByVal ParametrosImpresion As PrinterSettings = Nothing)
-        Dim objDatos As New clsOrdenProduccion(NOrden)
+        Dim Orden As New clsOrdenProduccion(NOrden)
 
         'Cargamos los datos de la empresa
         Dim oDataset As New DataSetImp
         ' Company data goes into the same dataset the report is bound to, before the order
         ' rows.
         CargarDatosEmpresa(oDataset)
-        oDataset.Orden.AddOrdenRow(objDatos.NOrden, objDatos.Descripcion, objDatos.Estado, objDatos.FechaOrden, objDatos.FechaFinalizacion, objDatos.Observaciones, objDatos.NCliente, objDatos.Cliente)
+        oDataset.Orden.AddOrdenRow(Orden.NOrden, Orden.Descripcion, Orden.Estado, Orden.FechaOrden, Orden.FechaFinalizacion, Orden.Observaciones, Orden.NCliente, Orden.Cliente)
         'Introducimos el detalle de los articulos
-        For Each fila As dsAplicacion.DetalleArticulosOrdenRow In objDatos.dtDetalleArticulos
+        For Each fila As dsAplicacion.DetalleArticulosOrdenRow In Orden.dtDetalleArticulos
             ' Each article line is tagged with the order number passed in, linking it to the
             ' single order row.
             oDataset.DetalleArticulosOrden.AddDetalleArticulosOrdenRow(ExtraeCampo(fila.IDLinea), ExtraeCampo(fila.Articulo), ExtraeCampo(fila.Talla), _
@@ -32,10 +32,10 @@ Partial Public Class clsOrdenProduccion
         Next
 
         'Introducimos el detalle de los parametros
-        For Each filaProceso As dsAplicacion.DetalleProcesosOrdenRow In objDatos.dtDetalleProcesos
+        For Each filaProceso As dsAplicacion.DetalleProcesosOrdenRow In Orden.dtDetalleProcesos
             ' Selects the parameters of the current process for this article line only, so
             ' each process row gets its own group of settings.
-            Dim dv As New DataView(objDatos.dtDetalleParametrosArticulo, "IDLineaArticulo='" & filaProceso.IDLineaArticulo & "' AND NProceso='" & filaProceso.NProceso & "'", "", DataViewRowState.CurrentRows)
+            Dim dv As New DataView(Orden.dtDetalleParametrosArticulo, "IDLineaArticulo='" & filaProceso.IDLineaArticulo & "' AND NProceso='" & filaProceso.NProceso & "'", "", DataViewRowState.CurrentRows)
             If dv.ToTable().Rows.Count > 0 Then
                 For Each filaParametro As DataRow In dv.ToTable().Rows
                     Dim strValor As String
@@ -68,28 +68,28 @@ Partial Public Class clsOrdenProduccion
         Next
         ' Declared as Object so the loaded design and the built-in report share the same
         ' late-bound SetDataSource and PrintToPrinter calls.
-        Dim oRS As Object
+        Dim Informe As Object
         ' A design number of "0" or empty means no custom design, and the built-in
         ' ResumenOrden report is used.
         If NDiseño <> "0" And NDiseño <> "" Then
-            oRS = clsDiseñosImpresion.CargarDiseñoImpresion(NDiseño, clsDiseñosImpresion.TiposImpresiones.ParametrosOrdenProduccion)
+            Informe = clsDiseñosImpresion.CargarDiseñoImpresion(NDiseño, clsDiseñosImpresion.TiposImpresiones.ParametrosOrdenProduccion)
         Else
             If moduloSinTallaColor = False Then
-                oRS = New ResumenOrden
+                Informe = New ResumenOrden
             Else
-                oRS = New ResumenOrden
+                Informe = New ResumenOrden
             End If
         End If
 
         ' If no design could be loaded, only a warning is shown and nothing is previewed or
         ' printed.
-        If Not oRS Is Nothing Then
-            oRS.SetDataSource(oDataset)
+        If Not Informe Is Nothing Then
+            Informe.SetDataSource(oDataset)
             ' Preview takes precedence over asking for a printer, which takes precedence over
             ' the given settings.
             If Previsualizar = True Then
                 Dim dlgVisualizar As New dlgImprimir
-                dlgVisualizar.Impresora.ReportSource = oRS
+                dlgVisualizar.Impresora.ReportSource = Informe
                 dlgVisualizar.Impresora.Refresh()
                 dlgVisualizar.ShowDialog()
                 dlgVisualizar.Dispose()
@@ -101,8 +101,8 @@ Partial Public Class clsOrdenProduccion
 
                 ' Cancelling the dialog prints nothing.
                 If oDialogo.ShowDialog() = DialogResult.OK Then
-                    oRS.PrintOptions.PrinterName = oDialogo.PrinterSettings.PrinterName
-                    oRS.PrintToPrinter( _
+                    Informe.PrintOptions.PrinterName = oDialogo.PrinterSettings.PrinterName
+                    Informe.PrintToPrinter( _
                         oDialogo.PrinterSettings.Copies, _
                         oDialogo.PrinterSettings.Collate, _
                         oDialogo.PrinterSettings.FromPage, _
@@ -110,8 +110,8 @@ Partial Public Class clsOrdenProduccion
                 End If
             Else
                 If Not ParametrosImpresion Is Nothing Then
-                    oRS.PrintOptions.PrinterName = ParametrosImpresion.PrinterName
-                    oRS.PrintToPrinter( _
+                    Informe.PrintOptions.PrinterName = ParametrosImpresion.PrinterName
+                    Informe.PrintToPrinter( _
                         ParametrosImpresion.Copies, _
                         ParametrosImpresion.Collate, _
                         ParametrosImpresion.FromPage, _
@@ -119,11 +119,11 @@ Partial Public Class clsOrdenProduccion
                 Else
                     ' One copy, uncollated, on the report's own printer; page range 0 to 0
                     ' prints all pages.
-                    oRS.PrintToPrinter(1, False, 0, 0)
+                    Informe.PrintToPrinter(1, False, 0, 0)
                 End If
             End If
-            oRS.Close()
-            oRS.Dispose()
+            Informe.Close()
+            Informe.Dispose()
         Else
             MsgBox("No se ha especificado el diseño de impresión.", MsgBoxStyle.Exclamation)
         End If
@@ -134,37 +134,37 @@ Partial Public Class clsOrdenProduccion
     ''' article lines, with no process settings.
     ''' </summary>
     Public Shared Sub ImprimirResumen(ByVal NOrden As String, ByVal NDiseño As String, Optional ByVal Previsualizar As Boolean = False, Optional ByVal SolicitarImpresora As Boolean = False, Optional ByVal ParametrosImpresion As PrinterSettings = Nothing)
-        Dim objDatos As New clsOrdenProduccion(NOrden)
+        Dim Orden As New clsOrdenProduccion(NOrden)
 
         'Cargamos los datos de la empresa
         Dim oDataset As New DataSetImp
         CargarDatosEmpresa(oDataset)
-        oDataset.Orden.AddOrdenRow(objDatos.NOrden, objDatos.Descripcion, objDatos.Estado, objDatos.FechaOrden, objDatos.FechaFinalizacion, objDatos.Observaciones, objDatos.NCliente, objDatos.Cliente)
+        oDataset.Orden.AddOrdenRow(Orden.NOrden, Orden.Descripcion, Orden.Estado, Orden.FechaOrden, Orden.FechaFinalizacion, Orden.Observaciones, Orden.NCliente, Orden.Cliente)
         'Introducimos el detalle de los articulos
-        For Each fila As dsAplicacion.DetalleArticulosOrdenRow In objDatos.dtDetalleArticulos
+        For Each fila As dsAplicacion.DetalleArticulosOrdenRow In Orden.dtDetalleArticulos
             oDataset.DetalleArticulosOrden.AddDetalleArticulosOrdenRow(ExtraeCampo(fila.IDLinea), ExtraeCampo(fila.Articulo), ExtraeCampo(fila.Talla), _
                 ExtraeCampo(fila.Color), ExtraeCampo(fila.Cantidad), ExtraeCampo(fila.NMedida), ExtraeCampo(fila.Referencia), ExtraeCampo(fila.NArticulo), _
                 ExtraeCampo(fila.CantidadProducir), NOrden)
 
         Next
 
-        Dim oRS As Object
+        Dim Informe As Object
         If NDiseño <> "0" And NDiseño <> "" Then
-            oRS = clsDiseñosImpresion.CargarDiseñoImpresion(NDiseño, clsDiseñosImpresion.TiposImpresiones.ResumenOrdenProduccion)
+            Informe = clsDiseñosImpresion.CargarDiseñoImpresion(NDiseño, clsDiseñosImpresion.TiposImpresiones.ResumenOrdenProduccion)
         Else
             If moduloSinTallaColor = False Then
-                oRS = New ResumenOrden
+                Informe = New ResumenOrden
             Else
-                oRS = New ResumenOrden
+                Informe = New ResumenOrden
             End If
         End If
 
-        If Not oRS Is Nothing Then
+        If Not Informe Is Nothing Then
             ' The data must be bound before any preview or print call below.
-            oRS.SetDataSource(oDataset)
+            Informe.SetDataSource(oDataset)
             If Previsualizar = True Then
                 Dim dlgVisualizar As New dlgImprimir
-                dlgVisualizar.Impresora.ReportSource = oRS
+                dlgVisualizar.Impresora.ReportSource = Informe
                 dlgVisualizar.Impresora.Refresh()
                 dlgVisualizar.ShowDialog()
                 dlgVisualizar.Dispose()
@@ -173,8 +173,8 @@ Partial Public Class clsOrdenProduccion
                 oDialogo.PrinterSettings = New PrinterSettings
 
                 If oDialogo.ShowDialog() = DialogResult.OK Then
-                    oRS.PrintOptions.PrinterName = oDialogo.PrinterSettings.PrinterName
-                    oRS.PrintToPrinter( _
+                    Informe.PrintOptions.PrinterName = oDialogo.PrinterSettings.PrinterName
+                    Informe.PrintToPrinter( _
                         oDialogo.PrinterSettings.Copies, _
                         oDialogo.PrinterSettings.Collate, _
                         oDialogo.PrinterSettings.FromPage, _
@@ -182,18 +182,18 @@ Partial Public Class clsOrdenProduccion
                 End If
             Else
                 If Not ParametrosImpresion Is Nothing Then
-                    oRS.PrintOptions.PrinterName = ParametrosImpresion.PrinterName
-                    oRS.PrintToPrinter( _
+                    Informe.PrintOptions.PrinterName = ParametrosImpresion.PrinterName
+                    Informe.PrintToPrinter( _
                         ParametrosImpresion.Copies, _
                         ParametrosImpresion.Collate, _
                         ParametrosImpresion.FromPage, _
                         ParametrosImpresion.ToPage)
                 Else
-                    oRS.PrintToPrinter(1, False, 0, 0)
+                    Informe.PrintToPrinter(1, False, 0, 0)
                 End If
             End If
-            oRS.Close()
-            oRS.Dispose()
+            Informe.Close()
+            Informe.Dispose()
         Else
             MsgBox("No se ha especificado el diseño de impresión.", MsgBoxStyle.Exclamation)
         End If

@@ -10,9 +10,9 @@ Partial Public Class clsOrdenProduccion
     ''' </summary>
     Public Shared Sub ImprimirTablaCruzada(ByVal NOrden As String, ByVal MateriasPrimas As Boolean)
 
-        Dim Imp As New clsOrdenProduccion(NOrden)
+        Dim Orden As New clsOrdenProduccion(NOrden)
 
-        Dim Impres As New DataSetImp
+        Dim DatosImpresion As New DataSetImp
         Dim Trabajo As DataRow
         Dim DreT As New DataSet
         Dim DreDP As New DataSet
@@ -33,17 +33,17 @@ Partial Public Class clsOrdenProduccion
         '=======================================
         '         CARGAR DATOS DE LA EMPRESA 
         '=======================================
-        Call CargarDatosEmpresa(Impres, False, RotateFlipType.RotateNoneFlipNone, 2500, 420)
+        Call CargarDatosEmpresa(DatosImpresion, False, RotateFlipType.RotateNoneFlipNone, 2500, 420)
 
         ConsultaSQL("SELECT Clientes.Telefono,Clientes.CodContable  FROM Ordenes LEFT OUTER JOIN Clientes ON Ordenes.NCliente=Clientes.NCliente  WHERE Ordenes.NOrden='" & Replace(NOrden, "'", "''") & "'", DreT)
 
         ' The report header is this single Factura row; the arguments are positional, so they must
         ' follow AddFacturaRow's column order.
-        Impres.Factura.AddFacturaRow(NOrden, Imp.NCliente, Imp.Cliente, "", "",
-                                     "", "", "", "", Imp.FechaOrden, 0, "", 0, 0, "", "",
-                                     "", "", "", "", "", Imp.Observaciones, 0, 0, "", "",
-                                     0, 0, "", "", Imp.Descripcion, "ORDEN DE PRODUCCION", "", "", "", "€", Imp.FechaFinalizacion, "",
-                                     "", Imp.FechaFinalizacion, "", "", "", "", "", "", "", "", "")
+        DatosImpresion.Factura.AddFacturaRow(NOrden, Orden.NCliente, Orden.Cliente, "", "",
+                                     "", "", "", "", Orden.FechaOrden, 0, "", 0, 0, "", "",
+                                     "", "", "", "", "", Orden.Observaciones, 0, 0, "", "",
+                                     0, 0, "", "", Orden.Descripcion, "ORDEN DE PRODUCCION", "", "", "", "€", Orden.FechaFinalizacion, "",
+                                     "", Orden.FechaFinalizacion, "", "", "", "", "", "", "", "", "")
 
         'Si cargamos las tallas y los colores
         If Not MateriasPrimas Then
@@ -58,11 +58,11 @@ Partial Public Class clsOrdenProduccion
                     For Each TrabajoDreDP As DataRow In DreDP.Tables(0).Rows
                         ' The "NINGUNA" size is printed as a blank heading.
                         Talla = IIf(ExtraeCampo(TrabajoDreDP.Item("Talla"), "", "dd/MM/yy") = "NINGUNA", "", ExtraeCampo(TrabajoDreDP.Item("Talla"), "", "dd/MM/yy"))
-                        Impres.Tallas.AddTallasRow(Talla, ExtraeCampo(Trabajo.Item("NGrupoTallas"), "", "dd/MM/yy"), ExtraeCampo(TrabajoDreDP.Item("Orden"), "", "dd/MM/yy"), NOrden)
+                        DatosImpresion.Tallas.AddTallasRow(Talla, ExtraeCampo(Trabajo.Item("NGrupoTallas"), "", "dd/MM/yy"), ExtraeCampo(TrabajoDreDP.Item("Orden"), "", "dd/MM/yy"), NOrden)
                     Next TrabajoDreDP
                 Else
                     ' Si no tiene tallas relacionadas ponemos un campo vacio de talla
-                    Impres.Tallas.AddTallasRow("", "", 0, NOrden)
+                    DatosImpresion.Tallas.AddTallasRow("", "", 0, NOrden)
                 End If
             Next
             ' Ordering by size group, then article, makes the detail rows follow the same group
@@ -72,7 +72,7 @@ Partial Public Class clsOrdenProduccion
 
                 Talla = IIf(ExtraeCampo(Trabajo.Item("Talla"), "", "dd/MM/yy") = "NINGUNA", "", ExtraeCampo(Trabajo.Item("Talla"), "", "dd/MM/yy"))
                 Color = IIf(ExtraeCampo(Trabajo.Item("Color"), "", "dd/MM/yy") = "NINGUNO", "", ExtraeCampo(Trabajo.Item("Color"), "", "dd/MM/yy"))
-                Impres.DetallePedido.AddDetallePedidoRow(ExtraeCampo(Trabajo.Item("NArticulo"), "", "dd/MM/yy"), ExtraeCampo(Trabajo.Item("Referencia"), "", "dd/MM/yy"), ExtraeCampo(Trabajo.Item("Articulo"), "", "dd/MM/yy"), Color, Talla,
+                DatosImpresion.DetallePedido.AddDetallePedidoRow(ExtraeCampo(Trabajo.Item("NArticulo"), "", "dd/MM/yy"), ExtraeCampo(Trabajo.Item("Referencia"), "", "dd/MM/yy"), ExtraeCampo(Trabajo.Item("Articulo"), "", "dd/MM/yy"), Color, Talla,
                                     ExtraeCampo(Trabajo.Item("Cantidad"), 0, "dd/MM/yy"), 0, 0, ExtraeCampo(Trabajo.Item("NGrupoT"), "", "dd/MM/yy"), Valor, "")
 
             Next
@@ -90,18 +90,18 @@ Partial Public Class clsOrdenProduccion
             Do While i < LineasCab
                 ' The filler size is i spaces, so each filler column has a different key. Orders
                 ' 1000 + i keep the fillers in index order.
-                Impres.Tallas.AddTallasRow("".PadRight(i), "---".PadRight(i), 1000 + i, NOrden)
-                Impres.DetallePedido.AddDetallePedidoRow("", "", "", "", "".PadRight(i), 0, 0, 0, "---".PadRight(i), 0, "")
+                DatosImpresion.Tallas.AddTallasRow("".PadRight(i), "---".PadRight(i), 1000 + i, NOrden)
+                DatosImpresion.DetallePedido.AddDetallePedidoRow("", "", "", "", "".PadRight(i), 0, 0, 0, "---".PadRight(i), 0, "")
 
                 i = i + 1
             Loop
         Else
             ' These are four fixed measure columns in group "00". The material rows below also use
             ' group "00", so each quantity falls under its Medida.
-            Impres.Tallas.AddTallasRow("m", "00", 1, NOrden)
-            Impres.Tallas.AddTallasRow("m2", "00", 2, NOrden)
-            Impres.Tallas.AddTallasRow("Kg", "00", 3, NOrden)
-            Impres.Tallas.AddTallasRow("Ud", "00", 4, NOrden)
+            DatosImpresion.Tallas.AddTallasRow("m", "00", 1, NOrden)
+            DatosImpresion.Tallas.AddTallasRow("m2", "00", 2, NOrden)
+            DatosImpresion.Tallas.AddTallasRow("Kg", "00", 3, NOrden)
+            DatosImpresion.Tallas.AddTallasRow("Ud", "00", 4, NOrden)
             'materias primas
             ConsultaSQL("SELECT DetalleArticulosOrden.NOrden, DetalleArticulosOrden.Indice, DetalleArticulosOrden.NArticulo, DetalleArticulosOrden.Articulo,  DetalleArticulosOrden.Color, DetalleArticulosOrden.Talla, ComposicionArticulos.Medida, DetalleArticulosOrden.NPlantilla, MateriasPrimas.Nombre as Materia, " & _
                         " ComposicionArticulos.ColorMP, (DetalleArticulosOrden.Cantidad*ComposicionArticulos.Cantidad*CantidadMedida) as cantidad, MateriasPrimas.NGrupoColores, MateriasPrimas.Referencia,ComposicionArticulos.NMateriaPrima " & _
@@ -117,7 +117,7 @@ Partial Public Class clsOrdenProduccion
                 ' Medida compares against "NINGUNO", whereas size used "NINGUNA".
                 Talla = IIf(ExtraeCampo(Trabajo.Item("Medida"), "", "dd/MM/yy") = "NINGUNO", "", ExtraeCampo(Trabajo.Item("Medida"), "", "dd/MM/yy"))
                 Color = IIf(ExtraeCampo(Trabajo.Item("Color"), "", "dd/MM/yy") = "NINGUNO", "", ExtraeCampo(Trabajo.Item("Color"), "", "dd/MM/yy"))
-                Impres.DetallePedido.AddDetallePedidoRow(ExtraeCampo(Trabajo.Item("NMateriaPrima"), "", "dd/MM/yy"), ExtraeCampo(Trabajo.Item("Referencia"), "", "dd/MM/yy"), ExtraeCampo(Trabajo.Item("Materia"), "", "dd/MM/yy"), Color, Talla,
+                DatosImpresion.DetallePedido.AddDetallePedidoRow(ExtraeCampo(Trabajo.Item("NMateriaPrima"), "", "dd/MM/yy"), ExtraeCampo(Trabajo.Item("Referencia"), "", "dd/MM/yy"), ExtraeCampo(Trabajo.Item("Materia"), "", "dd/MM/yy"), Color, Talla,
                                     ExtraeCampo(Trabajo.Item("Cantidad"), 0, "dd/MM/yy"), 0, 0, "00", Valor, "")
             Next
 
@@ -130,8 +130,8 @@ Partial Public Class clsOrdenProduccion
             'Añadimos las lineas vacías a manija
             '============================================================
             Do While i < lineasGrupoTallasMedidas
-                Impres.Tallas.AddTallasRow("".PadRight(i), "---".PadRight(i), 1000 + i, NOrden)
-                Impres.DetallePedido.AddDetallePedidoRow("", "", "", "", "".PadRight(i), 0, 0, 0, "---".PadRight(i), 0, "")
+                DatosImpresion.Tallas.AddTallasRow("".PadRight(i), "---".PadRight(i), 1000 + i, NOrden)
+                DatosImpresion.DetallePedido.AddDetallePedidoRow("", "", "", "", "".PadRight(i), 0, 0, 0, "---".PadRight(i), 0, "")
                 i = i + 1
             Loop
         End If
@@ -144,7 +144,7 @@ Partial Public Class clsOrdenProduccion
             Report = New CuadranteOrdenesMateriasPrimas
         End If
 
-        Report.SetDataSource(Impres)
+        Report.SetDataSource(DatosImpresion)
 
         Dim Impresion As dlgImprimir = New dlgImprimir
         Impresion.Impresora.ReportSource = Report
@@ -164,7 +164,7 @@ Partial Public Class clsOrdenProduccion
     Public Shared Function ObtenerNuevoLote(ByVal NOrden As String) As String
         Dim NLote As String
         Dim Num As String
-        Dim Let1 As String
+        Dim Letra As String
         Dim LongNum As Integer
         Dim TablaNumeracion As New DataTable
         Dim TablaBusqueda As New DataTable
@@ -196,8 +196,8 @@ Partial Public Class clsOrdenProduccion
 
                 Case 4
                     LongNum = ExtraeCampo(Trabajo.Item("Longitud"), "", "dd/MM/yy")
-                    ' Let1 is only set here if a letter part came earlier in Indice order.
-                    ConsultaSQL("SELECT MAX(NLote) as max FROM DetalleArticulosOrden WHERE NLote LIKE '" & Replace(NLote & Let1, "'", "''") & "%'", TablaBusqueda, -1)
+                    ' Letra is only set here if a letter part came earlier in Indice order.
+                    ConsultaSQL("SELECT MAX(NLote) as max FROM DetalleArticulosOrden WHERE NLote LIKE '" & Replace(NLote & Letra, "'", "''") & "%'", TablaBusqueda, -1)
 
                     If TablaBusqueda.Rows.Count > 0 Then
                         ' MAX with no match still returns one row holding NULL, so this length
@@ -205,7 +205,7 @@ Partial Public Class clsOrdenProduccion
                         If Len(ExtraeCampo(TablaBusqueda.Rows(0).Item("max"), "", "dd/MM/yy")) >= Len(NLote) Then
                             ' The counter is the Longitud characters that follow the prefix in the
                             ' highest matching lot.
-                            Num = Mid(ExtraeCampo(TablaBusqueda.Rows(0).Item("max"), "", "dd/MM/yy"), Len(NLote + Let1) + 1, ExtraeCampo(Trabajo.Item("Longitud"), "", "dd/MM/yy"))
+                            Num = Mid(ExtraeCampo(TablaBusqueda.Rows(0).Item("max"), "", "dd/MM/yy"), Len(NLote + Letra) + 1, ExtraeCampo(Trabajo.Item("Longitud"), "", "dd/MM/yy"))
                         Else
                             Num = 1
                         End If
@@ -220,12 +220,12 @@ Partial Public Class clsOrdenProduccion
                         If Len(ExtraeCampo(TablaBusqueda.Rows(0).Item("max"), "", "dd/MM/yy")) >= Len(NLote) Then
                             ' The letter is the single character after prefix + counter in the
                             ' highest matching lot, or "A" when none is found.
-                            Let1 = Mid(ExtraeCampo(TablaBusqueda.Rows(0).Item("max"), "", "dd/MM/yy"), Len(NLote + Num) + 1, 1)
+                            Letra = Mid(ExtraeCampo(TablaBusqueda.Rows(0).Item("max"), "", "dd/MM/yy"), Len(NLote + Num) + 1, 1)
                         Else
-                            Let1 = "A"
+                            Letra = "A"
                         End If
                     Else
-                        Let1 = "A"
+                        Letra = "A"
                     End If
 
             End Select
@@ -234,7 +234,7 @@ Partial Public Class clsOrdenProduccion
         ' The all-nines width comes from the counter row's Longitud. For example, with Longitud 3,
         ' "999" moves the letter from A to B and resets the counter to 1. Otherwise "041" becomes 42.
         If Num = "9".PadLeft(LongNum, "9") Then
-            Let1 = Chr(Asc(Let1) + 1)
+            Letra = Chr(Asc(Letra) + 1)
             Num = 1
         Else
             Num = CInt(Num) + 1
@@ -248,7 +248,7 @@ Partial Public Class clsOrdenProduccion
                     NLote = NLote & Num.PadLeft(ExtraeCampo(Trabajo.Item("Longitud"), "", "dd/MM/yy"), "0")
 
                 Case 5
-                    NLote = NLote & Let1
+                    NLote = NLote & Letra
 
             End Select
         Next

@@ -73,16 +73,16 @@ Partial Public Class clsOrdenProduccion
         ConsultaSQL("SELECT * FROM DetalleProcesosOrden WHERE NOrden='" & NOrden & _
                     "' AND IDLineaArticulo='" & IDLinea & _
                     "' AND NProceso='" & NProceso & "'", dtProcesos)
-        Dim Orden As Integer
+        Dim OrdenProceso As Integer
 
-        ' If the process is not on the line, Orden stays 0, the next query looks below 0, and the
+        ' If the process is not on the line, OrdenProceso stays 0, the next query looks below 0, and the
         ' function returns 0.
-        If dtProcesos.Rows.Count > 0 Then Orden = ExtraeCampo(dtProcesos.Rows(0).Item("OrdenProceso"), CStr(""))
+        If dtProcesos.Rows.Count > 0 Then OrdenProceso = ExtraeCampo(dtProcesos.Rows(0).Item("OrdenProceso"), CStr(""))
 
         'Recupera el primer proceso anterior a este para ver que envase se utilizó
         ConsultaSQL("SELECT * FROM DetalleProcesosOrden WHERE NOrden='" & NOrden & _
                      "' AND IDLineaArticulo='" & IDLinea & _
-                     "' AND OrdenProceso<'" & Orden & "' ORDER BY OrdenProceso DESC", dtProcesos)
+                     "' AND OrdenProceso<'" & OrdenProceso & "' ORDER BY OrdenProceso DESC", dtProcesos)
 
         Dim Envase As Integer
         For Each drProceso As DataRow In dtProcesos.Rows
@@ -117,7 +117,7 @@ Partial Public Class clsOrdenProduccion
 
     Public Shared Function ObtenerProcesosValidacionPosteriorEnvasado(ByVal NOrden As String, ByVal IDLinea As Integer, ByVal TipoEnvase As Integer, ByVal NEnvase As Integer) As DataTable
         Dim dtEnvasado, dtProcesos, dtOrden As New DataTable
-        Dim Orden As Integer
+        Dim OrdenProceso As Integer
         NOrden = TextoSQL(NOrden)
 
         dtOrden.Columns.Add("NProceso")
@@ -129,7 +129,7 @@ Partial Public Class clsOrdenProduccion
 
         If dtEnvasado.Rows.Count > 0 Then
             'Obtiene el último proceso de este envase o del proceso superior el cual no puede ejecutar aún
-            Orden = ExtraeCampo(dtEnvasado.Rows(0).Item("OrdenProceso"), CStr(""))
+            OrdenProceso = ExtraeCampo(dtEnvasado.Rows(0).Item("OrdenProceso"), CStr(""))
             Dim NProceso As Integer = ExtraeCampo(dtEnvasado.Rows(0).Item("NProceso"), CStr(""))
         End If
 
@@ -137,7 +137,7 @@ Partial Public Class clsOrdenProduccion
         ConsultaSQL("SELECT DetalleProcesosOrden.NProceso, ProcesosProduccion.Nombre as Proceso FROM DetalleProcesosOrden INNER JOIN ProcesosProduccion ON DetalleProcesosOrden.NProceso = ProcesosProduccion.Codigo " & _
              " WHERE NOrden='" & NOrden & _
             "' AND IDLineaArticulo='" & IDLinea & _
-            "' AND OrdenProceso>'" & Orden & "' ORDER BY OrdenProceso", dtEnvasado)
+            "' AND OrdenProceso>'" & OrdenProceso & "' ORDER BY OrdenProceso", dtEnvasado)
 
         Return dtEnvasado
     End Function
@@ -151,14 +151,14 @@ Partial Public Class clsOrdenProduccion
         ConsultaSQL("SELECT * FROM DetalleProcesosOrden WHERE NOrden='" & NOrden & _
                     "' AND IDLineaArticulo='" & IDLinea & _
                      "' AND NProceso='" & NProceso & "'", dtProcesos)
-        Dim Orden As Integer
-        ' If the process is not on the line, Orden stays 0 and the result is 0.
-        If dtProcesos.Rows.Count > 0 Then Orden = ExtraeCampo(dtProcesos.Rows(0).Item("OrdenProceso"), CStr(""))
+        Dim OrdenProceso As Integer
+        ' If the process is not on the line, OrdenProceso stays 0 and the result is 0.
+        If dtProcesos.Rows.Count > 0 Then OrdenProceso = ExtraeCampo(dtProcesos.Rows(0).Item("OrdenProceso"), CStr(""))
 
         'Obtiene un listado de los procesos que se han ejecutado para la linea hasta eseproceso de forma descendente para obtener el último envase utilizado
         ConsultaSQL("SELECT * FROM DetalleProcesosOrden WHERE NOrden='" & NOrden & _
          "' AND IDLineaArticulo='" & IDLinea & _
-         "' AND OrdenProceso<'" & Orden & "' ORDER BY OrdenProceso DESC", dtProcesos)
+         "' AND OrdenProceso<'" & OrdenProceso & "' ORDER BY OrdenProceso DESC", dtProcesos)
 
         ' Rows come newest first, so the first process with any container flag decides. Envase3
         ' outranks Envase2 and Envase1 on the same row.
@@ -212,18 +212,18 @@ Partial Public Class clsOrdenProduccion
                     "' AND NProceso='" & NProceso & _
                     "'", dtArticulosIntroducidos)
         Dim Creacion As Boolean
-        Dim Orden As Integer
+        Dim OrdenProceso As Integer
         If dtArticulosIntroducidos.Rows.Count > 0 Then
-            ' If the process is not found, Orden stays 0. If OrdenProceso is empty, it defaults to
+            ' If the process is not found, OrdenProceso stays 0. If OrdenProceso is empty, it defaults to
             ' 1, which leaves only processes below 1.
-            Orden = ExtraeCampo(dtArticulosIntroducidos.Rows(0).Item("OrdenProceso"), 1)
+            OrdenProceso = ExtraeCampo(dtArticulosIntroducidos.Rows(0).Item("OrdenProceso"), 1)
             Creacion = ExtraeCampo(dtArticulosIntroducidos.Rows(0).Item("Creacion"), False)
         End If
 
         'Obtiene los procesos anteriores al actual, del más reciente al más antiguo
         ConsultaSQL("SELECT * FROM DetalleProcesosOrden WHERE NOrden='" & NOrden & _
                     "' AND IDLineaArticulo='" & IDLinea & _
-                    "' AND OrdenProceso<'" & Orden & "' ORDER BY OrdenProceso DESC", dtArticulosIntroducidos)
+                    "' AND OrdenProceso<'" & OrdenProceso & "' ORDER BY OrdenProceso DESC", dtArticulosIntroducidos)
         Dim NProcesoAux As Integer
         If dtArticulosIntroducidos.Rows.Count > 0 Then NProcesoAux = ExtraeCampo(dtArticulosIntroducidos.Rows(0).Item("NProceso"), CStr("")) Else NProcesoAux = NProceso
 
