@@ -249,7 +249,7 @@ Partial Public Class frmArticulos
         FormatoTextBox(sender, 5)
     End Sub
 
-    Private Sub btnTemporada_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTemporadas.Click
+    Private Sub btnTemporadas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTemporadas.Click
         Dim refNueva As String
         Dim seleccionada As New dlgTemporadas
         seleccionada.Owner = Me
@@ -295,7 +295,7 @@ Partial Public Class frmArticulos
     ''' that position and the blank, now one index further down, is removed. The net result is a
     ''' duplicate of the selected row added at the end.
     ''' </summary>
-    Private Sub btnAñadirMateria_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAñadirMatPrima.Click
+    Private Sub btnAñadirMatPrima_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAñadirMatPrima.Click
         Dim indice As Integer
         indice = dgMateriasPrimas.Rows.Add ' Como primera opcion añadimos una fila muy en blanco
         If dgMateriasPrimas.SelectedRows.Count = 1 Then
@@ -327,7 +327,7 @@ Partial Public Class frmArticulos
 
     End Sub
 
-    Private Sub btnEliminarMateria_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarMatPrima.Click
+    Private Sub btnEliminarMatPrima_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarMatPrima.Click
         If dgMateriasPrimas.SelectedRows.Count < 1 Then
             MsgBox("Seleccione una o mas filas para eliminarlas", MsgBoxStyle.Information)
         Else
@@ -344,7 +344,7 @@ Partial Public Class frmArticulos
         End If
     End Sub
 
-    Private Sub TablaTarifas_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTarifas.CellClick
+    Private Sub dgTarifas_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTarifas.CellClick
         ' Starts editing on a single click, with the cell content selected.
         dgTarifas.BeginEdit(True)
     End Sub

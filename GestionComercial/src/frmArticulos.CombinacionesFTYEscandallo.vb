@@ -1,7 +1,7 @@
 Partial Public Class frmArticulos
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarDocumento.Click
+    Private Sub btnEliminarDocumento_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminarDocumento.Click
 
         Dim Resp As Object
 
@@ -21,7 +21,7 @@ Partial Public Class frmArticulos
 
     End Sub
 
-    Private Sub btnVerDocumento_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVerDocumento.Click
+    Private Sub btnVerDocumento_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVerDocumento.Click
         If TablaDocumentacion.SelectedItems.Count > 0 Then
             ' The item's text is passed to VerDocumento.
             VerDocumento(TablaDocumentacion.SelectedItems(0).Text)
@@ -31,7 +31,7 @@ Partial Public Class frmArticulos
 
     End Sub
 
-    Private Sub RadioButton4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbFTUnica.CheckedChanged
+    Private Sub rbFTUnica_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbFTUnica.CheckedChanged
         MostrarTablaFT()
     End Sub
 

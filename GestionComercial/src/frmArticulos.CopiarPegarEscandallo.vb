@@ -19,7 +19,7 @@ Partial Public Class frmArticulos
     ''' <summary>
     ''' Autocomplete depends on the column being edited.
     ''' </summary>
-    Private Sub TablaReferencias_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgReferenciasClientes.EditingControlShowing
+    Private Sub dgReferenciasClientes_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgReferenciasClientes.EditingControlShowing
         'dependiendo de la columna, pondremos autocompletar
         If dgReferenciasClientes.SelectedCells.Count > 0 Then
             Select Case dgReferenciasClientes.Columns.Item(dgReferenciasClientes.SelectedCells.Item(0).ColumnIndex).Name
@@ -67,7 +67,7 @@ Partial Public Class frmArticulos
     ''' attaches one again on the next edit. RemoveHandler on a handler that was never attached does
     ''' nothing.
     ''' </summary>
-    Private Sub TablaReferencias_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgReferenciasClientes.CellEndEdit
+    Private Sub dgReferenciasClientes_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgReferenciasClientes.CellEndEdit
         If Not textoDgReferencias Is Nothing Then
             RemoveHandler textoDgReferencias.TextChanged, AddressOf textoDgTextoReferencias_TextChanged
             RemoveHandler textoDgReferencias.TextChanged, AddressOf textoDgNumeroReferencias_TextChanged
@@ -183,7 +183,7 @@ Partial Public Class frmArticulos
 
     Private Sub txtBaseMedida_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBaseMedida.TextChanged
         FormatoTextBox(sender, 6)
-        recarlcularPorcentajesMateriasPrimas()
+        RecalcularPorcentajesMateriasPrimas()
     End Sub
 
     Private Sub Button3_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -342,7 +342,7 @@ Partial Public Class frmArticulos
 
     End Sub
 
-    Private Sub Button3_Click_3(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' Queues one label for the item, passing fixed size and colour values instead of a
         ' selected combination.
         clsDiseñosEtiquetas.AñadirArticuloAlBufer(txtCodigo.Text, "NINGUNA", "NINGUNO", 1, "", -1, "", 1.0)

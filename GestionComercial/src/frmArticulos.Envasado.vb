@@ -336,7 +336,7 @@ Partial Public Class frmArticulos
 
     End Sub
 
-    Private Sub Button4_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim dlg As New dlgBuscadorArticulos
         Dim Existe As Boolean
 
@@ -446,7 +446,7 @@ Partial Public Class frmArticulos
 
 #Region "Control Proveedores"
 
-    Private Sub CheckBox1_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chProveedor.CheckedChanged
+    Private Sub chProveedor_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chProveedor.CheckedChanged
         ' The supplier field and its search button appear only while the box is checked, and focus
         ' moves to the field only when it is being shown.
         If chProveedor.Checked Then

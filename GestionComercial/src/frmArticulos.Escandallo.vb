@@ -112,7 +112,7 @@ Partial Public Class frmArticulos
             End If
         Next
     End Sub
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbEscandallo.SelectedIndexChanged
+    Private Sub cbEscandallo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbEscandallo.SelectedIndexChanged
         ' An index of 0 or less means no cost breakdown is chosen, so the cost box can be edited
         ' by hand again.
         If cbEscandallo.SelectedIndex <= 0 Then
@@ -321,7 +321,7 @@ Partial Public Class frmArticulos
         End If
     End Sub
     'Tablas de Referencias de Clientes, puede ser llamada desde varios formularios
-    Private Sub TablaReferencias_RowValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgReferenciasClientes.RowValidating
+    Private Sub dgReferenciasClientes_RowValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgReferenciasClientes.RowValidating
         ' Checks only run once referenciasCargadas is set, so rows filled in before that are not
         ' validated.
         If Not referenciasCargadas Then Exit Sub
@@ -352,7 +352,7 @@ Partial Public Class frmArticulos
             End If
         End If
     End Sub
-    Private Sub TablaReferencias_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgReferenciasClientes.CellClick
+    Private Sub dgReferenciasClientes_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgReferenciasClientes.CellClick
         ' One click opens the cell for editing with its text selected.
         dgReferenciasClientes.BeginEdit(True)
     End Sub

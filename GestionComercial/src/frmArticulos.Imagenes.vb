@@ -421,7 +421,7 @@ Partial Public Class frmArticulos
 
     End Sub
 
-    Private Sub btnAbrirContratoAlquiler_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarDocumento.Click
+    Private Sub btnBuscarDocumento_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarDocumento.Click
         ' The path and Tag are cleared before the dialog opens, so a cancelled selection leaves no
         ' earlier document behind.
         txtPathDocumento.Text = ""

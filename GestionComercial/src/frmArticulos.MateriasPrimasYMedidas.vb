@@ -136,7 +136,7 @@ Partial Public Class frmArticulos
     ''' ckFijarCantidad checked, quantities stay and percentages follow; otherwise percentages stay
     ''' and quantities follow. Rows whose unit differs from cbMedida get their quantity blanked.
     ''' </summary>
-    Private Sub recarlcularPorcentajesMateriasPrimas()
+    Private Sub RecalcularPorcentajesMateriasPrimas()
         For Each dr As DataGridViewRow In dgMateriasPrimas.Rows
             If Not dr.IsNewRow Then
                 If dr.Cells(cUdMateriaPrima.Name).Value = cbMedida.Text Then

@@ -62,7 +62,7 @@ Partial Public Class frmArticulos
         txtCantidadVariosEscandallo.Visible = ckEscandalloVarios.Checked
     End Sub
 
-    Private Sub Button4_Click_1(sender As System.Object, e As System.EventArgs) Handles btnCalcularVarios.Click
+    Private Sub btnCalcularVarios_Click(sender As System.Object, e As System.EventArgs) Handles btnCalcularVarios.Click
         RecalcularEscandalloVarios()
     End Sub
 
@@ -76,7 +76,7 @@ Partial Public Class frmArticulos
         TextoNumerico(sender.text, 1, -1, False)
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ckModificarPlantilla.CheckedChanged
+    Private Sub ckModificarPlantilla_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ckModificarPlantilla.CheckedChanged
         pModificarPlantilla.Visible = ckModificarPlantilla.Checked
     End Sub
 

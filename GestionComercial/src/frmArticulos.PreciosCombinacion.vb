@@ -5,7 +5,7 @@ Partial Public Class frmArticulos
 
     Public CombinacionPreciosNArticuloCopia, CombinacionPreciosColorCopia, CombinacionPreciosTallaCopia As String
 
-    Private Sub PegarPreciosDeCombinaciónToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPegarPreciosCombinacion.Click
+    Private Sub mnuPegarPreciosCombinacion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPegarPreciosCombinacion.Click
         ' The paste needs a prior copy of this same article, as the buffer holds only the article
         ' code, size and colour, never the prices themselves.
         If Me.dgCombinacionesPrecios.SelectedCells.Count > 0 AndAlso
@@ -68,7 +68,7 @@ Partial Public Class frmArticulos
         End If
     End Sub
 
-    Private Sub CopiarPreciosDeCombinaciónToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCopiarPreciosCombinacion.Click
+    Private Sub mnuCopiarPreciosCombinacion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCopiarPreciosCombinacion.Click
         If Me.dgCombinacionesPrecios.SelectedCells.Count > 0 And IsNumeric(Me.txtCodigo.Tag) And Me.btnGuardar.Enabled Then
             ' Only the first selected cell is taken as the source, and copying needs btnGuardar
             ' enabled.

@@ -18,7 +18,7 @@ Partial Public Class frmArticulos
 
 #Region "TABLA TARIFAS"
 
-    Private Sub TablaTarifas_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTarifas.CellEndEdit
+    Private Sub dgTarifas_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTarifas.CellEndEdit
         ' The grid reuses its editing control between edits. Removing the handler here keeps one
         ' handler per edit session and stops price formatting from carrying over into non-price
         ' columns.
@@ -230,7 +230,7 @@ Partial Public Class frmArticulos
 
 #Region "COMPUESTOS"
 
-    Private Sub TablaTarifas_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgTarifas.EditingControlShowing
+    Private Sub dgTarifas_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgTarifas.EditingControlShowing
         If dgTarifas.SelectedCells.Count > 0 Then
             Select Case dgTarifas.SelectedCells.Item(0).ColumnIndex
                 ' The numeric formatting handler is only attached for the price, margin and offer

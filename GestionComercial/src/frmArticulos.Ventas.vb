@@ -79,7 +79,7 @@ Partial Public Class frmArticulos
         cargado = True
     End Sub
 
-    Private Sub cmbAlmacen_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbAlmacen.SelectedIndexChanged
+    Private Sub cbAlmacen_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbAlmacen.SelectedIndexChanged
         ' Setting SelectedIndex while the combo is filled also raises this event. The stock table
         ' is rebuilt only when txtCodigo.Tag holds a number.
         If IsNumeric(txtCodigo.Tag) Then
@@ -117,7 +117,7 @@ Partial Public Class frmArticulos
 
     End Sub
 
-    Private Sub ToolStripButton1_Click_1(sender As Object, e As EventArgs) Handles btnImpCBarras.Click
+    Private Sub btnImpCBarras_Click(sender As Object, e As EventArgs) Handles btnImpCBarras.Click
         ' Cancelling the file dialog leaves everything untouched. Only the chosen path is handed
         ' to the progress dialog.
         If Abrir.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -189,7 +189,7 @@ Partial Public Class frmArticulos
         End If
     End Sub
 
-    Private Sub ButtonX_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim Resultados As DataSet = New DataSet()
         Dim Resultados2 As DataSet = New DataSet()
         Dim WCliente As String
