@@ -251,13 +251,13 @@ Partial Public Class frmArticulos
 
     Private Sub btnTemporadas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTemporadas.Click
         Dim refNueva As String
-        Dim seleccionada As New dlgTemporadas
-        seleccionada.Owner = Me
-        seleccionada.ShowDialog()
-        If seleccionada.Ok = True Then
-            lbRefTemporada.Tag = seleccionada.Codigo
-            lbRefTemporada.Text = seleccionada.Referencia
-            lbTemporada.Text = seleccionada.Descripcion
+        Dim Dialogo As New dlgTemporadas
+        Dialogo.Owner = Me
+        Dialogo.ShowDialog()
+        If Dialogo.Ok = True Then
+            lbRefTemporada.Tag = Dialogo.Codigo
+            lbRefTemporada.Text = Dialogo.Referencia
+            lbTemporada.Text = Dialogo.Descripcion
             If clsDatosArticulo.ComprobarComposicionReferenciaArticuloAutomatica(4) Then
                 refNueva = clsDatosArticulo.GenerarReferenciaArticuloAutomatica(txtCodigo.Text, lbRefCategoria.Text, lbRefFamilia.Text, lbRefSubFamilia.Text, lbRefMarca.Text, lbRefTemporada.Text, lbRefCalidad.Text)
                 If refNueva <> "" Then

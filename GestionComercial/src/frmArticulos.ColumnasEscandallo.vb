@@ -50,7 +50,7 @@ Partial Public Class frmArticulos
         Dim Descripcion As String
         Dim dblPorcentaje As Double
         Dim Tipo As Object
-        Dim Diviso As Object
+        Dim SobreMateriaPrima As Object
 
         For Each Fila In DtsPrincipal.Tables(0).Rows
 
@@ -73,13 +73,13 @@ Partial Public Class frmArticulos
 
                 ElseIf Tipo = 1 Then
                     Descripcion = "Valor Porcentual"
-                    Diviso = ExtraeCampo(Fila("SobreMateriaPrima"), False, "dd/MM/yy")
-                    If Diviso = True Then
+                    SobreMateriaPrima = ExtraeCampo(Fila("SobreMateriaPrima"), False, "dd/MM/yy")
+                    If SobreMateriaPrima = True Then
                         ' Percentages flagged SobreMateriaPrima use the base cost, read again from
                         ' the text box, not the running total.
                         dblPorcentaje = (TextoNumerico(txtPrecioCosteEscandallo.Text, "0", -1, False) * ExtraeCampo(Fila("Valor"), 0, "dd/MM/yy")) / 100
                         PrecioCoste += dblPorcentaje * ExtraeCampo(Fila("Cantidad"), 1, "dd/MM/yy")
-                    ElseIf Diviso = False Then
+                    ElseIf SobreMateriaPrima = False Then
                         ' Percentages not flagged SobreMateriaPrima compound on the running total,
                         ' so moving rows in the order changes the result.
                         dblPorcentaje = (PrecioCoste * ExtraeCampo(Fila("Valor"), 0, "dd/MM/yy")) / 100
@@ -143,7 +143,7 @@ Partial Public Class frmArticulos
         Dim Descripcion As String
         Dim dblPorcentaje As Double
         Dim Tipo As Object
-        Dim Diviso As Object
+        Dim SobreMateriaPrima As Object
 
         For Each Fila In DtsPrincipal.Tables(0).Rows
 
@@ -161,11 +161,11 @@ Partial Public Class frmArticulos
 
                 ElseIf Tipo = 1 Then
                     Descripcion = "Valor Porcentual"
-                    Diviso = ExtraeCampo(Fila("SobreMateriaPrima"), False, "dd/MM/yy")
-                    If Diviso = True Then
+                    SobreMateriaPrima = ExtraeCampo(Fila("SobreMateriaPrima"), False, "dd/MM/yy")
+                    If SobreMateriaPrima = True Then
                         dblPorcentaje = (TextoNumerico(txtPrecioCosteEscandallo.Text, "0", -1, False) * ExtraeCampo(Fila("Valor"), 0, "dd/MM/yy")) / 100
                         PrecioCoste += dblPorcentaje * ExtraeCampo(Fila("Cantidad"), 1, "dd/MM/yy")
-                    ElseIf Diviso = False Then
+                    ElseIf SobreMateriaPrima = False Then
                         dblPorcentaje = (PrecioCoste * ExtraeCampo(Fila("Valor"), 0, "dd/MM/yy")) / 100
                         PrecioCoste += dblPorcentaje * ExtraeCampo(Fila("Cantidad"), 1, "dd/MM/yy")
                     End If

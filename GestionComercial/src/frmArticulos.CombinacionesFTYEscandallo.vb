@@ -73,8 +73,6 @@ Partial Public Class frmArticulos
             Exit Sub
         End If
 
-        Dim T1 As New DataTable
-        Dim str1 As String
 
         For Each fila As DataGridViewRow In dgCombinacionesFT.Rows
 
@@ -199,18 +197,18 @@ Partial Public Class frmArticulos
                             If TablaFiltrada.Rows.Count > 0 Then
 
                                 For Each Caracteristica As DataRow In TablaFiltrada.Rows
-                                    Dim tl As Object = ExtraeCampo(Caracteristica.Item("TipoDato"), 0, "dd/MM/yy")
+                                    Dim TipoDato As Object = ExtraeCampo(Caracteristica.Item("TipoDato"), 0, "dd/MM/yy")
                                     Dim Temp As Double
 
                                     ' TipoDato 0 adds Valor × Cantidad as a fixed amount, and 1
                                     ' adds a percentage. Any other type is ignored. Missing Valor
                                     ' counts as 0 and missing Cantidad as 1.
-                                    If tl = 0 Then
+                                    If TipoDato = 0 Then
                                         ' Percentage on the running total, so the result depends
                                         ' on row order. E.g. cost 100, a 10% row then another 10%
                                         ' row gives 110 then 121.
                                         MpTemp = MpTemp + (ExtraeCampo(Caracteristica.Item("Valor"), 0, "dd/MM/yy") * ExtraeCampo(Caracteristica.Item("Cantidad"), 1, "dd/MM/yy"))
-                                    ElseIf tl = 1 Then
+                                    ElseIf TipoDato = 1 Then
                                         Dim SobreCoste As Object
                                         SobreCoste = ExtraeCampo(Caracteristica.Item("SobreMateriaPrima"), False, "dd/MM/yy")
                                         If SobreCoste = True Then

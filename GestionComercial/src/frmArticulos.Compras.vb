@@ -14,9 +14,8 @@ Partial Public Class frmArticulos
     Private Sub btnVerPedido_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVerPedido.Click
 
         Dim Rst As New DataSet
-        Dim rstfecha As New DataSet
-        Dim Color As String
-        Dim Talla As String
+        Dim WColor As String
+        Dim WTalla As String
         Dim WFecha As String
         Dim cadwhere As String = " AND Articulos.NArticulo='" & TextoNumerico(Me.lbNArticulo.Text) & "'"
         Dim WProveedor As String
@@ -26,15 +25,15 @@ Partial Public Class frmArticulos
         ' Index 0 means "no filter", so the first list entry never restricts the query.
         If cbColores.SelectedIndex > 0 Then
             ' Single quotes are doubled so the text stays inside the SQL literal.
-            Color = " AND DetalleAlbaranEntrada.Color='" & Replace(cbColores.Text, "'", "''") & "' "
+            WColor = " AND DetalleAlbaranEntrada.Color='" & Replace(cbColores.Text, "'", "''") & "' "
         Else
-            Color = ""
+            WColor = ""
         End If
 
         If cbTallas.SelectedIndex > 0 Then
-            Talla = " AND DetalleAlbaranEntrada.Talla='" & Replace(cbTallas.Text, "'", "''") & "' "
+            WTalla = " AND DetalleAlbaranEntrada.Talla='" & Replace(cbTallas.Text, "'", "''") & "' "
         Else
-            Talla = ""
+            WTalla = ""
         End If
 
         ' When unchecked, WFecha stays Nothing. VB string concatenation treats Nothing as empty,
@@ -67,10 +66,9 @@ Partial Public Class frmArticulos
                         " FROM DetalleAlbaranEntrada INNER JOIN  AlbaranesEntrada ON DetalleAlbaranEntrada.NAlbaran = AlbaranesEntrada.NAlbaran INNER JOIN " & _
                         " Articulos ON DetalleAlbaranEntrada.NArticulo = Articulos.NArticulo   INNER JOIN " & _
                         " Proveedores ON AlbaranesEntrada.NProveedor = Proveedores.NProveedor " & _
-                        " WHERE  DetalleAlbaranEntrada.CompraVenta='True'  " & cadwhere & Color & Talla & WProveedor & WFecha & _
+                        " WHERE  DetalleAlbaranEntrada.CompraVenta='True'  " & cadwhere & WColor & WTalla & WProveedor & WFecha & _
                         " GROUP BY  Proveedores.Nombre,AlbaranesEntrada.NAlbaran,AlbaranesEntrada.Fecha, DetalleAlbaranEntrada.Talla,DetalleAlbaranEntrada.Color,DetalleAlbaranEntrada.Precio Order By AlbaranesEntrada.NAlbaran", Rst)
             If Rst.Tables(0).Rows.Count > 0 Then
-                Dim objrs As DataSetImp = New DataSetImp
                 Dim Row As DataRow
                 For Each Row In Rst.Tables(0).Rows
 
@@ -98,9 +96,8 @@ Partial Public Class frmArticulos
                         " FROM DetalleAlbaranEntrada INNER JOIN AlbaranesEntrada ON DetalleAlbaranEntrada.NAlbaran = AlbaranesEntrada.NAlbaran INNER JOIN " & _
                         " Articulos ON DetalleAlbaranEntrada.NArticulo = Articulos.NArticulo  INNER JOIN " & _
                         " Proveedores ON AlbaranesEntrada.NProveedor = Proveedores.NProveedor " & _
-                        " WHERE 1=1 " & WFecha & cadwhere & Color & WProveedor & Talla & " GROUP BY  Proveedores.Nombre,AlbaranesEntrada.NAlbaran,AlbaranesEntrada.Fecha,DetalleAlbaranEntrada.Precio Order By AlbaranesEntrada.NAlbaran", Rst)
+                        " WHERE 1=1 " & WFecha & cadwhere & WColor & WProveedor & WTalla & " GROUP BY  Proveedores.Nombre,AlbaranesEntrada.NAlbaran,AlbaranesEntrada.Fecha,DetalleAlbaranEntrada.Precio Order By AlbaranesEntrada.NAlbaran", Rst)
             If Rst.Tables(0).Rows.Count > 0 Then
-                Dim objrs As DataSetImp = New DataSetImp
                 Dim Row As DataRow
                 For Each Row In Rst.Tables(0).Rows
                     TablaArt.Items.Add(ExtraeCampo(Row.Item("NAlbaran"), "", "dd/MM/yy"))

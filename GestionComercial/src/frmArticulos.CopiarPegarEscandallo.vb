@@ -33,24 +33,24 @@ Partial Public Class frmArticulos
                     textoDgReferencias.AutoCompleteSource = AutoCompleteSource.CustomSource
                     textoDgReferencias.AutoCompleteMode = AutoCompleteMode.SuggestAppend
 
-                    Dim billc As New AutoCompleteStringCollection
+                    Dim Sugerencias As New AutoCompleteStringCollection
                     ConsultaSQL("SELECT NCliente FROM Clientes", tablaClientes)
                     For Each drw As DataRow In tablaClientes.Tables(0).Rows
-                        billc.Add(drw.Item("NCliente"))
+                        Sugerencias.Add(drw.Item("NCliente"))
                     Next
-                    textoDgReferencias.AutoCompleteCustomSource = billc
+                    textoDgReferencias.AutoCompleteCustomSource = Sugerencias
                 Case cClienteRefCli.Name
                     textoDgReferencias = e.Control
                     Dim tablaClientes As New DataSet
                     textoDgReferencias.AutoCompleteSource = AutoCompleteSource.CustomSource
                     textoDgReferencias.AutoCompleteMode = AutoCompleteMode.SuggestAppend
 
-                    Dim billc As New AutoCompleteStringCollection
+                    Dim Sugerencias As New AutoCompleteStringCollection
                     ConsultaSQL("SELECT Nombre FROM Clientes", tablaClientes)
                     For Each drw As DataRow In tablaClientes.Tables(0).Rows
-                        billc.Add(drw.Item("Nombre"))
+                        Sugerencias.Add(drw.Item("Nombre"))
                     Next
-                    textoDgReferencias.AutoCompleteCustomSource = billc
+                    textoDgReferencias.AutoCompleteCustomSource = Sugerencias
 
                 ' Other columns get no autocomplete but do get a TextChanged handler, which
                 ' CellEndEdit detaches.

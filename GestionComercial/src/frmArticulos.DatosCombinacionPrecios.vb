@@ -29,7 +29,7 @@ Partial Public Class frmArticulos
         Color = dgCombinacionesPrecios.Columns(Columna).Name
         Talla = dgCombinacionesPrecios.Rows(Fila).Cells(0).Value
 
-        Dim TPrecio As DataRow
+        Dim FilaTarifa As DataRow
 
         ' A cell showing "X" marks a colour/size pair the article does not have, so no prices are
         ' loaded or saved for it.
@@ -71,22 +71,22 @@ Partial Public Class frmArticulos
             ConsultaSQL("Select Tarifas.NTarifa,Tarifas.Referencia,Tarifas.Nombre,ISNULL(T1.Precio,0) AS Precio,ISNULL(T1.PrecioOferta,0) as PrecioOferta,FijarPrecio,ISNULL(T1.OfertaActiva,'False') as OfertaActiva from Tarifas LEFT OUTER JOIN (SELECT NTarifa,Precio,PrecioOferta,FijarPrecio,OfertaActiva FROM TarifasArticulos Where NArticulo='" & ComillasSql(Me.txtCodigo.Text) & "' and ISNULL(Color,'')='" & ComillasSql(Color) & "' and ISNULL(Talla,'')='" & ComillasSql(Talla) & "') as T1 ON Tarifas.NTarifa=T1.NTarifa WHERE ISNULL(Tarifas.Desactivada,'0')='0' ORDER BY ISNULL(Defecto,'0') DESC, Tarifas.Referencia", TmpTableA, -1)
 
 
-            For Each TPrecio In TmpTableA.Rows
-                Dim RowT As Integer
+            For Each FilaTarifa In TmpTableA.Rows
+                Dim NFila As Integer
                 Dim PV, PVIva As Decimal
-                PV = ExtraeCampo(TPrecio.Item("Precio"), 0, "dd/MM/yy")
+                PV = ExtraeCampo(FilaTarifa.Item("Precio"), 0, "dd/MM/yy")
 
-                RowT = dlgCombinacion.dgTarifas.Rows.Add
-                dlgCombinacion.dgTarifas.Rows(RowT).Cells(dlgCombinacion.cNTarifa.Name).Value = ExtraeCampo(TPrecio.Item("NTarifa"), "", "dd/MM/yy")
-                dlgCombinacion.dgTarifas.Rows(RowT).Cells(dlgCombinacion.cReferenciaTarifa.Name).Value = ExtraeCampo(TPrecio.Item("Referencia"), "", "dd/MM/yy")
-                dlgCombinacion.dgTarifas.Rows(RowT).Cells(dlgCombinacion.cNomTarifa.Name).Value = ExtraeCampo(TPrecio.Item("Nombre"), "", "dd/MM/yy")
-                dlgCombinacion.dgTarifas.Rows(RowT).Cells(dlgCombinacion.cFijarPrecio.Name).Value = ExtraeCampo(TPrecio.Item("FijarPrecio"), False, "dd/MM/yy")
-                dlgCombinacion.dgTarifas.Rows(RowT).Cells(dlgCombinacion.cPrecioTarifa.Name).Value = Format(ExtraeCampo(TPrecio.Item("Precio"), 0, "dd/MM/yy"), Aplicacion.Decimales.DecimVenta)
-                dlgCombinacion.dgTarifas.Rows(RowT).Cells(dlgCombinacion.cPrecioOfertaTarifa.Name).Value = Format(ExtraeCampo(TPrecio.Item("PrecioOferta"), 0, "dd/MM/yy"), Aplicacion.Decimales.DecimVenta)
-                dlgCombinacion.dgTarifas.Rows(RowT).Cells(dlgCombinacion.cOfertaActivaTarifa.Name).Value = ExtraeCampo(TPrecio.Item("OfertaActiva"), False, "dd/MM/yy")
+                NFila = dlgCombinacion.dgTarifas.Rows.Add
+                dlgCombinacion.dgTarifas.Rows(NFila).Cells(dlgCombinacion.cNTarifa.Name).Value = ExtraeCampo(FilaTarifa.Item("NTarifa"), "", "dd/MM/yy")
+                dlgCombinacion.dgTarifas.Rows(NFila).Cells(dlgCombinacion.cReferenciaTarifa.Name).Value = ExtraeCampo(FilaTarifa.Item("Referencia"), "", "dd/MM/yy")
+                dlgCombinacion.dgTarifas.Rows(NFila).Cells(dlgCombinacion.cNomTarifa.Name).Value = ExtraeCampo(FilaTarifa.Item("Nombre"), "", "dd/MM/yy")
+                dlgCombinacion.dgTarifas.Rows(NFila).Cells(dlgCombinacion.cFijarPrecio.Name).Value = ExtraeCampo(FilaTarifa.Item("FijarPrecio"), False, "dd/MM/yy")
+                dlgCombinacion.dgTarifas.Rows(NFila).Cells(dlgCombinacion.cPrecioTarifa.Name).Value = Format(ExtraeCampo(FilaTarifa.Item("Precio"), 0, "dd/MM/yy"), Aplicacion.Decimales.DecimVenta)
+                dlgCombinacion.dgTarifas.Rows(NFila).Cells(dlgCombinacion.cPrecioOfertaTarifa.Name).Value = Format(ExtraeCampo(FilaTarifa.Item("PrecioOferta"), 0, "dd/MM/yy"), Aplicacion.Decimales.DecimVenta)
+                dlgCombinacion.dgTarifas.Rows(NFila).Cells(dlgCombinacion.cOfertaActivaTarifa.Name).Value = ExtraeCampo(FilaTarifa.Item("OfertaActiva"), False, "dd/MM/yy")
                 ' Price including VAT, for example 10 at 21 gives 10 * 1.21 = 12.10.
                 PVIva = PV * (1 + (dlgCombinacion.ValorIVA / 100))
-                dlgCombinacion.dgTarifas.Rows(RowT).Cells(cPrecioConIvaTarifa.Name).Value = Format(PVIva, Aplicacion.Decimales.DecimVenta)
+                dlgCombinacion.dgTarifas.Rows(NFila).Cells(cPrecioConIvaTarifa.Name).Value = Format(PVIva, Aplicacion.Decimales.DecimVenta)
             Next
             dlgCombinacion.RecalculaTablaTarifas()
 
@@ -134,9 +134,9 @@ Partial Public Class frmArticulos
 
         Dim Color As String
         Dim Talla As String
-        Dim TMP As DataRow
-        Dim CMP As DataGridViewComboBoxCell
-        Dim CostTMP As Double
+        Dim FilaMateriaPrima As DataRow
+        Dim ComboColores As DataGridViewComboBoxCell
+        Dim CosteAcumulado As Double
 
         ' Row -1 is the header; there is no size to read.
         If Fila = -1 Then Exit Sub
@@ -158,47 +158,45 @@ Partial Public Class frmArticulos
                 dlgCombinacion.txtBaseMedida.Text = ExtraeCampo(TmpTableA.Rows(0).Item("ValorBase"), 0, "dd/MM/yy")
                 dlgCombinacion.cbMedida.Text = ExtraeCampo(TmpTableA.Rows(0).Item("Medida"), "", "dd/MM/yy")
             End If
-            For Each TMP In TmpTableA.Rows
-                Dim MPDS As DataSet
-                Dim RowT As Integer
+            For Each FilaMateriaPrima In TmpTableA.Rows
+                Dim NFila As Integer
 
-                MPDS = New DataSet
 
-                RowT = dlgCombinacion.dgMateriasPrimas.Rows.Add
-                dlgCombinacion.dgMateriasPrimas.Rows(RowT).Cells(dlgCombinacion.cCantidadMatPrima.Name).Value = ExtraeCampo(TMP.Item("Cantidad"), "", "dd/MM/yy")
-                dlgCombinacion.dgMateriasPrimas.Rows(RowT).Cells(dlgCombinacion.cNMateriaPrima.Name).Value = ExtraeCampo(TMP.Item("NMateriaPrima"), "", "dd/MM/yy")
-                dlgCombinacion.dgMateriasPrimas.Rows(RowT).Cells(dlgCombinacion.cNomMateriaPrima.Name).Value = ExtraeCampo(TMP.Item("Materia"), "", "dd/MM/yy")
-                dlgCombinacion.dgMateriasPrimas.Rows(RowT).Cells(dlgCombinacion.cReferenciaMP.Name).Value = ExtraeCampo(TMP.Item("Referencia"), "", "dd/MM/yy")
-                dlgCombinacion.dgMateriasPrimas.Rows(RowT).Cells(dlgCombinacion.cCosteMatPrima.Name).Value = Format(ExtraeCampo(TMP.Item("CosteMedio"), 0, "dd/MM/yy"), Aplicacion.Decimales.DecimCompra)
-                dlgCombinacion.dgMateriasPrimas.Rows(RowT).Cells(dlgCombinacion.cCosteTMateriaPrima.Name).Value = Format(CDbl(ExtraeCampo(TMP.Item("CosteMedio"), 0, "dd/MM/yy")) * CDbl(ExtraeCampo(TMP.Item("Cantidad"), 0, "dd/MM/yy")), Aplicacion.Decimales.DecimCompra)
+                NFila = dlgCombinacion.dgMateriasPrimas.Rows.Add
+                dlgCombinacion.dgMateriasPrimas.Rows(NFila).Cells(dlgCombinacion.cCantidadMatPrima.Name).Value = ExtraeCampo(FilaMateriaPrima.Item("Cantidad"), "", "dd/MM/yy")
+                dlgCombinacion.dgMateriasPrimas.Rows(NFila).Cells(dlgCombinacion.cNMateriaPrima.Name).Value = ExtraeCampo(FilaMateriaPrima.Item("NMateriaPrima"), "", "dd/MM/yy")
+                dlgCombinacion.dgMateriasPrimas.Rows(NFila).Cells(dlgCombinacion.cNomMateriaPrima.Name).Value = ExtraeCampo(FilaMateriaPrima.Item("Materia"), "", "dd/MM/yy")
+                dlgCombinacion.dgMateriasPrimas.Rows(NFila).Cells(dlgCombinacion.cReferenciaMP.Name).Value = ExtraeCampo(FilaMateriaPrima.Item("Referencia"), "", "dd/MM/yy")
+                dlgCombinacion.dgMateriasPrimas.Rows(NFila).Cells(dlgCombinacion.cCosteMatPrima.Name).Value = Format(ExtraeCampo(FilaMateriaPrima.Item("CosteMedio"), 0, "dd/MM/yy"), Aplicacion.Decimales.DecimCompra)
+                dlgCombinacion.dgMateriasPrimas.Rows(NFila).Cells(dlgCombinacion.cCosteTMateriaPrima.Name).Value = Format(CDbl(ExtraeCampo(FilaMateriaPrima.Item("CosteMedio"), 0, "dd/MM/yy")) * CDbl(ExtraeCampo(FilaMateriaPrima.Item("Cantidad"), 0, "dd/MM/yy")), Aplicacion.Decimales.DecimCompra)
                 ' Each line cost is rounded to purchase decimals before being added to the running
                 ' subtotal. For example, 2.5 * 4 = 10 and then 1.2 * 3 = 3.6 give a subtotal of
                 ' 13.6.
-                CostTMP += Format(CDbl(ExtraeCampo(TMP.Item("CosteMedio"), 0, "dd/MM/yy")) * CDbl(ExtraeCampo(TMP.Item("Cantidad"), 0, "dd/MM/yy")), Aplicacion.Decimales.DecimCompra)
-                dlgCombinacion.dgMateriasPrimas.Rows(RowT).Cells(dlgCombinacion.cSubTotalMateriaPrima.Name).Value = Format(CostTMP, Aplicacion.Decimales.DecimCompra)
+                CosteAcumulado += Format(CDbl(ExtraeCampo(FilaMateriaPrima.Item("CosteMedio"), 0, "dd/MM/yy")) * CDbl(ExtraeCampo(FilaMateriaPrima.Item("Cantidad"), 0, "dd/MM/yy")), Aplicacion.Decimales.DecimCompra)
+                dlgCombinacion.dgMateriasPrimas.Rows(NFila).Cells(dlgCombinacion.cSubTotalMateriaPrima.Name).Value = Format(CosteAcumulado, Aplicacion.Decimales.DecimCompra)
 
                 ' Each row gets its own combo cell holding only the colours of its raw material.
-                CMP = New DataGridViewComboBoxCell
-                Dim TColor As DataRow
-                Dim TblColor As DataTable
+                ComboColores = New DataGridViewComboBoxCell
+                Dim FilaColor As DataRow
+                Dim TablaColores As DataTable
 
-                TblColor = clsMateriasPrimas.CargarTablaColores(ExtraeCampo(TMP.Item("NMateriaPrima"), "", "dd/MM/yy"))
-                For Each TColor In TblColor.Rows
-                    CMP.Items.Add(TColor.Item("Color"))
+                TablaColores = clsMateriasPrimas.CargarTablaColores(ExtraeCampo(FilaMateriaPrima.Item("NMateriaPrima"), "", "dd/MM/yy"))
+                For Each FilaColor In TablaColores.Rows
+                    ComboColores.Items.Add(FilaColor.Item("Color"))
                 Next
 
-                dlgCombinacion.dgMateriasPrimas.Rows(RowT).Cells(dlgCombinacion.cColorMateriaPrima.Name) = CMP
+                dlgCombinacion.dgMateriasPrimas.Rows(NFila).Cells(dlgCombinacion.cColorMateriaPrima.Name) = ComboColores
 
                 ' The cell is replaced and filled first, so the stored colour is one of its items
                 ' when assigned.
-                dlgCombinacion.dgMateriasPrimas.Rows(RowT).Cells(dlgCombinacion.cColorMateriaPrima.Name).Value = ExtraeCampo(TMP.Item("Color"), "", "dd/MM/yy")
-                dlgCombinacion.dgMateriasPrimas.Rows(RowT).Cells(dlgCombinacion.cUdMateriaPrima.Name).Value = ExtraeCampo(TMP.Item("MedidaMP"), "", "dd/MM/yy")
+                dlgCombinacion.dgMateriasPrimas.Rows(NFila).Cells(dlgCombinacion.cColorMateriaPrima.Name).Value = ExtraeCampo(FilaMateriaPrima.Item("Color"), "", "dd/MM/yy")
+                dlgCombinacion.dgMateriasPrimas.Rows(NFila).Cells(dlgCombinacion.cUdMateriaPrima.Name).Value = ExtraeCampo(FilaMateriaPrima.Item("MedidaMP"), "", "dd/MM/yy")
 
                 ' A percentage is shown only when the material's unit equals the base unit and the
                 ' base is above 0, which also avoids dividing by zero. For example, 0.3 over a
                 ' base of 1.5 gives 20.
-                If dlgCombinacion.dgMateriasPrimas.Rows(RowT).Cells(cUdMateriaPrima.Index).Value = dlgCombinacion.cbMedida.Text And ExtraeCampo(TMP.Item("ValorBase"), 0, "dd/MM/yy") > 0 Then
-                    dlgCombinacion.dgMateriasPrimas.Rows(RowT).Cells(cPorcentajeMatPrima.Index).Value = Format((TextoNumerico(dlgCombinacion.dgMateriasPrimas.Rows(RowT).Cells(cCantidadMatPrima.Index).Value, "0", -1, False) / ExtraeCampo(TMP.Item("ValorBase"), 0, "dd/MM/yy")) * 100, Aplicacion.Decimales.DecimCompra)
+                If dlgCombinacion.dgMateriasPrimas.Rows(NFila).Cells(cUdMateriaPrima.Index).Value = dlgCombinacion.cbMedida.Text And ExtraeCampo(FilaMateriaPrima.Item("ValorBase"), 0, "dd/MM/yy") > 0 Then
+                    dlgCombinacion.dgMateriasPrimas.Rows(NFila).Cells(cPorcentajeMatPrima.Index).Value = Format((TextoNumerico(dlgCombinacion.dgMateriasPrimas.Rows(NFila).Cells(cCantidadMatPrima.Index).Value, "0", -1, False) / ExtraeCampo(FilaMateriaPrima.Item("ValorBase"), 0, "dd/MM/yy")) * 100, Aplicacion.Decimales.DecimCompra)
                 End If
 
             Next

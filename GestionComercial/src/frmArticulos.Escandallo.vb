@@ -14,18 +14,17 @@ Partial Public Class frmArticulos
     ''' </summary>
     Private Sub RecalcularEscandallo()
         Dim dtEscandallo = New DataSet
-        Dim dt As DataRow
         Dim precioBaseEscandallo As Double = TextoNumerico(txtPrecioCosteEscandallo.Text, "0", -1, False)
         Dim subtotal As Double
         Dim cantUnidades As Double
         Dim porcentaje As Double
-        Dim unidadesVariable
-        Dim caracteristicas
+        Dim tipoDato
+        Dim sobreMateriaPrima
         For Each fila As DataGridViewRow In dgEscandallo.Rows
             ConsultaSQL("Select * from CaracteristicasEspecialesEscandallo where codigo='" & Replace(Convert.ToString(fila.Cells(Me.cCodEscandallo.Name).Value), "'", "''") & "' and tipoproducto='" & Replace(Convert.ToString(TipoProducto), "'", "''") & "'", dtEscandallo)
             If dtEscandallo.Tables(0).Rows.Count > 0 Then
-                unidadesVariable = ExtraeCampo(dtEscandallo.Tables(0).Rows(0).Item("TipoDato"), 0, "dd/MM/yy")
-                If unidadesVariable = TipoDatoUnidadesEscandallo.Unidades Then
+                tipoDato = ExtraeCampo(dtEscandallo.Tables(0).Rows(0).Item("TipoDato"), 0, "dd/MM/yy")
+                If tipoDato = TipoDatoUnidadesEscandallo.Unidades Then
                     cantUnidades = TextoNumerico(fila.Cells(Me.cCantidadEsc.Name).Value, "0", -1, False)
                     subtotal = TextoNumerico(fila.Cells(Me.cValorEscandallo.Name).Value, "0", -1, False)
                     ' A units row adds value times quantity. With a base of 10, a value of 2 and a
@@ -34,9 +33,9 @@ Partial Public Class frmArticulos
                     ' The subtotal cell shows the running total after this row, not this row's own
                     ' share.
                     fila.Cells(Me.cSubtotal.Name).Value = Format(precioBaseEscandallo, "0.0000")
-                ElseIf unidadesVariable = TipoDatoUnidadesEscandallo.Porcentaje Then
-                    caracteristicas = ExtraeCampo(dtEscandallo.Tables(0).Rows(0).Item("SobreMateriaPrima"), False, "dd/MM/yy")
-                    If caracteristicas = True Then
+                ElseIf tipoDato = TipoDatoUnidadesEscandallo.Porcentaje Then
+                    sobreMateriaPrima = ExtraeCampo(dtEscandallo.Tables(0).Rows(0).Item("SobreMateriaPrima"), False, "dd/MM/yy")
+                    If sobreMateriaPrima = True Then
                         cantUnidades = TextoNumerico(fila.Cells(Me.cCantidadEsc.Name).Value, "0", -1, False)
                         porcentaje = TextoNumerico(fila.Cells(Me.cPorcentajeEscandallo.Name).Value, "0", -1, False)
                         ' A percentage on raw material is always taken from the base cost box, so
@@ -49,7 +48,7 @@ Partial Public Class frmArticulos
                         ' unit, so the percentage is what drives the row.
                         fila.Cells(Me.cValorEscandallo.Name).Value = Format(subtotal, "0.0000")
                         fila.Cells(Me.cSubtotal.Name).Value = Format(precioBaseEscandallo, "0.0000")
-                    ElseIf caracteristicas = False Then
+                    ElseIf sobreMateriaPrima = False Then
                         cantUnidades = TextoNumerico(fila.Cells(Me.cCantidadEsc.Name).Value, "0", -1, False)
                         porcentaje = TextoNumerico(fila.Cells(Me.cPorcentajeEscandallo.Name).Value, "0", -1, False)
                         ' A percentage on the running total depends on every row above it. With a
@@ -73,25 +72,24 @@ Partial Public Class frmArticulos
     ''' </summary>
     Private Sub RecalcularEscandalloVariosDG()
         Dim dtEscandallo = New DataSet
-        Dim dt As DataRow
         Dim precioBaseEscandallo As Double = TextoNumerico(txtPrecioCosteEscandallo.Text, "0", -1, False) * TextoNumerico(txtCantidadVariosEscandallo.Text, "0", -1, False)
         Dim subtotal As Double
         Dim cantUnidades As Double
         Dim porcentaje As Double
-        Dim unidadesVariable
-        Dim caracteristicas
+        Dim tipoDato
+        Dim sobreMateriaPrima
         For Each fila As DataGridViewRow In dgEscandalloVarios.Rows
             ConsultaSQL("Select * from CaracteristicasEspecialesEscandallo where codigo='" & Replace(Convert.ToString(fila.Cells(Me.cCodEscandalloVarios.Name).Value), "'", "''") & "' and tipoproducto='" & Replace(Convert.ToString(TipoProducto), "'", "''") & "'", dtEscandallo)
             If dtEscandallo.Tables(0).Rows.Count > 0 Then
-                unidadesVariable = ExtraeCampo(dtEscandallo.Tables(0).Rows(0).Item("TipoDato"), 0, "dd/MM/yy")
-                If unidadesVariable = TipoDatoUnidadesEscandallo.Unidades Then
+                tipoDato = ExtraeCampo(dtEscandallo.Tables(0).Rows(0).Item("TipoDato"), 0, "dd/MM/yy")
+                If tipoDato = TipoDatoUnidadesEscandallo.Unidades Then
                     cantUnidades = TextoNumerico(fila.Cells(Me.cCantidadEscandalloVarios.Name).Value, "0", -1, False)
                     subtotal = TextoNumerico(fila.Cells(Me.cValorEscandalloVarios.Name).Value, "0", -1, False)
                     precioBaseEscandallo += subtotal * cantUnidades
                     fila.Cells(Me.cSubtotalEscandalloVarios.Name).Value = Format(precioBaseEscandallo, "0.0000")
-                ElseIf unidadesVariable = TipoDatoUnidadesEscandallo.Porcentaje Then
-                    caracteristicas = ExtraeCampo(dtEscandallo.Tables(0).Rows(0).Item("SobreMateriaPrima"), False, "dd/MM/yy")
-                    If caracteristicas = True Then
+                ElseIf tipoDato = TipoDatoUnidadesEscandallo.Porcentaje Then
+                    sobreMateriaPrima = ExtraeCampo(dtEscandallo.Tables(0).Rows(0).Item("SobreMateriaPrima"), False, "dd/MM/yy")
+                    If sobreMateriaPrima = True Then
                         cantUnidades = TextoNumerico(fila.Cells(Me.cCantidadEscandalloVarios.Name).Value, "0", -1, False)
                         porcentaje = TextoNumerico(fila.Cells(Me.cPorcentajeEscandalloVarios.Name).Value, "0", -1, False)
                         ' Takes txtPrecioCosteEscandallo without the quantity factor that was
@@ -100,7 +98,7 @@ Partial Public Class frmArticulos
                         precioBaseEscandallo += subtotal * cantUnidades
                         fila.Cells(Me.cValorEscandalloVarios.Name).Value = Format(subtotal, "0.0000")
                         fila.Cells(Me.cSubtotalEscandalloVarios.Name).Value = Format(precioBaseEscandallo, "0.0000")
-                    ElseIf caracteristicas = False Then
+                    ElseIf sobreMateriaPrima = False Then
                         cantUnidades = TextoNumerico(fila.Cells(Me.cCantidadEscandalloVarios.Name).Value, "0", -1, False)
                         porcentaje = TextoNumerico(fila.Cells(Me.cPorcentajeEscandalloVarios.Name).Value, "0", -1, False)
                         subtotal = precioBaseEscandallo * porcentaje / 100
@@ -183,8 +181,8 @@ Partial Public Class frmArticulos
         End If
         Dim valorPorcentaje As Double
         Dim valorPrevio As Double
-        Dim unidadesVariable
-        Dim caracteristicas
+        Dim tipoDato
+        Dim sobreMateriaPrima
         Dim valor As Double
         Dim nombreColumna As String = dgEscandallo.Columns(e.ColumnIndex).Name
         ' An amount typed into the value cell of a percentage row is turned back into a
@@ -195,14 +193,14 @@ Partial Public Class frmArticulos
             Dim dtEscandallo = New DataSet
             ConsultaSQL("Select * from CaracteristicasEspecialesEscandallo where codigo='" & Replace(Convert.ToString(dgEscandallo.Rows(e.RowIndex).Cells(Me.cCodEscandallo.Name).Value), "'", "''") & "' and tipoproducto='" & Replace(Convert.ToString(TipoProducto), "'", "''") & "'", dtEscandallo)
             If dtEscandallo.Tables(0).Rows.Count > 0 Then
-                unidadesVariable = ExtraeCampo(dtEscandallo.Tables(0).Rows(0).Item("TipoDato"), 0, "dd/MM/yy")
-                If unidadesVariable = TipoDatoUnidadesEscandallo.Porcentaje Then
-                    caracteristicas = ExtraeCampo(dtEscandallo.Tables(0).Rows(0).Item("SobreMateriaPrima"), False, "dd/MM/yy")
-                    If caracteristicas = True Then
+                tipoDato = ExtraeCampo(dtEscandallo.Tables(0).Rows(0).Item("TipoDato"), 0, "dd/MM/yy")
+                If tipoDato = TipoDatoUnidadesEscandallo.Porcentaje Then
+                    sobreMateriaPrima = ExtraeCampo(dtEscandallo.Tables(0).Rows(0).Item("SobreMateriaPrima"), False, "dd/MM/yy")
+                    If sobreMateriaPrima = True Then
                         valor = TextoNumerico(dgEscandallo.Rows(e.RowIndex).Cells(Me.cValorEscandallo.Name).Value, "0", -1, False)
                         valorPorcentaje = valor * 100 / TextoNumerico(txtPrecioCosteEscandallo.Text, "0", -1, False)
                         dgEscandallo.Rows(e.RowIndex).Cells(Me.cPorcentajeEscandallo.Name).Value = Format(valorPorcentaje, Aplicacion.Decimales.DecimCompra)
-                    ElseIf caracteristicas = False Then
+                    ElseIf sobreMateriaPrima = False Then
                         If e.RowIndex = 0 Then
                             valorPrevio = TextoNumerico(txtPrecioCosteEscandallo.Text, "0", -1, False)
                         Else
@@ -226,8 +224,8 @@ Partial Public Class frmArticulos
         End If
         Dim valorPorcentaje As Double
         Dim valorPrevio As Double
-        Dim unidadesVariable
-        Dim caracteristicas
+        Dim tipoDato
+        Dim sobreMateriaPrima
         Dim valor As Double
         Dim nombreColumna As String = dgEscandalloVarios.Columns(e.ColumnIndex).Name
         If nombreColumna = Me.cValorEscandalloVarios.Name Then
@@ -235,14 +233,14 @@ Partial Public Class frmArticulos
             Dim dtEscandallo = New DataSet
             ConsultaSQL("Select * from CaracteristicasEspecialesEscandallo where codigo='" & Replace(Convert.ToString(dgEscandalloVarios.Rows(e.RowIndex).Cells(Me.cCodEscandalloVarios.Name).Value), "'", "''") & "' and tipoproducto='" & Replace(Convert.ToString(TipoProducto), "'", "''") & "'", dtEscandallo)
             If dtEscandallo.Tables(0).Rows.Count > 0 Then
-                unidadesVariable = ExtraeCampo(dtEscandallo.Tables(0).Rows(0).Item("TipoDato"), 0, "dd/MM/yy")
-                If unidadesVariable = TipoDatoUnidadesEscandallo.Porcentaje Then
-                    caracteristicas = ExtraeCampo(dtEscandallo.Tables(0).Rows(0).Item("SobreMateriaPrima"), False, "dd/MM/yy")
-                    If caracteristicas = True Then
+                tipoDato = ExtraeCampo(dtEscandallo.Tables(0).Rows(0).Item("TipoDato"), 0, "dd/MM/yy")
+                If tipoDato = TipoDatoUnidadesEscandallo.Porcentaje Then
+                    sobreMateriaPrima = ExtraeCampo(dtEscandallo.Tables(0).Rows(0).Item("SobreMateriaPrima"), False, "dd/MM/yy")
+                    If sobreMateriaPrima = True Then
                         valor = TextoNumerico(dgEscandalloVarios.Rows(e.RowIndex).Cells(Me.cValorEscandalloVarios.Name).Value, "0", -1, False)
                         valorPorcentaje = valor * 100 / TextoNumerico(txtPrecioCosteEscandallo.Text, "0", -1, False)
                         dgEscandalloVarios.Rows(e.RowIndex).Cells(Me.cPorcentajeEscandalloVarios.Name).Value = Format(valorPorcentaje, Aplicacion.Decimales.DecimCompra)
-                    ElseIf caracteristicas = False Then
+                    ElseIf sobreMateriaPrima = False Then
                         If e.RowIndex = 0 Then
                             valorPrevio = TextoNumerico(txtPrecioCosteEscandallo.Text, "0", -1, False) * TextoNumerico(txtCantidadVariosEscandallo.Text, "0", -1, False)
                         Else

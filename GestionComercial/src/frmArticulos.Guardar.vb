@@ -1059,13 +1059,13 @@ Partial Public Class frmArticulos
             p3.Value = FilaD.SubItems(1).Text
             p4.Value = FilaD.SubItems(2).Text
 
-            Dim TEXTO As Byte()
+            Dim BytesDocumento As Byte()
             Dim longitud As Integer
 
-            TEXTO = FilaD.Tag
-            longitud = TEXTO.Length
+            BytesDocumento = FilaD.Tag
+            longitud = BytesDocumento.Length
 
-            p5.Value = TEXTO
+            p5.Value = BytesDocumento
 
             Comando.Parameters.Add(p1)
             Comando.Parameters.Add(p2)

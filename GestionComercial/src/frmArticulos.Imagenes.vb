@@ -156,11 +156,11 @@ Partial Public Class frmArticulos
         If GetVersion() = "Windows XP" Then
             Dim archivo As String = Path.GetTempPath() & "tempIGimage.jpg"
             Dim memStream As New MemoryStream
-            Dim b As Drawing.Image
+            Dim ImagenSeleccionada As Drawing.Image
             ' This assumes at least one item is selected; the picture is taken from the item's
             ' Tag.
-            b = Me.listaImagenes.SelectedItems(0).Tag
-            b.Save(memStream, Drawing.Imaging.ImageFormat.Jpeg)
+            ImagenSeleccionada = Me.listaImagenes.SelectedItems(0).Tag
+            ImagenSeleccionada.Save(memStream, Drawing.Imaging.ImageFormat.Jpeg)
             ' The array length equals the stream length, so the whole JPEG is copied before being
             ' written out.
             Dim imagenByte(CInt(memStream.Length - 1)) As Byte
@@ -177,7 +177,7 @@ Partial Public Class frmArticulos
             comando = "rundll32.exe " & CarpetaSistema & "\system32\shimgvw.dll,ImageView_Fullscreen " & archivo
             Shell(comando, AppWinStyle.NormalFocus)
         Else
-            Dim a As New DataSetImp
+            Dim DatosImpresion As New DataSetImp
             Dim Imagen As Drawing.Image
             Dim memStream As New MemoryStream
             Imagen = Me.listaImagenes.SelectedItems(0).Tag
@@ -187,11 +187,11 @@ Partial Public Class frmArticulos
             memStream.Read(imagenByte, 0, CInt(memStream.Length))
             ' The report is fed a one-row dataset holding the JPEG bytes, with an empty caption
             ' and an empty second field.
-            a.Imagenes.AddImagenesRow(imagenByte, "", "")
+            DatosImpresion.Imagenes.AddImagenesRow(imagenByte, "", "")
             Dim dlg As New dlgImprimir
             dlg.Owner = Me
             Dim Informe As New Imagenes
-            Informe.SetDataSource(a)
+            Informe.SetDataSource(DatosImpresion)
             dlg.Impresora.ReportSource = Informe
             dlg.Impresora.Refresh()
             dlg.ShowDialog()

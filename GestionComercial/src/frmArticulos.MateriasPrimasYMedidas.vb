@@ -381,12 +381,12 @@ Partial Public Class frmArticulos
     ''' every combo is left with no selection.
     ''' </summary>
     Private Sub ActualizarCombosMedidasDefecto()
-        Dim gua, gus, gup, gu As String
+        Dim MedidaArticulo, MedidaCompras, MedidaVentas, MedidaProduccion As String
 
-        gua = cbMedidaArticulo.Text
-        gus = cbMedidaCompras.Text
-        gup = cbMedidaVentas.Text
-        gu = cbMedidaProduccion.Text
+        MedidaArticulo = cbMedidaArticulo.Text
+        MedidaCompras = cbMedidaCompras.Text
+        MedidaVentas = cbMedidaVentas.Text
+        MedidaProduccion = cbMedidaProduccion.Text
 
         cbMedidaArticulo.Items.Clear()
         cbMedidaCompras.Items.Clear()
@@ -399,10 +399,10 @@ Partial Public Class frmArticulos
             cbMedidaVentas.Items.Add(ExtraeCampo(dr("NMedida"), "", "dd/MM/yy"))
             cbMedidaProduccion.Items.Add(ExtraeCampo(dr("NMedida"), "", "dd/MM/yy"))
         Next
-        cbMedidaArticulo.SelectedIndex = cbMedidaArticulo.FindStringExact(gua)
-        cbMedidaCompras.SelectedIndex = cbMedidaCompras.FindStringExact(gus)
-        cbMedidaVentas.SelectedIndex = cbMedidaVentas.FindStringExact(gup)
-        cbMedidaProduccion.SelectedIndex = cbMedidaProduccion.FindStringExact(gu)
+        cbMedidaArticulo.SelectedIndex = cbMedidaArticulo.FindStringExact(MedidaArticulo)
+        cbMedidaCompras.SelectedIndex = cbMedidaCompras.FindStringExact(MedidaCompras)
+        cbMedidaVentas.SelectedIndex = cbMedidaVentas.FindStringExact(MedidaVentas)
+        cbMedidaProduccion.SelectedIndex = cbMedidaProduccion.FindStringExact(MedidaProduccion)
 
 
         If cbMedidaArticulo.SelectedIndex < 0 And cbMedidaArticulo.Items.Count > 0 Then

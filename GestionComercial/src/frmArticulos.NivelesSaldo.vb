@@ -19,7 +19,7 @@ Partial Public Class frmArticulos
             ' article to another.
             If CInt(TextoNumerico(CombinacionFTNArticuloCopia, "0", -1, False)) > 0 And IsNumeric(txtCodigo.Tag) = True And CombinacionFTNArticuloCopia = txtCodigo.Text Then
                 If MsgBox("Se va a copiar la ficha técnica del articulo  " & txtCodigo.Text & ", color " & CombinacionFTColorCopia & ", talla " & CombinacionFTTallaCopia & " a las combinaciones seleccionadas,¿Desea Continuar?", vbYesNo) = MsgBoxResult.Yes Then
-                    Dim fila As DataGridViewCell
+                    Dim Celda As DataGridViewCell
                     Dim ds As New DataSet
 
                     ' The source rows are read once, before any delete. If the source combination
@@ -27,21 +27,21 @@ Partial Public Class frmArticulos
                     ' copy still works from this in-memory set.
                     ConsultaSQL("Select CaracteristicasArticulosCompraVenta.* from CaracteristicasArticulosCompraVenta Where NArticulo='" & Replace(CombinacionFTNArticuloCopia, "'", "''") & "' and ISNULL(Color,'')='" & Replace(CombinacionFTColorCopia, "'", "''") & "' and ISNULL(Talla,'')='" & Replace(CombinacionFTTallaCopia, "'", "''") & "'", ds)
 
-                    For Each fila In dgCombinacionesFT.SelectedCells
+                    For Each Celda In dgCombinacionesFT.SelectedCells
 
                         ' Column 0 holds the size, not a combination, and cells marked "X" are
                         ' skipped.
-                        If fila.ColumnIndex >= 1 And fila.Value <> "X" Then
+                        If Celda.ColumnIndex >= 1 And Celda.Value <> "X" Then
                             ' Delete first, so the pasted sheet replaces the target combination's
                             ' rows instead of being added to them.
-                            EjecutaSQL("Delete CaracteristicasArticulosCompraVenta Where NArticulo='" & Replace(txtCodigo.Text, "'", "''") & "' and ISNULL(Talla,'')='" & Replace(dgCombinacionesFT.Rows(fila.RowIndex).Cells(0).Value & "", "'", "''") & "' and ISNULL(Color,'')='" & Replace(dgCombinacionesFT.Columns(fila.ColumnIndex).Name, "'", "''") & "'", True, Nothing, Nothing)
+                            EjecutaSQL("Delete CaracteristicasArticulosCompraVenta Where NArticulo='" & Replace(txtCodigo.Text, "'", "''") & "' and ISNULL(Talla,'')='" & Replace(dgCombinacionesFT.Rows(Celda.RowIndex).Cells(0).Value & "", "'", "''") & "' and ISNULL(Color,'')='" & Replace(dgCombinacionesFT.Columns(Celda.ColumnIndex).Name, "'", "''") & "'", True, Nothing, Nothing)
 
                             For Each filaDatos As DataRow In ds.Tables(0).Rows
                                 ' Size comes from the first cell of the row and colour from the
                                 ' column name. Empty values are stored as null, which the
                                 ' ISNULL(...,'') filters above treat as ''. Commas in Valor are
                                 ' changed to dots.
-                                EjecutaSQL("Insert into CaracteristicasArticulosCompraVenta (NArticulo,Indice,Talla,Color,Valor,NCaracteristica,NumImpresion,NomGrupo,PedirAlImprimir) values ('" & Replace(txtCodigo.Text, "'", "''") & "','" & Replace(ExtraeCampo(filaDatos("Indice"), "", "dd/MM/yy"), "'", "''") & "'," & IIf(dgCombinacionesFT.Rows(fila.RowIndex).Cells(0).Value = "", "null", "'" & Replace(dgCombinacionesFT.Rows(fila.RowIndex).Cells(0).Value & "", "'", "''") & "'") & "," & IIf(dgCombinacionesFT.Columns(fila.ColumnIndex).Name = "", "null", "'" & Replace(dgCombinacionesFT.Columns(fila.ColumnIndex).Name, "'", "''") & "'") & ",'" & Replace(Replace(ExtraeCampo(filaDatos("Valor"), "", "dd/MM/yy"), ",", "."), "'", "''") & "','" & Replace(ExtraeCampo(filaDatos("NCaracteristica"), "", "dd/MM/yy"), "'", "''") & "','" & Replace(ExtraeCampo(filaDatos("NumImpresion"), "", "dd/MM/yy"), "'", "''") & "','" & Replace(ExtraeCampo(filaDatos("NomGrupo"), "", "dd/MM/yy"), "'", "''") & "','" & Replace(ExtraeCampo(filaDatos("PedirAlImprimir"), "", "dd/MM/yy"), "'", "''") & "')", True, Nothing, Nothing)
+                                EjecutaSQL("Insert into CaracteristicasArticulosCompraVenta (NArticulo,Indice,Talla,Color,Valor,NCaracteristica,NumImpresion,NomGrupo,PedirAlImprimir) values ('" & Replace(txtCodigo.Text, "'", "''") & "','" & Replace(ExtraeCampo(filaDatos("Indice"), "", "dd/MM/yy"), "'", "''") & "'," & IIf(dgCombinacionesFT.Rows(Celda.RowIndex).Cells(0).Value = "", "null", "'" & Replace(dgCombinacionesFT.Rows(Celda.RowIndex).Cells(0).Value & "", "'", "''") & "'") & "," & IIf(dgCombinacionesFT.Columns(Celda.ColumnIndex).Name = "", "null", "'" & Replace(dgCombinacionesFT.Columns(Celda.ColumnIndex).Name, "'", "''") & "'") & ",'" & Replace(Replace(ExtraeCampo(filaDatos("Valor"), "", "dd/MM/yy"), ",", "."), "'", "''") & "','" & Replace(ExtraeCampo(filaDatos("NCaracteristica"), "", "dd/MM/yy"), "'", "''") & "','" & Replace(ExtraeCampo(filaDatos("NumImpresion"), "", "dd/MM/yy"), "'", "''") & "','" & Replace(ExtraeCampo(filaDatos("NomGrupo"), "", "dd/MM/yy"), "'", "''") & "','" & Replace(ExtraeCampo(filaDatos("PedirAlImprimir"), "", "dd/MM/yy"), "'", "''") & "')", True, Nothing, Nothing)
                             Next
 
                         End If
