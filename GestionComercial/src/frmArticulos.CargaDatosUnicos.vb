@@ -5,7 +5,7 @@ Imports System.Web
 Partial Public Class frmArticulos
     Inherits Form
 
-#Region "Declaraciones"
+#Region "Datos únicos"
 
 
     Private Sub CargaDatosPreciosUnicos()

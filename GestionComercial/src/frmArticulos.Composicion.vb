@@ -280,7 +280,7 @@ Partial Public Class frmArticulos
 
     End Sub
 
-#Region "Tallas"
+#Region "Búsquedas"
 
 
     Private Sub btnBuscarMarca_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBuscarMarca.Click
