@@ -77,7 +77,7 @@ Partial Public Class clsOrdenProduccion
 
         ' If the process is not on the line, OrdenProceso stays 0, the next query looks below 0, and the
         ' function returns 0.
-        If dtProcesos.Rows.Count > 0 Then OrdenProceso = ExtraeCampo(dtProcesos.Rows(0).Item("OrdenProceso"), CStr(""))
+        If dtProcesos.Rows.Count > 0 Then OrdenProceso = ExtraeCampo(dtProcesos.Rows(0).Item("OrdenProceso"), "")
 
         'Recupera el primer proceso anterior a este para ver que envase se utilizó
         ConsultaSQL("SELECT * FROM DetalleProcesosOrden WHERE NOrden='" & NOrden & _
@@ -129,8 +129,8 @@ Partial Public Class clsOrdenProduccion
 
         If dtEnvasado.Rows.Count > 0 Then
             'Obtiene el último proceso de este envase o del proceso superior el cual no puede ejecutar aún
-            OrdenProceso = ExtraeCampo(dtEnvasado.Rows(0).Item("OrdenProceso"), CStr(""))
-            Dim NProceso As Integer = ExtraeCampo(dtEnvasado.Rows(0).Item("NProceso"), CStr(""))
+            OrdenProceso = ExtraeCampo(dtEnvasado.Rows(0).Item("OrdenProceso"), "")
+            Dim NProceso As Integer = ExtraeCampo(dtEnvasado.Rows(0).Item("NProceso"), "")
         End If
 
         'Recupera los procesos posteriores a este envasado
@@ -153,7 +153,7 @@ Partial Public Class clsOrdenProduccion
                      "' AND NProceso='" & NProceso & "'", dtProcesos)
         Dim OrdenProceso As Integer
         ' If the process is not on the line, OrdenProceso stays 0 and the result is 0.
-        If dtProcesos.Rows.Count > 0 Then OrdenProceso = ExtraeCampo(dtProcesos.Rows(0).Item("OrdenProceso"), CStr(""))
+        If dtProcesos.Rows.Count > 0 Then OrdenProceso = ExtraeCampo(dtProcesos.Rows(0).Item("OrdenProceso"), "")
 
         'Obtiene un listado de los procesos que se han ejecutado para la linea hasta eseproceso de forma descendente para obtener el último envase utilizado
         ConsultaSQL("SELECT * FROM DetalleProcesosOrden WHERE NOrden='" & NOrden & _
@@ -225,7 +225,7 @@ Partial Public Class clsOrdenProduccion
                     "' AND IDLineaArticulo='" & IDLinea & _
                     "' AND OrdenProceso<'" & OrdenProceso & "' ORDER BY OrdenProceso DESC", dtArticulosIntroducidos)
         Dim NProcesoAux As Integer
-        If dtArticulosIntroducidos.Rows.Count > 0 Then NProcesoAux = ExtraeCampo(dtArticulosIntroducidos.Rows(0).Item("NProceso"), CStr("")) Else NProcesoAux = NProceso
+        If dtArticulosIntroducidos.Rows.Count > 0 Then NProcesoAux = ExtraeCampo(dtArticulosIntroducidos.Rows(0).Item("NProceso"), "") Else NProcesoAux = NProceso
 
         Return dtArticulosIntroducidos
     End Function
