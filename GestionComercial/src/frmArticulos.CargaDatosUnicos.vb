@@ -100,7 +100,7 @@ Partial Public Class frmArticulos
             ' The running total adds each line cost after it has been formatted, not the raw
             ' product. This keeps the subtotal equal to the sum of the costs the grid shows. With
             ' a two-decimal format, a cost of 1.234 at quantity 1 adds 1.23.
-            SubTotal = CDbl(SubTotal) + CDbl(Format(CDbl(ExtraeCampo(drComposicion("CosteMedio"))) * CDbl(ExtraeCampo(drComposicion("Cantidad"))), Aplicacion.Decimales.DecimCompra))
+            SubTotal = SubTotal + CDbl(Format(CDbl(ExtraeCampo(drComposicion("CosteMedio"))) * CDbl(ExtraeCampo(drComposicion("Cantidad"))), Aplicacion.Decimales.DecimCompra))
             ' Each row's subtotal cell holds the running total up to and including that row, not
             ' the row's own cost.
             dgMateriasPrimas.Rows(fila).Cells(cSubTotalMateriaPrima.Name).Value = Format(SubTotal, Aplicacion.Decimales.DecimCompra)
