@@ -267,7 +267,6 @@ Partial Public Class clsOrdenProduccion
 		Dim NProcAux As Integer
 
 		'Obtenemos el proceso desde el que se ha creado el proceso pasado
-		Dim row As DataRow
 		ConsultaSQL("SELECT * FROM DetalleProcesosOrden" & _
 					" WHERE NOrden='" & EscaparTextoSQL(NOrden) & "'" & _
 					" AND IDLineaArticulo='" & IDLinea & "'" & _
@@ -333,7 +332,6 @@ Partial Public Class clsOrdenProduccion
 		Dim NProcAux As Integer
 
 		'Obtenemos el proceso desde el que se ha creado el proceso pasado
-		Dim row As DataRow
 		ConsultaSQL("SELECT * FROM DetalleProcesosOrden" & _
 					" WHERE NOrden='" & EscaparTextoSQL(NOrden) & "'" & _
 					" AND IDLineaArticulo='" & IDLinea & "'" & _
