@@ -266,7 +266,6 @@ Partial Public Class frmDetalleOrdenProduccion
             dgNivelesSaldo.EndEdit()
 
             Dim dialogo As New dlgNivelesSaldo
-            Dim DS As New DataSet
 
             dialogo.Origen = True 'Indica que el objeto que lanza es el detalle
             dialogo.Owner = Me
