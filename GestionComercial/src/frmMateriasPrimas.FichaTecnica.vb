@@ -128,7 +128,6 @@ Partial Public Class frmMateriasPrimas
     ''' checkbox, 3 list).
     ''' </summary>
     Private Sub ActualizarDatosControlesFT()
-        Dim ds As New DataSet
         dgListaColumnas.Rows.Clear()
         Dim NombreTipoDato As String
         Dim neoFont As Font
