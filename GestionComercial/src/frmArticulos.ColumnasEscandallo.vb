@@ -9,7 +9,6 @@ Partial Public Class frmArticulos
     ''' give 125 instead.
     ''' </summary>
     Private Sub CargarColumnasEscandallo()
-        Dim dtsHistorico As New DataSet
         Dim DtsPrincipal As New DataSet
         Dim CriterioArticulo As String
 
@@ -109,7 +108,6 @@ Partial Public Class frmArticulos
     ''' by the units field. A change to the costing rules has to be made in both methods.
     ''' </summary>
     Private Sub CargarColumnasEscandalloVarios()
-        Dim dtsHistorico As New DataSet
         Dim DtsPrincipal As New DataSet
         Dim CriterioArticulo As String
 

@@ -14,7 +14,6 @@ Partial Public Class frmArticulos
     ''' </summary>
     Private Sub CargarDatosCombinacionNivelesSaldo(ByVal Columna As Integer, ByVal Fila As Integer)
         If Fila < 0 Then Exit Sub
-        Dim dtNiveles As New DataTable
 
         Dim Dialogo As New dlgNivelesSaldoCombinacion
         Dialogo.Owner = Me

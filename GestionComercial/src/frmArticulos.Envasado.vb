@@ -461,7 +461,6 @@ Partial Public Class frmArticulos
 
     Private Sub btnBuscarProveedor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarProveedor.Click
         Dim dl As New dlgBuscador
-        Dim ds As New DataSet
 
         dl.Owner = Me
         dl.TipoBuscador = dlgBuscador.Buscadores.Proveedores

@@ -24,11 +24,9 @@ Partial Public Class frmArticulos
     ''' size and colour in all of them.
     ''' </summary>
     Private Sub GeneraTablasCombinaciones(ByVal NArticulo As String, ByVal UsarTallas As Boolean)
-        Dim dsArticulos As New DataSet
         Dim dtTallas As DataTable = clsDatosArticulo.CargarTablaTallas(NArticulo)
         Dim dtColores As DataTable = clsDatosArticulo.CargarTablaColores(NArticulo)
 
-        Dim dt As New DataTable
         Dim Col As Integer
         Dim dr As DataRow
         Dim dr2, drPrecios, drMatPrimas, drMedidas, drFT, drEscandallo, drNivelesSaldo As DataGridViewRow

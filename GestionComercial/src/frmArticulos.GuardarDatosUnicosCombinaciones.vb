@@ -10,13 +10,11 @@ Partial Class frmArticulos
         Dim dtCombinaciones As New DataTable
         dtCombinaciones = clsDatosArticulo.CargarTablaCombinaciones(txtCodigo.Text)
 
-        Dim drCombinacionesAgregada As DataRow
 
         Dim Talla As String
         Dim Color As String
         Dim NombreAtributo As String
         Dim dr As DataRow
-        Dim drCombinaciones As DataRow
 
         If Me.ckTallaColor.Checked = False Then
             ' Without per-variant data, references are always cleared and rewritten from the grids
@@ -160,7 +158,6 @@ Partial Class frmArticulos
         End If
 
         If Me.rbFTUnica.Checked = True Then
-            Dim dtCaracteristicas As New DataSet
             EjecutaSQL("Delete from CaracteristicasArticulosCompraVenta where nArticulo='" & TextoSql(Me.txtCodigo.Text) & "'")
             For Each dr In dtCombinaciones.Rows
                 Talla = ExtraeCampo(dr.Item("Talla"))
@@ -203,7 +200,6 @@ Partial Class frmArticulos
         ' Cost breakdown lines follow the single-price option, not a separate one. They are
         ' rebuilt together with costs and tariffs.
         If Me.rbPrecioUnico.Checked = True Then
-            Dim dtEscandallos As New DataSet
             EjecutaSQL("Delete from EscandallosArticulos where nArticulo='" & TextoSql(Me.txtCodigo.Text) & "'")
             For Each dr In dtCombinaciones.Rows
                 Talla = ExtraeCampo(dr.Item("Talla"))

@@ -26,7 +26,6 @@ Partial Public Class frmArticulos
 	''' </summary>
 	Private Sub GeneraTablaCombinacionesNivelesSaldo()
 		If Not IsNumeric(txtCodigo.Text) Then Exit Sub
-		Dim NewTable As New DataTable()
 		For Each fila As DataGridViewRow In dgCombinacionesNivelesSaldo.Rows
 			For Each celda As DataGridViewCell In fila.Cells
 				If celda.ColumnIndex > 0 Then

@@ -87,7 +87,6 @@ Partial Public Class frmArticulos
 
 
         Dim dlgBusqueda As New dlgBuscadorArticulos
-        Dim dt As New DataSet
 
         dlgBusqueda.Owner = Me
         dlgBusqueda.ShowDialog()

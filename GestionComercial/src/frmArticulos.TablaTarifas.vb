@@ -146,7 +146,6 @@ Partial Public Class frmArticulos
     End Sub
 
     Private Sub CalcularPrecioFilaTarifasCoste(ByVal Fila As Integer)
-        Dim dtTemp As New Data.DataTable
         Dim PrecioCoste As Decimal = TextoNumerico(txtPrecioCoste.Text, "0", -1, False)
         Dim Beneficio As Decimal = TextoNumerico(dgTarifas(cBeneficioDivisaTarifa.Name, Fila).Value, "0", -1, False)
         ' The entered amount is added to the cost, so a profit of 40 on a cost of 60 gives a price
@@ -176,7 +175,6 @@ Partial Public Class frmArticulos
     End Sub
 
     Private Sub CalcularPrecioFilaTarifasCoste2(ByVal Fila As Integer)
-        Dim dtTemp As New Data.DataTable
         Dim PrecioCoste As Decimal = TextoNumerico(txtPrecioCoste.Text, "0", -1, False)
         Dim PorcBeneficio As Decimal = TextoNumerico(dgTarifas(cBeneficioPorcTarifa.Name, Fila).Value, "0", -1, False)
         Dim PrecioFinal As Decimal
@@ -259,7 +257,6 @@ Partial Public Class frmArticulos
         ' This commits any cell still being edited before rows are inserted.
         dgComposicion.EndEdit()
         Dim Dialogo As New dlgBuscadorArticulos
-        Dim dsCombinaciones As New DataSet
         Dialogo.Owner = Me
         Dialogo.SinCompuestos = True
         Dialogo.ShowDialog()

@@ -191,7 +191,6 @@ Partial Public Class frmArticulos
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim Resultados As DataSet = New DataSet()
-        Dim Resultados2 As DataSet = New DataSet()
         Dim WCliente As String
         Dim WFecha As String
         Dim WArt As String
