@@ -82,7 +82,6 @@ Partial Public Class dlgDetalleAlbaranEntrada
                 Select Case TipoVto
 
                     Case 0  'Fechas Fijas
-                        'BUGS 88
                         If Desde.Month = MesNoPago Then
                             Desde = Desde.AddMonths(1)
                         End If
@@ -100,7 +99,6 @@ Partial Public Class dlgDetalleAlbaranEntrada
                             ' Without payment days, the due date is simply the delivery date plus
                             ' Dias days.
                             NFecha = Desde.AddDays(CInt(TextoNumerico(Dias, "0", -1, False)))
-                            'BUGS 88
                             If NFecha.Month = MesNoPago Then
                                 NFecha = NFecha.AddMonths(1)
                             End If
@@ -142,7 +140,6 @@ Partial Public Class dlgDetalleAlbaranEntrada
                                 End While
                                 Desde = DiaPago1 & "/" & Desde.Month & "/" & Desde.Year
                             End If
-                            'BUGS 88
                             If Desde.Month = MesNoPago Then
                                 Desde = Desde.AddMonths(1)
                             End If
@@ -206,7 +203,6 @@ Partial Public Class dlgDetalleAlbaranEntrada
                                     End If
 
                                     If Vencimiento < NumVtos - 1 Then
-                                        'BUGS 88
                                         If NFecha.Month = MesNoPago Then
                                             NFecha = NFecha.AddMonths(1)
                                         End If
@@ -219,7 +215,6 @@ Partial Public Class dlgDetalleAlbaranEntrada
                                         dgVencimientos.Rows(UltInsV).Cells(cTotal.Name).Value = Math.Round(ImporteTotal / NumVtos, 2, MidpointRounding.AwayFromZero)
                                         dgVencimientos.Rows(UltInsV).Cells(cClase.Name).Value = Clase
                                     Else
-                                        'BUGS 88
                                         If NFecha.Month = MesNoPago Then
                                             NFecha = NFecha.AddMonths(1)
                                         End If
@@ -290,7 +285,6 @@ Partial Public Class dlgDetalleAlbaranEntrada
                                     End If
 
                                     If Vencimiento < NumVtos - 1 Then
-                                        'BUGS 88
                                         If NFecha.Month = MesNoPago Then
                                             NFecha = NFecha.AddMonths(1)
                                         End If
@@ -300,7 +294,6 @@ Partial Public Class dlgDetalleAlbaranEntrada
                                         dgVencimientos.Rows(UltInsV).Cells(cTotal.Name).Value = Math.Round(ImporteTotal / NumVtos, 2, MidpointRounding.AwayFromZero)
                                         dgVencimientos.Rows(UltInsV).Cells(cClase.Name).Value = Clase
                                     Else
-                                        'BUGS 88
                                         If NFecha.Month = MesNoPago Then
                                             NFecha = NFecha.AddMonths(1)
                                         End If
