@@ -21,12 +21,12 @@ Public Class dlgConfigMySQL
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub dlgConfigSQL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgConfigMySQL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CambiarEstilo(Me)
         LeerRegistro()
     End Sub
 
-    Private Sub dlgConfigSQL_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgConfigMySQL_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview is on, so Enter is seen here from any focused control.
         If e.KeyCode = Keys.Enter Then SendEnter(Me)
     End Sub

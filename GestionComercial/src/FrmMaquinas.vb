@@ -173,7 +173,7 @@ Public Class frmMaquinas
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub frmTablasAuxiliares_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmMaquinas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.F2
                 btnNuevo.PerformClick()

@@ -139,7 +139,7 @@ Public Class frmPrincipal
     ''' <summary>
     ''' The right-hand panel with the news and logo is shown only when no child window is active.
     ''' </summary>
-    Private Sub MainForm_MdiChildActivate(ByVal sender As Object, ByVal e As EventArgs) Handles Me.MdiChildActivate
+    Private Sub frmPrincipal_MdiChildActivate(ByVal sender As Object, ByVal e As EventArgs) Handles Me.MdiChildActivate
         If ActiveMdiChild Is Nothing Then
             PanelDerecha.Visible = True
         Else

@@ -38,7 +38,7 @@ Public Class dlgAbrirTipo
         End Select
     End Sub
 
-    Private Sub dlgBuscarCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgAbrirTipo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CambiarEstilo(Me)
         Codigo = ""
         OpcionNom.Checked = True
@@ -85,7 +85,7 @@ Public Class dlgAbrirTipo
     ''' KeyPreview is on, so these shortcuts work from any control. Keys pressed with Shift are
     ''' ignored.
     ''' </summary>
-    Private Sub dlgBuscarCliente_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgAbrirTipo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim Boton As ToolBarButton = Nothing
         If e.Shift = False Then
             Select Case e.KeyCode

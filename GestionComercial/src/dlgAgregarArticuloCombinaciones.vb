@@ -247,7 +247,7 @@ Public Class dlgAgregarArticuloCombinaciones
         Me.Close()
     End Sub
 
-    Private Sub dlgAgregarArticulo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgAgregarArticuloCombinaciones_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CargarDatosArticulo(NArticulo)
         ' Without the warehouse module, the aisle, row and height columns are hidden by giving
         ' them zero width.
@@ -262,7 +262,7 @@ Public Class dlgAgregarArticuloCombinaciones
         End If
     End Sub
 
-    Private Sub dlgAgregarArticulo_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgAgregarArticuloCombinaciones_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim Boton As ToolBarButton = Nothing
 
         ' Keys pressed with Shift held are ignored. Escape closes the modal dialog, which then

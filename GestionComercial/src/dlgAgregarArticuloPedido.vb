@@ -273,7 +273,7 @@ Public Class dlgAgregarArticuloPedido
     ''' <summary>
     ''' Any other owner keeps the designer title.
     ''' </summary>
-    Private Sub dlgAgregarArticulo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgAgregarArticuloPedido_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Owner.Name = "frmDetalleAlbaran" Then
             Me.Text = "Agregar Articulo Albarán"
         ElseIf Owner.Name = "frmDetalleFactura" Then
@@ -378,7 +378,7 @@ Public Class dlgAgregarArticuloPedido
     ''' <summary>
     ''' KeyPreview lets the form see these keys first. Escape closes without setting Ok.
     ''' </summary>
-    Private Sub dlgAgregarArticulo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgAgregarArticuloPedido_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim ToolBarButton2 As System.Windows.Forms.ToolBarButton = Nothing
         If Not (e.Shift) Then
             Select Case e.KeyCode

@@ -110,11 +110,11 @@ Public Class dlgAgregarMateriasPrimasCombinaciones
 
     End Sub
 
-    Private Sub dlgAgregarArticulo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgAgregarMateriasPrimasCombinaciones_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call GeneraTablaColores()
 
     End Sub
-    Private Sub dlgAgregarArticulo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgAgregarMateriasPrimasCombinaciones_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim boTemp As ToolBarButton = Nothing
         ' Key combinations with Shift are left to the focused control.
         If Not e.Shift Then

@@ -22,7 +22,7 @@ Public Class dlgAgregarUbicacionStock
         End If
     End Sub
 
-    Private Sub dlgSeleccionarSitioAlmacen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgAgregarUbicacionStock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If moduloAlmacen = True Then
             PanelUbicacion.Visible = True
         Else

@@ -7,12 +7,12 @@ Public Class dlgAgregarUbicacionStockTerminalAlmacen
     Public NAlmacen, NomAlmacen, Pasillo, Hilera, Altura As String
     Public BloqueoEntradas, BloqueoSalidas As Boolean
     
-    Private Sub dlgAgregarUbicacionStock_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgAgregarUbicacionStockTerminalAlmacen_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview is on, so the form sees Enter before the focused control does.
         If (e.KeyCode = Keys.Enter) Then SendEnter(Me) : Exit Sub
     End Sub
 
-    Private Sub dlgSeleccionarSitioAlmacen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgAgregarUbicacionStockTerminalAlmacen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If moduloAlmacen Then
             PanelUbicacion.Visible = True

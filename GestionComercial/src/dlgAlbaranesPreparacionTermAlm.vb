@@ -3,7 +3,7 @@ Public Class dlgAlbaranesPreparacionTermAlm
     ''' <summary>
     ''' KeyPreview is on, so Enter reaches the form before the grid and always confirms the dialog.
     ''' </summary>
-    Private Sub dlgCantidadMover_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgAlbaranesPreparacionTermAlm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter
                 btnAceptar.PerformClick()

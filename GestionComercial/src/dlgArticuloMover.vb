@@ -19,7 +19,7 @@ Public Class dlgArticuloMover
     Public Altura As String
 
 
-    Private Sub dlgArticuloInventario_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgArticuloMover_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' And binds tighter than Or, so F21/F22 cancel and accept unless ModoPda2 is set, where
         ' Escape and Enter do instead. KeyPreview lets the form see them before txtStock.
         If Not ModuloComun.ModoPda2 And e.KeyCode = Keys.F21 Or ModuloComun.ModoPda2 And e.KeyCode = Keys.Escape Then
@@ -59,7 +59,7 @@ Public Class dlgArticuloMover
         Me.Close()
     End Sub
 
-    Private Sub dlgArticuloInventario_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgArticuloMover_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim dsArticulo As DataSet
 
         lbArticulo.Tag = NArticulo

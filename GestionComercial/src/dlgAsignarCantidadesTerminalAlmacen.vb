@@ -25,7 +25,7 @@ Public Class dlgAsignarCantidadesTerminalAlmacen
         Me.Close()
     End Sub
 
-    Private Sub dlgAñadirTallasColores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgAsignarCantidadesTerminalAlmacen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The pasillo, hilera and altura columns appear only when moduloAlmacen is set. They are
         ' still filled and still used to match locations when hidden.
         If moduloAlmacen Then

@@ -19,7 +19,7 @@ Public Class dlgAsignarValoresRoyalties
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
-    Private Sub dlgAñadirTallasColores_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgAsignarValoresRoyalties_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         cbTipo.DisplayMember = "Tipo"
         cbTipo.ValueMember = "NTipo"

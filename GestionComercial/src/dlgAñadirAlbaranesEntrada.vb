@@ -53,7 +53,7 @@ Public Class dlgAñadirAlbaranesEntrada
         Me.Close()
     End Sub
 
-    Private Sub dlgAñadirAlbaranes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgAñadirAlbaranesEntrada_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Datos As New DataSet
 
         ' Single quotes in NProveedor are doubled so the value stays inside the SQL string

@@ -49,7 +49,7 @@ Public Class dlgAñadirArticuloBultoPreparacionTermAlm
         End If
     End Sub
 
-    Private Sub dlgAñadirTallasColores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgAñadirArticuloBultoPreparacionTermAlm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Size and colour stay filled and copied even when hidden.
         If moduloSinTallaColor Then

@@ -16,7 +16,7 @@ Public Class dlgAñadirColores
         End If
     End Sub
 
-    Private Sub dlgAñadirTallasColores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgAñadirColores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Cargando = False
     End Sub
 

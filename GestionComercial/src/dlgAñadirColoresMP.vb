@@ -17,7 +17,7 @@ Public Class dlgAñadirColoresMP
         End If
     End Sub
 
-    Private Sub dlgAñadirTallasColores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgAñadirColoresMP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Cargando = False
     End Sub
 

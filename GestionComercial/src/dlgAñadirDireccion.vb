@@ -36,7 +36,7 @@ Public Class dlgAñadirDireccion
     ''' The order matters: each SelectedValue assignment fires SelectedIndexChanged, which reloads
     ''' the next list down, so country must be set before province and province before town.
     ''' </summary>
-    Private Sub dlgExcepcionCliente_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgAñadirDireccion_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CargarComboPaises()
         Application.DoEvents()
         If NPais <> "" Then cbPais.SelectedValue = NPais
@@ -137,7 +137,7 @@ Public Class dlgAñadirDireccion
     ''' <summary>
     ''' ControlBox is off, so Escape routed to the cancel button is the keyboard way out.
     ''' </summary>
-    Private Sub dlgExcepcionCliente_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgAñadirDireccion_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter
                 SendEnter(Me)

@@ -11,7 +11,7 @@ Public Class dlgAñadirFiltroListadoDiseñado
     ''' </summary>
     Public ValorFiltroInactivo As String = "1=1"
 
-    Private Sub dlgAñadirContacto_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub dlgAñadirFiltroListadoDiseñado_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
 
         If e.KeyChar = Convert.ToChar(13) Then ' Convierte Enter pulsado a Tab
             If Me.ActiveControl.Name = "txtObservaciones" Then Exit Sub
@@ -22,7 +22,7 @@ Public Class dlgAñadirFiltroListadoDiseñado
 
     End Sub
 
-    Private Sub dlgExcepcionCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgAñadirFiltroListadoDiseñado_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         GenerarCombos()
 
@@ -122,7 +122,7 @@ Public Class dlgAñadirFiltroListadoDiseñado
 
     End Sub
 
-    Private Sub dlgExcepcionCliente_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgAñadirFiltroListadoDiseñado_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter
                 ModuloComun.SendEnter(Me)

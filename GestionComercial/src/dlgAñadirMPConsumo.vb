@@ -12,7 +12,7 @@ Public Class dlgAñadirMPConsumo
 
     Private ControlLotes As Boolean
 
-    Private Sub dlgCambioEstadoOrden_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgAñadirMPConsumo_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
 
         ' Office validation uses a smaller font and system colours.

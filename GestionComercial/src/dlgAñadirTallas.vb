@@ -21,7 +21,7 @@ Public Class dlgAñadirTallas
 
     End Sub
 
-    Private Sub dlgAñadirTallasColores_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgAñadirTallas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Load clears Cargando, so every untick after the form opens is checked against movements.
         Cargando = False
     End Sub

@@ -18,7 +18,7 @@ Public Class dlgBaremoDtosComisiones
         Me.Close()
     End Sub
 
-    Private Sub dlgOperacionTarifa_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgBaremoDtosComisiones_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             ' KeyPreview is True, so these keys reach the form before the focused control. Escape
             ' goes through the Cancel button so Ok is cleared the same way.

@@ -17,7 +17,7 @@ Public Class dlgBultosAlbaranEnvioTermAlm
 
 #Region "Eventos del Control"
 
-    Private Sub frmTerminalAlmacen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgBultosAlbaranEnvioTermAlm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Only rows of this delivery note, ordered by package number.
         dv = New DataView(Envio.dtDetalleEnvio, "NAlbaran='" & NAlbaran & "'", "NBulto", DataViewRowState.CurrentRows)
         lbNAlbaran.Text = NAlbaran

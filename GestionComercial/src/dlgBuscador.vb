@@ -122,7 +122,7 @@ Public Class dlgBuscador
     ''' showing the dialog. Codigo is cleared first, so a dialog closed without accepting returns an
     ''' empty code.
     ''' </summary>
-    Private Sub dlgBuscarCliente_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgBuscador_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         If ModoAplicacion = ModosAplicacion.PDA Then
             ' In PDA mode the font and window are smaller, and the hotkey letters are prefixed to
             ' the button captions.
@@ -1063,7 +1063,7 @@ Public Class dlgBuscador
     ''' KeyPreview is on, so this runs before the focused control's own KeyDown. The shortcuts act
     ''' only while Shift is not held.
     ''' </summary>
-    Private Sub dlgBuscarCliente_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgBuscador_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim Boton As ToolBarButton = Nothing
         If e.Shift = 0 Then
 

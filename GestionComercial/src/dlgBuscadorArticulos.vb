@@ -30,7 +30,7 @@ Public Class dlgBuscadorArticulos
     Private Ordenacion As Integer
     Private todos As Boolean
 
-    Private Sub dlgBuscarCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgBuscadorArticulos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' OK stays False unless the user accepts with Aceptar, a double click, or Enter on the
         ' list.
@@ -151,7 +151,7 @@ Public Class dlgBuscadorArticulos
     ''' KeyPreview is on, so these keys reach the form before the focused control. Any key combined
     ''' with Shift is ignored.
     ''' </summary>
-    Private Sub dlgBuscarCliente_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgBuscadorArticulos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim No As System.Windows.Forms.ToolBarButton = Nothing
         If Not e.Shift Then
             Select Case e.KeyCode

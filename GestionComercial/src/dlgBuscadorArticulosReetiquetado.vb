@@ -5,7 +5,7 @@ Public Class dlgBuscadorArticulosReetiquetado
         Filtrar()
     End Sub
 
-    Private Sub dlgUbicacionesArticuloAlmacen_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgBuscadorArticulosReetiquetado_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.Enter Then
             SendEnter(Me)
         ElseIf e.KeyCode = Keys.Escape Then
@@ -14,7 +14,7 @@ Public Class dlgBuscadorArticulosReetiquetado
         End If
     End Sub
 
-    Private Sub dlgUbicacionesArticuloAlmacen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgBuscadorArticulosReetiquetado_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         txtCodBarras.Focus()
         CargaComboTallas("")
         CargaComboColores("")

@@ -19,7 +19,7 @@ Public Class dlgBuscadorArticulosTactil
     Private Ordenacion As Integer
     Private todos As Boolean
 
-    Private Sub dlgBuscarCliente_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgBuscadorArticulosTactil_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' OK starts False so Escape, F4 and closing without Aceptar all report no choice.
         OK = False
         CalculaTotal()
@@ -91,7 +91,7 @@ Public Class dlgBuscadorArticulosTactil
         InicializaTimer()
     End Sub
 
-    Private Sub dlgBuscarCliente_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgBuscadorArticulosTactil_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim objmiembro As ToolBarButton = Nothing
         ' Keys pressed with Shift held are ignored. KeyPreview is on, so this runs before the
         ' focused control sees the key.

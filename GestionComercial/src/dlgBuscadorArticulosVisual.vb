@@ -36,7 +36,7 @@ Public Class dlgBuscadorArticulosVisual
     ''' </summary>
     Public CombinacionesSeleccionadas As New dsAplicacion.CombinacionesArticuloVariosDataTable
 
-    Private Sub dlgBuscarCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgBuscadorArticulosVisual_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim DTConfRepre As New DataTable
         OK = False
         CalculaTotal()
@@ -374,7 +374,7 @@ Public Class dlgBuscadorArticulosVisual
         FormatoTextBox(sender, 1)
     End Sub
 
-    Private Sub dlgBuscarCliente_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgBuscadorArticulosVisual_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim btn As ToolBarButton = Nothing
         If Not e.Shift Then
             Select Case e.KeyCode

@@ -34,7 +34,7 @@ Public Class dlgCalidades
     ''' <summary>
     ''' KeyPreview is on, so these shortcuts fire whichever control has focus.
     ''' </summary>
-    Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgCalidades_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim oControl As ToolStripButton = Nothing
 
         ' While Shift is held, all shortcuts are ignored.
@@ -90,7 +90,7 @@ Public Class dlgCalidades
         End If
     End Sub
 
-    Private Sub dlgColores_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgCalidades_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Bloquear()
         ' Ok stays False unless a save or a double-click returns a quality.
         Ok = False

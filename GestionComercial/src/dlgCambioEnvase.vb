@@ -14,7 +14,7 @@ Public Class dlgCambioEnvase
     Public dtEnvases As DataTable
     Dim texto As DataGridViewTextBoxEditingControl
 
-    Private Sub dlgCambioEstadoOrden_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgCambioEnvase_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Office mode swaps the large touch fonts for small ones and unlocks the quantity column
         ' for typing.

@@ -142,7 +142,7 @@ Public Class dlgCambioEstadoUnidades
             ObtenerNombreProceso = ModuloComun.ExtraeCampo(dt.Rows(0).Item("Nombre"))
         End If
     End Function
-    Private Sub dlgValidacionUnidades_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgCambioEstadoUnidades_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim m_OrdenProduccion As New clsOrdenProduccion(NOrden)
         ' These locals hide the public fields of the same name inside Load. The fields are filled
         ' only in Aceptar.

@@ -38,7 +38,7 @@ Public Class dlgCambioIvaClientesProveedoresArticulosMasivo
         End If
     End Sub
 
-    Private Sub dlgCambioIvaClientesMasivo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgCambioIvaClientesProveedoresArticulosMasivo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CargarCombos()
 
         cbOrigen.SelectedIndex = 0

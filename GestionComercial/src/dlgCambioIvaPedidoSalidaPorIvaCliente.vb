@@ -90,7 +90,7 @@ Public Class dlgCambioIvaPedidoSalidaPorIvaCliente
         Me.Close()
     End Sub
 
-    Private Sub dlgCambioIvaClientesMasivo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgCambioIvaPedidoSalidaPorIvaCliente_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Tabla.AutoGenerateColumns = False
         RedibujaTabla()
     End Sub

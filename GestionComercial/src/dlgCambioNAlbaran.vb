@@ -121,7 +121,7 @@ Public Class dlgCambioNAlbaran
 
 
 
-    Private Sub dlgCambioNFactura_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgCambioNAlbaran_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         lbNAlbaran.Text = Me.NAlbaran
         lbFecha.Text = Me.Fecha
         lbSerie.Text = Mid(Me.NAlbaran, 1, 1)

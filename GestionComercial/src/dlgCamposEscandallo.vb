@@ -37,7 +37,7 @@ Public Class dlgCamposEscandallo
         End Select
     End Sub
 
-    Private Sub dlgContactosCliente_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgCamposEscandallo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Setting cbTipo to index 0 fires cbTipo_SelectedIndexChanged, which hides pTipos for the
         ' default fixed-value type.
@@ -258,7 +258,7 @@ Public Class dlgCamposEscandallo
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgCamposEscandallo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim bt As ToolBarButton = Nothing
 
         With e

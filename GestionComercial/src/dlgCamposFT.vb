@@ -42,7 +42,7 @@ Public Class dlgCamposFT
         End Select
     End Sub
 
-    Private Sub dlgContactosCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgCamposFT_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Bloquear()
         GeneraTabla()
 
@@ -334,7 +334,7 @@ Public Class dlgCamposFT
     ''' KeyPreview is on, so this runs before the focused control's own KeyDown. Each shortcut acts
     ''' only when its toolbar button is enabled and visible. Keys pressed with Shift are ignored.
     ''' </summary>
-    Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgCamposFT_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         Dim Boton As System.Windows.Forms.ToolBarButton = Nothing
 

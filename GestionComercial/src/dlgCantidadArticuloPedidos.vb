@@ -41,7 +41,7 @@ Public Class dlgCantidadArticuloPedidos
         Me.Close()
     End Sub
 
-    Private Sub dlgAñadirTallasColores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgCantidadArticuloPedidos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim objArticulo As New clsDatosArticulo
 

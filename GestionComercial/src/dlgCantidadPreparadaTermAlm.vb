@@ -27,7 +27,7 @@ Public Class dlgCantidadPreparadaTermAlm
     ''' KeyPreview is set on the form, so Enter and Escape reach it from any control and go through
     ''' the same checks as the buttons.
     ''' </summary>
-    Private Sub dlgCantidadMover_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgCantidadPreparadaTermAlm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter
                 btnAceptar.PerformClick()
@@ -36,7 +36,7 @@ Public Class dlgCantidadPreparadaTermAlm
         End Select
     End Sub
 
-    Private Sub dlgCantidadMover_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgCantidadPreparadaTermAlm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Focus()
 
         ' The lot grid is shown only when both the global lot module and this item's ControlLotes

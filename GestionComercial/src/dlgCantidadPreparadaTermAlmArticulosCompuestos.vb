@@ -19,14 +19,14 @@ Public Class dlgCantidadPreparadaTermAlmArticulosCompuestos
     ''' KeyPreview is set on the form, so Enter and Escape reach here even while the text box has
     ''' focus.
     ''' </summary>
-    Private Sub dlgCantidadMover_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgCantidadPreparadaTermAlmArticulosCompuestos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter : btnAceptar.PerformClick()
             Case Keys.Escape : btnCancelar.PerformClick()
         End Select
     End Sub
 
-    Private Sub dlgCantidadMover_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgCantidadPreparadaTermAlmArticulosCompuestos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Focus()
         txtCantidad.Text = CantidadPreparada.ToString
         ' Selecting the whole text lets the first keystroke replace the loaded quantity.

@@ -4,7 +4,7 @@ Public Class dlgCargarTablaObjetivos
     ''' </summary>
     Public TipoAgrupacion As clsObjetivosVentasRepresentantes.TiposAgrupaciones
 
-    Private Sub dlgActualizarPreciosComisionesPedidos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgCargarTablaObjetivos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         udAño.Value = Now.Year
     End Sub
 

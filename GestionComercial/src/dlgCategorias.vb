@@ -33,7 +33,7 @@ Public Class dlgCategorias
         dlg.Dispose()
     End Sub
 
-    Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgCategorias_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim btn As ToolStripButton = Nothing
 
         ' With Shift held, no shortcut acts. Each key fires only when its toolbar button is
@@ -93,7 +93,7 @@ Public Class dlgCategorias
     ''' Ok starts False so the caller sees no category unless a save or a double-click hands one
     ''' back.
     ''' </summary>
-    Private Sub dlgColores_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgCategorias_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Bloquear()
         Ok = False
         GeneraTabla()

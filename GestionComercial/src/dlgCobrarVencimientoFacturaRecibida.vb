@@ -24,7 +24,7 @@ Public Class dlgCobrarVencimientoFacturaRecibida
         Remesa_Exportación = 5
     End Enum
 
-    Private Sub dlgCobrarVencimiento_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgCobrarVencimientoFacturaRecibida_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Tabla As New DataSet
 
         CargarEntidades()
@@ -156,7 +156,7 @@ Public Class dlgCobrarVencimientoFacturaRecibida
         FormatoTextBox(sender, 6)
     End Sub
 
-    Private Sub dlgCobrarVencimiento_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgCobrarVencimientoFacturaRecibida_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = System.Windows.Forms.Keys.Enter Then
             SendEnter(Me)
         ElseIf e.KeyCode = System.Windows.Forms.Keys.Escape Then

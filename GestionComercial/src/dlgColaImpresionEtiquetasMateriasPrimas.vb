@@ -6,7 +6,7 @@ Public Class dlgColaImpresionEtiquetasMateriasPrimas
             cNLote.Visible = False
         End If
     End Sub
-    Private Sub dlgColaImpresionEtiquetasArticulos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgColaImpresionEtiquetasMateriasPrimas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CargarConfiguracionModulos()
 
         'Añadimos los articulos al Tabla

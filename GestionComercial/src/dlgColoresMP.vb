@@ -41,7 +41,7 @@ Public Class dlgColoresMP
     ''' Each key acts only when its toolbar button is enabled and visible, so the keyboard follows
     ''' the same state as Bloquear and DesBloquear. With Shift held, no key acts.
     ''' </summary>
-    Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgColoresMP_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim ToolBtnClick As ToolStripButton = Nothing
         If Not e.Shift Then
             Select Case e.KeyCode
@@ -96,7 +96,7 @@ Public Class dlgColoresMP
     ''' <summary>
     ''' Ok starts False, so closing without saving or choosing returns nothing to the caller.
     ''' </summary>
-    Private Sub dlgColores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgColoresMP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Bloquear()
         Ok = False
         GeneraTabla()

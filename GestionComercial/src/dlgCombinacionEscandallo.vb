@@ -129,12 +129,12 @@ Public Class dlgCombinacionEscandallo
     End Sub
 
     Private Sub dlgCombinacionEscandallo_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        ' The key must match the one used when loading in dlgCombinacionFT_Load, or the saved
+        ' The key must match the one used when loading in dlgCombinacionEscandallo_Load, or the saved
         ' layout won't be found.
         GuardarEstadoControlesForm(Me, "dlgCombinacionEscandallo")
     End Sub
 
-    Private Sub dlgCombinacionFT_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgCombinacionEscandallo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         CargarEstadoControlesForm(Me, "dlgCombinacionEscandallo")
 

@@ -19,7 +19,7 @@ Public Class dlgConfigEtiqueta
     Public NEtiqueta As String
     Public Ok As Boolean
 
-    Private Sub frmImpresionAlbaran_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgConfigEtiqueta_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CambiarEstilo(Me)
 
         ''colores para el cambio de fila en color

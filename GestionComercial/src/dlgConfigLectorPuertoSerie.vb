@@ -36,14 +36,14 @@ Public Class dlgConfigLectorPuertoSerie
         Me.Close()
     End Sub
 
-    Private Sub dlgConfigComunicacion_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgConfigLectorPuertoSerie_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview is set, so Enter is caught here before the focused control handles it.
         If e.KeyCode = Keys.Enter Then
             SendEnter(Me)
         End If
     End Sub
 
-    Private Sub dlgConfigComunicacion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgConfigLectorPuertoSerie_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
         For i = 0 To IO.Ports.SerialPort.GetPortNames.Length - 1
             cbPuertos.Items.Add(IO.Ports.SerialPort.GetPortNames(i))

@@ -10,7 +10,7 @@ Public Class dlgConfigMetaTags
     '   para poder utilizar la tecla Intro
     '   como tabulador
     '*************************************
-    Private Sub dlgConfigCodificacionArticulos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgConfigMetaTags_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' This only fires while a child control has focus because the designer sets KeyPreview to
         ' True; clearing it stops Enter from moving between combos.
         If e.KeyCode = System.Windows.Forms.Keys.Enter Then
@@ -18,7 +18,7 @@ Public Class dlgConfigMetaTags
         End If
     End Sub
 
-    Private Sub dlgConfigCodificacionArticulos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgConfigMetaTags_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Each stored value is a position in the combo's item list: 0 is "<Ninguno>", 1
         ' "Referencia" and so on up to 9 "Precio". Reordering or inserting items in the designer
         ' changes what every saved setting means. A stored value outside -1..9 makes the

@@ -5,11 +5,11 @@ Partial Public Class dlgConfigRecepcionCorreos
         AddHandler btnAceptar.Click, AddressOf btnAceptar_Click
     End Sub
 
-    Private Sub dlgConfigCorreo_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub dlgConfigRecepcionCorreos_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
        
     End Sub
 
-    Private Sub dlgConfigCorreo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgConfigRecepcionCorreos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The distributor edition only hides these boxes. Their values are still loaded below.
         If VersionRepresentantes = True Then
 

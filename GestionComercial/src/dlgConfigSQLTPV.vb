@@ -23,12 +23,12 @@ Public Class dlgConfigSQLTPV
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub dlgConfigSQL_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgConfigSQLTPV_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CambiarEstilo(Me)
         LeerRegistro()
     End Sub
 
-    Private Sub dlgConfigSQL_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgConfigSQLTPV_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' KeyPreview is on, so Enter reaches this handler from any control.
         If e.KeyCode = Keys.Enter Then SendEnter(Me)
     End Sub

@@ -7,7 +7,7 @@ Imports System.Drawing.Printing
 Public Class dlgConfiguracionTerminalProduccion
     Dim datoslocales As New clsDatosLocales
 
-    Private Sub dlgConfiguracion_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgConfiguracionTerminalProduccion_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         CargarConfigGeneral()
     End Sub
 

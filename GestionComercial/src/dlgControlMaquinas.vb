@@ -19,7 +19,7 @@ Public Class dlgControlMaquinas
         Me.Close()
     End Sub
 
-    Private Sub dlgValidacionOperario_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgControlMaquinas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Only the designer columns are shown. Cells are read by column Name, so each column's
         ' DataPropertyName must match the table returned for the grid.

@@ -23,7 +23,7 @@ Public Class dlgDatosEmpresa
     ''' This receives keys from every child control because KeyPreview is True, so Escape cancels
     ''' from any field.
     ''' </summary>
-    Private Sub dlgAñadirImagen_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgDatosEmpresa_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 Me.btnCancelar.PerformClick()
@@ -532,7 +532,7 @@ Public Class dlgDatosEmpresa
 
 #End Region
 
-    Private Sub dlgAñadirImagen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgDatosEmpresa_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The country list must be loaded before CargaDatos so that assigning SelectedValue finds
         ' the stored code. Its SelectedIndex = 0 also triggers the province and town lists to
         ' load.

@@ -75,7 +75,7 @@ Public Class dlgDetalleArticulosBultosPreparacionTermAlm
     ''' Starts on the highest package of this client or order. Setting txtBulto raises TextChanged,
     ''' which fills the grid.
     ''' </summary>
-    Private Sub dlgAñadirTallasColores_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgDetalleArticulosBultosPreparacionTermAlm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Size and colour are only hidden. They are still stored and used for matching.
         If moduloSinTallaColor Then cTalla.Visible = False : cColor.Visible = False
 

@@ -8,7 +8,7 @@ Public Class dlgDetalleBultosPreparacionTermAlm
     ''' <summary>
     ''' Reaches the form because KeyPreview is True. Enter confirms and Escape cancels.
     ''' </summary>
-    Private Sub dlgCantidadMover_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgDetalleBultosPreparacionTermAlm_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter
                 btnAceptar.PerformClick()
@@ -20,7 +20,7 @@ Public Class dlgDetalleBultosPreparacionTermAlm
 
 
 
-    Private Sub dlgCantidadMover_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgDetalleBultosPreparacionTermAlm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Call CargaValoresPredeterminados()
 
         lbNPreparacion.Text = PreparacionPedidos.NPreparacion

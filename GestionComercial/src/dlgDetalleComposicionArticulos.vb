@@ -8,7 +8,7 @@ Public Class dlgDetalleComposicionArticulos
     Public PreparacionAC As clsPreparacionArticulosCompuestos
     Public CantidadPreparada As Double
 
-    Private Sub dlgCantidadMover_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgDetalleComposicionArticulos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         'Evento keydown de la pantalla, captura las teclas ENTER y ESC para que el usuario pueda
         'moverse con ellas entre las distinas opciones
         Select Case e.KeyCode
@@ -21,7 +21,7 @@ Public Class dlgDetalleComposicionArticulos
         End Select
     End Sub
 
-    Private Sub dlgCantidadMover_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgDetalleComposicionArticulos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Unless FilaArticulo is set, the dialog stays empty and the scanner timer never starts.
         ' PreparacionAC must be set along with it, and the row needs cArticulo, cUbicacion and
         ' cNArticulo cells.

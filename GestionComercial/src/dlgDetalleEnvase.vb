@@ -16,7 +16,7 @@ Public Class dlgDetalleEnvase
         Me.Close()
     End Sub
 
-    Private Sub dlgValidacionOperario_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgDetalleEnvase_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If OcultarNivelesSaldo Then
             dgDetalleEnvase.DataSource = clsOrdenProduccion.ObtenerNivelOKDesechar(False)
         Else

@@ -13,7 +13,7 @@ Public Class dlgDetalleEstadisticasMaquinas
         Me.Close()
     End Sub
 
-    Private Sub dlgDetalleEstadisticasOperario_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgDetalleEstadisticasMaquinas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Must precede DataSource, or a column is added for every table field besides the designer
         ' ones.
         dgEntradasSalidasOperario.AutoGenerateColumns = False

@@ -12,7 +12,7 @@ Public Class dlgDetalleProcesoExternoMateriaPrima
     Public Color As String
 
 
-    Private Sub dlgCambioEstadoOrden_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgDetalleProcesoExternoMateriaPrima_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         lbMateriaPrima.Text = MateriaPrima
         lbColor.Text = Color

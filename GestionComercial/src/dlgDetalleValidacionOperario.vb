@@ -9,7 +9,7 @@ Public Class dlgDetalleValidacionOperario
         Me.Close()
     End Sub
 
-    Private Sub dlgValidacionOperario_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgDetalleValidacionOperario_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim tb As New DataTable
         'cargo el operario
         ConsultaSQL("SELECT * FROM Operarios WHERE NOperario='" & NOperario & "'", tb, -1)

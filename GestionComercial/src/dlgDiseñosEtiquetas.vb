@@ -12,7 +12,7 @@ Public Class dlgDiseñosEtiquetas
 
     Public diseño As New clsDiseñosEtiquetas
 
-    Private Sub dlgDiseñosImpresiones_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgDiseñosEtiquetas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Shortcuts are ignored while Shift is held.
         If Not e.Shift Then
             Select Case e.KeyCode
@@ -97,7 +97,7 @@ Public Class dlgDiseñosEtiquetas
         diseño.TablaDocumentos2 = dgDiseños
     End Sub
 
-    Private Sub dlgDiseñosImpresiones_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgDiseñosEtiquetas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Start in view mode with no changes saved.
         Habilitar(False)
         Ok = False

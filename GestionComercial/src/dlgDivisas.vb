@@ -2,7 +2,7 @@ Public Class dlgDivisas
     Public Ok As Boolean
     Public Divisa As New clsDivisa
 
-    Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgDivisas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' Shortcuts are ignored while Shift is held.
         If Not e.Shift Then
             Select Case e.KeyCode
@@ -34,7 +34,7 @@ Public Class dlgDivisas
         End If
     End Sub
 
-    Private Sub dlgColores_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgDivisas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Habilitar(False)
         Ok = False
         GeneraTabla()

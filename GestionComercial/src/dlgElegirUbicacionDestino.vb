@@ -26,11 +26,11 @@ Public Class dlgElegirUbicacionDestino
 Public movimiento As Boolean
 
    
-    Private Sub dlgAgregarUbicacionStock_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgElegirUbicacionDestino_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.Enter Then SendEnter(Me)
     End Sub
 
-    Private Sub dlgSeleccionarSitioAlmacen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgElegirUbicacionDestino_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         If moduloAlmacen Then
             PanelUbicacion.Visible = True
         Else

@@ -16,7 +16,7 @@ Public Class dlgElegirUbicacionDestinoPDA
     Public LeyendoCodigo As Boolean
     Private buffer As String = ""
 
-    Private Sub dlgAgregarUbicacionStock_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgElegirUbicacionDestinoPDA_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' And binds tighter than Or, so this reads (not PDA2 and F20) or (PDA2, not already
         ' scanning, and Oemplus). In PDA2 mode Oemplus both starts and ends a scan, so Exit Sub
         ' keeps the start key from also ending it.
@@ -109,7 +109,7 @@ Public Class dlgElegirUbicacionDestinoPDA
 
     End Sub
 
-    Private Sub dlgSeleccionarSitioAlmacen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgElegirUbicacionDestinoPDA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If moduloAlmacen Then
             PanelUbicacion.Visible = True
         Else

@@ -67,7 +67,7 @@ Public Class dlgEntidadesBancarias
 
     End Sub
 
-    Private Sub dlgContactosCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgEntidadesBancarias_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Bloquear()
         GeneraTabla()
@@ -376,7 +376,7 @@ Public Class dlgEntidadesBancarias
     ''' shortcut runs only when its toolbar button is enabled and visible, mirroring the toolbar
     ''' state. Any combination with Shift is ignored.
     ''' </summary>
-    Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgEntidadesBancarias_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         Dim btnClick As ToolBarButton = Nothing
 

@@ -50,7 +50,7 @@ Public Class dlgEntidadesEmisoras
         dlg.Dispose()
     End Sub
 
-    Private Sub dlgEntidadesBancarias_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub dlgEntidadesEmisoras_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' KeyPreview is on, so the form sees Enter first. Enter is swallowed everywhere except the
         ' multiline notes field, where it must insert a line break.
         If e.KeyChar = Convert.ToChar(Keys.Return) Then              'si se pulsa el ENTER, se anula la tecla
@@ -63,7 +63,7 @@ Public Class dlgEntidadesEmisoras
     ''' <summary>
     ''' Locking first makes the dialog open in browse mode before the list is filled.
     ''' </summary>
-    Private Sub dlgContactosCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgEntidadesEmisoras_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Bloquear()
         GeneraTabla()
 
@@ -297,7 +297,7 @@ Public Class dlgEntidadesEmisoras
     End Sub
 
     ' Teclas de funcion
-    Private Sub dlgContactosPro_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgEntidadesEmisoras_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim btn As ToolBarButton = Nothing
 
         ' Shortcuts with Shift are ignored. Each key checks its toolbar button's Enabled and

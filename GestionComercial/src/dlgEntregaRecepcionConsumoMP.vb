@@ -24,7 +24,7 @@ Public Class dlgEntregaRecepcionConsumoMP
     ''' </summary>
     Public dtMateriasPrimas As DataTable
 
-    Private Sub dlgCambioEstadoOrden_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgEntregaRecepcionConsumoMP_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ConfiguracionVersionModulos()
 
         If ValidacionOficina = True Then

@@ -80,7 +80,7 @@ Public Class dlgFpago
         dlg.Dispose()
     End Sub
 
-    Private Sub dlfFPago_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgFpago_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Formularios asociados a tablas maestras
         'Genera el listado de Formas de pago
         Me.Ok = False

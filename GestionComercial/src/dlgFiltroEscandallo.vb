@@ -31,7 +31,7 @@ Public Class dlgFiltroEscandallo
 
 #End Region
 
-    Private Sub dlgBuscarCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgFiltroEscandallo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         OK = False
         CalculaTotal()
         txtCodigo.Focus()
@@ -176,7 +176,7 @@ Public Class dlgFiltroEscandallo
     ''' KeyPreview on the form lets these keys arrive before the focused control. Combinations with
     ''' Shift are ignored.
     ''' </summary>
-    Private Sub dlgBuscarCliente_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgFiltroEscandallo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If Not e.Shift Then
             Select Case e.KeyCode
                 ' F4 fills Codigo/Referencia/Nombre but leaves OK False. Only Enter on the list

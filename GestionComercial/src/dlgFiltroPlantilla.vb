@@ -28,7 +28,7 @@ Public Class dlgFiltroPlantilla
     Private todos As Boolean
 
 
-    Private Sub dlgBuscarCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgFiltroPlantilla_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         OK = False
 
@@ -169,7 +169,7 @@ Public Class dlgFiltroPlantilla
     ''' Holding Shift disables these shortcuts. KeyPreview is on, so the form sees keys before the
     ''' focused control.
     ''' </summary>
-    Private Sub dlgBuscarCliente_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgFiltroPlantilla_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If Not e.Shift Then
             Select Case e.KeyCode
                 Case Keys.F4

@@ -89,7 +89,7 @@ Public Class dlgFiltroProveedores
         Me.Close()
     End Sub
 
-    Private Sub dlgFiltroClientes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgFiltroProveedores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         cbOrden.SelectedIndex = 0
     End Sub
 End Class

@@ -28,7 +28,7 @@ Public Class dlgFiltroSeries
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
-    Private Sub dlgFiltroMultiple_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgFiltroSeries_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If SeriesPedidosSalida = True Then
             Dim dtSeriesTabla As DataTable = clsPedidoSalida.CargarTablaSeries()
             AñadirSeriestabla(dtSeriesTabla, dtSeriesLista)

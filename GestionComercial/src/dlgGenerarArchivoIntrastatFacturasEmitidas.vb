@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 
 Public Class dlgGenerarArchivoIntrastatFacturasEmitidas
 
-    Private Sub dlgActualizarPreciosComisionesPedidos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgGenerarArchivoIntrastatFacturasEmitidas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Preselects last month. Setting the index raises cbMes_SelectedIndexChanged, which fills
         ' in the year. In January this picks Diciembre of the previous year.
         cbMes.SelectedIndex = cbMes.FindStringExact(TextoMes(Now.AddMonths(-1).Month))

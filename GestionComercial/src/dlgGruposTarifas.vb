@@ -41,7 +41,7 @@ Public Class dlgGruposTarifas
     ''' button is enabled and visible, so the keyboard follows the same mode as Bloquear and
     ''' DesBloquear. Any key pressed with Shift is ignored.
     ''' </summary>
-    Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgGruposTarifas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         Dim btn As ToolStripButton = Nothing
 
@@ -106,7 +106,7 @@ Public Class dlgGruposTarifas
     ''' <summary>
     ''' Bloquear runs first, so the dialog opens in browse mode.
     ''' </summary>
-    Private Sub dlgColores_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgGruposTarifas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Bloquear()
         Ok = False
         btnAsignarGrupostarifasClientes.Visible = Aplicacion.FuncionamientoGruposTarifas
@@ -451,7 +451,7 @@ Public Class dlgGruposTarifas
     Private Sub txtReferencia_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtReferencia.TextChanged
         FormatoTextBox(sender, 55)
     End Sub
-    Private Sub dlgTarifas_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub dlgGruposTarifas_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Keeps ControlBox off, so the dialog closes only through btnCerrar or Escape.
         ControlBox = False
     End Sub

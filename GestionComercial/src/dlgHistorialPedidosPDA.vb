@@ -17,7 +17,7 @@ Public Class dlgHistorialPedidosPDA
     ''' NPDA must be set by the caller before the form loads, because the terminal is built from it
     ''' before the table is loaded.
     ''' </summary>
-    Private Sub dlgImportarPedidosPDA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgHistorialPedidosPDA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Terminal = New clsTerminalPDARepresentante(Me.NPDA)
         CargarCombos()

@@ -7,7 +7,7 @@ Public Class dlgImportacionArticulos
         Me.Close()
     End Sub
 
-    Private Sub dlgImportacionClientes_Load(sender As Object, e As System.EventArgs) Handles Me.Load
+    Private Sub dlgImportacionArticulos_Load(sender As Object, e As System.EventArgs) Handles Me.Load
         CargaArticulosDestino()
 
     End Sub

@@ -7,7 +7,7 @@ Public Class dlgImportacionDirecciones
 
     End Sub
 
-    Private Sub dlgImportacionClientes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgImportacionDirecciones_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 

@@ -10,7 +10,7 @@ Public Class dlgImportacionEAN
         Close()
     End Sub
     
-    Private Sub dlgImportacionClientes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgImportacionEAN_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
          If moduloSinTallaColor = True Then
             Lista.Columns(3).Visible = False
             Lista.Columns(4).Visible = False

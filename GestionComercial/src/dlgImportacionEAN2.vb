@@ -7,7 +7,7 @@ Public Class dlgImportacionEAN2
         Me.Close()
     End Sub
 
-    Private Sub dlgImportacionClientes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgImportacionEAN2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The size and colour columns are hidden, but their values are still loaded and used by
         ' the import.
         If moduloSinTallaColor Then

@@ -13,7 +13,7 @@ Public Class dlgImportacionFacturasEntradaEDI
     ''' </summary>
     Dim NFactura As String = 1
 
-    Private Sub dlgImportacionEDI_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgImportacionFacturasEntradaEDI_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CargarComboSeries()
         AsignarDatostabla()
 

@@ -8,7 +8,7 @@ Public Class dlgImpresionEnvio
     ''' Only Aceptar sets this True, so check it before reading normal.
     ''' </summary>
     Public ok As Boolean
-    Private Sub dlgImpresion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgImpresionEnvio_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 

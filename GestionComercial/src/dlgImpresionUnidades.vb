@@ -31,7 +31,7 @@ Public Class dlgImpresionUnidades
         Me.Close()
     End Sub
 
-    Private Sub dlgValidacionUnidades_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgImpresionUnidades_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         ' Only the designer columns are shown, matched by DataPropertyName; this must be set
         ' before binding.
         dgUnidades.AutoGenerateColumns = False

@@ -111,7 +111,7 @@ Public Class dlgImprimir
 
 #Region "Codigo de Gestion Comercial"
 
-    Private Sub frmImprimir_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgImprimir_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Barra.Focus()
     End Sub
 

@@ -16,7 +16,7 @@ Public Class dlgImprimirEtiquetasHoja
     Private BufferEtiq2(0) As Etiq
 
 
-    Private Sub dlgImprimirEtiquetas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgImprimirEtiquetasHoja_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CambiarEstilo(Me)
 
         Dim rkApp As RegistryKey = Registry.CurrentUser.OpenSubKey("SOFTWARE\\Quavoria Technology\\GestionComercial\\EtiquetaHoja", True)

@@ -2,7 +2,7 @@ Public Class dlgIncotermIntrastat
     Public Ok As Boolean
     Public Incoterm As New clsIncotermIntrastat
 
-    Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgIncotermIntrastat_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Llama automáticamente al evento Click del botón de la barra de
         ' herramientas asociado:
         If Not e.Shift Then
@@ -35,7 +35,7 @@ Public Class dlgIncotermIntrastat
         End If
     End Sub
 
-    Private Sub dlgColores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgIncotermIntrastat_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The dialog opens in browse mode with Ok set to False.
         Habilitar(False)
         Ok = False

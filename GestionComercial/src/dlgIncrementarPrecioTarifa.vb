@@ -1,6 +1,6 @@
 Public Class dlgIncrementarPrecioTarifa
 
-    Private Sub dlgActualizarPreciosComisionesPedidos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgIncrementarPrecioTarifa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 

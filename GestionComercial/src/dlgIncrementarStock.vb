@@ -77,7 +77,7 @@ Public Class dlgIncrementarStock
     ''' <summary>
     ''' KeyPreview is on, so Escape cancels the same way as the Cancelar button.
     ''' </summary>
-    Private Sub dlgIncrementarPrecios_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgIncrementarStock_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 ok = False
@@ -90,7 +90,7 @@ Public Class dlgIncrementarStock
     ''' <summary>
     ''' Runs before the form is shown, so mostrarMinimos must be set before ShowDialog.
     ''' </summary>
-    Private Sub dlgIncrementarPrecios_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgIncrementarStock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Not mostrarMinimos Then
             txtIncStockMin.Visible = False
             txtStockMin.Visible = False

@@ -31,7 +31,7 @@ Public Class dlgListaBaseDatos
         Me.Close()
     End Sub
 
-    Private Sub lstListaBaseDatos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgListaBaseDatos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'cambio el skin
         ModuloComun.CambiarEstilo(Me)
 

@@ -67,7 +67,7 @@ Public Class dlgLotesPreparacion
         Aceptar()
     End Sub
 
-    Private Sub dlgCantidadPreparada_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgLotesPreparacion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Focus()
         Me.lbUbicacion.Text = Ubicacion
         ' This is set before DataSource so only the designer columns are shown.

@@ -12,12 +12,12 @@ Public Class dlgLotesValidadosMP
 
     Private texto As System.Windows.Forms.DataGridViewTextBoxEditingControl
 
-    Private Sub dlgPesajeMP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub dlgLotesValidadosMP_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Me.tmrLectorCodigosBarras.Stop()
         Me.tmrLectorCodigosBarras.Enabled = False
     End Sub
 
-    Private Sub dlgCambioEstadoOrden_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgLotesValidadosMP_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Obtenemos los datos de la materia prima
         Dim obj As New clsMateriasPrimas(NMateriaPrima)
         Me.lbMateriaPrima.Text = obj.Nombre

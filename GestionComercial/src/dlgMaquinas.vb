@@ -36,7 +36,7 @@ Public Class dlgMaquinas
     End Sub
 
 
-    Private Sub frmMaquinas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgMaquinas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Habilitar(False)
 
         ' Only the two designed columns are shown, bound by name to the Codigo and Nombre columns
@@ -233,7 +233,7 @@ Public Class dlgMaquinas
     ''' KeyPreview is on, so the form sees these keys before the focused control. PerformClick does
     ''' nothing on a disabled button, so each key follows the toolbar state.
     ''' </summary>
-    Private Sub frmTablasAuxiliares_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgMaquinas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.F2
                 btnNuevo.PerformClick()
@@ -295,7 +295,7 @@ Public Class dlgMaquinas
         Eliminar()
     End Sub
 
-    Private Sub frmMaquinas_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub dlgMaquinas_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Keeps the title bar without system buttons after any resize.
         Me.ControlBox = False
     End Sub

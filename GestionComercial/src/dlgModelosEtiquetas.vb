@@ -26,7 +26,7 @@ Public Class dlgModelosEtiquetas
         Busc.Dispose()
     End Sub
 
-    Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgModelosEtiquetas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim Boton As ToolStripButton = Nothing
 
         ' Shortcuts are ignored while Shift is held. Each key acts only if its toolbar button is
@@ -91,7 +91,7 @@ Public Class dlgModelosEtiquetas
     ''' <summary>
     ''' Bloquear runs first so the dialog opens in browse mode with no record being edited.
     ''' </summary>
-    Private Sub dlgColores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgModelosEtiquetas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Bloquear()
         CargaPuertoEtiqueta()
         Ok = False

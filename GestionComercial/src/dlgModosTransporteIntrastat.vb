@@ -2,7 +2,7 @@ Public Class dlgModosTransporteIntrastat
     Public Ok As Boolean
     Public ModoTransporte As New clsModoTransporteIntrastat
 
-    Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgModosTransporteIntrastat_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If Not e.Shift Then
             Select Case e.KeyCode
 
@@ -33,7 +33,7 @@ Public Class dlgModosTransporteIntrastat
         End If
     End Sub
 
-    Private Sub dlgColores_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgModosTransporteIntrastat_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Habilitar(False)
         Ok = False
         GeneraTabla()

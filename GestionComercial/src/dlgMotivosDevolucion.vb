@@ -3,7 +3,7 @@ Public Class dlgMotivosDevolucion
     Public Ok As Boolean
     Public MotivoDevolucion As New clsMotivoDevolucion
 
-    Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgMotivosDevolucion_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Shortcuts are ignored while Shift is held.
         If e.Shift = False Then
             If e.KeyCode = Keys.F2 Then
@@ -31,7 +31,7 @@ Public Class dlgMotivosDevolucion
         End If
     End Sub
 
-    Private Sub dlgColores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgMotivosDevolucion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Habilitar(False)
         Me.Ok = False
 

@@ -162,7 +162,7 @@ Public Class dlgMotivosSaldo
     ''' KeyPreview is on, so these keys reach the form before the focused control. PerformClick does
     ''' nothing while a button is disabled, so shortcuts follow the toolbar state.
     ''' </summary>
-    Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgMotivosSaldo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.F2
                 btnNuevo.PerformClick()
@@ -247,7 +247,7 @@ Public Class dlgMotivosSaldo
         Call Eliminar()
     End Sub
 
-    Private Sub dlgMotivosParo_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub dlgMotivosSaldo_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ' ControlBox stays off, so the dialog closes only through btnCerrar or Escape.
         ControlBox = False
     End Sub

@@ -5,7 +5,7 @@ Public Class dlgNaturalezasTransaccionesIntrastat
 
 #Region "procedimientos del programa"
 
-    Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgNaturalezasTransaccionesIntrastat_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If Not e.Shift Then
             Select Case e.KeyCode
                 Case Keys.F2
@@ -29,7 +29,7 @@ Public Class dlgNaturalezasTransaccionesIntrastat
             End If
     End Sub
 
-    Private Sub dlgColores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgNaturalezasTransaccionesIntrastat_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Habilitar(False)
         ' Ok starts as False each time the window opens.
         Ok = False

@@ -2,7 +2,7 @@ Public Class dlgNavieras
     Public Ok As Boolean
     Public Naviera As New clsNaviera
 
-    Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgNavieras_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         If e.Shift = False Then
             Select Case e.KeyCode
@@ -41,7 +41,7 @@ Public Class dlgNavieras
         End If
     End Sub
 
-    Private Sub dlgColores_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgNavieras_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Habilitar(False)
         Ok = False
         GeneraTabla()

@@ -39,7 +39,7 @@ Public Class dlgNivelesSaldo
     ''' Starts in browse mode with the list filled, so no field is editable until Nuevo or
     ''' Modificar.
     ''' </summary>
-    Private Sub dlgPlantillasProduccion_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgNivelesSaldo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Bloquear()
         GeneraTabla()
     End Sub
@@ -230,7 +230,7 @@ Public Class dlgNivelesSaldo
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgNivelesSaldo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim Boton As System.Windows.Forms.ToolBarButton
 
         Boton = Nothing

@@ -63,7 +63,7 @@ Public Class dlgNivelesSaldoCombinacion
         ModuloComun.FormatoTextBox(sender, 6)
     End Sub
 
-    Private Sub dlgMedidasCombinacion_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgNivelesSaldoCombinacion_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Evento generado en la carga del formulario
         Me.ConfiguracionVersionModulos()
 

@@ -29,7 +29,7 @@ Partial Public Class dlgOperariosPermisos
             End Select
         End With
     End Sub
-    Private Sub dlgContactosCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgOperariosPermisos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Bloquear()
         GeneraTabla()
         GeneraPermisos()
@@ -292,7 +292,7 @@ Partial Public Class dlgOperariosPermisos
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub dlgContactosPro_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgOperariosPermisos_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         Dim Boton As ToolBarButton = Nothing
 
         ' Any shortcut pressed with Shift is ignored. Each key only acts while its toolbar button

@@ -84,7 +84,7 @@ Public Class dlgPaises
         DatosBuscados.Dispose()
     End Sub
 
-    Private Sub dlgContactosCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgPaises_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ConfiguracionVersionModulos()
         Bloquear()
         GeneraTabla()
@@ -312,7 +312,7 @@ Public Class dlgPaises
     ''' enabled and visible, so keyboard and toolbar allow the same actions. Any Shift combination
     ''' is ignored.
     ''' </summary>
-    Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgPaises_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim Btn As ToolBarButton = Nothing
 
         If e.Shift Then

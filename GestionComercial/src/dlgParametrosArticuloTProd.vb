@@ -7,7 +7,7 @@ Public Class dlgParametrosArticuloTProd
     Public IDLineaArtiuculo As Integer
     Public desOrden, numOrden, fechaOrden, Proceso, Articulo, Talla, Color As String
 
-    Private Sub dlgMateriasPrimasOrdenTProd_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgParametrosArticuloTProd_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         lbOrden.Text = numOrden & " - " & desOrden & " - " & fechaOrden
         lbArticulo.Text = Articulo & " - " & Talla & " - " & Color

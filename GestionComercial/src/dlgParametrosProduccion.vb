@@ -29,7 +29,7 @@ Public Class dlgParametrosProduccion
         End Select
     End Sub
 
-    Private Sub dlgCamposProduccion_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgParametrosProduccion_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Bloquear()
 
         CargarUnidadesMedida()
@@ -257,7 +257,7 @@ Public Class dlgParametrosProduccion
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgParametrosProduccion_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim Boton As ToolBarButton = Nothing
 
         If Not e.Shift Then    ' Si no se ha pulsado la tecla SHIFT...

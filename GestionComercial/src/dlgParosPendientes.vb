@@ -9,7 +9,7 @@ Public Class dlgParosPendientes
     ''' </summary>
     Public NMaquina As Integer
 
-    Private Sub dlgColaBobinas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgParosPendientes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         lbNMaquina.Text = NMaquina
 

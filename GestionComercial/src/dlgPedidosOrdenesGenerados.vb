@@ -9,7 +9,7 @@ Public Class dlgPedidosOrdenesGenerados
     Dim dtTablaPedidos As DataTable
     Dim dtTablaOrdenes As DataTable
 
-    Private Sub dlgGenerarPedidosProveedor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgPedidosOrdenesGenerados_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ConfiguracionVersionModulos()
 
         GenerarTablas()

@@ -16,7 +16,7 @@ Public Class dlgPesajeMP
         tmrLectorCodigosBarras.Enabled = False
     End Sub
 
-    Private Sub dlgCambioEstadoOrden_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgPesajeMP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim MateriaPrima As New clsMateriasPrimas(NMateriaPrima)
 
         If ModuloControlLotes And MateriaPrima.ControlLotes Then

@@ -55,7 +55,7 @@ Public Class dlgPlantillasEscandallo
     ''' The form is locked before the list is filled, so it always opens in view mode with no record
     ''' selected.
     ''' </summary>
-    Private Sub dlgContactosCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgPlantillasEscandallo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Bloquear()
         GeneraTabla()
     End Sub
@@ -306,7 +306,7 @@ Public Class dlgPlantillasEscandallo
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgPlantillasEscandallo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim Boton As ToolBarButton = Nothing
 
         ' NOTA: Es preciso poner KeyPreview=True en el formulario

@@ -39,7 +39,7 @@ Public Class dlgPlantillasFT
                 Validar()
         End Select
     End Sub
-    Private Sub dlgContactosCliente_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgPlantillasFT_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Bloquear()
         GeneraTabla()
     End Sub
@@ -211,7 +211,7 @@ Public Class dlgPlantillasFT
     Private Sub txtObservaciones_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         FormatoTextBox(sender, TipoDecimalesTextBox.Texto)
     End Sub
-    Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgPlantillasFT_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim mnuTool As ToolBarButton = Nothing
         ' Shift combinations are ignored. Each shortcut fires only when its toolbar button is
         ' enabled, so keys follow the same state rules as the toolbar.

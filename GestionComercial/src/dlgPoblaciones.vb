@@ -54,7 +54,7 @@ Public Class dlgPoblaciones
 
     End Sub
 
-    Private Sub dlgContactosCliente_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgPoblaciones_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Inicializaciones
         Bloquear()                                          'Estado de Botones
@@ -294,7 +294,7 @@ Public Class dlgPoblaciones
     ''' KeyPreview is on, so the form sees keys first. Each shortcut acts only when its button is
     ''' enabled and visible, matching the toolbar state. Keys pressed with Shift are ignored.
     ''' </summary>
-    Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgPoblaciones_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim Boton As ToolBarButton = Nothing
         If Not e.Shift Then
             Select Case e.KeyCode

@@ -7,7 +7,7 @@ Public Class dlgPrioridadBloqueoAlmacenesEntradasSalidas
     Public dtPrioridadEntradas As New DataTable
     Public dtPrioridadSalidas As New DataTable
 
-    Private Sub dlgPropiedadesUbicacion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgPrioridadBloqueoAlmacenesEntradasSalidas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         cAlmacenEntrada.DataPropertyName = "NAlmacen"
         cBloqueoEntrada.DataPropertyName = "Bloqueo"

@@ -9,7 +9,7 @@ Public Class dlgPrioridadBloqueoAlturasEntradasSalidas
     Public dtPrioridadEntradas As New DataTable
     Public dtPrioridadSalidas As New DataTable
 
-    Private Sub dlgPropiedadesUbicacion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgPrioridadBloqueoAlturasEntradasSalidas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The caller must fill both tables with Altura and Bloqueo columns before showing the
         ' dialog.
         cAlturaEntrada.DataPropertyName = "Altura"

@@ -8,7 +8,7 @@ Public Class dlgProcesoExternoMP
     Public Ok As Boolean
     Public dtMateriasPrimas As DataTable
 
-    Private Sub dlgCambioEstadoOrden_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgProcesoExternoMP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Settear Titulos y Cabeceras
         If Accion = 0 Then

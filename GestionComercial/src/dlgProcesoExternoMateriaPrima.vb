@@ -15,7 +15,7 @@ Public Class dlgProcesoExternoMateriaPrima
     ''' NOrden and IDLinea must be set before the form loads, because Load reads them to fetch the
     ''' raw materials.
     ''' </summary>
-    Private Sub dlgCambioEstadoOrden_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgProcesoExternoMateriaPrima_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'accion = 0 - envio mat. prima
         'accion = 1 - recepcion mat. prima
         If Accion = 0 Then

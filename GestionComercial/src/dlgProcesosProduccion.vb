@@ -19,7 +19,7 @@ Public Class dlgProcesosProduccion
     ''' <summary>
     ''' Starts in the locked browse state, with the list filled from the database.
     ''' </summary>
-    Private Sub dlgContactosCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgProcesosProduccion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Bloquear()
         GeneraTabla()
     End Sub
@@ -181,7 +181,7 @@ Public Class dlgProcesosProduccion
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgProcesosProduccion_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.F2
                 btnNuevo.PerformClick()
@@ -288,7 +288,7 @@ Public Class dlgProcesosProduccion
         Eliminar()
     End Sub
 
-    Private Sub dlgMotivosParo_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub dlgProcesosProduccion_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ' Keeps the title bar free of the close box, so the dialog closes only through Cerrar,
         ' Escape or a selection.
         Me.ControlBox = False

@@ -87,7 +87,7 @@ Partial Public Class dlgProvincias
 
     End Sub
 
-    Private Sub dlgContactosCliente_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgProvincias_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Bloquear()
         GeneraTabla()
@@ -320,7 +320,7 @@ Partial Public Class dlgProvincias
     ''' when its toolbar button is enabled and visible, so keys follow the same state as the
     ''' toolbar. Any key with Shift is ignored.
     ''' </summary>
-    Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgProvincias_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         Dim boton As ToolBarButton = Nothing
 

@@ -3,7 +3,7 @@ Public Class dlgPuertosIntrastat
     Public Ok As Boolean
     Public Puerto As New clsPuertoIntrastat
 
-    Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgPuertosIntrastat_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' Shortcuts fire only without Shift. The form has KeyPreview set, so it sees these keys
         ' before the focused control does.
         If e.Shift = False Then
@@ -35,7 +35,7 @@ Public Class dlgPuertosIntrastat
         End If
     End Sub
 
-    Private Sub dlgColores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgPuertosIntrastat_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call Habilitar(False)
         Me.Ok = False
         Call GeneraTabla()

@@ -7,7 +7,7 @@ Public Class dlgRegimenesEstadisticosIntrastat
     Public Ok As Boolean
     Public Regimen As New clsRegimenEstadisticoIntrastat
 
-    Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgRegimenesEstadisticosIntrastat_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If Not e.Shift Then
             Select Case e.KeyCode
                 Case Keys.F2 ' Nuevo Registro
@@ -33,7 +33,7 @@ Public Class dlgRegimenesEstadisticosIntrastat
         End If
     End Sub
 
-    Private Sub dlgColores_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgRegimenesEstadisticosIntrastat_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         Dim DTablaR As DataTable = clsRegimenEstadisticoIntrastat.CargarTablaTiposRegimenes()
 

@@ -22,7 +22,7 @@ Public Class dlgRepresentantes
     d.Dispose()
   End Sub
 
-  Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+  Private Sub dlgRepresentantes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
     Dim B As ToolStripButton = Nothing
 
     If Not e.Shift Then
@@ -74,7 +74,7 @@ Public Class dlgRepresentantes
     End If
   End Sub
 
-  Private Sub dlgColores_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+  Private Sub dlgRepresentantes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     Bloquear()
     Ok = False
     GeneraTabla()

@@ -192,7 +192,7 @@ Public Class dlgRevisionUnidades
         ok = False
         Me.Close()
     End Sub
-    Private Sub dlgValidacionUnidades_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgRevisionUnidades_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Row order is fixed by the level query: row 0 is green, row 1 is the discard state and
         ' rows 2 onward need a balance reason. At least two rows are required, or the fixed
         ' indexes below throw.

@@ -36,7 +36,7 @@ Public Class dlgSeleccionArticulosSincronizacion
     ''' KeyPreview is on, so this sees every key first. Marking Enter as handled stops the carriage
     ''' return from reaching the focused control.
     ''' </summary>
-    Private Sub dlgOperacionTarifa_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
+    Private Sub dlgSeleccionArticulosSincronizacion_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         If e.KeyChar = Convert.ToChar(13) Then
             If Me.ActiveControl.Name = "txtObservaciones" Then Exit Sub
             e.Handled = True
@@ -52,7 +52,7 @@ Public Class dlgSeleccionArticulosSincronizacion
     ''' <summary>
     ''' Escape goes through the Cancelar button so it takes the same Ok = False path.
     ''' </summary>
-    Private Sub dlgOperacionTarifa_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgSeleccionArticulosSincronizacion_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter
                 SendEnter(Me)

@@ -34,7 +34,7 @@ Public Class dlgSeleccionLoteLineaAlbaranMP
         Me.Close()
     End Sub
 
-    Private Sub dlgSeleccionLoteLineaAlbaran_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgSeleccionLoteLineaAlbaranMP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lbMateriaPrima.Text = MateriaPrima
         lbColor.Text = Color
         lbCantidad.Text = Cantidad

@@ -34,7 +34,7 @@ Public Class dlgSeleccionProcesoValidacion
         Me.Close()
     End Sub
 
-    Private Sub dlgValidacionOperario_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgSeleccionProcesoValidacion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If TerminalProduccion.ActivarLector Then
             '  Activamos la lectura

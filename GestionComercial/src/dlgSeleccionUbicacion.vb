@@ -37,7 +37,7 @@ Public Class dlgSeleccionUbicacion
     Me.Close()
   End Sub
 
-  Private Sub dlgValidacionUnidades_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+  Private Sub dlgSeleccionUbicacion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     CargarConfiguracionModulos()
     lbCantidad.Text = Cantidad
     dgUbicaciones.AutoGenerateColumns = False

@@ -89,7 +89,7 @@ Public Class dlgSeleccionUbicacionArticulosBase
         Close()
     End Sub
 
-    Private Sub dlgValidacionUnidades_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgSeleccionUbicacionArticulosBase_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Only the designer columns are shown; cCantidadBase and cUbicacion have no
         ' DataPropertyName and are filled by hand in GenerarTabla.

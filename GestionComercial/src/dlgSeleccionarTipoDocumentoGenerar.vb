@@ -7,7 +7,7 @@ Public Class dlgSeleccionarTipoDocumentoGenerar
     Public NPedidoOrden As String
     Public Fila As dsAplicacion.ArticulosNecesidadesRow
 
-    Private Sub dlgActualizarPreciosComisionesPedidos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgSeleccionarTipoDocumentoGenerar_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim ds As New DataSet
         If Not moduloProduccion Then
             rbOrden.Visible = False

@@ -22,7 +22,7 @@ Public Class dlgSeleccionarVersionGestion
         End If
     End Sub
 
-    Private Sub dlgSeleccionarVersionTPV_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgSeleccionarVersionGestion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 

@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Public Class dlgSeriesAlbaranSalidaP
 
-    Private Sub dlgSeriesAlbaranes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgSeriesAlbaranSalidaP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Aplicacion.MostrarSeriesOcultas Then chOcultarSerie.Visible = True Else chOcultarSerie.Visible = False
 
         GeneraTabla()
@@ -72,7 +72,7 @@ Public Class dlgSeriesAlbaranSalidaP
         End If
     End Sub
 
-    Private Sub dlgSeriesAlbaranes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgSeriesAlbaranSalidaP_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape : Me.Close()
             Case Keys.F2 : If btnAñadir.Visible And btnAñadir.Enabled Then Call btnAñadir.PerformClick()

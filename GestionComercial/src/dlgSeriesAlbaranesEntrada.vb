@@ -18,7 +18,7 @@ Public Class dlgSeriesAlbaranesEntrada
 
     End Sub
 
-    Private Sub dlgSeriesAlbaranes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgSeriesAlbaranesEntrada_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The hide checkbox is only offered while hidden series are being listed.
         If Aplicacion.MostrarSeriesOcultas Then
@@ -105,7 +105,7 @@ Public Class dlgSeriesAlbaranesEntrada
 
     End Sub
 
-    Private Sub dlgSeriesAlbaranes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgSeriesAlbaranesEntrada_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 Me.Close()

@@ -10,7 +10,7 @@ Imports System.Data.SqlClient
 ''' </summary>
 Public Class dlgSeriesFacturas
 
-    Private Sub dlgSeriesAlbaranes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgSeriesFacturas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The hide option is offered only while the application shows hidden series.
         If ModuloComun.Aplicacion.MostrarSeriesOcultas = True Then
             chOcultarSerie.Visible = True
@@ -109,7 +109,7 @@ Public Class dlgSeriesFacturas
         End If
     End Sub
 
-    Private Sub dlgSeriesAlbaranes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgSeriesFacturas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         Select Case e.KeyCode
             Case Keys.Escape

@@ -1,6 +1,6 @@
 Public Class dlgSeriesFacturasRecibidas
 
-    Private Sub dlgSeriesAlbaranes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgSeriesFacturasRecibidas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If aplicacion.MostrarSeriesOcultas = True Then
             chOcultarSerie.Visible = True
         Else
@@ -76,7 +76,7 @@ Public Class dlgSeriesFacturasRecibidas
         End If
     End Sub
 
-    Private Sub dlgSeriesAlbaranes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgSeriesFacturasRecibidas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 Me.Close()

@@ -4,7 +4,7 @@ Public Class dlgSeriesPedidos
     ''' Visibility of the hide box follows the global flag. The list is built before the IVA and
     ''' design combos are filled.
     ''' </summary>
-    Private Sub dlgSeriesAlbaranes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgSeriesPedidos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Aplicacion.MostrarSeriesOcultas = True Then
             chOcultarSerie.Visible = True
         Else
@@ -91,7 +91,7 @@ Public Class dlgSeriesPedidos
         End If
     End Sub
 
-    Private Sub dlgSeriesAlbaranes_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgSeriesPedidos_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 Me.Close()

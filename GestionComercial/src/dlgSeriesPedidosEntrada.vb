@@ -1,6 +1,6 @@
 Public Class dlgSeriesPedidosEntrada
 
-    Private Sub dlgSeriesAlbaranes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgSeriesPedidosEntrada_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Aplicacion.MostrarSeriesOcultas Then
             chOcultarSerie.Visible = True
         Else
@@ -73,7 +73,7 @@ Public Class dlgSeriesPedidosEntrada
         End If
     End Sub
 
-    Private Sub dlgSeriesAlbaranes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgSeriesPedidosEntrada_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim QueTecla As Keys
         QueTecla = e.KeyCode
 

@@ -1,5 +1,5 @@
 Public Class dlgSeriesPreparacionesArticulosCompuestos
-    Private Sub dlgSeriesAlbaranes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgSeriesPreparacionesArticulosCompuestos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The hide checkbox is only usable while hidden series are being shown, since a hidden
         ' series is otherwise not in the list to select.
         If Aplicacion.MostrarSeriesOcultas = True Then chOcultarSerie.Visible = True Else chOcultarSerie.Visible = False
@@ -75,7 +75,7 @@ Public Class dlgSeriesPreparacionesArticulosCompuestos
     ''' <summary>
     ''' KeyPreview is on, so these shortcuts work whichever control has focus.
     ''' </summary>
-    Private Sub dlgSeriesAlbaranes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgSeriesPreparacionesArticulosCompuestos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 Me.Close()

@@ -1,6 +1,6 @@
 Public Class dlgSeriesPreparacionesPedidos
 
-    Private Sub dlgSeriesAlbaranes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgSeriesPreparacionesPedidos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The hide option is only offered while hidden series are being listed.
         If Aplicacion.MostrarSeriesOcultas = True Then
             Me.chOcultarSerie.Visible = True
@@ -79,7 +79,7 @@ Public Class dlgSeriesPreparacionesPedidos
         End If
     End Sub
 
-    Private Sub dlgSeriesAlbaranes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgSeriesPreparacionesPedidos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 Me.Close()

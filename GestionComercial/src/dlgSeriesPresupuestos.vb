@@ -1,6 +1,6 @@
 Public Class dlgSeriesPresupuestos
 
-    Private Sub dlgSeriesAlbaranes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgSeriesPresupuestos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The flag is application-wide, so the shown-or-hidden choice persists between openings of
         ' this dialog.
@@ -90,7 +90,7 @@ Public Class dlgSeriesPresupuestos
         End If
     End Sub
 
-    Private Sub dlgSeriesAlbaranes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgSeriesPresupuestos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 Me.Close()

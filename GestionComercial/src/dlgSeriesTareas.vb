@@ -8,7 +8,7 @@ Public Class dlgSeriesTareas
     ''' <summary>
     ''' The hide checkbox is offered only while hidden series are shown.
     ''' </summary>
-    Private Sub dlgSeriesOrdenes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgSeriesTareas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Aplicacion.MostrarSeriesOcultas Then
             Me.chOcultarSerie.Visible = True
         Else
@@ -81,7 +81,7 @@ Public Class dlgSeriesTareas
 #End Region
 
 #Region "KeyDown"
-    Private Sub dlgSeriesAlbaranes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgSeriesTareas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 Me.Close()

@@ -11,7 +11,7 @@ Public Class dlgStockInventario
     ''' </summary>
     Public stock As Boolean
 
-    Private Sub dlgNuevoModificar_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgStockInventario_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' KeyPreview is on, so keys 1 and 2 work whatever has focus, even with the stock button
         ' hidden.
         If e.KeyCode = Keys.D1 Then
@@ -24,7 +24,7 @@ Public Class dlgStockInventario
         End If
     End Sub
 
-    Private Sub dlgNuevoModificar_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgStockInventario_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 

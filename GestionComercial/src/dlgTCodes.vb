@@ -44,7 +44,7 @@ Public Class dlgTCodes
     ''' KeyPreview lets the form see keys first. Each shortcut runs only while its toolbar button is
     ''' enabled and visible, so keys and buttons share one state. Keys held with Shift are ignored.
     ''' </summary>
-    Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgTCodes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim oBoton As ToolStripButton = Nothing
 
         If e.Shift = False Then
@@ -122,7 +122,7 @@ Public Class dlgTCodes
     ''' <summary>
     ''' Starts in browse state with nothing returned until a code is saved or picked.
     ''' </summary>
-    Private Sub dlgColores_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgTCodes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Bloquear()
         Ok = False
 

@@ -23,7 +23,7 @@ Public Class dlgTallaColor
         End If
     End Sub
 
-    Private Sub dlgPoblacion_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgTallaColor_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' talla False relabels the dialog for a colour.
         If Not talla Then
             Me.Text = "Color"

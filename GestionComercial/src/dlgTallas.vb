@@ -35,7 +35,7 @@ Public Class dlgTallas
     ''' keyboard and toolbar allow the same actions in each mode. KeyPreview is set, so the form
     ''' sees keys before the focused control does.
     ''' </summary>
-    Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgTallas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim Btn As ToolStripButton = Nothing
 
         If e.Shift = 0 Then
@@ -84,7 +84,7 @@ Public Class dlgTallas
     ''' <summary>
     ''' Ok stays False until a group is handed back to the caller.
     ''' </summary>
-    Private Sub dlgColores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgTallas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Bloquear()
         Ok = False
 

@@ -21,7 +21,7 @@ Public Class dlgTarifasTrans
     Private Sub btnCerrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCerrar.Click
         Me.Close()
     End Sub
-    Private Sub dlgTarifas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgTarifasTrans_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
     Private Sub txtNTransportista_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNTransportista.KeyDown
         Dim rs As New DataSet
@@ -258,7 +258,7 @@ Public Class dlgTarifasTrans
         End If
     End Sub
 
-    Private Sub dlgTarifas_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub dlgTarifasTrans_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ' Keeps the control box hidden even after the window is maximised.
         ControlBox = False
     End Sub

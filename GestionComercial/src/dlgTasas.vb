@@ -25,7 +25,7 @@ Partial Public Class dlgTasas
   ' ----------------------------------------------------------------------------------------
   ' Al cargar el diálogo
   ' ----------------------------------------------------------------------------------------
-  Private Sub dlgContactosCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+  Private Sub dlgTasas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     Bloquear()
     GeneraTabla()
   End Sub
@@ -212,7 +212,7 @@ Partial Public Class dlgTasas
   ' ----------------------------------------------------------------------------------------
   ' Teclas aceleradoras
   ' ----------------------------------------------------------------------------------------
-  Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+  Private Sub dlgTasas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
     ' With KeyPreview on, the form sees these keys first. Shortcuts go through the toolbar buttons
     ' so they follow the buttons' enabled state.
@@ -323,7 +323,7 @@ Partial Public Class dlgTasas
   ' ----------------------------------------------------------------------------------------
   ' Evita que se minimice el formulario
   ' ----------------------------------------------------------------------------------------
-  Private Sub dlgMotivosParo_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+  Private Sub dlgTasas_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
     Me.ControlBox = False
   End Sub
 

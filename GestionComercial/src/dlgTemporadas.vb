@@ -40,7 +40,7 @@ Public Class dlgTemporadas
 
     End Sub
 
-    Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgTemporadas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         Dim btn As ToolStripButton = Nothing
 
@@ -93,7 +93,7 @@ Public Class dlgTemporadas
 
     End Sub
 
-    Private Sub dlgColores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgTemporadas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Bloquear()
         ' Reset so that closing without choosing reports that no season was returned.

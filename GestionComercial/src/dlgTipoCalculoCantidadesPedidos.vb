@@ -1,7 +1,7 @@
 Public Class dlgTipoCalculoCantidadesPedidos
     Public TipoCalculo As clsPedidoSalida.TiposCalculosNecesidadesStock
     Public NPedidoOrden As String
-    Private Sub dlgActualizarPreciosComisionesPedidos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgTipoCalculoCantidadesPedidos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
     End Sub

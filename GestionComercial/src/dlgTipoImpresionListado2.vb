@@ -32,7 +32,7 @@ Public Class dlgTipoImpresionListado2
         Me.Close()
     End Sub
 
-    Private Sub dlgTipoImpresionListado_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgTipoImpresionListado2_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         CargarCombos()
     End Sub
 

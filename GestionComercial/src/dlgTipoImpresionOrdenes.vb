@@ -24,7 +24,7 @@ Public Class dlgTipoImpresionOrdenes
         Me.Close()
     End Sub
 
-    Private Sub dlgTipoImpresionOrdenesn_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgTipoImpresionOrdenes_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Call CargaComboDiseños()
         If ModoAplicacion = ModosAplicacion.PDA Then
             Me.Font = New Font("Tahoma", 7)

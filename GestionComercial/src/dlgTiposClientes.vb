@@ -6,7 +6,7 @@ Public Class dlgTiposClientes
     Dim OrdenarFilas As New ListViewColumnSorter
     Public Origen As Boolean
 
-    Private Sub dlgContactosCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgTiposClientes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Call Bloquear()
         Call GeneraTabla()
@@ -217,7 +217,7 @@ Public Class dlgTiposClientes
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgTiposClientes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
 
             Case Keys.F2
@@ -319,7 +319,7 @@ Public Class dlgTiposClientes
         Call Eliminar()
     End Sub
 
-    Private Sub dlgMotivosParo_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub dlgTiposClientes_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' ControlBox is kept off, as in the designer, so the window closes only through Cerrar or
         ' Escape.
         Me.ControlBox = False

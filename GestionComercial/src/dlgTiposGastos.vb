@@ -57,7 +57,7 @@ Public Class dlgTiposGastos
         dlg.Dispose()
     End Sub
 
-    Private Sub dlgContactosCliente_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgTiposGastos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Bloquear()
         GeneraTabla()
     End Sub
@@ -285,7 +285,7 @@ Public Class dlgTiposGastos
         FormatoTextBox(sender, Formatos.Texto100)
     End Sub
 
-    Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgTiposGastos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim TBB As ToolBarButton = Nothing
 
         ' Shortcut keys act only when their toolbar button is enabled and visible, so keyboard and

@@ -53,7 +53,7 @@ Public Class dlgTiposIVA
         Dialogo.Dispose()
 
     End Sub
-    Private Sub dlgContactosCliente_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub dlgTiposIVA_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Bloquear()
         GeneraTabla()
         Dim Tabla As New DataSet
@@ -294,7 +294,7 @@ Public Class dlgTiposIVA
     ''' KeyPreview lets the form see these keys before the focused control. Keys pressed with Shift
     ''' are ignored.
     ''' </summary>
-    Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgTiposIVA_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.Shift = False Then
             Select Case e.KeyCode
                 Case Keys.F2 : btnNuevo.PerformClick()

@@ -33,7 +33,7 @@ Public Class dlgTiposOperacion
         Buscador.Dispose()
     End Sub
 
-    Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub dlgTiposOperacion_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim btn As ToolStripButton = Nothing
         ' Each shortcut acts only while its toolbar button is enabled and visible, so the keys
         ' follow the same state that Bloquear and DesBloquear set. Nothing happens while Shift is
@@ -79,7 +79,7 @@ Public Class dlgTiposOperacion
         End If
     End Sub
 
-    Private Sub dlgColores_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgTiposOperacion_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Bloquear()
         Ok = False
         GeneraTabla()

@@ -56,7 +56,7 @@ Public Class dlgTiposRetencion
         d.Dispose()
     End Sub
 
-    Private Sub dlgContactosCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgTiposRetencion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Bloquear()
         GeneraTabla()
     End Sub
@@ -263,7 +263,7 @@ Public Class dlgTiposRetencion
         ModuloComun.FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgTiposRetencion_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim b As System.Windows.Forms.ToolBarButton = Nothing
         If e.Shift = False Then
             Select Case e.KeyCode

@@ -3,7 +3,7 @@ Public Class dlgTransitarios
     Public Ok As Boolean
     Public Transitario As New clsTransitario
 
-    Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgTransitarios_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         If Not e.Shift Then
             Select Case e.KeyCode
@@ -23,7 +23,7 @@ Public Class dlgTransitarios
         End If
     End Sub
 
-    Private Sub dlgColores_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgTransitarios_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Habilitar(False)
         Ok = False
         GeneraTabla()

@@ -5,7 +5,7 @@ Public Class dlgTransportistaEnvioTermAlm
     Dim dv As DataView
     
 
-    Private Sub frmTerminalAlmacen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgTransportistaEnvioTermAlm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Both members are set before DataSource so the binding uses the "Nombre" and
         ' "NTransportista" columns from the start.

@@ -22,7 +22,7 @@ Public Class dlgTransportistas
         f.Dispose()
     End Sub
 
-    Private Sub dlgColores_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgTransportistas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If Not e.Shift Then
             Select Case e.KeyCode
                 Case Keys.F2          ' Tecla F2 -> NUEVO
@@ -51,7 +51,7 @@ Public Class dlgTransportistas
     End Sub
 
      
-    Private Sub dlgColores_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgTransportistas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         CargarCombos()
         Bloquear()
 

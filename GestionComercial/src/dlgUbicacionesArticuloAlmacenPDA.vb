@@ -18,7 +18,7 @@ Public Class dlgUbicacionesArticuloAlmacenPDA
         Filtrar()
     End Sub
 
-    Private Sub dlgUbicacionesArticuloAlmacen_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgUbicacionesArticuloAlmacenPDA_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Scanner input is framed by keys: F20 starts a read and Enter ends it, or in ModoPda2 the
         ' Oemplus key both starts and ends it.
         If (Not ModoPda2 And e.KeyCode = Keys.F20) Or (Not LeyendoCodigo And ModoPda2 And e.KeyCode = Keys.Oemplus) Then
@@ -58,7 +58,7 @@ Public Class dlgUbicacionesArticuloAlmacenPDA
         tmrBorrado.Enabled = True
     End Sub
 
-    Private Sub dlgUbicacionesArticuloAlmacen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgUbicacionesArticuloAlmacenPDA_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         CargaComboTallas("")
         CargaComboColores("")
 

@@ -54,7 +54,7 @@ Public Class dlgUbicacionesLineaAlbaran
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
-    Private Sub dlgAñadirTallasColores_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgUbicacionesLineaAlbaran_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The aisle, row and level columns are shown only with the warehouse module. They still
         ' hold the values used as duplicate keys.
         If moduloAlmacen Then

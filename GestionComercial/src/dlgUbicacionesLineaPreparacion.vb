@@ -74,7 +74,7 @@ Public Class dlgUbicacionesLineaPreparacion
         Me.Close()
     End Sub
 
-    Private Sub dlgAñadirTallasColores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgUbicacionesLineaPreparacion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Only the visibility changes. The duplicate checks still compare Pasillo, Hilera and
         ' Altura when these columns are hidden.

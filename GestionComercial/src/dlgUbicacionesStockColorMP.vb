@@ -195,7 +195,7 @@ Public Class dlgUbicacionesStockColorMP
         End If
     End Sub
 
-    Private Sub dlgUbicacionesCombinacion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgUbicacionesStockColorMP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         'Preparar Tabla
         If ModuloControlLotes And ControlLotes Then
             cNLote.Visible = True

@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 
 Public Class dlgUnidadesMedida
 
-    Private Sub frmClientes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub dlgUnidadesMedida_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Limpiar()
         Habilitar(False)
     End Sub
@@ -131,7 +131,7 @@ Public Class dlgUnidadesMedida
         InicializarControles(gbDatos)
     End Sub
 
-    Private Sub dlgTiposRollado_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub dlgUnidadesMedida_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If Not e.Shift And Not e.Control And Not e.Alt Then
             Select Case e.KeyCode
                 Case Keys.F2 : btnNuevo.PerformClick() 'Nuevo 
@@ -181,7 +181,7 @@ Public Class dlgUnidadesMedida
         End If
     End Sub
 
-    Private Sub dlgTipoRollado_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub dlgUnidadesMedida_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Me.ControlBox = False
     End Sub
 End Class

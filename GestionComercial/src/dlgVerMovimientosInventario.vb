@@ -17,7 +17,7 @@ Public Class dlgVerMovimientosInventario
     Public Altura As Integer
     Public TipoProducto As Integer 'Cero para articulos, 1 para materias primas...
 
-    Private Sub dlgAñadirArticuloUbicacionInventario_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub dlgVerMovimientosInventario_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Dt As New DataTable
         Dim Reg As DataRow
         Dim Temp As clsDatosArticulo.TiposDocumentos

@@ -13,11 +13,11 @@ Public Class frmAlbaranesSalidaP
     ''' default interval, so changes made in a detail window show on return. The tick stops the
     ''' timer again.
     ''' </summary>
-    Private Sub frmAlbaranesEntrada_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmAlbaranesSalidaP_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Application.DoEvents()
         Timer1.Enabled = True : Timer1.Start()
     End Sub
-    Private Sub frmAlbaranesEntrada_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmAlbaranesSalidaP_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         ' KeyPreview is on, so these shortcuts reach the form before the focused control. Each one
         ' acts only when its button is enabled and visible, so permissions and the archived view
@@ -73,7 +73,7 @@ Public Class frmAlbaranesSalidaP
 
         End Select
     End Sub
-    Private Sub frmAlbaranesEntrada_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmAlbaranesSalidaP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         ConfiguracionVersionModulos()
 
@@ -129,7 +129,7 @@ Public Class frmAlbaranesSalidaP
         cTotal.Tag = "Total"
         cObservaciones.Tag = "Observaciones"
     End Sub
-    Private Sub frmAlbaranesEntrada_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmAlbaranesSalidaP_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Keeps the control box hidden after every resize, matching the designer setting.
         ControlBox = False
     End Sub

@@ -3,7 +3,7 @@ Public Class frmBuscadorPedidosEntrada
     Public preparacion As Boolean
     Public OK As Boolean
 
-    Private Sub frmAlbaranesSalida_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmBuscadorPedidosEntrada_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' ModoPda2 decides the keys: F21/F22 on one terminal type, Escape/Enter on the other.
         If (Not ModoPda2 And e.KeyCode = Keys.F21) Or (ModoPda2 And e.KeyCode = Keys.Escape) Then
             Cancelar()
@@ -111,7 +111,7 @@ Public Class frmBuscadorPedidosEntrada
         PasaFoco(txtNombre)
     End Sub
 
-    Private Sub frmAlbaranesSalida_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmBuscadorPedidosEntrada_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Starts on today at midnight, without the current time.
         dtFecha.Value = CDate(Now.ToShortDateString)
         PasaFoco(txtNombre)

@@ -6,7 +6,7 @@ Public Class frmBuscadorPreparaciones
     Public Devoluciones As Boolean = False
     Public Estado As String
 
-    Private Sub frmAlbaranesSalida_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmBuscadorPreparaciones_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         ' KeyPreview is on, so the form sees keys first. ModoPda2 uses Escape and Enter; otherwise
         ' F21 cancels and F22 accepts.
@@ -155,7 +155,7 @@ Public Class frmBuscadorPreparaciones
         PasaFoco(txtNombre)
     End Sub
 
-    Private Sub frmAlbaranesSalida_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmBuscadorPreparaciones_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Tipo = 1
         ' Today at midnight, without the current time.
         dtFecha.Value = CType(Now.ToShortDateString, Date)

@@ -11,7 +11,7 @@ Public Class frmDetalleEnvioTermAlm
         End If
     End Sub
 
-    Private Sub frmTerminalAlmacen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmDetalleEnvioTermAlm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' An empty NEnvio means a new shipment. NTransportista and NombreTransportista must then
         ' be set before the form loads.
         If NEnvio <> "" Then
@@ -94,7 +94,7 @@ Public Class frmDetalleEnvioTermAlm
         lbVolumen.Text = Envio.Volumen.ToString("0.00")
     End Sub
 
-    Private Sub frmTerminalAlmacen_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmDetalleEnvioTermAlm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Hides the title-bar close box again after every resize.
         Me.ControlBox = False
     End Sub

@@ -34,7 +34,7 @@ Public Class frmDetalleTarea
     '
     '********************************************************************************************************
     '********************************************************************************************************
-    Private Sub frmOrdenProduccion_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmDetalleTarea_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim Boton As ToolStripButton = Nothing
 
         Select Case e.KeyCode
@@ -94,7 +94,7 @@ Public Class frmDetalleTarea
         End Select
     End Sub
 
-    Private Sub frmOrdenProduccion_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDetalleTarea_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Tarea must exist before Habilitar reads NTareaModificando.
         Tarea = New clsTareaProduccion()
@@ -136,7 +136,7 @@ Public Class frmDetalleTarea
 
     End Sub
 
-    Private Sub frmOrdenProduccion_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmDetalleTarea_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Keeps the title-bar buttons hidden, so closing goes through btnCerrar or Escape.
         Me.ControlBox = False
     End Sub

@@ -24,13 +24,13 @@ Public Class frmEmbarques
     ''' Each activation starts Timer1, and its Tick runs Filtrar once. The list is reloaded after
     ''' the activation has been processed, which picks up changes made in other windows.
     ''' </summary>
-    Private Sub frmControlPedidos_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmEmbarques_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Application.DoEvents()
         Timer1.Enabled = True
         Timer1.Start()
     End Sub
 
-    Private Sub frmControlPedidos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frmEmbarques_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' KeyPreview is on, so the form sees these keys before the focused control. In the
         ' archived view the toggle only changes the title and flag, and the list is not refreshed.
         If e.Control And e.Alt And e.KeyCode = Keys.N And verB = False Then
@@ -68,7 +68,7 @@ Public Class frmEmbarques
         End If
     End Sub
 
-    Private Sub frmControlPedidos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmEmbarques_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         AplicarPermisos()
         AsociarDatasetTabla()
         cargado = False
@@ -333,7 +333,7 @@ Public Class frmEmbarques
     ''' Keeps the control box hidden after every resize, such as when maximized inside the MDI
     ''' parent.
     ''' </summary>
-    Private Sub frmControlPedidos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmEmbarques_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Me.ControlBox = False
     End Sub
 

@@ -14,14 +14,14 @@ Public Class frmEnviosAntigua
     ''' Each activation, including the return from a detail dialog, starts the timer. The tick then
     ''' reloads the list once the form has finished activating.
     ''' </summary>
-    Private Sub frmAlbaranes_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmEnviosAntigua_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Application.DoEvents()
 
         Timer1.Enabled = True
         Timer1.Start()
     End Sub
 
-    Private Sub frmAlbaranes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmEnviosAntigua_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Ctrl+Alt+N switches Nota between the two views. The apostrophe in the title is the only
         ' visible sign of the alternate view. The list reloads at once so it never mixes both
         ' views.
@@ -84,7 +84,7 @@ Public Class frmEnviosAntigua
         End If
     End Sub
 
-    Private Sub frmAlbaranes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmEnviosAntigua_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         txtCliente.Focus()
         Archivado = False
 
@@ -97,7 +97,7 @@ Public Class frmEnviosAntigua
 
     End Sub
 
-    Private Sub frmAlbaranes_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmEnviosAntigua_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Me.ControlBox = False
     End Sub
 
@@ -153,7 +153,7 @@ Public Class frmEnviosAntigua
                 Next
                 ' The list is refreshed through the activation path, which reloads on the next
                 ' timer tick.
-                Me.frmAlbaranes_Activated(sender, e)
+                Me.frmEnviosAntigua_Activated(sender, e)
             End If
         End If
 

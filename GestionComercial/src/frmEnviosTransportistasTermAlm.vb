@@ -7,7 +7,7 @@ Public Class frmEnviosTransportistasTermAlm
         Me.Close()
     End Sub
 
-    Private Sub frmSelecPreparacionPedidosSalidaTermAlm_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmEnviosTransportistasTermAlm_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Activated also fires on returning from dialogs and detail forms, so the list is
         ' refreshed through the timer.
         System.Windows.Forms.Application.DoEvents()
@@ -25,7 +25,7 @@ Public Class frmEnviosTransportistasTermAlm
         Timer1.Start()
     End Sub
 
-    Private Sub frmTerminalAlmacen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmEnviosTransportistasTermAlm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         AsociarDatasetTabla()
 
@@ -98,7 +98,7 @@ Public Class frmEnviosTransportistasTermAlm
 
     End Sub
 
-    Private Sub frmTerminalAlmacen_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmEnviosTransportistasTermAlm_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
 
         Me.ControlBox = False
 

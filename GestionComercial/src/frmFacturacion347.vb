@@ -19,11 +19,11 @@ Partial Public Class frmFacturacion347
     End Sub
 #End Region
 
-    Private Sub frmfacturas_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmFacturacion347_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ControlBox = False
     End Sub
 
-    Private Sub frmfacturas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmFacturacion347_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         AsociarDatasetTabla()
         ' NumericUpDown accepts only 2000 to 2200 and throws if the current year falls outside
         ' that range. Changing the value raises ValueChanged, which schedules the first query.
@@ -69,7 +69,7 @@ Partial Public Class frmFacturacion347
         Me.Close()
     End Sub
 
-    Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmFacturacion347_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim btnControl As ToolStripButton = Nothing
 
         ' Shortcuts are ignored while Shift is held. KeyPreview lets the form see these keys
@@ -97,7 +97,7 @@ Partial Public Class frmFacturacion347
     ''' The timer is started on every activation, so the listing is requeried each time the form
     ''' regains focus.
     ''' </summary>
-    Private Sub frmfacturas_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmFacturacion347_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
         Application.DoEvents()
         Me.Timer1.Enabled = True
         Me.Timer1.Start()

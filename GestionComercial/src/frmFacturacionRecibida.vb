@@ -13,7 +13,7 @@ Public Class frmFacturacionRecibida
         Me.Close()
     End Sub
 
-    Private Sub frmFacturacionEmitida_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmFacturacionRecibida_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ControlBox = False
     End Sub
 
@@ -419,7 +419,7 @@ Public Class frmFacturacionRecibida
 
     End Sub
 
-    Private Sub frmFacturacionEmitida_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmFacturacionRecibida_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CargarCombos()
 
         ' Without this the grid would add a column for every field of the bound table. The

@@ -14,11 +14,11 @@ Public Class frmFacturacionRecibida347
         Me.InitializeComponent()
     End Sub
 
-    Private Sub frmfacturas_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmFacturacionRecibida347_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ControlBox = False
     End Sub
 
-    Private Sub frmfacturas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmFacturacionRecibida347_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         AsociarDatasetTabla()
 
@@ -55,7 +55,7 @@ Public Class frmFacturacionRecibida347
     ''' With Shift held, neither key is handled. Escape closes the form only while btnCerrar is
     ''' enabled and visible, so hiding or disabling that button also blocks Escape.
     ''' </summary>
-    Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frmFacturacionRecibida347_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Dim btn As ToolStripButton = Nothing
         If Not (e.Shift) Then
             Select Case e.KeyCode
@@ -77,7 +77,7 @@ Public Class frmFacturacionRecibida347
     ''' The list is loaded here, not in Load, and it is reloaded each time the form is activated
     ''' again.
     ''' </summary>
-    Private Sub frmfacturas_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmFacturacionRecibida347_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         Application.DoEvents()
         Timer1.Enabled = True
         Timer1.Start()

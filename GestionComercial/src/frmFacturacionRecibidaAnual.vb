@@ -11,7 +11,7 @@ Public Class frmFacturacionRecibidaAnual
 
     End Sub
 
-    Private Sub frmFacturacionEmitidaAnual_KeyDown( sender As Object,  e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmFacturacionRecibidaAnual_KeyDown( sender As Object,  e As KeyEventArgs) Handles Me.KeyDown
         ' Ctrl+Alt+N cycles tipo 0, 1, 2. The mode is 0 for visible series, 1 for hidden ones and
         ' 2 for all. The trailing quote marks in the title are the only visible sign of the
         ' current mode. The report is rebuilt at once.
@@ -32,7 +32,7 @@ Public Class frmFacturacionRecibidaAnual
 
     End Sub
 
-    Private Sub frmFacturacionEmitida_Resize( sender As Object,  e As EventArgs) Handles Me.Resize
+    Private Sub frmFacturacionRecibidaAnual_Resize( sender As Object,  e As EventArgs) Handles Me.Resize
         ' ControlBox is forced off again on every resize. The window is closed only with
         ' btnCerrar.
         Me.ControlBox = False
@@ -354,7 +354,7 @@ Public Class frmFacturacionRecibidaAnual
 
     End Sub
 
-    Private Sub frmFacturacionEmitida_Load( sender As Object,  e As EventArgs) Handles Me.Load
+    Private Sub frmFacturacionRecibidaAnual_Load( sender As Object,  e As EventArgs) Handles Me.Load
         CargarCombos()
         ' Changing the index from -1 to 0 fires SelectedIndexChanged. This draws an empty chart
         ' with a blank title before any filter has run.

@@ -17,7 +17,7 @@ Public Class frmGestionPermisos
     Private Codigo As String
     Private TextoDatagrid As DataGridViewTextBoxEditingControl
 
-    Private Sub dlgContactosCliente_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmGestionPermisos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         GeneraTabla()
         Call GeneraMenu()
 
@@ -315,7 +315,7 @@ Public Class frmGestionPermisos
         Call FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmGestionPermisos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim B As ToolStripButton = Nothing
         ' The form has KeyPreview on, so these keys arrive before the focused control. Keys
         ' pressed with Shift are ignored.
@@ -452,7 +452,7 @@ Public Class frmGestionPermisos
         Call Eliminar()
     End Sub
 
-    Private Sub dlgGestionPermisos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmGestionPermisos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' The control box is forced off so the window closes only through Cerrar and its message.
         ControlBox = False
     End Sub

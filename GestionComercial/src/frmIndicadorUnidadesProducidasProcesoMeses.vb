@@ -12,7 +12,7 @@ Public Class frmIndicadorUnidadesProducidasProcesoMeses
     ''' Variable auxiliar para trabajar con el control de gráfica actual
     Private ChartActual As DataVisualization.Charting.Chart
 
-    Private Sub frmEstadisticas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmIndicadorUnidadesProducidasProcesoMeses_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Cargo los años
         CargarAños()
         ' Cargo los procesos de producción
@@ -57,7 +57,7 @@ Public Class frmIndicadorUnidadesProducidasProcesoMeses
         Next
     End Sub
 
-    Private Sub frmEstadisticas_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmIndicadorUnidadesProducidasProcesoMeses_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ' Keeps the title-bar buttons hidden after every resize, so the window is closed through
         ' btnCerrar.
         Me.ControlBox = False

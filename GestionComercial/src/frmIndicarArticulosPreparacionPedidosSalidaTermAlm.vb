@@ -21,7 +21,7 @@ Public Class frmIndicarArticulosPreparacionPedidosSalidaTermAlm
         End If
     End Sub
 
-    Private Sub frmTerminalAlmacen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmIndicarArticulosPreparacionPedidosSalidaTermAlm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         If moduloSinTallaColor Then
             cTalla.Visible = False
             cColor.Visible = False
@@ -174,7 +174,7 @@ Public Class frmIndicarArticulosPreparacionPedidosSalidaTermAlm
 
     End Sub
 
-    Private Sub frmTerminalAlmacen_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmIndicarArticulosPreparacionPedidosSalidaTermAlm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' The control box is forced off again on every resize, so the form cannot be closed
         ' without going through Cancelar or Guardar.
         Me.ControlBox = False

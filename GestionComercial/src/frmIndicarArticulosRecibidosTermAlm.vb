@@ -23,7 +23,7 @@ Public Class frmIndicarArticulosRecibidosTermAlm
     ''' The origin column is hidden without the production module, and size and colour are hidden
     ''' when moduloSinTallaColor is set.
     ''' </summary>
-    Private Sub frmTerminalAlmacen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmIndicarArticulosRecibidosTermAlm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If moduloProduccion = False Then
             cOrigen.Visible = False
@@ -171,7 +171,7 @@ Public Class frmIndicarArticulosRecibidosTermAlm
     ''' Keeps the control box off after every resize, so the form is closed only through its toolbar
     ''' buttons.
     ''' </summary>
-    Private Sub frmTerminalAlmacen_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmIndicarArticulosRecibidosTermAlm_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ControlBox = False
     End Sub
 

@@ -13,7 +13,7 @@ Public Class frmInventarioMateriasPrimas
     ''' KeyPreview is on, so these shortcuts work from any control. Each one honours the button's
     ''' Enabled and Visible state, the same as a click.
     ''' </summary>
-    Private Sub frmInventario_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmInventarioMateriasPrimas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim btn As ToolStripButton = Nothing
         Select Case e.KeyCode
             Case Keys.F2
@@ -52,7 +52,7 @@ Public Class frmInventarioMateriasPrimas
         End Select
     End Sub
 
-    Private Sub frmInventario_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmInventarioMateriasPrimas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CargarConfiguracionModulos()
 
         CargarAlmacenes()
@@ -90,7 +90,7 @@ Public Class frmInventarioMateriasPrimas
     End Sub
 
 
-    Private Sub frmInventario_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmInventarioMateriasPrimas_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ' Re-applied on every resize so the window never shows its caption buttons.
         ControlBox = False
     End Sub

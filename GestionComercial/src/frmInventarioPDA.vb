@@ -4,7 +4,7 @@ Public Class frmInventarioPDA
 
     Private Inventario As clsInventario
 
-    Private Sub frmInventario_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmInventarioPDA_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Two scanner modes. Without ModoPda2, F20 starts a code and Return ends it. With
         ' ModoPda2, Oemplus both starts and ends it; leaving here keeps the opening key out of the
         ' buffer.
@@ -92,7 +92,7 @@ Public Class frmInventarioPDA
         cbHilera.SelectedValue = CInt(Hilera)
     End Sub
 
-    Private Sub frmInventario_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmInventarioPDA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' If the user declines, the form closes before Inventario is set. Exit Sub stops the loads
         ' below from running with no inventory.
         If Not clsInventario.ComprobarInventarioActivo() Then

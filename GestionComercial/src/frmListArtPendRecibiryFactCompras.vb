@@ -369,7 +369,7 @@ Public Class frmListArtPendRecibiryFactCompras
         Me.Close()
     End Sub
 
-    Private Sub frmListadoStockFacturados_PaddingChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.PaddingChanged
+    Private Sub frmListArtPendRecibiryFactCompras_PaddingChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.PaddingChanged
 
     End Sub
 
@@ -377,7 +377,7 @@ Public Class frmListArtPendRecibiryFactCompras
     ''' Hides the control buttons again whenever the maximised form is resized, leaving btnCerrar as
     ''' the way to close.
     ''' </summary>
-    Private Sub frmListadoFacturacionGeneral_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmListArtPendRecibiryFactCompras_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Me.ControlBox = False
     End Sub
 
@@ -491,7 +491,7 @@ Public Class frmListArtPendRecibiryFactCompras
         End If
     End Sub
 
-    Private Sub frmListadoStock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListArtPendRecibiryFactCompras_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         cbTipoCoste.SelectedIndex = 0
         cbAgrupacion.SelectedIndex = 0
         ' The string is converted with the current culture, so it means the first of the current

@@ -479,14 +479,14 @@ Public Class frmListadoArticulos
         Me.Close()
     End Sub
 
-    Private Sub frmListadoArticulosFacturados_PaddingChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.PaddingChanged
+    Private Sub frmListadoArticulos_PaddingChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.PaddingChanged
 
     End Sub
 
     ''' <summary>
     ''' Keeps the control box hidden after each resize. The window is closed through btnCerrar.
     ''' </summary>
-    Private Sub frmListadoFacturacionGeneral_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmListadoArticulos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Me.ControlBox = False
     End Sub
 

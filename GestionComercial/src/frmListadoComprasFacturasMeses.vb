@@ -8,7 +8,7 @@ Public Class frmListadoComprasFacturasMeses
     Private Sub btnCerrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCerrar.Click
         Me.Close()
     End Sub
-    Private Sub frmFacturacionEmitida_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmListadoComprasFacturasMeses_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Keeps the title-bar buttons hidden after every resize, so the form is closed from the
         ' toolbar.
         Me.ControlBox = False
@@ -252,7 +252,7 @@ Public Class frmListadoComprasFacturasMeses
         dlg.Impresora.ReportSource = rpt
         dlg.ShowDialog()
     End Sub
-    Private Sub frmFacturacionEmitida_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmListadoComprasFacturasMeses_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         udAño.Value = Now.Year
         CargarCombos()
         cbDetalle.SelectedIndex = 0

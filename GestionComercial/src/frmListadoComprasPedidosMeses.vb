@@ -5,7 +5,7 @@ Public Class frmListadoComprasPedidosMeses
         Me.Close()
     End Sub
 
-    Private Sub frmFacturacionEmitida_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmListadoComprasPedidosMeses_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Me.ControlBox = False
     End Sub
 
@@ -280,7 +280,7 @@ Public Class frmListadoComprasPedidosMeses
         objImprimir.ShowDialog()
     End Sub
 
-    Private Sub frmFacturacionEmitida_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmListadoComprasPedidosMeses_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         udAño.Value = Now.Year
         Call CargarCombos()
 

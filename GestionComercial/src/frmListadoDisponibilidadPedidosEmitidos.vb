@@ -239,11 +239,11 @@ Public Class frmListadoDisponibilidadPedidosEmitidos
         Me.Close()
     End Sub
 
-    Private Sub frmListadoStockFacturados_PaddingChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.PaddingChanged
+    Private Sub frmListadoDisponibilidadPedidosEmitidos_PaddingChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.PaddingChanged
 
     End Sub
 
-    Private Sub frmListadoFacturacionGeneral_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmListadoDisponibilidadPedidosEmitidos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ' Keeps the window without a control box after every resize, including maximising.
         ControlBox = False
     End Sub
@@ -368,7 +368,7 @@ Public Class frmListadoDisponibilidadPedidosEmitidos
         End If
     End Sub
 
-    Private Sub frmListadoStock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListadoDisponibilidadPedidosEmitidos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Starts ungrouped, so Filtrar and printing take the no-grouping branches until the user
         ' picks another option.
         cbAgrupacion.SelectedIndex = 0

@@ -10,7 +10,7 @@ Public Class frmListadoPersonalizado
     Private Sub btnCerrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCerrar.Click
         Me.Close()
     End Sub
-    Private Sub frmListadoFacturacionGeneral_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmListadoPersonalizado_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Me.ControlBox = False
     End Sub
 
@@ -18,7 +18,7 @@ Public Class frmListadoPersonalizado
     ''' NListadoCargar must be set before the form is shown, because Load reads it once to build the
     ''' report definition and every filter control.
     ''' </summary>
-    Private Sub frmListadoArticulos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListadoPersonalizado_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Listado = New clsListadoDiseñado(CStr(NListadoCargar))
 
         ' A definition without a report layout cannot be printed, so the print button is hidden.

@@ -157,11 +157,11 @@ Public Class frmListadoRoyalties
         Me.Close()
     End Sub
 
-    Private Sub frmListadoArticulosFacturados_PaddingChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.PaddingChanged
+    Private Sub frmListadoRoyalties_PaddingChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.PaddingChanged
 
     End Sub
 
-    Private Sub frmListadoFacturacionGeneral_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmListadoRoyalties_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' ControlBox is set off again after every resize, so closing goes through the Cerrar
         ' button.
         Me.ControlBox = False
@@ -272,7 +272,7 @@ Public Class frmListadoRoyalties
         End If
     End Sub
 
-    Private Sub frmListadoArticulos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListadoRoyalties_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If moduloSinTallaColor Then
             cTalla.Visible = False
             cColor.Visible = False

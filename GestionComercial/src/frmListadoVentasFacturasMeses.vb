@@ -37,7 +37,7 @@ Public Class frmListadoVentasFacturasMeses
         End If
     End Sub
 
-    Private Sub frmFacturacionEmitida_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmListadoVentasFacturasMeses_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Me.ControlBox = False
     End Sub
 
@@ -352,7 +352,7 @@ Public Class frmListadoVentasFacturasMeses
         rpt.Dispose()
     End Sub
 
-    Private Sub frmFacturacionEmitida_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListadoVentasFacturasMeses_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The year is set before the combos load. Index 0 selects Familia.
         udAño.Value = Now.Year
         CargarCombos()

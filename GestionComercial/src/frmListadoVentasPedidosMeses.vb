@@ -17,7 +17,7 @@ Public Class frmListadoVentasPedidosMeses
         Me.Close()
     End Sub
 
-    Private Sub frmFacturacionEmitida_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmListadoVentasPedidosMeses_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Puts the designer's ControlBox = False back after every resize, so the form is only
         ' closed through btnCerrar or ESC.
         Me.ControlBox = False
@@ -428,7 +428,7 @@ Public Class frmListadoVentasPedidosMeses
         rptInforme.Dispose()
     End Sub
 
-    Private Sub frmFacturacionEmitida_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmListadoVentasPedidosMeses_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Targets can only be switched on by users who hold this permission.
         ckVerObjetivos.Visible = ValidarPermiso("ESTADISTICAS DE VENTAS OBJETIVOS", "", False)
         udAño.Value = Now.Year

@@ -10,7 +10,7 @@ Public Class frmListadoVentasPedidosProvincias
         Me.Close()
     End Sub
 
-    Private Sub frmFacturacionEmitida_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub frmListadoVentasPedidosProvincias_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         Me.ControlBox = False
     End Sub
 
@@ -334,7 +334,7 @@ Public Class frmListadoVentasPedidosProvincias
         rpt.Dispose()
     End Sub
 
-    Private Sub frmFacturacionEmitida_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmListadoVentasPedidosProvincias_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CargarComboPaises()
     End Sub
 

@@ -2,14 +2,14 @@ Public Class frmMovimientosMP
 
     Dim OrdenDatos As String = ""
 
-    Private Sub frmMovimientos_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmMovimientosMP_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Pending messages are processed first, then every activation of the form schedules a
         ' refresh through the timer.
         Application.DoEvents()
         IniciaTimer()
     End Sub
 
-    Private Sub frmMovimientos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmMovimientosMP_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 btnCerrar.PerformClick()
@@ -26,7 +26,7 @@ Public Class frmMovimientosMP
         End Select
     End Sub
 
-    Private Sub frmMovimientos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmMovimientosMP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The range starts at midnight of the server's date and ends at the server's current
         ' minute. Setting both pickers raises ValueChanged, which schedules the first load.
         dtDesde.Value = Format(ObtenerFechaServidor(Nothing), "dd/MM/yyyy 00:00")
@@ -82,7 +82,7 @@ Public Class frmMovimientosMP
         cOperario.Tag = "Operario"
         cCantidad.Tag = "Cantidad"
     End Sub
-    Private Sub frmMovimientos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmMovimientosMP_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' ControlBox is set back to False on every resize, so the window is closed only through
         ' btnCerrar or Escape.
         ControlBox = False

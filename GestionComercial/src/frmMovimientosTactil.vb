@@ -6,12 +6,12 @@ Public Class frmMovimientosTactil
     ''' The list is rebuilt every time the window is activated, so it refreshes after returning from
     ''' a document opened from here. DoEvents lets the grid repaint before control returns.
     ''' </summary>
-    Private Sub frmMovimientos_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmMovimientosTactil_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         GenerarTabla()
         Application.DoEvents()
     End Sub
 
-    Private Sub frmMovimientos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmMovimientosTactil_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.Escape
                 btnCerrar.PerformClick()
@@ -30,7 +30,7 @@ Public Class frmMovimientosTactil
         End Select
     End Sub
 
-    Private Sub frmMovimientos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMovimientosTactil_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         ' Both dates come from the server clock. The range runs from midnight of the server's
@@ -114,7 +114,7 @@ Public Class frmMovimientosTactil
 
     End Sub
 
-    Private Sub frmMovimientos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmMovimientosTactil_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' This keeps the window without a control box after every resize, including when it is
         ' maximized.
         Me.ControlBox = False

@@ -235,7 +235,7 @@ Public Class frmNecesidadesStockArticulos
         Me.Close()
     End Sub
 
-    Private Sub frmListadoFacturacionGeneral_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmNecesidadesStockArticulos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Me.ControlBox = False
     End Sub
     Private Sub ckCategoria_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckCategoria.CheckedChanged
@@ -335,7 +335,7 @@ Public Class frmNecesidadesStockArticulos
         End If
     End Sub
 
-    Private Sub frmListadoArticulos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmNecesidadesStockArticulos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CargaComboTallas()
         CargaComboColores()
         ' The same flag picks the report without size and colour when printing.

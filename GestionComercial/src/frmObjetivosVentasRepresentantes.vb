@@ -20,7 +20,7 @@ Public Class frmObjetivosVentasRepresentantes
         End If
     End Sub
 
-    Private Sub frmObjetivosVentas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmObjetivosVentasRepresentantes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         CargarCombos()
 

@@ -22,13 +22,13 @@ Public Class frmPedidosEntrada
     ''' Every activation starts Timer1, so the list is reloaded after the form is shown and again
     ''' each time it regains focus, for example on returning from an order window.
     ''' </summary>
-    Private Sub frmControlPedidos_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmPedidosEntrada_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Application.DoEvents()
         Timer1.Enabled = True
         Timer1.Start()
     End Sub
 
-    Private Sub frmControlPedidos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmPedidosEntrada_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim btn As ToolStripButton
 
         Select Case e.KeyCode
@@ -56,7 +56,7 @@ Public Class frmPedidosEntrada
 
     End Sub
 
-    Private Sub frmControlPedidos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPedidosEntrada_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         AplicarPermisos()
         AsociarDatasetTabla()
         cargado = False
@@ -297,7 +297,7 @@ Public Class frmPedidosEntrada
     ''' <summary>
     ''' Keeps the control box hidden after any resize, including maximizing.
     ''' </summary>
-    Private Sub frmControlPedidos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmPedidosEntrada_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ControlBox = False
     End Sub
 

@@ -1,6 +1,6 @@
 Public Class frmPermisos
     Dim Evento As Boolean
-    Private Sub dlgContactosCliente_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPermisos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         GeneraTabla()
         GeneraPermisos()
     End Sub
@@ -243,7 +243,7 @@ Public Class frmPermisos
     ''' A shortcut runs only when its toolbar button is enabled and visible, so keys follow the same
     ''' state as the buttons. Nothing runs while Shift is held.
     ''' </summary>
-    Private Sub dlgContactosPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmPermisos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim boton As ToolStripButton = Nothing
         If Not e.Shift Then
             Select Case e.KeyCode
@@ -386,7 +386,7 @@ Public Class frmPermisos
         If ListaUsuarios.SelectedItems.Count > 0 Then ListaUsuarios.SelectedItems(0).Remove()
     End Sub
 
-    Private Sub dlgOperariosPermisos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmPermisos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' The window has no control box, so it closes only through Cerrar.
         Me.ControlBox = False
 

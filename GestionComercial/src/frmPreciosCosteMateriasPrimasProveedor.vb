@@ -85,7 +85,7 @@ Public Class frmPreciosCosteMateriasPrimasProveedor
 
     End Sub
 
-    Private Sub frmTarifas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPreciosCosteMateriasPrimasProveedor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Only the designer columns are shown. They bind by DataPropertyName, so the SELECT
         ' aliases in GeneraTabla must keep these exact names.
         TablaTarifas.AutoGenerateColumns = False
@@ -183,7 +183,7 @@ Public Class frmPreciosCosteMateriasPrimasProveedor
         FormatoTextBox(sender, 5)
     End Sub
 
-    Private Sub frmTarifas_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmPreciosCosteMateriasPrimasProveedor_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         Me.ControlBox = False
     End Sub
 

@@ -36,7 +36,7 @@ Public Class frmPreparacionesArticulosCompuestos
     ''' The form has KeyPreview set, so these shortcuts fire before the focused control sees the
     ''' key.
     ''' </summary>
-    Private Sub frmAlbaranes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmPreparacionesArticulosCompuestos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim Boton As ToolStripButton = Nothing
 
         Select Case e.KeyCode
@@ -71,7 +71,7 @@ Public Class frmPreparacionesArticulosCompuestos
         End Select
     End Sub
 
-    Private Sub frmAlbaranes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmPreparacionesArticulosCompuestos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         AsociarDatasetTabla()
         Archivado = False
         CargarCombos()
@@ -116,7 +116,7 @@ Public Class frmPreparacionesArticulosCompuestos
     ''' <summary>
     ''' Reasserted on every resize so the maximized window keeps no control box.
     ''' </summary>
-    Private Sub frmPreparacionesPedidos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmPreparacionesArticulosCompuestos_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         Me.ControlBox = False
     End Sub
 

@@ -45,7 +45,7 @@ Public Class frmPreparacionesPedidos
     ''' matching toolbar button is enabled and visible, so they follow the same rules as the
     ''' buttons.
     ''' </summary>
-    Private Sub frmAlbaranes_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmPreparacionesPedidos_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Dim btnBoton As ToolStripButton = Nothing
         Select Case e.KeyCode
             Case Keys.F3
@@ -84,7 +84,7 @@ Public Class frmPreparacionesPedidos
         End Select
     End Sub
 
-    Private Sub frmAlbaranes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmPreparacionesPedidos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         AplicarPermisos()
         ' The column Tags must be set before the first GenerarTabla, since sorting uses them. Load
         ' itself does not fill the list.

@@ -26,7 +26,7 @@ Public Class frmPrevisionFacturacion
         End If
     End Sub
 
-    Private Sub frmFacturacionEmitida_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmPrevisionFacturacion_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' The form opens maximized without a control box. It is closed through btnCerrar, and this
         ' keeps the box hidden after any resize.
         Me.ControlBox = False
@@ -325,7 +325,7 @@ Public Class frmPrevisionFacturacion
         Printer.ShowDialog()
     End Sub
 
-    Private Sub frmFacturacionEmitida_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPrevisionFacturacion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This must run before the first bind, or the grid would add a column for every query
         ' field.
         Tabla.AutoGenerateColumns = False

@@ -66,7 +66,7 @@ Public Class frmPrincipalPDA
     End Sub
 
 
-    Private Sub frmPrincipal_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPrincipalPDA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CargarMenu()
     End Sub
 
@@ -74,7 +74,7 @@ Public Class frmPrincipalPDA
     ''' Every close path goes through here, including Salir and F21, so the confirmation is always
     ''' asked. End then stops the whole process after the state is saved.
     ''' </summary>
-    Private Sub frmPrincipal_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmPrincipalPDA_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If Not Salir() Then
             e.Cancel = True
         Else

@@ -143,7 +143,7 @@ Public Class frmRoyaltiesArticulos
     ''' Kept false on every resize, so the form never shows a control box; it is closed through
     ''' btnCerrar.
     ''' </summary>
-    Private Sub frmListadoFacturacionGeneral_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize
+    Private Sub frmRoyaltiesArticulos_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize
         Me.ControlBox = False
     End Sub
     Private Sub ckCategoria_CheckedChanged(sender As Object, e As EventArgs) Handles ckCategoria.CheckedChanged
@@ -248,7 +248,7 @@ Public Class frmRoyaltiesArticulos
         End If
     End Sub
 
-    Private Sub frmListadoArticulos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmRoyaltiesArticulos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Hides size and colour when the module works without them.
         If moduloSinTallaColor = True Then
             cTalla.Visible = False

@@ -6,7 +6,7 @@ Public Class frmSelecPedidosRecibidosTermAlm
         Me.Close()
     End Sub
 
-    Private Sub frmTerminalAlmacen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmSelecPedidosRecibidosTermAlm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         AsociarDatasetTabla()
         GenerarTabla()
     End Sub
@@ -56,7 +56,7 @@ Public Class frmSelecPedidosRecibidosTermAlm
         Next
     End Sub
 
-    Private Sub frmTerminalAlmacen_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmSelecPedidosRecibidosTermAlm_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         Me.ControlBox = False
     End Sub
 

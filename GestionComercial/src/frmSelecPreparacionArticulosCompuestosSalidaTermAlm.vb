@@ -7,7 +7,7 @@ Public Class frmSelecPreparacionArticulosCompuestosSalidaTermAlm
         Me.Close()
     End Sub
 
-    Private Sub frmSelecPreparacionPedidosSalidaTermAlm_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmSelecPreparacionArticulosCompuestosSalidaTermAlm_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Application.DoEvents()
         InicializarTimer()
 
@@ -27,14 +27,14 @@ Public Class frmSelecPreparacionArticulosCompuestosSalidaTermAlm
     ''' <summary>
     ''' The port is closed when this form closes. Activated reopens it if it is closed.
     ''' </summary>
-    Private Sub frmSelecPreparacionPedidosSalidaTermAlm_FormClosing(ByVal sender As Object, ByVal e As Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmSelecPreparacionArticulosCompuestosSalidaTermAlm_FormClosing(ByVal sender As Object, ByVal e As Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Principal.PuertoSerie.IsOpen = True Then
             Call Principal.CerrarLectorPuertoSerie()
             Call Principal.PuertoSerie.Close()
         End If
     End Sub
 
-    Private Sub frmTerminalAlmacen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSelecPreparacionArticulosCompuestosSalidaTermAlm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Devoluciones must be set before the form is shown, because it is only read on Load.
         If Devoluciones = True Then
             Me.lbDevoluciones.Visible = True
@@ -112,7 +112,7 @@ Public Class frmSelecPreparacionArticulosCompuestosSalidaTermAlm
 
     End Sub
 
-    Private Sub frmTerminalAlmacen_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmSelecPreparacionArticulosCompuestosSalidaTermAlm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Me.ControlBox = False
 
     End Sub

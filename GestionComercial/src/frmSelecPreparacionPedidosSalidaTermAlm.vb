@@ -36,7 +36,7 @@ Public Class frmSelecPreparacionPedidosSalidaTermAlm
         End If
     End Sub
 
-    Private Sub frmTerminalAlmacen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSelecPreparacionPedidosSalidaTermAlm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Devoluciones Then
             lbDevoluciones.Visible = True
         Else
@@ -124,7 +124,7 @@ Public Class frmSelecPreparacionPedidosSalidaTermAlm
 
     End Sub
 
-    Private Sub frmTerminalAlmacen_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmSelecPreparacionPedidosSalidaTermAlm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ' Keeps the control box hidden after every resize.
         Me.ControlBox = False
     End Sub
