@@ -79,7 +79,7 @@ Public Class dlgVerImagenes
         CargarImagenesTabla()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSiguiente.Click
+    Private Sub btnSiguiente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSiguiente.Click
         If ListaImagenes.Count > 0 Then
             If Not IsNothing(ImagenActual) Then
                 ' Wraps from the last image to the first; with three images, 2 goes to 0.
@@ -94,7 +94,7 @@ Public Class dlgVerImagenes
         End If
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnterior.Click
+    Private Sub btnAnterior_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnterior.Click
         If ListaImagenes.Count > 0 Then
             If Not IsNothing(ImagenActual) Then
                 ' Wraps from the first image to the last; with three images, 0 goes to 2.

@@ -1003,7 +1003,7 @@ Public Class frmPrincipal
         dlgDatosRepresentante.ShowDialog()
     End Sub
 
-    Private Sub tmrPrueba_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrLector.Tick
+    Private Sub tmrLector_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrLector.Tick
         ' The timer is stopped while the check runs and restarted at the end, so the 2 second
         ' interval counts from the end of each check.
         tmrLector.Enabled = False

@@ -287,7 +287,7 @@ Public Class dlgAgregarArticuloCombinaciones
         FormatoTextBox(sender, 5)
     End Sub
 
-    Private Sub Grid_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTallasColores.CellClick
+    Private Sub dgTallasColores_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTallasColores.CellClick
 
 
         ' A click on the column header row (RowIndex -1) is ignored.
@@ -334,7 +334,7 @@ Public Class dlgAgregarArticuloCombinaciones
         Next
     End Sub
 
-    Private Sub Grid_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTallasColores.CellEndEdit
+    Private Sub dgTallasColores_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTallasColores.CellEndEdit
         ' The grid reuses its editing control, and EditingControlShowing adds a handler each time
         ' editing starts. Removing it here keeps FormatoTextBox from running once for every
         ' earlier edit.
@@ -364,7 +364,7 @@ Public Class dlgAgregarArticuloCombinaciones
         dgTotalesColumnas.Rows(e.RowIndex).Cells(0).Value = totalFila
     End Sub
 
-    Private Sub Grid_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgTallasColores.EditingControlShowing
+    Private Sub dgTallasColores_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgTallasColores.EditingControlShowing
         If dgTallasColores.SelectedCells.Count > 0 Then
             ' Only quantity columns (index above 0) get the numeric TextChanged handler; column 0
             ' is read-only.
@@ -375,7 +375,7 @@ Public Class dlgAgregarArticuloCombinaciones
         End If
     End Sub
 
-    Private Sub Grid_CellEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTallasColores.CellEnter
+    Private Sub dgTallasColores_CellEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTallasColores.CellEnter
         If dgTallasColores.SelectedCells.Count > 0 Then
             If Not dgTallasColores.SelectedCells(0).ColumnIndex < 1 Then
                 ' Entering a quantity cell reloads the location list for that colour (column Name)

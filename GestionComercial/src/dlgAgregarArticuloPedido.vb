@@ -395,7 +395,7 @@ Public Class dlgAgregarArticuloPedido
     ''' <summary>
     ''' Enter loads the article by code prefix. An empty box opens the search instead.
     ''' </summary>
-    Private Sub txtNArticulo_KeyDown1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNArticulo.KeyDown
+    Private Sub txtNArticulo_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNArticulo.KeyDown
         If e.KeyCode = Keys.Enter Then
             If txtNArticulo.Text <> "" Then
                 CargarDatosArticulo(txtNArticulo.Text)
@@ -408,7 +408,7 @@ Public Class dlgAgregarArticuloPedido
     ''' <summary>
     ''' Handles the create button. When creation succeeds, the new code is loaded.
     ''' </summary>
-    Private Sub btnBuscarArticulos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCrearArticulo.Click
+    Private Sub btnCrearArticulo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCrearArticulo.Click
         Dim dlg As New frmArticulos
         dlg.Owner = Me
         dlg.ShowDialog()

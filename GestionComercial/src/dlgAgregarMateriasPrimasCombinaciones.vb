@@ -134,10 +134,10 @@ Public Class dlgAgregarMateriasPrimasCombinaciones
         Call FormatoTextBox(sender, 5)
     End Sub
 
-    Private Sub Grid_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTallasColores.CellClick
+    Private Sub dgTallasColores_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTallasColores.CellClick
         dgTallasColores.BeginEdit(True)
     End Sub
-    Private Sub Grid_CellEndEdit(ByVal sender As System.Object, _
+    Private Sub dgTallasColores_CellEndEdit(ByVal sender As System.Object, _
        ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTallasColores.CellEndEdit
 
         ' DataGridView reuses its editing control. Dropping the handler here keeps TextChanged
@@ -146,7 +146,7 @@ Public Class dlgAgregarMateriasPrimasCombinaciones
         If Not EditingControlCar Is Nothing Then RemoveHandler EditingControlCar.TextChanged, AddressOf editingControlCar_TextChanged
 
     End Sub
-    Private Sub Grid_EditingControlShowing(ByVal sender As System.Object, _
+    Private Sub dgTallasColores_EditingControlShowing(ByVal sender As System.Object, _
         ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgTallasColores.EditingControlShowing
 
         If dgTallasColores.SelectedCells.Count > 0 Then

@@ -50,12 +50,12 @@ Public Class dlgAsignarCantidadesTerminalAlmacen
         CalcularTotal()
     End Sub
 
-    Private Sub TablaTarifas_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUbicaciones.CellClick
+    Private Sub dgUbicaciones_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUbicaciones.CellClick
         ' Enters edit mode on a single click, so staff can type a quantity without a second click.
         dgUbicaciones.BeginEdit(True)
     End Sub
 
-    Private Sub TablaTarifas_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUbicaciones.CellEndEdit
+    Private Sub dgUbicaciones_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUbicaciones.CellEndEdit
         Dim Nombre As String
         ' The grid reuses one editing control for every cell, so the handler is removed at the end
         ' of each edit; otherwise the next edit would attach it again and the formatting would run
@@ -81,7 +81,7 @@ Public Class dlgAsignarCantidadesTerminalAlmacen
     End Sub
 
     'Evento generado cuando se entra en modo 'Edición' de una Celda de 'dgUbicaciones'
-    Private Sub TablaTarifas_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgUbicaciones.EditingControlShowing
+    Private Sub dgUbicaciones_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgUbicaciones.EditingControlShowing
         If dgUbicaciones.SelectedCells.Count > 0 Then
             'Si la celda elegida es de tipo 'cantidad'
             If dgUbicaciones.SelectedCells(0).ColumnIndex = cCantidad.Index Then

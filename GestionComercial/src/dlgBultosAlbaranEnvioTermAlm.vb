@@ -47,7 +47,7 @@ Public Class dlgBultosAlbaranEnvioTermAlm
         End If
     End Sub
 
-    Private Sub dgConceptos_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgBultos.CellContentClick
+    Private Sub dgBultos_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgBultos.CellContentClick
 
     End Sub
 

@@ -1055,7 +1055,7 @@ Public Class dlgBuscador
         FormatoTextBox(sender, 55)
         InicializaTimer()
     End Sub
-    Private Sub txtNCliente_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodigo.TextChanged
+    Private Sub txtCodigo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodigo.TextChanged
         FormatoTextBox(sender, 55)
         InicializaTimer()
     End Sub

@@ -142,7 +142,7 @@ Public Class dlgBuscadorArticulos
         InicializaTimer()
     End Sub
 
-    Private Sub txtNCliente_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodigo.TextChanged
+    Private Sub txtCodigo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodigo.TextChanged
         FormatoTextBox(sender, TextBoxConFormatoVB.TipoDato.DatosNumericos)
         InicializaTimer()
     End Sub
@@ -201,7 +201,7 @@ Public Class dlgBuscadorArticulos
         btnAceptar.PerformClick()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
+    Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
         ' Single mode takes only the first selected row, even if several are selected.
         If Not SeleccionMultiple Then
             If Tabla.SelectedItems.Count > 0 Then
@@ -275,7 +275,7 @@ Public Class dlgBuscadorArticulos
         RedibujaTabla()
     End Sub
 
-    Private Sub txtRefPropia_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtReferencia.TextChanged
+    Private Sub txtReferencia_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtReferencia.TextChanged
         FormatoTextBox(sender, TextBoxConFormatoVB.TipoDato.Texto)
         ' Unchecking fires chkTodos_CheckedChanged, which refreshes at once, before the timer
         ' refreshes again.

@@ -86,7 +86,7 @@ Public Class dlgBuscadorArticulosTactil
         InicializaTimer()
     End Sub
 
-    Private Sub txtNCliente_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodigo.TextChanged
+    Private Sub txtCodigo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodigo.TextChanged
         FormatoTextBox(sender, 1)
         InicializaTimer()
     End Sub
@@ -152,7 +152,7 @@ Public Class dlgBuscadorArticulosTactil
         btnAceptar.PerformClick()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
+    Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
         ' With no row selected the dialog stays open.
         If SeleccionMultiple = False Then
             If Tabla.SelectedItems.Count > 0 Then
@@ -222,7 +222,7 @@ Public Class dlgBuscadorArticulosTactil
         RedibujaTabla()
     End Sub
 
-    Private Sub txtRefPropia_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtReferencia.TextChanged
+    Private Sub txtReferencia_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtReferencia.TextChanged
         FormatoTextBox(sender, 55)
         ' Unchecking chkTodos raises CheckedChanged, which redraws at once before the delayed
         ' search.

@@ -370,7 +370,7 @@ Public Class dlgBuscadorArticulosVisual
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub txtNCliente_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodigo.TextChanged
+    Private Sub txtCodigo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodigo.TextChanged
         FormatoTextBox(sender, 1)
     End Sub
 
@@ -469,7 +469,7 @@ Public Class dlgBuscadorArticulosVisual
         End If
     End Sub
 
-    Private Sub txtRefPropia_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtReferencia.TextChanged
+    Private Sub txtReferencia_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtReferencia.TextChanged
         FormatoTextBox(sender, 55)
         chkTodos.Checked = False
     End Sub
@@ -570,11 +570,11 @@ Public Class dlgBuscadorArticulosVisual
         chkTodos.Checked = False
     End Sub
 
-    Private Sub Tabla_DoubleClick1(sender As Object, e As System.EventArgs) Handles Tabla.DoubleClick
+    Private Sub Tabla_DoubleClick(sender As Object, e As System.EventArgs) Handles Tabla.DoubleClick
         VerDocumento()
     End Sub
 
-    Private Sub Tabla_SelectedIndexChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tabla.SelectedIndexChanged
+    Private Sub Tabla_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tabla.SelectedIndexChanged
         dgTallasColores.EndEdit()
         If Tabla.SelectedItems.Count = 1 Then
             CargandoFilas = True

@@ -19,11 +19,11 @@ Public Class dlgCambiarNombreEnvase
         TipoEnvase3 = 3
     End Enum
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNombreEnvase.TextChanged
+    Private Sub txtNombreEnvase_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNombreEnvase.TextChanged
         Call FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCantidad.TextChanged
+    Private Sub txtCantidad_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCantidad.TextChanged
         Call FormatoTextBox(sender, 1)
     End Sub
 

@@ -281,7 +281,7 @@ Public Class dlgCambioEstadoUnidades
     ''' Header clicks arrive with RowIndex -1 and are ignored. An empty keypad result leaves the
     ''' cell unchanged.
     ''' </summary>
-    Private Sub dgUnidades_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUnidadesOrigen.CellClick
+    Private Sub dgUnidadesOrigen_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUnidadesOrigen.CellClick
         'Este control lo activamos cuando ha hecho click en la celda si es la celda 2,0 (se utiliza el CellClick porque con el GotFocus no funciona las camaras
         If e.RowIndex < 0 Then Exit Sub
         If dgUnidadesOrigen.Columns(e.ColumnIndex).Name = cCantidadOrigen.Name And ValidacionOficina = False Then
@@ -349,7 +349,7 @@ Public Class dlgCambioEstadoUnidades
     ''' Removing a handler that was never added has no effect, so this is harmless after edits to
     ''' other columns.
     ''' </summary>
-    Private Sub dgUnidades_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUnidadesOrigen.CellEndEdit
+    Private Sub dgUnidadesOrigen_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUnidadesOrigen.CellEndEdit
         If Not texto Is Nothing Then
             RemoveHandler texto.TextChanged, AddressOf Me.editingControlNum_TextChanged
         End If

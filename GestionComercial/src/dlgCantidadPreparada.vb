@@ -20,7 +20,7 @@ Public Class dlgCantidadPreparada
     Public dtLotes As System.Data.DataTable
     Public ArticuloValidado As Boolean
 
-    Private Sub btnCancelar_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
+    Private Sub btnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
         Me.Cancelar()
     End Sub
     ''' <summary>
@@ -212,7 +212,7 @@ Public Class dlgCantidadPreparada
     End Sub
 
 
-    Private Sub tmrBorrado_Tick_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrBorrado.Tick
+    Private Sub tmrBorrado_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrBorrado.Tick
         tmrBorrado.Enabled = False
         buffer = ""
         LeyendoCodigo = False

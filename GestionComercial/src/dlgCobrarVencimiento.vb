@@ -242,7 +242,7 @@ Public Class dlgCobrarVencimiento
     ''' <summary>
     ''' Full collection hides the amount box and keeps it equal to the due amount.
     ''' </summary>
-    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opCobroTotal.CheckedChanged
+    Private Sub opCobroTotal_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opCobroTotal.CheckedChanged
         If opCobroTotal.Checked Then
             txtCantidad.Text = lbImporteVto.Text
             txtCantidad.Visible = False

@@ -164,7 +164,7 @@ Public Class dlgCobrarVencimientoFacturaRecibida
         End If
     End Sub
 
-    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opCobroTotal.CheckedChanged
+    Private Sub opCobroTotal_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles opCobroTotal.CheckedChanged
         If opCobroTotal.Checked Then
             txtCantidad.Text = lbImporteVto.Text
             txtCantidad.Visible = False

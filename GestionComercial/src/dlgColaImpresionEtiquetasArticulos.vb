@@ -238,7 +238,7 @@ Public Class dlgColaImpresionEtiquetasArticulos
     ''' Both radio buttons fire CheckedChanged on a single switch, so both handlers apply the same
     ''' visibility from rbCliente.
     ''' </summary>
-    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbTarifa.CheckedChanged
+    Private Sub rbTarifa_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbTarifa.CheckedChanged
         Me.lbTarifa.Visible = Not Me.rbCliente.Checked
         Me.btnBuscarTarifa.Visible = Not Me.rbCliente.Checked
         Me.btnQuitarTarifa.Visible = Not Me.rbCliente.Checked

@@ -427,12 +427,12 @@ Public Class dlgCombinacionEscandallo
     ''' <summary>
     ''' Any change to the base cost recomputes every row.
     ''' </summary>
-    Private Sub TextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbPrecioCoste.TextChanged
+    Private Sub lbPrecioCoste_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbPrecioCoste.TextChanged
         FormatoTextBox(lbPrecioCoste, 6)
         RecalcularEscandallo()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrecioUltimasCompras.Click
+    Private Sub btnPrecioUltimasCompras_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrecioUltimasCompras.Click
         RecalculaPrecioCosteEscandallo()
     End Sub
 

@@ -176,7 +176,7 @@ Public Class dlgConfigContabilidad
         If e.KeyCode = Keys.Enter Then txtCompras.Text = CodigoContable(txtCompras.Text)
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCompras.TextChanged
+    Private Sub txtCompras_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCompras.TextChanged
         FormatoTextBox(sender, 57)
     End Sub
 
@@ -197,7 +197,7 @@ Public Class dlgConfigContabilidad
         If e.KeyCode = Keys.Enter Then txtSuplidos.Text = CodigoContable(txtSuplidos.Text)
     End Sub
 
-    Private Sub TextBox2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSuplidos.TextChanged
+    Private Sub txtSuplidos_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSuplidos.TextChanged
         FormatoTextBox(sender, 57)
     End Sub
 
@@ -209,7 +209,7 @@ Public Class dlgConfigContabilidad
         If e.KeyCode = Keys.Enter Then txtPagoContado.Text = CodigoContable(txtPagoContado.Text)
     End Sub
 
-    Private Sub TextBox4_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPagoContado.TextChanged
+    Private Sub txtPagoContado_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPagoContado.TextChanged
         FormatoTextBox(sender, 57)
     End Sub
 

@@ -100,7 +100,7 @@ Public Class dlgConfigCorreo
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPuertoSMTP.TextChanged
+    Private Sub txtPuertoSMTP_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPuertoSMTP.TextChanged
         FormatoTextBox(sender, 1)
     End Sub
 

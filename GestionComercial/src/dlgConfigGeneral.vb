@@ -104,7 +104,7 @@ Public Class dlgConfigGeneral
         End If
     End Sub
 
-    Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbImpresora.CheckedChanged
+    Private Sub rbImpresora_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbImpresora.CheckedChanged
         cbPuertoEtiq.Visible = Not rbImpresora.Checked
         cbImpresoraEtiquetas.Visible = rbImpresora.Checked
     End Sub

@@ -88,7 +88,7 @@ Partial Public Class dlgConfigRecepcionCorreos
         End If
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPuertoSMTP.TextChanged
+    Private Sub txtPuertoSMTP_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPuertoSMTP.TextChanged
         FormatoTextBox(sender, 1)
     End Sub
 
@@ -96,7 +96,7 @@ Partial Public Class dlgConfigRecepcionCorreos
         FormatoTextBox(sender, 55)
     End Sub
 
-    Private Sub TextBox1_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDireccionEnvio.TextChanged
+    Private Sub txtDireccionEnvio_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDireccionEnvio.TextChanged
         FormatoTextBox(sender, 55)
     End Sub
 

@@ -505,7 +505,7 @@ Public Class dlgConfiguracionTerminalProduccion
         End If
     End Sub
 
-    Private Sub TablaMaquinas_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles dgEntradasDispositivos.DataError
+    Private Sub dgEntradasDispositivos_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles dgEntradasDispositivos.DataError
         e.Cancel = True
     End Sub
 

@@ -73,7 +73,7 @@ Public Class dlgCuentasBancarias
         End If
     End Sub
 
-    Private Sub txtNCuenta_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCuenta.TextChanged
+    Private Sub txtCuenta_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCuenta.TextChanged
         FormatoTextBox(sender, 1)
 
         If CalcularCuentaCorrecta(txtEntidad.Text, txtOficina.Text, txtDC.Text, txtCuenta.Text) Then

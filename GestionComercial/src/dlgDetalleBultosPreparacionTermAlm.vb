@@ -161,7 +161,7 @@ Public Class dlgDetalleBultosPreparacionTermAlm
 
     End Sub
 
-    Private Sub dgConceptos_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgBultos.CellContentClick
+    Private Sub dgBultos_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgBultos.CellContentClick
 
     End Sub
 

@@ -252,7 +252,7 @@ Public Class dlgDiseñosEtiquetas
         End If
     End Sub
 
-    Private Sub btnBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGuardarRegistro.Click
+    Private Sub btnGuardarRegistro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGuardarRegistro.Click
         Dim res As New dlgBuscador
 
         res.Owner = Me

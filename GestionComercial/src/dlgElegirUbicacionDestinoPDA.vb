@@ -205,7 +205,7 @@ Public Class dlgElegirUbicacionDestinoPDA
         LeyendoCodigo = False
     End Sub
 
-    Private Sub btnCancelar_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
+    Private Sub btnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
         cancelar()
     End Sub
 
@@ -256,7 +256,7 @@ Public Class dlgElegirUbicacionDestinoPDA
         DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
-    Private Sub btnAceptar_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
+    Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
         Aceptar()
     End Sub
 

@@ -160,7 +160,7 @@ Public Class dlgFiltroPlantilla
         InicializaTimer()
     End Sub
 
-    Private Sub txtNCliente_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodigo.TextChanged
+    Private Sub txtCodigo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodigo.TextChanged
         FormatoTextBox(sender, 1)
         InicializaTimer()
     End Sub
@@ -269,7 +269,7 @@ Public Class dlgFiltroPlantilla
     End Sub
 
 
-    Private Sub txtRefPropia_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtReferencia.TextChanged
+    Private Sub txtReferencia_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtReferencia.TextChanged
         FormatoTextBox(sender, 55)
         chkTodos.Checked = False
         InicializaTimer()

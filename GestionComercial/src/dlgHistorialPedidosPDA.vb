@@ -368,7 +368,7 @@ Public Class dlgHistorialPedidosPDA
     Private Sub dtFechaFinRecepcion_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtFechaFinRecepcion.ValueChanged
         Me.ActualizarFiltro()
     End Sub
-    Private Sub chFechaCreacion_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chFechaPedido.CheckedChanged
+    Private Sub chFechaPedido_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chFechaPedido.CheckedChanged
         If Me.chFechaPedido.Checked Then
             Me.pFechaPedido.Visible = True
         Else

@@ -512,7 +512,7 @@ Public Class dlgImportacionFacturasEntradaEDI
         Next
     End Sub
 
-    Private Sub TablaPedidos_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles TablaFacturas.CellClick
+    Private Sub TablaFacturas_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles TablaFacturas.CellClick
         ' Clicks on headers give negative indexes and are ignored.
         If e.RowIndex >= 0 And e.ColumnIndex >= 0 Then
             Select Case e.ColumnIndex
@@ -585,7 +585,7 @@ Public Class dlgImportacionFacturasEntradaEDI
         End If
     End Sub
 
-    Private Sub TablaPedidos_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles TablaFacturas.CellContentClick
+    Private Sub TablaFacturas_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles TablaFacturas.CellContentClick
 
     End Sub
 

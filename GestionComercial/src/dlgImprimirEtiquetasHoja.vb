@@ -393,7 +393,7 @@ Public Class dlgImprimirEtiquetasHoja
         End Try
     End Function
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrevisualizar.Click
+    Private Sub btnPrevisualizar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrevisualizar.Click
         Dim dtsEtiqueta As New DataSet()
 
         CargarSeleccionados()

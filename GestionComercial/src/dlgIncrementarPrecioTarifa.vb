@@ -18,7 +18,7 @@ Public Class dlgIncrementarPrecioTarifa
     ''' Only rbPorcentaje is handled: checking rbValor unchecks it, which fires this too, so one
     ''' handler keeps the percentage and fixed-value boxes mutually exclusive.
     ''' </summary>
-    Private Sub rbVentasAño_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbPorcentaje.CheckedChanged
+    Private Sub rbPorcentaje_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbPorcentaje.CheckedChanged
         txtPorcentaje.Visible = rbPorcentaje.Checked
         Label2.Visible = rbPorcentaje.Checked
         txtValor.Visible = Not rbPorcentaje.Checked

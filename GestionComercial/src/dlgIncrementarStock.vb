@@ -70,7 +70,7 @@ Public Class dlgIncrementarStock
         Me.Close()
     End Sub
 
-    Private Sub txtPorcentaje_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtIncStock.TextChanged
+    Private Sub txtIncStock_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtIncStock.TextChanged
         FormatoTextBox(sender, 6)
     End Sub
 
@@ -101,7 +101,7 @@ Public Class dlgIncrementarStock
     ''' <summary>
     ''' Unchecking rbIncrementar also raises this event, so one handler covers both radio buttons.
     ''' </summary>
-    Private Sub rbPorcentaje_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbIncrementar.CheckedChanged
+    Private Sub rbIncrementar_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbIncrementar.CheckedChanged
         If rbIncrementar.Checked Then
             Habilitar(True)
         Else
@@ -109,7 +109,7 @@ Public Class dlgIncrementarStock
         End If
     End Sub
 
-    Private Sub txtValor_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtStock.TextChanged
+    Private Sub txtStock_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtStock.TextChanged
         FormatoTextBox(sender, 6)
     End Sub
 

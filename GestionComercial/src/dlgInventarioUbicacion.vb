@@ -374,13 +374,13 @@ Public Class dlgInventarioUbicacion
     ''' <summary>
     ''' Clears whatever is left in the buffer, such as a read too short to look up.
     ''' </summary>
-    Private Sub tmrBorrado_Tick_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrBorrado.Tick
+    Private Sub tmrBorrado_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrBorrado.Tick
         Me.tmrBorrado.Enabled = False
         Me.buffer = ""
         Me.LeyendoCodigo = False
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAñadir.Click
+    Private Sub btnAñadir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAñadir.Click
         Me.Añadir()
     End Sub
 
@@ -392,7 +392,7 @@ Public Class dlgInventarioUbicacion
         Me.Cancelar()
     End Sub
 
-    Private Sub btnEliminar_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
+    Private Sub btnEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
         Me.Eliminar()
     End Sub
 

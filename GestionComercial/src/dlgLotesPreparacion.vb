@@ -11,7 +11,7 @@ Public Class dlgLotesPreparacion
     Public Pasillo As Integer
     Public Hilera As Integer
     Public Altura As Integer
-    Private Sub btnCancelar_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
+    Private Sub btnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
         Cancelar()
     End Sub
 

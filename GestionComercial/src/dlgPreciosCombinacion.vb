@@ -22,11 +22,11 @@ Public Class dlgPreciosCombinacion
         DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
-    Private Sub TablaTarifas_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTarifas.CellClick
+    Private Sub dgTarifas_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTarifas.CellClick
         ' Edit mode starts on the first click, with the cell text selected.
         dgTarifas.BeginEdit(True)
     End Sub
-    Private Sub TablaTarifas_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTarifas.CellEndEdit
+    Private Sub dgTarifas_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgTarifas.CellEndEdit
         'Alternative text box's TextChanged handler.
         If EditingControlNum IsNot Nothing Then
             ' The grid reuses its editing control, and EditingControlShowing adds this handler
@@ -170,7 +170,7 @@ Public Class dlgPreciosCombinacion
         dgTarifas.Item(cPrecioTarifa.Name, Fila).Value = Precio.ToString(Aplicacion.Decimales.DecimVenta)
         dgTarifas.Item(cBeneficioDivisaTarifa.Name, Fila).Value = (Precio - Coste).ToString(Aplicacion.Decimales.DecimVenta)
     End Sub
-    Private Sub TablaTarifas_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgTarifas.EditingControlShowing
+    Private Sub dgTarifas_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgTarifas.EditingControlShowing
         'Referencia a la celda   
 
         If dgTarifas.SelectedCells.Count > 0 Then

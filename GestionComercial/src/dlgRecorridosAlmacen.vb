@@ -367,7 +367,7 @@ Public Class dlgRecorridosAlmacen
         e.Cancel = True
     End Sub
 
-    Private Sub DataGridView1_RowsAdded(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs) Handles dgRecorrido.RowsAdded
+    Private Sub dgRecorrido_RowsAdded(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs) Handles dgRecorrido.RowsAdded
         ' New rows default to ASCENDENTE. CargarTablaRecorrido then overwrites this with the
         ' stored direction.
         dgRecorrido.Rows(e.RowIndex).Cells(cSentido.Name).Value = "ASCENDENTE"

@@ -20,7 +20,7 @@ Public Class dlgSalidaOperario
         Me.Close()
     End Sub
 
-    Private Sub btnDesbloquear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDesbloquearProceso.Click
+    Private Sub btnDesbloquearProceso_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDesbloquearProceso.Click
         Me.Accion = 3
         Me.Close()
     End Sub

@@ -193,7 +193,7 @@ Public Class dlgSeleccionTipoFacturacionAutomatica
         Next
         If Me.cbSerieTipoCliente.Items.Count > 0 Then Me.cbSerieTipoCliente.SelectedIndex = 0
     End Sub
-    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbAlbaranes.CheckedChanged
+    Private Sub rbAlbaranes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbAlbaranes.CheckedChanged
         Me.pClientes.Enabled = rbCliente.Checked
     End Sub
     Private Sub rbCliente_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCliente.CheckedChanged

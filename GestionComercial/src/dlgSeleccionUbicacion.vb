@@ -125,7 +125,7 @@ Public Class dlgSeleccionUbicacion
     End If
   End Sub
 
-  Private Sub dgResumen_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgUbicaciones.EditingControlShowing
+  Private Sub dgUbicaciones_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgUbicaciones.EditingControlShowing
     If dgUbicaciones.SelectedCells.Count > 0 Then
       Dim selcolname As String = dgUbicaciones.Columns(dgUbicaciones.SelectedCells(0).ColumnIndex).Name
 
@@ -146,7 +146,7 @@ Public Class dlgSeleccionUbicacion
     FormatoTextBox(sender, 5)
   End Sub
 
-  Private Sub dgResumen_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUbicaciones.CellEndEdit
+  Private Sub dgUbicaciones_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUbicaciones.CellEndEdit
     If Not texto Is Nothing Then
       RemoveHandler texto.TextChanged, AddressOf editingControlNum_TextChanged
     End If

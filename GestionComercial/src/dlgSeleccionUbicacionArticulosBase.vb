@@ -182,7 +182,7 @@ Public Class dlgSeleccionUbicacionArticulosBase
 
     End Sub
 
-    Private Sub dgResumen_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgUbicaciones.EditingControlShowing
+    Private Sub dgUbicaciones_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgUbicaciones.EditingControlShowing
 
         Dim j As Integer
 
@@ -213,7 +213,7 @@ Public Class dlgSeleccionUbicacionArticulosBase
         FormatoTextBox(sender, 1)
     End Sub
 
-    Private Sub dgResumen_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUbicaciones.CellEndEdit
+    Private Sub dgUbicaciones_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUbicaciones.CellEndEdit
 
         'Esto evita que, cuando la grilla pierda el foco, siga llamando al evento cuando se escribe
         If Not texto Is Nothing Then

@@ -82,7 +82,7 @@ Public Class dlgSeleccionarSitioAlmacen
         cmbAlturas.Text = ""
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
+    Private Sub btnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
         ' ControlBox is off, so this button and Aceptar are the dialog's only ways to close.
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
     End Sub

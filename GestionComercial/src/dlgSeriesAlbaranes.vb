@@ -203,7 +203,7 @@ Public Class dlgSeriesAlbaranes
         End If
     End Sub
 
-    Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckDiseño.CheckedChanged
+    Private Sub ckDiseño_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckDiseño.CheckedChanged
         cbDiseño.Visible = ckDiseño.Checked
     End Sub
 

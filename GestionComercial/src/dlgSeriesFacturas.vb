@@ -195,7 +195,7 @@ Public Class dlgSeriesFacturas
         ' The space key toggles a box without a mouse click, so the same save runs here.
         If e.KeyCode <> Keys.Space Then Exit Sub
         If sender Is chProforma Then chProforma_MouseClick(sender, Nothing)
-        If sender Is chOcultarSerie Then chOcultarSerie_MouseClick1(sender, Nothing)
+        If sender Is chOcultarSerie Then chOcultarSerie_MouseClick(sender, Nothing)
         If sender Is ckIVA Then ckIVA_MouseClick(sender, Nothing)
         If sender Is ckDiseño Then ckDiseño_MouseClick(sender, Nothing)
     End Sub
@@ -234,7 +234,7 @@ Public Class dlgSeriesFacturas
         End If
     End Sub
 
-    Private Sub chOcultarSerie_MouseClick1(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chOcultarSerie.MouseClick
+    Private Sub chOcultarSerie_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chOcultarSerie.MouseClick
         If Tabla.SelectedItems.Count > 0 Then
             If chOcultarSerie.Checked = True Then
                 chOcultarSerie.Checked = True
@@ -280,7 +280,7 @@ Public Class dlgSeriesFacturas
         End If
     End Sub
 
-    Private Sub CheckBox2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckDiseño.CheckedChanged
+    Private Sub ckDiseño_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckDiseño.CheckedChanged
         cbDiseño.Visible = ckDiseño.Checked
     End Sub
 

@@ -235,7 +235,7 @@ Public Class dlgSeriesPedidos
         End If
     End Sub
 
-    Private Sub CheckBox2_CheckedChanged(sender As Object, e As System.EventArgs) Handles ckDiseño.CheckedChanged
+    Private Sub ckDiseño_CheckedChanged(sender As Object, e As System.EventArgs) Handles ckDiseño.CheckedChanged
         cbDiseño.Visible = ckDiseño.Checked
     End Sub
 

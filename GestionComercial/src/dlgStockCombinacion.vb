@@ -455,7 +455,7 @@ Public Class dlgStockCombinacion
     ''' Despite its name, this handles btnAsignarCodigoBarras. Exactly 12 characters are completed
     ''' with an EAN-13 check digit; under that rule 400638133393 becomes 4006381333931.
     ''' </summary>
-    Private Sub btnBuscarCategoria_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAsignarCodigoBarras.Click
+    Private Sub btnAsignarCodigoBarras_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAsignarCodigoBarras.Click
         Dim sCodigo As String
         Dim sAux As String
 
@@ -479,7 +479,7 @@ Public Class dlgStockCombinacion
 
     End Sub
 
-    Private Sub Button3_Click_3(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' Only queues this variant's label. Nothing is printed from here.
         clsDiseñosEtiquetas.AñadirArticuloAlBufer(NArticulo, Talla, Color, 1, "", -1, "", 1.0)
     End Sub

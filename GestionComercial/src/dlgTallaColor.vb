@@ -9,7 +9,7 @@ Public Class dlgTallaColor
     Public nombreIngles As String
     Public talla As Boolean
 
-    Private Sub txtPoblacion_TextChanged(sender As Object, e As System.EventArgs) Handles txtNombre.TextChanged
+    Private Sub txtNombre_TextChanged(sender As Object, e As System.EventArgs) Handles txtNombre.TextChanged
         FormatoTextBox(sender, 55)
     End Sub
 
@@ -57,7 +57,7 @@ Public Class dlgTallaColor
         End If
     End Sub
 
-    Private Sub TextBox1_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtNombreIngles.TextChanged
+    Private Sub txtNombreIngles_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtNombreIngles.TextChanged
         FormatoTextBox(sender, 55)
     End Sub
 End Class

@@ -396,10 +396,10 @@ Public Class dlgTiposIVA
     Private Sub txtCuenta_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCuenta.TextChanged
         FormatoTextBox(sender, 1)
     End Sub
-    Private Sub TextBox2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValorRecargo.TextChanged
+    Private Sub txtValorRecargo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValorRecargo.TextChanged
         FormatoTextBox(sender, 5)
     End Sub
-    Private Sub TextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCuentaRecargo.TextChanged
+    Private Sub txtCuentaRecargo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCuentaRecargo.TextChanged
         FormatoTextBox(sender, 1)
     End Sub
     Private Sub txtCuentaIVASoportado_TextChanged(sender As Object, e As EventArgs) Handles txtCuentaIVASoportado.TextChanged

@@ -214,7 +214,7 @@ Public Class dlgUbicacionesArticuloAlmacenPDA
         CargaComboColores("")
     End Sub
 
-    Private Sub btnAceptar_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
+    Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
         Aceptar()
     End Sub
 

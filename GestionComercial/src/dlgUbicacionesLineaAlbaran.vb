@@ -82,11 +82,11 @@ Public Class dlgUbicacionesLineaAlbaran
         CalcularTotal()
 
     End Sub
-    Private Sub TablaTarifas_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUbicaciones.CellClick
+    Private Sub dgUbicaciones_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUbicaciones.CellClick
         ' A single click starts editing. Read-only columns do not enter edit mode.
         dgUbicaciones.BeginEdit(True)
     End Sub
-    Private Sub TablaTarifas_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUbicaciones.CellEndEdit
+    Private Sub dgUbicaciones_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUbicaciones.CellEndEdit
 
         ' The grid reuses its editing control across cells. Unhooking the handler here stops the
         ' quantity formatting from spreading to other columns and stops handlers from piling up.
@@ -119,7 +119,7 @@ Public Class dlgUbicacionesLineaAlbaran
 
     ' Controlador de eventos para la comprobación de las celdas en edición:
     Private EditingControlNum As DataGridViewTextBoxEditingControl
-    Private Sub TablaTarifas_EditingControlShowing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgUbicaciones.EditingControlShowing
+    Private Sub dgUbicaciones_EditingControlShowing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgUbicaciones.EditingControlShowing
 
         If dgUbicaciones.SelectedCells.Count > 0 Then
             ' The numeric formatting is attached only while a quantity cell is being edited.

@@ -108,13 +108,13 @@ Public Class dlgUbicacionesLineaPreparacion
 
     End Sub
 
-    Private Sub TablaTarifas_CellClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUbicaciones.CellClick
+    Private Sub dgUbicaciones_CellClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUbicaciones.CellClick
         ' Starts editing on a single click and selects the cell's text. Read-only cells do not
         ' enter edit mode.
         dgUbicaciones.BeginEdit(True)
     End Sub
 
-    Private Sub TablaTarifas_CellEndEdit(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUbicaciones.CellEndEdit
+    Private Sub dgUbicaciones_CellEndEdit(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgUbicaciones.CellEndEdit
         Dim NombreColumna As String
 
         ' Without this detach, handlers would pile up on the reused editing control, and numeric
@@ -151,7 +151,7 @@ Public Class dlgUbicacionesLineaPreparacion
     End Sub
 
 
-    Private Sub TablaTarifas_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles dgUbicaciones.EditingControlShowing
+    Private Sub dgUbicaciones_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles dgUbicaciones.EditingControlShowing
 
         ' The numeric handler is attached only when the cell being edited is in the Cantidad
         ' column.

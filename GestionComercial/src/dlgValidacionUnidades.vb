@@ -240,7 +240,7 @@ Public Class dlgValidacionUnidades
     ''' Every container change refreshes the pending count, and the quantity limits depend on it.
     ''' Binding or preselecting the container in Load also triggers this.
     ''' </summary>
-    Private Sub cbEnvase1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbEnvase.SelectedIndexChanged
+    Private Sub cbEnvase_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbEnvase.SelectedIndexChanged
         lbPendientesValidar.Text = CargarUnidadesPendientes()
     End Sub
     ''' <summary>

@@ -374,7 +374,7 @@ Public Class frmAlbaranesSalidaP
         End If
     End Sub
 
-    Private Sub btnFacturar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCrearEntrada.Click
+    Private Sub btnCrearEntrada_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCrearEntrada.Click
         Facturar()
     End Sub
 

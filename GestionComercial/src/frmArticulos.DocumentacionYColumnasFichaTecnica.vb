@@ -218,7 +218,7 @@ Partial Public Class frmArticulos
         Next
     End Sub
 
-    Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDescripciones.Click
+    Private Sub btnDescripciones_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDescripciones.Click
         Dim frmColFT As New dlgColumnasFTArticulos(TipoProducto)
         ' The selection is saved before the dialog so CargarComboPlantillas can select the same
         ' template again after reloading the combo.
@@ -289,7 +289,7 @@ Partial Public Class frmArticulos
         GeneraTablaCombinacionesFT()
     End Sub
 
-    Private Sub SkillGrid_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dgListaColumnas.DragDrop
+    Private Sub dgListaColumnas_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dgListaColumnas.DragDrop
         Dim clientPoint As Drawing.Point = dgListaColumnas.PointToClient(New Point(e.X, e.Y))
 
         ' Get the row that is below the mouse pointer.
@@ -320,15 +320,15 @@ Partial Public Class frmArticulos
         End If
     End Sub
 
-    Private Sub SkillGrid_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dgListaColumnas.DragEnter
-        ' The effect must be one allowed by DoDragDrop in SkillGrid_MouseDown; otherwise the drop
+    Private Sub dgListaColumnas_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dgListaColumnas.DragEnter
+        ' The effect must be one allowed by DoDragDrop in dgListaColumnas_MouseDown; otherwise the drop
         ' is refused.
         e.Effect = DragDropEffects.Copy
     End Sub
 
     ' Make sure the mouse pointer is over data-containing cells
     ' when using the left mouse button to drag.
-    Private Sub SkillGrid_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgListaColumnas.MouseDown
+    Private Sub dgListaColumnas_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgListaColumnas.MouseDown
         If (e.Button = MouseButtons.Left) Then
             ' Only presses within 38 pixels of the left edge start a drag, so clicks elsewhere
             ' still select and edit cells.

@@ -453,7 +453,7 @@ Public Class frmControlPresencia
     End Sub
 
 
-    Private Sub dgDetalleJornada_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles dgDetalleJornadaOrdenes.ColumnHeaderMouseClick
+    Private Sub dgDetalleJornadaOrdenes_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles dgDetalleJornadaOrdenes.ColumnHeaderMouseClick
         If InStr(OrdenDetalleOrdenes, "DESC ") = 0 And OrdenDetalleOrdenes <> "" Then
             OrdenDetalleOrdenes = dgDetalleJornadaOrdenes.Columns(e.ColumnIndex).Tag & " DESC , " & dgDetalleJornadaOrdenes.Columns(cIDDetalle.Name).Tag
         Else

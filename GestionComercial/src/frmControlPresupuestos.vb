@@ -394,7 +394,7 @@ Public Class frmControlPresupuestos
         btnNoArchivado.Visible = True
     End Sub
 
-    Private Sub btnArchivado_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnArchivado.Click
+    Private Sub btnArchivado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnArchivado.Click
         VerArchivados()
     End Sub
 
@@ -414,7 +414,7 @@ Public Class frmControlPresupuestos
         End If
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRepresentante.TextChanged
+    Private Sub txtRepresentante_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRepresentante.TextChanged
         FormatoTextBox(sender, 55)
     End Sub
 

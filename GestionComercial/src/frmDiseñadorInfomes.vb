@@ -57,7 +57,7 @@ Public Class frmDiseñadorInfomes
         Me.ControlBox = False
     End Sub
 
-    Private Sub AxCRDesignerCtrl111_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Diseñador.Changed
+    Private Sub Diseñador_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Diseñador.Changed
         Modificado = True
     End Sub
 End Class

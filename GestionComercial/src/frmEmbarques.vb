@@ -497,7 +497,7 @@ Public Class frmEmbarques
 
     End Sub
 
-    Private Sub btnArchivado_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnArchivado.Click
+    Private Sub btnArchivado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnArchivado.Click
         VerArchivados()
     End Sub
 

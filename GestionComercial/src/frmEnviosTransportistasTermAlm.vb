@@ -104,7 +104,7 @@ Public Class frmEnviosTransportistasTermAlm
 
     End Sub
 
-    Private Sub dgPreparaciones_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgEnvios.CellDoubleClick
+    Private Sub dgEnvios_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgEnvios.CellDoubleClick
 
         btnVerEnvio.PerformClick()
 
@@ -134,11 +134,11 @@ Public Class frmEnviosTransportistasTermAlm
 
     End Sub
 
-    Private Sub dgPedidos_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgEnvios.CellContentClick
+    Private Sub dgEnvios_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgEnvios.CellContentClick
 
     End Sub
 
-    Private Sub cbEstado_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbTransportista.SelectedIndexChanged
+    Private Sub cbTransportista_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbTransportista.SelectedIndexChanged
 
         ' Setting DataSource in CargarCombos also raises this event. The list does not reload then
         ' because the checkbox starts unchecked.

@@ -42,7 +42,7 @@ Public Class frmEstadisticaRiesgoClientes
 
     End Sub
 
-    Private Sub btnBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarCliente.Click
+    Private Sub btnBuscarCliente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarCliente.Click
 
         Dim frmB As New dlgBuscador
         frmB.Owner = Me

@@ -18,7 +18,7 @@ Public Class frmFacturacionRecibida
     End Sub
 
 
-    Private Sub chCliente_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chProveedor.CheckedChanged
+    Private Sub chProveedor_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chProveedor.CheckedChanged
         If chProveedor.Checked Then
             txtProveedor.Visible = True
             btnBuscarProveedor.Visible = True
@@ -33,7 +33,7 @@ Public Class frmFacturacionRecibida
     ''' Only the supplier name is copied, because the filter matches Proveedores.Nombre with LIKE.
     ''' An empty Codigo leaves the text unchanged.
     ''' </summary>
-    Private Sub btnBuscarCliente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarProveedor.Click
+    Private Sub btnBuscarProveedor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarProveedor.Click
         Dim f As New dlgBuscador
         f.Owner = Me
         f.TipoBuscador = dlgBuscador.Buscadores.Proveedores
@@ -75,7 +75,7 @@ Public Class frmFacturacionRecibida
     ''' <summary>
     ''' The paid/pending radio buttons only apply while chPagadas is checked.
     ''' </summary>
-    Private Sub chCobradas_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chPagadas.CheckedChanged
+    Private Sub chPagadas_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chPagadas.CheckedChanged
         If chPagadas.Checked Then
             Panel2.Visible = True
 

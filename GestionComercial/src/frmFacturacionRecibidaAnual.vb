@@ -37,7 +37,7 @@ Public Class frmFacturacionRecibidaAnual
         ' btnCerrar.
         Me.ControlBox = False
     End Sub
-    Private Sub chCliente_CheckedChanged( sender As Object,  e As EventArgs) Handles chProveedor.CheckedChanged
+    Private Sub chProveedor_CheckedChanged( sender As Object,  e As EventArgs) Handles chProveedor.CheckedChanged
         If chProveedor.Checked Then
             txtProveedor.Visible = True
             btnBuscarProveedor.Visible = True
@@ -49,7 +49,7 @@ Public Class frmFacturacionRecibidaAnual
 
     End Sub
 
-    Private Sub btnBuscarCliente_Click( sender As Object,  e As EventArgs) Handles btnBuscarProveedor.Click
+    Private Sub btnBuscarProveedor_Click( sender As Object,  e As EventArgs) Handles btnBuscarProveedor.Click
         Dim dlg As New dlgBuscador
         dlg.Owner = Me
         dlg.TipoBuscador = dlgBuscador.Buscadores.Proveedores
@@ -396,7 +396,7 @@ Public Class frmFacturacionRecibidaAnual
 
     End Sub
 
-    Private Sub txtCliente_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtProveedor.TextChanged
+    Private Sub txtProveedor_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtProveedor.TextChanged
         FormatoTextBox(sender, 55)
     End Sub
 

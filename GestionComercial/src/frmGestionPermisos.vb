@@ -485,7 +485,7 @@ Public Class frmGestionPermisos
     ''' <summary>
     ''' TextoDatagrid is Nothing until a description cell has been edited.
     ''' </summary>
-    Private Sub dgOperaciones_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgSubpermisos.CellEndEdit
+    Private Sub dgSubpermisos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgSubpermisos.CellEndEdit
         If TextoDatagrid Is Nothing Then Exit Sub
         RemoveHandler TextoDatagrid.TextChanged, AddressOf cTexto_TextChanged
     End Sub
@@ -494,7 +494,7 @@ Public Class frmGestionPermisos
     ''' Blank and duplicate descriptions only set ErrorText; Guardar refuses to save while any row
     ''' has one.
     ''' </summary>
-    Private Sub dgOperaciones_RowValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgSubpermisos.RowValidating
+    Private Sub dgSubpermisos_RowValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgSubpermisos.RowValidating
         dgSubpermisos.Rows(e.RowIndex).ErrorText = Nothing
         If dgSubpermisos(cDescripcion.Name, e.RowIndex).Value = "" Then dgSubpermisos.Rows(e.RowIndex).ErrorText = "La descripcion no puede estar en blanco"
         For Each Fila As DataGridViewRow In dgSubpermisos.Rows
@@ -505,7 +505,7 @@ Public Class frmGestionPermisos
         Next
     End Sub
 
-    Private Sub dgOperaciones_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgSubpermisos.EditingControlShowing
+    Private Sub dgSubpermisos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgSubpermisos.EditingControlShowing
         If dgSubpermisos.SelectedCells.Count > 0 Then
             Select Case dgSubpermisos.Columns(dgSubpermisos.SelectedCells(0).ColumnIndex).Name
                 Case cDescripcion.Name

@@ -255,7 +255,7 @@ Public Class frmIndicadorMotivosSaldoMeses
         Me.Close()
     End Sub
 
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles btnImprimir.Click
+    Private Sub btnImprimir_Click(sender As Object, e As EventArgs) Handles btnImprimir.Click
     End Sub
 
     Private Sub ckFamilia_CheckedChanged(sender As Object, e As EventArgs) Handles ckFamilia.CheckedChanged

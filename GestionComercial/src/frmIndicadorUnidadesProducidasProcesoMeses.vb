@@ -407,7 +407,7 @@ Public Class frmIndicadorUnidadesProducidasProcesoMeses
         Me.Close()
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimir.Click
+    Private Sub btnImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimir.Click
         ' What gets printed depends on the selected tab: the chart directly, or the table through
         ' the report.
         If TabControl1.SelectedTab.Name = tpGrafica.Name Then
@@ -475,7 +475,7 @@ Public Class frmIndicadorUnidadesProducidasProcesoMeses
     ''' <summary>
     ''' Redraws the chart from the existing dtResult without querying again.
     ''' </summary>
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbTipo.SelectedIndexChanged
+    Private Sub cbTipo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbTipo.SelectedIndexChanged
         CargarGrafica()
     End Sub
 End Class

@@ -180,7 +180,7 @@ Public Class frmIndicarArticulosPreparacionPedidosSalidaTermAlm
         Me.ControlBox = False
     End Sub
 
-    Private Sub btnObervaciones_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnObservaciones.Click
+    Private Sub btnObservaciones_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnObservaciones.Click
 
         Dim dlgObser As New dlgObservacionesTermAlm
         dlgObser.Owner = Me

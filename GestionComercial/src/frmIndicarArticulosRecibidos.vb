@@ -684,7 +684,7 @@ Public Class frmIndicarArticulosRecibidos
     ''' Clears leftover keystrokes 1500 ms after the timer is enabled, so a partial read does not
     ''' join the next scan.
     ''' </summary>
-    Private Sub tmrBorrado_Tick_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrBorrado.Tick
+    Private Sub tmrBorrado_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrBorrado.Tick
         tmrBorrado.Enabled = False
         buffer = ""
         LeyendoCodigo = False

@@ -332,7 +332,7 @@ Public Class frmInventario
         Tabla.Rows.Clear()
     End Sub
 
-    Private Sub ckAlmacen_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chUbicacion.CheckedChanged
+    Private Sub chUbicacion_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chUbicacion.CheckedChanged
         If chUbicacion.Checked Then
             pUbicacion.Visible = True
         Else
@@ -709,7 +709,7 @@ Public Class frmInventario
     ''' stock = counted + Mov. For example, 10 counted with Mov -2 shows 8. Only the first match per
     ''' row is used.
     ''' </summary>
-    Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bw.DoWork
+    Private Sub bw_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bw.DoWork
         Dim confirmados As New DataTable
         Dim preparaciones As DataTable
 

@@ -338,7 +338,7 @@ Public Class frmInventarioMateriasPrimas
 
     End Sub
 
-    Private Sub ckAlmacen_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chUbicacion.CheckedChanged
+    Private Sub chUbicacion_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chUbicacion.CheckedChanged
         If chUbicacion.Checked Then
             pUbicacion.Visible = True
         Else
@@ -632,7 +632,7 @@ Public Class frmInventarioMateriasPrimas
 
     End Sub
 
-    Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bw.DoWork
+    Private Sub bw_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bw.DoWork
         Dim T As New DataTable
         T = Me.Inventario.ComprobarMovimientosDespuesConfirmacion
         ' The grid is updated in bw_RunWorkerCompleted, on the UI thread.

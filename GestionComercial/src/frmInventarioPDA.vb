@@ -214,11 +214,11 @@ Public Class frmInventarioPDA
         If e.KeyCode = Keys.Enter Then cbPasillo.Focus()
     End Sub
 
-    Private Sub cmbPasillos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cbPasillo.KeyDown
+    Private Sub cbPasillo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cbPasillo.KeyDown
         If e.KeyCode = Keys.Enter Then cbHilera.Focus()
     End Sub
 
-    Private Sub cmbHileras_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cbHilera.KeyDown
+    Private Sub cbHilera_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cbHilera.KeyDown
         If e.KeyCode = Keys.Enter Then
             Tabla.Focus()
             If Tabla.Items.Count > 0 Then

@@ -411,7 +411,7 @@ Public Class frmListArtPendRecibiryFactCompras
         End If
     End Sub
 
-    Private Sub btnBuscarFamila_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamilia.Click
+    Private Sub btnBuscarFamilia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamilia.Click
         Dim dlgBuscador As New dlgBuscador()
 
         dlgBuscador.Owner = Me

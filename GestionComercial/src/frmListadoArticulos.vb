@@ -6,7 +6,7 @@ Imports Controld.Classes
 ''' </summary>
 Public Class frmListadoArticulos
 
-    Private Sub chFechaInicio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckFechaCreacion.CheckedChanged
+    Private Sub ckFechaCreacion_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckFechaCreacion.CheckedChanged
         If ckFechaCreacion.Checked Then
             PanelFecha.Visible = True
             dtDesde.Focus()
@@ -521,7 +521,7 @@ Public Class frmListadoArticulos
         End If
     End Sub
 
-    Private Sub btnBuscarFamila_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamilia.Click
+    Private Sub btnBuscarFamilia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamilia.Click
         Dim f As New dlgBuscador
 
         f.Owner = Me

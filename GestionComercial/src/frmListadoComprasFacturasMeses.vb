@@ -13,7 +13,7 @@ Public Class frmListadoComprasFacturasMeses
         ' toolbar.
         Me.ControlBox = False
     End Sub
-    Private Sub chCliente_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chProveedor.CheckedChanged
+    Private Sub chProveedor_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chProveedor.CheckedChanged
         If chProveedor.Checked = True Then
             txtProveedor.Visible = True
             btnBuscarProveedor.Visible = True
@@ -23,7 +23,7 @@ Public Class frmListadoComprasFacturasMeses
             btnBuscarProveedor.Visible = False
         End If
     End Sub
-    Private Sub btnBuscarCliente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarProveedor.Click
+    Private Sub btnBuscarProveedor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarProveedor.Click
         Dim dlg As New dlgBuscador
         dlg.Owner = Me
         dlg.TipoBuscador = dlgBuscador.Buscadores.Proveedores

@@ -9,7 +9,7 @@ Public Class frmListadoComprasPedidosMeses
         Me.ControlBox = False
     End Sub
 
-    Private Sub chCliente_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chProveedor.CheckedChanged
+    Private Sub chProveedor_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chProveedor.CheckedChanged
         If chProveedor.Checked = True Then
             txtProveedor.Visible = True
             btnBuscarProveedor.Visible = True
@@ -20,7 +20,7 @@ Public Class frmListadoComprasPedidosMeses
         End If
     End Sub
 
-    Private Sub btnBuscarCliente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarProveedor.Click
+    Private Sub btnBuscarProveedor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarProveedor.Click
         Dim objBuscador As New dlgBuscador
         objBuscador.Owner = Me
         objBuscador.TipoBuscador = dlgBuscador.Buscadores.Proveedores

@@ -282,7 +282,7 @@ Public Class frmListadoDisponibilidadPedidosEmitidos
         End If
     End Sub
 
-    Private Sub btnBuscarFamila_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamilia.Click
+    Private Sub btnBuscarFamilia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamilia.Click
         Dim dlg As New dlgFiltroMultiple
         dlg.dtElementos = dtFiltroFamilias
         dlg.Owner = Me
@@ -450,7 +450,7 @@ Public Class frmListadoDisponibilidadPedidosEmitidos
         End If
     End Sub
 
-    Private Sub ckFechaLiquidación_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckFechaPedido.CheckedChanged
+    Private Sub ckFechaPedido_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckFechaPedido.CheckedChanged
         If ckFechaPedido.Checked Then
             PanelFechaPedido.Visible = True
             dtDesdePedido.Focus()

@@ -2,7 +2,7 @@ Imports CrystalDecisions.CrystalReports.Engine
 Public Class frmListadoRoyalties
 
     
-    Private Sub chFechaInicio_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckFechaLiquidación.CheckedChanged
+    Private Sub ckFechaLiquidación_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ckFechaLiquidación.CheckedChanged
 
         If ckFechaLiquidación.Checked Then
             PanelFecha.Visible = True

@@ -491,7 +491,7 @@ Public Class frmListadoVentasPedidosMeses
     ''' <summary>
     ''' Prints one row per grid row per month, including the Total row, with sales next to target.
     ''' </summary>
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimirHoja.Click
+    Private Sub btnImprimirHoja_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimirHoja.Click
         'Creamos una copia de los datos para añadir los filtros en forma de String usando un DataSet
         Dim sCadenaFiltros As String = ""
         Dim dsImp As New DataSetImp

@@ -368,7 +368,7 @@ Public Class frmListadoVentasPedidosProvincias
 
     End Sub
 
-    Private Sub Tabla_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles TreeGrid.ColumnHeaderMouseClick
+    Private Sub TreeGrid_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles TreeGrid.ColumnHeaderMouseClick
         Dim iColumn As Integer, bAlternarOrden As Boolean
 
         iColumn = e.ColumnIndex

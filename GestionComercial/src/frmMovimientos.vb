@@ -203,7 +203,7 @@ Public Class frmMovimientos
     End If
   End Sub
 
-  Private Sub txtCodigo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDocumento.TextChanged
+  Private Sub txtDocumento_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDocumento.TextChanged
     Call FormatoTextBox(sender, 55)
   End Sub
 
@@ -241,7 +241,7 @@ Public Class frmMovimientos
   End Sub
 
 
-  Private Sub dgOrdenes_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgMovimientos.ColumnHeaderMouseClick
+  Private Sub dgMovimientos_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgMovimientos.ColumnHeaderMouseClick
     ' The sort direction flips on every header click, whichever column was clicked. An empty order
     ' or one without "DESC " goes descending; otherwise it goes back to ascending. ID is always
     ' appended as a tie-breaker. For example, clicking Fecha gives "Fecha, ID", and clicking Fecha

@@ -182,7 +182,7 @@ Public Class frmMovimientosMP
         End If
         IniciaTimer()
     End Sub
-    Private Sub txtCodigo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDocumento.TextChanged
+    Private Sub txtDocumento_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDocumento.TextChanged
         FormatoTextBox(sender, 55)
         IniciaTimer()
     End Sub
@@ -239,7 +239,7 @@ Public Class frmMovimientosMP
         IniciaTimer()
     End Sub
 
-    Private Sub dgOrdenes_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgMovimientos.ColumnHeaderMouseClick
+    Private Sub dgMovimientos_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgMovimientos.ColumnHeaderMouseClick
         ' Each header click toggles direction: descending only when an ascending order already
         ' exists. ID is always appended as a tie-breaker. For example, clicking Fecha three times
         ' gives "Fecha, ID", then "Fecha DESC , ID", then "Fecha, ID".

@@ -244,7 +244,7 @@ Public Class frmMovimientosTactil
 
     End Sub
 
-    Private Sub txtCodigo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDocumento.TextChanged
+    Private Sub txtDocumento_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDocumento.TextChanged
         FormatoTextBox(sender, 55)
     End Sub
 
@@ -284,7 +284,7 @@ Public Class frmMovimientosTactil
     Private Sub txtOperario_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOperario.TextChanged
         FormatoTextBox(sender, 55)
     End Sub
-    Private Sub dgOrdenes_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgMovimientos.ColumnHeaderMouseClick
+    Private Sub dgMovimientos_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgMovimientos.ColumnHeaderMouseClick
         ' This toggles the direction, and it is driven by the previous order string rather than by
         ' which column was clicked. For example, a first click on Fecha gives "Fecha, ID", the
         ' next click gives "Fecha DESC , ID", and the one after that gives "Fecha, ID" again. ID

@@ -4,7 +4,7 @@ Public Class frmNecesidadesStockArticulos
     Friend WithEvents dtNecesidades As New DataTable
     Private EditingControlTexto As DataGridViewTextBoxEditingControl
 
-    Private Sub chFechaInicio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckFechaCreacion.CheckedChanged
+    Private Sub ckFechaCreacion_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckFechaCreacion.CheckedChanged
         If ckFechaCreacion.Checked Then
             PanelFecha.Visible = True
             dtDesde.Focus()
@@ -405,7 +405,7 @@ Public Class frmNecesidadesStockArticulos
     ''' DBNull. An unmarked row may then hold DBNull in Seleccionado, which the
     ''' "Seleccionado='True'" filter also leaves out.
     ''' </summary>
-    Private Sub dtRoyalties_ColumnChanging(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs) Handles dtNecesidades.ColumnChanging
+    Private Sub dtNecesidades_ColumnChanging(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs) Handles dtNecesidades.ColumnChanging
         If Not IsDBNull(e.ProposedValue) Then
             If e.ProposedValue = Nothing Then
                 e.ProposedValue = DBNull.Value
@@ -564,12 +564,12 @@ Public Class frmNecesidadesStockArticulos
     ''' Cant. Pend. Recibir and Sel. are the editable columns, so a value that cannot be converted
     ''' ends here.
     ''' </summary>
-    Private Sub TablaRoyalties_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles dgNecesidades.DataError
+    Private Sub dgNecesidades_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles dgNecesidades.DataError
         MsgBox("El valor introducido no es correcto")
         e.Cancel = True 'evita la propagacion del error
     End Sub
 
-    Private Sub TablaRoyalties_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgNecesidades.CellContentClick
+    Private Sub dgNecesidades_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgNecesidades.CellContentClick
 
 
     End Sub

@@ -770,7 +770,7 @@ Public Class frmOrdenesProduccion
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimirCuadrante.Click
+    Private Sub btnImprimirCuadrante_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimirCuadrante.Click
         If Me.dgOrdenes.SelectedRows.Count > 0 Then
             For Each DgvRow As DataGridViewRow In Me.dgOrdenes.SelectedRows
                 ' False prints the article grid. The raw-material variant below passes True.
@@ -779,7 +779,7 @@ Public Class frmOrdenesProduccion
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimirCuadranteMaterias.Click
+    Private Sub btnImprimirCuadranteMaterias_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImprimirCuadranteMaterias.Click
         If Me.dgOrdenes.SelectedRows.Count > 0 Then
             For Each DgvRow As DataGridViewRow In Me.dgOrdenes.SelectedRows
                 clsOrdenProduccion.ImprimirTablaCruzada(DgvRow.Cells(cNOrden.Name).Value, True)

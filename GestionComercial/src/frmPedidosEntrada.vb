@@ -470,7 +470,7 @@ Public Class frmPedidosEntrada
 
     End Sub
 
-    Private Sub btnArchivado_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnArchivado.Click
+    Private Sub btnArchivado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnArchivado.Click
         VerArchivados()
     End Sub
     Private Sub btnNoArchivado_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNoArchivado.Click

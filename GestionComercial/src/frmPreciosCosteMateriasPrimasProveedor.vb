@@ -308,7 +308,7 @@ Public Class frmPreciosCosteMateriasPrimasProveedor
         End If
     End Sub
 
-    Private Sub btnBuscarFamilaArticulos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamiliaArticulos.Click
+    Private Sub btnBuscarFamiliaArticulos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamiliaArticulos.Click
         Dim dlg As New dlgBuscador
         dlg.Owner = Me
         dlg.TipoBuscador = dlgBuscador.Buscadores.Familias

@@ -381,7 +381,7 @@ Public Class frmPreparacionesArticulosCompuestos
         InicializarTimer()
     End Sub
 
-    Private Sub chCodigo_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckNPreparacion.CheckedChanged
+    Private Sub ckNPreparacion_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckNPreparacion.CheckedChanged
         If ckNPreparacion.Checked = True Then
             txtNPreparacion.Visible = True
             txtNPreparacion.Focus()
@@ -393,7 +393,7 @@ Public Class frmPreparacionesArticulosCompuestos
         End If
     End Sub
 
-    Private Sub txtCodigo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNPreparacion.TextChanged
+    Private Sub txtNPreparacion_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNPreparacion.TextChanged
         FormatoTextBox(sender, 1)
         InicializarTimer()
     End Sub

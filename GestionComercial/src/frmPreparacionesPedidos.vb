@@ -403,7 +403,7 @@ Public Class frmPreparacionesPedidos
         InicializarTimer()
     End Sub
 
-    Private Sub chCodigo_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckNPreparacion.CheckedChanged
+    Private Sub ckNPreparacion_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckNPreparacion.CheckedChanged
         If ckNPreparacion.Checked Then
             txtNPreparacion.Visible = True
             txtNPreparacion.Focus()
@@ -415,7 +415,7 @@ Public Class frmPreparacionesPedidos
         End If
     End Sub
 
-    Private Sub txtCodigo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNPreparacion.TextChanged
+    Private Sub txtNPreparacion_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNPreparacion.TextChanged
         FormatoTextBox(sender, 1)
         InicializarTimer()
     End Sub

@@ -12,7 +12,7 @@ Public Class frmRoyaltiesArticulos
     ''' </summary>
     Dim EditingControlTexto As DataGridViewTextBoxEditingControl
     Dim cargandoTabla As Boolean
-    Private Sub chFechaInicio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckFechaCreacion.CheckedChanged
+    Private Sub ckFechaCreacion_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckFechaCreacion.CheckedChanged
         If ckFechaCreacion.Checked Then
             PanelFecha.Visible = True
             dtDesde.Focus()

@@ -160,7 +160,7 @@ Public Class frmSelecPreparacionPedidosSalidaTermAlm
         GenerarTabla()
     End Sub
 
-    Private Sub dgPedidos_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgPreparaciones.CellContentClick
+    Private Sub dgPreparaciones_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgPreparaciones.CellContentClick
 
     End Sub
 

@@ -419,7 +419,7 @@ Public Class frmTarifas
         End If
     End Sub
 
-    Private Sub btnBuscarFamilaArticulos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamiliaArticulos.Click
+    Private Sub btnBuscarFamiliaArticulos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscarFamiliaArticulos.Click
         Dim Dialogo As New dlgBuscador
         Dialogo.Owner = Me
         Dialogo.TipoBuscador = dlgBuscador.Buscadores.Familias

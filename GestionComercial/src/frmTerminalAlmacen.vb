@@ -21,12 +21,12 @@ Public Class frmTerminalAlmacen
         Me.ControlBox = False
     End Sub
 
-    Private Sub btnNuevaRecepción_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRecepcionMercancias.Click
+    Private Sub btnRecepcionMercancias_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRecepcionMercancias.Click
         Dim frmAux As New frmSelecPedidosRecibidosTermAlm
         Call Principal.AbrirForm(frmAux, frmAux.Text)
     End Sub
 
-    Private Sub btnNuevaSalida_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPreparacionPedidosClientes.Click
+    Private Sub btnPreparacionPedidosClientes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPreparacionPedidosClientes.Click
         Dim frmAux As New frmSelecPreparacionPedidosSalidaTermAlm
         ' One form serves picking and returns; Devoluciones selects the mode, so the title is
         ' passed explicitly for each.
@@ -39,7 +39,7 @@ Public Class frmTerminalAlmacen
     ''' The Handles clause binds this to btnMovimientosStock; Button1 (relabelling) is handled by
     ''' Button1_Click_1.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMovimientosStock.Click
+    Private Sub btnMovimientosStock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMovimientosStock.Click
         Dim frmAux As New frmReubicacionAlmacen
         Call Principal.AbrirForm(frmAux, frmAux.Text)
     End Sub
