@@ -2,10 +2,9 @@ Option Strict Off
 Option Explicit On
 Partial Public Class clsGeneraPedido
 	''' <summary>
-	''' Declared as Object with Option Strict Off, so every member below is resolved by name at run
-	''' time. A misspelled member name compiles and fails only when that line runs.
+	''' The order lines, held in the line structure of clsGeneraFactura.
 	''' </summary>
-	Private DatosLineaPedido As Object
+	Private DatosLineaPedido() As clsGeneraFactura.TYPEDETALLEDOCUMENTO
 	
 
 	''' <summary>

@@ -146,7 +146,7 @@ Partial Public Class clsGeneraPedido
         DatosPartesInvolucradas = New Object(0) {}
         DatosDescuentosGlobales = New Object(0) {}
         DatosImpuestosGlobales = New Object(0) {}
-        DatosLineaPedido = New Object(0) {}
+        DatosLineaPedido = New clsGeneraFactura.TYPEDETALLEDOCUMENTO(0) {}
     End Sub
 
     Public Sub New()
