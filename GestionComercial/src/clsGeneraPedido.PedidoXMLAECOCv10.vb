@@ -7,10 +7,10 @@ Partial Public Class clsGeneraPedido
 #Enable Warning BC42105 ' Function doesn't return a value on all code paths
 #Enable Warning BC42105 ' Function doesn't return a value on all code paths
 
-    Private DatosPartesInvolucradas As Object
-    Private DatosCondicionesDePago As Object
-    Private DatosDescuentosGlobales As Object
-    Private DatosImpuestosGlobales As Object
+    Private DatosPartesInvolucradas() As clsGeneraFactura.TYPEPARTESINVOLUCRADAS
+    Private DatosCondicionesDePago() As clsGeneraFactura.TYPECONDICIONESDEPAGO
+    Private DatosDescuentosGlobales() As clsGeneraFactura.TYPEDESCUENTOSGLOBALES
+    Private DatosImpuestosGlobales() As clsGeneraFactura.TYPEIMPUESTOSGLOBALES
 
     Private oDatosXML As New clsAECOCXMLTypes
     Private oPedidoEANCOMFunciones As New clsEANCOMFunciones
@@ -142,10 +142,10 @@ Partial Public Class clsGeneraPedido
 
     Private Sub InicializarListas()
         ' Each array has one element (upper bound 0), so index 0 exists from the start.
-        DatosCondicionesDePago = New Object(0) {}
-        DatosPartesInvolucradas = New Object(0) {}
-        DatosDescuentosGlobales = New Object(0) {}
-        DatosImpuestosGlobales = New Object(0) {}
+        DatosCondicionesDePago = New clsGeneraFactura.TYPECONDICIONESDEPAGO(0) {}
+        DatosPartesInvolucradas = New clsGeneraFactura.TYPEPARTESINVOLUCRADAS(0) {}
+        DatosDescuentosGlobales = New clsGeneraFactura.TYPEDESCUENTOSGLOBALES(0) {}
+        DatosImpuestosGlobales = New clsGeneraFactura.TYPEIMPUESTOSGLOBALES(0) {}
         DatosLineaPedido = New clsGeneraFactura.TYPEDETALLEDOCUMENTO(0) {}
     End Sub
 

@@ -61,6 +61,38 @@ Public Class EDITests
         Assert.Equal("UNZ+1+" & UNB(5), Segmentos.Last())
     End Sub
     <Fact>
+    Public Sub UnPedidoSaleComoMensajeORDERSD96AConSusPartesYSuLinea()
+        ' An order to a supplier (clsGeneraPedido.GenerarORDERSEANCOMD96A), written to Documentos\Generados beside the program.
+        Dim Generados = Path.Combine(Path.GetDirectoryName(Reflection.Assembly.GetEntryAssembly().Location), "Documentos", "Generados")
+        Dim Creadas = {Path.GetDirectoryName(Generados), Generados}.Where(Function(d) Not Directory.Exists(d)).ToArray()
+        Directory.CreateDirectory(Generados)
+        Dim Fichero As String = ""
+        Try
+            Dim Pedido As New clsGeneraPedido
+            Pedido.DefinirCabeceraDocumento("8400000000017", "8400000000024", "220", "PED4512", "9", "20261120", "20261125", "", "EUR")
+            Pedido.AnadirParteInvolucrada("BY", "8400000000017", "EMPRESA DEMO", "", "C/ Mayor 1", "Madrid", "28001", "B00000000", "", "", "")
+            Pedido.AnadirParteInvolucrada("SU", "8400000000024", "Hipermercados Sur", "", "C/ Mayor 1", "Sevilla", "41001", "B12345671", "", "", "")
+            Pedido.AnadirPlazoDePago("20261220", "29.04", "", "", "")
+            Pedido.AnadirDescuentoGlobales("A", "1", "TD", "0", "0")
+            Pedido.AnadirImpuestosGlobales("VAT", "21.00", "24.00", "5.04")
+            Pedido.AnadirLineaPedido("8412345678905", "TOA-01", "", "Toalla", "3", "0", "8.00", "8.00", "24.00")
+            Pedido.DefinirImportesTotales("24.00", "24.00", "0", "0", "0", "5.04", "29.04")
+            Pedido.GenerarORDERSEANCOMD96A(Fichero)
+            Dim Segmentos = File.ReadAllText(Fichero).Split({"'"c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(s) s.Trim()).ToList()
+            Assert.Contains("UNH+1+ORDERS:D:96A:UN:EAN008", Segmentos)
+            Assert.Contains(Segmentos, Function(s) s.StartsWith("NAD+BY+8400000000017"))
+            Assert.Contains(Segmentos, Function(s) s.StartsWith("NAD+SU+8400000000024"))
+            Assert.Single(Segmentos.Where(Function(s) s.StartsWith("LIN+")))
+            Assert.Contains(Segmentos, Function(s) s.StartsWith("LIN+1++8412345678905"))
+            Assert.Contains("QTY+21:3", Segmentos)
+        Finally
+            If Fichero <> "" Then File.Delete(Fichero)
+            For Each d In Creadas.Reverse()
+                Directory.Delete(d)
+            Next
+        End Try
+    End Sub
+    <Fact>
     Public Sub UnPedidoORDERSSeLeeYSeImportaComoPedidoDelCliente()
         Dim Pedidos = Path.Combine(Carpeta, "pedidos")
         Directory.CreateDirectory(Pedidos)
