@@ -849,14 +849,14 @@ Imports System.Xml
         ' Facturado IV 
         For i = 1 To UBound(DatosPartesInvolucradas)
             If DatosPartesInvolucradas(i).Codigo = "IV" Then
-                oPartesInvolucradas.fnPARTYInvoicer(DatosPartesInvolucradas(i).GLN, DatosPartesInvolucradas(i).Nombre, DatosPartesInvolucradas(i).RegistroMercantil, DatosPartesInvolucradas(i).Direccion, DatosPartesInvolucradas(i).Poblacion, DatosPartesInvolucradas(i).CodigoPostal, DatosPartesInvolucradas(i).NIF, DatosPartesInvolucradas(i).Departamento, DatosPartesInvolucradas(i).PersonaContacto, DatosPartesInvolucradas(i).Telefono)
+                oPartesInvolucradas.fnPARTYInvoicee(DatosPartesInvolucradas(i).GLN, DatosPartesInvolucradas(i).Nombre, DatosPartesInvolucradas(i).RegistroMercantil, DatosPartesInvolucradas(i).Direccion, DatosPartesInvolucradas(i).Poblacion, DatosPartesInvolucradas(i).CodigoPostal, DatosPartesInvolucradas(i).NIF, DatosPartesInvolucradas(i).Departamento, DatosPartesInvolucradas(i).PersonaContacto, DatosPartesInvolucradas(i).Telefono)
                 Exit For
             End If
         Next
         ' Facturador II 
         For i = 1 To UBound(DatosPartesInvolucradas)
             If DatosPartesInvolucradas(i).Codigo = "II" Then
-                oPartesInvolucradas.fnPARTYInvoicee(DatosPartesInvolucradas(i).GLN, DatosPartesInvolucradas(i).Nombre, DatosPartesInvolucradas(i).RegistroMercantil, DatosPartesInvolucradas(i).Direccion, DatosPartesInvolucradas(i).Poblacion, DatosPartesInvolucradas(i).CodigoPostal, DatosPartesInvolucradas(i).NIF, DatosPartesInvolucradas(i).Departamento, DatosPartesInvolucradas(i).PersonaContacto, DatosPartesInvolucradas(i).Telefono)
+                oPartesInvolucradas.fnPARTYInvoicer(DatosPartesInvolucradas(i).GLN, DatosPartesInvolucradas(i).Nombre, DatosPartesInvolucradas(i).RegistroMercantil, DatosPartesInvolucradas(i).Direccion, DatosPartesInvolucradas(i).Poblacion, DatosPartesInvolucradas(i).CodigoPostal, DatosPartesInvolucradas(i).NIF, DatosPartesInvolucradas(i).Departamento, DatosPartesInvolucradas(i).PersonaContacto, DatosPartesInvolucradas(i).Telefono)
                 Exit For
             End If
         Next

@@ -283,6 +283,21 @@ Public Class EDITests
         Xml.Load(Directory.GetFiles(Carpeta, "FACTURA_XML*.xml").Single())
         Assert.Contains("Hermanos Sur & Hijos", Xml.DocumentElement.InnerText)
     End Sub
+    <Fact>
+    Public Sub ElFacturadoYElFacturadorSalenEnSuPapelEnElXMLAECOC()
+        ' The party invoiced (IV) goes out as the invoicee and the issuer of the invoice (II) as the invoicer.
+        Dim Factura As New clsGeneraFactura
+        Factura.DefinirCabeceraDocumento("8400000000017", "8400000000024", "380", "Z262101", "9", "20261120", "20261120", "PED4512", "", "", "", "", "EUR")
+        Factura.AnadirParteInvolucrada("IV", "8400000000024", "Hipermercados Sur", "", "C/ Mayor 1", "Sevilla", "41001", "B12345671", "", "", "")
+        Factura.AnadirParteInvolucrada("II", "8400000000017", "EMPRESA DEMO", "", "C/ Mayor 1", "Madrid", "28001", "B00000000", "", "", "")
+        Factura.DefinirImportesTotales("24.00", "24.00", "0", "0", "0", "5.04", "29.04", "24.00", "")
+        Dim Ruta As String = Carpeta
+        Assert.Equal(1S, Factura.GenerarAECOCINVOICXMLv10(Ruta))
+        Dim Xml As New Xml.XmlDocument
+        Xml.Load(Directory.GetFiles(Carpeta, "FACTURA_XML*.xml").Single())
+        Assert.Equal("8400000000024", Xml.SelectSingleNode("//invoicee/gln").InnerText)
+        Assert.Equal("8400000000017", Xml.SelectSingleNode("//invoicer/gln").InnerText)
+    End Sub
     ''' <summary>A certificate revoked in its issuer's stored revocation list (the list's text, one entry a line, in
     ''' Certificados\CRLs beside the program) is found there, with its revocation date.</summary>
     <Fact>
