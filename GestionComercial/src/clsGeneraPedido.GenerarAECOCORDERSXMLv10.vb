@@ -90,7 +90,7 @@ Partial Public Class clsGeneraPedido
         For cont = 1 To UBound(DatosPartesInvolucradas)
             If DatosPartesInvolucradas(cont).Codigo = "IV" Then
                 With clsBusTerms
-                    .fnPARTYInvoicer(DatosPartesInvolucradas(cont).GLN, DatosPartesInvolucradas(cont).Nombre, DatosPartesInvolucradas(cont).RegistroMercantil, DatosPartesInvolucradas(cont).Direccion, DatosPartesInvolucradas(cont).Poblacion, DatosPartesInvolucradas(cont).CodigoPostal, DatosPartesInvolucradas(cont).NIF, DatosPartesInvolucradas(cont).Departamento, DatosPartesInvolucradas(cont).PersonaContacto, DatosPartesInvolucradas(cont).Telefono)
+                    .fnPARTYInvoicee(DatosPartesInvolucradas(cont).GLN, DatosPartesInvolucradas(cont).Nombre, DatosPartesInvolucradas(cont).RegistroMercantil, DatosPartesInvolucradas(cont).Direccion, DatosPartesInvolucradas(cont).Poblacion, DatosPartesInvolucradas(cont).CodigoPostal, DatosPartesInvolucradas(cont).NIF, DatosPartesInvolucradas(cont).Departamento, DatosPartesInvolucradas(cont).PersonaContacto, DatosPartesInvolucradas(cont).Telefono)
                 End With
                 Exit For
             End If
@@ -100,7 +100,7 @@ Partial Public Class clsGeneraPedido
         For cont = 1 To UBound(DatosPartesInvolucradas)
             If DatosPartesInvolucradas(cont).Codigo = "II" Then
                 With clsBusTerms
-                    .fnPARTYInvoicee(DatosPartesInvolucradas(cont).GLN, DatosPartesInvolucradas(cont).Nombre, DatosPartesInvolucradas(cont).RegistroMercantil, DatosPartesInvolucradas(cont).Direccion, DatosPartesInvolucradas(cont).Poblacion, DatosPartesInvolucradas(cont).CodigoPostal, DatosPartesInvolucradas(cont).NIF, DatosPartesInvolucradas(cont).Departamento, DatosPartesInvolucradas(cont).PersonaContacto, DatosPartesInvolucradas(cont).Telefono)
+                    .fnPARTYInvoicer(DatosPartesInvolucradas(cont).GLN, DatosPartesInvolucradas(cont).Nombre, DatosPartesInvolucradas(cont).RegistroMercantil, DatosPartesInvolucradas(cont).Direccion, DatosPartesInvolucradas(cont).Poblacion, DatosPartesInvolucradas(cont).CodigoPostal, DatosPartesInvolucradas(cont).NIF, DatosPartesInvolucradas(cont).Departamento, DatosPartesInvolucradas(cont).PersonaContacto, DatosPartesInvolucradas(cont).Telefono)
                 End With
                 Exit For
             End If

@@ -298,6 +298,32 @@ Public Class EDITests
         Assert.Equal("8400000000024", Xml.SelectSingleNode("//invoicee/gln").InnerText)
         Assert.Equal("8400000000017", Xml.SelectSingleNode("//invoicer/gln").InnerText)
     End Sub
+    <Fact>
+    Public Sub ElFacturadoYElFacturadorSalenEnSuPapelEnElPedidoXMLAECOC()
+        ' An AECOC XML order (clsGeneraPedido.GenerarAECOCORDERSXMLv10): the party to invoice (IV) goes out as the
+        ' invoicee and the one who invoices (II) as the invoicer.
+        Dim Generados = Path.Combine(Path.GetDirectoryName(Reflection.Assembly.GetEntryAssembly().Location), "Documentos", "Generados")
+        Dim Creadas = {Path.GetDirectoryName(Generados), Generados}.Where(Function(d) Not Directory.Exists(d)).ToArray()
+        Directory.CreateDirectory(Generados)
+        Dim Fichero As String = ""
+        Try
+            Dim Pedido As New clsGeneraPedido
+            Pedido.DefinirCabeceraDocumento("8400000000024", "8400000000017", "220", "PED4512", "9", "20261120", "20261125", "", "EUR")
+            Pedido.AnadirParteInvolucrada("IV", "8400000000024", "Hipermercados Sur", "", "C/ Mayor 1", "Sevilla", "41001", "B12345671", "", "", "")
+            Pedido.AnadirParteInvolucrada("II", "8400000000017", "EMPRESA DEMO", "", "C/ Mayor 1", "Madrid", "28001", "B00000000", "", "", "")
+            Pedido.DefinirImportesTotales("24.00", "24.00", "0", "0", "0", "5.04", "29.04")
+            Pedido.GenerarAECOCORDERSXMLv10(Fichero)
+            Dim Xml As New Xml.XmlDocument
+            Xml.Load(Fichero.Replace("\", "/"))
+            Assert.Equal("8400000000024", Xml.SelectSingleNode("//invoicee/gln").InnerText)
+            Assert.Equal("8400000000017", Xml.SelectSingleNode("//invoicer/gln").InnerText)
+        Finally
+            If Fichero <> "" Then File.Delete(Fichero.Replace("\", "/"))
+            For Each d In Creadas.Reverse()
+                Directory.Delete(d)
+            Next
+        End Try
+    End Sub
     ''' <summary>A certificate revoked in its issuer's stored revocation list (the list's text, one entry a line, in
     ''' Certificados\CRLs beside the program) is found there, with its revocation date.</summary>
     <Fact>
