@@ -198,6 +198,9 @@ Option Explicit On
 
         If ErrorCode = 0 Then
             Verificado = ObtieneCertificadoDigitalXML(InputFilePath, GLNSender)
+            If Verificado <> "0" Then
+                ErrorCode = 4 ' El certificado del mensaje no se pudo leer ni asociar a GLNSender
+            End If
         End If
 
         'Paso 5: Realizar la verificación de la firma digital
