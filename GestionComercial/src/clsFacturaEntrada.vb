@@ -172,7 +172,6 @@ Public Class clsFacturaEntrada
                 NProveedor = ExtraeCampo(rAlb.Item("NProveedor"), "", "dd/MM/yy")
                 NombreProveedor = ExtraeCampo(rAlb.Item("Proveedor"), "", "dd/MM/yy")
                 Observaciones = ExtraeCampo(rAlb.Item("Observaciones"), "", "dd/MM/yy")
-                NFactura = ""
                 Valorado = ExtraeCampo(rAlb.Item("Valorado"), True, "dd/MM/yy")
                 IvaXLinea = ExtraeCampo(rAlb.Item("IvaXLinea"), False, "dd/MM/yy")
                 Archivado = IIf(ExtraeCampo(rAlb.Item("Archivado"), False, "dd/MM/yy") = True, True, False)

@@ -256,6 +256,32 @@ Public Class ComprasTests
         Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM VencimientosFacturasEntrada WHERE NFactura='" & Factura.NFactura & "'")))
     End Sub
 
+    ''' <summary>A supplier invoice built from an entry note (clsFacturaEntrada from its notes) keeps the number it was given
+    ''' and is saved under it (the number was emptied after it was given, so the invoice was saved with none).</summary>
+    <Fact>
+    Public Sub UnaFacturaHechaDeUnAlbaranDeEntradaSeGuardaConSuNumero()
+        NuevoArticulo(8208)
+        Dim Pedido = NuevoPedido(8208, 2, 1)
+        Dim Albaran = RecibirPedido(Pedido.NPedido)
+        Dim Albaranes As New DataTable
+        Albaranes.Columns.Add("NAlbaran") : Albaranes.Columns.Add("NPedido")
+        Albaranes.Rows.Add(Albaran.NAlbaran, Pedido.NPedido)
+        Dim Factura As New clsFacturaEntrada(Albaranes)
+        Try
+            Assert.NotEqual("", Factura.NFactura)
+            Dim Mensaje As String = ""
+            Assert.True(Factura.Guardar(Mensaje), Mensaje)
+            Assert.Equal("000900", CStr(Valor("SELECT NProveedor FROM FacturasEntrada WHERE NFactura='" & Factura.NFactura & "'")))
+        Finally
+            clsFacturaEntrada.Eliminar(Factura.NFactura)
+            clsAlbaranEntrada.Eliminar(Albaran.NAlbaran)
+            clsPedidoEntrada.Eliminar(Pedido.NPedido)
+            For Each Tabla In {"Articulos", "StockArticulos", "StockUbicacion", "MovimientosArticulos", "MedidasArticulos", "MedidasArticulosPorDefecto"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo='8208'")
+            Next
+        End Try
+    End Sub
+
     ''' <summary>Terminal de almacén, receipt of two orders of one supplier: all of the first received (Recibir Pendiente),
     ''' nothing of the second. Continuar saves the first order's receipt (the second order, with nothing received, made it
     ''' save none).</summary>
