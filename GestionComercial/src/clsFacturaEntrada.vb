@@ -286,14 +286,14 @@ Public Class clsFacturaEntrada
         Observaciones = ""
 
         tb = New DataTable
-        ConsultaSQL("SELECT  Proveedores.NTipoOperacion,Proveedores.NGasto,Proveedores.Nombre AS Proveedor, TiposRetencion.Nombre AS TipoRetencion, " &
+        tb = ConsultaSQLParametros("SELECT  Proveedores.NTipoOperacion,Proveedores.NGasto,Proveedores.Nombre AS Proveedor, TiposRetencion.Nombre AS TipoRetencion, " &
                    "TiposIVA.Nombre AS NombreIVA,FormasPago.Descripcion AS FormaPago,Proveedores.FPago, FormasPago.CPago,Proveedores.NIva,Proveedores.NRetencion    " &
                    "FROM   Proveedores " &
                    "LEFT OUTER JOIN FormasPago ON Proveedores.CPago = FormasPago.CPago " &
                    "LEFT OUTER JOIN TiposIVA ON Proveedores.NIva = TiposIVA.NIVA  " &
                    "LEFT OUTER JOIN TiposRetencion ON Proveedores.NRetencion = TiposRetencion.NRetencion    " &
-                   "WHERE NProveedor=('" & NProveedor & "') " _
-                   , tb)
+                   "WHERE NProveedor=(@NProveedor) " _
+                   , New SqlParameter("@NProveedor", NProveedor))
         If tb.Rows.Count > 0 Then
 
             Valorado = True
@@ -363,7 +363,7 @@ Public Class clsFacturaEntrada
         Dim drIva As dsAplicacion.IvaRow
 
         tb = New DataTable
-        ConsultaSQL("SELECT * FROM Proveedores WHERE NProveedor='" & NProveedor & "'", tb)
+        tb = ConsultaSQLParametros("SELECT * FROM Proveedores WHERE NProveedor=@NProveedor", New SqlParameter("@NProveedor", NProveedor))
         If tb.Rows.Count <= 0 Then
             MensajeError = "Debe elegir un proveedor para esta factura"
             Return False
@@ -571,7 +571,7 @@ Public Class clsFacturaEntrada
 
         FBase = Me.Fecha
 
-        ConsultaSQL("SELECT * FROM Proveedores WHERE NProveedor='" & NProveedor & "'", tb)
+        tb = ConsultaSQLParametros("SELECT * FROM Proveedores WHERE NProveedor=@NProveedor", New SqlParameter("@NProveedor", NProveedor))
         If tb.Rows.Count > 0 Then
             DiaPago1 = ExtraeCampo(tb.Rows(0).Item("DiaPago1"), 0, "dd/MM/yy")
             DiaPago2 = ExtraeCampo(tb.Rows(0).Item("DiaPago2"), 0, "dd/MM/yy")
