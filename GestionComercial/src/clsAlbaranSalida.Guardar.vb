@@ -121,6 +121,8 @@ Partial Public Class clsAlbaranSalida
             Conexion.Close()
         Else
             Conexion.Close()
+            ' The old note stays, so the stock returned above is taken out again.
+            DevolverStockAlbaran(NAlbaranModificando, clsDatosArticulo.OperacionesStock.Restar)
             MensajeError = "Error creando el albarán. No se ha realizado ningún cambio en la base de datos" & vbCrLf & "Detalle del error: " & TextoSQL
             Return False
         End If

@@ -348,7 +348,7 @@ Partial Public Class clsAlbaranSalida
 
     End Function
 
-    Public Shared Function DevolverStockAlbaran(ByVal NAlb As String) As Boolean
+    Public Shared Function DevolverStockAlbaran(ByVal NAlb As String, Optional ByVal Operacion As clsDatosArticulo.OperacionesStock = clsDatosArticulo.OperacionesStock.Sumar) As Boolean
 
         ' An empty note number does nothing.
         If NAlb <> "" Then
@@ -367,11 +367,11 @@ Partial Public Class clsAlbaranSalida
 
             For Each dr As DataRow In dtDetalle.Rows
 
-                ' Stock added back is the located quantity times CantidadMedida, which defaults to
-                ' 1. For example, 3 units with CantidadMedida 2.5 add 7.5. If the note header is
-                ' missing, the server date is used as the movement date.
+                ' Stock added back (taken out again with Restar) is the located quantity times
+                ' CantidadMedida, which defaults to 1. For example, 3 units with CantidadMedida 2.5
+                ' add 7.5. If the note header is missing, the server date is used as the movement date.
                 clsDatosArticulo.OperacionStock(ExtraeCampo(dr("NArticulo")), ExtraeCampo(dr("Talla")), ExtraeCampo(dr("Color")), ExtraeCampo(dr("NAlmacen")), ExtraeCampo(dr("NPasillo")), _
-                                ExtraeCampo(dr("Hilera")), ExtraeCampo(dr("Altura")), CDec(ExtraeCampo(dr("Cantidad"), 0) * ExtraeCampo(dr("CantidadMedida"), 1)), clsDatosArticulo.OperacionesStock.Sumar, clsDatosArticulo.TiposDocumentos.AlbaranCliente, NAlb, CInt(ExtraeCampo(dr("NConcepto"))), CDate(ExtraeCampo(dr("fecha"), ModuloComun.ObtenerFechaServidor)), CInt(NOperarioActual), True, Nothing, ExtraeCampo(dr("NLote")))
+                                ExtraeCampo(dr("Hilera")), ExtraeCampo(dr("Altura")), CDec(ExtraeCampo(dr("Cantidad"), 0) * ExtraeCampo(dr("CantidadMedida"), 1)), Operacion, clsDatosArticulo.TiposDocumentos.AlbaranCliente, NAlb, CInt(ExtraeCampo(dr("NConcepto"))), CDate(ExtraeCampo(dr("fecha"), ModuloComun.ObtenerFechaServidor)), CInt(NOperarioActual), True, Nothing, ExtraeCampo(dr("NLote")))
 
             Next
 

@@ -72,6 +72,30 @@ Public Class AlbaranesTests
         Assert.Equal(0D, CDec(If(Valor("SELECT CantidadServida FROM ArticulosPedidos WHERE NPedido='" & Pedido.NPedido & "' AND NArticulo='9103'"), 0D)))
     End Sub
 
+    ''' <summary>An edited note whose save fails (a packed article of colour BEIG D'OR) is kept as it was, and so is the
+    ''' stock it took out.</summary>
+    <Fact>
+    Public Sub UnAlbaranQueNoSePuedeGuardarDejaElStockComoEstaba()
+        NuevoArticulo(9106)
+        NuevoArticulo(9107)
+        Existencias(9106, 15)
+        Existencias(9107, 15)
+        Dim Pedido = PedidosTests.PedidoDesdePresupuesto("C100", 9106, 9107)
+        Dim Albaran = AlbaranDesdePedido(Pedido.NPedido)
+        Try
+            Dim Editado As New clsAlbaranSalida(Albaran.NAlbaran)
+            Editado.dtDetalleArticulosBultos.AddDetalleArticulosBultosAlbaranRow(1, "9106", "REF9106", "Artículo 9106", "NINGUNA", "BEIG D'OR", 1, "Uni", 1)
+            Dim Mensaje As String = ""
+            Assert.False(Editado.Guardar(Mensaje))
+            Assert.True(clsAlbaranSalida.ExisteAlbaran(Albaran.NAlbaran))
+            Assert.Equal(5D, StockEnUbicacion(9106))
+            Assert.Equal(11D, StockEnUbicacion(9107))
+        Finally
+            clsAlbaranSalida.Eliminar(Albaran.NAlbaran)
+        End Try
+        Assert.Equal(15D, StockEnUbicacion(9106))
+    End Sub
+
     <Fact>
     Public Sub UnAlbaranSinClienteNoSeGuardaYLosAlbaranesSeNumeranSeguidos()
         Dim Albaran As New clsAlbaranSalida
