@@ -88,7 +88,7 @@ Partial Public Class clsAlbaranSalida
         Dim oDetallePedido1 As New CrystalDecisions.CrystalReports.Engine.ReportClass
         'Cargamos el oDs en el report
         If Resumen Then
-            If SinValorar Then
+            If Not SinValorar Then
                 oDetallePedido1 = New AlbaranTablaCruzadaResumenVarios
                 oDetallePedido1.SetDataSource(oDs)
             Else

@@ -292,6 +292,30 @@ Public Class AlbaranesTests
         End Try
     End Sub
 
+    ''' <summary>Albaranes > Imprimir Albaranes Seleccionadas, Listado Cuadrante with "Impresión Resumida": "Impresión Sin
+    ''' Valorar" ticked prints the summary without prices, unticked the valued one.</summary>
+    <Fact>
+    Public Sub ElResumenDeLosAlbaranesSeleccionadosSaleValoradoOSinValorarComoSePide()
+        Dim Albaran As New clsAlbaranSalida
+        Albaran.NCliente = "C100"
+        Albaran.NombreCliente = "Cliente C100"
+        Albaran.Fecha = Now
+        Albaran.NAlbaran = clsAlbaranSalida.AsignarCodigo("A", Now)
+        Dim Mensaje As String = ""
+        Assert.True(Albaran.Guardar(Mensaje), Mensaje)
+        Try
+            For Each SinValorar As Boolean In {True, False}
+                Dim Antes = PresupuestosTests.Impresiones()
+                clsAlbaranSalida.ImprimirTablaCruzada(New ArrayList From {Albaran.NAlbaran}, Resumen:=True, SinValorar:=SinValorar)
+                Dim Nuevas = PresupuestosTests.Impresiones().Except(Antes).ToList()
+                Assert.Single(Nuevas)
+                Assert.StartsWith(If(SinValorar, "AlbaranTablaCruzadaResumenVariosSinValorar-", "AlbaranTablaCruzadaResumenVarios-"), IO.Path.GetFileName(Nuevas(0)))
+            Next
+        Finally
+            clsAlbaranSalida.Eliminar(Albaran.NAlbaran)
+        End Try
+    End Sub
+
     ''' <summary>Ventas > Albaranes > Nuevo with the reader set to fields split by '#' (reference first, quantity second): a
     ''' read entered in a line's reference fills the line with the article and the quantity the read holds.</summary>
     <Fact>
