@@ -111,7 +111,7 @@ Partial Public Class clsPedidoSalida
         If Resumen Then
 
 
-            If SinValorar = True Then
+            If SinValorar = False Then
                 oRep = New PedidoTablaCruzadaResumenVarios
                 oRep.SetDataSource(DatosReport)
             Else

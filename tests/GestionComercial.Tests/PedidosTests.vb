@@ -57,6 +57,20 @@ Public Class PedidosTests
         Assert.Contains("257,13", Texto)
     End Sub
 
+    ''' <summary>Pedidos > Imprimir, Listado Cuadrante with "Impresión Resumida": "Impresión Sin Valorar" ticked prints the
+    ''' summary without prices, unticked the valued one.</summary>
+    <Fact>
+    Public Sub ElResumenDeLosPedidosSeleccionadosSaleValoradoOSinValorarComoSePide()
+        Dim Pedido = PedidoDesdePresupuesto("C900", 8901, 8902)
+        For Each SinValorar As Boolean In {True, False}
+            Dim Antes = PresupuestosTests.Impresiones()
+            clsPedidoSalida.ImprimirTablaCruzadaR(New ArrayList From {Pedido.NPedido}, True, Resumen:=True, SinValorar:=SinValorar)
+            Dim Nuevas = PresupuestosTests.Impresiones().Except(Antes).ToList()
+            Assert.Single(Nuevas)
+            Assert.StartsWith(If(SinValorar, "PedidoTablaCruzadaResumenVariosSinValorar-", "PedidoTablaCruzadaResumenVarios-"), IO.Path.GetFileName(Nuevas(0)))
+        Next
+    End Sub
+
     ''' <summary>
     ''' A quote and its order with no retention (the combo's "&lt;NINGUNO&gt;" row) are stored with TipoRetencion NULL, and with
     ''' the predefined one with its code '01'; each reopens in its window as frmControlPresupuestos / frmControlPedidos open it,
