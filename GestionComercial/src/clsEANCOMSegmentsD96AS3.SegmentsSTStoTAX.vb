@@ -107,12 +107,12 @@ Partial Public Class clsEANCOMSegmentsD96AS3
         ' Each TratarTexto call gets the maximum length for that field, such as 3 for DE5283 and
         ' 35 for DE5152. The composites are always given ten parts, with unused ones passed as "".
         ' The segment ends with the "'" terminator.
-        Cadena = "TAX" & "+" & DESimp(TratarTexto(DE5283, 3)) & "+" & _
-            DEComp(TratarTexto(DE5153, 3), TratarTexto(DE1131, 3), TratarTexto(DE3055, 3), TratarTexto(DE5152, 35), "", "", "", "", "", "") & "+" & _
-            DEComp(TratarTexto(DE5289, 6), TratarTexto(DE1131_1, 3), TratarTexto(DE3055_1, 3), "", "", "", "", "", "", "") & "+" & _
-            DESimp(TratarTexto(DE5286, 15)) & "+" & _
-            DEComp(TratarTexto(DE5279, 7), TratarTexto(DE1131_2, 3), TratarTexto(DE3055_2, 3), TratarTexto(DE5278, 17), TratarTexto(DE5273, 12), TratarTexto(DE1131_3, 3), TratarTexto(DE3055_3, 3), "", "", "") & "+" & _
-            DESimp(TratarTexto(DE5305, 3)) & "+" & _
+        Cadena = "TAX" & "+" & DESimp(TratarTexto(DE5283, 3)) & _
+            DEComp(TratarTexto(DE5153, 3), TratarTexto(DE1131, 3), TratarTexto(DE3055, 3), TratarTexto(DE5152, 35), "", "", "", "", "", "") & _
+            DEComp(TratarTexto(DE5289, 6), TratarTexto(DE1131_1, 3), TratarTexto(DE3055_1, 3), "", "", "", "", "", "", "") & _
+            DESimp(TratarTexto(DE5286, 15)) & _
+            DEComp(TratarTexto(DE5279, 7), TratarTexto(DE1131_2, 3), TratarTexto(DE3055_2, 3), TratarTexto(DE5278, 17), TratarTexto(DE5273, 12), TratarTexto(DE1131_3, 3), TratarTexto(DE3055_3, 3), "", "", "") & _
+            DESimp(TratarTexto(DE5305, 3)) & _
             DESimp(TratarTexto(DE3446, 20)) & "'"
 
         EscribeSegmento(Cadena)

@@ -60,6 +60,23 @@ Public Class EDITests
         Assert.Equal("1", UNT(2))
         Assert.Equal("UNZ+1+" & UNB(5), Segmentos.Last())
     End Sub
+    ''' <summary>The text the program's segment class writes (CreateDocument, the segment, then the UNZ that closes the file).</summary>
+    Private Function SegmentoEscrito(Segmentos As Object, Escribir As Action) As String
+        Dim Fichero = Path.Combine(Carpeta, "segmento.edi")
+        Segmentos.CreateDocument(Fichero)
+        Try
+            Escribir()
+        Finally
+            Segmentos.SegmentUNZWrite("", "")
+        End Try
+        Return File.ReadAllText(Fichero)
+    End Function
+    <Fact>
+    Public Sub UnSegmentoTAXD96ALlevaCadaElementoEnSuSitio()
+        ' Tax type 7, VAT, at 21.00: the rate in the fifth element's fourth component, one "+" between elements.
+        Dim Seg As New clsEANCOMSegmentsD96AS3
+        Assert.Equal("TAX+7+VAT+++:::21.00'", SegmentoEscrito(Seg, Sub() Seg.SegmentTAXWrite("7", "VAT", "", "", "", "", "", "", "", "", "", "", "21.00", "", "", "", "", "")))
+    End Sub
     <Fact>
     Public Sub UnPedidoSaleComoMensajeORDERSD96AConSusPartesYSuLinea()
         ' An order to a supplier (clsGeneraPedido.GenerarORDERSEANCOMD96A), written to Documentos\Generados beside the program.
