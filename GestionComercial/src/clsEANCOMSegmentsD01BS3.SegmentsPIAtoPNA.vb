@@ -61,16 +61,16 @@ Partial Public Class clsEANCOMSegmentsD01BS3
             ' The numbers are each field's allowed length, and the unused composite slots are
             ' passed as empty strings.
             EscribeSegmento("PNA+" & DESimp(TratarTexto(DE3035, 3)) _
-                           & "+" & DEComp(TratarTexto(DE7402, 35), TratarTexto(DE7405, 3), TratarTexto(DE4405, 3), "", "", "", "", "", "", "") _
-                           & "+" & DEComp(TratarTexto(DE3039, 35), TratarTexto(DE1131, 17), TratarTexto(DE3055, 3), "", "", "", "", "", "", "") _
-                           & "+" & DESimp(TratarTexto(DE3403, 3)) _
-                           & "+" & DESimp(TratarTexto(DE3397, 3)) _
-                           & "+" & DEComp(TratarTexto(DE3405, 3), TratarTexto(DE3398, 70), TratarTexto(DE3401, 3), TratarTexto(DE3295, 3), "", "", "", "", "", "") _
-                           & "+" & DEComp(TratarTexto(DE3405_1, 3), TratarTexto(DE3398_1, 70), TratarTexto(DE3401_1, 3), TratarTexto(DE3295_1, 3), "", "", "", "", "", "") _
-                           & "+" & DEComp(TratarTexto(DE3405_2, 3), TratarTexto(DE3398_2, 70), TratarTexto(DE3401_2, 3), TratarTexto(DE3295_2, 3), "", "", "", "", "", "") _
-                           & "+" & DEComp(TratarTexto(DE3405_3, 3), TratarTexto(DE3398_3, 70), TratarTexto(DE3401_3, 3), TratarTexto(DE3295_3, 3), "", "", "", "", "", "") _
-                           & "+" & DEComp(TratarTexto(DE3405_4, 3), TratarTexto(DE3398_4, 70), TratarTexto(DE3401_4, 3), TratarTexto(DE3295_4, 3), "", "", "", "", "", "") _
-                           & "+" & DESimp(TratarTexto(DE1229, 3)) & "'")
+                           & DEComp(TratarTexto(DE7402, 35), TratarTexto(DE7405, 3), TratarTexto(DE4405, 3), "", "", "", "", "", "", "") _
+                           & DEComp(TratarTexto(DE3039, 35), TratarTexto(DE1131, 17), TratarTexto(DE3055, 3), "", "", "", "", "", "", "") _
+                           & DESimp(TratarTexto(DE3403, 3)) _
+                           & DESimp(TratarTexto(DE3397, 3)) _
+                           & DEComp(TratarTexto(DE3405, 3), TratarTexto(DE3398, 70), TratarTexto(DE3401, 3), TratarTexto(DE3295, 3), "", "", "", "", "", "") _
+                           & DEComp(TratarTexto(DE3405_1, 3), TratarTexto(DE3398_1, 70), TratarTexto(DE3401_1, 3), TratarTexto(DE3295_1, 3), "", "", "", "", "", "") _
+                           & DEComp(TratarTexto(DE3405_2, 3), TratarTexto(DE3398_2, 70), TratarTexto(DE3401_2, 3), TratarTexto(DE3295_2, 3), "", "", "", "", "", "") _
+                           & DEComp(TratarTexto(DE3405_3, 3), TratarTexto(DE3398_3, 70), TratarTexto(DE3401_3, 3), TratarTexto(DE3295_3, 3), "", "", "", "", "", "") _
+                           & DEComp(TratarTexto(DE3405_4, 3), TratarTexto(DE3398_4, 70), TratarTexto(DE3401_4, 3), TratarTexto(DE3295_4, 3), "", "", "", "", "", "") _
+                           & DESimp(TratarTexto(DE1229, 3)) & "'")
         End If
 
     End Sub

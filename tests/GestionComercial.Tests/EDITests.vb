@@ -110,6 +110,12 @@ Public Class EDITests
         End Try
     End Sub
     <Fact>
+    Public Sub LosSegmentosD01BLlevanCadaElementoEnSuSitio()
+        ' The buyer's party (BY) by its GLN (9): one "+" between elements.
+        Dim Seg As New clsEANCOMSegmentsD01BS3
+        Assert.Equal("PNA+BY++8400000000024::9'", SegmentoEscrito(Seg, Sub() Seg.SegmentPNAWrite("BY", "", "", "", "8400000000024", "", "9", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")))
+    End Sub
+    <Fact>
     Public Sub UnPedidoORDERSSeLeeYSeImportaComoPedidoDelCliente()
         Dim Pedidos = Path.Combine(Carpeta, "pedidos")
         Directory.CreateDirectory(Pedidos)
