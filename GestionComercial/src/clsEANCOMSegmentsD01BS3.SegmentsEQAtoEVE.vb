@@ -48,18 +48,13 @@ Partial Public Class clsEANCOMSegmentsD01BS3
         ' equipment line.
         If DE8053 <> "" Then
             ' Each number is the length limit of its element. Composites go through DEComp and
-            ' simple elements through DESimp, joined with "+" and closed with "'".
+            ' simple elements through DESimp, each of which ends in its "+", and "'" closes it.
             DESegment = "EQD" & "+" _
                     & Me.DESimp(Me.TratarTexto(DE8053, 3)) _
-                    & "+" _
                     & Me.DEComp(Me.TratarTexto(DE8260, 17), Me.TratarTexto(DE1131, 17), Me.TratarTexto(DE3055, 3), Me.TratarTexto(DE3207, 3)) _
-                    & "+" _
                     & Me.DEComp(Me.TratarTexto(DE8155, 10), Me.TratarTexto(DE1131_1, 17), Me.TratarTexto(DE3055_1, 3), Me.TratarTexto(DE8154, 35)) _
-                    & "+" _
                     & Me.DESimp(Me.TratarTexto(DE8077, 3)) _
-                    & "+" _
                     & Me.DESimp(Me.TratarTexto(DE8249, 3)) _
-                    & "+" _
                     & Me.DESimp(Me.TratarTexto(DE8169, 3)) _
                     & "'"
             Call EscribeSegmento(DESegment)

@@ -111,8 +111,9 @@ Public Class EDITests
     End Sub
     <Fact>
     Public Sub LosSegmentosD01BLlevanCadaElementoEnSuSitio()
-        ' The buyer's party (BY) by its GLN (9): one "+" between elements.
+        ' A container (CN) numbered CONT1234, full (5); the buyer's party (BY) by its GLN (9): one "+" between elements.
         Dim Seg As New clsEANCOMSegmentsD01BS3
+        Assert.Equal("EQD+CN+CONT1234++5'", SegmentoEscrito(Seg, Sub() Seg.SegmentEQDWrite("CN", "CONT1234", "", "", "", "", "", "", "", "5", "", "")))
         Assert.Equal("PNA+BY++8400000000024::9'", SegmentoEscrito(Seg, Sub() Seg.SegmentPNAWrite("BY", "", "", "", "8400000000024", "", "9", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")))
     End Sub
     <Fact>
