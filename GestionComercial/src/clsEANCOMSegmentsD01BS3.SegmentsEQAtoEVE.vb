@@ -173,7 +173,6 @@ Partial Public Class clsEANCOMSegmentsD01BS3
         ' written whatever the inputs are.
         DESegment = "ERP" & "+" _
                   & Me.DEComp(Me.TratarTexto(DE1049, 3), Me.TratarTexto(DE1052, 35), DE1054, "") _
-                  & "+" _
                   & Me.DEComp(Me.TratarTexto(DE9166, 3), Me.TratarTexto(DE1050, 10), Me.TratarTexto(DE1159, 3)) _
                   & "'"
         Call EscribeSegmento(DESegment)
@@ -214,13 +213,9 @@ Partial Public Class clsEANCOMSegmentsD01BS3
         ' DE9170 up to 70.
         DESegment = "EVE" & "+" _
                   & Me.DESimp(Me.TratarTexto(DE9635, 3)) _
-                  & "+" _
                   & Me.DEComp(Me.TratarTexto(DE9637, 3), Me.TratarTexto(DE1131, 17), Me.TratarTexto(DE3055, 3), Me.TratarTexto(DE9636, 70)) _
-                  & "+" _
                   & Me.DEComp(Me.TratarTexto(DE9171, 3), Me.TratarTexto(DE1131_1, 17), Me.TratarTexto(DE3055_1, 3), Me.TratarTexto(DE9170, 70)) _
-                  & "+" _
                   & Me.DEComp(Me.TratarTexto(DE9173, 35), Me.TratarTexto(DE1131_2, 17), Me.TratarTexto(DE3055_2, 3), Me.TratarTexto(DE9172, 256)) _
-                  & "+" _
                   & Me.DESimp(Me.TratarTexto(DE1229, 3)) _
                   & "'"
         Call EscribeSegmento(DESegment)

@@ -111,10 +111,13 @@ Public Class EDITests
     End Sub
     <Fact>
     Public Sub LosSegmentosD01BLlevanCadaElementoEnSuSitio()
-        ' A container (CN) numbered CONT1234, full (5); the buyer's party (BY) by its GLN (9): one "+" between elements.
+        ' A container (CN) numbered CONT1234, full (5); the buyer's party (BY) by its GLN (9); an error point (1, ERR)
+        ' at sequence position 5; event A of category B: one "+" between elements.
         Dim Seg As New clsEANCOMSegmentsD01BS3
         Assert.Equal("EQD+CN+CONT1234++5'", SegmentoEscrito(Seg, Sub() Seg.SegmentEQDWrite("CN", "CONT1234", "", "", "", "", "", "", "", "5", "", "")))
         Assert.Equal("PNA+BY++8400000000024::9'", SegmentoEscrito(Seg, Sub() Seg.SegmentPNAWrite("BY", "", "", "", "8400000000024", "", "9", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "")))
+        Assert.Equal("ERP+1:ERR+:5'", SegmentoEscrito(Seg, Sub() Seg.SegmentERPWrite("1", "ERR", "", "", "5", "")))
+        Assert.Equal("EVE+A+B'", SegmentoEscrito(Seg, Sub() Seg.SegmentEVEWrite("A", "B", "", "", "", "", "", "", "", "", "", "", "", "")))
     End Sub
     <Fact>
     Public Sub UnPedidoORDERSSeLeeYSeImportaComoPedidoDelCliente()
