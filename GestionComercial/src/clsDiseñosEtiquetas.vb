@@ -1388,6 +1388,18 @@ Public Class clsDiseñosEtiquetas
                 VistaDatos.Item(0).Row.Item("Campo99") = Campo99
                 VistaDatos.Item(0).Row.Item("Campo100") = Campo100
             End If
+            ' The slots are emptied once the sheet is written, so the next raw material and the article's
+            ' own sheet start with none of this one's values.
+            Campo1 = Nothing : Campo2 = Nothing : Campo3 = Nothing : Campo4 = Nothing : Campo5 = Nothing : Campo6 = Nothing : Campo7 = Nothing : Campo8 = Nothing : Campo9 = Nothing : Campo10 = Nothing
+            Campo11 = Nothing : Campo12 = Nothing : Campo13 = Nothing : Campo14 = Nothing : Campo15 = Nothing : Campo16 = Nothing : Campo17 = Nothing : Campo18 = Nothing : Campo19 = Nothing : Campo20 = Nothing
+            Campo21 = Nothing : Campo22 = Nothing : Campo23 = Nothing : Campo24 = Nothing : Campo25 = Nothing : Campo26 = Nothing : Campo27 = Nothing : Campo28 = Nothing : Campo29 = Nothing : Campo30 = Nothing
+            Campo31 = Nothing : Campo32 = Nothing : Campo33 = Nothing : Campo34 = Nothing : Campo35 = Nothing : Campo36 = Nothing : Campo37 = Nothing : Campo38 = Nothing : Campo39 = Nothing : Campo40 = Nothing
+            Campo41 = Nothing : Campo42 = Nothing : Campo43 = Nothing : Campo44 = Nothing : Campo45 = Nothing : Campo46 = Nothing : Campo47 = Nothing : Campo48 = Nothing : Campo49 = Nothing : Campo50 = Nothing
+            Campo51 = Nothing : Campo52 = Nothing : Campo53 = Nothing : Campo54 = Nothing : Campo55 = Nothing : Campo56 = Nothing : Campo57 = Nothing : Campo58 = Nothing : Campo59 = Nothing : Campo60 = Nothing
+            Campo61 = Nothing : Campo62 = Nothing : Campo63 = Nothing : Campo64 = Nothing : Campo65 = Nothing : Campo66 = Nothing : Campo67 = Nothing : Campo68 = Nothing : Campo69 = Nothing : Campo70 = Nothing
+            Campo71 = Nothing : Campo72 = Nothing : Campo73 = Nothing : Campo74 = Nothing : Campo75 = Nothing : Campo76 = Nothing : Campo77 = Nothing : Campo78 = Nothing : Campo79 = Nothing : Campo80 = Nothing
+            Campo81 = Nothing : Campo82 = Nothing : Campo83 = Nothing : Campo84 = Nothing : Campo85 = Nothing : Campo86 = Nothing : Campo87 = Nothing : Campo88 = Nothing : Campo89 = Nothing : Campo90 = Nothing
+            Campo91 = Nothing : Campo92 = Nothing : Campo93 = Nothing : Campo94 = Nothing : Campo95 = Nothing : Campo96 = Nothing : Campo97 = Nothing : Campo98 = Nothing : Campo99 = Nothing : Campo100 = Nothing
 
         Next
 

@@ -76,4 +76,48 @@ Public Class EtiquetasTests
         Assert.Contains("ColaImpresionEtiquetasArticulos (3 filas)", Texto)
         Assert.Contains("LBL-01", Texto)
     End Sub
+    <Fact>
+    Public Sub LaFichaTecnicaDeCadaMateriaPrimaLlevaSoloSusCaracteristicas()
+        BaseDatosPruebas.Preparar()
+        If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
+        DatosFacturasPruebas.Articulo(91702, "LBL-02", "Camisa con forro", "61091000", 0.2D)
+        ModuloComun.EjecutaSQL("DELETE FROM StockArticulos WHERE NArticulo='91702'")
+        ModuloComun.EjecutaSQL("DELETE FROM ComposicionArticulos WHERE NArticulo='91702'")
+        ModuloComun.EjecutaSQL("DELETE FROM MateriasPrimas WHERE NMateriaPrima IN (91711,91712)")
+        ModuloComun.EjecutaSQL("DELETE FROM CaracteristicasMateriasPrimas WHERE NMateriaPrima IN ('91711','91712')")
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO StockArticulos (NArticulo, Talla, Color, NAlmacen, CodBarras) VALUES ('91702', '', '', '01', '8412345917023')"))
+        ' The article is made of two raw materials, each with one characteristic on its own print slot.
+        For Each Materia In {"91711", "91712"}
+            Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO MateriasPrimas (NMateriaPrima, Nombre, Referencia) VALUES (" & Materia & ", 'TELA " & Materia & "', 'MP-" & Materia & "')"))
+            Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO ComposicionArticulos (NArticulo, Talla, Color, NMateriaPrima, ColorMP, Medida, Cantidad) VALUES ('91702', '', '', '" & Materia & "', '', 'M', 1)"))
+        Next
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO CaracteristicasMateriasPrimas (NMateriaPrima, Indice, NCaracteristica, Valor, NumImpresion) VALUES ('91711', 1, '9171', 5, 1)"))
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO CaracteristicasMateriasPrimas (NMateriaPrima, Indice, NCaracteristica, Valor, NumImpresion) VALUES ('91712', 1, '9171', 7, 2)"))
+        Try
+            clsDiseñosEtiquetas.AñadirArticuloAlBufer("91702", "", "", 1)
+            Dim Ficha = Function(Materia As String) Aplicacion.FichaTecnicaImpresionEtiquetasMateriasPrimas.Select("NMateriaPrima='" & Materia & "'").Single()
+            Dim Texto = Function(Valor As Object) If(IsDBNull(Valor), "", CStr(Valor))
+            Assert.StartsWith("5", Texto(Ficha("91711")("Campo1")))
+            Assert.Equal("", Texto(Ficha("91711")("Campo2")))
+            Assert.Equal("", Texto(Ficha("91712")("Campo1")))
+            Assert.StartsWith("7", Texto(Ficha("91712")("Campo2")))
+            ' The article has no characteristics of its own: its sheet carries none of the raw materials'.
+            Dim FichaArticulo = Aplicacion.FichaTecnicaImpresionEtiquetasArticulos.Select("NArticulo='91702'").Single()
+            Assert.Equal("", Texto(FichaArticulo("Campo1")))
+            Assert.Equal("", Texto(FichaArticulo("Campo2")))
+        Finally
+            ' As printing the queue does.
+            Aplicacion.ColaImpresionEtiquetasArticulos.Rows.Clear()
+            Aplicacion.ImagenesImpresionEtiquetasArticulos.Rows.Clear()
+            Aplicacion.FichaTecnicaImpresionEtiquetasArticulos.Rows.Clear()
+            Aplicacion.ColaImpresionEtiquetasMateriasPrimasArticulo.Rows.Clear()
+            Aplicacion.FichaTecnicaImpresionEtiquetasMateriasPrimas.Rows.Clear()
+            ModuloComun.EjecutaSQL("DELETE FROM CaracteristicasMateriasPrimas WHERE NMateriaPrima IN ('91711','91712')")
+            ModuloComun.EjecutaSQL("DELETE FROM ComposicionArticulos WHERE NArticulo='91702'")
+            ModuloComun.EjecutaSQL("DELETE FROM MateriasPrimas WHERE NMateriaPrima IN (91711,91712)")
+            ModuloComun.EjecutaSQL("DELETE FROM StockArticulos WHERE NArticulo='91702'")
+            ModuloComun.EjecutaSQL("DELETE FROM MedidasArticulos WHERE NArticulo='91702'")
+            ModuloComun.EjecutaSQL("DELETE FROM Articulos WHERE NArticulo=91702")
+        End Try
+    End Sub
 End Class
