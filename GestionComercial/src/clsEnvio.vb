@@ -504,6 +504,7 @@ Public Class clsEnvio
         sr.Close()
 
         ImpresionEtiquetas.closeport()
+        Return True
 
     End Function
 

@@ -47,6 +47,36 @@ Public Class EtiquetasTests
         Assert.Equal("P1", Lineas.Last())
     End Sub
     <Fact>
+    Public Sub LaEtiquetaDeBultoImpresaDaExito()
+        BaseDatosPruebas.Preparar()
+        ' The shipping label's template and printer port are this workstation's local settings.
+        Dim Fichero As String = Windows.Forms.Application.StartupPath & "\DatosLocales.xml"
+        Dim Antes As Byte() = File.ReadAllBytes(Fichero)
+        Dim Plantilla = Path.Combine(Path.GetTempPath(), "bulto_" & Guid.NewGuid().ToString("N") & ".prn")
+        File.WriteAllLines(Plantilla, {"N", "V00,10,NEXPEDICION", "V01,3,NUMEROBULTO", "A20,10,0,3,1,1,N,""^V00 ^V01""", "P1"})
+        Dim Impresora As New TcpListener(IPAddress.Loopback, 9103)
+        Impresora.Start()
+        Dim Recibido = Threading.Tasks.Task.Run(Function()
+                                                    Using Conexion = Impresora.AcceptTcpClient(), Lector As New StreamReader(Conexion.GetStream(), Text.Encoding.GetEncoding(28591))
+                                                        Return Lector.ReadToEnd()
+                                                    End Using
+                                                End Function)
+        Try
+            Dim Locales As New clsDatosLocales
+            Locales.DatosLocales.ImpresoraEtiquetas(0).Puerto = "COM3"
+            Locales.DatosLocales.ImpresoraEtiquetas(0).RutaEtiquetasEnvio = Plantilla
+            Locales.Guardar()
+            Assert.True(clsEnvio.ImprimirEtiquetaEnvio("Empresa", "B00000000", "900000000", "A-0001", "Cliente", "Calle 1", "28001", "Madrid", "Madrid", "ES",
+                                                       "1", "2", "Transportes", "Calle 2", "28002", "Madrid", "Madrid", "ES", "910000000"))
+            Assert.True(Recibido.Wait(10000))
+            Assert.Contains("A20,10,0,3,1,1,N,""A-0001 1""", Recibido.Result.Split({Chr(13)}, StringSplitOptions.RemoveEmptyEntries))
+        Finally
+            Impresora.Stop()
+            File.WriteAllBytes(Fichero, Antes)
+            File.Delete(Plantilla)
+        End Try
+    End Sub
+    <Fact>
     Public Sub LaColaDeEtiquetasDeArticulosSeImprimeConSuDiseño()
         BaseDatosPruebas.Preparar()
         If ModuloComun.Aplicacion Is Nothing Then ModuloComun.Aplicacion = New clsAplicacion
