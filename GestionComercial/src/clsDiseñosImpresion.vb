@@ -136,7 +136,7 @@ Public Class clsDiseñosImpresion
       ' Every row is checked before anything is written, so a missing template leaves the database
       ' untouched.
       For Each Fila As DataGridViewRow In TablaDocumentos2.Rows
-         If CStr(Fila.Cells(2).Value) = "" Then
+         If CStr(Fila.Cells(2).Value) = "" Or Fila.Cells(2).Tag Is Nothing Then
             MensajeError = "Debe indicar el documento para cada tipo de impresión."
             Return False
          End If

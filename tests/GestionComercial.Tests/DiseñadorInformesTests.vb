@@ -44,4 +44,31 @@ Public Class DiseñadorInformesTests
             Assert.Empty(Aviso.Textos)
         End Using
     End Sub
+
+    ''' <summary>dlgDiseñosImpresiones' Guardar: a document type named without its template stops the save before
+    ''' anything is written, so the stored design keeps the templates it had.</summary>
+    <Fact>
+    Public Sub UnDocumentoSinPlantillaNoBorraLasPlantillasDelDiseño()
+        BaseDatosPruebas.Preparar()
+        Dim Diseño As New clsDiseñosImpresion With {.Referencia = "G53", .Nombre = "DISENO G53"}
+        Dim Documentos As New DataGridView
+        Documentos.ColumnCount = 7
+        Documentos.AllowUserToAddRows = False
+        Documentos.Rows(Documentos.Rows.Add(9, "Factura", "factura.rpt", "", "", "", False)).Cells(2).Tag = New Byte() {1, 2, 3}
+        Diseño.TablaDocumentos2 = Documentos
+        Dim Mensaje As String = ""
+        Assert.True(Diseño.Guardar(Mensaje), Mensaje)
+        Try
+            ' A second type gets a name, but no template is loaded for it.
+            Documentos.Rows.Add(6, "Albaran", "albaran.rpt", "", "", "", False)
+            Assert.False(Diseño.Guardar(Mensaje))
+            Assert.Equal("Debe indicar el documento para cada tipo de impresión.", Mensaje)
+            Dim Guardado As New DataTable
+            ModuloComun.ConsultaSQL("SELECT Nombre FROM DetalleDiseñoImpresion WHERE NDiseño='" & Diseño.NDiseño & "'", Guardado, -1)
+            Assert.Equal("factura.rpt", CStr(Assert.Single(Guardado.Rows.Cast(Of DataRow)()).Item("Nombre")).Trim())
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM DetalleDiseñoImpresion WHERE NDiseño='" & Diseño.NDiseño & "'")
+            clsDiseñosImpresion.Eliminar(CStr(Diseño.NDiseño))
+        End Try
+    End Sub
 End Class
