@@ -92,6 +92,8 @@ Public Class AlbaranesTests
             Assert.Equal(11D, StockEnUbicacion(9107))
         Finally
             clsAlbaranSalida.Eliminar(Albaran.NAlbaran)
+            clsPedidoSalida.Eliminar(Pedido.NPedido)
+            clsPresupuesto.Eliminar(Pedido.NPresupuestoOrigen)
         End Try
         Assert.Equal(15D, StockEnUbicacion(9106))
     End Sub

@@ -62,13 +62,18 @@ Public Class PedidosTests
     <Fact>
     Public Sub ElResumenDeLosPedidosSeleccionadosSaleValoradoOSinValorarComoSePide()
         Dim Pedido = PedidoDesdePresupuesto("C900", 8901, 8902)
-        For Each SinValorar As Boolean In {True, False}
-            Dim Antes = PresupuestosTests.Impresiones()
-            clsPedidoSalida.ImprimirTablaCruzadaR(New ArrayList From {Pedido.NPedido}, True, Resumen:=True, SinValorar:=SinValorar)
-            Dim Nuevas = PresupuestosTests.Impresiones().Except(Antes).ToList()
-            Assert.Single(Nuevas)
-            Assert.StartsWith(If(SinValorar, "PedidoTablaCruzadaResumenVariosSinValorar-", "PedidoTablaCruzadaResumenVarios-"), IO.Path.GetFileName(Nuevas(0)))
-        Next
+        Try
+            For Each SinValorar As Boolean In {True, False}
+                Dim Antes = PresupuestosTests.Impresiones()
+                clsPedidoSalida.ImprimirTablaCruzadaR(New ArrayList From {Pedido.NPedido}, True, Resumen:=True, SinValorar:=SinValorar)
+                Dim Nuevas = PresupuestosTests.Impresiones().Except(Antes).ToList()
+                Assert.Single(Nuevas)
+                Assert.StartsWith(If(SinValorar, "PedidoTablaCruzadaResumenVariosSinValorar-", "PedidoTablaCruzadaResumenVarios-"), IO.Path.GetFileName(Nuevas(0)))
+            Next
+        Finally
+            clsPedidoSalida.Eliminar(Pedido.NPedido)
+            clsPresupuesto.Eliminar(Pedido.NPresupuestoOrigen)
+        End Try
     End Sub
 
     ''' <summary>
