@@ -208,6 +208,8 @@ Public Class dlgImportacionFacturasEntradaEDI
                                 dtDetalleFac.AddDetalleFacturaEntradaRow(NLinea, CInt(NArticulo), DA.Referencia, CStr(DescripcionFila), Talla, Colores, CantidadPedida, Precio, DtoPedido, Dto, DA.Compraventa, IvaDef, NombreIva4, 1, "", DA.CodBarras, DA.CodBarras2, "", "", DA.ReferenciaProveedor, DA.CodBarrasProveedor, DA.NMedidaCompraDefecto, DA.CantidadMedidaCompraDefecto, ReferenciaProveedor, NFactura)
                                 NLinea += 1
                             End If
+                            ' A line's discount comes from its own PCD, so a line without one has none.
+                            Dto = 0
                             Seg.SegmentLINRead(line, ",", Calificador, Valor, Campo3, Campo4, Campo5, Campo6, Campo7, Campo8, Campo9, Campo10)
                             ' Each lookup passes ProveedorFactura, so the NAD+BY must come before
                             ' the LIN lines for its supplier to be used. If no barcode column

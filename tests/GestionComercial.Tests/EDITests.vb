@@ -265,6 +265,41 @@ Public Class EDITests
         Assert.Single(Directory.GetFiles(Path.Combine(Entrada, "Importados")))
     End Sub
     <Fact>
+    Public Sub ElDescuentoDeUnaLineaDeLaFacturaINVOICNoPasaALaLineaSiguiente()
+        Dim Entrada = Path.Combine(Carpeta, "entrada")
+        Directory.CreateDirectory(Entrada)
+        Assert.Equal(1, ModuloComun.EjecutaSQL("UPDATE ConfiguracionEDI SET RutaFacturasEntrada=@Ruta", False, {New SqlClient.SqlParameter("@Ruta", Entrada)}))
+        ModuloComun.EjecutaSQL("DELETE FROM Proveedores WHERE NProveedor='002108'")
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO Proveedores (NProveedor, Nombre, CIF, GLN_EDI) VALUES ('002108', 'Hilaturas Sur', 'B00000001', '8400000000048')"))
+        ' Two lines of codes the program doesn't know: 2 at 10.00 less 10%, then 1 at 5.00 with no discount of its own.
+        File.WriteAllText(Path.Combine(Entrada, "INVOIC_7002.edi"),
+            "UNA:+.? 'UNB+UNOA:2+8400000000048:14+8400000000017:14+261121:1200+INV7002'UNH+1+INVOIC:D:96A:UN:EAN008'" &
+            "BGM+380+F7002+9'DTM+137:20261121:102'NAD+SU+8400000000048::9'NAD+BY+8400000000048::9'CUX+2:EUR:4'" &
+            "LIN+1++8499999999987:EN'QTY+47:2'PRI+AAB:10.00'PCD+1:10'TAX+7+VAT+++:::21.00'LIN+2++8499999999970:EN'QTY+47:1'PRI+AAB:5.00'TAX+7+VAT+++:::21.00'" &
+            "UNS+S'CNT+2:2'MOA+125:23.00'MOA+139:27.83'TAX+7+VAT+++:::21.00'UNT+20+1'UNZ+1+INV7002'")
+        Dim Dialogo As New dlgImportacionFacturasEntradaEDI
+        Dim Aviso As New Avisos(DialogResult.OK)
+        Dim Factura As New DataTable
+        Try
+            Dialogo.Show()
+            Dim Tabla = CType(Dialogo.Controls.Find("TablaFacturas", True)(0), DataGridView)
+            Tabla.Rows(0).Cells("cSeleccion2").Value = True
+            CType(Dialogo.Controls.Find("btnAceptar", True)(0), Button).PerformClick()
+            Assert.Equal("Facturas importadas correctamente.", String.Join(" | ", Aviso.Textos))
+            ModuloComun.ConsultaSQL("SELECT DetalleFacturaEntrada.Importe FROM FacturasEntrada INNER JOIN DetalleFacturaEntrada ON DetalleFacturaEntrada.NFactura=FacturasEntrada.NFactura " &
+                                    "WHERE FacturasEntrada.NProveedor='002108' ORDER BY DetalleFacturaEntrada.NConcepto", Factura, -1)
+            Assert.Equal({18D, 5D}, Factura.Rows.Cast(Of DataRow).Select(Function(Fila) CDec(Fila("Importe"))).ToArray())
+        Finally
+            Dialogo.Close()
+            Aviso.Dispose()
+            ModuloComun.EjecutaSQL("DELETE FROM IvaFacturaEntrada WHERE NFactura IN (SELECT NFactura FROM FacturasEntrada WHERE NProveedor='002108')")
+            ModuloComun.EjecutaSQL("DELETE FROM VencimientosFacturasEntrada WHERE NFactura IN (SELECT NFactura FROM FacturasEntrada WHERE NProveedor='002108')")
+            ModuloComun.EjecutaSQL("DELETE FROM DetalleFacturaEntrada WHERE NFactura IN (SELECT NFactura FROM FacturasEntrada WHERE NProveedor='002108')")
+            ModuloComun.EjecutaSQL("DELETE FROM FacturasEntrada WHERE NProveedor='002108'")
+            ModuloComun.EjecutaSQL("DELETE FROM Proveedores WHERE NProveedor='002108'")
+        End Try
+    End Sub
+    <Fact>
     Public Sub UnaFacturaSaleComoXMLAECOC()
         ' The AECOC XML invoice (clsGeneraFactura.GenerarAECOCINVOICXMLv10, clsAECOCXML* classes) of one line of 3 x 8.00.
         Dim Factura As New clsGeneraFactura
