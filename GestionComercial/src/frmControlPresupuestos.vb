@@ -250,7 +250,7 @@ Public Class frmControlPresupuestos
         Dim dlgBuscadorOperario As New dlgBuscador
 
         dlgBuscadorOperario.Owner = Me
-        dlgBuscadorOperario.TipoBuscador = dlgBuscador.Buscadores.Presupuestos
+        dlgBuscadorOperario.TipoBuscador = dlgBuscador.Buscadores.Operarios
         dlgBuscadorOperario.ShowDialog()
 
         If dlgBuscadorOperario.Codigo <> "" Then

@@ -215,6 +215,36 @@ Public Class PresupuestosTests
         Assert.Equal(clsPresupuesto.AsignarCodigo("A", Now), "A" & Anio & (CInt(Segundo.NPresupuesto.Substring(3)) + 1).ToString("00000"))
     End Sub
 
+    ''' <summary>frmControlPresupuestos' operator search button lists the operators: the administrator chosen fills the operator
+    ''' filter with his name (the button listed the quotes).</summary>
+    <Fact>
+    Public Sub ElBuscadorDeOperariosDeLosPresupuestosDaElNombreDelOperario()
+        Dim Reloj As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler Reloj.Tick, Sub()
+                                   For Each d In Windows.Forms.Application.OpenForms.OfType(Of dlgBuscador)().Where(Function(x) x.Visible).ToArray()
+                                       Reloj.Stop()
+                                       Llamar(d, "RedibujaTabla")
+                                       Dim Tabla = Miembro(Of Windows.Forms.DataGridView)(d, "Tabla")
+                                       Dim Fila = Tabla.Rows.Cast(Of Windows.Forms.DataGridViewRow)().FirstOrDefault(Function(r) CStr(r.Cells(0).Value) = "1")
+                                       Tabla.ClearSelection()
+                                       If Fila Is Nothing Then
+                                           Miembro(Of Windows.Forms.Button)(d, "btnCancelar").PerformClick()
+                                       Else
+                                           Fila.Selected = True
+                                           Miembro(Of Windows.Forms.Button)(d, "btnAceptar").PerformClick()
+                                       End If
+                                   Next
+                               End Sub
+        EnVentanaPrincipal(Sub(Ventana)
+                               Llamar(Ventana, "AbrirVentana", "frmControlPresupuestos", False, "")
+                               Dim f = Ventana.MdiChildren.OfType(Of frmControlPresupuestos)().Single()
+                               Reloj.Start()
+                               Miembro(Of Windows.Forms.Button)(f, "btnBuscarOperario").PerformClick()
+                               Reloj.Stop()
+                               Assert.Equal("admin", Miembro(Of Windows.Forms.TextBox)(f, "txtOperario").Text)
+                           End Sub)
+    End Sub
+
     Public Shared Function Impresiones() As List(Of String)
         Dim Carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "GestionComercial-impresiones")
         If Not IO.Directory.Exists(Carpeta) Then Return New List(Of String)
