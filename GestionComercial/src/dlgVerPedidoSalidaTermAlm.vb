@@ -16,7 +16,7 @@ Public Class dlgVerPedidoSalidaTermAlm
             Me.Close()
         Else
             lbNPedido.Text = oPedido.NPedido
-            lbFechaPedido.Text = oPedido.FechaEntrega
+            lbFechaPedido.Text = oPedido.FechaPedido
             lbFechaEntrega.Text = oPedido.FechaEntrega
             lbDatosCliente.Text = oPedido.DatosImpresionCliente
             lbTransportista.Text = oPedido.NombreTransportista

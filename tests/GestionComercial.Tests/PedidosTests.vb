@@ -76,6 +76,24 @@ Public Class PedidosTests
         End Try
     End Sub
 
+    ''' <summary>The warehouse terminal's order viewer (dlgVerPedidoSalidaTermAlm) of an order delivered a week after it was
+    ''' taken shows the order date as the order date (it showed the delivery date twice).</summary>
+    <Fact>
+    Public Sub ElVisorDelPedidoDelTerminalMuestraLaFechaDelPedido()
+        Dim Pedido = PedidoDesdePresupuesto("C900", 8901, 8902)
+        Try
+            ModuloComun.EjecutaSQL("UPDATE Pedidos SET FechaEntrega=@F WHERE NPedido=@N", False,
+                                   {New SqlClient.SqlParameter("@F", Pedido.FechaPedido.Date.AddDays(7)), New SqlClient.SqlParameter("@N", Pedido.NPedido)})
+            Using d = Abrir(New dlgVerPedidoSalidaTermAlm With {.NPedido = Pedido.NPedido})
+                Assert.Equal(CStr(Pedido.FechaPedido.Date), Miembro(Of Label)(d, "lbFechaPedido").Text)
+                Assert.Equal(CStr(Pedido.FechaPedido.Date.AddDays(7)), Miembro(Of Label)(d, "lbFechaEntrega").Text)
+            End Using
+        Finally
+            clsPedidoSalida.Eliminar(Pedido.NPedido)
+            clsPresupuesto.Eliminar(Pedido.NPresupuestoOrigen)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' A quote and its order with no retention (the combo's "&lt;NINGUNO&gt;" row) are stored with TipoRetencion NULL, and with
     ''' the predefined one with its code '01'; each reopens in its window as frmControlPresupuestos / frmControlPedidos open it,
