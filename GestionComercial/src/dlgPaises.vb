@@ -67,7 +67,7 @@ Public Class dlgPaises
         Dim DsDatosBuscados As New DataSet
 
         DatosBuscados.Owner = Me
-        DatosBuscados.TipoBuscador = dlgBuscador.Buscadores.FormasPago
+        DatosBuscados.TipoBuscador = dlgBuscador.Buscadores.Paises
         DatosBuscados.Cargar = True
         DatosBuscados.ShowDialog()
 
