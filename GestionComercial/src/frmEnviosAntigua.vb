@@ -552,7 +552,7 @@ Public Class frmEnviosAntigua
         Dim FormActual As New dlgBuscador
 
         FormActual.Owner = Me
-        FormActual.TipoBuscador = dlgBuscador.Buscadores.Grupos
+        FormActual.TipoBuscador = dlgBuscador.Buscadores.Transportistas
 
         FormActual.ShowDialog()
 

@@ -4,6 +4,25 @@ Imports GestionComercial
 ' Suppliers and carriers: frmProveedores (new, save with a contact, find, modify) and dlgTransportistas.
 Public Class ProveedoresTests
 
+    ''' <summary>Runs Buscar (a search button's click) and answers the dlgBuscador it opens modally from a timer, as a user
+    ''' does: Nombre is typed and the first row listed accepted; a list without it is closed.</summary>
+    Private Shared Sub ElegirEnElBuscador(ByVal Nombre As String, ByVal Buscar As Action)
+        Using Reloj As New Timer With {.Interval = 100}
+            AddHandler Reloj.Tick, Sub()
+                                       For Each b In Application.OpenForms.OfType(Of dlgBuscador)().Where(Function(x) x.Visible).ToArray()
+                                           Escribir(b, "txtNombre", Nombre)
+                                           Llamar(b, "RedibujaTabla")
+                                           Dim Lista = Miembro(Of DataGridView)(b, "Tabla")
+                                           If Lista.Rows.Count = 0 Then b.Close() : Continue For
+                                           Lista.Rows(0).Selected = True
+                                           Miembro(Of Button)(b, "btnAceptar").PerformClick()
+                                       Next
+                                   End Sub
+            Reloj.Start()
+            Buscar()
+        End Using
+    End Sub
+
     <Fact>
     Public Sub DosProveedoresNuevosSeGuardanSeBuscanYSeModifican()
         BaseDatosPruebas.Preparar()
@@ -173,6 +192,24 @@ Public Class ProveedoresTests
         Finally
             ModuloComun.EjecutaSQL("DELETE FROM Zonas WHERE NTransportista='47'")
             ModuloComun.EjecutaSQL("DELETE FROM Transportistas WHERE NTransportista='47'")
+        End Try
+    End Sub
+
+    ''' <summary>Envios: the search beside the carrier filter lists the carriers, and the one chosen fills the filter.</summary>
+    <Fact>
+    Public Sub ElTransportistaElegidoEnElBuscadorLlenaElFiltroDeEnvios()
+        BaseDatosPruebas.Preparar()
+        Try
+            ModuloComun.EjecutaSQL("INSERT INTO Transportistas (NTransportista,Nombre) VALUES ('944','PORTES DEL BUSCADOR')")
+            EnVentanaPrincipal(Sub(Ventana)
+                                   Dim f As New frmEnviosAntigua
+                                   Ventana.AbrirForm(f, "Envios")
+                                   Miembro(Of CheckBox)(f, "chTransportista").Checked = True
+                                   ElegirEnElBuscador("PORTES DEL BUSCADOR", Sub() Llamar(f, "btnBuscaTransportista_Click", Nothing, EventArgs.Empty))
+                                   Assert.Equal("PORTES DEL BUSCADOR", Miembro(Of TextBox)(f, "txtTransportista").Text)
+                               End Sub)
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM Transportistas WHERE NTransportista='944'")
         End Try
     End Sub
 End Class
