@@ -262,7 +262,7 @@ Public Class frmFacturacionRecibida347
         Dim nuevoBuscador As New dlgBuscador
         Dim dsX As DataSet
         nuevoBuscador.Owner = Me
-        nuevoBuscador.TipoBuscador = dlgBuscador.Buscadores.Clientes
+        nuevoBuscador.TipoBuscador = dlgBuscador.Buscadores.Proveedores
         nuevoBuscador.Cargar = True
         nuevoBuscador.ShowDialog()
 

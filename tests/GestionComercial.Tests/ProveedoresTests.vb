@@ -212,4 +212,21 @@ Public Class ProveedoresTests
             ModuloComun.EjecutaSQL("DELETE FROM Transportistas WHERE NTransportista='944'")
         End Try
     End Sub
+
+    ''' <summary>Listado 347 Facturas Recibidas: the search beside the supplier filter lists the suppliers, and the one
+    ''' chosen fills the filter.</summary>
+    <Fact>
+    Public Sub ElProveedorElegidoEnElBuscadorLlenaElFiltroDelListado347()
+        BaseDatosPruebas.Preparar()
+        Try
+            ModuloComun.EjecutaSQL("INSERT INTO Proveedores (NProveedor,Nombre,CIF) VALUES ('000945','HILOS DEL BUSCADOR SL','B45454545')")
+            Using f = Abrir(New frmFacturacionRecibida347)
+                Miembro(Of CheckBox)(f, "chCliente3").Checked = True
+                ElegirEnElBuscador("HILOS DEL BUSCADOR SL", Sub() Llamar(f, "btnBuscar3_Click", Nothing, EventArgs.Empty))
+                Assert.Equal("HILOS DEL BUSCADOR SL", Miembro(Of TextBox)(f, "txtCliente3").Text)
+            End Using
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM Proveedores WHERE NProveedor='000945'")
+        End Try
+    End Sub
 End Class
