@@ -239,7 +239,8 @@ Partial Public Class clsPreparacionArticulosCompuestos
 
 		Select Case TipoImpresion
 
-			Case TiposImpresion.CantidadPrepararPorUbicaciones
+			' Composite preparations have one layout, by location, for every print type.
+			Case TiposImpresion.CantidadPrepararPorUbicaciones, TiposImpresion.CantidadPrepararPorUbicacionesAgrupadaPorPedido, TiposImpresion.CantidadPrepararyPreparadaPedidos
 
 				' moduloSinTallaColor picks the report layout without size and colour.
 				If moduloSinTallaColor = True Then

@@ -263,4 +263,19 @@ Public Class PreparacionTests
             ModuloComun.EjecutaSQL("DELETE FROM SeriesPreparacionesArticulosCompuestos WHERE Serie='W'")
         End Try
     End Sub
+
+    ''' <summary>A composite-article preparation printed grouped by order (frmPreparacionesArticulosCompuestos.Imprimir takes the
+    ''' print type) prints its sheet by location, the one layout it has: no layout was set for that type, and printing threw.</summary>
+    <Fact>
+    Public Sub UnaPreparacionDeCompuestosAgrupadaPorPedidoSeImprime()
+        Try
+            ModuloComun.EjecutaSQL("INSERT INTO PreparacionesArticulosCompuestos (NPreparacion,Descripcion,Estado) VALUES ('W9300071','Impresa por pedido','0')")
+            Dim Antes = PresupuestosTests.Impresiones()
+            clsPreparacionArticulosCompuestos.Imprimir("W9300071", clsPreparacionArticulosCompuestos.OrigenesImpresion.Oficina,
+                                                       clsPreparacionArticulosCompuestos.TiposImpresion.CantidadPrepararPorUbicacionesAgrupadaPorPedido)
+            Assert.Single(PresupuestosTests.Impresiones().Except(Antes))
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM PreparacionesArticulosCompuestos WHERE NPreparacion='W9300071'")
+        End Try
+    End Sub
 End Class
