@@ -350,12 +350,12 @@ Public Class dlgValidacionUnidades
                         dgUnidades.Item(cUbicacionArticulosBase.Name, 1).Value = "Pte. Especificar"
                         dgUnidades.Item(cUbicacionArticulosBase.Name, 1).Style.BackColor = Color.Salmon
                     Else
-                        ' Rows 0 and 1 get the same DataTable instance. Rescaling quantities from
-                        ' either row therefore changes the base quantities the other row outputs.
+                        ' Row 1 gets its own copy of the table, so rescaling one row's quantities
+                        ' leaves the base quantities the other row outputs.
                         dgUnidades.Item(cUbicacionArticulosBase.Name, 0).Tag = dtUbicacionesD
                         dgUnidades.Item(cUbicacionArticulosBase.Name, 0).Value = "Varias"
                         dgUnidades.Item(cUbicacionArticulosBase.Name, 0).Style.BackColor = Color.LightGreen
-                        dgUnidades.Item(cUbicacionArticulosBase.Name, 1).Tag = dtUbicacionesD
+                        dgUnidades.Item(cUbicacionArticulosBase.Name, 1).Tag = dtUbicacionesD.Copy
                         dgUnidades.Item(cUbicacionArticulosBase.Name, 1).Value = "Varias"
                         dgUnidades.Item(cUbicacionArticulosBase.Name, 1).Style.BackColor = Color.LightGreen
                     End If

@@ -278,4 +278,42 @@ Public Class PreparacionTests
             ModuloComun.EjecutaSQL("DELETE FROM PreparacionesArticulosCompuestos WHERE NPreparacion='W9300071'")
         End Try
     End Sub
+
+    ''' <summary>dlgValidacionUnidades finishing units of a composite article whose component sits at one location, as the office
+    ''' validates them: 3 units pass and 1 is discarded, and each row takes out the components of its own units (both rows
+    ''' shared one table, so the last figure typed was taken out twice).</summary>
+    <Fact>
+    Public Sub AlFinalizarUnCompuestoCadaEstadoSacaLosComponentesDeSusUnidades()
+        NuevoArticulo(8471)
+        NuevoArticulo(8472)
+        ModuloComun.EjecutaSQL("UPDATE Articulos SET Compuesto=1 WHERE NArticulo='8471'")
+        ModuloComun.EjecutaSQL("INSERT INTO compArticulo (NArticulo,Orden,NArticuloC,Color,Talla,Cantidad,NMedida) VALUES ('8471',1,'8472','NINGUNO','NINGUNA',2,'Uni')")
+        For Each NArticulo In {"8471", "8472"}
+            clsDatosArticulo.OperacionStock(NArticulo, "NINGUNA", "NINGUNO", "01", "1", "1", "1", 20, clsDatosArticulo.OperacionesStock.Sumar,
+                                            clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Now, 1)
+        Next
+        Dim Orden As New clsOrdenProduccion With {.Descripcion = "Compuesto"}
+        Orden.dtDetalleArticulos.AddDetalleArticulosOrdenRow(1, 8471, "Artículo 8471", "NINGUNA", "NINGUNO", 4, "Uni", 1, 0, "REF8471", 4, 0, "", False)
+        Dim Mensaje As String = ""
+        Try
+            Assert.True(Orden.Guardar(Mensaje), Mensaje)
+            Using d = Abrir(New dlgValidacionUnidades With {.NOrden = Orden.NOrden, .IDLinea = 1, .NProceso = 1, .Creacion = True, .Finalizacion = True,
+                                                            .ValidacionOficina = True, .OcultarNivelesSaldo = True})
+                For Each Fila In {0, 1}
+                    d.dgUnidades.CurrentCell = d.dgUnidades(d.cCantidad.Index, Fila)
+                    d.dgUnidades.BeginEdit(True)
+                    d.dgUnidades.EditingControl.Text = If(Fila = 0, "3", "1")
+                    d.dgUnidades.EndEdit()
+                Next
+                d.btnAceptar.PerformClick()
+                Assert.True(d.ok)
+                Assert.Equal({"6", "2"}, d.dtUbicacionesArticulosBase.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Cantidad"))).ToArray())
+            End Using
+        Finally
+            clsOrdenProduccion.Eliminar(Orden.NOrden)
+            For Each Tabla In {"compArticulo", "Articulos", "StockArticulos", "StockUbicacion", "MovimientosArticulos", "MedidasArticulos", "MedidasArticulosPorDefecto"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo IN ('8471','8472')")
+            Next
+        End Try
+    End Sub
 End Class
