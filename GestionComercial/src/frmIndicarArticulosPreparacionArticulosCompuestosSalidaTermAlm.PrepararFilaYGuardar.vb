@@ -144,6 +144,17 @@ Partial Public Class frmIndicarArticulosPreparacionArticulosCompuestosSalidaTerm
         ActualizarDatosClase()
         Dim Cantidad1, Cantidad2 As Decimal
 
+        ' Base items must have prepared equal to confirmed, for example 5 and 5. Any mismatch
+        ' shows a message and leaves the form open before anything is saved.
+        For Each filaArticulosBase As DataGridViewRow In dgArticulosBase.Rows 'Comprobar que los conceptos tienen exactamente la cantidad descrita, si se comprueba en el objeto, cuando da a guardar en el controlador, se tendria que comprobar despues cuando da a actualizar en la tabla.
+            Cantidad1 = TextoNumerico(CStr(filaArticulosBase.Cells(Me.cPreparadoAB.Name).Value), "0", -1, False)
+            Cantidad2 = TextoNumerico(CStr(filaArticulosBase.Cells(Me.cCantidadConfirmadaAB.Name).Value), "0", -1, False)
+            If Cantidad1 <> Cantidad2 Then
+                MsgBox("Las cantidades confirmadas y preparadas deben coincidir para poder guardar la preparación" & vbNewLine & "Revise los articulos base preparados")
+                Exit Sub
+            End If
+        Next
+
         Dim Mensaje As String = ""
         ' On failure, Mensaje holds the reason, and the form stays open with nothing else done.
         If Not PreparacionArticulosCompuestos.Guardar(Mensaje) Then
@@ -151,19 +162,6 @@ Partial Public Class frmIndicarArticulosPreparacionArticulosCompuestosSalidaTerm
         Else
             Dim PreparacionCompleta As Boolean
             PreparacionCompleta = True
-
-            ' Base items must have prepared equal to confirmed, for example 5 and 5. Any mismatch
-            ' shows a message and leaves the form open. The check runs only after
-            ' PreparacionArticulosCompuestos.Guardar has returned True.
-            For Each filaArticulosBase As DataGridViewRow In dgArticulosBase.Rows 'Comprobar que los conceptos tienen exactamente la cantidad descrita, si se comprueba en el objeto, cuando da a guardar en el controlador, se tendria que comprobar despues cuando da a actualizar en la tabla.
-                Cantidad1 = TextoNumerico(CStr(filaArticulosBase.Cells(Me.cPreparadoAB.Name).Value), "0", -1, False)
-                Cantidad2 = TextoNumerico(CStr(filaArticulosBase.Cells(Me.cCantidadConfirmadaAB.Name).Value), "0", -1, False)
-                If Cantidad1 <> Cantidad2 Then
-                    MsgBox("Las cantidades confirmadas y preparadas deben coincidir para poder guardar la preparación" & vbNewLine & "Revise los articulos base preparados")
-                    Exit Sub
-                End If
-            Next
-
 
             ' The preparation counts as complete only when every concept row has prepared equal to
             ' the quantity to prepare. A single difference keeps the state unchanged.

@@ -316,4 +316,26 @@ Public Class PreparacionTests
             Next
         End Try
     End Sub
+
+    ''' <summary>The terminal's composite preparation saved while a component prepared differs from its confirmed quantity:
+    ''' it says the preparation cannot be saved, and nothing is saved (it was saved before the check).</summary>
+    <Fact>
+    Public Sub UnaPreparacionDeCompuestosConComponentesSinConfirmarNoSeGuarda()
+        Try
+            Using f As New frmIndicarArticulosPreparacionArticulosCompuestosSalidaTermAlm, Mensajes As New Avisos(Windows.Forms.DialogResult.OK)
+                Asignar(f, "PreparacionArticulosCompuestos", New clsPreparacionArticulosCompuestos With {.NPreparacion = "W9300072", .Fecha = Today})
+                Dim Base = Miembro(Of Windows.Forms.DataGridView)(f, "dgArticulosBase")
+                Dim Componente = Base.Rows(Base.Rows.Add())
+                Componente.Cells("cNArticuloAB").Value = "8403"
+                Componente.Cells("cPrepararAB").Value = 2D
+                Componente.Cells("cPreparadoAB").Value = 2D
+                Componente.Cells("cCantidadConfirmadaAB").Value = 0D
+                Llamar(f, "Guardar")
+                Assert.Contains("deben coincidir", String.Join("", Mensajes.Textos))
+            End Using
+            Assert.False(clsPreparacionArticulosCompuestos.ExistePreparacion("W9300072"))
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM PreparacionesArticulosCompuestos WHERE NPreparacion='W9300072'")
+        End Try
+    End Sub
 End Class
