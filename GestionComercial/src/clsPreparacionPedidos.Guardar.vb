@@ -166,31 +166,38 @@ Partial Public Class clsPreparacionPedidos
         If Sql = "" Then
             'Ubicaciones preparado
             Dim DvDetallePrep As New DataView(dtDetallePreparacion)
-            Dim DvDetalleLotes As New DataView(dtDetalleLotes)
+            ' A copy, so what each location takes of a lot is not taken from the class's lots.
+            Dim DvDetalleLotes As New DataView(dtDetalleLotes.Copy)
 
             For Each DRVUbicaciones As dsAplicacion.DetalleUbicacionesPreparadoRow In dtDetalleUbicacionesPreparado.Rows
                 DvDetallePrep.RowFilter = "NConcepto='" & DRVUbicaciones.NConcepto & "'"
-                DvDetalleLotes.RowFilter = "NConcepto='" & DRVUbicaciones.NConcepto & "'"
+                DvDetalleLotes.RowFilter = "NConcepto='" & DRVUbicaciones.NConcepto & "'" & IIf(DRVUbicaciones.NLote <> "", " AND NLote='" & SqlStr(DRVUbicaciones.NLote) & "'", "")
 
                 If DvDetallePrep.Count > 0 Then
                     Dim RowView As DataRowView = DvDetallePrep(0)
                     ' Without lots, one row is written per location, with the location quantity
-                    ' and the running index. With lots, one row is written for every lot of that
-                    ' concept, with the lot's picked quantity and the location's own Indice. Lots
-                    ' are matched by concept only, so a concept with 2 picked locations and 3 lots
-                    ' writes 6 rows.
+                    ' and the running index. With lots, the location takes, in order, what is left
+                    ' of its concept's lots (only its own lot when the row names one) up to its
+                    ' picked quantity, one row per lot with the location's own Indice. So a concept
+                    ' picked as 6 of L1 at one location and 4 of L2 at another writes each lot once.
                     If DvDetalleLotes.ToTable.Rows.Count = 0 Then
                         Sql = EjecutaSQLTransaccion("INSERT INTO DetallePreparacionPedidosUbicacionesPreparado(NPreparacion,NConcepto,Indice,NAlmacen," &
                                                     "  NPasillo,Hilera,Altura,Cantidad) VALUES('" & SqlStr(NPreparacion) & "','" &
                                                     DRVUbicaciones.NConcepto & "','" & ContadorIndices & "','" & SqlStr(DRVUbicaciones.NAlmacen) & "','" & DRVUbicaciones.NPasillo & "','" & DRVUbicaciones.Hilera & "','" & DRVUbicaciones.Altura & "','" & Str(DRVUbicaciones.Cantidad) & "')", Transaccion)
                         ContadorIndices += 1
                     Else
-                        For Each DRLote As DataRow In DvDetalleLotes.ToTable.Rows
+                        Dim CantidadUbicacion As Decimal = DRVUbicaciones.Cantidad
+                        For Each DRLote As DataRowView In DvDetalleLotes
+                            Dim CantidadLote As Decimal = DRLote("CantidadPreparada")
+                            If Math.Abs(CantidadLote) > Math.Abs(CantidadUbicacion) Then CantidadLote = CantidadUbicacion
+                            DRLote.Row("CantidadPreparada") -= CantidadLote
+                            CantidadUbicacion -= CantidadLote
+                            If CantidadLote = 0 Then Continue For
                             Sql = EjecutaSQLTransaccion("INSERT INTO DetallePreparacionPedidosUbicacionesPreparado(NPreparacion,NConcepto,Indice,NAlmacen," &
                                                     "  NPasillo,Hilera,Altura,Cantidad,NLote) VALUES('" & SqlStr(NPreparacion) & "'," &
                                                     "'" & DRVUbicaciones.NConcepto & "'," &
                                                     "'" & DRVUbicaciones.Indice & "'," &
-                                                    "'" & SqlStr(DRVUbicaciones.NAlmacen) & "','" & DRVUbicaciones.NPasillo & "','" & DRVUbicaciones.Hilera & "','" & DRVUbicaciones.Altura & "','" & Str(DRLote("CantidadPreparada")) & "','" & SqlStr(DRLote("NLote").ToString) & "')", Transaccion)
+                                                    "'" & SqlStr(DRVUbicaciones.NAlmacen) & "','" & DRVUbicaciones.NPasillo & "','" & DRVUbicaciones.Hilera & "','" & DRVUbicaciones.Altura & "','" & Str(CantidadLote) & "','" & SqlStr(DRLote("NLote").ToString) & "')", Transaccion)
                             ContadorIndices += 1
                             If Sql <> "" Then
                                 Exit For

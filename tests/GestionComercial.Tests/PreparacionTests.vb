@@ -338,4 +338,28 @@ Public Class PreparacionTests
             ModuloComun.EjecutaSQL("DELETE FROM PreparacionesArticulosCompuestos WHERE NPreparacion='W9300072'")
         End Try
     End Sub
+
+    ''' <summary>A line picked from two locations, 6 of lot L1 at 01-1-1-1 and 4 of lot L2 at 01-1-1-2: the preparation is
+    ''' saved with 10 picked, each lot at its location once (every lot was written again at each location).</summary>
+    <Fact>
+    Public Sub LosLotesDeUnaLineaEnDosUbicacionesSeGuardanUnaVez()
+        Dim Preparacion As New clsPreparacionPedidos(NuevoPedidoCliente("A2690007", 8406, 10))
+        Try
+            Dim Linea = LineaArticulo(Preparacion, 8406)
+            Linea.CantidadPreparada = 10
+            Preparacion.dtDetalleUbicacionesPreparado.AddDetalleUbicacionesPreparadoRow(Linea.NConcepto, 0, "01", "ALMACEN GENERAL", 1, 1, 1, 6, False, "")
+            Preparacion.dtDetalleUbicacionesPreparado.AddDetalleUbicacionesPreparadoRow(Linea.NConcepto, 1, "01", "ALMACEN GENERAL", 1, 1, 2, 4, False, "")
+            Preparacion.dtDetalleLotes.AddDetallePreparacionLotesUbicacionRow(Linea.NConcepto, "L1", 6)
+            Preparacion.dtDetalleLotes.AddDetallePreparacionLotesUbicacionRow(Linea.NConcepto, "L2", 4)
+            Dim Mensaje As String = ""
+            Assert.True(Preparacion.Guardar(Mensaje), Mensaje)
+            Dim Preparado As String = "FROM DetallePreparacionPedidosUbicacionesPreparado WHERE NPreparacion='" & Preparacion.NPreparacion & "'"
+            Assert.Equal(10D, CDec(Valor("SELECT SUM(Cantidad) " & Preparado)))
+            Assert.Equal("L2", Valor("SELECT NLote " & Preparado & " AND Altura=2"))
+        Finally
+            clsPreparacionPedidos.Eliminar(Preparacion.NPreparacion)
+            ModuloComun.EjecutaSQL("DELETE FROM Pedidos WHERE NPedido='A2690007'")
+            ModuloComun.EjecutaSQL("DELETE FROM ArticulosPedidos WHERE NPedido='A2690007'")
+        End Try
+    End Sub
 End Class
