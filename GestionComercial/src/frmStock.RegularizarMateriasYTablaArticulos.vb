@@ -128,16 +128,16 @@ Partial Public Class frmStock
                     '----------------
                 End If
             Next
-        End If
 
-        '-------------Registramos la operación anotando la fecha y poniendo que las materias estan regularizadas
-        ConsultaSQL("Select * from UltimaRegularizacionStock", dt)
-        ' This date is written whether or not the question above was answered Yes.
-        If dt.Tables(0).Rows.Count > 0 Then
-            EjecutaSQL("Update UltimaRegularizacionStock set UltimaMaterias='" & Now.ToShortDateString & "'")
-        Else
-            EjecutaSQL("Insert into UltimaRegularizacionStock (UltimaArticulos,UltimaMaterias) values (null,'" & Now.ToShortDateString & "')")
+            '-------------Registramos la operación anotando la fecha y poniendo que las materias estan regularizadas
+            ConsultaSQL("Select * from UltimaRegularizacionStock", dt)
+            ' This date is written only when the question above was answered Yes.
+            If dt.Tables(0).Rows.Count > 0 Then
+                EjecutaSQL("Update UltimaRegularizacionStock set UltimaMaterias='" & Now.ToShortDateString & "'")
+            Else
+                EjecutaSQL("Insert into UltimaRegularizacionStock (UltimaArticulos,UltimaMaterias) values (null,'" & Now.ToShortDateString & "')")
 
+            End If
         End If
 
 

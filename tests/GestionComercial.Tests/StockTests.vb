@@ -361,6 +361,32 @@ Public Class StockTests
         End Try
     End Sub
 
+    ''' <summary>Almacén > Control de Stock, Materias Primas: answering No to the question of regularizing the raw
+    ''' materials stores no date of their last regularization.</summary>
+    <Fact>
+    Public Sub NoRegularizarLasMateriasPrimasNoAnotaLaFechaDeRegularizacion()
+        Dim Antes As New DataTable
+        ModuloComun.ConsultaSQL("SELECT UltimaMaterias FROM UltimaRegularizacionStock", Antes, -1)
+        ModuloComun.EjecutaSQL("UPDATE UltimaRegularizacionStock SET UltimaMaterias=NULL")
+        Try
+            Using Principal = Abrir(New Form With {.IsMdiContainer = True}), f = Abrir(New frmStock With {.MdiParent = Principal})
+                Llamar(f, "GeneraTablaMaterias")
+                Using Aviso As New Avisos(DialogResult.No)
+                    Llamar(f, "RegularizarM")
+                    Assert.Single(Aviso.Textos)
+                End Using
+                f.Close()
+            End Using
+            Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM UltimaRegularizacionStock WHERE UltimaMaterias IS NOT NULL")))
+        Finally
+            If Antes.Rows.Count = 0 Then
+                ModuloComun.EjecutaSQL("DELETE FROM UltimaRegularizacionStock")
+            Else
+                ModuloComun.EjecutaSQL("UPDATE UltimaRegularizacionStock SET UltimaMaterias=@F", False, {New SqlClient.SqlParameter("@F", Antes.Rows(0)(0))})
+            End If
+        End Try
+    End Sub
+
     ''' <summary>Movimientos de Stock filtered by part of an article's name, with the reference box left blank, lists that
     ''' article's movements.</summary>
     <Fact>
