@@ -178,6 +178,39 @@ Partial Public Class frmContabilidad
         End Try
         Conexion.Close()
     End Function
+    Private Function DescontabilizarCobros() As Boolean
+        Dim Cmd As New SqlClient.SqlCommand
+        Cmd.Connection = Conexion
+        Dim strs As String
+        Conexion.Open()
+        Try
+            For i As Integer = 0 To Tabla2.Items.Count - 1
+                If Tabla2.Items(i).Checked Then
+
+                    ' Tabla2 column 9 holds the kind of the row, which names the mark the export
+                    ' sets; the due is keyed by its invoice (Text) and number (column 4).
+                    Select Case Tabla2.Items(i).SubItems(9).Text
+                        Case "RECEPCION"
+                            strs = "UPDATE VencimientosFacturas SET ContabilizadoAdelanto=0 WHERE NFactura=@NFactura AND Numero=@Numero"
+                        Case "NEGOCIACION"
+                            strs = "UPDATE VencimientosFacturas SET ContabilizadaNegociacion=0 WHERE NFactura=@NFactura AND Numero=@Numero"
+                        Case Else
+                            strs = "UPDATE VencimientosFacturas SET Contabilizado=0 WHERE NFactura=@NFactura AND Numero=@Numero"
+                    End Select
+                    Cmd.CommandText = strs
+                    Cmd.Parameters.Clear()
+                    Cmd.Parameters.AddWithValue("@NFactura", Tabla2.Items(i).Text)
+                    Cmd.Parameters.AddWithValue("@Numero", Tabla2.Items(i).SubItems(4).Text)
+                    Cmd.ExecuteNonQuery()
+
+                End If
+            Next
+            DescontabilizarCobros = True
+        Catch ex As Exception
+            DescontabilizarCobros = False
+        End Try
+        Conexion.Close()
+    End Function
     Private Sub GenerarFichero2()
 
         Dim r As Boolean
@@ -197,7 +230,7 @@ Partial Public Class frmContabilidad
 
             'DESCONTABILIZAR SELECCIONADOS
             r = True
-            r = DescontabilizarIngresos()
+            r = DescontabilizarCobros()
             MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & res, vbCritical)
         End If
 
@@ -220,7 +253,7 @@ Partial Public Class frmContabilidad
 
             'DESCONTABILIZAR SELECCIONADOS
             r = True
-            r = DescontabilizarIngresos()
+            r = DescontabilizarCobros()
             MsgBox("No se ha podido generar el fichero de transpaso." & vbCrLf & "Error: " & res, vbCritical)
         End If
 
