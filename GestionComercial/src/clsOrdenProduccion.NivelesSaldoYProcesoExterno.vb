@@ -195,7 +195,7 @@ Partial Public Class clsOrdenProduccion
                     "(SELECT ControlProcesosExternosMP.NMateriaPrima, MateriasPrimas.Nombre AS MateriaPrima, MateriasPrimas.Medida, MateriasPrimas.Referencia, ControlProcesosExternosMP.Color, ControlProcesosExternosMP.Cantidad AS Enviada, 0 AS Recibida FROM ControlProcesosExternosMP INNER JOIN MateriasPrimas ON ControlProcesosExternosMP.NMateriaPrima = MateriasPrimas.NMateriaPrima WHERE NOrden='" & NOrden & _
                     "' AND IDLineaArticulo='" & IDLinea & _
                     "' AND NProceso='" & NProceso & _
-                    "' AND Operacion = 0 UNION SELECT ControlProcesosExternosMP.NMateriaPrima, MateriasPrimas.Nombre AS MateriaPrima, MateriasPrimas.Medida, MateriasPrimas.Referencia, ControlProcesosExternosMP.Color, 0 AS Enviada, ControlProcesosExternosMP.Cantidad AS Recibida FROM ControlProcesosExternosMP INNER JOIN MateriasPrimas ON ControlProcesosExternosMP.NMateriaPrima = MateriasPrimas.NMateriaPrima WHERE NOrden='" & NOrden & _
+                    "' AND Operacion = 0 UNION ALL SELECT ControlProcesosExternosMP.NMateriaPrima, MateriasPrimas.Nombre AS MateriaPrima, MateriasPrimas.Medida, MateriasPrimas.Referencia, ControlProcesosExternosMP.Color, 0 AS Enviada, ControlProcesosExternosMP.Cantidad AS Recibida FROM ControlProcesosExternosMP INNER JOIN MateriasPrimas ON ControlProcesosExternosMP.NMateriaPrima = MateriasPrimas.NMateriaPrima WHERE NOrden='" & NOrden & _
                     "' AND IDLineaArticulo='" & IDLinea & _
                     "' AND NProceso='" & NProceso & _
                     "' AND Operacion = 1) AS T1 GROUP BY NMateriaPrima,MateriaPrima, Medida, Referencia, Color", dtMateriasPrimasIntroducidas)

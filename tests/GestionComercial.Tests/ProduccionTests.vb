@@ -3,8 +3,9 @@ Imports GestionComercial
 ' Production: an order with its article line and raw material (clsOrdenProduccion), units created and
 ' finished as the production terminal records them (CrearDetalleUnidades), the raw material they consume
 ' (ConsumoAutomaticoMP), the units produced counted on the order, the machine's readings (clsMaquina) and its running and
-' stopped intervals per process, the lot an order takes from the orders that consumed the same raw material lots, and the
-' order of a template's parameters (dlgAsociacionParametrosProcesosProduccion).
+' stopped intervals per process, the lot an order takes from the orders that consumed the same raw material lots, the
+' order of a template's parameters (dlgAsociacionParametrosProcesosProduccion), and the raw material sent to and
+' received from an external process.
 Public Class ProduccionTests
 
     Public Sub New()
@@ -294,6 +295,27 @@ Public Class ProduccionTests
                 Assert.Equal("02:00:00", CStr(Fila.Cells("cTiempoMarcha").Value))
                 Assert.Equal("00:00:00", CStr(Fila.Cells("cTiempoParo").Value))
             End Using
+        Finally
+            For Each Sql As String In Borrar
+                ModuloComun.EjecutaSQL(Sql)
+            Next
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DosEntregasIgualesAUnProcesoExternoSeSumanLasDos()
+        ' Two deliveries of 3 kg of one raw material to the supplier of an external process, and two receipts of 1 kg back.
+        Dim Borrar As String() = {"DELETE FROM ControlProcesosExternosMP WHERE NOrden='OP-EXTERNO'", "DELETE FROM MovimientosMateriasPrimas WHERE NMateriaPrima='8356'",
+                                  "DELETE FROM StockUbicacionMP WHERE NMateriaPrima='8356'", "DELETE FROM MateriasPrimas WHERE NMateriaPrima='8356'"}
+        NuevaMateriaPrima(8356, 10)
+        Try
+            For Each NAlbaran As String In {"1", "2"}
+                clsOrdenProduccion.InsertarNuevaEntregaMateriaPrima("E" & NAlbaran, "OP-EXTERNO", 1, 75, "1", 8356, "", 3, 1, "01", 1, 1, 1)
+                clsOrdenProduccion.InsertarNuevaRecepcionMateriaPrima("R" & NAlbaran, "OP-EXTERNO", 1, 75, "1", 8356, "", 1, 1, "01", 1, 1, 1)
+            Next
+            Dim Resumen = clsOrdenProduccion.ObtenerResumenMateriasPrimasProcesoExterno("OP-EXTERNO", 1, 75).Rows(0)
+            Assert.Equal(6D, CDec(Resumen("Enviada")))
+            Assert.Equal(2D, CDec(Resumen("Recibida")))
         Finally
             For Each Sql As String In Borrar
                 ModuloComun.EjecutaSQL(Sql)
