@@ -5,7 +5,7 @@ Partial Public Class frmDatosOrdenProduccion
     Private Sub ActualizarDatosControles()
         lbNOrden.Text = Orden.NOrden
         lbFecha.Text = Orden.FechaOrden
-        lbFechaFinalizacion.Text = Orden.FechaOrden
+        lbFechaFinalizacion.Text = Orden.FechaFinalizacion
         lbDescripcion.Text = Orden.Descripcion
         lbNCliente.Text = Orden.NCliente
         lbCliente.Text = Orden.Cliente

@@ -4,8 +4,8 @@ Imports GestionComercial
 ' finished as the production terminal records them (CrearDetalleUnidades), the raw material they consume
 ' (ConsumoAutomaticoMP), the units produced counted on the order, the machine's readings (clsMaquina) and its running and
 ' stopped intervals per process, the lot an order takes from the orders that consumed the same raw material lots, the
-' order of a template's parameters (dlgAsociacionParametrosProcesosProduccion), and the raw material sent to and
-' received from an external process.
+' order of a template's parameters (dlgAsociacionParametrosProcesosProduccion), the raw material sent to and received
+' from an external process, and an order's data window (frmDatosOrdenProduccion).
 Public Class ProduccionTests
 
     Public Sub New()
@@ -320,6 +320,21 @@ Public Class ProduccionTests
             For Each Sql As String In Borrar
                 ModuloComun.EjecutaSQL(Sql)
             Next
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LosDatosDeUnaOrdenMuestranSuFechaDeFinalizacion()
+        Dim Orden = NuevaOrden(8305, 1, 8357, 1)
+        Dim Fin As Date = Now.Date.AddDays(7)
+        ModuloComun.EjecutaSQL("UPDATE Ordenes SET FechaFinalizacion=@Fin WHERE NOrden=@NOrden", False,
+                               {New SqlClient.SqlParameter("@Fin", Fin), New SqlClient.SqlParameter("@NOrden", Orden.NOrden)})
+        Try
+            Using f = Abrir(New frmDatosOrdenProduccion With {.NOrden = Orden.NOrden})
+                Assert.Equal(CStr(Fin), Miembro(Of Windows.Forms.Label)(f, "lbFechaFinalizacion").Text)
+            End Using
+        Finally
+            clsOrdenProduccion.Eliminar(Orden.NOrden)
         End Try
     End Sub
 End Class
