@@ -313,9 +313,7 @@ Partial Public Class frmDatosOrdenProduccion
                                 lbTipoEnvasado3.Text = "AUTOMÁTICO"
                                 lbCada3.Visible = True
                                 lbCantidadAutomaticaEnvase3.Visible = True
-                                ' Envase 3 shows CantidadAutomaticaEnvase1 here, because only two
-                                ' automatic-quantity fields exist.
-                                lbCantidadAutomaticaEnvase3.Text = CantidadAutomaticaEnvase1
+                                lbCantidadAutomaticaEnvase3.Text = CantidadAutomaticaEnvase3
                                 lbTipoEnvaseAutomatico3.Visible = True
                             Else
                                 lbTipoEnvasado3.Text = "MANUAL"

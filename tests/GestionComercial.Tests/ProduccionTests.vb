@@ -337,6 +337,25 @@ Public Class ProduccionTests
             clsOrdenProduccion.Eliminar(Orden.NOrden)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub ElTercerEnvaseAutomaticoMuestraSuPropiaCantidad()
+        ' A packing process whose third level, a pallet, closes by itself every 12 units; the first level's figure is 4.
+        Dim Orden = NuevaOrden(8306, 1, 8357, 1)
+        ModuloComun.EjecutaSQL("INSERT INTO ProcesosProduccion (Codigo,Nombre,TipoProceso) VALUES (95,'ENVASADO',0)")
+        ModuloComun.EjecutaSQL("INSERT INTO DetalleProcesosOrden (NOrden,IDLineaArticulo,NProceso,OrdenProceso,Envase3,NomEnvase3,CreacionAutomaticaEnvase3,CantidadAutomaticaEnvase1,CantidadAutomaticaEnvase3) VALUES ('" & Orden.NOrden & "',1,95,1,1,'PALET',1,4,12)")
+        Try
+            Using f = Abrir(New frmDatosOrdenProduccion With {.NOrden = Orden.NOrden})
+                ' The order's data window, its process column selected as a user clicks it.
+                Dim Grid = Miembro(Of Windows.Forms.DataGridView)(f, "dgResumen")
+                Grid.CurrentCell = Grid(Grid.Columns.Count - 1, 0)
+                Assert.Equal("12", Miembro(Of Windows.Forms.Label)(f, "lbCantidadAutomaticaEnvase3").Text)
+            End Using
+        Finally
+            clsOrdenProduccion.Eliminar(Orden.NOrden)
+            ModuloComun.EjecutaSQL("DELETE FROM ProcesosProduccion WHERE Codigo=95")
+        End Try
+    End Sub
 End Class
 
 ' Production terminal: the scale the terminal weighs raw materials with (clsBasculaProduccion, as
