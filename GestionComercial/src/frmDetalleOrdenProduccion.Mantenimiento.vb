@@ -113,7 +113,7 @@ Partial Public Class frmDetalleOrdenProduccion
             cbSerie.SelectedIndex = 0
         End If
         dtFecha.Value = Orden.FechaOrden
-        dtFechaFinalizacion.Value = Orden.FechaOrden
+        dtFechaFinalizacion.Value = Orden.FechaFinalizacion
         ' Mid is 1-based, so this drops the first character of NOrden. For example, "A00042" shows
         ' as "00042".
         lbCodigo.Text = Mid(Orden.NOrden, 2)

@@ -333,6 +333,10 @@ Public Class ProduccionTests
             Using f = Abrir(New frmDatosOrdenProduccion With {.NOrden = Orden.NOrden})
                 Assert.Equal(CStr(Fin), Miembro(Of Windows.Forms.Label)(f, "lbFechaFinalizacion").Text)
             End Using
+            ' The order's detail, which saves the date it shows.
+            Using f = Abrir(New frmDetalleOrdenProduccion With {.NOrdenCargar = Orden.NOrden})
+                Assert.Equal(Fin, Miembro(Of Windows.Forms.DateTimePicker)(f, "dtFechaFinalizacion").Value)
+            End Using
         Finally
             clsOrdenProduccion.Eliminar(Orden.NOrden)
         End Try
