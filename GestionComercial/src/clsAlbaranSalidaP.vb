@@ -266,9 +266,9 @@ Public Class clsAlbaranSalidaP
             If VistaDetalleAlbaran.Count > 0 Then
                 FilaVista = VistaDetalleAlbaran.Item(0)
                 If FilaVista.Item("Origen") = clsAlbaranSalidaP.TipoOrigen.MateriaPrima Then
-                    clsMateriasPrimas.OperacionStock(FilaVista.Item("NArticulo"), FilaVista.Item("Color"), Fila3.NAlmacen, Fila3.NPasillo, Fila3.Hilera, Fila3.Altura, Fila3.Cantidad * FilaVista.Item("CantidadMedida"), clsMateriasPrimas.OperacionesStock.Sumar, clsMateriasPrimas.TiposDocumentos.AlbaranSalidaP, NAlbaran, Fila3.NConcepto, Fecha, NOperario, True, "", Nothing)
+                    clsMateriasPrimas.OperacionStock(FilaVista.Item("NArticulo"), FilaVista.Item("Color"), Fila3.NAlmacen, Fila3.NPasillo, Fila3.Hilera, Fila3.Altura, Fila3.Cantidad * FilaVista.Item("CantidadMedida"), clsMateriasPrimas.OperacionesStock.Restar, clsMateriasPrimas.TiposDocumentos.AlbaranSalidaP, NAlbaran, Fila3.NConcepto, Fecha, NOperario, True, ExtraeCampo(FilaVista.Item("NLote")), Nothing)
                 Else
-                    clsDatosArticulo.OperacionStock(FilaVista.Item("NArticulo"), FilaVista.Item("Talla"), FilaVista.Item("Color"), Fila3.NAlmacen, Fila3.NPasillo, Fila3.Hilera, Fila3.Altura, Fila3.Cantidad * FilaVista.Item("CantidadMedida"), clsDatosArticulo.OperacionesStock.Sumar, clsDatosArticulo.TiposDocumentos.AlbaranSalidaP, NAlbaran, Fila3.NConcepto, Fecha, NOperarioActual, True, Nothing, "")
+                    clsDatosArticulo.OperacionStock(FilaVista.Item("NArticulo"), FilaVista.Item("Talla"), FilaVista.Item("Color"), Fila3.NAlmacen, Fila3.NPasillo, Fila3.Hilera, Fila3.Altura, Fila3.Cantidad * FilaVista.Item("CantidadMedida"), clsDatosArticulo.OperacionesStock.Restar, clsDatosArticulo.TiposDocumentos.AlbaranSalidaP, NAlbaran, Fila3.NConcepto, Fecha, NOperarioActual, True, Nothing, ExtraeCampo(FilaVista.Item("NLote")))
                 End If
                 EjecutaSQL("INSERT INTO DetalleAlbaranSalidaPUbicaciones(NAlbaran,NConcepto,Indice,NAlmacen,NPasillo,Hilera,Altura,Cantidad) VALUES('" & NAlbaran & "','" & Fila3.NConcepto & "','" & Fila3.Indice & "','" & Fila3.NAlmacen & "','" & Fila3.NPasillo & "','" & Fila3.Hilera & "','" & Fila3.Altura & "','" & Str(Fila3.Cantidad) & "')")
             End If

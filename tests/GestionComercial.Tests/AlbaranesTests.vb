@@ -392,4 +392,39 @@ Public Class AlbaranesTests
             ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE NCliente='000951'")
         End Try
     End Sub
+
+    ''' <summary>A delivery note to a supplier saved through clsAlbaranSalidaP takes its line out of the location and lot
+    ''' it leaves from; deleted, it puts it back there.</summary>
+    <Fact>
+    Public Sub UnAlbaranAProveedorGuardadoSacaElStockDeSuLoteYEliminadoLoDevuelve()
+        NuevoArticulo(9111, True)
+        NuevoProveedor("9955")
+        clsDatosArticulo.OperacionStock("9111", "NINGUNA", "NINGUNO", "01", "1", "1", "1", 15, clsDatosArticulo.OperacionesStock.Sumar,
+                                        clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Now, 1, True, Nothing, "L1")
+        Dim Albaran As New clsAlbaranSalidaP With {.NProveedor = "9955"}
+        Dim Linea = FilaVacia(Of dsAplicacion.DetalleAlbaranEntradaRow)(Albaran.dtDetalleAlbaran)
+        Linea.Origen = clsAlbaranSalidaP.TipoOrigen.Articulo
+        Linea.NArticulo = 9111
+        Linea.Talla = "NINGUNA"
+        Linea.Color = "NINGUNO"
+        Linea.Cantidad = 10
+        Linea.NMedida = "Uni"
+        Linea.CantidadMedida = 1
+        Linea.NLote = "L1"
+        Albaran.dtDetalleAlbaran.AddDetalleAlbaranEntradaRow(Linea)
+        Albaran.dtDetalleUbicaciones.AddDetalleUbicacionesRow(0, 0, "01", "", 1, 1, 1, 10, False)
+        Dim Mensaje As String = ""
+        Try
+            Assert.True(Albaran.Guardar(Mensaje), Mensaje)
+            Assert.Equal(5D, clsDatosArticulo.StockArticulo("9111", "NINGUNA", "NINGUNO", "01", "1", "1", "1", "L1"))
+            clsAlbaranSalidaP.Eliminar(Albaran.NAlbaran)
+            Assert.Equal(15D, clsDatosArticulo.StockArticulo("9111", "NINGUNA", "NINGUNO", "01", "1", "1", "1", "L1"))
+        Finally
+            clsAlbaranSalidaP.Eliminar(Albaran.NAlbaran)
+            ModuloComun.EjecutaSQL("DELETE FROM Proveedores WHERE NProveedor='9955'")
+            For Each Tabla In {"Articulos", "StockArticulos", "MedidasArticulos", "MedidasArticulosPorDefecto", "StockUbicacion", "MovimientosArticulos"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo='9111'")
+            Next
+        End Try
+    End Sub
 End Class
