@@ -183,7 +183,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                                             ' Raw-material lines are read with Origen '2', and the
                                             ' item query uses '1'. The note number has its single
                                             ' quotes doubled before it goes into the SQL text.
-                                            ConsultaSQL("Select DetalleAlbaranEntrada.NArticulo,DetalleAlbaranEntradaUbicaciones.NAlmacen,DetalleAlbaranEntradaUbicaciones.NPasillo,DetalleAlbaranEntradaUbicaciones.Hilera,DetalleAlbaranEntradaUbicaciones.Altura,SUM(DetalleAlbaranEntradaUbicaciones.Cantidad) AS Cantidad FROM DetalleAlbaranEntrada INNER JOIN DetalleAlbaranEntradaUbicaciones ON DetalleAlbaranEntrada.NAlbaran = DetalleAlbaranEntradaUbicaciones.NAlbaran AND DetalleAlbaranEntrada.NConcepto = DetalleAlbaranEntradaUbicaciones.NConcepto WHERE DetalleAlbaranEntrada.NAlbaran='" & Replace(NAlbaran, "'", "''") & "' AND DetalleAlbaranEntrada.Origen='2' GROUP BY DetalleAlbaranEntrada.NArticulo,DetalleAlbaranEntradaUbicaciones.NAlmacen,DetalleAlbaranEntradaUbicaciones.NPasillo,DetalleAlbaranEntradaUbicaciones.Hilera,DetalleAlbaranEntradaUbicaciones.Altura", tbUbicacionesSalida)
+                                            ConsultaSQL("Select DetalleAlbaranSalidaP.NArticulo,DetalleAlbaranSalidaPUbicaciones.NAlmacen,DetalleAlbaranSalidaPUbicaciones.NPasillo,DetalleAlbaranSalidaPUbicaciones.Hilera,DetalleAlbaranSalidaPUbicaciones.Altura,SUM(DetalleAlbaranSalidaPUbicaciones.Cantidad) AS Cantidad FROM DetalleAlbaranSalidaP INNER JOIN DetalleAlbaranSalidaPUbicaciones ON DetalleAlbaranSalidaP.NAlbaran = DetalleAlbaranSalidaPUbicaciones.NAlbaran AND DetalleAlbaranSalidaP.NConcepto = DetalleAlbaranSalidaPUbicaciones.NConcepto WHERE DetalleAlbaranSalidaP.NAlbaran='" & Replace(NAlbaran, "'", "''") & "' AND DetalleAlbaranSalidaP.Origen='2' GROUP BY DetalleAlbaranSalidaP.NArticulo,DetalleAlbaranSalidaPUbicaciones.NAlmacen,DetalleAlbaranSalidaPUbicaciones.NPasillo,DetalleAlbaranSalidaPUbicaciones.Hilera,DetalleAlbaranSalidaPUbicaciones.Altura", tbUbicacionesSalida)
                                         End If
                                         Dim dvUbicacionesStock As New DataView(tbUbicacionesStock)
                                         Dim dvUbicacionesSalida As New DataView(tbUbicacionesSalida)
@@ -214,19 +214,18 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                                                 ' further rows for the same location are ignored.
                                                 If dvUbicacionesStock.Count > 0 Then Cantidad_stock = ExtraeCampo(dvUbicacionesStock(0)("Cantidad"), 0, "dd/MM/yy")
 
-                                                ' Quantities this note already stored at the same
-                                                ' location are subtracted from the stock shown. For
-                                                ' example, 10 in stock with 3 already on the note
-                                                ' shows 7. For a new note the table stays empty, so
-                                                ' nothing is subtracted.
+                                                ' Quantities this note already took from the same
+                                                ' location are added back to the stock shown, as saving
+                                                ' returns them first. For example, 7 in stock with 3
+                                                ' already on the note shows 10. For a new note the table
+                                                ' stays empty, so nothing is added.
                                                 If dvUbicacionesSalida.Count > 0 Then
                                                     For Each drbv As DataRowView In dvUbicacionesSalida
-                                                        Cantidad_stock -= CDec(ExtraeCampo(drbv("Cantidad"), 0, "dd/MM/yy"))
+                                                        Cantidad_stock += CDec(ExtraeCampo(drbv("Cantidad"), 0, "dd/MM/yy"))
                                                     Next
                                                 End If
-                                                ' This can go negative when the note already holds
-                                                ' more at a location than the stock row shows, for
-                                                ' example 10 - 12 = -2.
+                                                ' A stock row that is already negative can still give
+                                                ' a negative figure here.
                                                 .Cells(frm.cStock.Index).Value = Cantidad_stock
 
                                                 .Cells(frm.cCantidad.Index).Value = UbicacionSeleccionada.Cantidad
@@ -306,7 +305,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                                 Dim loteNLote As String = dgConceptos.Rows(e.RowIndex).Cells(cNLote.Name).Value
                                 Dim loteNMedida As String = dgConceptos.Rows(e.RowIndex).Cells(CMedida.Name).Value
                                 ' The item's measure factor, with "1" passed as the fallback. It
-                                ' scales both the stock shown and the quantities subtracted.
+                                ' scales both the stock shown and the quantities added back.
                                 Dim CantidadMedida As Decimal = TextoNumerico(dgConceptos.Rows(e.RowIndex).Cells(Me.cCantidadMedida.Name).Value, "1")
                                 Dim datosArticulo As New clsDatosArticulo
                                 datosArticulo.CargarDatosDesdeColumna(loteNArticulo, clsDatosArticulo.ColumnasDatos.NArticulo, clsDatosArticulo.TiposBusquedas.Identica, loteTalla, loteColor, loteNMedida)
@@ -356,10 +355,10 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                                         Dim tbUbicacionesStock As DataTable = clsDatosArticulo.CargarUbicacionesStockDisponible(loteNArticulo, loteTalla, loteColor, loteNLote, "", clsDatosArticulo.TiposOrdenUbicaciones.ConfigEntradasAlmacen, True, , True)
                                         Dim tbUbicacionesSalida As New DataTable
                                         If ModificarAlbaran Then
-                                            ConsultaSQL("Select DetalleAlbaranEntrada.NArticulo,DetalleAlbaranEntrada.Color,DetalleAlbaranEntrada.NLote,DetalleAlbaranEntrada.Talla,DetalleAlbaranEntrada.NMedida,DetalleAlbaranEntrada.CantidadMedida,DetalleAlbaranEntradaUbicaciones.NAlmacen,DetalleAlbaranEntradaUbicaciones.NPasillo,DetalleAlbaranEntradaUbicaciones.Hilera,DetalleAlbaranEntradaUbicaciones.Altura,SUM(DetalleAlbaranEntradaUbicaciones.Cantidad) AS Cantidad" & _
-                                                      " FROM DetalleAlbaranEntrada INNER JOIN  DetalleAlbaranEntradaUbicaciones ON DetalleAlbaranEntrada.NAlbaran = DetalleAlbaranEntradaUbicaciones.NAlbaran AND DetalleAlbaranEntrada.NConcepto = DetalleAlbaranEntradaUbicaciones.NConcepto " & _
-                                                      "INNER JOIN Articulos ON DetalleAlbaranEntrada.NArticulo=Articulos.NArticulo WHERE DetalleAlbaranEntrada.NAlbaran='" & Replace(NAlbaran, "'", "''") & "' AND DetalleAlbaranEntrada.Origen='1'" & _
-                                                      " GROUP BY DetalleAlbaranEntrada.NArticulo,DetalleAlbaranEntrada.Color,DetalleAlbaranEntrada.NLote,DetalleAlbaranEntrada.Talla,DetalleAlbaranEntrada.NMedida,DetalleAlbaranEntrada.CantidadMedida,DetalleAlbaranEntradaUbicaciones.NAlmacen,DetalleAlbaranEntradaUbicaciones.NPasillo,DetalleAlbaranEntradaUbicaciones.Hilera,DetalleAlbaranEntradaUbicaciones.Altura", tbUbicacionesSalida)
+                                            ConsultaSQL("Select DetalleAlbaranSalidaP.NArticulo,DetalleAlbaranSalidaP.Color,DetalleAlbaranSalidaP.NLote,DetalleAlbaranSalidaP.Talla,DetalleAlbaranSalidaP.NMedida,DetalleAlbaranSalidaP.CantidadMedida,DetalleAlbaranSalidaPUbicaciones.NAlmacen,DetalleAlbaranSalidaPUbicaciones.NPasillo,DetalleAlbaranSalidaPUbicaciones.Hilera,DetalleAlbaranSalidaPUbicaciones.Altura,SUM(DetalleAlbaranSalidaPUbicaciones.Cantidad) AS Cantidad" & _
+                                                      " FROM DetalleAlbaranSalidaP INNER JOIN  DetalleAlbaranSalidaPUbicaciones ON DetalleAlbaranSalidaP.NAlbaran = DetalleAlbaranSalidaPUbicaciones.NAlbaran AND DetalleAlbaranSalidaP.NConcepto = DetalleAlbaranSalidaPUbicaciones.NConcepto " & _
+                                                      "INNER JOIN Articulos ON DetalleAlbaranSalidaP.NArticulo=Articulos.NArticulo WHERE DetalleAlbaranSalidaP.NAlbaran='" & Replace(NAlbaran, "'", "''") & "' AND DetalleAlbaranSalidaP.Origen='1'" & _
+                                                      " GROUP BY DetalleAlbaranSalidaP.NArticulo,DetalleAlbaranSalidaP.Color,DetalleAlbaranSalidaP.NLote,DetalleAlbaranSalidaP.Talla,DetalleAlbaranSalidaP.NMedida,DetalleAlbaranSalidaP.CantidadMedida,DetalleAlbaranSalidaPUbicaciones.NAlmacen,DetalleAlbaranSalidaPUbicaciones.NPasillo,DetalleAlbaranSalidaPUbicaciones.Hilera,DetalleAlbaranSalidaPUbicaciones.Altura", tbUbicacionesSalida)
                                         End If
                                         Dim dvUbicacionesStock As New DataView(tbUbicacionesStock)
                                         Dim dvUbicacionesSalida As New DataView(tbUbicacionesSalida)
@@ -377,7 +376,7 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                                             If ModificarAlbaran Then
                                                 ' The query groups by NMedida and CantidadMedida as
                                                 ' well, so one location can match several rows here.
-                                                ' Each of them is subtracted with its own factor.
+                                                ' Each of them is added back with its own factor.
                                                 dvUbicacionesSalida.RowFilter = "NArticulo='" & Replace(loteNArticulo, "'", "''") & "' AND Talla='" & Replace(loteTalla, "'", "''") & "' AND Color='" & Replace(loteColor, "'", "''") & "' AND NLote='" & Replace(loteNLote, "'", "''") & "' AND NAlmacen='" & Replace(UbicacionSeleccionada.NAlmacen, "'", "''") & "' AND NPasillo='" & UbicacionSeleccionada.Pasillo & "' AND Hilera='" & UbicacionSeleccionada.Hilera & "' AND Altura='" & UbicacionSeleccionada.Altura & "'"
                                             End If
                                             'cargar datagridview
@@ -401,8 +400,8 @@ Partial Public Class dlgDetalleAlbaranSalidaP
                                                         ' quantity times its CantidadMedida, divided by the
                                                         ' current CantidadMedida. For example, 2 at a factor
                                                         ' of 6 is 12 units, which at a current factor of 12
-                                                        ' subtracts 1 from the stock shown.
-                                                        Cantidad_stock -= CDec(ExtraeCampo(drbv("Cantidad"), 0, "dd/MM/yy")) * CDec(ExtraeCampo(drbv("CantidadMedida"), 1, "dd/MM/yy")) / CantidadMedida
+                                                        ' adds 1 to the stock shown.
+                                                        Cantidad_stock += CDec(ExtraeCampo(drbv("Cantidad"), 0, "dd/MM/yy")) * CDec(ExtraeCampo(drbv("CantidadMedida"), 1, "dd/MM/yy")) / CantidadMedida
                                                     Next
                                                 End If
                                                 .Cells(frm.cStock.Index).Value = Cantidad_stock

@@ -427,4 +427,48 @@ Public Class AlbaranesTests
             Next
         End Try
     End Sub
+
+    ''' <summary>Compras > Albaranes Salida Prov., a note that took 3 units from 01-1-1-1 (7 left there) opened and modified:
+    ''' its line's locations show that location with the 10 units the note may take, its own 3 given back.</summary>
+    <Fact>
+    Public Sub LasUbicacionesDeUnAlbaranAProveedorModificadoCuentanLoQueYaSaco()
+        NuevoArticulo(9112)
+        NuevoProveedor("9956")
+        Existencias(9112, 7)
+        Const NAlbaran As String = "Y9900002"
+        ModuloComun.EjecutaSQL("INSERT INTO AlbaranesSalidaP (NAlbaran,NProveedor,NOperario,Fecha,Valorado) VALUES ('" & NAlbaran & "','9956',1,@F,0)", False,
+                               {New SqlClient.SqlParameter("@F", Today)})
+        ModuloComun.EjecutaSQL("INSERT INTO DetalleAlbaranSalidaP (NAlbaran,NConcepto,Origen,Referencia,NArticulo,Concepto,Color,Talla,Cantidad,NMedida,CantidadMedida,NLote) " &
+                               "VALUES ('" & NAlbaran & "',0,1,'REF9112',9112,'Artículo 9112','NINGUNO','NINGUNA',3,'Uni',1,'')")
+        ModuloComun.EjecutaSQL("INSERT INTO DetalleAlbaranSalidaPUbicaciones (NAlbaran,NConcepto,Indice,NAlmacen,NPasillo,Hilera,Altura,Cantidad) VALUES ('" & NAlbaran & "',0,0,'01',1,1,1,3)")
+        Dim Stock As Object = Nothing
+        Dim Reloj As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler Reloj.Tick, Sub()
+                                   For Each d In Windows.Forms.Application.OpenForms.OfType(Of dlgUbicacionesLineaAlbaran)().Where(Function(f) f.Visible).ToArray()
+                                       Stock = d.dgUbicaciones.Rows(0).Cells(d.cStock.Index).Value
+                                       d.Close()
+                                   Next
+                               End Sub
+        Try
+            EnVentanaPrincipal(
+                Sub(p)
+                    Using d = Abrir(New dlgDetalleAlbaranSalidaP With {.NAlbaran = NAlbaran})
+                        d.Modificar()
+                        Reloj.Start()
+                        Dim Conceptos = Miembro(Of Windows.Forms.DataGridView)(d, "dgConceptos")
+                        Llamar(d, "dgConceptos_CellClick", Conceptos, New Windows.Forms.DataGridViewCellEventArgs(Conceptos.Columns("cUbicacionesStock").Index, 0))
+                    End Using
+                End Sub)
+            Assert.Equal(10D, CDec(Stock))
+        Finally
+            Reloj.Dispose()
+            For Each Tabla In {"AlbaranesSalidaP", "DetalleAlbaranSalidaP", "DetalleAlbaranSalidaPUbicaciones"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NAlbaran='" & NAlbaran & "'")
+            Next
+            ModuloComun.EjecutaSQL("DELETE FROM Proveedores WHERE NProveedor='9956'")
+            For Each Tabla In {"Articulos", "StockArticulos", "MedidasArticulos", "MedidasArticulosPorDefecto", "StockUbicacion", "MovimientosArticulos"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo='9112'")
+            Next
+        End Try
+    End Sub
 End Class
