@@ -72,7 +72,7 @@ Partial Public Class frmDetalleAlbaran
                 ' check above failed. Its message can replace that one.
                 If Aplicacion.BloquearSalidasSinStock Then
                     CantidadAlbaranada = clsAlbaranSalida.ObtenerCantidadAlbaranada(NAlbaranCargar, CInt(dgConceptos.Rows(Fila).Tag), CStr(dgConceptos.Item(cTalla.Name, Fila).Value), CStr(dgConceptos.Item(cColor.Name, Fila).Value), CStr(dgConceptos.Item(cNLote.Name, Fila).Value))
-                    StockActualArticulo = ObtenerCantidadArticuloAlbaran(Fila, dgConceptos.Rows(Fila).Tag, CStr(dgConceptos.Item(cTalla.Name, Fila).Value), CStr(dgConceptos.Item(cColor.Name, Fila).Value), CStr(dgConceptos.Item(cNLote.Name, Fila).Value))
+                    StockActualArticulo = ObtenerCantidadArticuloAlbaran(If(Fila < Albaran.dtDetalleAlbaran.Rows.Count, Albaran.dtDetalleAlbaran(Fila).NConcepto, -1), dgConceptos.Rows(Fila).Tag, CStr(dgConceptos.Item(cTalla.Name, Fila).Value), CStr(dgConceptos.Item(cColor.Name, Fila).Value), CStr(dgConceptos.Item(cNLote.Name, Fila).Value))
 
                     If clsDatosArticulo.StockArticulo(CStr(dgConceptos.Rows(Fila).Tag), CStr(dgConceptos.Item(cTalla.Name, Fila).Value), CStr(dgConceptos.Item(cColor.Name, Fila).Value), Nothing, Nothing, Nothing, Nothing, CStr(dgConceptos.Item(cNLote.Name, Fila).Value)) < CDbl(TextoNumerico(dgConceptos.Item(cCantidad.Name, Fila).Value, "0", -1, False)) + StockActualArticulo - CantidadAlbaranada Then dgConceptos.Rows(Fila).ErrorText = "Atención: No existe stock suficiente"
                 End If

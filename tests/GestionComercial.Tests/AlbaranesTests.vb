@@ -471,4 +471,37 @@ Public Class AlbaranesTests
             Next
         End Try
     End Sub
+
+    ''' <summary>Ventas > Albaranes, a note made from an order (its lines numbered from 1 under the order's heading) opened
+    ''' with outgoing stock blocked: the stock check of its article line does not count that line twice.</summary>
+    <Fact>
+    Public Sub LaComprobacionDeStockDeUnAlbaranDesdePedidoNoCuentaDosVecesSuLinea()
+        NuevoArticulo(9113)
+        NuevoArticulo(9114)
+        Existencias(9113, 15)
+        Existencias(9114, 15)
+        Dim Pedido = PedidosTests.PedidoDesdePresupuesto("C100", 9113, 9114)
+        Dim Albaran = AlbaranDesdePedido(Pedido.NPedido)
+        Dim Bloquear = ModuloComun.Aplicacion.BloquearSalidasSinStock
+        ModuloComun.Aplicacion.BloquearSalidasSinStock = True
+        Try
+            EnVentanaPrincipal(Sub(Ventana)
+                                   Dim Detalle As New frmDetalleAlbaran With {.NAlbaranCargar = Albaran.NAlbaran}
+                                   Try
+                                       Ventana.AbrirForm(Detalle, "Albarán")
+                                       Windows.Forms.Application.DoEvents()
+                                       Dim Fila = Detalle.dgConceptos.Rows.Cast(Of Windows.Forms.DataGridViewRow)().Single(Function(f) CStr(f.Tag) = "9113").Index
+                                       Llamar(Detalle, "ValidarDatosFila", Fila)
+                                       Assert.Equal("", Detalle.dgConceptos.Rows(Fila).ErrorText)
+                                   Finally
+                                       Detalle.Close()
+                                   End Try
+                               End Sub)
+        Finally
+            ModuloComun.Aplicacion.BloquearSalidasSinStock = Bloquear
+            clsAlbaranSalida.Eliminar(Albaran.NAlbaran)
+            clsPedidoSalida.Eliminar(Pedido.NPedido)
+            clsPresupuesto.Eliminar(Pedido.NPresupuestoOrigen)
+        End Try
+    End Sub
 End Class
