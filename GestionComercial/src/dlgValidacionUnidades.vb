@@ -558,6 +558,25 @@ Public Class dlgValidacionUnidades
                                 ' the new value because it was written to the cell just above.
                                 If ObtenerCantidadTotal(e.RowIndex) + CInt(TextoNumerico(fr.Texto.Text, "0", -1, False)) >= CInt(TextoNumerico(lbPendientesValidar.Text, "0", -1, False)) Then
                                     dgUnidades.Item(e.ColumnIndex, 0).Value = CInt(TextoNumerico(lbPendientesValidar.Text, "0", -1, False)) - ObtenerCantidadSaldo()
+                                    ' Row 0's locations and base articles follow its new quantity, as
+                                    ' the clicked row's do below.
+                                    If IsNothing(dgUnidades.Item(cUbicacion.Index, 0).Tag) = False Then
+                                        dgUnidades.Item(cUbicacion.Name, 0).Value = "Pte. Especificar"
+                                        dgUnidades.Item(cUbicacion.Name, 0).Style.BackColor = Color.Salmon
+                                    End If
+                                    If IsNothing(dgUnidades.Item(cUbicacionArticulosBase.Index, 0).Tag) = False Then
+                                        Dim dt As DataTable
+                                        dt = dgUnidades.Item(cUbicacionArticulosBase.Index, 0).Tag
+                                        For Each dr As DataRow In dt.Rows
+                                            Dim dv As New DataView(dt, "NArticulo='" & dr("NArticulo") & "' AND Talla ='" & dr("Talla") & "' AND Color ='" & dr("Color") & "'", "", DataViewRowState.CurrentRows)
+                                            If dv.ToTable.Rows.Count > 1 Then
+                                                dgUnidades.Item(cUbicacionArticulosBase.Name, 0).Value = "Pte. Especificar"
+                                                dgUnidades.Item(cUbicacionArticulosBase.Name, 0).Style.BackColor = Color.Salmon
+                                                Exit For
+                                            End If
+                                            dr("Cantidad") = ExtraeCampo(dr("CantidadBase"), 0, "dd/MM/yy") * dgUnidades.Item(e.ColumnIndex, 0).Value
+                                        Next
+                                    End If
                                 End If
                             End If
                         Else

@@ -362,4 +362,57 @@ Public Class PreparacionTests
             ModuloComun.EjecutaSQL("DELETE FROM ArticulosPedidos WHERE NPedido='A2690007'")
         End Try
     End Sub
+
+    ''' <summary>dlgValidacionUnidades on the production terminal (keypad) finishing 10 units of a composite article: 10 typed as
+    ''' passing, then 3 as discarded, cut the passing row to 7, and it takes out the components of those 7 only (it kept those of 10).</summary>
+    <Fact>
+    Public Sub AlDesecharUnidadesEnElTecladoLasQuePasanSacanSoloLosComponentesDeLasQueQuedan()
+        NuevoArticulo(8473)
+        NuevoArticulo(8474)
+        ModuloComun.EjecutaSQL("UPDATE Articulos SET Compuesto=1 WHERE NArticulo='8473'")
+        ModuloComun.EjecutaSQL("INSERT INTO compArticulo (NArticulo,Orden,NArticuloC,Color,Talla,Cantidad,NMedida) VALUES ('8473',1,'8474','NINGUNO','NINGUNA',2,'Uni')")
+        For Each NArticulo In {"8473", "8474"}
+            clsDatosArticulo.OperacionStock(NArticulo, "NINGUNA", "NINGUNO", "01", "1", "1", "1", 30, clsDatosArticulo.OperacionesStock.Sumar,
+                                            clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Now, 1)
+        Next
+        Dim Orden As New clsOrdenProduccion With {.Descripcion = "Compuesto"}
+        Orden.dtDetalleArticulos.AddDetalleArticulosOrdenRow(1, 8473, "Artículo 8473", "NINGUNA", "NINGUNO", 10, "Uni", 1, 0, "REF8473", 10, 0, "", False)
+        Dim Mensaje As String = ""
+        ' The keypad, shown modally, is answered from a timer: 10 for the first row clicked, 3 for the second.
+        Dim Cifras As New Queue(Of String)({"10", "3"})
+        Using Reloj As New Windows.Forms.Timer With {.Interval = 100}, Mensajes As New Avisos(Windows.Forms.DialogResult.OK)
+            AddHandler Reloj.Tick, Sub()
+                                       For Each t In Windows.Forms.Application.OpenForms.OfType(Of dlgTeclado)().Where(Function(x) x.Visible).ToArray()
+                                           t.Texto.Text = Cifras.Dequeue()
+                                           t.btnAceptar.PerformClick()
+                                       Next
+                                   End Sub
+            Try
+                Assert.True(Orden.Guardar(Mensaje), Mensaje)
+                ' 10 units made at the first process wait to be finished at the second.
+                For Each NProceso In {75, 76}
+                    ModuloComun.EjecutaSQL("INSERT INTO ProcesosProduccion (Codigo,Nombre,TipoProceso) VALUES (" & NProceso & ",'PROCESO " & NProceso & "',0)")
+                    ModuloComun.EjecutaSQL("INSERT INTO DetalleProcesosOrden (NOrden,IDLineaArticulo,NProceso,OrdenProceso,Estado) VALUES ('" & Orden.NOrden & "',1," & NProceso & "," & NProceso - 74 & ",1)")
+                Next
+                clsOrdenProduccion.CrearDetalleUnidades(Orden.NOrden, 1, 75, True, False, -1, 1, False, False, False, 0, 0, 0, False, False, False, 0, 0, 0,
+                                                        False, "", "", "", "1", "01", 1, 1, 1, Nothing, 1, 10)
+                Using d = Abrir(New dlgValidacionUnidades With {.NOrden = Orden.NOrden, .IDLinea = 1, .NProceso = 76, .Finalizacion = True, .OcultarNivelesSaldo = True})
+                    Assert.Equal("10", d.lbPendientesValidar.Text)
+                    Reloj.Start()
+                    For Each Fila In {0, 1}
+                        Llamar(d, "dgUnidades_CellClick", d.dgUnidades, New Windows.Forms.DataGridViewCellEventArgs(d.cCantidad.Index, Fila))
+                    Next
+                    d.btnAceptar.PerformClick()
+                    Assert.True(d.ok)
+                    Assert.Equal({"14", "6"}, d.dtUbicacionesArticulosBase.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Cantidad"))).ToArray())
+                End Using
+            Finally
+                clsOrdenProduccion.Eliminar(Orden.NOrden)
+                ModuloComun.EjecutaSQL("DELETE FROM ProcesosProduccion WHERE Codigo IN (75,76)")
+                For Each Tabla In {"compArticulo", "Articulos", "StockArticulos", "StockUbicacion", "MovimientosArticulos", "MedidasArticulos", "MedidasArticulosPorDefecto"}
+                    ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo IN ('8473','8474')")
+                Next
+            End Try
+        End Using
+    End Sub
 End Class
