@@ -690,6 +690,24 @@ Public Class dlgValidacionUnidades
             ' Fills the selected row with whatever the other rows leave pending. For example, with
             ' 10 pending and 2 discarded, selecting row 0 sets it to 8.
             dgUnidades.Item(cCantidad.Name, dgUnidades.SelectedCells(0).RowIndex).Value = CDbl(lbPendientesValidar.Text) - ObtenerCantidadTotal(dgUnidades.SelectedCells(0).RowIndex)
+            ' The row's locations and base articles follow its new quantity, as after the keypad.
+            If IsNothing(dgUnidades.Item(cUbicacion.Index, dgUnidades.SelectedCells(0).RowIndex).Tag) = False Then
+                dgUnidades.Item(cUbicacion.Name, dgUnidades.SelectedCells(0).RowIndex).Value = "Pte. Especificar"
+                dgUnidades.Item(cUbicacion.Name, dgUnidades.SelectedCells(0).RowIndex).Style.BackColor = Color.Salmon
+            End If
+            If IsNothing(dgUnidades.Item(cUbicacionArticulosBase.Index, dgUnidades.SelectedCells(0).RowIndex).Tag) = False Then
+                Dim dt As DataTable
+                dt = dgUnidades.Item(cUbicacionArticulosBase.Index, dgUnidades.SelectedCells(0).RowIndex).Tag
+                For Each dr As DataRow In dt.Rows
+                    Dim dv As New DataView(dt, "NArticulo='" & dr("NArticulo") & "' AND Talla ='" & dr("Talla") & "' AND Color ='" & dr("Color") & "'", "", DataViewRowState.CurrentRows)
+                    If dv.ToTable.Rows.Count > 1 Then
+                        dgUnidades.Item(cUbicacionArticulosBase.Name, dgUnidades.SelectedCells(0).RowIndex).Value = "Pte. Especificar"
+                        dgUnidades.Item(cUbicacionArticulosBase.Name, dgUnidades.SelectedCells(0).RowIndex).Style.BackColor = Color.Salmon
+                        Exit For
+                    End If
+                    dr("Cantidad") = ExtraeCampo(dr("CantidadBase"), 0, "dd/MM/yy") * dgUnidades.Item(cCantidad.Name, dgUnidades.SelectedCells(0).RowIndex).Value
+                Next
+            End If
         Else
             MsgBox("Atención: Debe seleccionar un estado", MsgBoxStyle.Information)
         End If

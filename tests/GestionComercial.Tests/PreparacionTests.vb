@@ -364,7 +364,8 @@ Public Class PreparacionTests
     End Sub
 
     ''' <summary>dlgValidacionUnidades on the production terminal (keypad) finishing 10 units of a composite article: 10 typed as
-    ''' passing, then 3 as discarded, cut the passing row to 7, and it takes out the components of those 7 only (it kept those of 10).</summary>
+    ''' passing, then 3 as discarded, cut the passing row to 7, and it takes out the components of those 7 only (it kept those of 10);
+    ''' 3 discarded and then Validar todo on the passing row, likewise (it kept those of 1).</summary>
     <Fact>
     Public Sub AlDesecharUnidadesEnElTecladoLasQuePasanSacanSoloLosComponentesDeLasQueQuedan()
         NuevoArticulo(8473)
@@ -378,8 +379,8 @@ Public Class PreparacionTests
         Dim Orden As New clsOrdenProduccion With {.Descripcion = "Compuesto"}
         Orden.dtDetalleArticulos.AddDetalleArticulosOrdenRow(1, 8473, "Artículo 8473", "NINGUNA", "NINGUNO", 10, "Uni", 1, 0, "REF8473", 10, 0, "", False)
         Dim Mensaje As String = ""
-        ' The keypad, shown modally, is answered from a timer: 10 for the first row clicked, 3 for the second.
-        Dim Cifras As New Queue(Of String)({"10", "3"})
+        ' The keypad, shown modally, is answered from a timer: 10 for the first row clicked, 3 for the second and the third.
+        Dim Cifras As New Queue(Of String)({"10", "3", "3"})
         Using Reloj As New Windows.Forms.Timer With {.Interval = 100}, Mensajes As New Avisos(Windows.Forms.DialogResult.OK)
             AddHandler Reloj.Tick, Sub()
                                        For Each t In Windows.Forms.Application.OpenForms.OfType(Of dlgTeclado)().Where(Function(x) x.Visible).ToArray()
@@ -404,6 +405,13 @@ Public Class PreparacionTests
                     Next
                     d.btnAceptar.PerformClick()
                     Assert.True(d.ok)
+                    Assert.Equal({"14", "6"}, d.dtUbicacionesArticulosBase.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Cantidad"))).ToArray())
+                End Using
+                Using d = Abrir(New dlgValidacionUnidades With {.NOrden = Orden.NOrden, .IDLinea = 1, .NProceso = 76, .Finalizacion = True, .OcultarNivelesSaldo = True})
+                    Llamar(d, "dgUnidades_CellClick", d.dgUnidades, New Windows.Forms.DataGridViewCellEventArgs(d.cCantidad.Index, 1))
+                    d.dgUnidades.CurrentCell = d.dgUnidades(d.cCantidad.Index, 0)
+                    d.btnValidarTodo.PerformClick()
+                    d.btnAceptar.PerformClick()
                     Assert.Equal({"14", "6"}, d.dtUbicacionesArticulosBase.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Cantidad"))).ToArray())
                 End Using
             Finally
