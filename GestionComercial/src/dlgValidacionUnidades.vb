@@ -560,23 +560,7 @@ Public Class dlgValidacionUnidades
                                     dgUnidades.Item(e.ColumnIndex, 0).Value = CInt(TextoNumerico(lbPendientesValidar.Text, "0", -1, False)) - ObtenerCantidadSaldo()
                                     ' Row 0's locations and base articles follow its new quantity, as
                                     ' the clicked row's do below.
-                                    If IsNothing(dgUnidades.Item(cUbicacion.Index, 0).Tag) = False Then
-                                        dgUnidades.Item(cUbicacion.Name, 0).Value = "Pte. Especificar"
-                                        dgUnidades.Item(cUbicacion.Name, 0).Style.BackColor = Color.Salmon
-                                    End If
-                                    If IsNothing(dgUnidades.Item(cUbicacionArticulosBase.Index, 0).Tag) = False Then
-                                        Dim dt As DataTable
-                                        dt = dgUnidades.Item(cUbicacionArticulosBase.Index, 0).Tag
-                                        For Each dr As DataRow In dt.Rows
-                                            Dim dv As New DataView(dt, "NArticulo='" & dr("NArticulo") & "' AND Talla ='" & dr("Talla") & "' AND Color ='" & dr("Color") & "'", "", DataViewRowState.CurrentRows)
-                                            If dv.ToTable.Rows.Count > 1 Then
-                                                dgUnidades.Item(cUbicacionArticulosBase.Name, 0).Value = "Pte. Especificar"
-                                                dgUnidades.Item(cUbicacionArticulosBase.Name, 0).Style.BackColor = Color.Salmon
-                                                Exit For
-                                            End If
-                                            dr("Cantidad") = ExtraeCampo(dr("CantidadBase"), 0, "dd/MM/yy") * dgUnidades.Item(e.ColumnIndex, 0).Value
-                                        Next
-                                    End If
+                                    AjustarFilaASuCantidad(0)
                                 End If
                             End If
                         Else
@@ -691,25 +675,33 @@ Public Class dlgValidacionUnidades
             ' 10 pending and 2 discarded, selecting row 0 sets it to 8.
             dgUnidades.Item(cCantidad.Name, dgUnidades.SelectedCells(0).RowIndex).Value = CDbl(lbPendientesValidar.Text) - ObtenerCantidadTotal(dgUnidades.SelectedCells(0).RowIndex)
             ' The row's locations and base articles follow its new quantity, as after the keypad.
-            If IsNothing(dgUnidades.Item(cUbicacion.Index, dgUnidades.SelectedCells(0).RowIndex).Tag) = False Then
-                dgUnidades.Item(cUbicacion.Name, dgUnidades.SelectedCells(0).RowIndex).Value = "Pte. Especificar"
-                dgUnidades.Item(cUbicacion.Name, dgUnidades.SelectedCells(0).RowIndex).Style.BackColor = Color.Salmon
-            End If
-            If IsNothing(dgUnidades.Item(cUbicacionArticulosBase.Index, dgUnidades.SelectedCells(0).RowIndex).Tag) = False Then
-                Dim dt As DataTable
-                dt = dgUnidades.Item(cUbicacionArticulosBase.Index, dgUnidades.SelectedCells(0).RowIndex).Tag
-                For Each dr As DataRow In dt.Rows
-                    Dim dv As New DataView(dt, "NArticulo='" & dr("NArticulo") & "' AND Talla ='" & dr("Talla") & "' AND Color ='" & dr("Color") & "'", "", DataViewRowState.CurrentRows)
-                    If dv.ToTable.Rows.Count > 1 Then
-                        dgUnidades.Item(cUbicacionArticulosBase.Name, dgUnidades.SelectedCells(0).RowIndex).Value = "Pte. Especificar"
-                        dgUnidades.Item(cUbicacionArticulosBase.Name, dgUnidades.SelectedCells(0).RowIndex).Style.BackColor = Color.Salmon
-                        Exit For
-                    End If
-                    dr("Cantidad") = ExtraeCampo(dr("CantidadBase"), 0, "dd/MM/yy") * dgUnidades.Item(cCantidad.Name, dgUnidades.SelectedCells(0).RowIndex).Value
-                Next
-            End If
+            AjustarFilaASuCantidad(dgUnidades.SelectedCells(0).RowIndex)
         Else
             MsgBox("Atención: Debe seleccionar un estado", MsgBoxStyle.Information)
+        End If
+    End Sub
+    ''' <summary>
+    ''' A row whose quantity was set for it (the pass row cut by a discard, or Validar todo): its chosen locations
+    ''' are asked again and its base articles rescaled from CantidadBase, or asked again when one is spread over
+    ''' several locations.
+    ''' </summary>
+    Private Sub AjustarFilaASuCantidad(ByVal Fila As Integer)
+        If IsNothing(dgUnidades.Item(cUbicacion.Index, Fila).Tag) = False Then
+            dgUnidades.Item(cUbicacion.Name, Fila).Value = "Pte. Especificar"
+            dgUnidades.Item(cUbicacion.Name, Fila).Style.BackColor = Color.Salmon
+        End If
+        If IsNothing(dgUnidades.Item(cUbicacionArticulosBase.Index, Fila).Tag) = False Then
+            Dim dt As DataTable
+            dt = dgUnidades.Item(cUbicacionArticulosBase.Index, Fila).Tag
+            For Each dr As DataRow In dt.Rows
+                Dim dv As New DataView(dt, "NArticulo='" & dr("NArticulo") & "' AND Talla ='" & dr("Talla") & "' AND Color ='" & dr("Color") & "'", "", DataViewRowState.CurrentRows)
+                If dv.ToTable.Rows.Count > 1 Then
+                    dgUnidades.Item(cUbicacionArticulosBase.Name, Fila).Value = "Pte. Especificar"
+                    dgUnidades.Item(cUbicacionArticulosBase.Name, Fila).Style.BackColor = Color.Salmon
+                    Exit For
+                End If
+                dr("Cantidad") = ExtraeCampo(dr("CantidadBase"), 0, "dd/MM/yy") * dgUnidades.Item(cCantidad.Name, Fila).Value
+            Next
         End If
     End Sub
     ''' <summary>
