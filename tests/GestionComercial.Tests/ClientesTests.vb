@@ -244,22 +244,8 @@ Public Class ClientesTests
         BaseDatosPruebas.Preparar()
         Try
             ModuloComun.EjecutaSQL("INSERT INTO Paises (Codigo, Nombre) VALUES ('934', 'PAIS DEL BUSCADOR')")
-            ' The search, opened modally, is answered from a timer: the name is typed and the first row listed
-            ' accepted; a list without it is closed.
-            Using Reloj As New Timer With {.Interval = 100}, d = Abrir(New dlgPaises)
-                AddHandler Reloj.Tick, Sub()
-                                           For Each b In Application.OpenForms.OfType(Of dlgBuscador)().Where(Function(x) x.Visible).ToArray()
-                                               Escribir(b, "txtNombre", "PAIS DEL BUSCADOR")
-                                               Llamar(b, "RedibujaTabla")
-                                               Dim Lista = Miembro(Of DataGridView)(b, "Tabla")
-                                               If Lista.Rows.Count = 0 Then b.Close() : Continue For
-                                               Lista.Rows(0).Selected = True
-                                               Miembro(Of Button)(b, "btnAceptar").PerformClick()
-                                           Next
-                                       End Sub
-                Reloj.Start()
-                Llamar(d, "Buscar")
-                Reloj.Stop()
+            Using d = Abrir(New dlgPaises)
+                ElegirEnElBuscador("PAIS DEL BUSCADOR", Sub() Llamar(d, "Buscar"))
                 Assert.Equal("PAIS DEL BUSCADOR", Miembro(Of TextBox)(d, "txtNombre").Text)
             End Using
         Finally

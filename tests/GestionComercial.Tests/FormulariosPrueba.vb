@@ -160,4 +160,23 @@ Public Module FormulariosPrueba
         XCloseDisplay(Pantalla)
         Application.DoEvents()
     End Sub
+
+    ''' <summary>Runs Buscar (a search button's click) and answers the dlgBuscador it opens modally from a timer, as a user
+    ''' does: Nombre is typed and the first row listed accepted; a list without it is closed.</summary>
+    Public Sub ElegirEnElBuscador(ByVal Nombre As String, ByVal Buscar As Action)
+        Using Reloj As New Timer With {.Interval = 100}
+            AddHandler Reloj.Tick, Sub()
+                                       For Each b In Application.OpenForms.OfType(Of dlgBuscador)().Where(Function(x) x.Visible).ToArray()
+                                           Escribir(b, "txtNombre", Nombre)
+                                           Llamar(b, "RedibujaTabla")
+                                           Dim Lista = Miembro(Of DataGridView)(b, "Tabla")
+                                           If Lista.Rows.Count = 0 Then b.Close() : Continue For
+                                           Lista.Rows(0).Selected = True
+                                           Miembro(Of Button)(b, "btnAceptar").PerformClick()
+                                       Next
+                                   End Sub
+            Reloj.Start()
+            Buscar()
+        End Using
+    End Sub
 End Module

@@ -219,28 +219,10 @@ Public Class PresupuestosTests
     ''' filter with his name (the button listed the quotes).</summary>
     <Fact>
     Public Sub ElBuscadorDeOperariosDeLosPresupuestosDaElNombreDelOperario()
-        Dim Reloj As New Windows.Forms.Timer With {.Interval = 100}
-        AddHandler Reloj.Tick, Sub()
-                                   For Each d In Windows.Forms.Application.OpenForms.OfType(Of dlgBuscador)().Where(Function(x) x.Visible).ToArray()
-                                       Reloj.Stop()
-                                       Llamar(d, "RedibujaTabla")
-                                       Dim Tabla = Miembro(Of Windows.Forms.DataGridView)(d, "Tabla")
-                                       Dim Fila = Tabla.Rows.Cast(Of Windows.Forms.DataGridViewRow)().FirstOrDefault(Function(r) CStr(r.Cells(0).Value) = "1")
-                                       Tabla.ClearSelection()
-                                       If Fila Is Nothing Then
-                                           Miembro(Of Windows.Forms.Button)(d, "btnCancelar").PerformClick()
-                                       Else
-                                           Fila.Selected = True
-                                           Miembro(Of Windows.Forms.Button)(d, "btnAceptar").PerformClick()
-                                       End If
-                                   Next
-                               End Sub
         EnVentanaPrincipal(Sub(Ventana)
                                Llamar(Ventana, "AbrirVentana", "frmControlPresupuestos", False, "")
                                Dim f = Ventana.MdiChildren.OfType(Of frmControlPresupuestos)().Single()
-                               Reloj.Start()
-                               Miembro(Of Windows.Forms.Button)(f, "btnBuscarOperario").PerformClick()
-                               Reloj.Stop()
+                               ElegirEnElBuscador("admin", Sub() Miembro(Of Windows.Forms.Button)(f, "btnBuscarOperario").PerformClick())
                                Assert.Equal("admin", Miembro(Of Windows.Forms.TextBox)(f, "txtOperario").Text)
                            End Sub)
     End Sub
