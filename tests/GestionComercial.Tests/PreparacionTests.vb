@@ -279,21 +279,36 @@ Public Class PreparacionTests
         End Try
     End Sub
 
+    ''' <summary>A composite article made of 2 of a component, both with Stock units at 01-1-1-1, and a production order (not
+    ''' saved) of Cantidad of it.</summary>
+    Private Function OrdenDeUnCompuesto(ByVal NCompuesto As Integer, ByVal NComponente As Integer, ByVal Stock As Integer, ByVal Cantidad As Integer) As clsOrdenProduccion
+        NuevoArticulo(NCompuesto)
+        NuevoArticulo(NComponente)
+        ModuloComun.EjecutaSQL("UPDATE Articulos SET Compuesto=1 WHERE NArticulo='" & NCompuesto & "'")
+        ModuloComun.EjecutaSQL("INSERT INTO compArticulo (NArticulo,Orden,NArticuloC,Color,Talla,Cantidad,NMedida) VALUES ('" & NCompuesto & "',1,'" & NComponente & "','NINGUNO','NINGUNA',2,'Uni')")
+        For Each NArticulo In {CStr(NCompuesto), CStr(NComponente)}
+            clsDatosArticulo.OperacionStock(NArticulo, "NINGUNA", "NINGUNO", "01", "1", "1", "1", Stock, clsDatosArticulo.OperacionesStock.Sumar,
+                                            clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Now, 1)
+        Next
+        Dim Orden As New clsOrdenProduccion With {.Descripcion = "Compuesto"}
+        Orden.dtDetalleArticulos.AddDetalleArticulosOrdenRow(1, NCompuesto, "Artículo " & NCompuesto, "NINGUNA", "NINGUNO", Cantidad, "Uni", 1, 0, "REF" & NCompuesto, Cantidad, 0, "", False)
+        Return Orden
+    End Function
+
+    ''' <summary>Deletes the order and the two articles of OrdenDeUnCompuesto, with their stock, movements and measures.</summary>
+    Private Sub BorrarCompuesto(ByVal Orden As clsOrdenProduccion, ByVal NCompuesto As Integer, ByVal NComponente As Integer)
+        clsOrdenProduccion.Eliminar(Orden.NOrden)
+        For Each Tabla In {"compArticulo", "Articulos", "StockArticulos", "StockUbicacion", "MovimientosArticulos", "MedidasArticulos", "MedidasArticulosPorDefecto"}
+            ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo IN ('" & NCompuesto & "','" & NComponente & "')")
+        Next
+    End Sub
+
     ''' <summary>dlgValidacionUnidades finishing units of a composite article whose component sits at one location, as the office
     ''' validates them: 3 units pass and 1 is discarded, and each row takes out the components of its own units (both rows
     ''' shared one table, so the last figure typed was taken out twice).</summary>
     <Fact>
     Public Sub AlFinalizarUnCompuestoCadaEstadoSacaLosComponentesDeSusUnidades()
-        NuevoArticulo(8471)
-        NuevoArticulo(8472)
-        ModuloComun.EjecutaSQL("UPDATE Articulos SET Compuesto=1 WHERE NArticulo='8471'")
-        ModuloComun.EjecutaSQL("INSERT INTO compArticulo (NArticulo,Orden,NArticuloC,Color,Talla,Cantidad,NMedida) VALUES ('8471',1,'8472','NINGUNO','NINGUNA',2,'Uni')")
-        For Each NArticulo In {"8471", "8472"}
-            clsDatosArticulo.OperacionStock(NArticulo, "NINGUNA", "NINGUNO", "01", "1", "1", "1", 20, clsDatosArticulo.OperacionesStock.Sumar,
-                                            clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Now, 1)
-        Next
-        Dim Orden As New clsOrdenProduccion With {.Descripcion = "Compuesto"}
-        Orden.dtDetalleArticulos.AddDetalleArticulosOrdenRow(1, 8471, "Artículo 8471", "NINGUNA", "NINGUNO", 4, "Uni", 1, 0, "REF8471", 4, 0, "", False)
+        Dim Orden = OrdenDeUnCompuesto(8471, 8472, 20, 4)
         Dim Mensaje As String = ""
         Try
             Assert.True(Orden.Guardar(Mensaje), Mensaje)
@@ -310,10 +325,7 @@ Public Class PreparacionTests
                 Assert.Equal({"6", "2"}, d.dtUbicacionesArticulosBase.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Cantidad"))).ToArray())
             End Using
         Finally
-            clsOrdenProduccion.Eliminar(Orden.NOrden)
-            For Each Tabla In {"compArticulo", "Articulos", "StockArticulos", "StockUbicacion", "MovimientosArticulos", "MedidasArticulos", "MedidasArticulosPorDefecto"}
-                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo IN ('8471','8472')")
-            Next
+            BorrarCompuesto(Orden, 8471, 8472)
         End Try
     End Sub
 
@@ -368,16 +380,7 @@ Public Class PreparacionTests
     ''' 3 discarded and then Validar todo on the passing row, likewise (it kept those of 1).</summary>
     <Fact>
     Public Sub AlDesecharUnidadesEnElTecladoLasQuePasanSacanSoloLosComponentesDeLasQueQuedan()
-        NuevoArticulo(8473)
-        NuevoArticulo(8474)
-        ModuloComun.EjecutaSQL("UPDATE Articulos SET Compuesto=1 WHERE NArticulo='8473'")
-        ModuloComun.EjecutaSQL("INSERT INTO compArticulo (NArticulo,Orden,NArticuloC,Color,Talla,Cantidad,NMedida) VALUES ('8473',1,'8474','NINGUNO','NINGUNA',2,'Uni')")
-        For Each NArticulo In {"8473", "8474"}
-            clsDatosArticulo.OperacionStock(NArticulo, "NINGUNA", "NINGUNO", "01", "1", "1", "1", 30, clsDatosArticulo.OperacionesStock.Sumar,
-                                            clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Now, 1)
-        Next
-        Dim Orden As New clsOrdenProduccion With {.Descripcion = "Compuesto"}
-        Orden.dtDetalleArticulos.AddDetalleArticulosOrdenRow(1, 8473, "Artículo 8473", "NINGUNA", "NINGUNO", 10, "Uni", 1, 0, "REF8473", 10, 0, "", False)
+        Dim Orden = OrdenDeUnCompuesto(8473, 8474, 30, 10)
         Dim Mensaje As String = ""
         ' The keypad, shown modally, is answered from a timer: 10 for the first row clicked, 3 for the second and the third.
         Dim Cifras As New Queue(Of String)({"10", "3", "3"})
@@ -415,11 +418,8 @@ Public Class PreparacionTests
                     Assert.Equal({"14", "6"}, d.dtUbicacionesArticulosBase.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Cantidad"))).ToArray())
                 End Using
             Finally
-                clsOrdenProduccion.Eliminar(Orden.NOrden)
                 ModuloComun.EjecutaSQL("DELETE FROM ProcesosProduccion WHERE Codigo IN (75,76)")
-                For Each Tabla In {"compArticulo", "Articulos", "StockArticulos", "StockUbicacion", "MovimientosArticulos", "MedidasArticulos", "MedidasArticulosPorDefecto"}
-                    ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo IN ('8473','8474')")
-                Next
+                BorrarCompuesto(Orden, 8473, 8474)
             End Try
         End Using
     End Sub
