@@ -502,6 +502,9 @@ Public Class AlbaranesTests
             clsAlbaranSalida.Eliminar(Albaran.NAlbaran)
             clsPedidoSalida.Eliminar(Pedido.NPedido)
             clsPresupuesto.Eliminar(Pedido.NPresupuestoOrigen)
+            For Each Tabla In {"Articulos", "StockArticulos", "MedidasArticulos", "MedidasArticulosPorDefecto", "StockUbicacion", "MovimientosArticulos"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo IN ('9113','9114')")
+            Next
         End Try
     End Sub
 End Class
