@@ -279,9 +279,8 @@ Public Class clsFacturaEntrada
         DescuentoProntoPago = rFac.Item("Dto")
         NOperario = NOperarioActual
         SerieFactura = SerieFacturas
-        NFactura = AsignarCodigo(SerieFactura, Fecha)
+        If Not NoGenerarNuevo Then NFactura = AsignarCodigo(SerieFactura, Fecha)
         NFacturaModificando = ""
-        NFacturaProveedor = ""
         NOperario = NOperarioActual
         Observaciones = ""
 

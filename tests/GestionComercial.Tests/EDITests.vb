@@ -330,6 +330,15 @@ Public Class EDITests
         Assert.Contains("29.04", Texto)
     End Sub
     <Fact>
+    Public Sub UnaFacturaEDIQueGuardaSuNumeroNoLoCambiaNiPierdeElDelProveedor()
+        ' A supplier's EDI invoice taken with its own number (NoGenerarNuevo): the number and the supplier's invoice number stay.
+        Dim Facturas As New dsAplicacion.FacturasEDIDataTable
+        Dim Fila = Facturas.AddFacturasEDIRow("A260901", "Textiles Norte", New Date(2026, 11, 21), "002107", "", 87, 0, "", "", 0, 0, "F7001", 0)
+        Dim Factura As New clsFacturaEntrada(Fila, New dsAplicacion.DetalleFacturaEntradaDataTable, New DataTable, "A", True)
+        Assert.Equal("A260901", Factura.NFactura)
+        Assert.Equal("F7001", Factura.NFacturaProveedor)
+    End Sub
+    <Fact>
     Public Sub UnNombreConAmpersandDejaElXMLAECOCBienFormado()
         ' A buyer whose name holds "&": the AECOC XML invoice stays a well-formed document with the name as typed.
         Dim Factura As New clsGeneraFactura
