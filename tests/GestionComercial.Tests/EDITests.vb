@@ -330,6 +330,20 @@ Public Class EDITests
         Assert.Contains("29.04", Texto)
     End Sub
     <Fact>
+    Public Sub LasLineasDelXMLAECOCLlevanLaDivisaDeLaFactura()
+        ' An invoice in US dollars: the line's prices, tax and amount carry the header's currency, as the totals do.
+        Dim Factura As New clsGeneraFactura
+        Factura.DefinirCabeceraDocumento("8400000000017", "8400000000024", "380", "Z262101", "9", "20261120", "20261120", "PED4512", "", "", "", "", "USD")
+        Factura.AnadirLineaFactura("8412345678905", "TOA-01", "", "Toalla", "3", "3", "0", "0", "3", "PCE", "8.00", "8.00", "24.00", "PED4512",
+                                   TipoImpuesto1:="VAT", TasaImpuesto1:="21.00", BIImpuesto1:="24.00", ImporteImpuesto1:="5.04")
+        Factura.DefinirImportesTotales("24.00", "24.00", "0", "0", "0", "5.04", "29.04", "24.00", "")
+        Dim Ruta As String = Carpeta
+        Assert.Equal(1S, Factura.GenerarAECOCINVOICXMLv10(Ruta))
+        Dim Xml As New Xml.XmlDocument
+        Xml.Load(Directory.GetFiles(Carpeta, "FACTURA_XML*.xml").Single())
+        Assert.Equal({"USD"}, Xml.SelectNodes("//lineItem//@currencyISOcode").Cast(Of Xml.XmlNode).Select(Function(a) a.Value).Distinct().ToArray())
+    End Sub
+    <Fact>
     Public Sub UnaFacturaEDIQueGuardaSuNumeroNoLoCambiaNiPierdeElDelProveedor()
         ' A supplier's EDI invoice taken with its own number (NoGenerarNuevo): the number and the supplier's invoice number stay.
         Dim Facturas As New dsAplicacion.FacturasEDIDataTable
