@@ -287,6 +287,7 @@
         If UnitOfMeasure <> "" And Name <> "" Then
             oDatosXML.OpenElement(rol, True)
             oDatosXML.AddAttribute("unitOfMeasure", UnitOfMeasure)
+            oDatosXML.AddAttribute("name", Name)
             oDatosXML.AddEndTag()
             oDatosXML.AddElement("maximumValue", MaximumValue)
             oDatosXML.AddElement("minimunValue", MinimumValue)

@@ -344,6 +344,18 @@ Public Class EDITests
         Assert.Equal({"USD"}, Xml.SelectNodes("//lineItem//@currencyISOcode").Cast(Of Xml.XmlNode).Select(Function(a) a.Value).Distinct().ToArray())
     End Sub
     <Fact>
+    Public Sub UnParametroDelXMLAECOCLlevaSuNombre()
+        ' A parameter with its unit and name (clsAECOCXMLTypes.ParametreType) goes out with both.
+        Dim Fichero = Path.Combine(Carpeta, "parametro.xml")
+        Dim Base As New clsAECOCXMLBase
+        Base.CreateAECOCXMLFile(Fichero, "invoicxml", "2026-11-20T00:00:00", "ORIGINAL")
+        Call New clsAECOCXMLTypes().ParametreType("parametre", "KGM", "Peso", "10", "1", "5", "0.5")
+        Base.CloseAECOCXMLFile("invoicxml")
+        Dim Xml As New Xml.XmlDocument
+        Xml.Load(Fichero)
+        Assert.Equal("Peso", CType(Xml.SelectSingleNode("//parametre"), Xml.XmlElement).GetAttribute("name"))
+    End Sub
+    <Fact>
     Public Sub UnaFacturaEDIQueGuardaSuNumeroNoLoCambiaNiPierdeElDelProveedor()
         ' A supplier's EDI invoice taken with its own number (NoGenerarNuevo): the number and the supplier's invoice number stay.
         Dim Facturas As New dsAplicacion.FacturasEDIDataTable
