@@ -311,6 +311,8 @@ Public Class clsAlbaranEntrada
                 Conexion.Close()
             Else
                 Conexion.Close()
+                ' The old note stays, so the stock taken out above is put back.
+                ExtraerStockAlbaran(Me.NAlbaranModificando, clsDatosArticulo.OperacionesStock.Sumar)
                 MensajeError = "Error creando el albarán. No se ha realizado ningún cambio en la base de datos" & vbCrLf & "Detalle del error: " & NError
                 Return False
             End If
@@ -818,7 +820,7 @@ Public Class clsAlbaranEntrada
         Return dt
     End Function
 
-    Public Shared Function ExtraerStockAlbaran(ByVal NAlb As String) As Boolean
+    Public Shared Function ExtraerStockAlbaran(ByVal NAlb As String, Optional ByVal Operacion As clsDatosArticulo.OperacionesStock = clsDatosArticulo.OperacionesStock.Restar) As Boolean
         If NAlb <> "" Then
             Dim DTDET As New DataTable
             ConsultaSQL("Select Fecha,DetalleAlbaranEntrada.NConcepto,DetalleAlbaranEntrada.NArticulo,DetalleAlbaranEntrada.Color,DetalleAlbaranEntrada.Talla,DetalleAlbaranEntrada.NMedida " & _
@@ -831,12 +833,12 @@ Public Class clsAlbaranEntrada
                         " GROUP BY Fecha,DetalleAlbaranEntrada.NConcepto,DetalleAlbaranEntrada.Origen,DetalleAlbaranEntrada.NArticulo,DetalleAlbaranEntrada.Color,DetalleAlbaranEntrada.Talla,DetalleAlbaranEntrada.NMedida,DetalleAlbaranEntrada.CantidadMedida,ISNULL(DetalleAlbaranEntrada.NLote,''),DetalleAlbaranEntradaUbicaciones.NAlmacen,DetalleAlbaranEntradaUbicaciones.NPasillo,DetalleAlbaranEntradaUbicaciones.Hilera,DetalleAlbaranEntradaUbicaciones.Altura", DTDET)
             For Each Row As DataRow In DTDET.Rows
                 If ExtraeCampo(Row.Item("Origen"), 1, "dd/MM/yy") = 2 Then
-                    clsMateriasPrimas.OperacionStock(ExtraeCampo(Row.Item("NArticulo")), ExtraeCampo(Row.Item("Color")), ExtraeCampo(Row.Item("NAlmacen")), ExtraeCampo(Row.Item("NPasillo")), ExtraeCampo(Row.Item("Hilera")), ExtraeCampo(Row.Item("Altura")), ExtraeCampo(Row.Item("Cantidad"), 0, "dd/MM/yy") * ExtraeCampo(Row.Item("CantidadMedida"), 1, "dd/MM/yy"), clsMateriasPrimas.OperacionesStock.Restar, clsMateriasPrimas.TiposDocumentos.AlbaranProveedor, NAlb, ExtraeCampo(Row.Item("NConcepto")), ExtraeCampo(Row.Item("Fecha")), CInt(NOperarioActual), True, ExtraeCampo(Row.Item("NLote")))
+                    clsMateriasPrimas.OperacionStock(ExtraeCampo(Row.Item("NArticulo")), ExtraeCampo(Row.Item("Color")), ExtraeCampo(Row.Item("NAlmacen")), ExtraeCampo(Row.Item("NPasillo")), ExtraeCampo(Row.Item("Hilera")), ExtraeCampo(Row.Item("Altura")), ExtraeCampo(Row.Item("Cantidad"), 0, "dd/MM/yy") * ExtraeCampo(Row.Item("CantidadMedida"), 1, "dd/MM/yy"), CType(Operacion, clsMateriasPrimas.OperacionesStock), clsMateriasPrimas.TiposDocumentos.AlbaranProveedor, NAlb, ExtraeCampo(Row.Item("NConcepto")), ExtraeCampo(Row.Item("Fecha")), CInt(NOperarioActual), True, ExtraeCampo(Row.Item("NLote")))
                 Else
                     Dim DatosArticulo As New clsDatosArticulo
                     DatosArticulo.CargarDatosDesdeColumna(ExtraeCampo(Row.Item("NArticulo")), clsDatosArticulo.ColumnasDatos.NArticulo, clsDatosArticulo.TiposBusquedas.Identica, ExtraeCampo(Row.Item("Talla")), ExtraeCampo(Row.Item("Color")), , , , , , False)
                     If Not DatosArticulo.Descomponer Then
-                        clsDatosArticulo.OperacionStock(ExtraeCampo(Row.Item("NArticulo")), ExtraeCampo(Row.Item("Talla")), ExtraeCampo(Row.Item("Color")), ExtraeCampo(Row.Item("NAlmacen")), ExtraeCampo(Row.Item("NPasillo")), ExtraeCampo(Row.Item("Hilera")), ExtraeCampo(Row.Item("Altura")), ExtraeCampo(Row.Item("Cantidad"), 0, "dd/MM/yy") * ExtraeCampo(Row.Item("CantidadMedida"), 1, "dd/MM/yy"), clsDatosArticulo.OperacionesStock.Restar, clsDatosArticulo.TiposDocumentos.AlbaranProveedor, NAlb, ExtraeCampo(Row.Item("NConcepto")), ExtraeCampo(Row.Item("Fecha")), CInt(NOperarioActual), True, , ExtraeCampo(Row.Item("NLote")))
+                        clsDatosArticulo.OperacionStock(ExtraeCampo(Row.Item("NArticulo")), ExtraeCampo(Row.Item("Talla")), ExtraeCampo(Row.Item("Color")), ExtraeCampo(Row.Item("NAlmacen")), ExtraeCampo(Row.Item("NPasillo")), ExtraeCampo(Row.Item("Hilera")), ExtraeCampo(Row.Item("Altura")), ExtraeCampo(Row.Item("Cantidad"), 0, "dd/MM/yy") * ExtraeCampo(Row.Item("CantidadMedida"), 1, "dd/MM/yy"), Operacion, clsDatosArticulo.TiposDocumentos.AlbaranProveedor, NAlb, ExtraeCampo(Row.Item("NConcepto")), ExtraeCampo(Row.Item("Fecha")), CInt(NOperarioActual), True, , ExtraeCampo(Row.Item("NLote")))
                     Else
                         'Descomponer articulo
                         Dim dt As New DataTable
@@ -845,7 +847,7 @@ Public Class clsAlbaranEntrada
                                     " MedidasArticulos ON CompArticulo.NArticulo = MedidasArticulos.NArticulo AND CompArticulo.Talla = MedidasArticulos.Talla AND " & _
                                     " CompArticulo.Color = MedidasArticulos.Color AND CompArticulo.NMedida = MedidasArticulos.NMedida where CompArticulo.NArticulo='" & SqlStr(ExtraeCampo(Row.Item("NArticulo"))) & "'", dt)
                         For Each FilaComp As DataRow In dt.Rows
-                            clsDatosArticulo.OperacionStock(FilaComp.Item("NArticuloC"), FilaComp.Item("Talla"), FilaComp.Item("Color"), ExtraeCampo(Row.Item("NAlmacen")), ExtraeCampo(Row.Item("NPasillo")), ExtraeCampo(Row.Item("Hilera")), ExtraeCampo(Row.Item("Altura")), ExtraeCampo(Row.Item("Cantidad"), 0, "dd/MM/yy") * FilaComp.Item("Cantidad") * FilaComp.Item("CantidadMedida"), clsDatosArticulo.OperacionesStock.Restar, clsDatosArticulo.TiposDocumentos.AlbaranProveedor, NAlb, ExtraeCampo(Row.Item("NConcepto")), ExtraeCampo(Row.Item("Fecha")), CInt(NOperarioActual), True, , ExtraeCampo(Row.Item("NLote")))
+                            clsDatosArticulo.OperacionStock(FilaComp.Item("NArticuloC"), FilaComp.Item("Talla"), FilaComp.Item("Color"), ExtraeCampo(Row.Item("NAlmacen")), ExtraeCampo(Row.Item("NPasillo")), ExtraeCampo(Row.Item("Hilera")), ExtraeCampo(Row.Item("Altura")), ExtraeCampo(Row.Item("Cantidad"), 0, "dd/MM/yy") * FilaComp.Item("Cantidad") * FilaComp.Item("CantidadMedida"), Operacion, clsDatosArticulo.TiposDocumentos.AlbaranProveedor, NAlb, ExtraeCampo(Row.Item("NConcepto")), ExtraeCampo(Row.Item("Fecha")), CInt(NOperarioActual), True, , ExtraeCampo(Row.Item("NLote")))
                         Next
                     End If
                 End If
