@@ -242,6 +242,8 @@ Partial Public Class dlgDetalleAlbaranEntrada
             Conexion.Close()
         Else
             Conexion.Close()
+            ' The old note stays, so the stock taken out above is put back.
+            clsAlbaranEntrada.ExtraerStockAlbaran(NAlbaranAnt, clsDatosArticulo.OperacionesStock.Sumar)
             MsgBox("Error creando el albarán. No se ha realizado ningún cambio en la base de datos" & vbNewLine & "Detalle del error: " & Error1, MsgBoxStyle.Information)
             Exit Sub
         End If
