@@ -255,6 +255,8 @@ Public Class clsAlbaranSalidaP
             Conexion.Close()
         Else
             Conexion.Close()
+            ' The old note stays, so the stock returned above is taken out again.
+            ExtraerStockAlbaran(NAlbaranModificando, clsDatosArticulo.OperacionesStock.Restar)
             MensajeError = "Error creando el albarán. No se ha realizado ningún cambio en la base de datos" & vbCrLf & "Detalle del error: " & MensajeTransaccion
             Return False
         End If
@@ -679,7 +681,7 @@ Public Class clsAlbaranSalidaP
         Return Tabla
     End Function
 
-    Public Shared Function ExtraerStockAlbaran(ByVal NAlb As String) As Boolean
+    Public Shared Function ExtraerStockAlbaran(ByVal NAlb As String, Optional ByVal Operacion As clsDatosArticulo.OperacionesStock = clsDatosArticulo.OperacionesStock.Sumar) As Boolean
         If NAlb <> "" Then
             Dim Tabla As New DataTable
             ConsultaSQL("Select Fecha,DetalleAlbaranSalidaP.NConcepto,DetalleAlbaranSalidaP.NArticulo,DetalleAlbaranSalidaP.Color,DetalleAlbaranSalidaP.Talla,DetalleAlbaranSalidaP.NMedida  " & _
@@ -695,9 +697,9 @@ Public Class clsAlbaranSalidaP
             Dim Fila As DataRow
             For Each Fila In Tabla.Rows
                 If ExtraeCampo(Fila("Origen"), clsAlbaranSalidaP.TipoOrigen.Articulo) = TipoOrigen.MateriaPrima Then
-                    clsMateriasPrimas.OperacionStock(ExtraeCampo(Fila("NArticulo")), ExtraeCampo(Fila("Color")), ExtraeCampo(Fila("NAlmacen")), ExtraeCampo(Fila("NPasillo")), ExtraeCampo(Fila("Hilera")), ExtraeCampo(Fila("Altura")), ExtraeCampo(Fila("Cantidad"), 0) * ExtraeCampo(Fila("CantidadMedida"), 1), clsMateriasPrimas.OperacionesStock.Sumar, clsMateriasPrimas.TiposDocumentos.AlbaranSalidaP, NAlb, ExtraeCampo(Fila("NConcepto")), ExtraeCampo(Fila("Fecha")), NOperarioActual, True, ExtraeCampo(Fila("NLote")), Nothing)
+                    clsMateriasPrimas.OperacionStock(ExtraeCampo(Fila("NArticulo")), ExtraeCampo(Fila("Color")), ExtraeCampo(Fila("NAlmacen")), ExtraeCampo(Fila("NPasillo")), ExtraeCampo(Fila("Hilera")), ExtraeCampo(Fila("Altura")), ExtraeCampo(Fila("Cantidad"), 0) * ExtraeCampo(Fila("CantidadMedida"), 1), CType(Operacion, clsMateriasPrimas.OperacionesStock), clsMateriasPrimas.TiposDocumentos.AlbaranSalidaP, NAlb, ExtraeCampo(Fila("NConcepto")), ExtraeCampo(Fila("Fecha")), NOperarioActual, True, ExtraeCampo(Fila("NLote")), Nothing)
                 ElseIf ExtraeCampo(Fila("Origen"), clsAlbaranSalidaP.TipoOrigen.Articulo) = TipoOrigen.Articulo Then
-                    Call clsDatosArticulo.OperacionStock(ExtraeCampo(Fila("NArticulo")), ExtraeCampo(Fila("Talla")), ExtraeCampo(Fila("Color")), ExtraeCampo(Fila("NAlmacen")), ExtraeCampo(Fila("NPasillo")), ExtraeCampo(Fila("Hilera")), ExtraeCampo(Fila("Altura")), ExtraeCampo(Fila("Cantidad"), 0) * ExtraeCampo(Fila("CantidadMedida"), 1), clsDatosArticulo.OperacionesStock.Sumar, clsDatosArticulo.TiposDocumentos.AlbaranSalidaP, NAlb, ExtraeCampo(Fila("NConcepto")), ExtraeCampo(Fila("Fecha")), NOperarioActual, True, Nothing, ExtraeCampo(Fila("NLote")))
+                    Call clsDatosArticulo.OperacionStock(ExtraeCampo(Fila("NArticulo")), ExtraeCampo(Fila("Talla")), ExtraeCampo(Fila("Color")), ExtraeCampo(Fila("NAlmacen")), ExtraeCampo(Fila("NPasillo")), ExtraeCampo(Fila("Hilera")), ExtraeCampo(Fila("Altura")), ExtraeCampo(Fila("Cantidad"), 0) * ExtraeCampo(Fila("CantidadMedida"), 1), Operacion, clsDatosArticulo.TiposDocumentos.AlbaranSalidaP, NAlb, ExtraeCampo(Fila("NConcepto")), ExtraeCampo(Fila("Fecha")), NOperarioActual, True, Nothing, ExtraeCampo(Fila("NLote")))
                 End If
             Next
         End If
