@@ -303,6 +303,8 @@ Partial Public Class dlgDetalleAlbaranSalidaP
       Conexion.Close()
     Else
       Conexion.Close()
+      ' The old note stays, so the stock returned above is taken out again.
+      clsAlbaranSalidaP.ExtraerStockAlbaran(NAlbaranAnt, clsDatosArticulo.OperacionesStock.Restar)
       MsgBox("Error creando el albarán. No se ha realizado ningún cambio en la base de datos" & vbCrLf + "Detalle del error: " + Sql, MsgBoxStyle.Information)
       Exit Sub
     End If

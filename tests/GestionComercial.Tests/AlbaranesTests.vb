@@ -472,6 +472,47 @@ Public Class AlbaranesTests
         End Try
     End Sub
 
+    ''' <summary>Compras > Albaranes Salida Prov., a saved note whose line is in a measure named Caixa d'1 opened, modified
+    ''' and saved: the save fails and the note stays as it was, and so does the stock it took out.</summary>
+    <Fact>
+    Public Sub UnAlbaranAProveedorQueNoSePuedeGuardarDejaElStockComoEstaba()
+        NuevoArticulo(9115)
+        NuevoProveedor("9957")
+        Existencias(9115, 15)
+        ModuloComun.EjecutaSQL("INSERT INTO MedidasArticulos (NArticulo,Color,Talla,NMedida,Cantidad) VALUES ('9115','NINGUNO','NINGUNA','Caixa d''1',1)")
+        Dim Albaran As New clsAlbaranSalidaP With {.NProveedor = "9957", .Valorado = False}
+        Dim Linea = FilaVacia(Of dsAplicacion.DetalleAlbaranEntradaRow)(Albaran.dtDetalleAlbaran)
+        Linea.Origen = clsAlbaranSalidaP.TipoOrigen.Articulo
+        Linea.NArticulo = 9115
+        Linea.Talla = "NINGUNA"
+        Linea.Color = "NINGUNO"
+        Linea.Cantidad = 10
+        Linea.NMedida = "Caixa d'1"
+        Linea.CantidadMedida = 1
+        Albaran.dtDetalleAlbaran.AddDetalleAlbaranEntradaRow(Linea)
+        Albaran.dtDetalleUbicaciones.AddDetalleUbicacionesRow(0, 0, "01", "", 1, 1, 1, 10, False)
+        Dim Mensaje As String = ""
+        Try
+            Assert.True(Albaran.Guardar(Mensaje), Mensaje)
+            EnVentanaPrincipal(
+                Sub(p)
+                    Using d = Abrir(New dlgDetalleAlbaranSalidaP With {.NAlbaran = Albaran.NAlbaran}), Mensajes As New Avisos(Windows.Forms.DialogResult.OK)
+                        d.Modificar()
+                        Llamar(d, "Guardar")
+                        Assert.Contains(Mensajes.Textos, Function(t) t.Contains("Error creando el albarán"))
+                    End Using
+                End Sub)
+            Assert.True(clsAlbaranSalidaP.ExisteAlbaran(Albaran.NAlbaran))
+            Assert.Equal(5D, StockEnUbicacion(9115))
+        Finally
+            clsAlbaranSalidaP.Eliminar(Albaran.NAlbaran)
+            ModuloComun.EjecutaSQL("DELETE FROM Proveedores WHERE NProveedor='9957'")
+            For Each Tabla In {"Articulos", "StockArticulos", "MedidasArticulos", "MedidasArticulosPorDefecto", "StockUbicacion", "MovimientosArticulos"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo='9115'")
+            Next
+        End Try
+    End Sub
+
     ''' <summary>Ventas > Albaranes, a note made from an order (its lines numbered from 1 under the order's heading) opened
     ''' with outgoing stock blocked: the stock check of its article line does not count that line twice.</summary>
     <Fact>
