@@ -212,7 +212,7 @@ Public Class clsEnvio
         Dv = New DataView(dt)
 
         If dt.Rows.Count > 0 Then
-            For Each Fila As dsAplicacion.VistaAlbaranesEnvioRow In dtVistaDetalleAlbaranes.Rows
+            For Each Fila As dsAplicacion.VistaAlbaranesEnvioRow In dtVistaDetalleAlbaranes.Select()
                 Dv.RowFilter = "NAlbaran='" & Fila.NAlbaran & "'"
                 If Dv.Count <= 0 Then
                     Fila.Delete()

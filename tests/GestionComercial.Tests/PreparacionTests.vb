@@ -423,4 +423,19 @@ Public Class PreparacionTests
             End Try
         End Using
     End Sub
+
+    ''' <summary>A shipment (clsEnvio): its notes' summary is made again after a note it added last time has no parcels left in
+    ''' the shipment (deleting that added row while going through the rows threw "collection was modified").</summary>
+    <Fact>
+    Public Sub ElResumenDeUnEnvioSeRehaceSinElAlbaranQueYaNoTieneBultos()
+        Dim Envio As New clsEnvio
+        For Each NAlbaran In {"E-1", "E-2"}
+            Envio.dtDetalleEnvio.AddDetalleEnvioRow(NAlbaran, "009300", "Cliente C900", "", "", "", "", "", "", "", 1, 0, "", "", 0, 0, 0, 0, True)
+        Next
+        Envio.ActualizarVistaDetalleAlbaranes()
+        Envio.dtDetalleEnvio.Rows(1).Delete()
+        Envio.ActualizarVistaDetalleAlbaranes()
+        Assert.Equal({"E-1"}, Envio.dtVistaDetalleAlbaranes.Select(Function(f) f.NAlbaran).ToArray())
+        Assert.Equal(1, Envio.Bultos)
+    End Sub
 End Class
