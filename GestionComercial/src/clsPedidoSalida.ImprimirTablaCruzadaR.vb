@@ -30,7 +30,7 @@ Partial Public Class clsPedidoSalida
         ' Every order adds " or Npedido='…' ", so starting at character 4 drops the leading " or".
         ' For example, " or Npedido='7' " becomes " Npedido='7' ".
         Where = Mid(Where, 4, Len(Where) - 1)
-        TextoPedidos = Mid(TextoPedidos, 1, Len(TextoPedidos) - 2)
+        TextoPedidos = Mid(TextoPedidos, 1, Len(TextoPedidos) - 1)
 
         ' datos de la empresa
         Module1.CargarDatosEmpresa(DatosReport, False, RotateFlipType.RotateNoneFlipNone, 2500, 420)

@@ -76,6 +76,22 @@ Public Class PedidosTests
         End Try
     End Sub
 
+    ''' <summary>Pedidos > Imprimir, Listado Cuadrante with "Impresión Resumida": the summary's heading lists the selected
+    ''' orders' numbers whole, without the last comma (it cut the last digit of the last order too).</summary>
+    <Fact>
+    Public Sub ElResumenDeLosPedidosSeleccionadosNombraSusPedidosEnteros()
+        Dim Pedido = PedidoDesdePresupuesto("C900", 8901, 8902)
+        Try
+            Dim Antes = PresupuestosTests.Impresiones()
+            clsPedidoSalida.ImprimirTablaCruzadaR(New ArrayList From {Pedido.NPedido}, True, Resumen:=True)
+            Dim Texto = IO.File.ReadAllText(PresupuestosTests.Impresiones().Except(Antes).Single())
+            Assert.Matches("\| Pedidos: " & Pedido.NPedido & "(\r|\n|$)", Texto)
+        Finally
+            clsPedidoSalida.Eliminar(Pedido.NPedido)
+            clsPresupuesto.Eliminar(Pedido.NPresupuestoOrigen)
+        End Try
+    End Sub
+
     ''' <summary>The warehouse terminal's order viewer (dlgVerPedidoSalidaTermAlm) of an order delivered a week after it was
     ''' taken shows the order date as the order date (it showed the delivery date twice).</summary>
     <Fact>
