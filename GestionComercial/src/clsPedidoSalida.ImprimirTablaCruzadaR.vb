@@ -22,6 +22,8 @@ Partial Public Class clsPedidoSalida
         ' The number of size columns the summary layout is padded to.
         Dim MaxLineas As Integer = 20
         TextoPedidos = "Pedidos: "
+        ' With no order selected there is nothing to list, and the empty Where below could not be trimmed.
+        If ArrayPedidos.Count = 0 Then Exit Sub
 
         For Each numP As String In ArrayPedidos
             Where += " or Npedido='" & Replace(numP, "'", "''") & "' "

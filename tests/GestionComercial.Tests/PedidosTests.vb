@@ -92,6 +92,15 @@ Public Class PedidosTests
         End Try
     End Sub
 
+    ''' <summary>Pedidos > Imprimir, Listado Cuadrante with "Impresión Resumida" and no order selected prints nothing (the empty
+    ''' order list threw from its trim, which ended the program).</summary>
+    <Fact>
+    Public Sub ElResumenSinPedidosSeleccionadosNoImprimeNada()
+        Dim Antes = PresupuestosTests.Impresiones()
+        clsPedidoSalida.ImprimirTablaCruzadaR(New ArrayList, True, Resumen:=True)
+        Assert.Empty(PresupuestosTests.Impresiones().Except(Antes))
+    End Sub
+
     ''' <summary>The warehouse terminal's order viewer (dlgVerPedidoSalidaTermAlm) of an order delivered a week after it was
     ''' taken shows the order date as the order date (it showed the delivery date twice).</summary>
     <Fact>
