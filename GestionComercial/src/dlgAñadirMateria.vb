@@ -64,9 +64,9 @@ Public Class dlgAñadirMateria
 
         If e.KeyCode = Keys.Enter And txtNArticulo.Text <> "" Then
             ' The LIKE pattern has no trailing %, so it matches codes ending in the typed text:
-            ' "12" matches "0012" and "9912". The first returned row is taken, and the query sets
-            ' no order.
-            ConsultaSQL("SELECT * FROM MateriasPrimas WHERE NMateriaPrima LIKE '%" & Replace(Trim(Me.txtNArticulo.Text), "'", "''") & "'", ds)
+            ' "12" matches "12", "112" and "9912". The shortest comes first, so the typed code
+            ' itself is taken when it exists, else the shortest code ending in it.
+            ConsultaSQL("SELECT * FROM MateriasPrimas WHERE NMateriaPrima LIKE '%" & Replace(Trim(Me.txtNArticulo.Text), "'", "''") & "' ORDER BY LEN(NMateriaPrima)", ds)
 
             If ds.Tables(0).Rows.Count > 0 Then
 

@@ -150,4 +150,21 @@ Public Class MateriasPrimasTests
         ModuloComun.EjecutaSQL("DELETE FROM StockUbicacionMP WHERE NMateriaPrima='" & Codigo & "'")
         ModuloComun.EjecutaSQL("DELETE FROM MovimientosMateriasPrimas WHERE NMateriaPrima='" & Codigo & "'")
     End Sub
+
+    ''' <summary>dlgAñadirMateria: a code typed and Enter takes that material, not a longer code that ends with it.</summary>
+    <Fact>
+    Public Sub ElCodigoTecleadoEligeEsaMateriaYNoOtraQueAcabeIgual()
+        BaseDatosPruebas.Preparar()
+        Try
+            ModuloComun.EjecutaSQL("INSERT INTO MateriasPrimas (NMateriaPrima,Nombre,Medida) VALUES (99347,'TELA 99347','m')")
+            ModuloComun.EjecutaSQL("INSERT INTO MateriasPrimas (NMateriaPrima,Nombre,Medida) VALUES (9347,'TELA 9347','m')")
+            Using d = Abrir(New dlgAñadirMateria)
+                Escribir(d, "txtNArticulo", "9347")
+                Llamar(d, "txtNArticulo_KeyDown", d, New KeyEventArgs(Keys.Enter))
+                Assert.Equal("TELA 9347", Miembro(Of Label)(d, "lbArticulo").Text)
+            End Using
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM MateriasPrimas WHERE NMateriaPrima IN (9347,99347)")
+        End Try
+    End Sub
 End Class
