@@ -71,6 +71,7 @@ Public Class dlgBuscador
         Tasas = 67
         PlantillasFichasTecnicas = 68
         PlantillasProduccion = 69
+        ModelosEtiquetas = 70
         ' The names the designed listings' filters use for the same searches.
         bProvincias = Provincias
         bPaises = Paises
@@ -1042,6 +1043,13 @@ Public Class dlgBuscador
                             Replace(Trim(txtNombre.Text), "'", "''") & _
                             "%' AND Codigo LIKE '%" & Replace(Trim(txtCodigo.Text), "'", "''") & _
                             "%' ORDER BY Codigo", Dt, -1)
+                Tabla.DataSource = Dt
+                Tabla.Columns(0).Width = 70
+                Tabla.Columns(1).Width = 590
+            Case Buscadores.ModelosEtiquetas
+                Dt = ConsultaSQLParametros("SELECT NModelo AS Código, Nombre FROM ModelosEtiquetas " & _
+                                           "WHERE Nombre LIKE @Nombre AND NModelo LIKE @Codigo ORDER BY NModelo", _
+                                           New SqlParameter("@Nombre", "%" & Trim(txtNombre.Text) & "%"), New SqlParameter("@Codigo", "%" & Trim(txtCodigo.Text) & "%"))
                 Tabla.DataSource = Dt
                 Tabla.Columns(0).Width = 70
                 Tabla.Columns(1).Width = 590

@@ -12,7 +12,7 @@ Public Class dlgModelosEtiquetas
         Dim Cont As Integer
 
         Busc.Owner = Me
-        Busc.TipoBuscador = dlgBuscador.Buscadores.Temporadas
+        Busc.TipoBuscador = dlgBuscador.Buscadores.ModelosEtiquetas
         Busc.ShowDialog()
 
         If Busc.Codigo <> "" Then

@@ -150,4 +150,19 @@ Public Class EtiquetasTests
             ModuloComun.EjecutaSQL("DELETE FROM Articulos WHERE NArticulo=91702")
         End Try
     End Sub
+
+    ''' <summary>dlgModelosEtiquetas > Buscar (F6) lists the label models: the one chosen there is selected in the dialog with its data.</summary>
+    <Fact>
+    Public Sub ElModeloElegidoEnElBuscadorQuedaSeleccionado()
+        BaseDatosPruebas.Preparar()
+        Try
+            ModuloComun.EjecutaSQL("INSERT INTO ModelosEtiquetas (NModelo, Nombre, Defecto, Ruta) VALUES ('93', 'MODELO DEL BUSCADOR', 'False', '')")
+            Using d = Abrir(New dlgModelosEtiquetas)
+                ElegirEnElBuscador("MODELO DEL BUSCADOR", Sub() Llamar(d, "Buscar"))
+                Assert.Equal("MODELO DEL BUSCADOR", Miembro(Of System.Windows.Forms.TextBox)(d, "txtDescripcion").Text)
+            End Using
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM ModelosEtiquetas WHERE NModelo='93'")
+        End Try
+    End Sub
 End Class
