@@ -72,6 +72,7 @@ Public Class dlgBuscador
         PlantillasFichasTecnicas = 68
         PlantillasProduccion = 69
         ModelosEtiquetas = 70
+        TiposOperacion = 71
         ' The names the designed listings' filters use for the same searches.
         bProvincias = Provincias
         bPaises = Paises
@@ -1049,6 +1050,13 @@ Public Class dlgBuscador
             Case Buscadores.ModelosEtiquetas
                 Dt = ConsultaSQLParametros("SELECT NModelo AS Código, Nombre FROM ModelosEtiquetas " & _
                                            "WHERE Nombre LIKE @Nombre AND NModelo LIKE @Codigo ORDER BY NModelo", _
+                                           New SqlParameter("@Nombre", "%" & Trim(txtNombre.Text) & "%"), New SqlParameter("@Codigo", "%" & Trim(txtCodigo.Text) & "%"))
+                Tabla.DataSource = Dt
+                Tabla.Columns(0).Width = 70
+                Tabla.Columns(1).Width = 590
+            Case Buscadores.TiposOperacion
+                Dt = ConsultaSQLParametros("SELECT NTipoOperacion AS Código, TipoOperacion AS Nombre FROM TiposOperacion " & _
+                                           "WHERE TipoOperacion LIKE @Nombre AND NTipoOperacion LIKE @Codigo ORDER BY NTipoOperacion", _
                                            New SqlParameter("@Nombre", "%" & Trim(txtNombre.Text) & "%"), New SqlParameter("@Codigo", "%" & Trim(txtCodigo.Text) & "%"))
                 Tabla.DataSource = Dt
                 Tabla.Columns(0).Width = 70

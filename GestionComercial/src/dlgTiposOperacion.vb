@@ -17,7 +17,7 @@ Public Class dlgTiposOperacion
     Private Sub Buscar()
         Dim Buscador As New dlgBuscador
         Buscador.Owner = Me
-        Buscador.TipoBuscador = dlgBuscador.Buscadores.Provincias
+        Buscador.TipoBuscador = dlgBuscador.Buscadores.TiposOperacion
         Buscador.ShowDialog()
 
         If Buscador.Codigo <> "" Then

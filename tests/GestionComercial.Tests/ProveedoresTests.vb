@@ -149,6 +149,21 @@ Public Class ProveedoresTests
         End Try
     End Sub
 
+    ''' <summary>dlgTiposOperacion > Buscar (F6) lists the operation types: the one chosen there is selected in the dialog.</summary>
+    <Fact>
+    Public Sub ElTipoDeOperacionElegidoEnElBuscadorQuedaSeleccionado()
+        BaseDatosPruebas.Preparar()
+        Try
+            ModuloComun.EjecutaSQL("INSERT INTO TiposOperacion (NTipoOperacion,TipoOperacion) VALUES (948,'OPERACION DEL BUSCADOR')")
+            Using d = Abrir(New dlgTiposOperacion)
+                ElegirEnElBuscador("OPERACION DEL BUSCADOR", Sub() Llamar(d, "Buscar"))
+                Assert.Equal("948", Miembro(Of TextBox)(d, "txtCodigo").Text)
+            End Using
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM TiposOperacion WHERE NTipoOperacion=948")
+        End Try
+    End Sub
+
     ''' <summary>A new zone of dlgZonas whose towns were all unchecked again is refused and leaves no zone behind, so the
     ''' next try with a town does not find its code taken.</summary>
     <Fact>
