@@ -87,8 +87,9 @@ Partial Public Class dlgInicio
 
             Dim DtImagenes As DataSet
             ' Images are limited to section '1' and to articles not discontinued. There is no
-            ' ExportarAWEB filter, so articles left out of _product can still appear here.
-            ConsultaSQL("Select  Imagenes.*,Articulos.Nombre,Articulos.Referencia from Imagenes LEFT OUTER JOIN Articulos ON Articulos.NArticulo=Imagenes.NArticulo Where isNUll(Articulos.Descatalogado,'False')='False' and NSeccion='1'  ORDER BY Articulos.Narticulo ", DtImagenes)
+            ' ExportarAWEB filter, so articles left out of _product can still appear here. One row
+            ' per article: the shop's image id is the article number (see the _image section).
+            ConsultaSQL("Select  Imagenes.NArticulo,Articulos.Nombre,Articulos.Referencia from Imagenes LEFT OUTER JOIN Articulos ON Articulos.NArticulo=Imagenes.NArticulo Where isNUll(Articulos.Descatalogado,'False')='False' and NSeccion='1' GROUP BY Imagenes.NArticulo,Articulos.NArticulo,Articulos.Nombre,Articulos.Referencia ORDER BY Articulos.Narticulo ", DtImagenes)
 
             Dim _DtCaracteristicas As New DataTable
             ' This result is passed to CargaCampoFichaTecnica to append the feature sheet to each
@@ -464,7 +465,7 @@ Partial Public Class dlgInicio
                 sw.WriteLine("INSERT INTO `" & PrefijoTablas & "_image` (id_image, id_product, position, cover) VALUES ")
 
                 ' The image id is the article number, so each article gets one image as position 1
-                ' and cover. A second image row for the same article repeats that id.
+                ' and cover; DtImagenes holds one row per article, as a second would repeat that id.
                 For Each DtRow In DtImagenes.Tables(0).Rows
                     sw.WriteLine("(" & _
                        "'" & ExtraeCampo(DtRow("Narticulo"), "", "dd/MM/yy") & "'," & _

@@ -252,14 +252,14 @@ Partial Public Class dlgInicio
             End If
 
             ' This runs for every selected row, whether or not its files were written. After the
-            ' deletes above, the shop tables therefore list every image in the query. id_image and
+            ' deletes above, the shop tables therefore list every article in the query. id_image and
             ' id_product are both NArticulo, with position 1 and cover 1, giving one cover image
-            ' per product.
-            EjecutaMySQL("Insert into " & PrefijoTablas & "_image (id_image, id_product, position, cover) values ('" & EscapaMySQL(NArticulo) & "','" & EscapaMySQL(NArticulo) & "','1','1')", True)
+            ' per product; IGNORE skips the same rows again for an article's further images.
+            EjecutaMySQL("Insert ignore into " & PrefijoTablas & "_image (id_image, id_product, position, cover) values ('" & EscapaMySQL(NArticulo) & "','" & EscapaMySQL(NArticulo) & "','1','1')", True)
 
             ' The legend is written for language id 3 only, as "Ref.:" plus the reference, a space
             ' and the name, for example Ref.:A12 Tornillo.
-            EjecutaMySQL("Insert into " & PrefijoTablas & "_image_lang (id_image, id_lang,legend) values ('" & EscapaMySQL(NArticulo) & "','3','" & "Ref.:" & EscapaMySQL(ExtraeCampo(rw.Item("Referencia"), "", "dd/MM/yy")) & " " & EscapaMySQL(ExtraeCampo(rw.Item("Nombre"), "", "dd/MM/yy")) & "')", True)
+            EjecutaMySQL("Insert ignore into " & PrefijoTablas & "_image_lang (id_image, id_lang,legend) values ('" & EscapaMySQL(NArticulo) & "','3','" & "Ref.:" & EscapaMySQL(ExtraeCampo(rw.Item("Referencia"), "", "dd/MM/yy")) & " " & EscapaMySQL(ExtraeCampo(rw.Item("Nombre"), "", "dd/MM/yy")) & "')", True)
 
 
             NContadorItems = NContadorItems + 1

@@ -13,8 +13,8 @@ CREATE TABLE ps_category_group (id_category INT NOT NULL, id_group INT NOT NULL)
 CREATE TABLE ps_category_lang (id_category INT NOT NULL, id_lang INT NOT NULL, name VARCHAR(128), description TEXT, link_rewrite VARCHAR(128),
   meta_title VARCHAR(128), meta_keywords VARCHAR(255), meta_description VARCHAR(255));
 CREATE TABLE ps_category_product (id_category INT NOT NULL, id_product INT NOT NULL, position INT NOT NULL DEFAULT 0);
-CREATE TABLE ps_image (id_image INT NOT NULL, id_product INT NOT NULL, position INT NOT NULL DEFAULT 0, cover TINYINT NOT NULL DEFAULT 0);
-CREATE TABLE ps_image_lang (id_image INT NOT NULL, id_lang INT NOT NULL, legend VARCHAR(128));
+CREATE TABLE ps_image (id_image INT NOT NULL PRIMARY KEY, id_product INT NOT NULL, position INT NOT NULL DEFAULT 0, cover TINYINT NOT NULL DEFAULT 0);
+CREATE TABLE ps_image_lang (id_image INT NOT NULL, id_lang INT NOT NULL, legend VARCHAR(128), PRIMARY KEY (id_image, id_lang));
 CREATE TABLE ps_manufacturer (id_manufacturer INT NOT NULL PRIMARY KEY, name VARCHAR(64), date_add DATETIME, date_upd DATETIME, active TINYINT NOT NULL DEFAULT 0);
 CREATE TABLE ps_manufacturer_lang (id_manufacturer INT NOT NULL, id_lang INT NOT NULL, description TEXT, short_description VARCHAR(254),
   meta_title VARCHAR(128), meta_keywords VARCHAR(255), meta_description VARCHAR(255));

@@ -153,6 +153,82 @@ Public Class WebTests
         End Try
     End Sub
 
+    ''' <summary>Runs Accion and answers the save dialog it opens (Mono's file dialog, from a timer) with Fichero, as a user
+    ''' types the name and clicks Save.</summary>
+    Private Shared Sub GuardarComo(ByVal Dialogo As SaveFileDialog, ByVal Fichero As String, ByVal Accion As Action)
+        Dim Campo = Function(Nombre As String) GetType(FileDialog).GetField(Nombre, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Dialogo)
+        Using Reloj As New Timer With {.Interval = 200}
+            AddHandler Reloj.Tick, Sub()
+                                       Dim Ventana = TryCast(Campo("form"), Form)
+                                       If Ventana Is Nothing OrElse Not Ventana.Visible Then Return
+                                       Reloj.Stop()
+                                       CType(Campo("fileNameComboBox"), ComboBox).Text = Fichero
+                                       CType(Campo("openSaveButton"), Button).PerformClick()
+                                   End Sub
+            Reloj.Start()
+            Accion()
+        End Using
+    End Sub
+
+    ''' <summary>An article for the web with images in two sections, each the first of its section (NSeccion 1, as frmArticulos
+    ''' numbers them); the shop keys its images by the article.</summary>
+    Private Shared Sub ArticuloConDosImagenes()
+        ModuloComun.EjecutaSQL("INSERT INTO Articulos (NArticulo, Nombre, Referencia, NFamilia, NIVA, ExportarAWEB, FechaCreacion, FechaModificacion) VALUES (9904, 'Chaqueta', 'W-4', '1', '01', 1, GETDATE(), GETDATE())")
+        ModuloComun.EjecutaSQL("INSERT INTO Imagenes (NArticulo, NSeccion, Seccion, Pie, ImagenPrincipal) VALUES ('9904', '1', 'Delante', '', 1)")
+        ModuloComun.EjecutaSQL("INSERT INTO Imagenes (NArticulo, NSeccion, Seccion, Pie, ImagenPrincipal) VALUES ('9904', '1', 'Espalda', '', 0)")
+    End Sub
+
+    Private Shared Sub BorrarArticuloConDosImagenes()
+        ModuloComun.EjecutaSQL("DELETE FROM Imagenes WHERE NArticulo='9904'")
+        ModuloComun.EjecutaSQL("DELETE FROM Articulos WHERE NArticulo=9904")
+        ModuloComun.EjecutaSQL("DELETE FROM ActualizacionWeb")
+    End Sub
+
+    <Fact>
+    Public Sub ElFicheroDeLaTiendaDaUnaImagenPorArticulo()
+        ArticuloConDosImagenes()
+        Dim Clave As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\\Quavoria Technology\\GestionComercial\\MySQL")
+        Clave.SetValue("ExportacionFichero", "1")
+        Dim Fichero As String = IO.Path.Combine(CarpetaTemporal("web"), "tienda.sql")
+        Try
+            Using Respuestas As New Avisos(DialogResult.Yes)
+                Dim Inicio = Abrir(New dlgInicio)
+                GuardarComo(Miembro(Of SaveFileDialog)(Inicio, "Guardar"), Fichero, Sub() Miembro(Of Button)(Inicio, "btnArticulos").PerformClick())
+                Inicio.Dispose()
+                Assert.Contains("Exportacion realizada correctamente.", Respuestas.Textos)
+            End Using
+            ' One row in the shop's image table and one legend: a second row would repeat the key id_image.
+            Dim Lineas = IO.File.ReadAllLines(Fichero, Text.Encoding.Default)
+            Assert.Equal(1, Lineas.Count(Function(l) l.StartsWith("('9904','9904',")))
+            Assert.Equal(1, Lineas.Count(Function(l) l.StartsWith("('9904','3','Ref.:")))
+        Finally
+            Clave.SetValue("ExportacionFichero", "0")
+            Clave.Close()
+            BorrarArticuloConDosImagenes()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LaExportacionALaTiendaDaUnaImagenPorArticuloSinErrores()
+        ArticuloConDosImagenes()
+        Try
+            Using Respuestas As New Avisos(DialogResult.Yes)
+                Dim Inicio = Abrir(New dlgInicio)
+                Escribir(Inicio, "lblRuta", CarpetaTemporal("web"))
+                Miembro(Of Button)(Inicio, "btnArticulos").PerformClick()
+                Inicio.Dispose()
+                Assert.DoesNotContain(Respuestas.Textos, Function(t) t.StartsWith("Error al ejecutar la sentencia MySQL"))
+            End Using
+            Dim Tienda As DataSet = Nothing
+            ModuloComun.ConsultaMySQL("SELECT COUNT(*) FROM ps_image WHERE id_image=9904", Tienda)
+            Assert.Equal(1, CInt(Tienda.Tables(0).Rows(0)(0)))
+        Finally
+            ModuloComun.EjecutaMySQL("DELETE FROM ps_image WHERE id_image=9904")
+            ModuloComun.EjecutaMySQL("DELETE FROM ps_image_lang WHERE id_image=9904")
+            BorrarArticuloConDosImagenes()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub LaConexionConLaTiendaSeCompruebaAlAceptarSuConfiguracion()
         Dim Dialogo = Abrir(New dlgConfigMySQL)
