@@ -131,10 +131,11 @@ Public Class dlgValidacionUnidades
             .Add("Altura")
             .Add("NMotivoSaldo")
         End With
-        ' A row without a location Tag produces one output row, even when its quantity is empty. A
-        ' row with a Tag produces one output row per chosen location, each carrying its own Cant.
+        ' A row without a location Tag produces one output row, even when its quantity is empty, and so
+        ' does a row whose quantity was emptied after its locations were chosen. A row with a Tag and a
+        ' quantity produces one output row per chosen location, each carrying its own Cant.
         For Each dr In dgUnidades.Rows
-            If IsNothing(dr.Cells(cUbicacion.Name).Tag) Then
+            If IsNothing(dr.Cells(cUbicacion.Name).Tag) Or ExtraeCampo(dr.Cells(cCantidad.Name).Value, "", "dd/MM/yy") = "" Then
                 Dim drNew As DataRow
                 drNew = dt.NewRow
                 drNew("NNivel") = dr.Cells(cNNivel.Name).Value
@@ -775,7 +776,7 @@ Public Class dlgValidacionUnidades
                             Exit Sub
                         End If
                         ' For example, a CantidadBase of 3 and a typed quantity of 4 gives 12.
-                        dr("Cantidad") = ExtraeCampo(dr("CantidadBase"), 0, "dd/MM/yy") * dgUnidades.Item(cCantidad.Name, dgUnidades.SelectedCells(0).RowIndex).Value
+                        dr("Cantidad") = ExtraeCampo(dr("CantidadBase"), 0, "dd/MM/yy") * TextoNumerico(dgUnidades.Item(cCantidad.Name, dgUnidades.SelectedCells(0).RowIndex).Value, "0", -1, False)
                     Next
                     ' después de modificar la cantidad en la tabla hay que volver a asociar el tag (porque no funciona la referencia del dataset, por eso había que decir en el código siguiente 'dt= ...')
                     dgUnidades.Item(cUbicacionArticulosBase.Index, dgUnidades.SelectedCells(0).RowIndex).Tag = dt

@@ -438,4 +438,43 @@ Public Class PreparacionTests
         Assert.Equal({"E-1"}, Envio.dtVistaDetalleAlbaranes.Select(Function(f) f.NAlbaran).ToArray())
         Assert.Equal(1, Envio.Bultos)
     End Sub
+
+    ''' <summary>dlgValidacionUnidades finishing 4 units of a composite article in the office: 4 typed on one state and placed at
+    ''' 01-1-1-1, 1 on the other, then the first quantity emptied: only the 1 unit is validated (emptying the cell threw, and the
+    ''' 4 units still went out at the location chosen for them).</summary>
+    <Fact>
+    Public Sub AlVaciarEnLaOficinaLaCantidadDeUnEstadoYaUbicadoNoSeValidanSusUnidades()
+        Dim Orden = OrdenDeUnCompuesto(8475, 8476, 20, 4)
+        Dim Mensaje As String = ""
+        Using Reloj As New Windows.Forms.Timer With {.Interval = 100}, Mensajes As New Avisos(Windows.Forms.DialogResult.OK)
+            AddHandler Reloj.Tick, Sub()
+                                       For Each u In Windows.Forms.Application.OpenForms.OfType(Of dlgSeleccionUbicacion)().Where(Function(x) x.Visible).ToArray()
+                                           u.dtUbicaciones.Rows(0)("Cant") = "4"
+                                           u.btnAceptar.PerformClick()
+                                       Next
+                                   End Sub
+            Try
+                Assert.True(Orden.Guardar(Mensaje), Mensaje)
+                Using d = Abrir(New dlgValidacionUnidades With {.NOrden = Orden.NOrden, .IDLinea = 1, .NProceso = 1, .Creacion = True, .Finalizacion = True,
+                                                                .ValidacionOficina = True, .OcultarNivelesSaldo = True})
+                    Dim Cantidad = Sub(Fila As Integer, Texto As String)
+                                       d.dgUnidades.CurrentCell = d.dgUnidades(d.cCantidad.Index, Fila)
+                                       d.dgUnidades.BeginEdit(True)
+                                       d.dgUnidades.EditingControl.Text = Texto
+                                       d.dgUnidades.EndEdit()
+                                   End Sub
+                    Cantidad(0, "4")
+                    Reloj.Start()
+                    Llamar(d, "dgUnidades_CellClick", d.dgUnidades, New Windows.Forms.DataGridViewCellEventArgs(d.cUbicacion.Index, 0))
+                    Cantidad(1, "1")
+                    Cantidad(0, "")
+                    d.btnAceptar.PerformClick()
+                    Assert.True(d.ok)
+                    Assert.Equal({"", "1"}, d.dtUnidades.Rows.Cast(Of DataRow)().Select(Function(r) CStr(ModuloComun.ExtraeCampo(r("Cantidad")))).ToArray())
+                End Using
+            Finally
+                BorrarCompuesto(Orden, 8475, 8476)
+            End Try
+        End Using
+    End Sub
 End Class
