@@ -3347,7 +3347,7 @@ CREATE TABLE [dbo].[TiposIVA] (
 )
 GO
 CREATE TABLE [dbo].[TiposOperacion] (
-	[TipoOperacion] [int] NULL,
+	[TipoOperacion] [nvarchar](100) NULL,
 	[NTipoOperacion] [int] NULL
 )
 GO

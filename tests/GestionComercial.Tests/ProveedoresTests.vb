@@ -158,6 +158,7 @@ Public Class ProveedoresTests
             Using d = Abrir(New dlgTiposOperacion)
                 ElegirEnElBuscador("OPERACION DEL BUSCADOR", Sub() Llamar(d, "Buscar"))
                 Assert.Equal("948", Miembro(Of TextBox)(d, "txtCodigo").Text)
+                Assert.Equal("OPERACION DEL BUSCADOR", Miembro(Of TextBox)(d, "txtDescripcion").Text)
             End Using
         Finally
             ModuloComun.EjecutaSQL("DELETE FROM TiposOperacion WHERE NTipoOperacion=948")
