@@ -307,14 +307,15 @@ Partial Public Class clsOrdenProduccion
         NAlbaran = TextoSQL(NAlbaran)
         NOrden = TextoSQL(NOrden)
         For Each dRow As DataRow In dtUnidades.Rows
-            ' Rows are matched by order, line and unit only, not by process or delivery note. A
-            ' unit with no delivery row updates nothing and raises no error.
+            ' Rows are matched by order, line, process and unit, not by delivery note. A unit with
+            ' no delivery row for this process updates nothing and raises no error.
             EjecutaSQL("UPDATE ControlProcesosExternosArticulos SET NivelSaldoRecepcion='" & NivelSaldo & _
                     "', NAlbaranRecepcion='" & NAlbaran & _
                     "', FechaRecepcion='" & ObtenerFechaServidor() & _
                     "', NOperarioRecepcion='" & NOperario & _
                     "' WHERE NOrden='" & NOrden & _
                     "' AND IDLineaArticulo='" & IDLinea & _
+                    "' AND NProceso='" & NProceso & _
                     "' AND IDUnidad='" & dRow.Item("ID") & "'")
             Contador += 1
             ' The count is checked only after an increment, so Unidades of 0 or less never matches

@@ -324,6 +324,23 @@ Public Class ProduccionTests
     End Sub
 
     <Fact>
+    Public Sub RecibirUnaUnidadDeUnProcesoExternoNoMarcaLaDeOtroProceso()
+        ' Unit 1 of a line sent to two external processes, 81 and 82, and received back from 81 only.
+        Dim Unidades As New DataTable
+        Unidades.Columns.Add("ID", GetType(Integer))
+        Unidades.Rows.Add(1)
+        Try
+            clsOrdenProduccion.InsertarNuevaEntregaUnidades("E81", "OP-RECEPCION", 1, 81, "1", Unidades, 1, -1, 1)
+            clsOrdenProduccion.InsertarNuevaEntregaUnidades("E82", "OP-RECEPCION", 1, 82, "1", Unidades, 1, -1, 1)
+            clsOrdenProduccion.InsertarNuevaRecepcionUnidades("R81", "OP-RECEPCION", 1, 81, Unidades, 1, -1, 1)
+            Assert.Equal("R81", CStr(Valor("SELECT NAlbaranRecepcion FROM ControlProcesosExternosArticulos WHERE NOrden='OP-RECEPCION' AND NProceso='81'")))
+            Assert.Equal("", CStr(ModuloComun.ExtraeCampo(Valor("SELECT NAlbaranRecepcion FROM ControlProcesosExternosArticulos WHERE NOrden='OP-RECEPCION' AND NProceso='82'"), "")))
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM ControlProcesosExternosArticulos WHERE NOrden='OP-RECEPCION'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LosDatosDeUnaOrdenMuestranSuFechaDeFinalizacion()
         Dim Orden = NuevaOrden(8305, 1, 8357, 1)
         Dim Fin As Date = Now.Date.AddDays(7)
