@@ -136,7 +136,7 @@ Partial Public Class clsOrdenProduccion
     ''' Carga las materias primas que se añaden automaticamente por la receta indicada en la ficha del artículo
     ''' </summary>
     ''' <remarks></remarks>
-    Public Function AñadirMateriasPrimasArticulo(ByVal IDLinea As Integer, ByVal NPlantilla As Integer, ByVal NArticulo As String, ByVal Talla As String, ByVal Color As String, ByVal Cantidad As Integer)
+    Public Function AñadirMateriasPrimasArticulo(ByVal IDLinea As Integer, ByVal NPlantilla As Integer, ByVal NArticulo As String, ByVal Talla As String, ByVal Color As String, ByVal Cantidad As Double)
 
         Dim drMP As DetalleMPArticuloOrdenRow
         Dim dtMPArticulos As New DetalleMPArticuloOrdenDataTable

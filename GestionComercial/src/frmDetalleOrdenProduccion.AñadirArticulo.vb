@@ -270,7 +270,7 @@ Partial Public Class frmDetalleOrdenProduccion
         CargarPlantilla(indice, NPlantillaProduccion, DatosArticulo.NArticulo, DatosArticulo.Talla, DatosArticulo.Color, Cantidad)
     End Sub
 
-    Private Sub CargarPlantilla(ByVal IDLinea As Integer, ByVal NPlantillaProduccion As Integer, ByVal NArticulo As Integer, ByVal Talla As String, ByVal Color As String, ByVal Cantidad As Integer)
+    Private Sub CargarPlantilla(ByVal IDLinea As Integer, ByVal NPlantillaProduccion As Integer, ByVal NArticulo As Integer, ByVal Talla As String, ByVal Color As String, ByVal Cantidad As Double)
         ' Template data for the line is loaded into the order, then shown, and the line is marked
         ' as the selected one.
         Orden.AñadirParametrosArticulo(IDLinea, NPlantillaProduccion)

@@ -341,6 +341,24 @@ Public Class ProduccionTests
     End Sub
 
     <Fact>
+    Public Sub UnArticuloAñadidoConCantidadDecimalLlevaSuMateriaPrimaSinRedondear()
+        ' 2,5 units of an article made with 2 kg of raw material 8358 each, added to an order's detail: 5 kg.
+        NuevoArticulo(8307)
+        ModuloComun.EjecutaSQL("INSERT INTO ComposicionArticulos (NArticulo,Talla,Color,NMateriaPrima,ColorMP,Cantidad) VALUES ('8307','NINGUNA','NINGUNO','8358','',2)")
+        Dim Orden = NuevaOrden(8307, 1, 8357, 1)
+        Try
+            Using f = Abrir(New frmDetalleOrdenProduccion With {.NOrdenCargar = Orden.NOrden})
+                Llamar(f, "InsertarArticulo", 8307, "NINGUNA", "NINGUNO", 2.5, 0)
+                Dim Materias = Miembro(Of clsOrdenProduccion)(f, "Orden").dtDetalleMPArticulo.Select("NMateriaPrima='8358'")
+                Assert.Equal(5D, CDec(Assert.Single(Materias)("Cantidad")))
+            End Using
+        Finally
+            clsOrdenProduccion.Eliminar(Orden.NOrden)
+            ModuloComun.EjecutaSQL("DELETE FROM ComposicionArticulos WHERE NArticulo='8307'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LosDatosDeUnaOrdenMuestranSuFechaDeFinalizacion()
         Dim Orden = NuevaOrden(8305, 1, 8357, 1)
         Dim Fin As Date = Now.Date.AddDays(7)
