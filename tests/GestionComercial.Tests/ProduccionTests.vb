@@ -354,7 +354,9 @@ Public Class ProduccionTests
             End Using
         Finally
             clsOrdenProduccion.Eliminar(Orden.NOrden)
-            ModuloComun.EjecutaSQL("DELETE FROM ComposicionArticulos WHERE NArticulo='8307'")
+            For Each Tabla In {"ComposicionArticulos", "Articulos", "StockArticulos", "MedidasArticulos", "MedidasArticulosPorDefecto"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo='8307'")
+            Next
         End Try
     End Sub
 
