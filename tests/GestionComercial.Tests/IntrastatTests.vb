@@ -79,6 +79,24 @@ Public Class IntrastatTests
         End Try
     End Sub
 
+    ''' <summary>dlgIncotermIntrastat saves as default a term that was deleted meanwhile: the save is refused, and the
+    ''' term that was the default stays so.</summary>
+    <Fact>
+    Public Sub UnIncotermBorradoNoSeGuardaNiQuitaElPorDefecto()
+        Try
+            Assert.True(New clsIncotermIntrastat With {.NIncoterm = "ZZA", .Nombre = "PRUEBA ZZA", .Defecto = True}.Guardar())
+            Assert.True(New clsIncotermIntrastat With {.NIncoterm = "ZZB", .Nombre = "PRUEBA ZZB"}.Guardar())
+            Dim Incoterm As New clsIncotermIntrastat("ZZB")
+            clsIncotermIntrastat.Eliminar("ZZB")
+            Incoterm.Defecto = True
+            Assert.False(Incoterm.Guardar())
+            Assert.Equal("ZZA", clsIncotermIntrastat.NIncotermDefecto())
+        Finally
+            clsIncotermIntrastat.Eliminar("ZZA")
+            clsIncotermIntrastat.Eliminar("ZZB")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub UnMesSinFacturasDaUnArchivoVacio()
         Dim Mensaje As String = Nothing
