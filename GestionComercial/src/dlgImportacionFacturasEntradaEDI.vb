@@ -525,7 +525,7 @@ Public Class dlgImportacionFacturasEntradaEDI
                 Case cAsignarProveedor.Index
                     Dim dlg As New dlgBuscador
                     dlg.Owner = Me
-                    dlg.TipoBuscador = dlgBuscador.Buscadores.Clientes
+                    dlg.TipoBuscador = dlgBuscador.Buscadores.Proveedores
                     If dlg.ShowDialog = Windows.Forms.DialogResult.OK Then
                         AsignarProveedor(e.RowIndex, dlg.Codigo, dlg.Nombre)
                     End If

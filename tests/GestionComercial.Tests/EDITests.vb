@@ -300,6 +300,31 @@ Public Class EDITests
         End Try
     End Sub
     <Fact>
+    Public Sub ElProveedorDeUnaFacturaINVOICSeAsignaEntreLosProveedores()
+        Dim Entrada = Path.Combine(Carpeta, "entrada")
+        Directory.CreateDirectory(Entrada)
+        Assert.Equal(1, ModuloComun.EjecutaSQL("UPDATE ConfiguracionEDI SET RutaFacturasEntrada=@Ruta", False, {New SqlClient.SqlParameter("@Ruta", Entrada)}))
+        ModuloComun.EjecutaSQL("DELETE FROM Proveedores WHERE NProveedor='002109'")
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO Proveedores (NProveedor, Nombre, CIF) VALUES ('002109', 'Tejidos Sin GLN', 'B00000002')"))
+        ' An invoice from a GLN no supplier has: the user picks its supplier with the grid's button.
+        File.WriteAllText(Path.Combine(Entrada, "INVOIC_7003.edi"),
+            "UNA:+.? 'UNB+UNOA:2+8400000000055:14+8400000000017:14+261121:1200+INV7003'UNH+1+INVOIC:D:96A:UN:EAN008'" &
+            "BGM+380+F7003+9'DTM+137:20261121:102'NAD+BY+8400000000055::9'LIN+1++8499999999987:EN'QTY+47:1'PRI+AAB:5.00'" &
+            "UNS+S'CNT+2:1'MOA+125:5.00'UNT+10+1'UNZ+1+INV7003'")
+        Dim Dialogo As New dlgImportacionFacturasEntradaEDI
+        Dim Aviso As New Avisos(DialogResult.OK)
+        Try
+            Dialogo.Show()
+            Dim Tabla = Miembro(Of DataGridView)(Dialogo, "TablaFacturas")
+            ElegirEnElBuscador("Tejidos Sin GLN", Sub() Llamar(Dialogo, "TablaFacturas_CellClick", Tabla, New DataGridViewCellEventArgs(Tabla.Columns("cAsignarProveedor").Index, 0)))
+            Assert.Equal("002109 Tejidos Sin GLN", Tabla.Rows(0).Cells("cNProveedor").Value & " " & Tabla.Rows(0).Cells("cProveedor").Value)
+        Finally
+            Dialogo.Close()
+            Aviso.Dispose()
+            ModuloComun.EjecutaSQL("DELETE FROM Proveedores WHERE NProveedor='002109'")
+        End Try
+    End Sub
+    <Fact>
     Public Sub UnaFacturaSaleComoXMLAECOC()
         ' The AECOC XML invoice (clsGeneraFactura.GenerarAECOCINVOICXMLv10, clsAECOCXML* classes) of one line of 3 x 8.00.
         Dim Factura As New clsGeneraFactura
