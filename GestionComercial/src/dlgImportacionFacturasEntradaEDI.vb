@@ -111,7 +111,8 @@ Public Class dlgImportacionFacturasEntradaEDI
         Dim TotalFactura As Decimal = 0
         Dim ImporteVencimiento As Decimal = 0
         Dim FechaVencimiento As String = ""
-        Dim IvaPredefinido As String
+        Dim IvaPredefinido As String = ""
+        Dim NombreIvaPredefinido As String = ""
 
         Dim Calificador, Valor As String
         Dim Campo3, Campo4, Campo5, Campo6, Campo7, Campo8, Campo9, Campo10, Campo11, Campo12, Campo13 As String
@@ -119,12 +120,13 @@ Public Class dlgImportacionFacturasEntradaEDI
 
 
         Dim TablaIvaDefecto As New DataTable
-        ' IvaDef starts as the predefined tax and is kept for lines whose TAX segment finds no
-        ' match. If no tax is flagged predefined, both stay empty.
+        ' Each LIN sets IvaDef and NombreIva4 to the predefined tax, kept for a line with no TAX
+        ' segment or whose TAX finds no match. If no tax is flagged predefined, they are empty.
         ConsultaSQL("Select NIva,Nombre From TiposIva Where Predefinido='True'", TablaIvaDefecto)
         If TablaIvaDefecto.Rows.Count > 0 Then
             IvaDef = ExtraeCampo(TablaIvaDefecto.Rows(0)("NIva"), "", "dd/MM/yy")
             IvaPredefinido = ExtraeCampo(TablaIvaDefecto.Rows(0)("NIva"), "", "dd/MM/yy")
+            NombreIvaPredefinido = ExtraeCampo(TablaIvaDefecto.Rows(0)("Nombre"), "", "dd/MM/yy")
 
         End If
 
@@ -208,8 +210,12 @@ Public Class dlgImportacionFacturasEntradaEDI
                                 dtDetalleFac.AddDetalleFacturaEntradaRow(NLinea, CInt(NArticulo), DA.Referencia, CStr(DescripcionFila), Talla, Colores, CantidadPedida, Precio, DtoPedido, Dto, DA.Compraventa, IvaDef, NombreIva4, 1, "", DA.CodBarras, DA.CodBarras2, "", "", DA.ReferenciaProveedor, DA.CodBarrasProveedor, DA.NMedidaCompraDefecto, DA.CantidadMedidaCompraDefecto, ReferenciaProveedor, NFactura)
                                 NLinea += 1
                             End If
-                            ' A line's discount comes from its own PCD, so a line without one has none.
+                            ' A line's discount, price and tax come from its own PCD, PRI and TAX, so a
+                            ' line without them has no discount or price, and the predefined tax.
                             Dto = 0
+                            Precio = 0
+                            IvaDef = IvaPredefinido
+                            NombreIva4 = NombreIvaPredefinido
                             Seg.SegmentLINRead(line, ",", Calificador, Valor, Campo3, Campo4, Campo5, Campo6, Campo7, Campo8, Campo9, Campo10)
                             ' Each lookup passes ProveedorFactura, so the NAD+BY must come before
                             ' the LIN lines for its supplier to be used. If no barcode column
@@ -343,8 +349,8 @@ Public Class dlgImportacionFacturasEntradaEDI
                                         Dim TablaIva7 As New DataTable
                                         ' The rate is written with a decimal point, as SQL reads
                                         ' numbers. With no match, the tax of the article loaded by
-                                        ' the last LIN is used. Failing that, IvaDef keeps its
-                                        ' previous value, which starts as the predefined tax.
+                                        ' the last LIN is used. Failing that, IvaDef keeps the
+                                        ' predefined tax that the LIN set.
                                         ConsultaSQL("Select NIva,Nombre From TiposIva Where Valor='" & Replace(TipoIva7, ",", ".") & "'", TablaIva7)
                                         If TablaIva7.Rows.Count > 0 Then
                                             IvaDef = ExtraeCampo(TablaIva7.Rows(0)("NIva"), "", "dd/MM/yy")

@@ -300,6 +300,43 @@ Public Class EDITests
         End Try
     End Sub
     <Fact>
+    Public Sub ElPrecioYElIVADeUnaLineaDeLaFacturaINVOICNoPasanALaLineaSiguiente()
+        Dim Entrada = Path.Combine(Carpeta, "entrada")
+        Directory.CreateDirectory(Entrada)
+        Assert.Equal(1, ModuloComun.EjecutaSQL("UPDATE ConfiguracionEDI SET RutaFacturasEntrada=@Ruta", False, {New SqlClient.SqlParameter("@Ruta", Entrada)}))
+        ModuloComun.EjecutaSQL("DELETE FROM Proveedores WHERE NProveedor='002110'")
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO Proveedores (NProveedor, Nombre, CIF, GLN_EDI) VALUES ('002110', 'Hilaturas Este', 'B00000003', '8400000000062')"))
+        ' 2 at 10.00 at 10% VAT; then 1 at 5.00 with no TAX of its own (the predefined 21%); then 3 with no PRI of their own.
+        File.WriteAllText(Path.Combine(Entrada, "INVOIC_7004.edi"),
+            "UNA:+.? 'UNB+UNOA:2+8400000000062:14+8400000000017:14+261121:1200+INV7004'UNH+1+INVOIC:D:96A:UN:EAN008'" &
+            "BGM+380+F7004+9'DTM+137:20261121:102'NAD+SU+8400000000062::9'NAD+BY+8400000000062::9'CUX+2:EUR:4'" &
+            "LIN+1++8499999999987:EN'QTY+47:2'PRI+AAB:10.00'TAX+7+VAT+++:::10.00'LIN+2++8499999999970:EN'QTY+47:1'PRI+AAB:5.00'LIN+3++8499999999963:EN'QTY+47:3'" &
+            "UNS+S'CNT+2:3'MOA+125:25.00'MOA+139:28.05'TAX+7+VAT+++:::10.00'UNT+20+1'UNZ+1+INV7004'")
+        Dim Dialogo As New dlgImportacionFacturasEntradaEDI
+        Dim Aviso As New Avisos(DialogResult.OK)
+        Dim Factura As New DataTable
+        Try
+            Dialogo.Show()
+            Dim Tabla = CType(Dialogo.Controls.Find("TablaFacturas", True)(0), DataGridView)
+            Tabla.Rows(0).Cells("cSeleccion2").Value = True
+            CType(Dialogo.Controls.Find("btnAceptar", True)(0), Button).PerformClick()
+            Assert.Equal("Facturas importadas correctamente.", String.Join(" | ", Aviso.Textos))
+            ModuloComun.ConsultaSQL("SELECT DetalleFacturaEntrada.Importe, DetalleFacturaEntrada.TipoIva, FacturasEntrada.ImporteIVA FROM FacturasEntrada INNER JOIN DetalleFacturaEntrada ON DetalleFacturaEntrada.NFactura=FacturasEntrada.NFactura " &
+                                    "WHERE FacturasEntrada.NProveedor='002110' ORDER BY DetalleFacturaEntrada.NConcepto", Factura, -1)
+            Assert.Equal({"20:02", "5:01", "0:01"}, Factura.Rows.Cast(Of DataRow).Select(Function(Fila) CInt(ModuloComun.ExtraeCampo(Fila("Importe"), 0)) & ":" & CStr(Fila("TipoIva"))).ToArray())
+            ' 10% of 20.00 and 21% of 5.00.
+            Assert.Equal(3.05D, CDec(Factura.Rows(0)("ImporteIVA")))
+        Finally
+            Dialogo.Close()
+            Aviso.Dispose()
+            ModuloComun.EjecutaSQL("DELETE FROM IvaFacturaEntrada WHERE NFactura IN (SELECT NFactura FROM FacturasEntrada WHERE NProveedor='002110')")
+            ModuloComun.EjecutaSQL("DELETE FROM VencimientosFacturasEntrada WHERE NFactura IN (SELECT NFactura FROM FacturasEntrada WHERE NProveedor='002110')")
+            ModuloComun.EjecutaSQL("DELETE FROM DetalleFacturaEntrada WHERE NFactura IN (SELECT NFactura FROM FacturasEntrada WHERE NProveedor='002110')")
+            ModuloComun.EjecutaSQL("DELETE FROM FacturasEntrada WHERE NProveedor='002110'")
+            ModuloComun.EjecutaSQL("DELETE FROM Proveedores WHERE NProveedor='002110'")
+        End Try
+    End Sub
+    <Fact>
     Public Sub ElProveedorDeUnaFacturaINVOICSeAsignaEntreLosProveedores()
         Dim Entrada = Path.Combine(Carpeta, "entrada")
         Directory.CreateDirectory(Entrada)
