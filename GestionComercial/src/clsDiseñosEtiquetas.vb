@@ -87,10 +87,8 @@ Public Class clsDiseñosEtiquetas
                 Referencia = ExtraeCampo(Diseño.Item("Referencia"), "", "dd/MM/yy")
                 Nombre = ExtraeCampo(Diseño.Item("Nombre"), "", "dd/MM/yy")
 
-                ' The LEFT OUTER JOIN together with "OR DiseñosEtiquetas.NDiseño IS NULL" also
-                ' returns detail lines whose header row no longer exists, for example after
-                ' Eliminar, which removes only the header. Lines come ordered by name.
-                ConsultaSQL("Select DetalleDiseñoEtiquetas.Indice, DetalleDiseñoEtiquetas.Nombre,DetalleDiseñoEtiquetas.Informe,DetalleDiseñoEtiquetas.Plantilla,DetalleDiseñoEtiquetas.NomPlantilla,DetalleDiseñoEtiquetas.Impresora" & " from DetalleDiseñoEtiquetas  LEFT OUTER JOIN DiseñosEtiquetas " & " ON DetalleDiseñoEtiquetas.NDiseño=DiseñosEtiquetas.NDiseño Where  DetalleDiseñoEtiquetas.NDiseño='" & CodigoDiseño & "' OR (DiseñosEtiquetas.NDiseño IS NULL) ORDER BY DetalleDiseñoEtiquetas.Nombre", TablaDocumentos)
+                ' Only the detail lines of this design are loaded, ordered by name.
+                ConsultaSQL("Select DetalleDiseñoEtiquetas.Indice, DetalleDiseñoEtiquetas.Nombre,DetalleDiseñoEtiquetas.Informe,DetalleDiseñoEtiquetas.Plantilla,DetalleDiseñoEtiquetas.NomPlantilla,DetalleDiseñoEtiquetas.Impresora" & " from DetalleDiseñoEtiquetas  LEFT OUTER JOIN DiseñosEtiquetas " & " ON DetalleDiseñoEtiquetas.NDiseño=DiseñosEtiquetas.NDiseño Where  DetalleDiseñoEtiquetas.NDiseño='" & CodigoDiseño & "' ORDER BY DetalleDiseñoEtiquetas.Nombre", TablaDocumentos)
             Else
                 InicializarVariables()
             End If
@@ -130,7 +128,7 @@ Public Class clsDiseñosEtiquetas
                 Nombre = ExtraeCampo(Diseño.Item("Nombre"), 0, "dd/MM/yy")
 
                 ' Here the WHERE clause tests columns of DiseñosEtiquetas, so detail lines without
-                ' a header row drop out, unlike in the code-based constructor.
+                ' a header row drop out.
                 ConsultaSQL("Select  DetalleDiseñoEtiquetas.Nombre,DetalleDiseñoEtiquetas.Informe" & " from  DetalleDiseñoEtiquetas  LEFT OUTER JOIN DiseñosEtiquetas " & " ON DetalleDiseñoEtiquetas.NDiseño=DiseñosEtiquetas.NDiseño Where " & Filtro & " ", TablaDocumentos)
             Else
                 InicializarVariables()
@@ -363,14 +361,14 @@ Public Class clsDiseñosEtiquetas
         End If
     End Function
     ''' <summary>
-    ''' Deletes only the header row. Non-numeric codes are ignored without an error. The detail
-    ''' lines stay in DetalleDiseñoEtiquetas, where the code-based constructor still finds them
-    ''' through its IS NULL branch.
+    ''' Deletes the header row and its detail lines. Non-numeric codes are ignored without an
+    ''' error.
     ''' </summary>
     Shared Sub Eliminar(ByVal NDiseño As String)
 
         If IsNumeric(NDiseño) = True Then
             EjecutaSQL("DELETE DiseñosEtiquetas WHERE NDiseño='" & NDiseño & "'")
+            EjecutaSQL("Delete DetalleDiseñoEtiquetas Where NDiseño='" & NDiseño & "'")
         End If
     End Sub
     ''' <summary>

@@ -165,4 +165,20 @@ Public Class EtiquetasTests
             ModuloComun.EjecutaSQL("DELETE FROM ModelosEtiquetas WHERE NModelo='93'")
         End Try
     End Sub
+
+    ''' <summary>A label design loads only its own lines: those of another design deleted with Eliminar go with it.</summary>
+    <Fact>
+    Public Sub UnDiseñoDeEtiquetasNoCargaLasLineasDeOtroEliminado()
+        BaseDatosPruebas.Preparar()
+        Try
+            ModuloComun.EjecutaSQL("INSERT INTO DiseñosEtiquetas (NDiseño, Referencia, Nombre) VALUES (902, 'E902', 'DISEÑO QUE QUEDA'), (903, 'E903', 'DISEÑO ELIMINADO')")
+            ModuloComun.EjecutaSQL("INSERT INTO DetalleDiseñoEtiquetas (NDiseño, Indice, Nombre) VALUES ('902', 1, 'LINEA QUE QUEDA'), ('903', 1, 'LINEA ELIMINADA')")
+            clsDiseñosEtiquetas.Eliminar("903")
+            Dim Diseño As New clsDiseñosEtiquetas("902")
+            Assert.Equal({"LINEA QUE QUEDA"}, Diseño.TablaDocumentos.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Nombre"))))
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM DetalleDiseñoEtiquetas WHERE NDiseño IN ('902','903')")
+            ModuloComun.EjecutaSQL("DELETE FROM DiseñosEtiquetas WHERE NDiseño IN (902,903)")
+        End Try
+    End Sub
 End Class
