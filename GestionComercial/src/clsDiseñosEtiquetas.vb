@@ -555,6 +555,8 @@ Public Class clsDiseñosEtiquetas
             documentoImp.PrintOptions.PrinterName = nomImpresora
             ' One copy, not collated. Start and end page 0 mean all pages.
             documentoImp.PrintToPrinter(1, False, 0, 0)
+            documentoImp.Close()
+            documentoImp.Dispose()
             ' The queues are cleared only after PrintToPrinter returns. If printing throws, they
             ' keep their rows and can be printed again.
             dataSetImpresion.Rows.Clear()
@@ -609,6 +611,8 @@ Public Class clsDiseñosEtiquetas
             documentoImp.SetDataSource(dsImpresion)
             documentoImp.PrintOptions.PrinterName = nomImpresora
             documentoImp.PrintToPrinter(1, False, 0, 0)
+            documentoImp.Close()
+            documentoImp.Dispose()
             dataSetImpresion.Rows.Clear()
 
         End If
@@ -639,6 +643,8 @@ Public Class clsDiseñosEtiquetas
             documentoImp.SetDataSource(dsImpresion)
             documentoImp.PrintOptions.PrinterName = Etiquetadora
             documentoImp.PrintToPrinter(1, False, 0, 0)
+            documentoImp.Close()
+            documentoImp.Dispose()
             dataSetImpresion.Rows.Clear()
 
         End If
@@ -669,6 +675,8 @@ Public Class clsDiseñosEtiquetas
             documentoImp.SetDataSource(dsImpresion)
             documentoImp.PrintOptions.PrinterName = Etiquetadora
             documentoImp.PrintToPrinter(1, False, 0, 0)
+            documentoImp.Close()
+            documentoImp.Dispose()
             dataSetImpresion.Rows.Clear()
 
         End If
