@@ -73,6 +73,7 @@ Public Class dlgBuscador
         PlantillasProduccion = 69
         ModelosEtiquetas = 70
         TiposOperacion = 71
+        DiseñosImpresiones = 72
         ' The names the designed listings' filters use for the same searches.
         bProvincias = Provincias
         bPaises = Paises
@@ -1057,6 +1058,13 @@ Public Class dlgBuscador
             Case Buscadores.TiposOperacion
                 Dt = ConsultaSQLParametros("SELECT NTipoOperacion AS Código, TipoOperacion AS Nombre FROM TiposOperacion " & _
                                            "WHERE TipoOperacion LIKE @Nombre AND NTipoOperacion LIKE @Codigo ORDER BY NTipoOperacion", _
+                                           New SqlParameter("@Nombre", "%" & Trim(txtNombre.Text) & "%"), New SqlParameter("@Codigo", "%" & Trim(txtCodigo.Text) & "%"))
+                Tabla.DataSource = Dt
+                Tabla.Columns(0).Width = 70
+                Tabla.Columns(1).Width = 590
+            Case Buscadores.DiseñosImpresiones
+                Dt = ConsultaSQLParametros("SELECT NDiseño AS Código, Nombre FROM DiseñosImpresiones " & _
+                                           "WHERE Nombre LIKE @Nombre AND NDiseño LIKE @Codigo ORDER BY NDiseño", _
                                            New SqlParameter("@Nombre", "%" & Trim(txtNombre.Text) & "%"), New SqlParameter("@Codigo", "%" & Trim(txtCodigo.Text) & "%"))
                 Tabla.DataSource = Dt
                 Tabla.Columns(0).Width = 70

@@ -243,7 +243,7 @@ Public Class dlgDiseñosImpresiones
     Private Sub btnBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscar.Click
         Dim dlg As New dlgBuscador
         dlg.Owner = Me
-        dlg.TipoBuscador = dlgBuscador.Buscadores.MotivosDevolucion
+        dlg.TipoBuscador = dlgBuscador.Buscadores.DiseñosImpresiones
 
         dlg.ShowDialog()
 

@@ -181,4 +181,19 @@ Public Class EtiquetasTests
             ModuloComun.EjecutaSQL("DELETE FROM DiseñosEtiquetas WHERE NDiseño IN (902,903)")
         End Try
     End Sub
+
+    ''' <summary>dlgDiseñosImpresiones > Buscar (F6) lists the print layouts: the one chosen there is selected in the dialog.</summary>
+    <Fact>
+    Public Sub ElDiseñoDeImpresionElegidoEnElBuscadorQuedaSeleccionado()
+        BaseDatosPruebas.Preparar()
+        Try
+            ModuloComun.EjecutaSQL("INSERT INTO DiseñosImpresiones (NDiseño, Referencia, Nombre, Ingles) VALUES ('94', 'DI94', 'IMPRESION DEL BUSCADOR', 0)")
+            Using d = Abrir(New dlgDiseñosImpresiones)
+                ElegirEnElBuscador("IMPRESION DEL BUSCADOR", Sub() Llamar(d, "btnBuscar_Click", d, EventArgs.Empty))
+                Assert.Equal("IMPRESION DEL BUSCADOR", Miembro(Of System.Windows.Forms.TextBox)(d, "txtDescripcion").Text)
+            End Using
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM DiseñosImpresiones WHERE NDiseño='94'")
+        End Try
+    End Sub
 End Class
