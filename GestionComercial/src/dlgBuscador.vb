@@ -74,6 +74,7 @@ Public Class dlgBuscador
         ModelosEtiquetas = 70
         TiposOperacion = 71
         DiseñosImpresiones = 72
+        DiseñosEtiquetas = 73
         ' The names the designed listings' filters use for the same searches.
         bProvincias = Provincias
         bPaises = Paises
@@ -1064,6 +1065,13 @@ Public Class dlgBuscador
                 Tabla.Columns(1).Width = 590
             Case Buscadores.DiseñosImpresiones
                 Dt = ConsultaSQLParametros("SELECT NDiseño AS Código, Nombre FROM DiseñosImpresiones " & _
+                                           "WHERE Nombre LIKE @Nombre AND NDiseño LIKE @Codigo ORDER BY NDiseño", _
+                                           New SqlParameter("@Nombre", "%" & Trim(txtNombre.Text) & "%"), New SqlParameter("@Codigo", "%" & Trim(txtCodigo.Text) & "%"))
+                Tabla.DataSource = Dt
+                Tabla.Columns(0).Width = 70
+                Tabla.Columns(1).Width = 590
+            Case Buscadores.DiseñosEtiquetas
+                Dt = ConsultaSQLParametros("SELECT NDiseño AS Código, Nombre FROM DiseñosEtiquetas " & _
                                            "WHERE Nombre LIKE @Nombre AND NDiseño LIKE @Codigo ORDER BY NDiseño", _
                                            New SqlParameter("@Nombre", "%" & Trim(txtNombre.Text) & "%"), New SqlParameter("@Codigo", "%" & Trim(txtCodigo.Text) & "%"))
                 Tabla.DataSource = Dt

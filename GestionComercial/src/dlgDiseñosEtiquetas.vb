@@ -256,7 +256,7 @@ Public Class dlgDiseñosEtiquetas
         Dim res As New dlgBuscador
 
         res.Owner = Me
-        res.TipoBuscador = dlgBuscador.Buscadores.MotivosDevolucion
+        res.TipoBuscador = dlgBuscador.Buscadores.DiseñosEtiquetas
 
         res.ShowDialog()
 

@@ -196,4 +196,19 @@ Public Class EtiquetasTests
             ModuloComun.EjecutaSQL("DELETE FROM DiseñosImpresiones WHERE NDiseño='94'")
         End Try
     End Sub
+
+    ''' <summary>dlgDiseñosEtiquetas > search (F6) lists the label designs: the one chosen there is selected in the dialog.</summary>
+    <Fact>
+    Public Sub ElDiseñoDeEtiquetasElegidoEnElBuscadorQuedaSeleccionado()
+        BaseDatosPruebas.Preparar()
+        Try
+            ModuloComun.EjecutaSQL("INSERT INTO DiseñosEtiquetas (NDiseño, Referencia, Nombre) VALUES (904, 'E904', 'ETIQUETAS DEL BUSCADOR')")
+            Using d = Abrir(New dlgDiseñosEtiquetas)
+                ElegirEnElBuscador("ETIQUETAS DEL BUSCADOR", Sub() Llamar(d, "btnGuardarRegistro_Click", d, EventArgs.Empty))
+                Assert.Equal("ETIQUETAS DEL BUSCADOR", Miembro(Of System.Windows.Forms.TextBox)(d, "txtDescripcion").Text)
+            End Using
+        Finally
+            ModuloComun.EjecutaSQL("DELETE FROM DiseñosEtiquetas WHERE NDiseño=904")
+        End Try
+    End Sub
 End Class
