@@ -117,6 +117,12 @@ Public Class clsConvertEANCOMLinkFile
                     ' Only the separators are kept after the first four characters, e.g.
                     ' "XXX+a:b+c" gives ":+".
                     EstructuraLimpia = LimpiarEstructura(LineaEstructura)
+                    ' The values come unreleased, as ConvertEANCOMToLinkFile writes them: "?" is
+                    ' doubled first, then "'", ":" and "+" get their release character, so
+                    ' "D'ANGELO" goes out as "D?'ANGELO". A separator used as Delimiter is left.
+                    For Each Reservado As String In {"?", "'", ":", "+"}
+                        If InStr(Delimiter, Reservado) = 0 Then SegmentoEnLote = Replace(SegmentoEnLote, Reservado, "?" & Reservado)
+                    Next
                     LongitudTAG = 0
 
                     LongitudTAG = InStr(LongitudTAG + 1, SegmentoEnLote, Delimiter)
@@ -151,18 +157,12 @@ Public Class clsConvertEANCOMLinkFile
     End Function
 
     Private Function LimpiarSegmento(ByRef Segmento As String) As String
-        ' Each loop repeats because one Replace pass can leave a new match, e.g. "A::'" becomes
-        ' "A:'" and then "A'". Together the three loops strip empty trailing components and
-        ' elements.
-        Do While InStr(Segmento, ":'") <> 0
-            Segmento = Replace(Segmento, ":'", "'")
-        Loop
-        Do While InStr(Segmento, ":+") <> 0
-            Segmento = Replace(Segmento, ":+", "+")
-        Loop
-        Do While InStr(Segmento, "+'") <> 0
-            Segmento = Replace(Segmento, "+'", "'")
-        Loop
+        ' Each pass repeats until no match is left, e.g. "A::'" becomes "A:'" and then "A'".
+        ' Together the three passes strip empty trailing components and elements; a separator
+        ' released by "?" is data and stays.
+        Segmento = QuitarSeparador(Segmento, ":'")
+        Segmento = QuitarSeparador(Segmento, ":+")
+        Segmento = QuitarSeparador(Segmento, "+'")
         LimpiarSegmento = Segmento
         ' Five characters or fewer means the tag carried no data ("BGM+'" is reduced to "BGM'"),
         ' and such segments are not written.

@@ -508,4 +508,35 @@ Public Class EDITests
             Next
         End Try
     End Sub
+    <Fact>
+    Public Sub UnNombreConApostrofoDelFicheroDeEnlaceSaleLiberadoEnElEANCOM()
+        ' A link file (clsConvertEANCOMLinkFile.ConvertLinkFileToEANCOM) whose CNI holds D'ANGELO and C++: the EANCOM
+        ' written releases them, and reads back as the same values. The D93A structures come from SegmentsD93AS3.xml.
+        Dim Programa = Path.GetDirectoryName(Reflection.Assembly.GetEntryAssembly().Location)
+        Dim Estructuras = Path.Combine(Programa, "Repositorio", "EDIFACT", "D93AS3")
+        Dim Creada = Not Directory.Exists(Estructuras)
+        Directory.CreateDirectory(Estructuras)
+        Dim Xml = File.ReadAllText(Path.Combine(Programa, "Repositorio", "EDIFACT", "SegmentsD93AS3.xml"))
+        Try
+            For Each Tag In {"UNH", "CNI"}
+                Dim Inicio = Xml.IndexOf("<" & Tag & ">") + 5
+                File.WriteAllText(Path.Combine(Estructuras, Tag & ".dat"), Xml.Substring(Inicio, Xml.IndexOf("</" & Tag & ">") - Inicio) & vbCrLf)
+            Next
+            Dim Enlace = Path.Combine(Carpeta, "enlace.txt").Replace("/", "\")
+            Dim Edi = Path.Combine(Carpeta, "enlace.edi").Replace("/", "\")
+            File.WriteAllText(Enlace.Replace("\", "/"), "UNH=1,ORDERS,D,93A,UN,EAN007,," & vbCrLf & "CNI=1,D'ANGELO,,,,C++" & vbCrLf)
+            Dim Conversor As New clsConvertEANCOMLinkFile
+            Assert.Equal(0S, Conversor.ConvertLinkFileToEANCOM(Enlace, Edi, ",", ""))
+            Assert.Equal("UNH+1+ORDERS:D:93A:UN:EAN007'CNI+1+D?'ANGELO+C?+?+'", File.ReadAllText(Edi.Replace("\", "/")))
+            Directory.CreateDirectory(Path.Combine(Carpeta, "temp"))
+            Dim Vuelta = Path.Combine(Carpeta, "vuelta.txt")
+            Assert.Equal(0S, Conversor.ConvertEANCOMToLinkFile(Edi, Vuelta, ",", ""))
+            Assert.Contains("CNI=1,D'ANGELO,,,,C++", File.ReadAllLines(Vuelta))
+        Finally
+            For Each Tag In {"UNH", "CNI"}
+                File.Delete(Path.Combine(Estructuras, Tag & ".dat"))
+            Next
+            If Creada Then Directory.Delete(Estructuras)
+        End Try
+    End Sub
 End Class
