@@ -573,8 +573,9 @@ Partial Public Class frmPDARepresentantes
             For Each Fila In TablaSeleccion.Items
                 ' Types 3 to 5 (category, quality, season) cannot be mixed with any other type.
                 ' For example, with a Familia (1) entry present, adding Categoría (3) is rejected,
-                ' while Artículo (6) or Subfamilia (2) is accepted.
-                If Selecc.TipoEleccion <> Fila.Tag And (Selecc.TipoEleccion > 2 And Selecc.TipoEleccion <> 6) Then
+                ' while Artículo (6) or Subfamilia (2) is accepted; with a Categoría (3) entry
+                ' present, adding Familia (1) is rejected too.
+                If Selecc.TipoEleccion <> Fila.Tag And ((Selecc.TipoEleccion > 2 And Selecc.TipoEleccion <> 6) Or (Fila.Tag > 2 And Fila.Tag <> 6)) Then
                     MsgBox("No se pueden mezclar este tipo de elección con los ya introducidos", MsgBoxStyle.Information)
                     Exit Sub
                 End If

@@ -239,6 +239,34 @@ Public Class PDATests
         End Try
     End Sub
 
+    ''' <summary>frmPDARepresentantes' article selection: with a category chosen, a family is refused, as a category is
+    ''' refused next to a family (types 3 to 5 mix with no other type; only the new entry's type was checked).</summary>
+    <Fact>
+    Public Sub UnaFamiliaNoSeMezclaConUnaCategoriaYaElegida()
+        ' The selection dialog is answered from a timer: a category first, then a family (the lookup leaves the code in the Tag).
+        Dim Elecciones As New Queue(Of String())({New String() {"opCategoria", "lbRefCategoria"}, New String() {"opFamilia", "lbRefFamilia"}})
+        Dim Ventana = Abrir(New frmPDARepresentantes)
+        Using Reloj As New Timer With {.Interval = 100}, Respuestas As New Avisos(DialogResult.OK)
+            AddHandler Reloj.Tick, Sub()
+                                       For Each d In Application.OpenForms.OfType(Of dlgSeleccionArticulosSincronizacion)().Where(Function(x) x.Visible).ToArray()
+                                           Dim Eleccion = Elecciones.Dequeue()
+                                           Miembro(Of RadioButton)(d, Eleccion(0)).Checked = True
+                                           Miembro(Of Label)(d, Eleccion(1)).Tag = "9303"
+                                           d.btnAceptar.PerformClick()
+                                       Next
+                                   End Sub
+            Reloj.Start()
+            Try
+                Llamar(Ventana, "btnAñadirSeleccion_Click", Nothing, EventArgs.Empty)
+                Llamar(Ventana, "btnAñadirSeleccion_Click", Nothing, EventArgs.Empty)
+                Assert.Equal({"Categoría"}, Miembro(Of ListView)(Ventana, "TablaSeleccion").Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+                Assert.Contains("No se pueden mezclar", String.Join("", Respuestas.Textos))
+            Finally
+                Ventana.Dispose()
+            End Try
+        End Using
+    End Sub
+
     <Fact>
     Public Sub SinServidorDeCorreoConfiguradoNoSeEnviaNiSeAnota()
         ModuloComun.EjecutaSQL("DELETE FROM ConfiguracionSincronizacionCorreo")
