@@ -10,8 +10,8 @@ Public Class frmIndicarArticulosPreparacionPedidosSalidaTermAlm
     ''' </summary>
     Public NPreparacion As String
     ''' <summary>
-    ''' Built in CargarPreparacionPedidos and rebuilt in AñadirArticuloPreparacion. The grid is the
-    ''' working copy, and ActualizarDatosClase copies it back into this object.
+    ''' Built in CargarPreparacionPedidos; AñadirArticuloPreparacion adds the new line to it. The grid
+    ''' is the working copy, and ActualizarDatosClase copies it back into this object.
     ''' </summary>
     Private PreparacionPedidos As clsPreparacionPedidos
 
@@ -917,9 +917,18 @@ Public Class frmIndicarArticulosPreparacionPedidosSalidaTermAlm
                 ' The article is added to the order of the selected row.
                 PreparacionPedidos.AñadirArticuloPreparacion(dgConceptos.SelectedRows(0).Cells(cNPedido.Index).Value, dlgAñadirArticulo.NArticulo, dlgAñadirArticulo.Talla, dlgAñadirArticulo.Color, dlgAñadirArticulo.Medida, dlgAñadirArticulo.Cantidad)
 
-                ' The grid is rebuilt from a newly constructed object. ActualizarDatosClase is not
-                ' called before it.
-                PreparacionPedidos = New clsPreparacionPedidos(Me.NPreparacion)
+                ' Only the line added is read back, with its locations to prepare, and joins the grid and
+                ' this object; the rows already in the grid keep what was picked and not saved yet.
+                Dim Añadida As New clsPreparacionPedidos(Me.NPreparacion)
+                For Each Linea As dsAplicacion.DetallePreparacionPedidosRow In Añadida.dtDetallePreparacion
+                    If PreparacionPedidos.dtDetallePreparacion.Select("NConcepto=" & Linea.NConcepto).Length = 0 Then
+                        PreparacionPedidos.dtDetallePreparacion.ImportRow(Linea)
+                        For Each Datos As dsAplicacion.VistaDetallePreparacionPedidosUbicRow In Añadida.dtVistaDetallePreparacionUbicaciones.Select("NConcepto=" & Linea.NConcepto)
+                            Me.AsignarDatosFilaTabla(Datos, dgConceptos.Rows(dgConceptos.Rows.Add))
+                        Next
+                    End If
+                Next
+                Me.ActualizarDatosClase()
 
                 Me.ActualizarDatosControles()
 

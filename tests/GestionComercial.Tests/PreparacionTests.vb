@@ -375,6 +375,56 @@ Public Class PreparacionTests
         End Try
     End Sub
 
+    ''' <summary>The terminal's order preparation (frmIndicarArticulosPreparacionPedidosSalidaTermAlm): a line picked whole
+    ''' and, before saving, another article added to the order: the line still shows its 5 picked (the grid was read again
+    ''' from the database, and what was picked and not saved was lost).</summary>
+    <Fact>
+    Public Sub LoPreparadoSinGuardarSeConservaAlAñadirUnArticulo()
+        NuevoArticulo(8407)
+        NuevoArticulo(8408)
+        clsDatosArticulo.OperacionStock("8407", "NINGUNA", "NINGUNO", "01", "1", "1", "1", 6, clsDatosArticulo.OperacionesStock.Sumar,
+                                        clsDatosArticulo.TiposDocumentos.AjusteStock, "", 0, Now, 1)
+        Dim Preparacion As New clsPreparacionPedidos(NuevoPedidoCliente("A2690008", 8407, 5))
+        ' The article search and then the dialog of the article to add are answered from a timer: 3 of 8408.
+        Dim Reloj As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler Reloj.Tick, Sub()
+                                   For Each b In Windows.Forms.Application.OpenForms.OfType(Of dlgBuscadorArticulosTactil)().Where(Function(x) x.Visible).ToArray()
+                                       Dim Fila = b.Tabla.Items.Cast(Of Windows.Forms.ListViewItem)().FirstOrDefault(Function(i) i.Text = "8408")
+                                       If Fila Is Nothing Then b.txtCodigo.Text = "8408" Else Fila.Selected = True : b.btnAceptar.PerformClick()
+                                       Return
+                                   Next
+                                   For Each d In Windows.Forms.Application.OpenForms.OfType(Of dlgAñadirArticuloPreparacion)().Where(Function(x) x.Visible AndAlso CStr(x.lbReferencia.Tag) = "8408").ToArray()
+                                       d.cmbTalla.Text = "NINGUNA" : d.cmbColor.Text = "NINGUNO" : d.cmbMedida.Text = "Uni" : d.txtCantidad.Text = "3"
+                                       d.btnAceptar.PerformClick()
+                                   Next
+                               End Sub
+        Try
+            Dim Mensaje As String = ""
+            Assert.True(Preparacion.Guardar(Mensaje), Mensaje)
+            EnVentanaPrincipal(
+                Sub(p)
+                    Using f = Abrir(New frmIndicarArticulosPreparacionPedidosSalidaTermAlm With {.NPreparacion = Preparacion.NPreparacion})
+                        Dim Conceptos = f.dgConceptos
+                        Llamar(f, "dgConceptos_CellClick", Conceptos, New Windows.Forms.DataGridViewCellEventArgs(f.cConfirmar.Index, 0))
+                        Conceptos.Rows(0).Selected = True
+                        Reloj.Start()
+                        Llamar(f, "btnAñadirArticulo_Click", Nothing, EventArgs.Empty)
+                        Dim Preparado = Function(NArticulo As String) Conceptos.Rows.Cast(Of Windows.Forms.DataGridViewRow)().Where(Function(r) CStr(r.Cells(f.cNArticulo.Index).Value) = NArticulo).Select(Function(r) CStr(r.Cells(f.cCantidadPreparada.Index).Value)).ToArray()
+                        Assert.Equal({"5"}, Preparado("8407"))
+                        Assert.Equal({"0"}, Preparado("8408"))
+                    End Using
+                End Sub)
+        Finally
+            Reloj.Dispose()
+            clsPreparacionPedidos.Eliminar(Preparacion.NPreparacion)
+            ModuloComun.EjecutaSQL("DELETE FROM Pedidos WHERE NPedido='A2690008'")
+            ModuloComun.EjecutaSQL("DELETE FROM ArticulosPedidos WHERE NPedido='A2690008'")
+            For Each Tabla In {"Articulos", "StockArticulos", "StockUbicacion", "MovimientosArticulos", "MedidasArticulos", "MedidasArticulosPorDefecto"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo IN ('8407','8408')")
+            Next
+        End Try
+    End Sub
+
     ''' <summary>dlgValidacionUnidades on the production terminal (keypad) finishing 10 units of a composite article: 10 typed as
     ''' passing, then 3 as discarded, cut the passing row to 7, and it takes out the components of those 7 only (it kept those of 10);
     ''' 3 discarded and then Validar todo on the passing row, likewise (it kept those of 1).</summary>
