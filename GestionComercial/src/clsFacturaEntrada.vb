@@ -140,12 +140,12 @@ Public Class clsFacturaEntrada
         InicializarVariables()
         If dtAlbaranes.Rows.Count > 0 Then
             For Each rAlb In dtAlbaranes.Rows
-                If ExtraeCampo(rAlb.Item("NPedido"), "", "dd/MM/yy") <> "" Then
+                If ExtraeCampo(rAlb.Item("NAlbaran"), "", "dd/MM/yy") <> "" Then
                     If PrimeraFila Then
                         PrimeraFila = False
-                        WhereIn = WhereIn & "'" & ExtraeCampo(rAlb.Item("NPedido"), "", "dd/MM/yy") & "'"
+                        WhereIn = WhereIn & "'" & ExtraeCampo(rAlb.Item("NAlbaran"), "", "dd/MM/yy") & "'"
                     Else
-                        WhereIn = WhereIn & ",'" & ExtraeCampo(rAlb.Item("NPedido"), "", "dd/MM/yy") & "'"
+                        WhereIn = WhereIn & ",'" & ExtraeCampo(rAlb.Item("NAlbaran"), "", "dd/MM/yy") & "'"
                     End If
                 End If
             Next
@@ -198,7 +198,7 @@ Public Class clsFacturaEntrada
                                 "ISNULL(DetalleAlbaranEntrada.Cantidad,0) as Cantidad ,AlbaranesEntrada.NProveedor,Proveedores.Nombre as NombreProveedor," _
                                 & "AlbaranesEntrada.NAlbaranProveedor,AlbaranesEntrada.Fecha FROM DetalleAlbaranEntrada " &
                              "LEFT OUTER JOIN TiposIva ON DetalleAlbaranEntrada.TipoIva=TiposIva.NIva " &
-                             "INNER JOIN AlbaranesEntrada ON DetalleAlbaranEntrada.NPedido=AlbaranesEntrada.NPedido " &
+                             "INNER JOIN AlbaranesEntrada ON DetalleAlbaranEntrada.NAlbaran=AlbaranesEntrada.NAlbaran " &
                              "LEFT OUTER JOIN Proveedores ON AlbaranesEntrada.NProveedor=Proveedores.NProveedor " &
                              "WHERE DetalleAlbaranEntrada.NAlbaran IN (" & WhereIn & ") " &
                              "ORDER BY Proveedores.Nombre,AlbaranesEntrada.Fecha,DetalleAlbaranEntrada.NPedido,DetalleAlbaranEntrada.NConcepto", tb)

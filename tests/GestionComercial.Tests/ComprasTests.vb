@@ -282,6 +282,29 @@ Public Class ComprasTests
         End Try
     End Sub
 
+    ''' <summary>A supplier invoice built from an entry note carries the note's lines (the lines were looked for by the
+    ''' notes' order numbers among the note numbers, so none came).</summary>
+    <Fact>
+    Public Sub UnaFacturaHechaDeUnAlbaranDeEntradaLlevaSusLineas()
+        NuevoArticulo(8209)
+        Dim Pedido = NuevoPedido(8209, 2, 1.5D)
+        Dim Albaran = RecibirPedido(Pedido.NPedido)
+        Dim Albaranes As New DataTable
+        Albaranes.Columns.Add("NAlbaran") : Albaranes.Columns.Add("NPedido")
+        Albaranes.Rows.Add(Albaran.NAlbaran, Pedido.NPedido)
+        Try
+            Dim Factura As New clsFacturaEntrada(Albaranes)
+            Assert.Equal(1, Factura.dtDetalleFactura.Select("NArticulo=8209").Length)
+            Assert.Equal(3D, Factura.Importe)
+        Finally
+            clsAlbaranEntrada.Eliminar(Albaran.NAlbaran)
+            clsPedidoEntrada.Eliminar(Pedido.NPedido)
+            For Each Tabla In {"Articulos", "StockArticulos", "StockUbicacion", "MovimientosArticulos", "MedidasArticulos", "MedidasArticulosPorDefecto"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NArticulo='8209'")
+            Next
+        End Try
+    End Sub
+
     ''' <summary>Terminal de almacén, receipt of two orders of one supplier: all of the first received (Recibir Pendiente),
     ''' nothing of the second. Continuar saves the first order's receipt (the second order, with nothing received, made it
     ''' save none).</summary>
