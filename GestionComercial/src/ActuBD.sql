@@ -1885,6 +1885,7 @@ CREATE TABLE [dbo].[FacturasEntrada] (
 	[Importe] [decimal](18, 4) NULL,
 	[Descuento] [bit] NULL,
 	[IvaXLinea] [bit] NULL,
+	[Valorado] [bit] NULL,
 	[ImporteRecargo] [decimal](18, 4) NULL,
 	[NCuenta] [nvarchar](50) NULL,
 	[GastosPorLinea] [bit] NULL,
