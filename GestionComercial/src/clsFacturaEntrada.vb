@@ -113,9 +113,9 @@ Public Class clsFacturaEntrada
 
                 ConsultaSQL("SELECT DetalleFacturaEntrada.NConcepto,DetalleFacturaEntrada.Origen,DetalleFacturaEntrada.NArticulo,DetalleFacturaEntrada.Referencia," &
                              "DetalleFacturaEntrada.CodBarras,DetalleFacturaEntrada.CodBarras2,DetalleFacturaEntrada.ReferenciaCliente,DetalleFacturaEntrada.CodBarrasCliente," &
-                             "DetalleFacturaEntrada.ReferenciaProveedor,DetalleFacturaEntrada.CodBarrasProveedor,DetalleFacturaEntrada.Concepto,DetalleFacturaEntrada.Color," &
-                             "DetalleFacturaEntrada.Talla,DetalleFacturaEntrada.Cantidad,DetalleFacturaEntrada.NMedida,DetalleFacturaEntrada.CantidadMedida," &
-                             "DetalleFacturaEntrada.Precio,DetalleFacturaEntrada.Dto,DetalleFacturaEntrada.Importe,DetalleFacturaEntrada.TipoIva as NTipoIva,TiposIva.Nombre as NombreTipoIva,DetalleFacturaEntrada.NAlbaran " &
+                             "DetalleFacturaEntrada.ReferenciaProveedor,DetalleFacturaEntrada.CodBarrasProveedor,DetalleFacturaEntrada.Concepto,ISNULL(DetalleFacturaEntrada.Color,'') as Color," &
+                             "ISNULL(DetalleFacturaEntrada.Talla,'') as Talla,ISNULL(DetalleFacturaEntrada.Cantidad,0) as Cantidad,DetalleFacturaEntrada.NMedida,DetalleFacturaEntrada.CantidadMedida," &
+                             "ISNULL(DetalleFacturaEntrada.Precio,0) as Precio,ISNULL(DetalleFacturaEntrada.Dto,0) as Dto,ISNULL(DetalleFacturaEntrada.Importe,0) as Importe,DetalleFacturaEntrada.TipoIva as NTipoIva,TiposIva.Nombre as NombreTipoIva,DetalleFacturaEntrada.NAlbaran " &
                               "FROM DetalleFacturaEntrada  " &
                               "LEFT OUTER JOIN TiposIva ON DetalleFacturaEntrada.TipoIva=TiposIva.NIva " &
                              "WHERE NFactura='" & CodigoFactura & "' " &
