@@ -89,7 +89,7 @@ Public Class clsFacturaEntrada
                 NTipoRetencion = ExtraeCampo(.Item("TipoRetencion"), "", "dd/MM/yy")
                 NombreTipoRetencion = ExtraeCampo(.Item("NombreRetencion"), "<NINGUNO>", "dd/MM/yy")
                 Importe = ExtraeCampo(.Item("Importe"), 0, "dd/MM/yy")
-                DescuentoProntoPago = ExtraeCampo(.Item("DtoPPago"), 0, "dd/MM/yy")
+                DescuentoProntoPago = ExtraeCampo(.Item("Descuento2"), 0, "dd/MM/yy")
                 BaseImponible = ExtraeCampo(.Item("BaseImponible"), 0, "dd/MM/yy")
                 ImporteIva = ExtraeCampo(.Item("ImporteIVA"), 0, "dd/MM/yy")
                 Total = ExtraeCampo(.Item("Total"), 0, "dd/MM/yy")

@@ -305,6 +305,29 @@ Public Class ComprasTests
         End Try
     End Sub
 
+    ''' <summary>A saved supplier invoice of 100 at 21% VAT with a 5% prompt-payment discount.</summary>
+    Private Function FacturaGuardada() As clsFacturaEntrada
+        Dim Factura As New clsFacturaEntrada With {.NProveedor = "000900", .Valorado = True, .DescuentoProntoPago = 5}
+        Factura.dtDetalleFactura.AddDetalleFacturaEntradaRow(1, 0, "", "Servicio", "", "", 4, 25, 0, 0, False, "01", "IVA 21%", 1, "ARTICULO",
+                                                             "", "", "", "", "", "", "", 1, "", "")
+        Dim Mensaje As String = ""
+        Assert.True(Factura.Guardar(Mensaje), Mensaje)
+        Return Factura
+    End Function
+
+    ''' <summary>A saved invoice loads again with its prompt-payment discount (saved in Descuento2, looked for in DtoPPago).</summary>
+    <Fact>
+    Public Sub UnaFacturaDeProveedorSeVuelveACargarConSuDescuentoProntoPago()
+        Dim Factura = FacturaGuardada()
+        Try
+            Dim Cargada As New clsFacturaEntrada(Factura.NFactura)
+            Assert.Equal(5D, Cargada.DescuentoProntoPago)
+            Assert.Equal(95D, Cargada.BaseImponible)
+        Finally
+            clsFacturaEntrada.Eliminar(Factura.NFactura)
+        End Try
+    End Sub
+
     ''' <summary>Terminal de almacén, receipt of two orders of one supplier: all of the first received (Recibir Pendiente),
     ''' nothing of the second. Continuar saves the first order's receipt (the second order, with nothing received, made it
     ''' save none).</summary>
