@@ -410,7 +410,7 @@ Public Class clsFacturaEntrada
                             "Descuento,Descuento2,BaseImponible,IvaXLinea,TipoIVA,ImporteIVA," &
                             "TipoRetencion,ImporteRetencion,ImporteRecargo,Total,CPago,FPago,NCuenta,GastosPorLinea) " &
                             "VALUES ('" & SqlStr(NFactura) & "','" & SqlFecha(Fecha) & "','" & SqlStr(NOperario) & "','" & SqlStr(NProveedor) & "','" & SqlStr(NGasto) & "','" & NTipoOperacion & "','" & SqlStr(NFacturaProveedor) & "','" & IIf(AlbaranMaterial, "True", "False") & "'," & "'" & SqlStr(Observaciones) & "'," &
-                            "'" & IIf(ImprimirObservaciones, 1, 0) & "','" & Replace(IIf(Valorado, Str(Total), "0"), ",", ".") & "','" &
+                            "'" & IIf(ImprimirObservaciones, 1, 0) & "','" & Replace(IIf(Valorado, Str(Importe), "0"), ",", ".") & "','" &
                             IIf(Descuento, 1, 0) & "','" & IIf(Valorado, Str(DescuentoProntoPago), "0") & "','" &
                             IIf(Valorado, Replace(Replace(BaseImponible, ".", ""), ",", "."), "0") & "','" &
                             IIf(IvaXLinea, "1", "0") & "'," & IIf(NTipoIva = "", "null", "'" & SqlStr(NTipoIva) & "'") & ",'" & IIf(Valorado, Str(ImporteIva), "0") & "'," &

@@ -315,6 +315,18 @@ Public Class ComprasTests
         Return Factura
     End Function
 
+    ''' <summary>The invoice's Importe column holds its net amount, as the invoice window writes it and the accounting export
+    ''' reads it (the discount is Importe less the base); the grand total went there.</summary>
+    <Fact>
+    Public Sub UnaFacturaDeProveedorGuardaComoImporteElDeSusLineas()
+        Dim Factura = FacturaGuardada()
+        Try
+            Assert.Equal(100D, CDec(Valor("SELECT Importe FROM FacturasEntrada WHERE NFactura='" & Factura.NFactura & "'")))
+        Finally
+            clsFacturaEntrada.Eliminar(Factura.NFactura)
+        End Try
+    End Sub
+
     ''' <summary>A saved invoice loads again with its prompt-payment discount (saved in Descuento2, looked for in DtoPPago).</summary>
     <Fact>
     Public Sub UnaFacturaDeProveedorSeVuelveACargarConSuDescuentoProntoPago()
