@@ -305,6 +305,17 @@ Public Class ComprasTests
         End Try
     End Sub
 
+    ''' <summary>An invoice with the discount flag set (Descuento) keeps each VAT base at its lines' amount less the
+    ''' prompt-payment discount (the flag, as -1, once took the discount's place and raised the base by 1%).</summary>
+    <Fact>
+    Public Sub ElIndicadorDeDescuentoNoCambiaLaBaseDelIvaDeUnaFacturaDeProveedor()
+        Dim Factura As New clsFacturaEntrada With {.NProveedor = "000900", .Valorado = True, .Descuento = True}
+        Factura.dtDetalleFactura.AddDetalleFacturaEntradaRow(1, 0, "", "Servicio", "", "", 4, 25, 0, 0, False, "01", "IVA 21%", 1, "ARTICULO",
+                                                             "", "", "", "", "", "", "", 1, "", "")
+        Factura.CalcularImportes()
+        Assert.Equal(100D, CDec(Factura.dtIva.Compute("SUM(BaseImponible)", "")))
+    End Sub
+
     ''' <summary>A saved supplier invoice of 100 at 21% VAT with a 5% prompt-payment discount.</summary>
     Private Function FacturaGuardada() As clsFacturaEntrada
         Dim Factura As New clsFacturaEntrada With {.NProveedor = "000900", .Valorado = True, .DescuentoProntoPago = 5}
