@@ -500,7 +500,7 @@ Public Class clsEnvio
                 ImpresionEtiquetas.sendcommand(Texto)
             End If
 
-        Loop Until Cadena Is Nothing
+        Loop Until sr.EndOfStream
         sr.Close()
 
         ImpresionEtiquetas.closeport()

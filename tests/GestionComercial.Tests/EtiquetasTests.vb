@@ -76,6 +76,37 @@ Public Class EtiquetasTests
             File.Delete(Plantilla)
         End Try
     End Sub
+    ''' <summary>A shipping label whose template has a blank line after its variables: the lines after it reach the printer
+    ''' too (the blank line, once its variables were put in, read as the end of the file).</summary>
+    <Fact>
+    Public Sub LaEtiquetaDeBultoConUnaLineaEnBlancoSeEnviaEntera()
+        BaseDatosPruebas.Preparar()
+        Dim Fichero As String = Windows.Forms.Application.StartupPath & "\DatosLocales.xml"
+        Dim Antes As Byte() = File.ReadAllBytes(Fichero)
+        Dim Plantilla = Path.Combine(Path.GetTempPath(), "bulto_" & Guid.NewGuid().ToString("N") & ".prn")
+        File.WriteAllLines(Plantilla, {"N", "V00,10,NEXPEDICION", "", "A20,10,0,3,1,1,N,""^V00""", "P1"})
+        Dim Impresora As New TcpListener(IPAddress.Loopback, 9103)
+        Impresora.Start()
+        Dim Recibido = Threading.Tasks.Task.Run(Function()
+                                                    Using Conexion = Impresora.AcceptTcpClient(), Lector As New StreamReader(Conexion.GetStream(), Text.Encoding.GetEncoding(28591))
+                                                        Return Lector.ReadToEnd()
+                                                    End Using
+                                                End Function)
+        Try
+            Dim Locales As New clsDatosLocales
+            Locales.DatosLocales.ImpresoraEtiquetas(0).Puerto = "COM3"
+            Locales.DatosLocales.ImpresoraEtiquetas(0).RutaEtiquetasEnvio = Plantilla
+            Locales.Guardar()
+            Assert.True(clsEnvio.ImprimirEtiquetaEnvio("Empresa", "B00000000", "900000000", "A-0002", "Cliente", "Calle 1", "28001", "Madrid", "Madrid", "ES",
+                                                       "1", "1", "Transportes", "Calle 2", "28002", "Madrid", "Madrid", "ES", "910000000"))
+            Assert.True(Recibido.Wait(10000))
+            Assert.Equal({"N", "V00,10,NEXPEDICION", "A20,10,0,3,1,1,N,""A-0002""", "P1"}, Recibido.Result.Split({Chr(13)}, StringSplitOptions.RemoveEmptyEntries))
+        Finally
+            Impresora.Stop()
+            File.WriteAllBytes(Fichero, Antes)
+            File.Delete(Plantilla)
+        End Try
+    End Sub
     <Fact>
     Public Sub LaColaDeEtiquetasDeArticulosSeImprimeConSuDiseño()
         BaseDatosPruebas.Preparar()
