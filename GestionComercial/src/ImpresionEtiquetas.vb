@@ -125,13 +125,13 @@ ByVal filename As String) As Long
             Next
 
             ' V lines are sent to the printer too, after substitution. Nothing compares equal to
-            ' "" here, so blank lines and the end-of-file pass send nothing. Each command ends
-            ' with a carriage return.
+            ' "" here, so blank lines (Nothing once Replace has run on them) send nothing. Each
+            ' command ends with a carriage return.
             If line <> "" Then
                 TextoImp = QuitarAcentos(line) & Chr(13)
                 sendcommand(TextoImp)
             End If
-        Loop Until line Is Nothing
+        Loop Until sr.EndOfStream
         sr.Close()
         closeport()
         Return Sigue
@@ -356,7 +356,7 @@ ByVal filename As String) As Long
                 TextoImp = QuitarAcentos(line) & Chr(13)
                 sendcommand(TextoImp)
             End If
-        Loop Until line Is Nothing
+        Loop Until sr.EndOfStream
         sr.Close()
         closeport()
     End Function

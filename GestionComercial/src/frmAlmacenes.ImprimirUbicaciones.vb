@@ -149,8 +149,8 @@ Partial Public Class frmAlmacenes
 
             Try
             Do
-                ' ReadLine returns Nothing at end of file. VB treats Nothing as "" in Left and in
-                ' the <> "" test, so the last pass sends nothing.
+                ' ReadLine returns Nothing for an empty file. VB treats Nothing as "" in Left and in
+                ' the <> "" test, so that pass sends nothing.
                 sLinea = sr.ReadLine
 
                 If Strings.Left(sLinea, 1) = "V" Then
@@ -186,7 +186,7 @@ Partial Public Class frmAlmacenes
                     ' goes to the printer.
                     ImpresionEtiquetas.sendcommand(QuitarAcentos(sLinea) & Chr(13))
                 End If
-            Loop While Not sLinea Is Nothing
+            Loop Until sr.EndOfStream
             Finally
                 sr.Close()
                 ImpresionEtiquetas.closeport()

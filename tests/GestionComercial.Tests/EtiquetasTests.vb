@@ -46,6 +46,32 @@ Public Class EtiquetasTests
         Assert.Contains("B20,70,0,E30,2,4,60,B,""8412345678905""", Lineas)
         Assert.Equal("P1", Lineas.Last())
     End Sub
+    ''' <summary>An article label whose template has a blank line after its variables: the lines after it reach the printer
+    ''' too (the blank line, once its variables were put in, read as the end of the file).</summary>
+    <Fact>
+    Public Sub LaEtiquetaDeArticuloConUnaLineaEnBlancoSeEnviaEntera()
+        BaseDatosPruebas.Preparar()
+        ModuloComun.EjecutaSQL("DELETE FROM PuertoImpresora")
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO PuertoImpresora (Puerto) VALUES ('COM3')"))
+        Dim Plantilla = Path.Combine(Path.GetTempPath(), "etiqueta_" & Guid.NewGuid().ToString("N") & ".prn")
+        File.WriteAllLines(Plantilla, {"N", "V00,15,REFERENCIA", "", "A20,10,0,3,1,1,N,""^V00""", "P1"})
+        Dim Impresora As New TcpListener(IPAddress.Loopback, 9103)
+        Impresora.Start()
+        Dim Recibido = Threading.Tasks.Task.Run(Function()
+                                                    Using Conexion = Impresora.AcceptTcpClient(), Lector As New StreamReader(Conexion.GetStream(), Text.Encoding.GetEncoding(28591))
+                                                        Return Lector.ReadToEnd()
+                                                    End Using
+                                                End Function)
+        Try
+            Assert.True(CBool(Invocar("ImprimirEtiquetaSinTallaColor", "92001", "Camisas", "Marca", "Camisa", "Calidad", "RP-1", "CAM-01",
+                                      "10,00", "12,10", "IVA 21%", Plantilla, "8412345678905")))
+            Assert.True(Recibido.Wait(10000))
+            Assert.Equal({"N", "V00,15,REFERENCIA", "A20,10,0,3,1,1,N,""CAM-01""", "P1"}, Recibido.Result.Split({Chr(13)}, StringSplitOptions.RemoveEmptyEntries))
+        Finally
+            Impresora.Stop()
+            File.Delete(Plantilla)
+        End Try
+    End Sub
     <Fact>
     Public Sub LaEtiquetaDeBultoImpresaDaExito()
         BaseDatosPruebas.Preparar()
