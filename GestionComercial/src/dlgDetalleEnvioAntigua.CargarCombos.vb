@@ -119,7 +119,7 @@ Partial Public Class dlgDetalleEnvioAntigua
         ConsultaSQL("SELECT * FROM Poblaciones WHERE NPais='" & Replace(Microsoft.VisualBasic.Right(cbPais.Text, 3), "'", "''") & "' AND NProvincia='" & Replace(Microsoft.VisualBasic.Right(cbProvincia.Text, 2), "'", "''") & "' ORDER BY Nombre", ds)
         cbPoblacion.Items.Add("<NINGUNO>")
         For Each row In ds.Tables(0).Rows
-            cbPoblacion.Items.Add(row.Item("Nombre") + " - " + row.Item("CPostal") + " - " + row.Item("Codigo"))
+            cbPoblacion.Items.Add(row.Item("Nombre") & " - " & row.Item("CPostal") & " - " & row.Item("Codigo"))
         Next row
         cbPoblacion.SelectedIndex = 0
         cbPoblacion.EndUpdate()

@@ -355,7 +355,7 @@ Partial Public Class dlgEstadisticas
         For Each dr_aux In Tabla_aux.Tables(0).Rows
             ' The code stays last so Right() can extract it; the postcode is shown only for
             ' display.
-            cbPoblacion2.Items.Add(dr_aux.Item("Nombre") + " - " + dr_aux.Item("CPostal") + " - " + dr_aux.Item("Codigo"))
+            cbPoblacion2.Items.Add(dr_aux.Item("Nombre") & " - " & dr_aux.Item("CPostal") & " - " & dr_aux.Item("Codigo"))
         Next
         cbPoblacion2.SelectedIndex = 0
         cbPoblacion2.EndUpdate()

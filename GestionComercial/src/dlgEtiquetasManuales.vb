@@ -296,7 +296,7 @@ Public Class dlgEtiquetasManuales
         cbPoblacion.Items.Add("<NINGUNO>")
 
         For Each fila As DataRow In dsDatos.Tables(0).Rows
-            cbPoblacion.Items.Add(fila.Item("Nombre") + " - " + fila.Item("CPostal") + " - " + fila.Item("Codigo"))
+            cbPoblacion.Items.Add(fila.Item("Nombre") & " - " & fila.Item("CPostal") & " - " & fila.Item("Codigo"))
         Next
 
         cbPoblacion.SelectedIndex = 0

@@ -262,7 +262,7 @@ Public Class dlgFiltroClientes
                     "' AND NProvincia='" + Replace(Microsoft.VisualBasic.Right(cbProvincia.Text, 2), "'", "''") + "' ORDER BY Nombre", dsContador)
         cbPoblacion.Items.Add("<NINGUNO>")
         For Each drContador In dsContador.Tables(0).Rows
-            cbPoblacion.Items.Add(drContador("Nombre") + " - " + drContador("CPostal") + " - " + drContador("Codigo"))
+            cbPoblacion.Items.Add(drContador("Nombre") & " - " & drContador("CPostal") & " - " & drContador("Codigo"))
         Next
 
         cbPoblacion.SelectedIndex = 0

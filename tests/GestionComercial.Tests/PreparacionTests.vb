@@ -489,6 +489,17 @@ Public Class PreparacionTests
         Assert.Equal(1, Envio.Bultos)
     End Sub
 
+    ''' <summary>dlgDetalleEnvioAntigua: choosing a province that has towns lists them (the town's numeric code was added to the
+    ''' item's text with +, which threw InvalidCastException).</summary>
+    <Fact>
+    Public Sub AlElegirLaProvinciaDeUnEnvioSeListanSusPoblaciones()
+        Using d = Abrir(New dlgDetalleEnvioAntigua)
+            Elegir(d, "cbPais", "ESPAÑA - 001")
+            Elegir(d, "cbProvincia", "ALBACETE - 02")
+            Assert.Contains("ALBACETE - 02001 - 2", d.cbPoblacion.Items.Cast(Of String)())
+        End Using
+    End Sub
+
     ''' <summary>dlgValidacionUnidades finishing 4 units of a composite article in the office: 4 typed on one state and placed at
     ''' 01-1-1-1, 1 on the other, then the first quantity emptied: only the 1 unit is validated (emptying the cell threw, and the
     ''' 4 units still went out at the location chosen for them).</summary>
