@@ -202,13 +202,16 @@ Partial Public Class dlgDetalleEnvioAntigua
         End If
 
         ' Saving rewrites the whole shipment: the header and all package rows are deleted and
-        ' inserted again under the same code. All validation above runs first, so a rejected save
-        ' leaves the stored shipment as it was.
-        EjecutaSQL("DELETE Envios WHERE NEnvio='" & TextoSQL(Me.lbCodigo.Text) & "'", True, Nothing, Nothing)
+        ' inserted again under the same code, in one transaction. All validation above runs first,
+        ' and a statement that fails undoes the others, so a rejected save leaves the stored
+        ' shipment as it was.
+        Dim Tran As SqlTransaction, Error1 As String
+        IniciaTransaccion(Conexion, Tran)
+        Error1 = EjecutaSQLTransaccion("DELETE Envios WHERE NEnvio='" & TextoSQL(Me.lbCodigo.Text) & "'", Tran)
 
 
         'Borrar los datos que hubiera en la tabla de lineas para este codigo de pedido
-        EjecutaSQL("DELETE DetalleBultos WHERE NEnvio='" & TextoSQL(Me.lbCodigo.Text) & "'", True, Nothing, Nothing)
+        If Error1 = "" Then Error1 = EjecutaSQLTransaccion("DELETE DetalleBultos WHERE NEnvio='" & TextoSQL(Me.lbCodigo.Text) & "'", Tran)
 
         For lin As Integer = 0 To Tabla.Rows.Count - 1
 
@@ -216,8 +219,8 @@ Partial Public Class dlgDetalleEnvioAntigua
             ' columns map as 1 Cantidad, 2 Ancho, 3 Hondo, 4 Largo, 5 metrosCub, 6 kilos, 7
             ' descripcion, 8 TipoBulto. Commas become dots so decimal values typed with a comma
             ' are stored as numbers.
-            EjecutaSQL("INSERT INTO DetalleBultos (NEnvio,NBulto,Cantidad,TipoBulto,descripcion,Ancho,Hondo,Largo,metrosCub,kilos) VALUES ('" & _
-                 TextoSQL(Me.lbCodigo.Text) & "','" & lin & "','" & TextoSQL(Replace(ExtraeCampo(Tabla.Rows(lin).Cells(1).Value, 0, "dd/MM/yy"), ",", ".")) & "','" & TextoSQL(Replace(Tabla.Rows(lin).Cells(8).Value, ",", ".")) & "','" & TextoSQL(Tabla.Rows(lin).Cells(7).Value) & "','" & TextoSQL(Replace(ExtraeCampo(Tabla.Rows(lin).Cells(2).Value, 0, "dd/MM/yy"), ",", ".")) & "','" & TextoSQL(Replace(ExtraeCampo(Tabla.Rows(lin).Cells(3).Value, 0, "dd/MM/yy"), ",", ".")) & "','" & TextoSQL(Replace(ExtraeCampo(Tabla.Rows(lin).Cells(4).Value, 0, "dd/MM/yy"), ",", ".")) & "','" & TextoSQL(Replace(ExtraeCampo(Tabla.Rows(lin).Cells(5).Value, 0, "dd/MM/yy"), ",", ".")) & "','" & TextoSQL(Replace(ExtraeCampo(Tabla.Rows(lin).Cells(6).Value, 0, "dd/MM/yy"), ",", ".")) & "')", True, Nothing, Nothing)
+            If Error1 = "" Then Error1 = EjecutaSQLTransaccion("INSERT INTO DetalleBultos (NEnvio,NBulto,Cantidad,TipoBulto,descripcion,Ancho,Hondo,Largo,metrosCub,kilos) VALUES ('" & _
+                 TextoSQL(Me.lbCodigo.Text) & "','" & lin & "','" & TextoSQL(Replace(ExtraeCampo(Tabla.Rows(lin).Cells(1).Value, 0, "dd/MM/yy"), ",", ".")) & "','" & TextoSQL(Replace(Tabla.Rows(lin).Cells(8).Value, ",", ".")) & "','" & TextoSQL(Tabla.Rows(lin).Cells(7).Value) & "','" & TextoSQL(Replace(ExtraeCampo(Tabla.Rows(lin).Cells(2).Value, 0, "dd/MM/yy"), ",", ".")) & "','" & TextoSQL(Replace(ExtraeCampo(Tabla.Rows(lin).Cells(3).Value, 0, "dd/MM/yy"), ",", ".")) & "','" & TextoSQL(Replace(ExtraeCampo(Tabla.Rows(lin).Cells(4).Value, 0, "dd/MM/yy"), ",", ".")) & "','" & TextoSQL(Replace(ExtraeCampo(Tabla.Rows(lin).Cells(5).Value, 0, "dd/MM/yy"), ",", ".")) & "','" & TextoSQL(Replace(ExtraeCampo(Tabla.Rows(lin).Cells(6).Value, 0, "dd/MM/yy"), ",", ".")) & "')", Tran)
 
         Next
 
@@ -230,7 +233,15 @@ Partial Public Class dlgDetalleEnvioAntigua
            TextoSQL(Me.lbEstado.Text) & "','" & TextoSQL(Me.cbDirecciones.Text) & "','" & TextoSQL(Me.txtDestinatario.Text) & "'," & poblacion & "," & provincia & "," & pais & ",'" & TextoSQL(Me.txtCodPostal.Text) & "'," & _
            "'" & TextoSQL(Replace(Me.txtPrecioCoste.Text, ",", ".")) & "','" & TextoSQL(Replace(Me.txtPrecioVenta.Text, ",", ".")) & "','" & TextoSQL(Me.txtObservaciones.Text) & "')"
 
-        EjecutaSQL(s, True, Nothing, Nothing)
+        If Error1 = "" Then Error1 = EjecutaSQLTransaccion(s, Tran)
+        If Error1 = "" Then
+            Tran.Commit()
+            Conexion.Close()
+        Else
+            Conexion.Close()
+            MsgBox("Error guardando el envío. No se ha realizado ningún cambio en la base de datos" & vbNewLine & "Detalle del error: " & Error1, MsgBoxStyle.Information)
+            Exit Sub
+        End If
         NEnvio = Me.lbCodigo.Text
         Habilitar(False)
         Bloquear(False)
