@@ -237,9 +237,10 @@ Partial Public Class dlgImportarVentasTPV
             '' Si no tiene cliente llevamos la forma de pago.
             If NCliente.Trim = "" Then
                 ' 1 is passed as the fallback for a missing payment type, so such tickets go to
-                ' the cash customer. Only the values 1 and 2 are mapped.
+                ' the cash customer. Card (2) goes to the card customer; any other payment type,
+                ' as a missing one, to the cash customer.
                 Select Case ExtraeCampo(dr.Item("FormaPago"), 1, "dd/MM/yy")
-                    Case 1
+                    Case Is <> 2
                         NCliente = lbClienteContado.Tag
                     Case 2
                         NCliente = lbClienteTarjeta.Tag

@@ -101,6 +101,33 @@ Public Class TPVTests
     End Sub
 
     <Fact>
+    Public Sub UnTicketSinClientePagadoDeOtraFormaVaAlClienteDeContado()
+        ' A third ticket of the day, without customer, paid neither cash (1) nor card (2).
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('009001', 'VENTAS CONTADO', 'VENTAS CONTADO', '01', 1, 1, 0)")
+        ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente, Nombre, NombreComercial, NIVA, NTarifa, VentasContado, VentasTarjeta) VALUES ('009002', 'VENTAS TARJETA', 'VENTAS TARJETA', '01', 1, 0, 1)")
+        Dim TPV As New SqlConnection(Cadena("TPV"))
+        ModuloComun.EjecutaSQL("INSERT INTO CabTicket (NTicket, Fecha_Hora, Cliente, Vendedor, TotalSinDescuento, Descuento, Total) VALUES ('T2601000003', '01/12/2026 12:00:00', NULL, '1', 12.1, 0, 12.1)", TPV)
+        ModuloComun.EjecutaSQL("INSERT INTO Tickets (NTicket, Linea, CodArticulo, Concepto, Cantidad, PVP, ValorIva, Cobrar) VALUES ('T2601000003', 1, 'A2', 'Gorra', 1, 12.1, 21, 1)", TPV)
+        ModuloComun.EjecutaSQL("INSERT INTO Movimientos (Ticket, Pago, Importe) VALUES ('T2601000003', 3, 12.1)", TPV)
+        Try
+            Assert.Contains("Los Tickets han sido exportados correctamente", Importar())
+            Assert.Equal(9001, CInt(Valor("SELECT Albaranes.NCliente FROM Albaranes INNER JOIN TICKETS ON TICKETS.Albaran=Albaranes.NAlbaran WHERE TICKETS.SERIE='T' AND TICKETS.NUMERO=3")))
+        Finally
+            For Each Tabla In {"CabTicket", "Tickets"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NTicket='T2601000003'", TPV)
+            Next
+            ModuloComun.EjecutaSQL("DELETE FROM Movimientos WHERE Ticket='T2601000003'", TPV)
+            TPV.Dispose()
+            For Each Tabla In {"DetalleAlbaranUbicaciones", "DetalleAlbaran", "IvaAlbaran", "VencimientosAlbaranes", "Albaranes"}
+                ModuloComun.EjecutaSQL("DELETE FROM " & Tabla & " WHERE NAlbaran IN (SELECT Albaran FROM TICKETS)")
+            Next
+            ModuloComun.EjecutaSQL("DELETE FROM MovimientosArticulos WHERE NDocumento IN (SELECT Albaran FROM TICKETS)")
+            ModuloComun.EjecutaSQL("DELETE FROM TICKETS")
+            ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE NCliente IN ('009001','009002')")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub UnaSerieDeDosLetrasSigueSuNumeracionDeAlbaranes()
         ' Series AB already has its delivery note 7 of this year: the day's two tickets become notes 8 and 9.
         Dim Prefijo As String = "AB" & Format(Now, "yy")
