@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Lists paid online-shop orders not yet in Pedidos and imports the checked ones. dtPedidos and
-''' dtDetallePed live as long as the form, so rows from every import run stay in them.
+''' dtDetallePed live as long as the form and hold the rows of the order being imported.
 ''' </summary>
 Public Class dlgPedidos
 
@@ -342,6 +342,10 @@ Public Class dlgPedidos
             Dim totalPedido As Double = TextoNumerico(CStr(dgfila.Cells(cTotal.Name).Tag), "0", -1, False)
             totalPedido = totalPedido / (1 + (iva / 100))
             Dim CodigoPed As String = AsignarCodigo(cbSerie.Text, dgfila.Cells(cFecha.Name).Value)
+            ' An earlier order left unsaved (no lines, or its save failed) did not use its code, so
+            ' this order has it again: its rows go, or they would be this order's header and lines.
+            dtPedidos.Clear()
+            dtDetallePed.Clear()
 
             dtPedidos.AddPedidosWebRow(CodigoPed, dgfila.Cells(cCliente.Name).Value, dgfila.Cells(cFecha.Name).Value, NuevoCod, Nothing, "", dgfila.Cells(cIdPedido.Name).Value, dgfila.Cells(cIdPedido.Name).Value, totalPedido)
 
@@ -359,8 +363,7 @@ Public Class dlgPedidos
 
             Dim DvTodos As DataView
             Dim DvTodosDet As DataView
-            ' The form-level tables hold rows from earlier orders too, so this filter picks out
-            ' the rows of this order by its code.
+            ' The form-level tables hold only this order's rows, all with its code.
             DvTodos = New DataView(dtPedidos, "NPedido='" & CodigoPed & "'", "", DataViewRowState.CurrentRows)
             If DvTodos.ToTable.Rows.Count > 0 Then
               DvTodosDet = New DataView(dtDetallePed, "NPedido='" & CodigoPed & "'", "", DataViewRowState.CurrentRows)

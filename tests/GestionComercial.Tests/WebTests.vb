@@ -95,6 +95,30 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub UnPedidoDeLaTiendaSinLineasNoSeLlevaElSiguiente()
+        ' Two more paid orders of the shop's customer: 3 with no lines nor shipping (not saved), then 4 with a line (written
+        ' on the connection that the WEB mode's window opens).
+        ModuloComun.EjecutaSQL("UPDATE Tarifas SET TarifaWeb=1 WHERE NTarifa=1")
+        Abrir(New dlgInicio).Dispose()
+        ModuloComun.EjecutaMySQL("INSERT INTO ps_orders (id_order, id_customer, id_address_invoice, payment, total_paid, total_shipping, valid, date_add) VALUES (3, 1, 1, 'Transferencia', 0, 0, 1, '2026-12-03 10:00:00')")
+        ModuloComun.EjecutaMySQL("INSERT INTO ps_orders (id_order, id_customer, id_address_invoice, payment, total_paid, total_shipping, valid, date_add) VALUES (4, 1, 1, 'Transferencia', 20.66, 0, 1, '2026-12-04 10:00:00')")
+        ModuloComun.EjecutaMySQL("INSERT INTO ps_order_detail (id_order, product_id, product_name, product_quantity, product_price) VALUES (4, 1, 'Artículo de prueba', 2, 10.33)")
+        Try
+            Dim Listados As List(Of String) = Nothing
+            ImportarPedidosWeb(Listados)
+            Assert.Equal({"1", "3", "4"}, Listados.ToArray())
+            ' Order 4 is saved as itself, not under the header that order 3 left unsaved.
+            Dim Pedidos As New DataTable
+            ModuloComun.ConsultaSQL("SELECT IdPedidoWeb FROM Pedidos WHERE IdPedidoWeb IN (3, 4)", Pedidos)
+            Assert.Equal({4}, Pedidos.Rows.Cast(Of DataRow).Select(Function(f) CInt(f(0))).ToArray())
+        Finally
+            EliminarPedidos("IdPedidoWeb IN (1, 3, 4)")
+            ModuloComun.EjecutaMySQL("DELETE FROM ps_order_detail WHERE id_order=4")
+            ModuloComun.EjecutaMySQL("DELETE FROM ps_orders WHERE id_order IN (3, 4)")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SinTarifaWebNoSeImportaNingunPedido()
         ModuloComun.EjecutaSQL("UPDATE Tarifas SET TarifaWeb=0")
         Dim Listados As List(Of String) = Nothing
