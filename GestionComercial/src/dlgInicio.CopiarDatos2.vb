@@ -32,7 +32,9 @@ Partial Public Class dlgInicio
             '--Carga de Subfamilias
             Dim DtSubfamilias As DataSet
             ' A subcategory id is the shifted family number followed by the subfamily number as
-            ' text. Example: family 4 becomes 5, and with subfamily 12 the id is '512'.
+            ' three-digit text, so with subfamilies up to 999 and families below 2000 it is never
+            ' another family's or subfamily's id. Example: family 4 becomes 5, and with subfamily
+            ' 12 the id is '5012'; family 1 with subfamily 1 gives '2001', apart from family 20's '21'.
             ConsultaSQL("Select  [NFamilia]+1 AS NFamilia,[NSubfamilia],[Nombre],[ManoObra],[Observaciones] ,[Referencia],[MetaDescripcion] ,[MetaKeywords],[MetaTitulo] from Subfamilias", DtSubfamilias)
 
             '--Carga de Artículos segun los que esten con exportar a tienda web
@@ -124,9 +126,9 @@ Partial Public Class dlgInicio
                     categoria = ""
                     ' The default category is family+subfamily when the subfamily is neither empty
                     ' nor "0", otherwise the family alone. Example: shifted family 3 with
-                    ' subfamily 7 gives '37'.
+                    ' subfamily 7 gives '3007'.
                     If CStr(ExtraeCampo(DtRow("NSubFamilia"), "", "dd/MM/yy")) <> "0" And CStr(ExtraeCampo(DtRow("NSubFamilia"), "", "dd/MM/yy")) <> "" Then
-                        categoria = ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy") & ExtraeCampo(DtRow("NSubFamilia"), "", "dd/MM/yy")
+                        categoria = ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy") & CStr(ExtraeCampo(DtRow("NSubFamilia"), "", "dd/MM/yy")).PadLeft(3, "0"c)
                     Else
                         categoria = ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy")
                     End If
@@ -212,7 +214,7 @@ Partial Public Class dlgInicio
                 For Each DtRow In dtArticulos.Tables(0).Rows
                     categoria = ""
                     If CStr(ExtraeCampo(DtRow("NSubFamilia"), "", "dd/MM/yy")) <> "0" And CStr(ExtraeCampo(DtRow("NSubFamilia"), "", "dd/MM/yy")) <> "" Then
-                        categoria = ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy") & ExtraeCampo(DtRow("NSubFamilia"), "", "dd/MM/yy")
+                        categoria = ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy") & CStr(ExtraeCampo(DtRow("NSubFamilia"), "", "dd/MM/yy")).PadLeft(3, "0"c)
                     Else
                         categoria = ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy")
                     End If
@@ -230,7 +232,7 @@ Partial Public Class dlgInicio
                         ' For the extra categories, family "0" also falls back to the family
                         ' alone. A null subfamily is read as 0.
                         If CStr(ExtraeCampo(Dtr("NFamilia"), "", "dd/MM/yy")) <> "0" And CStr(ExtraeCampo(Dtr("NSubFamilia"), 0, "dd/MM/yy")) <> "0" Then
-                            categoria = ExtraeCampo(Dtr("NFamilia"), "", "dd/MM/yy") & ExtraeCampo(Dtr("NSubFamilia"), "", "dd/MM/yy")
+                            categoria = ExtraeCampo(Dtr("NFamilia"), "", "dd/MM/yy") & CStr(ExtraeCampo(Dtr("NSubFamilia"), "", "dd/MM/yy")).PadLeft(3, "0"c)
                         Else
                             categoria = ExtraeCampo(Dtr("NFamilia"), "", "dd/MM/yy")
                         End If
@@ -707,7 +709,7 @@ Partial Public Class dlgInicio
                     Dim NumTÁ As Integer = 0
                     For Each DtrFam As DataRow In DvFamilias.ToTable.Rows
                         sw.WriteLine("(" & _
-                             "'" & ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy") & ExtraeCampo(DtrFam("NSubFamilia"), "", "dd/MM/yy") & "','" & _
+                             "'" & ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy") & CStr(ExtraeCampo(DtrFam("NSubFamilia"), "", "dd/MM/yy")).PadLeft(3, "0"c) & "','" & _
                              ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy") & "','" & _
                                "1" & "','" & _
                             Tab & "','" & _
@@ -787,7 +789,7 @@ Partial Public Class dlgInicio
 
                     For Each DtrFam As DataRow In DvFamilias.ToTable.Rows
                         sw.WriteLine("(" & _
-                            "'" & ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy") & ExtraeCampo(DtrFam("NSubFamilia"), "", "dd/MM/yy") & "','" & _
+                            "'" & ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy") & CStr(ExtraeCampo(DtrFam("NSubFamilia"), "", "dd/MM/yy")).PadLeft(3, "0"c) & "','" & _
                             "1" & "'" & _
                         ")" & ",")
 
@@ -834,7 +836,7 @@ Partial Public Class dlgInicio
 
                     For Each DtrFam As DataRow In DvFamilias.ToTable.Rows
                         sw.WriteLine("(" & _
-                            "'" & ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy") & ExtraeCampo(DtrFam("NSubFamilia"), "", "dd/MM/yy") & "','" & _
+                            "'" & ExtraeCampo(DtRow("NFamilia"), "", "dd/MM/yy") & CStr(ExtraeCampo(DtrFam("NSubFamilia"), "", "dd/MM/yy")).PadLeft(3, "0"c) & "','" & _
                             "3" & "','" & ExtraeCampo(DtrFam("Nombre"), "", "dd/MM/yy").Replace("'", "''") & "','" & ExtraeCampo(DtrFam("Nombre"), "", "dd/MM/yy").Replace("'", "''") & "','" & CadenaFormatoUrl(CStr(ExtraeCampo(DtrFam("Nombre"), "", "dd/MM/yy")).Replace(" ", "-").Replace("'", "''").Replace(".", "").Replace("+", "")) & "','" & ExtraeCampo(DtrFam("MetaTitulo"), "", "dd/MM/yy").Replace("'", "''") & "','" & ExtraeCampo(DtrFam("MetaKeywords"), "", "dd/MM/yy").Replace("'", "''") & "','" & ExtraeCampo(DtrFam("MetaDescripcion"), "", "dd/MM/yy").Replace("'", "''") & "'" & _
                         ")" & ",")
 

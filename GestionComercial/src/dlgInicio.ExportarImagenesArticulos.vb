@@ -137,7 +137,7 @@ Partial Public Class dlgInicio
 
         Dim NFamilia As Integer
         Dim NMarca As Integer
-        Dim NSubFamilia As Integer
+        Dim NSubFamilia As String
 
         Dim NContadorItems As Long = 0
 
@@ -345,7 +345,7 @@ Partial Public Class dlgInicio
         For Each rw As DataRow In tbImagenes3.Rows
 
             NFamilia = ExtraeCampo(rw.Item("NFamilia"), 0, "dd/MM/yy")
-            NSubFamilia = ExtraeCampo(rw.Item("NSubfamilia"), 0, "dd/MM/yy")
+            NSubFamilia = CInt(ExtraeCampo(rw.Item("NSubfamilia"), 0, "dd/MM/yy")).ToString("000")
 
             Imagen = CargarImagenDesdeArray(rw.Item("Imagen"))
 
@@ -356,9 +356,9 @@ Partial Public Class dlgInicio
             Dim TP1S As Image = AdaptarTamañoImagenFijo(Imagen, 80, 80)
             Dim TBMS As Image = AdaptarTamañoImagenFijo(Imagen, 45, 45)
 
-            ' Family and subfamily numbers are joined with no separator, so names can coincide.
-            ' Shifted family 2 with subfamily 3 gives c\23.jpg, the same name the family loop
-            ' writes for shifted family 23.
+            ' The shifted family number is followed by the subfamily number in three digits, as
+            ' the subfamily's category id. Shifted family 2 with subfamily 3 gives c\2003.jpg,
+            ' apart from the c\23.jpg the family loop writes for shifted family 23.
             GuardarImagenArchivo(ACF, carpeta & "\c\" & NFamilia & NSubFamilia & ".jpg", Imaging.ImageFormat.Jpeg)
             GuardarImagenArchivo(INF, carpeta & "\c\" & NFamilia & NSubFamilia & "-category.jpg", Imaging.ImageFormat.Jpeg)
             GuardarImagenArchivo(PBF, carpeta & "\c\" & NFamilia & NSubFamilia & "-large.jpg", Imaging.ImageFormat.Jpeg)

@@ -158,7 +158,7 @@ Partial Public Class dlgInicio
         ' as c\5.jpg.
         ConsultaSQL("Select  ImagenesFamilias.NFamilia + 1 as NFamilia, Imagen from ImagenesFamilias ORDER BY NFamilia ", DtImagenesFam, -1)
         Dim NFamilia As Integer
-        Dim NSubFamilia As Integer
+        Dim NSubFamilia As String
         Dim NMarca As Integer
 
         NContadorItems = 0
@@ -206,15 +206,15 @@ Partial Public Class dlgInicio
         System.Windows.Forms.Application.DoEvents()
         For Each FilaImagen In DtImagenesSub.Rows
             NFamilia = ExtraeCampo(FilaImagen("NFamilia"), 0, "dd/MM/yy")
-            NSubFamilia = ExtraeCampo(FilaImagen("NSubfamilia"), 0, "dd/MM/yy")
+            NSubFamilia = CInt(ExtraeCampo(FilaImagen("NSubfamilia"), 0, "dd/MM/yy")).ToString("000")
             Imagen = CargarImagenDesdeArray(FilaImagen("Imagen"))
             Imagen250 = AdaptarTamañoImagenFijo(Imagen, 537, 192)
             Imagen250ImagenAviso = AdaptarTamañoImagenFijo(Imagen, 500, 150)
             Imagen400 = AdaptarTamañoImagenFijo(Imagen, 300, 300)
             Imagen80 = AdaptarTamañoImagenFijo(Imagen, 80, 80)
             Imagen50 = AdaptarTamañoImagenFijo(Imagen, 45, 45)
-            ' The shifted family number and the subfamily number are joined with no separator.
-            ' Family 0, subfamily 12 becomes c\112.jpg.
+            ' The shifted family number is followed by the subfamily number in three digits, as
+            ' the subfamily's category id. Family 0, subfamily 12 becomes c\1012.jpg.
             GuardarImagenArchivo(Imagen250, PathImagenesPrincipales & "\c\" & NFamilia & NSubFamilia & ".jpg", Imaging.ImageFormat.Jpeg)
             GuardarImagenArchivo(Imagen250ImagenAviso, PathImagenesPrincipales & "\c\" & NFamilia & NSubFamilia & "-category.jpg", Imaging.ImageFormat.Jpeg)
             GuardarImagenArchivo(Imagen400, PathImagenesPrincipales & "\c\" & NFamilia & NSubFamilia & "-large.jpg", Imaging.ImageFormat.Jpeg)

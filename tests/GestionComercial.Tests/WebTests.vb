@@ -254,6 +254,53 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub CadaSubfamiliaTieneSuCategoriaEnLaTienda()
+        ' Family 961 (962 in the shop, whose category 1 is the root) with its subfamily 1, and family 9620 (9621 in the
+        ' shop): an article in each.
+        ModuloComun.EjecutaSQL("INSERT INTO Familias (NFamilia, Nombre) VALUES ('961', 'Ropa')")
+        ModuloComun.EjecutaSQL("INSERT INTO Familias (NFamilia, Nombre) VALUES ('9620', 'Calzado')")
+        ModuloComun.EjecutaSQL("INSERT INTO Subfamilias (NFamilia, NSubfamilia, Nombre) VALUES ('961', '1', 'Camisas')")
+        ModuloComun.EjecutaSQL("INSERT INTO Articulos (NArticulo, Nombre, Referencia, NFamilia, NSubfamilia, NIVA, ExportarAWEB, FechaCreacion, FechaModificacion) VALUES (9905, 'Camisa', 'W-5', '961', '1', '01', 1, GETDATE(), GETDATE())")
+        ModuloComun.EjecutaSQL("INSERT INTO Articulos (NArticulo, Nombre, Referencia, NFamilia, NIVA, ExportarAWEB, FechaCreacion, FechaModificacion) VALUES (9906, 'Bota', 'W-6', '9620', '01', 1, GETDATE(), GETDATE())")
+        Dim Clave As RegistryKey = Registry.LocalMachine.CreateSubKey("SOFTWARE\\Quavoria Technology\\GestionComercial\\MySQL")
+        Dim Fichero As String = IO.Path.Combine(CarpetaTemporal("web"), "tienda.sql")
+        Try
+            ' Straight into the shop: each article's category is named after its subfamily or family.
+            Using Respuestas As New Avisos(DialogResult.Yes)
+                Dim Inicio = Abrir(New dlgInicio)
+                Miembro(Of Button)(Inicio, "btnArticulos").PerformClick()
+                Inicio.Dispose()
+            End Using
+            Dim Tienda As DataSet = Nothing
+            ModuloComun.ConsultaMySQL("SELECT DISTINCT id_product, name FROM ps_product INNER JOIN ps_category_lang ON id_category=id_category_default WHERE id_product IN (9905, 9906) ORDER BY id_product", Tienda)
+            Assert.Equal({"Camisas", "Calzado"}, Tienda.Tables(0).Rows.Cast(Of DataRow).Select(Function(f) CStr(f("name"))).ToArray())
+            ' The shop's script: each article's first category row.
+            Clave.SetValue("ExportacionFichero", "1")
+            Using Respuestas As New Avisos(DialogResult.Yes)
+                Dim Inicio = Abrir(New dlgInicio)
+                GuardarComo(Miembro(Of SaveFileDialog)(Inicio, "Guardar"), Fichero, Sub() Miembro(Of Button)(Inicio, "btnArticulos").PerformClick())
+                Inicio.Dispose()
+            End Using
+            Dim Lineas = IO.File.ReadAllLines(Fichero, Text.Encoding.Default)
+            Dim Categoria = Function(NArticulo As String) Lineas.Single(Function(l) l.EndsWith("','" & NArticulo & "','0'),")).Split("'"c)(1)
+            Assert.NotEqual(Categoria("9905"), Categoria("9906"))
+        Finally
+            Clave.SetValue("ExportacionFichero", "0")
+            Clave.Close()
+            For Each Tabla In {"ps_product", "ps_product_lang", "ps_category_product", "ps_search_index", "ps_specific_price"}
+                ModuloComun.EjecutaMySQL("DELETE FROM " & Tabla & " WHERE id_product IN (9905, 9906)")
+            Next
+            For Each Tabla In {"ps_category", "ps_category_lang", "ps_category_group"}
+                ModuloComun.EjecutaMySQL("DELETE FROM " & Tabla & " WHERE id_category IN (962, 9621, 962001)")
+            Next
+            ModuloComun.EjecutaSQL("DELETE FROM Articulos WHERE NArticulo IN (9905, 9906)")
+            ModuloComun.EjecutaSQL("DELETE FROM Subfamilias WHERE NFamilia='961'")
+            ModuloComun.EjecutaSQL("DELETE FROM Familias WHERE NFamilia IN ('961', '9620')")
+            ModuloComun.EjecutaSQL("DELETE FROM ActualizacionWeb")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LaConexionConLaTiendaSeCompruebaAlAceptarSuConfiguracion()
         Dim Dialogo = Abrir(New dlgConfigMySQL)
         Using Respuestas As New Avisos()
