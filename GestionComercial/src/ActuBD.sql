@@ -2663,7 +2663,7 @@ CREATE TABLE [dbo].[PermisosMenuPDA] (
 GO
 CREATE TABLE [dbo].[Poblaciones] (
 	[Nombre] [nvarchar](100) NULL,
-	[Codigo] [int] NULL,
+	[Codigo] [nvarchar](10) NULL,
 	[NPais] [nvarchar](10) NULL,
 	[NProvincia] [nvarchar](10) NULL,
 	[CPostal] [nvarchar](10) NULL,
@@ -4548,7 +4548,7 @@ INSERT INTO [MenuPDA] ([ID], [Texto], [Orden], [Formulario], [IDImagen]) VALUES 
 GO
 INSERT INTO [PermisosMenuPDA] ([IDMenu], [Permiso]) VALUES (2, 31)
 GO
-INSERT INTO [DatosEmpresa] ([Nombre], [Cif], [Direccion], [CPostal], [Poblacion], [Provincia], [Pais], [NPais], [NProvincia], [NPoblacion], [Telefono], [Texto], [PieFactura], [NombreComercialCliente]) VALUES (N'EMPRESA DEMO', N'B00000000', N'CALLE MAYOR 1', N'28001', N'MADRID', N'MADRID', N'ESPAÑA', N'001', N'28', N'28', N'910000000', N'', N'', 0)
+INSERT INTO [DatosEmpresa] ([Nombre], [Cif], [Direccion], [CPostal], [Poblacion], [Provincia], [Pais], [NPais], [NProvincia], [NPoblacion], [Telefono], [Texto], [PieFactura], [NombreComercialCliente]) VALUES (N'EMPRESA DEMO', N'B00000000', N'CALLE MAYOR 1', N'28001', N'MADRID', N'MADRID', N'ESPAÑA', N'001', N'28', N'00028', N'910000000', N'', N'', 0)
 GO
 INSERT INTO [ConfiguracionGeneral] ([DecimalesCompras], [DecimalesVentas], [ImpedirActualizacionBD], [TipoLecturaCodigoBarras], [AlbaranesCosteMedio]) VALUES (2, 2, 0, 0, 1)
 GO

@@ -496,7 +496,25 @@ Public Class PreparacionTests
         Using d = Abrir(New dlgDetalleEnvioAntigua)
             Elegir(d, "cbPais", "ESPAÑA - 001")
             Elegir(d, "cbProvincia", "ALBACETE - 02")
-            Assert.Contains("ALBACETE - 02001 - 2", d.cbPoblacion.Items.Cast(Of String)())
+            Assert.Contains("ALBACETE - 02001 - 00002", d.cbPoblacion.Items.Cast(Of String)())
+        End Using
+    End Sub
+
+    ''' <summary>dlgDetalleEnvioAntigua: a new shipment to a town chosen from the list is saved with that town (the dialog reads the
+    ''' town's code as the item's last five characters, and the towns had unpadded codes, so the save stopped at "Debe indicar la
+    ''' población").</summary>
+    <Fact>
+    Public Sub UnEnvioAUnaPoblacionElegidaSeGuardaConElla()
+        Using Mensajes As New Avisos, d = Abrir(New dlgDetalleEnvioAntigua With {.nuevoEnvio = True})
+            Escribir(d, "txtNCliente", "009300")
+            Elegir(d, "cbPais", "ESPAÑA - 001")
+            Elegir(d, "cbProvincia", "ALBACETE - 02")
+            Elegir(d, "cbPoblacion", "ALBACETE - 02001")
+            Llamar(d, "Guardar")
+            Assert.Empty(Mensajes.Textos)
+            Dim Guardada = Valor("SELECT NPoblacion FROM Envios WHERE NEnvio='" & d.lbCodigo.Text & "'")
+            ModuloComun.EjecutaSQL("DELETE FROM Envios WHERE NEnvio='" & d.lbCodigo.Text & "'")
+            Assert.Equal("00002", Guardada)
         End Using
     End Sub
 
