@@ -495,9 +495,6 @@ CREATE TABLE [dbo].[Clientes] (
 	[DiaPago2] [int] NULL,
 	[ObservacionesPedido] [nvarchar](4000) NULL,
 	[CIF] [nvarchar](50) NULL,
-	[Poblacion] [nvarchar](255) NULL,
-	[Provincia] [nvarchar](255) NULL,
-	[Pais] [nvarchar](255) NULL,
 	[VentasContado] [bit] NULL,
 	[VentasTarjeta] [bit] NULL,
 	[IdClienteWeb] [int] NULL

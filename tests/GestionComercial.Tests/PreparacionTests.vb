@@ -502,7 +502,8 @@ Public Class PreparacionTests
 
     ''' <summary>dlgDetalleEnvioAntigua: a new shipment to a town chosen from the list is saved with that town (the dialog reads the
     ''' town's code as the item's last five characters, and the towns had unpadded codes, so the save stopped at "Debe indicar la
-    ''' población").</summary>
+    ''' población"), and reopened shows it (the load's SELECT * also took the customer's Poblacion/Provincia/Pais columns, so the
+    ''' place's names came back as Poblacion1... and the combos stayed blank).</summary>
     <Fact>
     Public Sub UnEnvioAUnaPoblacionElegidaSeGuardaConElla()
         Using Mensajes As New Avisos, d = Abrir(New dlgDetalleEnvioAntigua With {.nuevoEnvio = True})
@@ -513,8 +514,13 @@ Public Class PreparacionTests
             Llamar(d, "Guardar")
             Assert.Empty(Mensajes.Textos)
             Dim Guardada = Valor("SELECT NPoblacion FROM Envios WHERE NEnvio='" & d.lbCodigo.Text & "'")
+            Dim Reabierta As String
+            Using r = Abrir(New dlgDetalleEnvioAntigua With {.NEnvio = d.lbCodigo.Text})
+                Reabierta = r.cbPoblacion.Text
+            End Using
             ModuloComun.EjecutaSQL("DELETE FROM Envios WHERE NEnvio='" & d.lbCodigo.Text & "'")
             Assert.Equal("00002", Guardada)
+            Assert.Equal("ALBACETE - 02001 - 00002", Reabierta)
         End Using
     End Sub
 

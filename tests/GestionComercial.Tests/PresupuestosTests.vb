@@ -18,8 +18,8 @@ Public Module DatosVentasPruebas
     Public Sub NuevoCliente(ByVal NCliente As String, Optional ByVal CPago As String = "002", Optional ByVal RiesgoMaximo As Decimal = 0,
                             Optional ByVal DiaPago1 As Integer = 0, Optional ByVal DiaPago2 As Integer = 0, Optional ByVal MesNoPago As Integer = 0)
         ModuloComun.EjecutaSQL("DELETE FROM Clientes WHERE NCliente='" & NCliente & "'")
-        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente,Nombre,NIF,CPago,FPago,NIVA,RiesgoMaximo,DiaPago1,DiaPago2,MesNoPago,Direccion,CPostal,Poblacion) " &
-                                               "VALUES (@N,@Nombre,'B11111111',@CPago,'1','01',@Riesgo,@D1,@D2,@Mes,'C/ Mayor 1','28001','Madrid')", False,
+        Assert.Equal(1, ModuloComun.EjecutaSQL("INSERT INTO Clientes (NCliente,Nombre,NIF,CPago,FPago,NIVA,RiesgoMaximo,DiaPago1,DiaPago2,MesNoPago,Direccion,CPostal,NPais,NProvincia,NPoblacion) " &
+                                               "VALUES (@N,@Nombre,'B11111111',@CPago,'1','01',@Riesgo,@D1,@D2,@Mes,'C/ Mayor 1','28001','001','28','00028')", False,
                                                {New SqlClient.SqlParameter("@N", NCliente), New SqlClient.SqlParameter("@Nombre", "Cliente " & NCliente),
                                                 New SqlClient.SqlParameter("@CPago", CPago), New SqlClient.SqlParameter("@Riesgo", RiesgoMaximo),
                                                 New SqlClient.SqlParameter("@D1", DiaPago1), New SqlClient.SqlParameter("@D2", DiaPago2),
